@@ -1,0 +1,386 @@
+Imports System.IO
+Imports System.Security.Cryptography
+Imports System.Text
+
+Partial Public Class C1DevoirAnalyseGrammaticale
+    Inherits System.Windows.Forms.Form
+
+    'CryptageDécryptage
+
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        'reinitialisation des Réponeses utilisateur
+        If NiveauFait.SelectedIndex = 0 Then
+            Timer1.Start()
+            Chrono.Text = ListView4.Items(0).SubItems(2).Text
+
+            Dim Nombre3 As Integer
+            Randomize()
+            Nombre3 = Int(20 * (Rnd() + 0))
+
+            Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
+            Nombre1.Text = Nombre2.Text * Nombre3
+
+            'permet d'avoir sur une plage une donné
+            i = ListView5.Items.Count - 1
+            y = ListView6.Items.Count - 1
+            z = ListView7.Items.Count - 1
+            Nombre3 = ListView8.Items.Count - 1
+            x = ListView9.Items.Count - 1
+            p = ListView10.Items.Count - 1
+            m = ListView11.Items.Count - 1
+            n = ListView12.Items.Count - 1
+            o = ListView13.Items.Count - 1
+            q = ListView14.Items.Count - 1
+            r = ListView15.Items.Count - 1
+            u = ListView16.Items.Count - 1
+            d = ListView17.Items.Count - 1
+
+            'Tirage au sort sur une plage
+            i = Int(i * (Rnd() + 0))
+            y = Int(y * (Rnd() + 0))
+            z = Int(z * (Rnd() + 0))
+            Nombre3 = Int(Nombre3 * (Rnd() + 0))
+            x = Int(x * (Rnd() + 0))
+            p = Int(p * (Rnd() + 0))
+            m = Int(m * (Rnd() + 0))
+            n = Int(n * (Rnd() + 0))
+            o = Int(o * (Rnd() + 0))
+            q = Int(q * (Rnd() + 0))
+            r = Int(r * (Rnd() + 0))
+            u = Int(u * (Rnd() + 0))
+            d = Int(d * (Rnd() + 0))
+
+            'Affichage de la question
+            QuestionLettreMot = ListView5.Items(i)
+            OperationFait.Text = QuestionLettreMot.SubItems(0).Text
+
+
+            Tampon1Ok.Text = QuestionLettreMot.SubItems(1).Text
+
+
+            ImageRater.Visible = False
+            ImageTrouver.Visible = False
+            TexteRater.Visible = False
+            TexteTrouver.Visible = False
+
+            TempsFini.Visible = False
+            masquer.Visible = False
+            BtnOperation.Enabled = False
+            BtnReponse.Enabled = False
+            Reponse.Enabled = True
+            Reste.Enabled = True
+            NiveauFait.Enabled = False
+            Reste.Visible = False
+            Chrono.Visible = True
+
+            ReponseOk.Text = ""
+            Reponse.Text = ""
+            Reste.Text = ""
+
+        End If
+
+        If NiveauFait.SelectedIndex = 1 Then
+            'démarer le chrono
+
+            Timer1.Start()
+            Chrono.Text = ListView4.Items(0).SubItems(2).Text
+
+            'Tirage au sort
+            Randomize()
+
+            'Affichage de la question
+            Nombre1.Text = Int(10000 * (Rnd() + 0))
+            Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
+
+            'permet d'avoir sur une plage une donné
+            i = ListView5.Items.Count - 1
+            y = ListView6.Items.Count - 1
+            z = ListView7.Items.Count - 1
+            k = ListView8.Items.Count - 1
+            x = ListView9.Items.Count - 1
+            p = ListView10.Items.Count - 1
+            m = ListView11.Items.Count - 1
+            n = ListView12.Items.Count - 1
+            o = ListView13.Items.Count - 1
+            q = ListView14.Items.Count - 1
+            r = ListView15.Items.Count - 1
+            u = ListView16.Items.Count - 1
+
+            'Tirage au sort sur une plage
+            i = Int(i * (Rnd() + 0))
+            y = Int(y * (Rnd() + 0))
+            z = Int(z * (Rnd() + 0))
+            k = Int(k * (Rnd() + 0))
+            x = Int(x * (Rnd() + 0))
+            p = Int(p * (Rnd() + 0))
+            m = Int(m * (Rnd() + 0))
+            n = Int(n * (Rnd() + 0))
+            o = Int(o * (Rnd() + 0))
+            q = Int(q * (Rnd() + 0))
+            r = Int(r * (Rnd() + 0))
+            u = Int(u * (Rnd() + 0))
+
+            'Affichage de la question
+            QuestionLettreMot = ListView5.Items(i)
+            OperationFait.Text = QuestionLettreMot.SubItems(3).Text
+
+
+            Tampon1Ok.Text = QuestionLettreMot.SubItems(4).Text
+
+
+            ImageRater.Visible = False
+            ImageTrouver.Visible = False
+            TexteRater.Visible = False
+            TexteTrouver.Visible = False
+            TempsFini.Visible = False
+            Reponse.Enabled = True
+            Reste.Enabled = True
+            masquer.Visible = False
+            BtnOperation.Enabled = False
+            BtnReponse.Enabled = False
+            NiveauFait.Enabled = False
+            Chrono.Visible = True
+            Reste.Visible = True
+
+            ReponseOk.Text = ""
+            Reponse.Text = ""
+            Reste.Text = ""
+        End If
+
+        If NiveauFait.SelectedIndex = 2 Then
+            'démarer le chrono !
+            Timer1.Start()
+            Chrono.Text = ListView4.Items(0).SubItems(2).Text
+
+            'Tirage au sort
+            Randomize()
+
+            'Affichage de la question
+            Nombre1.Text = Int(10000 * (Rnd() + 0))
+            Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
+
+            'permet d'avoir sur une plage une donné
+            i = ListView5.Items.Count - 1
+            y = ListView6.Items.Count - 1
+            z = ListView7.Items.Count - 1
+            k = ListView8.Items.Count - 1
+            x = ListView9.Items.Count - 1
+            p = ListView10.Items.Count - 1
+            m = ListView11.Items.Count - 1
+            n = ListView12.Items.Count - 1
+            o = ListView13.Items.Count - 1
+            q = ListView14.Items.Count - 1
+            r = ListView15.Items.Count - 1
+            u = ListView16.Items.Count - 1
+
+            'Tirage au sort sur une plage
+            i = Int(i * (Rnd() + 0))
+            y = Int(y * (Rnd() + 0))
+            z = Int(z * (Rnd() + 0))
+            k = Int(k * (Rnd() + 0))
+            x = Int(x * (Rnd() + 0))
+            p = Int(p * (Rnd() + 0))
+            m = Int(m * (Rnd() + 0))
+            n = Int(n * (Rnd() + 0))
+            o = Int(o * (Rnd() + 0))
+            q = Int(q * (Rnd() + 0))
+            r = Int(r * (Rnd() + 0))
+            u = Int(u * (Rnd() + 0))
+
+            'Affichage de la question
+            QuestionLettreMot = ListView5.Items(i)
+            OperationFait.Text = QuestionLettreMot.SubItems(7).Text & QuestionLettreMot.SubItems(6).Text
+
+
+            Tampon1Ok.Text = QuestionLettreMot.SubItems(8).Text
+
+
+            ImageRater.Visible = False
+            ImageTrouver.Visible = False
+            TexteRater.Visible = False
+            TexteTrouver.Visible = False
+
+            TempsFini.Visible = False
+            Reponse.Enabled = True
+            Reste.Enabled = True
+            Reste.Visible = False
+
+            masquer.Visible = False
+            BtnOperation.Enabled = False
+            BtnReponse.Enabled = False
+            NiveauFait.Enabled = False
+            Chrono.Visible = True
+
+            ReponseOk.Text = ""
+            Reponse.Text = ""
+            Reste.Text = ""
+
+        End If
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        'décrémenter le chrono
+        Chrono.Text -= 1
+        'Temps d'affichage de la réponse
+        If Chrono.Text = 0 Then
+            Timer1.Stop()
+
+            If NiveauFait.SelectedIndex = 0 Then
+                ReponseOk.Text = Tampon1Ok.Text
+
+                EnonceFait.Text = QuestionLettreMot.SubItems(2).Text & Reponse.Text
+                ReponseEnonce.Text = QuestionLettreMot.SubItems(2).Text & ReponseOk.Text
+
+
+            End If
+
+            If NiveauFait.SelectedIndex = 1 Then
+                'déclaration de la réponse tirée
+                'ce n'est plus une question mais une réponse venant d'une question
+                ReponseOk.Text = Tampon1Ok.Text
+
+                EnonceFait.Text = QuestionLettreMot.SubItems(5).Text & Reponse.Text
+                ReponseEnonce.Text = QuestionLettreMot.SubItems(5).Text & ReponseOk.Text
+
+            End If
+
+            If NiveauFait.SelectedIndex = 2 Then
+                'déclaration de la réponse tirée
+                'ce n'est plus une question mais une réponse venant d'une question
+                ReponseOk.Text = Tampon1Ok.Text
+
+                EnonceFait.Text = QuestionLettreMot.SubItems(9).Text & Reponse.Text
+                ReponseEnonce.Text = QuestionLettreMot.SubItems(9).Text & ReponseOk.Text
+
+            End If
+
+            ImageRater.Visible = True
+            TempsFini.Visible = True
+            ImageTrouver.Visible = False
+            TexteTrouver.Visible = False
+            Reponse.Enabled = False
+
+            NiveauFait.Enabled = True
+
+            Observation.Text = ListView4.Items(1).SubItems(0).Text
+            Point.Text = ListView4.Items(1).SubItems(1).Text
+            Temps.Text = ListView4.Items(0).SubItems(2).Text - Chrono.Text
+
+
+            If ListView1.Items.Count = 0 Then
+
+                With ListView1.Items.Add(DateDuJour.Text)
+                    .SubItems.Add(NomUtilisateur.Text)
+                    .SubItems.Add(MatiereFait.Text)
+                    .SubItems.Add(LessonFait.Text)
+                    .SubItems.Add(NiveauFait.Text)
+                    .SubItems.Add(OperationFait.Text)
+                    'cryptage décryptage
+                    Dim reponseByte() As Byte = UTF8Encoding.UTF8.GetBytes(Reponse.Text)
+                    Dim key() As Byte = UTF8Encoding.UTF8.GetBytes("abcde123")
+                    Dim myDes As New DESCryptoServiceProvider()
+                    myDes.Key = key
+                    myDes.IV = key
+                    Dim cryptageObjet As ICryptoTransform = myDes.CreateEncryptor
+                    Dim CrypteByte As Byte() = (cryptageObjet.TransformFinalBlock(reponseByte, 0, reponseByte.Length))
+                    reponseCoder = Convert.ToBase64String(CrypteByte)
+                    .SubItems.Add(reponseCoder)
+
+                    Dim reponseOkByte() As Byte = UTF8Encoding.UTF8.GetBytes(ReponseOk.Text)
+                    Dim key1() As Byte = UTF8Encoding.UTF8.GetBytes("abcde123")
+                    Dim TamponDes As New DESCryptoServiceProvider()
+                    TamponDes.Key = key1
+                    TamponDes.IV = key1
+                    Dim cryptageOkObjet As ICryptoTransform = TamponDes.CreateEncryptor
+                    Dim CrypteTamponOkByte As Byte() = (cryptageObjet.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length))
+                    reponseOkCoder = Convert.ToBase64String(CrypteTamponOkByte)
+                    .SubItems.Add(reponseOkCoder)
+
+                    .SubItems.Add(EnonceFait.Text)
+                    .SubItems.Add(ReponseEnonce.Text)
+                    .SubItems.Add(Observation.Text)
+                    .SubItems.Add(Temps.Text)
+                    .SubItems.Add(Point.Text)
+
+                    .SubItems.Add(Reste.Text)
+                    .SubItems.Add(ResteOk.Text)
+
+                End With
+            Else
+                With ListView1.Items.Add(DateDuJour.Text)
+                    .SubItems.Add(NomUtilisateur.Text)
+                    .SubItems.Add(MatiereFait.Text)
+                    .SubItems.Add(LessonFait.Text)
+                    .SubItems.Add(NiveauFait.Text)
+                    .SubItems.Add(OperationFait.Text)
+                    'cryptage décryptage
+                    Dim reponseByte() As Byte = UTF8Encoding.UTF8.GetBytes(Reponse.Text)
+                    Dim key() As Byte = UTF8Encoding.UTF8.GetBytes("abcde123")
+                    Dim myDes As New DESCryptoServiceProvider()
+                    myDes.Key = key
+                    myDes.IV = key
+                    Dim cryptageObjet As ICryptoTransform = myDes.CreateEncryptor
+                    Dim CrypteByte As Byte() = (cryptageObjet.TransformFinalBlock(reponseByte, 0, reponseByte.Length))
+                    reponseCoder = Convert.ToBase64String(CrypteByte)
+                    .SubItems.Add(reponseCoder)
+
+                    Dim reponseOkByte() As Byte = UTF8Encoding.UTF8.GetBytes(ReponseOk.Text)
+                    Dim key1() As Byte = UTF8Encoding.UTF8.GetBytes("abcde123")
+                    Dim TamponDes As New DESCryptoServiceProvider()
+                    TamponDes.Key = key1
+                    TamponDes.IV = key1
+                    Dim cryptageOkObjet As ICryptoTransform = TamponDes.CreateEncryptor
+                    Dim CrypteTamponOkByte As Byte() = (cryptageObjet.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length))
+                    reponseOkCoder = Convert.ToBase64String(CrypteTamponOkByte)
+                    .SubItems.Add(reponseOkCoder)
+
+                    .SubItems.Add(EnonceFait.Text)
+                    .SubItems.Add(ReponseEnonce.Text)
+                    .SubItems.Add(Observation.Text)
+                    .SubItems.Add(Temps.Text)
+                    .SubItems.Add(Point.Text)
+
+                    .SubItems.Add(Reste.Text)
+                    .SubItems.Add(ResteOk.Text)
+
+
+                End With
+            End If
+
+            DateDuJour.Text = DateTime.Now
+            NomUtilisateur.Text = Identification.Login.Text
+            OperationFait.Text = ""
+            Reponse.Text = ""
+            ReponseOk.Text = ""
+
+            EnonceFait.Text = ""
+            ReponseEnonce.Text = ""
+
+
+            Observation.Text = ""
+            Point.Text = ""
+            Reste.Text = ""
+
+            Nombre1.Text = ""
+            Nombre2.Text = ""
+
+            Dim Ecriture As New StreamWriter(textfile1)
+            For Each li As ListViewItem In ListView1.Items
+                Ecriture.WriteLine(li.Text & "|" & li.SubItems(1).Text & "|" & li.SubItems(2).Text & "|" & li.SubItems(3).Text & "|" & li.SubItems(4).Text & "|" & _
+                                   li.SubItems(5).Text & "|" & li.SubItems(6).Text & "|" & li.SubItems(7).Text & "|" & li.SubItems(8).Text & "|" & li.SubItems(9).Text & "|" & li.SubItems(10).Text & "|" & _
+                                   li.SubItems(11).Text & "|" & li.SubItems(12).Text & "|" & li.SubItems(13).Text & "|" & li.SubItems(14).Text)
+            Next
+
+            Ecriture.Close()
+
+            BtnReponse.Enabled = False
+            BtnOperation.Enabled = True
+
+        End If
+    End Sub
+
+    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        BtnReponse.Enabled = True
+    End Sub
+
+End Class

@@ -1,0 +1,448 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class C2SVT1
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(C2SVT1))
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Chrono = New System.Windows.Forms.TextBox()
+        Me.SolutionOk = New System.Windows.Forms.Label()
+        Me.ListView1 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader3 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader4 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader5 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader6 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader7 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader8 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader9 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader10 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Solution = New System.Windows.Forms.TextBox()
+        Me.BtnSuivant = New System.Windows.Forms.Button()
+        Me.BtnReponse = New System.Windows.Forms.Button()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.ListView2 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader11 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader12 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader13 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader14 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader15 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader16 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader17 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader18 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader19 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader20 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ChoixLecon = New System.Windows.Forms.ComboBox()
+        Me.Photo1 = New System.Windows.Forms.PictureBox()
+        Me.Tampon1 = New System.Windows.Forms.Label()
+        Me.Photo2 = New System.Windows.Forms.PictureBox()
+        Me.Tampon2 = New System.Windows.Forms.Label()
+        Me.Enonce1 = New System.Windows.Forms.TextBox()
+        Me.Enonce2 = New System.Windows.Forms.TextBox()
+        Me.Enonce3 = New System.Windows.Forms.TextBox()
+        Me.ReponseEnonce = New System.Windows.Forms.TextBox()
+        CType(Me.Photo1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Photo2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Timer1
+        '
+        Me.Timer1.Interval = 1000
+        '
+        'Chrono
+        '
+        Me.Chrono.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Chrono.Enabled = False
+        Me.Chrono.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Chrono.ForeColor = System.Drawing.Color.Teal
+        Me.Chrono.Location = New System.Drawing.Point(595, 14)
+        Me.Chrono.Name = "Chrono"
+        Me.Chrono.ReadOnly = True
+        Me.Chrono.Size = New System.Drawing.Size(47, 23)
+        Me.Chrono.TabIndex = 1
+        Me.Chrono.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'SolutionOk
+        '
+        Me.SolutionOk.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.SolutionOk.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.SolutionOk.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.SolutionOk.ForeColor = System.Drawing.Color.Black
+        Me.SolutionOk.ImageAlign = System.Drawing.ContentAlignment.TopLeft
+        Me.SolutionOk.Location = New System.Drawing.Point(519, 560)
+        Me.SolutionOk.Name = "SolutionOk"
+        Me.SolutionOk.Size = New System.Drawing.Size(198, 33)
+        Me.SolutionOk.TabIndex = 8
+        Me.SolutionOk.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'ListView1
+        '
+        Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader7, Me.ColumnHeader8, Me.ColumnHeader9, Me.ColumnHeader10})
+        Me.ListView1.GridLines = True
+        Me.ListView1.Location = New System.Drawing.Point(445, 589)
+        Me.ListView1.Name = "ListView1"
+        Me.ListView1.Size = New System.Drawing.Size(26, 40)
+        Me.ListView1.TabIndex = 18
+        Me.ListView1.UseCompatibleStateImageBehavior = False
+        Me.ListView1.View = System.Windows.Forms.View.Details
+        Me.ListView1.Visible = False
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = "Anglais"
+        Me.ColumnHeader1.Width = 58
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = "Français"
+        Me.ColumnHeader2.Width = 78
+        '
+        'ColumnHeader3
+        '
+        Me.ColumnHeader3.Text = "Column3"
+        '
+        'ColumnHeader4
+        '
+        Me.ColumnHeader4.Text = "Column4"
+        '
+        'ColumnHeader5
+        '
+        Me.ColumnHeader5.Text = "Column5"
+        '
+        'ColumnHeader6
+        '
+        Me.ColumnHeader6.Text = "Column6"
+        '
+        'ColumnHeader7
+        '
+        Me.ColumnHeader7.Text = "Column7"
+        '
+        'ColumnHeader8
+        '
+        Me.ColumnHeader8.Text = "Column8"
+        '
+        'ColumnHeader9
+        '
+        Me.ColumnHeader9.Text = "Column9"
+        '
+        'ColumnHeader10
+        '
+        Me.ColumnHeader10.Text = "Column10"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.ForeColor = System.Drawing.Color.Teal
+        Me.Label2.Location = New System.Drawing.Point(47, 562)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(129, 24)
+        Me.Label2.TabIndex = 20
+        Me.Label2.Text = "Ta réponse :"
+        '
+        'Solution
+        '
+        Me.Solution.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Solution.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Solution.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Solution.Location = New System.Drawing.Point(185, 560)
+        Me.Solution.Multiline = True
+        Me.Solution.Name = "Solution"
+        Me.Solution.Size = New System.Drawing.Size(188, 31)
+        Me.Solution.TabIndex = 21
+        Me.Solution.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'BtnSuivant
+        '
+        Me.BtnSuivant.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.BtnSuivant.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnSuivant.ForeColor = System.Drawing.Color.White
+        Me.BtnSuivant.Location = New System.Drawing.Point(214, 595)
+        Me.BtnSuivant.Name = "BtnSuivant"
+        Me.BtnSuivant.Size = New System.Drawing.Size(134, 33)
+        Me.BtnSuivant.TabIndex = 23
+        Me.BtnSuivant.Text = "Suivant"
+        Me.BtnSuivant.UseVisualStyleBackColor = False
+        '
+        'BtnReponse
+        '
+        Me.BtnReponse.BackColor = System.Drawing.Color.Teal
+        Me.BtnReponse.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnReponse.ForeColor = System.Drawing.Color.White
+        Me.BtnReponse.Location = New System.Drawing.Point(557, 595)
+        Me.BtnReponse.Name = "BtnReponse"
+        Me.BtnReponse.Size = New System.Drawing.Size(113, 33)
+        Me.BtnReponse.TabIndex = 22
+        Me.BtnReponse.Text = "Réponse"
+        Me.BtnReponse.UseVisualStyleBackColor = False
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Label3.Location = New System.Drawing.Point(412, 565)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(98, 24)
+        Me.Label3.TabIndex = 29
+        Me.Label3.Text = "Solution :"
+        '
+        'ListView2
+        '
+        Me.ListView2.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader11, Me.ColumnHeader12, Me.ColumnHeader13, Me.ColumnHeader14, Me.ColumnHeader15, Me.ColumnHeader16, Me.ColumnHeader17, Me.ColumnHeader18, Me.ColumnHeader19, Me.ColumnHeader20})
+        Me.ListView2.GridLines = True
+        Me.ListView2.Location = New System.Drawing.Point(484, 589)
+        Me.ListView2.Name = "ListView2"
+        Me.ListView2.Size = New System.Drawing.Size(26, 40)
+        Me.ListView2.TabIndex = 18
+        Me.ListView2.UseCompatibleStateImageBehavior = False
+        Me.ListView2.View = System.Windows.Forms.View.Details
+        Me.ListView2.Visible = False
+        '
+        'ColumnHeader11
+        '
+        Me.ColumnHeader11.Text = "Anglais"
+        Me.ColumnHeader11.Width = 58
+        '
+        'ColumnHeader12
+        '
+        Me.ColumnHeader12.Text = "Français"
+        Me.ColumnHeader12.Width = 78
+        '
+        'ColumnHeader13
+        '
+        Me.ColumnHeader13.Text = "Column3"
+        '
+        'ColumnHeader14
+        '
+        Me.ColumnHeader14.Text = "Column4"
+        '
+        'ColumnHeader15
+        '
+        Me.ColumnHeader15.Text = "Column5"
+        '
+        'ColumnHeader16
+        '
+        Me.ColumnHeader16.Text = "Column6"
+        '
+        'ColumnHeader17
+        '
+        Me.ColumnHeader17.Text = "Column7"
+        '
+        'ColumnHeader18
+        '
+        Me.ColumnHeader18.Text = "Column8"
+        '
+        'ColumnHeader19
+        '
+        Me.ColumnHeader19.Text = "Column9"
+        '
+        'ColumnHeader20
+        '
+        Me.ColumnHeader20.Text = "Column10"
+        '
+        'ChoixLecon
+        '
+        Me.ChoixLecon.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ChoixLecon.ForeColor = System.Drawing.Color.Fuchsia
+        Me.ChoixLecon.FormattingEnabled = True
+        Me.ChoixLecon.Location = New System.Drawing.Point(13, 8)
+        Me.ChoixLecon.Name = "ChoixLecon"
+        Me.ChoixLecon.Size = New System.Drawing.Size(571, 28)
+        Me.ChoixLecon.TabIndex = 32
+        Me.ChoixLecon.Text = "SVT"
+        '
+        'Photo1
+        '
+        Me.Photo1.Image = CType(resources.GetObject("Photo1.Image"), System.Drawing.Image)
+        Me.Photo1.Location = New System.Drawing.Point(141, 280)
+        Me.Photo1.Name = "Photo1"
+        Me.Photo1.Size = New System.Drawing.Size(249, 192)
+        Me.Photo1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.Photo1.TabIndex = 31
+        Me.Photo1.TabStop = False
+        Me.Photo1.Visible = False
+        '
+        'Tampon1
+        '
+        Me.Tampon1.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.Tampon1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Tampon1.Font = New System.Drawing.Font("Times New Roman", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Tampon1.ForeColor = System.Drawing.Color.Black
+        Me.Tampon1.ImageAlign = System.Drawing.ContentAlignment.TopLeft
+        Me.Tampon1.Location = New System.Drawing.Point(638, 595)
+        Me.Tampon1.Name = "Tampon1"
+        Me.Tampon1.Size = New System.Drawing.Size(76, 25)
+        Me.Tampon1.TabIndex = 8
+        Me.Tampon1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Tampon1.Visible = False
+        '
+        'Photo2
+        '
+        Me.Photo2.Image = CType(resources.GetObject("Photo2.Image"), System.Drawing.Image)
+        Me.Photo2.Location = New System.Drawing.Point(496, 280)
+        Me.Photo2.Name = "Photo2"
+        Me.Photo2.Size = New System.Drawing.Size(243, 192)
+        Me.Photo2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.Photo2.TabIndex = 31
+        Me.Photo2.TabStop = False
+        Me.Photo2.Visible = False
+        '
+        'Tampon2
+        '
+        Me.Tampon2.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.Tampon2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Tampon2.Font = New System.Drawing.Font("Times New Roman", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Tampon2.ForeColor = System.Drawing.Color.Black
+        Me.Tampon2.ImageAlign = System.Drawing.ContentAlignment.TopLeft
+        Me.Tampon2.Location = New System.Drawing.Point(696, 588)
+        Me.Tampon2.Name = "Tampon2"
+        Me.Tampon2.Size = New System.Drawing.Size(76, 25)
+        Me.Tampon2.TabIndex = 8
+        Me.Tampon2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Tampon2.Visible = False
+        '
+        'Enonce1
+        '
+        Me.Enonce1.BackColor = System.Drawing.Color.White
+        Me.Enonce1.Enabled = False
+        Me.Enonce1.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Enonce1.Location = New System.Drawing.Point(7, 41)
+        Me.Enonce1.Multiline = True
+        Me.Enonce1.Name = "Enonce1"
+        Me.Enonce1.Size = New System.Drawing.Size(923, 113)
+        Me.Enonce1.TabIndex = 33
+        '
+        'Enonce2
+        '
+        Me.Enonce2.BackColor = System.Drawing.Color.White
+        Me.Enonce2.Enabled = False
+        Me.Enonce2.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Enonce2.Location = New System.Drawing.Point(7, 160)
+        Me.Enonce2.Multiline = True
+        Me.Enonce2.Name = "Enonce2"
+        Me.Enonce2.Size = New System.Drawing.Size(922, 115)
+        Me.Enonce2.TabIndex = 33
+        '
+        'Enonce3
+        '
+        Me.Enonce3.BackColor = System.Drawing.Color.White
+        Me.Enonce3.Enabled = False
+        Me.Enonce3.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Enonce3.Location = New System.Drawing.Point(13, 596)
+        Me.Enonce3.Multiline = True
+        Me.Enonce3.Name = "Enonce3"
+        Me.Enonce3.Size = New System.Drawing.Size(921, 29)
+        Me.Enonce3.TabIndex = 33
+        Me.Enonce3.Visible = False
+        '
+        'ReponseEnonce
+        '
+        Me.ReponseEnonce.BackColor = System.Drawing.Color.White
+        Me.ReponseEnonce.Enabled = False
+        Me.ReponseEnonce.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ReponseEnonce.Location = New System.Drawing.Point(9, 475)
+        Me.ReponseEnonce.Multiline = True
+        Me.ReponseEnonce.Name = "ReponseEnonce"
+        Me.ReponseEnonce.Size = New System.Drawing.Size(917, 83)
+        Me.ReponseEnonce.TabIndex = 33
+        '
+        'C2SVT1
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(934, 631)
+        Me.Controls.Add(Me.ReponseEnonce)
+        Me.Controls.Add(Me.Enonce2)
+        Me.Controls.Add(Me.Enonce1)
+        Me.Controls.Add(Me.SolutionOk)
+        Me.Controls.Add(Me.BtnReponse)
+        Me.Controls.Add(Me.ChoixLecon)
+        Me.Controls.Add(Me.Photo2)
+        Me.Controls.Add(Me.Photo1)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.BtnSuivant)
+        Me.Controls.Add(Me.Solution)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.ListView2)
+        Me.Controls.Add(Me.ListView1)
+        Me.Controls.Add(Me.Chrono)
+        Me.Controls.Add(Me.Tampon2)
+        Me.Controls.Add(Me.Tampon1)
+        Me.Controls.Add(Me.Enonce3)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MaximumSize = New System.Drawing.Size(950, 670)
+        Me.MinimumSize = New System.Drawing.Size(950, 670)
+        Me.Name = "C2SVT1"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "SVT"
+        CType(Me.Photo1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Photo2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Chrono As System.Windows.Forms.TextBox
+    Friend WithEvents SolutionOk As System.Windows.Forms.Label
+    Friend WithEvents ListView1 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Solution As System.Windows.Forms.TextBox
+    Friend WithEvents BtnSuivant As System.Windows.Forms.Button
+    Friend WithEvents BtnReponse As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents ListView2 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader11 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader12 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader13 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader14 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader15 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader16 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader17 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader18 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader19 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader20 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ChoixLecon As System.Windows.Forms.ComboBox
+    Friend WithEvents Photo1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Tampon1 As System.Windows.Forms.Label
+    Friend WithEvents Photo2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Tampon2 As System.Windows.Forms.Label
+    Friend WithEvents Enonce1 As System.Windows.Forms.TextBox
+    Friend WithEvents Enonce2 As System.Windows.Forms.TextBox
+    Friend WithEvents Enonce3 As System.Windows.Forms.TextBox
+    Friend WithEvents ReponseEnonce As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class CalculatriceSYVEBEX
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,764 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FC1CalculCoordonnee
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FC1CalculCoordonnee))
+        Me.PictureBox26 = New System.Windows.Forms.PictureBox()
+        Me.PictureBox27 = New System.Windows.Forms.PictureBox()
+        Me.PictureBox36 = New System.Windows.Forms.PictureBox()
+        Me.TextBox25 = New System.Windows.Forms.TextBox()
+        Me.TextBox26 = New System.Windows.Forms.TextBox()
+        Me.TextBox27 = New System.Windows.Forms.TextBox()
+        Me.TextBox30 = New System.Windows.Forms.TextBox()
+        Me.BtnReponse = New System.Windows.Forms.Button()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.BtnSuivant = New System.Windows.Forms.Button()
+        Me.PointA = New System.Windows.Forms.TextBox()
+        Me.xA = New System.Windows.Forms.TextBox()
+        Me.ParentheseA = New System.Windows.Forms.PictureBox()
+        Me.yA = New System.Windows.Forms.TextBox()
+        Me.TextBox2 = New System.Windows.Forms.TextBox()
+        Me.PictureBox2 = New System.Windows.Forms.PictureBox()
+        Me.xB = New System.Windows.Forms.TextBox()
+        Me.yB = New System.Windows.Forms.TextBox()
+        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.TextBox3 = New System.Windows.Forms.TextBox()
+        Me.PictureBox3 = New System.Windows.Forms.PictureBox()
+        Me.ReponseX = New System.Windows.Forms.TextBox()
+        Me.ReponseY = New System.Windows.Forms.TextBox()
+        Me.PictureBox4 = New System.Windows.Forms.PictureBox()
+        Me.TextBox6 = New System.Windows.Forms.TextBox()
+        Me.TextBox7 = New System.Windows.Forms.TextBox()
+        Me.PictureBox5 = New System.Windows.Forms.PictureBox()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.TextBox8 = New System.Windows.Forms.TextBox()
+        Me.TextBox9 = New System.Windows.Forms.TextBox()
+        Me.PictureBox6 = New System.Windows.Forms.PictureBox()
+        Me.xA1 = New System.Windows.Forms.TextBox()
+        Me.TextBox12 = New System.Windows.Forms.TextBox()
+        Me.xB1 = New System.Windows.Forms.TextBox()
+        Me.TextBox13 = New System.Windows.Forms.TextBox()
+        Me.yA1 = New System.Windows.Forms.TextBox()
+        Me.yB1 = New System.Windows.Forms.TextBox()
+        Me.PictureBox7 = New System.Windows.Forms.PictureBox()
+        Me.TextBox16 = New System.Windows.Forms.TextBox()
+        Me.TextBox17 = New System.Windows.Forms.TextBox()
+        Me.PictureBox8 = New System.Windows.Forms.PictureBox()
+        Me.ReponseXOK = New System.Windows.Forms.TextBox()
+        Me.ReponseYOK = New System.Windows.Forms.TextBox()
+        Me.PictureBox9 = New System.Windows.Forms.PictureBox()
+        Me.TamponX = New System.Windows.Forms.TextBox()
+        Me.TamponY = New System.Windows.Forms.TextBox()
+        Me.Masque = New System.Windows.Forms.TextBox()
+        CType(Me.PictureBox26, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox27, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox36, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ParentheseA, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox7, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox8, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox9, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'PictureBox26
+        '
+        Me.PictureBox26.BackColor = System.Drawing.Color.White
+        Me.PictureBox26.Image = CType(resources.GetObject("PictureBox26.Image"), System.Drawing.Image)
+        Me.PictureBox26.Location = New System.Drawing.Point(233, 525)
+        Me.PictureBox26.Name = "PictureBox26"
+        Me.PictureBox26.Size = New System.Drawing.Size(10, 10)
+        Me.PictureBox26.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox26.TabIndex = 9
+        Me.PictureBox26.TabStop = False
+        '
+        'PictureBox27
+        '
+        Me.PictureBox27.BackColor = System.Drawing.Color.White
+        Me.PictureBox27.Image = CType(resources.GetObject("PictureBox27.Image"), System.Drawing.Image)
+        Me.PictureBox27.Location = New System.Drawing.Point(403, 550)
+        Me.PictureBox27.Name = "PictureBox27"
+        Me.PictureBox27.Size = New System.Drawing.Size(10, 10)
+        Me.PictureBox27.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox27.TabIndex = 10
+        Me.PictureBox27.TabStop = False
+        '
+        'PictureBox36
+        '
+        Me.PictureBox36.BackColor = System.Drawing.Color.White
+        Me.PictureBox36.Image = CType(resources.GetObject("PictureBox36.Image"), System.Drawing.Image)
+        Me.PictureBox36.Location = New System.Drawing.Point(403, 600)
+        Me.PictureBox36.Name = "PictureBox36"
+        Me.PictureBox36.Size = New System.Drawing.Size(10, 10)
+        Me.PictureBox36.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox36.TabIndex = 11
+        Me.PictureBox36.TabStop = False
+        '
+        'TextBox25
+        '
+        Me.TextBox25.BackColor = System.Drawing.Color.White
+        Me.TextBox25.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox25.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox25.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.TextBox25.Location = New System.Drawing.Point(204, 525)
+        Me.TextBox25.Name = "TextBox25"
+        Me.TextBox25.ReadOnly = True
+        Me.TextBox25.Size = New System.Drawing.Size(33, 24)
+        Me.TextBox25.TabIndex = 1
+        Me.TextBox25.Text = "-4"
+        Me.TextBox25.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBox26
+        '
+        Me.TextBox26.BackColor = System.Drawing.Color.White
+        Me.TextBox26.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox26.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox26.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.TextBox26.Location = New System.Drawing.Point(371, 544)
+        Me.TextBox26.Name = "TextBox26"
+        Me.TextBox26.ReadOnly = True
+        Me.TextBox26.Size = New System.Drawing.Size(33, 24)
+        Me.TextBox26.TabIndex = 1
+        Me.TextBox26.Text = "-5"
+        Me.TextBox26.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBox27
+        '
+        Me.TextBox27.BackColor = System.Drawing.Color.White
+        Me.TextBox27.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox27.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox27.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.TextBox27.Location = New System.Drawing.Point(372, 594)
+        Me.TextBox27.Name = "TextBox27"
+        Me.TextBox27.ReadOnly = True
+        Me.TextBox27.Size = New System.Drawing.Size(33, 24)
+        Me.TextBox27.TabIndex = 1
+        Me.TextBox27.Text = "-6"
+        Me.TextBox27.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBox30
+        '
+        Me.TextBox30.BackColor = System.Drawing.Color.White
+        Me.TextBox30.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox30.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox30.ForeColor = System.Drawing.Color.White
+        Me.TextBox30.Location = New System.Drawing.Point(809, 625)
+        Me.TextBox30.Name = "TextBox30"
+        Me.TextBox30.ReadOnly = True
+        Me.TextBox30.Size = New System.Drawing.Size(33, 24)
+        Me.TextBox30.TabIndex = 0
+        Me.TextBox30.Text = "2"
+        Me.TextBox30.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'BtnReponse
+        '
+        Me.BtnReponse.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.BtnReponse.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnReponse.ForeColor = System.Drawing.Color.White
+        Me.BtnReponse.Location = New System.Drawing.Point(139, 419)
+        Me.BtnReponse.Name = "BtnReponse"
+        Me.BtnReponse.Size = New System.Drawing.Size(103, 30)
+        Me.BtnReponse.TabIndex = 27
+        Me.BtnReponse.Text = "Answer"
+        Me.BtnReponse.UseVisualStyleBackColor = False
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Label1.Location = New System.Drawing.Point(24, 13)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(528, 25)
+        Me.Label1.TabIndex = 29
+        Me.Label1.Text = "Calculate the co-ordinates of the following vector"
+        '
+        'BtnSuivant
+        '
+        Me.BtnSuivant.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.BtnSuivant.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnSuivant.ForeColor = System.Drawing.Color.White
+        Me.BtnSuivant.Location = New System.Drawing.Point(334, 419)
+        Me.BtnSuivant.Name = "BtnSuivant"
+        Me.BtnSuivant.Size = New System.Drawing.Size(103, 30)
+        Me.BtnSuivant.TabIndex = 27
+        Me.BtnSuivant.Text = "Next"
+        Me.BtnSuivant.UseVisualStyleBackColor = False
+        '
+        'PointA
+        '
+        Me.PointA.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.PointA.Font = New System.Drawing.Font("Microsoft Sans Serif", 36.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PointA.ForeColor = System.Drawing.Color.Magenta
+        Me.PointA.Location = New System.Drawing.Point(19, 68)
+        Me.PointA.Multiline = True
+        Me.PointA.Name = "PointA"
+        Me.PointA.Size = New System.Drawing.Size(43, 53)
+        Me.PointA.TabIndex = 30
+        Me.PointA.Text = "A"
+        Me.PointA.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'xA
+        '
+        Me.xA.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.xA.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.xA.Location = New System.Drawing.Point(78, 60)
+        Me.xA.Multiline = True
+        Me.xA.Name = "xA"
+        Me.xA.Size = New System.Drawing.Size(33, 28)
+        Me.xA.TabIndex = 30
+        Me.xA.Text = "-26"
+        Me.xA.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'ParentheseA
+        '
+        Me.ParentheseA.Image = CType(resources.GetObject("ParentheseA.Image"), System.Drawing.Image)
+        Me.ParentheseA.Location = New System.Drawing.Point(56, 49)
+        Me.ParentheseA.Name = "ParentheseA"
+        Me.ParentheseA.Size = New System.Drawing.Size(77, 97)
+        Me.ParentheseA.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.ParentheseA.TabIndex = 34
+        Me.ParentheseA.TabStop = False
+        '
+        'yA
+        '
+        Me.yA.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.yA.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.yA.Location = New System.Drawing.Point(80, 112)
+        Me.yA.Multiline = True
+        Me.yA.Name = "yA"
+        Me.yA.Size = New System.Drawing.Size(33, 28)
+        Me.yA.TabIndex = 30
+        Me.yA.Text = "26"
+        Me.yA.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBox2
+        '
+        Me.TextBox2.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox2.Font = New System.Drawing.Font("Microsoft Sans Serif", 36.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox2.ForeColor = System.Drawing.Color.Magenta
+        Me.TextBox2.Location = New System.Drawing.Point(145, 68)
+        Me.TextBox2.Multiline = True
+        Me.TextBox2.Name = "TextBox2"
+        Me.TextBox2.Size = New System.Drawing.Size(43, 53)
+        Me.TextBox2.TabIndex = 30
+        Me.TextBox2.Text = "B"
+        Me.TextBox2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'PictureBox2
+        '
+        Me.PictureBox2.Image = CType(resources.GetObject("PictureBox2.Image"), System.Drawing.Image)
+        Me.PictureBox2.Location = New System.Drawing.Point(182, 49)
+        Me.PictureBox2.Name = "PictureBox2"
+        Me.PictureBox2.Size = New System.Drawing.Size(77, 97)
+        Me.PictureBox2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox2.TabIndex = 34
+        Me.PictureBox2.TabStop = False
+        '
+        'xB
+        '
+        Me.xB.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.xB.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.xB.Location = New System.Drawing.Point(204, 60)
+        Me.xB.Multiline = True
+        Me.xB.Name = "xB"
+        Me.xB.Size = New System.Drawing.Size(33, 28)
+        Me.xB.TabIndex = 30
+        Me.xB.Text = "26"
+        Me.xB.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'yB
+        '
+        Me.yB.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.yB.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.yB.Location = New System.Drawing.Point(206, 112)
+        Me.yB.Multiline = True
+        Me.yB.Name = "yB"
+        Me.yB.Size = New System.Drawing.Size(33, 28)
+        Me.yB.TabIndex = 30
+        Me.yB.Text = "26"
+        Me.yB.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBox1
+        '
+        Me.TextBox1.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox1.Font = New System.Drawing.Font("Microsoft Sans Serif", 36.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox1.ForeColor = System.Drawing.Color.Magenta
+        Me.TextBox1.Location = New System.Drawing.Point(419, 76)
+        Me.TextBox1.Multiline = True
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.Size = New System.Drawing.Size(43, 53)
+        Me.TextBox1.TabIndex = 30
+        Me.TextBox1.Text = "B"
+        Me.TextBox1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBox3
+        '
+        Me.TextBox3.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox3.Font = New System.Drawing.Font("Microsoft Sans Serif", 36.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox3.ForeColor = System.Drawing.Color.Magenta
+        Me.TextBox3.Location = New System.Drawing.Point(382, 76)
+        Me.TextBox3.Multiline = True
+        Me.TextBox3.Name = "TextBox3"
+        Me.TextBox3.Size = New System.Drawing.Size(43, 53)
+        Me.TextBox3.TabIndex = 30
+        Me.TextBox3.Text = "A"
+        Me.TextBox3.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'PictureBox3
+        '
+        Me.PictureBox3.Image = CType(resources.GetObject("PictureBox3.Image"), System.Drawing.Image)
+        Me.PictureBox3.Location = New System.Drawing.Point(456, 50)
+        Me.PictureBox3.Name = "PictureBox3"
+        Me.PictureBox3.Size = New System.Drawing.Size(84, 97)
+        Me.PictureBox3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox3.TabIndex = 34
+        Me.PictureBox3.TabStop = False
+        '
+        'ReponseX
+        '
+        Me.ReponseX.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ReponseX.Location = New System.Drawing.Point(478, 61)
+        Me.ReponseX.Multiline = True
+        Me.ReponseX.Name = "ReponseX"
+        Me.ReponseX.Size = New System.Drawing.Size(39, 28)
+        Me.ReponseX.TabIndex = 30
+        Me.ReponseX.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'ReponseY
+        '
+        Me.ReponseY.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ReponseY.Location = New System.Drawing.Point(479, 113)
+        Me.ReponseY.Multiline = True
+        Me.ReponseY.Name = "ReponseY"
+        Me.ReponseY.Size = New System.Drawing.Size(39, 28)
+        Me.ReponseY.TabIndex = 30
+        Me.ReponseY.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'PictureBox4
+        '
+        Me.PictureBox4.Image = CType(resources.GetObject("PictureBox4.Image"), System.Drawing.Image)
+        Me.PictureBox4.Location = New System.Drawing.Point(392, 68)
+        Me.PictureBox4.Name = "PictureBox4"
+        Me.PictureBox4.Size = New System.Drawing.Size(63, 16)
+        Me.PictureBox4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox4.TabIndex = 34
+        Me.PictureBox4.TabStop = False
+        '
+        'TextBox6
+        '
+        Me.TextBox6.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox6.Font = New System.Drawing.Font("Microsoft Sans Serif", 20.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox6.ForeColor = System.Drawing.Color.Magenta
+        Me.TextBox6.Location = New System.Drawing.Point(526, 12)
+        Me.TextBox6.Multiline = True
+        Me.TextBox6.Name = "TextBox6"
+        Me.TextBox6.Size = New System.Drawing.Size(19, 28)
+        Me.TextBox6.TabIndex = 30
+        Me.TextBox6.Text = "B"
+        Me.TextBox6.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBox7
+        '
+        Me.TextBox7.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox7.Font = New System.Drawing.Font("Microsoft Sans Serif", 20.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox7.ForeColor = System.Drawing.Color.Magenta
+        Me.TextBox7.Location = New System.Drawing.Point(500, 12)
+        Me.TextBox7.Multiline = True
+        Me.TextBox7.Name = "TextBox7"
+        Me.TextBox7.Size = New System.Drawing.Size(25, 28)
+        Me.TextBox7.TabIndex = 30
+        Me.TextBox7.Text = "A"
+        Me.TextBox7.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'PictureBox5
+        '
+        Me.PictureBox5.Image = CType(resources.GetObject("PictureBox5.Image"), System.Drawing.Image)
+        Me.PictureBox5.Location = New System.Drawing.Point(506, 6)
+        Me.PictureBox5.Name = "PictureBox5"
+        Me.PictureBox5.Size = New System.Drawing.Size(39, 10)
+        Me.PictureBox5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox5.TabIndex = 34
+        Me.PictureBox5.TabStop = False
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(91, 166)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(387, 84)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox1.TabIndex = 34
+        Me.PictureBox1.TabStop = False
+        '
+        'TextBox8
+        '
+        Me.TextBox8.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox8.Font = New System.Drawing.Font("Microsoft Sans Serif", 36.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox8.ForeColor = System.Drawing.Color.Magenta
+        Me.TextBox8.Location = New System.Drawing.Point(69, 317)
+        Me.TextBox8.Multiline = True
+        Me.TextBox8.Name = "TextBox8"
+        Me.TextBox8.Size = New System.Drawing.Size(43, 53)
+        Me.TextBox8.TabIndex = 30
+        Me.TextBox8.Text = "B"
+        Me.TextBox8.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBox9
+        '
+        Me.TextBox9.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox9.Font = New System.Drawing.Font("Microsoft Sans Serif", 36.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox9.ForeColor = System.Drawing.Color.Magenta
+        Me.TextBox9.Location = New System.Drawing.Point(34, 319)
+        Me.TextBox9.Multiline = True
+        Me.TextBox9.Name = "TextBox9"
+        Me.TextBox9.Size = New System.Drawing.Size(43, 53)
+        Me.TextBox9.TabIndex = 30
+        Me.TextBox9.Text = "A"
+        Me.TextBox9.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'PictureBox6
+        '
+        Me.PictureBox6.Image = CType(resources.GetObject("PictureBox6.Image"), System.Drawing.Image)
+        Me.PictureBox6.Location = New System.Drawing.Point(104, 281)
+        Me.PictureBox6.Name = "PictureBox6"
+        Me.PictureBox6.Size = New System.Drawing.Size(153, 121)
+        Me.PictureBox6.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox6.TabIndex = 34
+        Me.PictureBox6.TabStop = False
+        '
+        'xA1
+        '
+        Me.xA1.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.xA1.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.xA1.Location = New System.Drawing.Point(185, 308)
+        Me.xA1.Multiline = True
+        Me.xA1.Name = "xA1"
+        Me.xA1.Size = New System.Drawing.Size(43, 28)
+        Me.xA1.TabIndex = 30
+        Me.xA1.Text = "-26"
+        Me.xA1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBox12
+        '
+        Me.TextBox12.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox12.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox12.Location = New System.Drawing.Point(166, 308)
+        Me.TextBox12.Multiline = True
+        Me.TextBox12.Name = "TextBox12"
+        Me.TextBox12.Size = New System.Drawing.Size(19, 28)
+        Me.TextBox12.TabIndex = 30
+        Me.TextBox12.Text = "-"
+        Me.TextBox12.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'xB1
+        '
+        Me.xB1.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.xB1.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.xB1.Location = New System.Drawing.Point(133, 308)
+        Me.xB1.Multiline = True
+        Me.xB1.Name = "xB1"
+        Me.xB1.Size = New System.Drawing.Size(37, 28)
+        Me.xB1.TabIndex = 30
+        Me.xB1.Text = "26"
+        Me.xB1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBox13
+        '
+        Me.TextBox13.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox13.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox13.Location = New System.Drawing.Point(165, 351)
+        Me.TextBox13.Multiline = True
+        Me.TextBox13.Name = "TextBox13"
+        Me.TextBox13.Size = New System.Drawing.Size(18, 28)
+        Me.TextBox13.TabIndex = 30
+        Me.TextBox13.Text = "-"
+        Me.TextBox13.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'yA1
+        '
+        Me.yA1.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.yA1.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.yA1.Location = New System.Drawing.Point(187, 350)
+        Me.yA1.Multiline = True
+        Me.yA1.Name = "yA1"
+        Me.yA1.Size = New System.Drawing.Size(41, 28)
+        Me.yA1.TabIndex = 30
+        Me.yA1.Text = "-26"
+        Me.yA1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'yB1
+        '
+        Me.yB1.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.yB1.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.yB1.Location = New System.Drawing.Point(133, 354)
+        Me.yB1.Multiline = True
+        Me.yB1.Name = "yB1"
+        Me.yB1.Size = New System.Drawing.Size(37, 28)
+        Me.yB1.TabIndex = 30
+        Me.yB1.Text = "26"
+        Me.yB1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'PictureBox7
+        '
+        Me.PictureBox7.Image = CType(resources.GetObject("PictureBox7.Image"), System.Drawing.Image)
+        Me.PictureBox7.Location = New System.Drawing.Point(44, 311)
+        Me.PictureBox7.Name = "PictureBox7"
+        Me.PictureBox7.Size = New System.Drawing.Size(63, 16)
+        Me.PictureBox7.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox7.TabIndex = 34
+        Me.PictureBox7.TabStop = False
+        '
+        'TextBox16
+        '
+        Me.TextBox16.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox16.Font = New System.Drawing.Font("Microsoft Sans Serif", 36.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox16.ForeColor = System.Drawing.Color.Magenta
+        Me.TextBox16.Location = New System.Drawing.Point(354, 319)
+        Me.TextBox16.Multiline = True
+        Me.TextBox16.Name = "TextBox16"
+        Me.TextBox16.Size = New System.Drawing.Size(43, 53)
+        Me.TextBox16.TabIndex = 30
+        Me.TextBox16.Text = "B"
+        Me.TextBox16.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBox17
+        '
+        Me.TextBox17.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox17.Font = New System.Drawing.Font("Microsoft Sans Serif", 36.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox17.ForeColor = System.Drawing.Color.Magenta
+        Me.TextBox17.Location = New System.Drawing.Point(319, 321)
+        Me.TextBox17.Multiline = True
+        Me.TextBox17.Name = "TextBox17"
+        Me.TextBox17.Size = New System.Drawing.Size(43, 53)
+        Me.TextBox17.TabIndex = 30
+        Me.TextBox17.Text = "A"
+        Me.TextBox17.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'PictureBox8
+        '
+        Me.PictureBox8.Image = CType(resources.GetObject("PictureBox8.Image"), System.Drawing.Image)
+        Me.PictureBox8.Location = New System.Drawing.Point(393, 283)
+        Me.PictureBox8.Name = "PictureBox8"
+        Me.PictureBox8.Size = New System.Drawing.Size(101, 121)
+        Me.PictureBox8.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox8.TabIndex = 34
+        Me.PictureBox8.TabStop = False
+        '
+        'ReponseXOK
+        '
+        Me.ReponseXOK.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.ReponseXOK.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ReponseXOK.Location = New System.Drawing.Point(423, 306)
+        Me.ReponseXOK.Multiline = True
+        Me.ReponseXOK.Name = "ReponseXOK"
+        Me.ReponseXOK.Size = New System.Drawing.Size(33, 28)
+        Me.ReponseXOK.TabIndex = 30
+        Me.ReponseXOK.Text = "-26"
+        Me.ReponseXOK.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'ReponseYOK
+        '
+        Me.ReponseYOK.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.ReponseYOK.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ReponseYOK.Location = New System.Drawing.Point(425, 359)
+        Me.ReponseYOK.Multiline = True
+        Me.ReponseYOK.Name = "ReponseYOK"
+        Me.ReponseYOK.Size = New System.Drawing.Size(33, 28)
+        Me.ReponseYOK.TabIndex = 30
+        Me.ReponseYOK.Text = "26"
+        Me.ReponseYOK.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'PictureBox9
+        '
+        Me.PictureBox9.Image = CType(resources.GetObject("PictureBox9.Image"), System.Drawing.Image)
+        Me.PictureBox9.Location = New System.Drawing.Point(329, 313)
+        Me.PictureBox9.Name = "PictureBox9"
+        Me.PictureBox9.Size = New System.Drawing.Size(63, 16)
+        Me.PictureBox9.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox9.TabIndex = 34
+        Me.PictureBox9.TabStop = False
+        '
+        'TamponX
+        '
+        Me.TamponX.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TamponX.Location = New System.Drawing.Point(533, 185)
+        Me.TamponX.Multiline = True
+        Me.TamponX.Name = "TamponX"
+        Me.TamponX.Size = New System.Drawing.Size(39, 28)
+        Me.TamponX.TabIndex = 30
+        Me.TamponX.Text = "26"
+        Me.TamponX.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TamponX.Visible = False
+        '
+        'TamponY
+        '
+        Me.TamponY.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TamponY.Location = New System.Drawing.Point(533, 219)
+        Me.TamponY.Multiline = True
+        Me.TamponY.Name = "TamponY"
+        Me.TamponY.Size = New System.Drawing.Size(39, 28)
+        Me.TamponY.TabIndex = 30
+        Me.TamponY.Text = "26"
+        Me.TamponY.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TamponY.Visible = False
+        '
+        'Masque
+        '
+        Me.Masque.BackColor = System.Drawing.Color.White
+        Me.Masque.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Masque.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Masque.Location = New System.Drawing.Point(14, 156)
+        Me.Masque.Multiline = True
+        Me.Masque.Name = "Masque"
+        Me.Masque.Size = New System.Drawing.Size(558, 254)
+        Me.Masque.TabIndex = 30
+        Me.Masque.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'FC1CalculCoordonnee
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(584, 461)
+        Me.Controls.Add(Me.Masque)
+        Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.PictureBox5)
+        Me.Controls.Add(Me.PictureBox9)
+        Me.Controls.Add(Me.PictureBox7)
+        Me.Controls.Add(Me.PictureBox4)
+        Me.Controls.Add(Me.yB1)
+        Me.Controls.Add(Me.ReponseYOK)
+        Me.Controls.Add(Me.yA1)
+        Me.Controls.Add(Me.TamponY)
+        Me.Controls.Add(Me.TamponX)
+        Me.Controls.Add(Me.ReponseY)
+        Me.Controls.Add(Me.yB)
+        Me.Controls.Add(Me.yA)
+        Me.Controls.Add(Me.TextBox13)
+        Me.Controls.Add(Me.xB1)
+        Me.Controls.Add(Me.TextBox12)
+        Me.Controls.Add(Me.ReponseXOK)
+        Me.Controls.Add(Me.xA1)
+        Me.Controls.Add(Me.ReponseX)
+        Me.Controls.Add(Me.xB)
+        Me.Controls.Add(Me.xA)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.BtnSuivant)
+        Me.Controls.Add(Me.BtnReponse)
+        Me.Controls.Add(Me.PictureBox36)
+        Me.Controls.Add(Me.PictureBox27)
+        Me.Controls.Add(Me.PictureBox26)
+        Me.Controls.Add(Me.TextBox30)
+        Me.Controls.Add(Me.TextBox27)
+        Me.Controls.Add(Me.PictureBox8)
+        Me.Controls.Add(Me.PictureBox6)
+        Me.Controls.Add(Me.TextBox26)
+        Me.Controls.Add(Me.PictureBox3)
+        Me.Controls.Add(Me.PictureBox2)
+        Me.Controls.Add(Me.TextBox25)
+        Me.Controls.Add(Me.TextBox2)
+        Me.Controls.Add(Me.ParentheseA)
+        Me.Controls.Add(Me.TextBox17)
+        Me.Controls.Add(Me.TextBox9)
+        Me.Controls.Add(Me.TextBox7)
+        Me.Controls.Add(Me.TextBox3)
+        Me.Controls.Add(Me.TextBox6)
+        Me.Controls.Add(Me.TextBox16)
+        Me.Controls.Add(Me.TextBox8)
+        Me.Controls.Add(Me.PointA)
+        Me.Controls.Add(Me.TextBox1)
+        Me.MaximumSize = New System.Drawing.Size(600, 500)
+        Me.MinimumSize = New System.Drawing.Size(600, 500)
+        Me.Name = "FC1CalculCoordonnee"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Co-ordinates of a vector"
+        CType(Me.PictureBox26, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox27, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox36, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ParentheseA, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox7, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox8, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox9, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents PictureBox26 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox27 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox36 As System.Windows.Forms.PictureBox
+    Friend WithEvents TextBox25 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox26 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox27 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox30 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnReponse As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents BtnSuivant As System.Windows.Forms.Button
+    Friend WithEvents PointA As System.Windows.Forms.TextBox
+    Friend WithEvents xA As System.Windows.Forms.TextBox
+    Friend WithEvents ParentheseA As System.Windows.Forms.PictureBox
+    Friend WithEvents yA As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents xB As System.Windows.Forms.TextBox
+    Friend WithEvents yB As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents ReponseX As System.Windows.Forms.TextBox
+    Friend WithEvents ReponseY As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox9 As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
+    Friend WithEvents xA1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox12 As System.Windows.Forms.TextBox
+    Friend WithEvents xB1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox13 As System.Windows.Forms.TextBox
+    Friend WithEvents yA1 As System.Windows.Forms.TextBox
+    Friend WithEvents yB1 As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
+    Friend WithEvents TextBox16 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox17 As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox8 As System.Windows.Forms.PictureBox
+    Friend WithEvents ReponseXOK As System.Windows.Forms.TextBox
+    Friend WithEvents ReponseYOK As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox9 As System.Windows.Forms.PictureBox
+    Friend WithEvents TamponX As System.Windows.Forms.TextBox
+    Friend WithEvents TamponY As System.Windows.Forms.TextBox
+    Friend WithEvents Masque As System.Windows.Forms.TextBox
+End Class

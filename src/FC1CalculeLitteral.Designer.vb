@@ -1,0 +1,413 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FC1CalculeLitteral
+    Inherits System.Windows.Forms.Form
+
+    'Form remplace la méthode Dispose pour nettoyer la liste des composants.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requise par le Concepteur Windows Form
+    Private components As System.ComponentModel.IContainer
+
+    'REMARQUE : la procédure suivante est requise par le Concepteur Windows Form
+    'Elle peut être modifiée à l'aide du Concepteur Windows Form.  
+    'Ne la modifiez pas à l'aide de l'éditeur de code.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FC1CalculeLitteral))
+        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.Reponse1Ok = New System.Windows.Forms.TextBox()
+        Me.BtnReponse = New System.Windows.Forms.Button()
+        Me.BtnOperation = New System.Windows.Forms.Button()
+        Me.Reponse1 = New System.Windows.Forms.TextBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.reduire = New System.Windows.Forms.Label()
+        Me.ImageRater = New System.Windows.Forms.PictureBox()
+        Me.ImageTrouver = New System.Windows.Forms.PictureBox()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Chrono = New System.Windows.Forms.TextBox()
+        Me.Tampon1Ok = New System.Windows.Forms.TextBox()
+        Me.TextBox2 = New System.Windows.Forms.TextBox()
+        Me.Tampon2Ok = New System.Windows.Forms.TextBox()
+        Me.choix = New System.Windows.Forms.ComboBox()
+        Me.masquer = New System.Windows.Forms.TextBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Tampon1 = New System.Windows.Forms.TextBox()
+        Me.TextBox3 = New System.Windows.Forms.TextBox()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Tampon2 = New System.Windows.Forms.TextBox()
+        Me.masquer2 = New System.Windows.Forms.TextBox()
+        Me.TempsFini = New System.Windows.Forms.Label()
+        Me.TexteTrouver = New System.Windows.Forms.Label()
+        Me.TexteRater = New System.Windows.Forms.Label()
+        CType(Me.ImageRater, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ImageTrouver, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'TextBox1
+        '
+        Me.TextBox1.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox1.Enabled = False
+        Me.TextBox1.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox1.ForeColor = System.Drawing.Color.Teal
+        Me.TextBox1.Location = New System.Drawing.Point(208, 100)
+        Me.TextBox1.Multiline = True
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.ReadOnly = True
+        Me.TextBox1.Size = New System.Drawing.Size(320, 26)
+        Me.TextBox1.TabIndex = 0
+        Me.TextBox1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Reponse1Ok
+        '
+        Me.Reponse1Ok.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Reponse1Ok.Enabled = False
+        Me.Reponse1Ok.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Reponse1Ok.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Reponse1Ok.Location = New System.Drawing.Point(633, 210)
+        Me.Reponse1Ok.Multiline = True
+        Me.Reponse1Ok.Name = "Reponse1Ok"
+        Me.Reponse1Ok.ReadOnly = True
+        Me.Reponse1Ok.Size = New System.Drawing.Size(94, 30)
+        Me.Reponse1Ok.TabIndex = 4
+        Me.Reponse1Ok.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'BtnReponse
+        '
+        Me.BtnReponse.BackColor = System.Drawing.Color.Teal
+        Me.BtnReponse.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnReponse.ForeColor = System.Drawing.Color.White
+        Me.BtnReponse.Location = New System.Drawing.Point(437, 417)
+        Me.BtnReponse.Name = "BtnReponse"
+        Me.BtnReponse.Size = New System.Drawing.Size(113, 33)
+        Me.BtnReponse.TabIndex = 5
+        Me.BtnReponse.Text = "Answer"
+        Me.BtnReponse.UseVisualStyleBackColor = False
+        '
+        'BtnOperation
+        '
+        Me.BtnOperation.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.BtnOperation.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnOperation.ForeColor = System.Drawing.Color.White
+        Me.BtnOperation.Location = New System.Drawing.Point(235, 417)
+        Me.BtnOperation.Name = "BtnOperation"
+        Me.BtnOperation.Size = New System.Drawing.Size(134, 33)
+        Me.BtnOperation.TabIndex = 6
+        Me.BtnOperation.Text = "Next"
+        Me.BtnOperation.UseVisualStyleBackColor = False
+        '
+        'Reponse1
+        '
+        Me.Reponse1.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Reponse1.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Reponse1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Reponse1.Location = New System.Drawing.Point(271, 152)
+        Me.Reponse1.Multiline = True
+        Me.Reponse1.Name = "Reponse1"
+        Me.Reponse1.Size = New System.Drawing.Size(221, 28)
+        Me.Reponse1.TabIndex = 7
+        Me.Reponse1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.ForeColor = System.Drawing.Color.Olive
+        Me.Label3.Location = New System.Drawing.Point(9, 154)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(244, 25)
+        Me.Label3.TabIndex = 8
+        Me.Label3.Text = "Which is your answer:"
+        '
+        'reduire
+        '
+        Me.reduire.AutoSize = True
+        Me.reduire.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.reduire.ForeColor = System.Drawing.Color.Blue
+        Me.reduire.Location = New System.Drawing.Point(99, 51)
+        Me.reduire.Name = "reduire"
+        Me.reduire.Size = New System.Drawing.Size(355, 25)
+        Me.reduire.TabIndex = 8
+        Me.reduire.Text = "To reduce the expression below:"
+        '
+        'ImageRater
+        '
+        Me.ImageRater.Image = CType(resources.GetObject("ImageRater.Image"), System.Drawing.Image)
+        Me.ImageRater.Location = New System.Drawing.Point(105, 282)
+        Me.ImageRater.Name = "ImageRater"
+        Me.ImageRater.Size = New System.Drawing.Size(135, 116)
+        Me.ImageRater.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.ImageRater.TabIndex = 10
+        Me.ImageRater.TabStop = False
+        '
+        'ImageTrouver
+        '
+        Me.ImageTrouver.Image = CType(resources.GetObject("ImageTrouver.Image"), System.Drawing.Image)
+        Me.ImageTrouver.Location = New System.Drawing.Point(105, 281)
+        Me.ImageTrouver.Name = "ImageTrouver"
+        Me.ImageTrouver.Size = New System.Drawing.Size(135, 116)
+        Me.ImageTrouver.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.ImageTrouver.TabIndex = 10
+        Me.ImageTrouver.TabStop = False
+        '
+        'Timer1
+        '
+        Me.Timer1.Interval = 1000
+        '
+        'Chrono
+        '
+        Me.Chrono.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Chrono.Enabled = False
+        Me.Chrono.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Chrono.ForeColor = System.Drawing.Color.Teal
+        Me.Chrono.Location = New System.Drawing.Point(427, 9)
+        Me.Chrono.Name = "Chrono"
+        Me.Chrono.ReadOnly = True
+        Me.Chrono.Size = New System.Drawing.Size(56, 23)
+        Me.Chrono.TabIndex = 1
+        Me.Chrono.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Tampon1Ok
+        '
+        Me.Tampon1Ok.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Tampon1Ok.Enabled = False
+        Me.Tampon1Ok.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Tampon1Ok.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Tampon1Ok.Location = New System.Drawing.Point(688, 176)
+        Me.Tampon1Ok.Name = "Tampon1Ok"
+        Me.Tampon1Ok.ReadOnly = True
+        Me.Tampon1Ok.Size = New System.Drawing.Size(43, 23)
+        Me.Tampon1Ok.TabIndex = 4
+        Me.Tampon1Ok.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBox2
+        '
+        Me.TextBox2.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox2.Enabled = False
+        Me.TextBox2.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox2.ForeColor = System.Drawing.Color.Teal
+        Me.TextBox2.Location = New System.Drawing.Point(134, 210)
+        Me.TextBox2.Multiline = True
+        Me.TextBox2.Name = "TextBox2"
+        Me.TextBox2.ReadOnly = True
+        Me.TextBox2.Size = New System.Drawing.Size(287, 29)
+        Me.TextBox2.TabIndex = 0
+        Me.TextBox2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Tampon2Ok
+        '
+        Me.Tampon2Ok.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Tampon2Ok.Enabled = False
+        Me.Tampon2Ok.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Tampon2Ok.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Tampon2Ok.Location = New System.Drawing.Point(688, 147)
+        Me.Tampon2Ok.Name = "Tampon2Ok"
+        Me.Tampon2Ok.ReadOnly = True
+        Me.Tampon2Ok.Size = New System.Drawing.Size(43, 23)
+        Me.Tampon2Ok.TabIndex = 4
+        Me.Tampon2Ok.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'choix
+        '
+        Me.choix.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.choix.ForeColor = System.Drawing.Color.Fuchsia
+        Me.choix.FormattingEnabled = True
+        Me.choix.Location = New System.Drawing.Point(33, 7)
+        Me.choix.Name = "choix"
+        Me.choix.Size = New System.Drawing.Size(320, 28)
+        Me.choix.TabIndex = 11
+        '
+        'masquer
+        '
+        Me.masquer.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.masquer.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.masquer.Location = New System.Drawing.Point(2, 41)
+        Me.masquer.Multiline = True
+        Me.masquer.Name = "masquer"
+        Me.masquer.Size = New System.Drawing.Size(729, 408)
+        Me.masquer.TabIndex = 12
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.ForeColor = System.Drawing.Color.Olive
+        Me.Label2.Location = New System.Drawing.Point(12, 213)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(103, 25)
+        Me.Label2.TabIndex = 8
+        Me.Label2.Text = "Answer :"
+        '
+        'Tampon1
+        '
+        Me.Tampon1.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Tampon1.Enabled = False
+        Me.Tampon1.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Tampon1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Tampon1.Location = New System.Drawing.Point(677, 123)
+        Me.Tampon1.Name = "Tampon1"
+        Me.Tampon1.ReadOnly = True
+        Me.Tampon1.Size = New System.Drawing.Size(43, 23)
+        Me.Tampon1.TabIndex = 4
+        Me.Tampon1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TextBox3
+        '
+        Me.TextBox3.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox3.Enabled = False
+        Me.TextBox3.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox3.ForeColor = System.Drawing.Color.Teal
+        Me.TextBox3.Location = New System.Drawing.Point(427, 211)
+        Me.TextBox3.Multiline = True
+        Me.TextBox3.Name = "TextBox3"
+        Me.TextBox3.ReadOnly = True
+        Me.TextBox3.Size = New System.Drawing.Size(162, 29)
+        Me.TextBox3.TabIndex = 0
+        Me.TextBox3.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label4.Location = New System.Drawing.Point(606, 213)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(21, 24)
+        Me.Label4.TabIndex = 3
+        Me.Label4.Text = "="
+        '
+        'Tampon2
+        '
+        Me.Tampon2.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Tampon2.Enabled = False
+        Me.Tampon2.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Tampon2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Tampon2.Location = New System.Drawing.Point(677, 100)
+        Me.Tampon2.Name = "Tampon2"
+        Me.Tampon2.ReadOnly = True
+        Me.Tampon2.Size = New System.Drawing.Size(43, 23)
+        Me.Tampon2.TabIndex = 4
+        Me.Tampon2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'masquer2
+        '
+        Me.masquer2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.masquer2.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.masquer2.Location = New System.Drawing.Point(595, 207)
+        Me.masquer2.Multiline = True
+        Me.masquer2.Name = "masquer2"
+        Me.masquer2.Size = New System.Drawing.Size(131, 33)
+        Me.masquer2.TabIndex = 12
+        '
+        'TempsFini
+        '
+        Me.TempsFini.AutoSize = True
+        Me.TempsFini.BackColor = System.Drawing.Color.Magenta
+        Me.TempsFini.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TempsFini.ForeColor = System.Drawing.Color.White
+        Me.TempsFini.Location = New System.Drawing.Point(288, 320)
+        Me.TempsFini.Name = "TempsFini"
+        Me.TempsFini.Size = New System.Drawing.Size(204, 24)
+        Me.TempsFini.TabIndex = 15
+        Me.TempsFini.Text = "Oups, time is finished!!!"
+        '
+        'TexteTrouver
+        '
+        Me.TexteTrouver.AutoSize = True
+        Me.TexteTrouver.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.TexteTrouver.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TexteTrouver.ForeColor = System.Drawing.Color.White
+        Me.TexteTrouver.Location = New System.Drawing.Point(288, 320)
+        Me.TexteTrouver.Name = "TexteTrouver"
+        Me.TexteTrouver.Size = New System.Drawing.Size(178, 24)
+        Me.TexteTrouver.TabIndex = 14
+        Me.TexteTrouver.Text = "Bravoo, you found!!!"
+        '
+        'TexteRater
+        '
+        Me.TexteRater.AutoSize = True
+        Me.TexteRater.BackColor = System.Drawing.Color.Red
+        Me.TexteRater.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TexteRater.ForeColor = System.Drawing.Color.White
+        Me.TexteRater.Location = New System.Drawing.Point(288, 320)
+        Me.TexteRater.Name = "TexteRater"
+        Me.TexteRater.Size = New System.Drawing.Size(213, 24)
+        Me.TexteRater.TabIndex = 13
+        Me.TexteRater.Text = "Nooo, make the efforts!!!"
+        '
+        'FC1CalculeLitteral
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(734, 461)
+        Me.Controls.Add(Me.masquer)
+        Me.Controls.Add(Me.TempsFini)
+        Me.Controls.Add(Me.TexteTrouver)
+        Me.Controls.Add(Me.TexteRater)
+        Me.Controls.Add(Me.masquer2)
+        Me.Controls.Add(Me.choix)
+        Me.Controls.Add(Me.ImageRater)
+        Me.Controls.Add(Me.ImageTrouver)
+        Me.Controls.Add(Me.reduire)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Reponse1)
+        Me.Controls.Add(Me.BtnOperation)
+        Me.Controls.Add(Me.BtnReponse)
+        Me.Controls.Add(Me.Tampon2)
+        Me.Controls.Add(Me.Tampon1)
+        Me.Controls.Add(Me.Tampon2Ok)
+        Me.Controls.Add(Me.Tampon1Ok)
+        Me.Controls.Add(Me.Reponse1Ok)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.Chrono)
+        Me.Controls.Add(Me.TextBox3)
+        Me.Controls.Add(Me.TextBox2)
+        Me.Controls.Add(Me.TextBox1)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MaximumSize = New System.Drawing.Size(750, 500)
+        Me.MinimumSize = New System.Drawing.Size(750, 500)
+        Me.Name = "FC1CalculeLitteral"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "literal calculation"
+        CType(Me.ImageRater, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ImageTrouver, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Reponse1Ok As System.Windows.Forms.TextBox
+    Friend WithEvents BtnReponse As System.Windows.Forms.Button
+    Friend WithEvents BtnOperation As System.Windows.Forms.Button
+    Friend WithEvents Reponse1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents reduire As System.Windows.Forms.Label
+    Friend WithEvents ImageTrouver As System.Windows.Forms.PictureBox
+    Friend WithEvents ImageRater As System.Windows.Forms.PictureBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Chrono As System.Windows.Forms.TextBox
+    Friend WithEvents Tampon1Ok As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents Tampon2Ok As System.Windows.Forms.TextBox
+    Friend WithEvents choix As System.Windows.Forms.ComboBox
+    Friend WithEvents masquer As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Tampon1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Tampon2 As System.Windows.Forms.TextBox
+    Friend WithEvents masquer2 As System.Windows.Forms.TextBox
+    Friend WithEvents TempsFini As System.Windows.Forms.Label
+    Friend WithEvents TexteTrouver As System.Windows.Forms.Label
+    Friend WithEvents TexteRater As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,4 @@
+Partial Class FDepartementCameroun
+    Inherits System.Windows.Forms.Form
+
+End Class

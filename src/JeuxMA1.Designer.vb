@@ -1,0 +1,196 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class JeuxMA1
+    Inherits System.Windows.Forms.Form
+
+    'Form remplace la méthode Dispose pour nettoyer la liste des composants.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requise par le Concepteur Windows Form
+    Private components As System.ComponentModel.IContainer
+
+    'REMARQUE : la procédure suivante est requise par le Concepteur Windows Form
+    'Elle peut être modifiée à l'aide du Concepteur Windows Form.  
+    'Ne la modifiez pas à l'aide de l'éditeur de code.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(JeuxMA1))
+        Me.un1 = New System.Windows.Forms.Label()
+        Me.un2 = New System.Windows.Forms.Label()
+        Me.un3 = New System.Windows.Forms.Label()
+        Me.gain = New System.Windows.Forms.Label()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Timer2 = New System.Windows.Forms.Timer(Me.components)
+        Me.TempsDuJeux = New System.Windows.Forms.TextBox()
+        Me.gains = New System.Windows.Forms.TextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.SuspendLayout()
+        '
+        'un1
+        '
+        Me.un1.AutoSize = True
+        Me.un1.Font = New System.Drawing.Font("Microsoft Sans Serif", 36.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.un1.ForeColor = System.Drawing.Color.Fuchsia
+        Me.un1.Location = New System.Drawing.Point(29, 286)
+        Me.un1.Name = "un1"
+        Me.un1.Size = New System.Drawing.Size(52, 55)
+        Me.un1.TabIndex = 41
+        Me.un1.Text = "1"
+        '
+        'un2
+        '
+        Me.un2.AutoSize = True
+        Me.un2.Font = New System.Drawing.Font("Microsoft Sans Serif", 36.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.un2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.un2.Location = New System.Drawing.Point(141, 315)
+        Me.un2.Name = "un2"
+        Me.un2.Size = New System.Drawing.Size(52, 55)
+        Me.un2.TabIndex = 41
+        Me.un2.Text = "1"
+        '
+        'un3
+        '
+        Me.un3.AutoSize = True
+        Me.un3.Font = New System.Drawing.Font("Microsoft Sans Serif", 36.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.un3.ForeColor = System.Drawing.Color.Red
+        Me.un3.Location = New System.Drawing.Point(297, 394)
+        Me.un3.Name = "un3"
+        Me.un3.Size = New System.Drawing.Size(52, 55)
+        Me.un3.TabIndex = 41
+        Me.un3.Text = "1"
+        '
+        'gain
+        '
+        Me.gain.AutoSize = True
+        Me.gain.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.gain.Enabled = False
+        Me.gain.Font = New System.Drawing.Font("Microsoft Sans Serif", 20.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gain.ForeColor = System.Drawing.Color.White
+        Me.gain.Location = New System.Drawing.Point(274, 9)
+        Me.gain.Name = "gain"
+        Me.gain.Size = New System.Drawing.Size(0, 31)
+        Me.gain.TabIndex = 42
+        Me.gain.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Timer1
+        '
+        Me.Timer1.Enabled = True
+        '
+        'Timer2
+        '
+        Me.Timer2.Enabled = True
+        Me.Timer2.Interval = 1
+        '
+        'TempsDuJeux
+        '
+        Me.TempsDuJeux.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.TempsDuJeux.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TempsDuJeux.Enabled = False
+        Me.TempsDuJeux.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TempsDuJeux.ForeColor = System.Drawing.Color.Yellow
+        Me.TempsDuJeux.Location = New System.Drawing.Point(12, 9)
+        Me.TempsDuJeux.Multiline = True
+        Me.TempsDuJeux.Name = "TempsDuJeux"
+        Me.TempsDuJeux.ReadOnly = True
+        Me.TempsDuJeux.Size = New System.Drawing.Size(86, 23)
+        Me.TempsDuJeux.TabIndex = 48
+        Me.TempsDuJeux.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TempsDuJeux.WordWrap = False
+        '
+        'gains
+        '
+        Me.gains.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.gains.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.gains.Enabled = False
+        Me.gains.Font = New System.Drawing.Font("Cambria", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gains.Location = New System.Drawing.Point(292, 11)
+        Me.gains.Multiline = True
+        Me.gains.Name = "gains"
+        Me.gains.ReadOnly = True
+        Me.gains.Size = New System.Drawing.Size(70, 25)
+        Me.gains.TabIndex = 49
+        Me.gains.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 36.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.Red
+        Me.Label1.Location = New System.Drawing.Point(192, 404)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(52, 55)
+        Me.Label1.TabIndex = 52
+        Me.Label1.Text = "2"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 36.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Label2.Location = New System.Drawing.Point(270, 286)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(52, 55)
+        Me.Label2.TabIndex = 51
+        Me.Label2.Text = "4"
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 36.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.ForeColor = System.Drawing.Color.Fuchsia
+        Me.Label3.Location = New System.Drawing.Point(29, 416)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(52, 55)
+        Me.Label3.TabIndex = 50
+        Me.Label3.Text = "3"
+        '
+        'JeuxMA1
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(384, 511)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.gains)
+        Me.Controls.Add(Me.TempsDuJeux)
+        Me.Controls.Add(Me.gain)
+        Me.Controls.Add(Me.un3)
+        Me.Controls.Add(Me.un2)
+        Me.Controls.Add(Me.un1)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MaximumSize = New System.Drawing.Size(400, 550)
+        Me.MinimizeBox = False
+        Me.MinimumSize = New System.Drawing.Size(400, 550)
+        Me.Name = "JeuxMF1"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Number one - 1"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents un1 As System.Windows.Forms.Label
+    Friend WithEvents un2 As System.Windows.Forms.Label
+    Friend WithEvents un3 As System.Windows.Forms.Label
+    Friend WithEvents gain As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents TempsDuJeux As System.Windows.Forms.TextBox
+    Friend WithEvents gains As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,601 @@
+''' <summary>
+''' Counting exercise form. It shows a random subset of the 26 letter boxes and asks for all
+''' letters, only consonants or only vowels within 30 seconds.
+''' </summary>
+Public Class MFCompterLettre
+
+    Dim chemin As String
+    Dim a, b, c, d, f, g, h, i, j, k, l, m, n, o, p, q, r, s, t, u, v, w, x, _
+        a1, b1, c1, d1, f1, g1, h1, i1, j1, k1, l1, m1, n1, o1, p1, q1, r1, _
+        s1, t1, u1, v1, w1, x1 As Integer
+
+    ''' <summary>
+    ''' y1 to y26 are 1 for each letter shown this round, and z1 to z26 are 1 only for a shown
+    ''' consonant. A, E, I, O, U and Y always get z = 0, so Y is counted as a vowel.
+    ''' </summary>
+    Dim y1, y2, y3, y4, y5, y6, y7, y8, y9, y10, y11, y12,
+     y13, y14, y15, y16, y17, y18, y19, y20, y21, y22, y23, y24, _
+     y25, y26,
+    z1, z2, z3, z4, z5, z6, z7, z8, z9, z10, z11, z12,
+     z13, z14, z15, z16, z17, z18, z19, z20, z21, z22, z23, _
+     z24, z25, z26, question As Integer
+    ''' <summary>
+    ''' The path is built once, when the form is created, from the value chemin has at that moment.
+    ''' Setting chemin later does not change which file plays.
+    ''' </summary>
+    Dim SonVoyelle = New System.Media.SoundPlayer(chemin + "\SYVEBEX\Audio\MOTS FRANCAIS\compte les voyelles.wav")
+    Dim SonConsonne = New System.Media.SoundPlayer(chemin + "\SYVEBEX\Audio\MOTS FRANCAIS\compte les consonnes.wav")
+    Dim SonToutCompter = New System.Media.SoundPlayer(chemin + "\SYVEBEX\Audio\MOTS FRANCAIS\compte toutes les lettres.wav")
+
+    ''' <summary>
+    ''' Starts the first round: restarts the 30 second countdown, hides every result, draws which
+    ''' letters are shown and picks the question.
+    ''' </summary>
+    Private Sub MFCompterLettre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Timer1.Start()
+        Chrono.Text = "30"
+        ImageRater.Visible = False
+        ImageTrouver.Visible = False
+        TexteRater.Visible = False
+        TexteTrouver.Visible = False
+        TempsFini.Visible = False
+        tampon1.Visible = False
+        tampon2.Visible = False
+        ' Re-enabled because answering or running out of time disables it.
+        Reponse.Enabled = True
+        Chrono.Visible = True
+        tampon1.Text = ""
+        Reponse.Text = ""
+        tampon2.Text = ""
+        ReponseOk1.Text = ""
+        ' Seeds Rnd from the system timer, so each round draws a new set.
+        Randomize()
+        ' Gives 1 or 2 with equal chance. A letter is shown only on 1, so each letter appears in
+        ' about half the rounds.
+        a = Int(2 * Rnd() + 0) + 1
+        b = Int(2 * Rnd() + 0) + 1
+        c = Int(2 * Rnd() + 0) + 1
+        d = Int(2 * Rnd() + 0) + 1
+        f = Int(2 * Rnd() + 0) + 1
+        g = Int(2 * Rnd() + 0) + 1
+        h = Int(2 * Rnd() + 0) + 1
+        i = Int(2 * Rnd() + 0) + 1
+        j = Int(2 * Rnd() + 0) + 1
+        k = Int(2 * Rnd() + 0) + 1
+        l = Int(2 * Rnd() + 0) + 1
+        m = Int(2 * Rnd() + 0) + 1
+        n = Int(2 * Rnd() + 0) + 1
+        o = Int(2 * Rnd() + 0) + 1
+        p = Int(2 * Rnd() + 0) + 1
+        q = Int(2 * Rnd() + 0) + 1
+        r = Int(2 * Rnd() + 0) + 1
+        s = Int(2 * Rnd() + 0) + 1
+        t = Int(2 * Rnd() + 0) + 1
+        u = Int(2 * Rnd() + 0) + 1
+        v = Int(2 * Rnd() + 0) + 1
+        w = Int(2 * Rnd() + 0) + 1
+        x = Int(2 * Rnd() + 0) + 1
+        a1 = Int(2 * Rnd() + 0) + 1
+        b1 = Int(2 * Rnd() + 0) + 1
+        c1 = Int(2 * Rnd() + 0) + 1
+        d1 = Int(2 * Rnd() + 0) + 1
+        f1 = Int(2 * Rnd() + 0) + 1
+        g1 = Int(2 * Rnd() + 0) + 1
+        h1 = Int(2 * Rnd() + 0) + 1
+        i1 = Int(2 * Rnd() + 0) + 1
+        j1 = Int(2 * Rnd() + 0) + 1
+        k1 = Int(2 * Rnd() + 0) + 1
+        l1 = Int(2 * Rnd() + 0) + 1
+        m1 = Int(2 * Rnd() + 0) + 1
+        n1 = Int(2 * Rnd() + 0) + 1
+        o1 = Int(2 * Rnd() + 0) + 1
+        p1 = Int(2 * Rnd() + 0) + 1
+        q1 = Int(2 * Rnd() + 0) + 1
+        r1 = Int(2 * Rnd() + 0) + 1
+        s1 = Int(2 * Rnd() + 0) + 1
+        t1 = Int(2 * Rnd() + 0) + 1
+        u1 = Int(2 * Rnd() + 0) + 1
+        v1 = Int(2 * Rnd() + 0) + 1
+        w1 = Int(2 * Rnd() + 0) + 1
+        x1 = Int(2 * Rnd() + 0) + 1
+        If a = 1 Then
+            LettreA.Visible = True
+            ' Flags start at 0 in a new form, so this first round needs no reset.
+            y1 = 1 : z1 = 0
+        Else
+            LettreA.Visible = False
+
+        End If
+        If b = 1 Then
+            LettreB.Visible = True
+            y2 = 1 : z2 = 1
+        Else
+            LettreB.Visible = False
+        End If
+        If c = 1 Then
+            LettreC.Visible = True
+            y3 = 1 : z3 = 1
+        Else
+            LettreC.Visible = False
+        End If
+        If d = 1 Then
+            LettreD.Visible = True
+            y4 = 1 : z4 = 1
+        Else
+            LettreD.Visible = False
+        End If
+        If f = 1 Then
+            LettreF.Visible = True
+            y5 = 1 : z5 = 1
+        Else
+            LettreF.Visible = False
+        End If
+        If g = 1 Then
+            LettreG.Visible = True
+            y6 = 1 : z6 = 1
+        Else
+            LettreG.Visible = False
+        End If
+        If h = 1 Then
+            LettreH.Visible = True
+            y7 = 1 : z7 = 1
+        Else
+            LettreH.Visible = False
+        End If
+        If i = 1 Then
+            LettreI.Visible = True
+            y8 = 1 : z8 = 0
+        Else
+            LettreI.Visible = False
+        End If
+        If j = 1 Then
+            LettreJ.Visible = True
+            y9 = 1 : z9 = 1
+        Else
+            LettreJ.Visible = False
+        End If
+        If k = 1 Then
+            LettreK.Visible = True
+            y10 = 1 : z10 = 1
+        Else
+            LettreK.Visible = False
+        End If
+        If l = 1 Then
+            LettreL.Visible = True
+            y11 = 1 : z11 = 1
+        Else
+            LettreL.Visible = False
+        End If
+        If m = 1 Then
+            LettreM.Visible = True
+            y12 = 1 : z12 = 1
+        Else
+            LettreM.Visible = False
+        End If
+        If n = 1 Then
+            LettreN.Visible = True
+            y13 = 1 : z13 = 1
+        Else
+            LettreN.Visible = False
+        End If
+        If o = 1 Then
+            LettreO.Visible = True
+            y14 = 1 : z14 = 0
+        Else
+            LettreO.Visible = False
+        End If
+        If p = 1 Then
+            LettreP.Visible = True
+            y15 = 1 : z15 = 1
+        Else
+            LettreP.Visible = False
+        End If
+        If q = 1 Then
+            LettreQ.Visible = True
+            y16 = 1 : z16 = 1
+        Else
+            LettreQ.Visible = False
+        End If
+        If r = 1 Then
+            LettreR.Visible = True
+            y17 = 1 : z17 = 1
+        Else
+            LettreR.Visible = False
+        End If
+        If s = 1 Then
+            LettreS.Visible = True
+            y18 = 1 : z18 = 1
+        Else
+            LettreS.Visible = False
+        End If
+        If t = 1 Then
+            LettreT.Visible = True
+            y19 = 1 : z19 = 1
+        Else
+            LettreT.Visible = False
+        End If
+        If u = 1 Then
+            LettreU.Visible = True
+            y20 = 1 : z20 = 0
+        Else
+            LettreU.Visible = False
+        End If
+        If v = 1 Then
+            LettreV.Visible = True
+            y21 = 1 : z21 = 1
+        Else
+            LettreV.Visible = False
+        End If
+        If w = 1 Then
+            LettreW.Visible = True
+            y22 = 1 : z22 = 1
+        Else
+            LettreW.Visible = False
+        End If
+        If x = 1 Then
+            LettreX.Visible = True
+            y23 = 1 : z23 = 1
+        Else
+            LettreX.Visible = False
+        End If
+        ' Y, Z and E are driven by a1, b1 and c1, not by variables named after them.
+        If a1 = 1 Then
+            LettreY.Visible = True
+            y24 = 1 : z24 = 0
+        Else
+            LettreY.Visible = False
+        End If
+        If b1 = 1 Then
+            LettreZ.Visible = True
+            y25 = 1 : z25 = 1
+        Else
+            LettreZ.Visible = False
+        End If
+        If c1 = 1 Then
+            LettreE.Visible = True
+            y26 = 1 : z26 = 0
+
+        Else
+            LettreE.Visible = False
+        End If
+        ' Gives 1, 2 or 3: count all letters, only consonants, or only vowels. The same number
+        ' picks the text in Enonce and the recording played.
+        question = Int(3 * Rnd() + 0) + 1
+        If question = 1 Then
+            ' The Integer total is stored as text in the hidden tampon1, which holds the expected
+            ' answer until it is revealed.
+            tampon1.Text = y1 + y2 + y3 + y4 + y5 + y6 + y7 + y8 + y9 + _
+                y10 + y11 + y12 + y13 + y14 + y15 + y16 + y17 + y18 + y19 + _
+                y20 + y21 + y22 + y23 + y24 + y25 + y26
+            Enonce.Text = "Compter toutes les lettres"
+            SonToutCompter.Play()
+        ElseIf question = 2 Then
+            tampon1.Text = z1 + z2 + z3 + z4 + z5 + z6 + z7 + z8 + z9 + _
+                z10 + z11 + z12 + z13 + z14 + z15 + z16 + z17 + z18 + z19 + _
+                z20 + z21 + z22 + z23 + z24 + z25 + z26
+            Enonce.Text = "Compter seulement les consonnes"
+            SonConsonne.Play()
+        ElseIf question = 3 Then
+            ' Vowels are the shown letters minus the shown consonants. For example, 11 letters
+            ' shown of which 8 are consonants gives 3 vowels.
+            tampon1.Text = (y1 + y2 + y3 + y4 + y5 + y6 + y7 + y8 + y9 + _
+                y10 + y11 + y12 + y13 + y14 + y15 + y16 + y17 + y18 + y19 + _
+                y20 + y21 + y22 + y23 + y24 + y25 + y26) - _
+                (z1 + z2 + z3 + z4 + z5 + z6 + z7 + z8 + z9 + _
+                z10 + z11 + z12 + z13 + z14 + z15 + z16 + z17 + z18 + z19 + _
+                z20 + z21 + z22 + z23 + z24 + z25 + z26)
+            Enonce.Text = "Compter seulement les voyelles"
+            SonVoyelle.Play()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Repeats the setup in MFCompterLettre_Load. Any change to the letters, flags or questions has
+    ''' to be made in both places.
+    ''' </summary>
+    Private Sub BtnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
+
+        ' Every flag must be cleared before the draws below. The If blocks only ever set a flag to
+        ' 1 and never back to 0, so without this reset a letter hidden this round would still be
+        ' counted from the last one.
+        y1 = 0 : y2 = 0 : y3 = 0 : y4 = 0 : y5 = 0 : y6 = 0 : y7 = 0 : y8 = 0 : y9 = 0 : _
+        y10 = 0 : y11 = 0 : y12 = 0 : y13 = 0 : y14 = 0 : y15 = 0 : y16 = 0 : y17 = 0 : _
+        y18 = 0 : y19 = 0 : y20 = 0 : y21 = 0 : y22 = 0 : y23 = 0 : y24 = 0 : y25 = 0 : y26 = 0
+        z1 = 0 : z2 = 0 : z3 = 0 : z4 = 0 : z5 = 0 : z6 = 0 : z7 = 0 : z8 = 0 : z9 = 0 : _
+        z10 = 0 : z11 = 0 : z12 = 0 : z13 = 0 : z14 = 0 : z15 = 0 : z16 = 0 : z17 = 0 : _
+        z18 = 0 : z19 = 0 : z20 = 0 : z21 = 0 : z22 = 0 : z23 = 0 : z24 = 0 : z25 = 0 : z26 = 0
+        Timer1.Start()
+        Chrono.Text = "30"
+        ImageRater.Visible = False
+        ImageTrouver.Visible = False
+        TexteRater.Visible = False
+        TexteTrouver.Visible = False
+        TempsFini.Visible = False
+        tampon1.Visible = False
+        tampon2.Visible = False
+        Chrono.Visible = True
+        tampon1.Text = ""
+        Reponse.Text = ""
+        tampon2.Text = ""
+        ReponseOk1.Text = ""
+        Reponse.Enabled = True
+        Randomize()
+        a = Int(2 * Rnd() + 0) + 1
+        b = Int(2 * Rnd() + 0) + 1
+        c = Int(2 * Rnd() + 0) + 1
+        d = Int(2 * Rnd() + 0) + 1
+        f = Int(2 * Rnd() + 0) + 1
+        g = Int(2 * Rnd() + 0) + 1
+        h = Int(2 * Rnd() + 0) + 1
+        i = Int(2 * Rnd() + 0) + 1
+        j = Int(2 * Rnd() + 0) + 1
+        k = Int(2 * Rnd() + 0) + 1
+        l = Int(2 * Rnd() + 0) + 1
+        m = Int(2 * Rnd() + 0) + 1
+        n = Int(2 * Rnd() + 0) + 1
+        o = Int(2 * Rnd() + 0) + 1
+        p = Int(2 * Rnd() + 0) + 1
+        q = Int(2 * Rnd() + 0) + 1
+        r = Int(2 * Rnd() + 0) + 1
+        s = Int(2 * Rnd() + 0) + 1
+        t = Int(2 * Rnd() + 0) + 1
+        u = Int(2 * Rnd() + 0) + 1
+        v = Int(2 * Rnd() + 0) + 1
+        w = Int(2 * Rnd() + 0) + 1
+        x = Int(2 * Rnd() + 0) + 1
+        a1 = Int(2 * Rnd() + 0) + 1
+        b1 = Int(2 * Rnd() + 0) + 1
+        c1 = Int(2 * Rnd() + 0) + 1
+        d1 = Int(2 * Rnd() + 0) + 1
+        f1 = Int(2 * Rnd() + 0) + 1
+        g1 = Int(2 * Rnd() + 0) + 1
+        h1 = Int(2 * Rnd() + 0) + 1
+        i1 = Int(2 * Rnd() + 0) + 1
+        j1 = Int(2 * Rnd() + 0) + 1
+        k1 = Int(2 * Rnd() + 0) + 1
+        l1 = Int(2 * Rnd() + 0) + 1
+        m1 = Int(2 * Rnd() + 0) + 1
+        n1 = Int(2 * Rnd() + 0) + 1
+        o1 = Int(2 * Rnd() + 0) + 1
+        p1 = Int(2 * Rnd() + 0) + 1
+        q1 = Int(2 * Rnd() + 0) + 1
+        r1 = Int(2 * Rnd() + 0) + 1
+        s1 = Int(2 * Rnd() + 0) + 1
+        t1 = Int(2 * Rnd() + 0) + 1
+        u1 = Int(2 * Rnd() + 0) + 1
+        v1 = Int(2 * Rnd() + 0) + 1
+        w1 = Int(2 * Rnd() + 0) + 1
+        x1 = Int(2 * Rnd() + 0) + 1
+        If a = 1 Then
+            LettreA.Visible = True
+            y1 = 1 : z1 = 0
+        Else
+            LettreA.Visible = False
+
+        End If
+        If b = 1 Then
+            LettreB.Visible = True
+            y2 = 1 : z2 = 1
+        Else
+            LettreB.Visible = False
+        End If
+        If c = 1 Then
+            LettreC.Visible = True
+            y3 = 1 : z3 = 1
+        Else
+            LettreC.Visible = False
+        End If
+        If d = 1 Then
+            LettreD.Visible = True
+            y4 = 1 : z4 = 1
+        Else
+            LettreD.Visible = False
+        End If
+        If f = 1 Then
+            LettreF.Visible = True
+            y5 = 1 : z5 = 1
+        Else
+            LettreF.Visible = False
+        End If
+        If g = 1 Then
+            LettreG.Visible = True
+            y6 = 1 : z6 = 1
+        Else
+            LettreG.Visible = False
+        End If
+        If h = 1 Then
+            LettreH.Visible = True
+            y7 = 1 : z7 = 1
+        Else
+            LettreH.Visible = False
+        End If
+        If i = 1 Then
+            LettreI.Visible = True
+            y8 = 1 : z8 = 0
+        Else
+            LettreI.Visible = False
+        End If
+        If j = 1 Then
+            LettreJ.Visible = True
+            y9 = 1 : z9 = 1
+        Else
+            LettreJ.Visible = False
+        End If
+        If k = 1 Then
+            LettreK.Visible = True
+            y10 = 1 : z10 = 1
+        Else
+            LettreK.Visible = False
+        End If
+        If l = 1 Then
+            LettreL.Visible = True
+            y11 = 1 : z11 = 1
+        Else
+            LettreL.Visible = False
+        End If
+        If m = 1 Then
+            LettreM.Visible = True
+            y12 = 1 : z12 = 1
+        Else
+            LettreM.Visible = False
+        End If
+        If n = 1 Then
+            LettreN.Visible = True
+            y13 = 1 : z13 = 1
+        Else
+            LettreN.Visible = False
+        End If
+        If o = 1 Then
+            LettreO.Visible = True
+            y14 = 1 : z14 = 0
+        Else
+            LettreO.Visible = False
+        End If
+        If p = 1 Then
+            LettreP.Visible = True
+            y15 = 1 : z15 = 1
+        Else
+            LettreP.Visible = False
+        End If
+        If q = 1 Then
+            LettreQ.Visible = True
+            y16 = 1 : z16 = 1
+        Else
+            LettreQ.Visible = False
+        End If
+        If r = 1 Then
+            LettreR.Visible = True
+            y17 = 1 : z17 = 1
+        Else
+            LettreR.Visible = False
+        End If
+        If s = 1 Then
+            LettreS.Visible = True
+            y18 = 1 : z18 = 1
+        Else
+            LettreS.Visible = False
+        End If
+        If t = 1 Then
+            LettreT.Visible = True
+            y19 = 1 : z19 = 1
+        Else
+            LettreT.Visible = False
+        End If
+        If u = 1 Then
+            LettreU.Visible = True
+            y20 = 1 : z20 = 0
+        Else
+            LettreU.Visible = False
+        End If
+        If v = 1 Then
+            LettreV.Visible = True
+            y21 = 1 : z21 = 1
+        Else
+            LettreV.Visible = False
+        End If
+        If w = 1 Then
+            LettreW.Visible = True
+            y22 = 1 : z22 = 1
+        Else
+            LettreW.Visible = False
+        End If
+        If x = 1 Then
+            LettreX.Visible = True
+            y23 = 1 : z23 = 1
+        Else
+            LettreX.Visible = False
+        End If
+        If a1 = 1 Then
+            LettreY.Visible = True
+            y24 = 1 : z24 = 0
+        Else
+            LettreY.Visible = False
+        End If
+        If b1 = 1 Then
+            LettreZ.Visible = True
+            y25 = 1 : z25 = 1
+        Else
+            LettreZ.Visible = False
+        End If
+        If c1 = 1 Then
+            LettreE.Visible = True
+            y26 = 1 : z26 = 0
+
+        Else
+            LettreE.Visible = False
+        End If
+        question = Int(3 * Rnd() + 0) + 1
+        If question = 1 Then
+            tampon1.Text = y1 + y2 + y3 + y4 + y5 + y6 + y7 + y8 + y9 + _
+                y10 + y11 + y12 + y13 + y14 + y15 + y16 + y17 + y18 + y19 + _
+                y20 + y21 + y22 + y23 + y24 + y25 + y26
+            Enonce.Text = "Compter toutes les lettres"
+            SonToutCompter.Play()
+        ElseIf question = 2 Then
+            tampon1.Text = z1 + z2 + z3 + z4 + z5 + z6 + z7 + z8 + z9 + _
+                z10 + z11 + z12 + z13 + z14 + z15 + z16 + z17 + z18 + z19 + _
+                z20 + z21 + z22 + z23 + z24 + z25 + z26
+            Enonce.Text = "Compter seulement les consonnes"
+            SonConsonne.Play()
+        ElseIf question = 3 Then
+            tampon1.Text = (y1 + y2 + y3 + y4 + y5 + y6 + y7 + y8 + y9 + _
+                y10 + y11 + y12 + y13 + y14 + y15 + y16 + y17 + y18 + y19 + _
+                y20 + y21 + y22 + y23 + y24 + y25 + y26) - _
+                (z1 + z2 + z3 + z4 + z5 + z6 + z7 + z8 + z9 + _
+                z10 + z11 + z12 + z13 + z14 + z15 + z16 + z17 + z18 + z19 + _
+                z20 + z21 + z22 + z23 + z24 + z25 + z26)
+            Enonce.Text = "Compter seulement les voyelles"
+            SonVoyelle.Play()
+        End If
+    End Sub
+
+
+    ''' <summary>
+    ''' Reveals the expected count and stops the countdown. Exactly one of the two branches below
+    ''' runs, since their conditions are opposite.
+    ''' </summary>
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
+        ' Disabling the box keeps the answer from being changed after it has been checked.
+        Reponse.Enabled = False
+        ReponseOk1.Text = tampon1.Text
+        ' This is an exact text comparison. "07" or " 7" does not match "7", and an empty answer
+        ' never matches.
+        If Reponse.Text = ReponseOk1.Text Then
+            Timer1.Stop()
+            ImageTrouver.Visible = True
+            TexteTrouver.Visible = True
+            ImageRater.Visible = False
+            TexteRater.Visible = False
+            TempsFini.Visible = False
+        End If
+        If Reponse.Text <> ReponseOk1.Text Then
+            Timer1.Stop()
+            ImageRater.Visible = True
+            TexteRater.Visible = True
+            ImageTrouver.Visible = False
+            TexteTrouver.Visible = False
+            TempsFini.Visible = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs once per second while a round is open.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        ' Chrono.Text is converted to a number, decremented and written back as text. With a 1000
+        ' ms interval and a start of "30", the child gets about 30 seconds.
+        Chrono.Text -= 1
+        ' When the count reaches 0, the round is lost and the expected count is shown in
+        ' ReponseOk1 without any answer being checked.
+        If Chrono.Text = 0 Then
+            Timer1.Stop()
+            ImageRater.Visible = True
+            TexteRater.Visible = True
+            TempsFini.Visible = True
+            ImageTrouver.Visible = False
+            TexteTrouver.Visible = False
+            Reponse.Enabled = False
+            ReponseOk1.Text = tampon1.Text
+        End If
+    End Sub
+End Class

@@ -1,0 +1,168 @@
+Public Class MFElementIdentique
+    Inherits System.Windows.Forms.Form
+    Dim chemin As String
+    Dim textfile1 As String = chemin & "\SYVEBEX\Questionnaire\Maternelle\ElementIdentique.txt"
+    Dim PrimaireIdentifier1() As String = System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Maternelle\ElementIdentique.txt")
+
+    Dim item1 As ListViewItem
+
+    Dim mouseIsDown As Boolean
+    Dim senderBis As Object
+    Dim positionClick As Point
+    Dim i, y As Integer
+    Public Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        Me.Text = My.Application.Info.AssemblyName
+
+        Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Maternelle\ElementIdentique.txt", "|")
+
+        Randomize()
+        i = ListView1.Items.Count
+        ' Rnd() returns a value in [0, 1), so i falls in 0 to Count - 1. With 12 rows and Rnd() =
+        ' 0.95, Int(11.4) = 11. An empty list gives 0, and Items(0) then throws.
+        i = Int(i * (Rnd() + 0))
+
+
+        item1 = ListView1.Items.Item(i)
+        ' Each row needs at least ten "|" fields, each an image path. SubItems(0) is the row's
+        ' first field.
+        PictureBox1.Image = Image.FromFile("" & item1.SubItems(2).Text & "")
+        PictureBox2.Image = Image.FromFile("" & item1.SubItems(6).Text & "")
+        PictureBox3.Image = Image.FromFile("" & item1.SubItems(5).Text & "")
+
+        PictureBox4.Image = Image.FromFile("" & item1.SubItems(8).Text & "")
+        PictureBox5.Image = Image.FromFile("" & item1.SubItems(4).Text & "")
+        PictureBox6.Image = Image.FromFile("" & item1.SubItems(7).Text & "")
+
+        PictureBox7.Image = Image.FromFile("" & item1.SubItems(0).Text & "")
+        PictureBox8.Image = Image.FromFile("" & item1.SubItems(9).Text & "")
+        PictureBox9.Image = Image.FromFile("" & item1.SubItems(3).Text & "")
+        PictureBox10.Image = Image.FromFile("" & item1.SubItems(1).Text & "")
+
+        ' The boxes accept drops only once this is set.
+        PictureBox1.AllowDrop = True
+        PictureBox2.AllowDrop = True
+        PictureBox3.AllowDrop = True
+        PictureBox4.AllowDrop = True
+        PictureBox5.AllowDrop = True
+        PictureBox6.AllowDrop = True
+        PictureBox7.AllowDrop = True
+        PictureBox8.AllowDrop = True
+        PictureBox9.AllowDrop = True
+        PictureBox10.AllowDrop = True
+
+        Me.Left = 50
+        Me.Top = 50
+
+    End Sub
+    ''' <summary>
+    ''' Loads one ListViewItem per line of the file. Returns True only if no exception occurred.
+    ''' </summary>
+    Private Function Fill_TreeView(Optional ByVal sPath As String = "C:\SYVEBEXGes\ENTREPRISE\ListeEmployer.txt", _
+        Optional ByVal sSeperator As String = "|") As Boolean
+
+        Dim sItem() As String
+        Dim oCol As New ArrayList
+        Dim bAns As Boolean = False
+
+        Try
+            Dim sAll As String = ""
+            If Len(sPath) = 0 Then sPath = textfile1
+            sSeperator = "|"
+            Dim oRead As System.IO.StreamReader
+            oRead = New System.IO.StreamReader(sPath)
+            If System.IO.File.Exists(sPath) Then
+                ' ListView1 is hidden and only stores the parsed rows.
+                ListView1.View = View.Details
+                ListView1.GridLines = True
+                ListView1.FullRowSelect = True
+                Do
+                    sAll = oRead.ReadLine
+                    If Not sAll Is Nothing Then
+                        sItem = sAll.Split(CChar(sSeperator))
+                        Dim iListView As New ListViewItem((sItem))
+                        ListView1.Items.Add(iListView)
+                    End If
+                Loop Until sAll Is Nothing
+                oRead.Close()
+            End If
+            bAns = True
+        Catch ex As Exception
+        End Try
+        Return bAns
+    End Function
+
+
+    Sub Mouse_Down(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox3.MouseDown, PictureBox7.MouseDown, PictureBox2.MouseDown, PictureBox6.MouseDown, PictureBox1.MouseDown, PictureBox5.MouseDown, PictureBox10.MouseDown, PictureBox4.MouseDown, PictureBox9.MouseDown, PictureBox8.MouseDown
+
+        ' Only a box that holds a picture can start a drag.
+        If Not sender.Image Is Nothing Then
+            mouseIsDown = True
+        End If
+    End Sub
+    Sub Mouse_Move(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox3.MouseMove, PictureBox7.MouseMove, PictureBox2.MouseMove, PictureBox6.MouseMove, PictureBox1.MouseMove, PictureBox5.MouseMove, PictureBox10.MouseMove, PictureBox4.MouseMove, PictureBox9.MouseMove, PictureBox8.MouseMove
+        If mouseIsDown Then
+            ' The source box is kept so the drop can empty it, making this a move rather than a
+            ' copy.
+            senderBis = sender
+            sender.DoDragDrop(sender.Image, DragDropEffects.Move)
+        End If
+        ' The flag is cleared after any move, so one press starts at most one drag.
+        mouseIsDown = False
+    End Sub
+
+
+
+    Sub Drag_Enter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PictureBox3.DragEnter, PictureBox7.DragEnter, PictureBox2.DragEnter, PictureBox6.DragEnter, PictureBox1.DragEnter, PictureBox5.DragEnter, PictureBox10.DragEnter, PictureBox4.DragEnter, PictureBox9.DragEnter, PictureBox8.DragEnter
+        ' Only bitmap data is accepted, so files dragged in from outside are refused.
+        If e.Data.GetDataPresent(DataFormats.Bitmap) Then
+            e.Effect = DragDropEffects.Move
+        Else
+            e.Effect = DragDropEffects.None
+        End If
+    End Sub
+
+    Sub Drag_Drop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PictureBox3.DragDrop, PictureBox7.DragDrop, PictureBox2.DragDrop, PictureBox6.DragDrop, PictureBox1.DragDrop, PictureBox5.DragDrop, PictureBox10.DragDrop, PictureBox4.DragDrop, PictureBox9.DragDrop, PictureBox8.DragDrop
+        ' The source is cleared before the target is set, so dropping a picture back on its own
+        ' box leaves it in place.
+        senderBis.Image = Nothing
+        sender.Image = e.Data.GetData(DataFormats.Bitmap)
+    End Sub
+
+    Private Sub BtnRejouer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRejouer.Click
+        Randomize()
+        i = ListView1.Items.Count
+        ' The same range rule applies as at form load.
+        i = Int(i * (Rnd() + 0))
+
+
+        item1 = ListView1.Items.Item(i)
+        PictureBox1.Image = Image.FromFile("" & item1.SubItems(2).Text & "")
+        PictureBox2.Image = Image.FromFile("" & item1.SubItems(6).Text & "")
+        PictureBox3.Image = Image.FromFile("" & item1.SubItems(5).Text & "")
+
+        PictureBox4.Image = Image.FromFile("" & item1.SubItems(8).Text & "")
+        PictureBox5.Image = Image.FromFile("" & item1.SubItems(4).Text & "")
+        PictureBox6.Image = Image.FromFile("" & item1.SubItems(7).Text & "")
+
+        PictureBox7.Image = Image.FromFile("" & item1.SubItems(0).Text & "")
+        PictureBox8.Image = Image.FromFile("" & item1.SubItems(1).Text & "")
+        PictureBox9.Image = Image.FromFile("" & item1.SubItems(3).Text & "")
+        PictureBox10.Image = Image.FromFile("" & item1.SubItems(9).Text & "")
+        PictureBox1.AllowDrop = True
+        PictureBox2.AllowDrop = True
+        PictureBox3.AllowDrop = True
+        PictureBox4.AllowDrop = True
+        PictureBox5.AllowDrop = True
+        PictureBox6.AllowDrop = True
+        PictureBox7.AllowDrop = True
+        PictureBox8.AllowDrop = True
+        PictureBox9.AllowDrop = True
+        PictureBox10.AllowDrop = True
+
+        Me.Left = 50
+        Me.Top = 50
+
+    End Sub
+
+
+End Class

@@ -1,0 +1,336 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class MFSyllabeG
+#Region "Code généré par le Concepteur Windows Form "
+    Inherits System.Windows.Forms.Form
+
+    'La méthode substituée Dispose du formulaire pour nettoyer la liste des composants.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+    'Requise par le Concepteur Windows Form
+    Private components As System.ComponentModel.IContainer
+
+    'REMARQUE : la procédure suivante est requise par le Concepteur Windows Form
+    'Elle peut être modifiée à l'aide du Concepteur Windows Form.  
+    'Ne la modifiez pas à l'aide de l'éditeur de code.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.BtnAfficher = New System.Windows.Forms.Button
+        Me.by2 = New System.Windows.Forms.Label
+        Me.by1 = New System.Windows.Forms.Label
+        Me.by = New System.Windows.Forms.Label
+        Me.ba = New System.Windows.Forms.Label
+        Me.ba2 = New System.Windows.Forms.Label
+        Me.ba1 = New System.Windows.Forms.Label
+        Me.be2 = New System.Windows.Forms.Label
+        Me.bi1 = New System.Windows.Forms.Label
+        Me.be1 = New System.Windows.Forms.Label
+        Me.bi2 = New System.Windows.Forms.Label
+        Me.bu2 = New System.Windows.Forms.Label
+        Me.bo2 = New System.Windows.Forms.Label
+        Me.be = New System.Windows.Forms.Label
+        Me.bi = New System.Windows.Forms.Label
+        Me.bu = New System.Windows.Forms.Label
+        Me.bo = New System.Windows.Forms.Label
+        Me.bu1 = New System.Windows.Forms.Label
+        Me.bo1 = New System.Windows.Forms.Label
+        Me.bu3 = New System.Windows.Forms.Label
+        Me.SuspendLayout()
+        '
+        'Timer1
+        '
+        Me.Timer1.Interval = 10
+        '
+        'BtnAfficher
+        '
+        Me.BtnAfficher.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.BtnAfficher.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnAfficher.ForeColor = System.Drawing.Color.White
+        Me.BtnAfficher.Location = New System.Drawing.Point(266, 518)
+        Me.BtnAfficher.Name = "BtnAfficher"
+        Me.BtnAfficher.Size = New System.Drawing.Size(175, 33)
+        Me.BtnAfficher.TabIndex = 27
+        Me.BtnAfficher.Text = "Tout afficher"
+        Me.BtnAfficher.UseVisualStyleBackColor = False
+        '
+        'by2
+        '
+        Me.by2.AutoSize = True
+        Me.by2.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.by2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.by2.Location = New System.Drawing.Point(565, 422)
+        Me.by2.Name = "by2"
+        Me.by2.Size = New System.Drawing.Size(239, 75)
+        Me.by2.TabIndex = 39
+        Me.by2.Text = "mnase"
+        '
+        'by1
+        '
+        Me.by1.AutoSize = True
+        Me.by1.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.by1.ForeColor = System.Drawing.Color.Magenta
+        Me.by1.Location = New System.Drawing.Point(475, 422)
+        Me.by1.Name = "by1"
+        Me.by1.Size = New System.Drawing.Size(107, 75)
+        Me.by1.TabIndex = 41
+        Me.by1.Text = "gy"
+        '
+        'by
+        '
+        Me.by.AutoSize = True
+        Me.by.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.by.ForeColor = System.Drawing.Color.Red
+        Me.by.Location = New System.Drawing.Point(12, 422)
+        Me.by.Name = "by"
+        Me.by.Size = New System.Drawing.Size(417, 75)
+        Me.by.TabIndex = 29
+        Me.by.Text = "gy     gy     gy"
+        '
+        'ba
+        '
+        Me.ba.AutoSize = True
+        Me.ba.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ba.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.ba.Location = New System.Drawing.Point(12, -2)
+        Me.ba.Name = "ba"
+        Me.ba.Size = New System.Drawing.Size(426, 75)
+        Me.ba.TabIndex = 33
+        Me.ba.Text = "ga     ga     ga"
+        '
+        'ba2
+        '
+        Me.ba2.AutoSize = True
+        Me.ba2.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ba2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ba2.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.ba2.Location = New System.Drawing.Point(572, -2)
+        Me.ba2.Name = "ba2"
+        Me.ba2.Size = New System.Drawing.Size(170, 75)
+        Me.ba2.TabIndex = 30
+        Me.ba2.Text = "teau"
+        Me.ba2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'ba1
+        '
+        Me.ba1.AutoSize = True
+        Me.ba1.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ba1.ForeColor = System.Drawing.Color.Magenta
+        Me.ba1.Location = New System.Drawing.Point(475, -2)
+        Me.ba1.Name = "ba1"
+        Me.ba1.Size = New System.Drawing.Size(110, 75)
+        Me.ba1.TabIndex = 38
+        Me.ba1.Text = "gâ"
+        '
+        'be2
+        '
+        Me.be2.AutoSize = True
+        Me.be2.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.be2.ForeColor = System.Drawing.Color.Magenta
+        Me.be2.Location = New System.Drawing.Point(563, 74)
+        Me.be2.Name = "be2"
+        Me.be2.Size = New System.Drawing.Size(110, 75)
+        Me.be2.TabIndex = 50
+        Me.be2.Text = "ge"
+        '
+        'bi1
+        '
+        Me.bi1.AutoSize = True
+        Me.bi1.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bi1.ForeColor = System.Drawing.Color.Magenta
+        Me.bi1.Location = New System.Drawing.Point(475, 158)
+        Me.bi1.Name = "bi1"
+        Me.bi1.Size = New System.Drawing.Size(89, 75)
+        Me.bi1.TabIndex = 49
+        Me.bi1.Text = "gi"
+        '
+        'be1
+        '
+        Me.be1.AutoSize = True
+        Me.be1.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.be1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.be1.Location = New System.Drawing.Point(475, 74)
+        Me.be1.Name = "be1"
+        Me.be1.Size = New System.Drawing.Size(110, 75)
+        Me.be1.TabIndex = 48
+        Me.be1.Text = "pa"
+        '
+        'bi2
+        '
+        Me.bi2.AutoSize = True
+        Me.bi2.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bi2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.bi2.Location = New System.Drawing.Point(550, 158)
+        Me.bi2.Name = "bi2"
+        Me.bi2.Size = New System.Drawing.Size(157, 75)
+        Me.bi2.TabIndex = 53
+        Me.bi2.Text = "rafe"
+        '
+        'bu2
+        '
+        Me.bu2.AutoSize = True
+        Me.bu2.BackColor = System.Drawing.Color.Transparent
+        Me.bu2.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bu2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.bu2.Location = New System.Drawing.Point(629, 329)
+        Me.bu2.Name = "bu2"
+        Me.bu2.Size = New System.Drawing.Size(127, 75)
+        Me.bu2.TabIndex = 52
+        Me.bu2.Text = "me"
+        '
+        'bo2
+        '
+        Me.bo2.AutoSize = True
+        Me.bo2.BackColor = System.Drawing.Color.Transparent
+        Me.bo2.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bo2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.bo2.Location = New System.Drawing.Point(566, 242)
+        Me.bo2.Name = "bo2"
+        Me.bo2.Size = New System.Drawing.Size(184, 75)
+        Me.bo2.TabIndex = 51
+        Me.bo2.Text = "mme"
+        '
+        'be
+        '
+        Me.be.AutoSize = True
+        Me.be.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.be.ForeColor = System.Drawing.Color.Teal
+        Me.be.Location = New System.Drawing.Point(12, 74)
+        Me.be.Name = "be"
+        Me.be.Size = New System.Drawing.Size(426, 75)
+        Me.be.TabIndex = 44
+        Me.be.Text = "ge     ge     ge"
+        '
+        'bi
+        '
+        Me.bi.AutoSize = True
+        Me.bi.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bi.ForeColor = System.Drawing.Color.Blue
+        Me.bi.Location = New System.Drawing.Point(12, 158)
+        Me.bi.Name = "bi"
+        Me.bi.Size = New System.Drawing.Size(411, 75)
+        Me.bi.TabIndex = 43
+        Me.bi.Text = "gi      gi       gi"
+        '
+        'bu
+        '
+        Me.bu.AutoSize = True
+        Me.bu.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bu.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.bu.Location = New System.Drawing.Point(12, 329)
+        Me.bu.Name = "bu"
+        Me.bu.Size = New System.Drawing.Size(429, 75)
+        Me.bu.TabIndex = 42
+        Me.bu.Text = "gu     gu     gu"
+        '
+        'bo
+        '
+        Me.bo.AutoSize = True
+        Me.bo.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bo.ForeColor = System.Drawing.Color.Purple
+        Me.bo.Location = New System.Drawing.Point(12, 242)
+        Me.bo.Name = "bo"
+        Me.bo.Size = New System.Drawing.Size(429, 75)
+        Me.bo.TabIndex = 47
+        Me.bo.Text = "go     go     go"
+        '
+        'bu1
+        '
+        Me.bu1.AutoSize = True
+        Me.bu1.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bu1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.bu1.Location = New System.Drawing.Point(475, 329)
+        Me.bu1.Name = "bu1"
+        Me.bu1.Size = New System.Drawing.Size(87, 75)
+        Me.bu1.TabIndex = 46
+        Me.bu1.Text = "lé"
+        '
+        'bo1
+        '
+        Me.bo1.AutoSize = True
+        Me.bo1.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bo1.ForeColor = System.Drawing.Color.Magenta
+        Me.bo1.Location = New System.Drawing.Point(475, 242)
+        Me.bo1.Name = "bo1"
+        Me.bo1.Size = New System.Drawing.Size(111, 75)
+        Me.bo1.TabIndex = 45
+        Me.bo1.Text = "go"
+        '
+        'bu3
+        '
+        Me.bu3.AutoSize = True
+        Me.bu3.Font = New System.Drawing.Font("Arial Rounded MT Bold", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bu3.ForeColor = System.Drawing.Color.Magenta
+        Me.bu3.Location = New System.Drawing.Point(541, 329)
+        Me.bu3.Name = "bu3"
+        Me.bu3.Size = New System.Drawing.Size(111, 75)
+        Me.bu3.TabIndex = 46
+        Me.bu3.Text = "gu"
+        '
+        'MFSyllabeG
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(804, 561)
+        Me.Controls.Add(Me.be2)
+        Me.Controls.Add(Me.bi1)
+        Me.Controls.Add(Me.be1)
+        Me.Controls.Add(Me.bi2)
+        Me.Controls.Add(Me.bu2)
+        Me.Controls.Add(Me.bo2)
+        Me.Controls.Add(Me.be)
+        Me.Controls.Add(Me.bi)
+        Me.Controls.Add(Me.bu)
+        Me.Controls.Add(Me.bo)
+        Me.Controls.Add(Me.bu3)
+        Me.Controls.Add(Me.bu1)
+        Me.Controls.Add(Me.bo1)
+        Me.Controls.Add(Me.by2)
+        Me.Controls.Add(Me.ba1)
+        Me.Controls.Add(Me.by1)
+        Me.Controls.Add(Me.ba2)
+        Me.Controls.Add(Me.by)
+        Me.Controls.Add(Me.ba)
+        Me.Controls.Add(Me.BtnAfficher)
+        Me.MaximizeBox = False
+        Me.MaximumSize = New System.Drawing.Size(820, 600)
+        Me.MinimumSize = New System.Drawing.Size(820, 600)
+        Me.Name = "MFSyllabeG"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Les syllabes"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents BtnAfficher As System.Windows.Forms.Button
+    Friend WithEvents by2 As System.Windows.Forms.Label
+    Friend WithEvents by1 As System.Windows.Forms.Label
+    Friend WithEvents by As System.Windows.Forms.Label
+    Friend WithEvents ba As System.Windows.Forms.Label
+    Friend WithEvents ba2 As System.Windows.Forms.Label
+    Friend WithEvents ba1 As System.Windows.Forms.Label
+    Friend WithEvents be2 As System.Windows.Forms.Label
+    Friend WithEvents bi1 As System.Windows.Forms.Label
+    Friend WithEvents be1 As System.Windows.Forms.Label
+    Friend WithEvents bi2 As System.Windows.Forms.Label
+    Friend WithEvents bu2 As System.Windows.Forms.Label
+    Friend WithEvents bo2 As System.Windows.Forms.Label
+    Friend WithEvents be As System.Windows.Forms.Label
+    Friend WithEvents bi As System.Windows.Forms.Label
+    Friend WithEvents bu As System.Windows.Forms.Label
+    Friend WithEvents bo As System.Windows.Forms.Label
+    Friend WithEvents bu1 As System.Windows.Forms.Label
+    Friend WithEvents bo1 As System.Windows.Forms.Label
+    Friend WithEvents bu3 As System.Windows.Forms.Label
+#End Region
+
+End Class

@@ -1,0 +1,371 @@
+''' <summary>
+''' Nine buttons form a 3x3 grid; the solved layout is N1, N2, N1*N2 / N4, N5, N4*N5 / N1*N4, N2*N5,
+''' blank.
+''' </summary>
+Public Class PAPuzzelRacineCarre
+
+    Dim m, n, o, p, q, r, s, t As Point 'Les M sont des points pour mem button
+    Dim i, N1, N2, N3, N4, N5, N6, N7, N8 As Integer
+
+
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        'Affectations des Points
+        m.X = 6
+        m.Y = 6
+        n.X = 102
+        n.Y = 6
+        o.X = 198
+        o.Y = 6
+
+
+        ImageRater.Visible = False
+        ImageTrouver.Visible = False
+        TexteRater.Visible = False
+        TexteTrouver.Visible = False
+        Chrono.Visible = False
+        TempsFini.Visible = False
+
+        ' Tiles stay disabled until Play starts a round, so no swap happens before the numbers are
+        ' dealt.
+        Button1.Enabled = False
+        Button2.Enabled = False
+        Button3.Enabled = False
+        Button4.Enabled = False
+        Button5.Enabled = False
+        Button6.Enabled = False
+        Button7.Enabled = False
+        Button8.Enabled = False
+        Button9.Enabled = False
+
+    End Sub
+
+
+    ''' <summary>
+    ''' The swaps run in sequence, so they rotate the texts: with Button1=a, Button2=b, Button4=c
+    ''' the result is Button1=c, Button2=a, Button4=b. Reordering the calls changes the direction.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click 'Permet d'intervertir le text des Boutons
+
+        cblev1(Button1, Button2)
+        cblev1(Button1, Button4)
+
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click 'Permet d'intervertir le text des Boutons 
+        cblev1(Button2, Button1)
+        cblev1(Button2, Button3)
+        cblev1(Button2, Button5)
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        cblev1(Button3, Button2)
+        cblev1(Button3, Button6)
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        cblev1(Button4, Button1)
+        cblev1(Button4, Button5)
+        cblev1(Button4, Button7)
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        cblev1(Button5, Button2)
+        cblev1(Button5, Button4)
+        cblev1(Button5, Button6)
+        cblev1(Button5, Button8)
+
+    End Sub
+
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        cblev1(Button6, Button3)
+        cblev1(Button6, Button5)
+        cblev1(Button6, Button9)
+
+    End Sub
+
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        cblev1(Button7, Button4)
+        cblev1(Button7, Button8)
+
+    End Sub
+
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        cblev1(Button8, Button5)
+        cblev1(Button8, Button7)
+        cblev1(Button8, Button9)
+
+    End Sub
+
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+        cblev1(Button9, Button6)
+        cblev1(Button9, Button8)
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        ' Chrono must hold numeric text, since the conversion between String and number here is
+        ' implicit.
+        Chrono.Text -= 1 'Ce controle text diminue d'une unite chaque seconde
+
+        ' On timeout the grid is rewritten with the solved layout so the player sees the answer.
+        If Chrono.Text = 0 Then
+            Timer1.Stop()
+            ImageRater.Visible = True
+            TempsFini.Visible = True
+
+            ImageTrouver.Visible = False
+            TexteTrouver.Visible = False
+
+            Button1.Enabled = False
+            Button2.Enabled = False
+            Button3.Enabled = False
+            Button4.Enabled = False
+            Button5.Enabled = False
+            Button6.Enabled = False
+            Button7.Enabled = False
+            Button8.Enabled = False
+            Button9.Enabled = False
+
+
+            Button1.Text = N1
+            Button2.Text = N2
+            Button3.Text = N1 * N2
+            Button4.Text = N4
+            Button5.Text = N5
+            Button6.Text = N4 * N5
+            Button7.Text = N1 * N4
+            Button8.Text = N2 * N5
+            Button9.Text = ""
+
+            BtnCommencer.Visible = True
+
+
+        End If
+        ' Chrono.Text > 0 keeps the solution written just above from counting as a win in the same
+        ' tick. The check runs only on ticks, so a win is noticed up to one second after the last
+        ' swap. Button9 needs no test: swaps only permute the texts, so once the other eight match
+        ' it holds the blank.
+        If Chrono.Text > 0 And BtnCommencer.Text = "Rejouer" And Button1.Text = N1.ToString And Button2.Text = N2.ToString And Button3.Text = (N1 * N2).ToString And _
+            Button4.Text = N4.ToString And Button5.Text = N5.ToString And Button6.Text = (N4 * N5).ToString And Button7.Text = (N1 * N4).ToString And Button8.Text = (N2 * N5).ToString Then
+            Timer1.Stop()
+
+            ImageRater.Visible = False
+            TempsFini.Visible = False
+
+            BtnCommencer.Visible = True
+            ImageTrouver.Visible = True
+            TexteTrouver.Visible = True
+
+            Button1.Enabled = False
+            Button2.Enabled = False
+            Button3.Enabled = False
+            Button4.Enabled = False
+            Button5.Enabled = False
+            Button6.Enabled = False
+            Button7.Enabled = False
+            Button8.Enabled = False
+            Button9.Enabled = False
+
+        End If
+    End Sub
+
+    Private Sub BtnCommencer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCommencer.Click
+
+        Timer1.Start()
+
+        ' Seconds left; at one tick every 1000 ms, 600 makes ten minutes.
+        Chrono.Text = 600
+        Chrono.Visible = True
+
+        ImageRater.Visible = False
+        TempsFini.Visible = False
+
+
+        ImageTrouver.Visible = False
+        TexteTrouver.Visible = False
+
+        ' The success test in Timer1_Tick compares against this exact text.
+        BtnCommencer.Text = "Rejouer"
+        BtnCommencer.Visible = False
+
+        Button1.Enabled = True
+        Button2.Enabled = True
+        Button3.Enabled = True
+        Button4.Enabled = True
+        Button5.Enabled = True
+        Button6.Enabled = True
+        Button7.Enabled = True
+        Button8.Enabled = True
+        Button9.Enabled = True
+
+        Randomize()
+
+        ' Rnd returns values in [0, 1), so i is 0 to 10, one per layout below, and N1 and N4 are 0
+        ' to 9.
+        i = Int(Rnd() * 11 + 0)
+        N1 = Int(Rnd() * 10 + 0)
+        N2 = Int(Rnd() * 10 + 0)
+        N4 = Int(Rnd() * 10 + 0)
+
+        ' Overwriting N2 and N5 makes N3 and N6 squares and N7 equal to N8. Example: N1=3 and N4=3
+        ' give 3, 3, 9 / 3, 3, 9 / 9, 9, matching the designer's initial texts.
+        N2 = N1
+        N5 = N4
+        N3 = N1 * N2
+        N6 = N4 * N5
+        N7 = N1 * N4
+        N8 = N2 * N5
+
+        ' Each i writes a fixed permutation of N1 to N8 with Button9 blank, so every branch deals
+        ' the same eight values that the win check expects.
+        If i = 0 Then
+
+            Button1.Text = N8
+            Button2.Text = N7
+            Button3.Text = N6
+            Button4.Text = N5
+            Button5.Text = N4
+            Button6.Text = N3
+            Button7.Text = N2
+            Button8.Text = N1
+            Button9.Text = ""
+
+        End If
+
+        If i = 1 Then
+
+            Button1.Text = N7
+            Button2.Text = N6
+            Button3.Text = N5
+            Button4.Text = N4
+            Button5.Text = N3
+            Button6.Text = N2
+            Button7.Text = N1
+            Button8.Text = N8
+            Button9.Text = ""
+
+        End If
+
+        If i = 2 Then
+
+            Button1.Text = N6
+            Button2.Text = N5
+            Button3.Text = N4
+            Button4.Text = N3
+            Button5.Text = N2
+            Button6.Text = N1
+            Button7.Text = N8
+            Button8.Text = N7
+            Button9.Text = ""
+
+        End If
+
+        If i = 3 Then
+
+            Button1.Text = N5
+            Button2.Text = N4
+            Button3.Text = N3
+            Button4.Text = N2
+            Button5.Text = N1
+            Button6.Text = N6
+            Button7.Text = N7
+            Button8.Text = N8
+            Button9.Text = ""
+        End If
+
+        If i = 4 Then
+            Button1.Text = N4
+            Button2.Text = N3
+            Button3.Text = N2
+            Button4.Text = N1
+            Button5.Text = N8
+            Button6.Text = N7
+            Button7.Text = N6
+            Button8.Text = N5
+            Button9.Text = ""
+
+        End If
+
+        If i = 5 Then
+            Button1.Text = N3
+            Button2.Text = N2
+            Button3.Text = N1
+            Button4.Text = N8
+            Button5.Text = N7
+            Button6.Text = N6
+            Button7.Text = N5
+            Button8.Text = N4
+            Button9.Text = ""
+
+        End If
+
+        If i = 6 Then
+            Button1.Text = N2
+            Button2.Text = N1
+            Button3.Text = N8
+            Button4.Text = N6
+            Button5.Text = N5
+            Button6.Text = N4
+            Button7.Text = N3
+            Button8.Text = N7
+            Button9.Text = ""
+
+        End If
+
+        If i = 7 Then
+            Button1.Text = N1
+            Button2.Text = N7
+            Button3.Text = N8
+            Button4.Text = N6
+            Button5.Text = N5
+            Button6.Text = N4
+            Button7.Text = N3
+            Button8.Text = N2
+            Button9.Text = ""
+
+        End If
+
+        If i = 8 Then
+            Button1.Text = N1
+            Button2.Text = N2
+            Button3.Text = N3
+            Button4.Text = N4
+            Button5.Text = N5
+            Button6.Text = N8
+            Button7.Text = N7
+            Button8.Text = N6
+            Button9.Text = ""
+        End If
+
+
+        If i = 9 Then
+            Button1.Text = N1
+            Button2.Text = N2
+            Button3.Text = N3
+            Button4.Text = N6
+            Button5.Text = N5
+            Button6.Text = N4
+            Button7.Text = N7
+            Button8.Text = N8
+            Button9.Text = ""
+
+        End If
+
+        If i = 10 Then
+            Button1.Text = N3
+            Button2.Text = N2
+            Button3.Text = N1
+            Button4.Text = N4
+            Button5.Text = N5
+            Button6.Text = N6
+            Button7.Text = N7
+            Button8.Text = N8
+            Button9.Text = ""
+
+        End If
+
+
+    End Sub
+
+
+End Class

@@ -1,0 +1,44 @@
+Imports System.IO
+Partial Public Class PrimaireDevoirFrancaisAnglais
+    Inherits System.Windows.Forms.Form
+
+    'Requise par le Concepteur Windows Form
+    Private components As System.ComponentModel.IContainer
+
+    ' INITITIALISATION DU CHAMPS
+    Dim chemin As String
+    ''' <summary>
+    ''' The path is built once at construction, so a later value of chemin does not change it.
+    ''' </summary>
+    Dim textfile1 As String = chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt"
+    Dim textfile2 As String = chemin + "\SYVEBEX\Questionnaire\Devoir\Matiere.txt"
+    Dim textfile3 As String = chemin + "\SYVEBEX\Questionnaire\Devoir\Lecon.txt"
+    Dim textfile4 As String = chemin + "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt"
+    Dim textfile5 As String = chemin + "\SYVEBEX\Questionnaire\Devoir\QuestionFrancaisAnglais.txt"
+    ''' <summary>
+    ''' These reads run as field initializers before InitializeComponent, so a missing file makes
+    ''' ReadAllLines throw and the form cannot be created.
+    ''' </summary>
+    Dim Matiere() As String = System.IO.File.ReadAllLines(chemin + "\SYVEBEX\Questionnaire\Devoir\Matiere.txt")
+    Dim Lecon() As String = System.IO.File.ReadAllLines(chemin + "\SYVEBEX\Questionnaire\Devoir\Lecon.txt")
+    Dim OptionResultat() As String = System.IO.File.ReadAllLines(chemin + "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt")
+    Dim QuestionFrancaisAnglais As ListViewItem
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form remplace la méthode Dispose pour nettoyer la liste des composants.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            ' In Finally so the base form is disposed even if disposing components throws.
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+End Class

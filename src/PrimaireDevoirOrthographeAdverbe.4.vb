@@ -1,0 +1,376 @@
+Imports System.IO
+Imports System.Security
+Imports System.Security.Cryptography
+Imports System.Text
+
+Partial Public Class PrimaireDevoirOrthographeAdverbe
+    Inherits System.Windows.Forms.Form
+
+
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If NiveauFait.SelectedIndex = 0 Then
+            Timer1.Start()
+            Chrono.Text = ListView4.Items(0).SubItems(2).Text
+
+            Randomize()
+            Dim valeur As Integer = Int(20 * Rnd() + 0)
+            Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
+            Nombre1.Text = CDbl(Nombre2.Text) * valeur
+
+            i = ListView5.Items.Count - 1
+            y = ListView6.Items.Count - 1
+            z = ListView7.Items.Count - 1
+            valeur = ListView8.Items.Count - 1
+            x = ListView9.Items.Count - 1
+            p = ListView10.Items.Count - 1
+            m = ListView11.Items.Count - 1
+            n = ListView12.Items.Count - 1
+            o = ListView13.Items.Count - 1
+            q = ListView14.Items.Count - 1
+            r = ListView15.Items.Count - 1
+            u = ListView16.Items.Count - 1
+            d = ListView17.Items.Count - 1
+
+            i = Int(i * Rnd() + 0)
+            y = Int(y * Rnd() + 0)
+            z = Int(z * Rnd() + 0)
+            valeur = Int(valeur * Rnd() + 0)
+            x = Int(x * Rnd() + 0)
+            p = Int(p * Rnd() + 0)
+            m = Int(m * Rnd() + 0)
+            n = Int(n * Rnd() + 0)
+            o = Int(o * Rnd() + 0)
+            q = Int(q * Rnd() + 0)
+            r = Int(r * Rnd() + 0)
+            u = Int(u * Rnd() + 0)
+            d = Int(d * Rnd() + 0)
+
+            QuestionLettreMot = ListView5.Items(i)
+            OperationFait.Text = QuestionLettreMot.SubItems(0).Text
+            Tampon1Ok.Text = QuestionLettreMot.SubItems(1).Text
+
+            'masquage des elements
+
+            ImageRater.Visible = False
+            ImageTrouver.Visible = False
+            TexteRater.Visible = False
+            TexteTrouver.Visible = False
+            TempsFini.Visible = False
+            masquer.Visible = False
+            BtnOperation.Enabled = False
+            BtnReponse.Enabled = False
+            Reponse.Enabled = True
+            Reste.Enabled = True
+            NiveauFait.Enabled = False
+            Reste.Visible = False
+            Chrono.Visible = True
+            ReponseOk.Text = ""
+            Reponse.Text = ""
+            Reste.Text = ""
+
+        End If
+
+        If NiveauFait.SelectedIndex = 1 Then
+            Timer1.Start()
+            Chrono.Text = ListView4.Items(0).SubItems(2).Text
+
+            Randomize()
+            Nombre1.Text = Int(10000 * Rnd() + 0)
+            Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
+
+            i = ListView5.Items.Count - 1
+            y = ListView6.Items.Count - 1
+            z = ListView7.Items.Count - 1
+            k = ListView8.Items.Count - 1
+            x = ListView9.Items.Count - 1
+            p = ListView10.Items.Count - 1
+            m = ListView11.Items.Count - 1
+            n = ListView12.Items.Count - 1
+            o = ListView13.Items.Count - 1
+            q = ListView14.Items.Count - 1
+            r = ListView15.Items.Count - 1
+            u = ListView16.Items.Count - 1
+
+            i = Int(i * Rnd() + 0)
+            y = Int(y * Rnd() + 0)
+            z = Int(z * Rnd() + 0)
+            k = Int(k * Rnd() + 0)
+            x = Int(x * Rnd() + 0)
+            p = Int(p * Rnd() + 0)
+            m = Int(m * Rnd() + 0)
+            n = Int(n * Rnd() + 0)
+            o = Int(o * Rnd() + 0)
+            q = Int(q * Rnd() + 0)
+            r = Int(r * Rnd() + 0)
+            u = Int(u * Rnd() + 0)
+
+            QuestionLettreMot = ListView5.Items(i)
+            OperationFait.Text = QuestionLettreMot.SubItems(3).Text
+            Tampon1Ok.Text = QuestionLettreMot.SubItems(4).Text
+
+            'masquage des elements
+
+            ImageRater.Visible = False
+            ImageTrouver.Visible = False
+            TexteRater.Visible = False
+            TexteTrouver.Visible = False
+            TempsFini.Visible = False
+            Reponse.Enabled = True
+            Reste.Enabled = True
+            masquer.Visible = False
+            BtnOperation.Enabled = False
+            BtnReponse.Enabled = False
+            NiveauFait.Enabled = False
+            Chrono.Visible = True
+            Reste.Visible = True
+            ReponseOk.Text = ""
+            Reponse.Text = ""
+            Reste.Text = ""
+        End If
+
+        If NiveauFait.SelectedIndex = 2 Then
+            Timer1.Start()
+            Chrono.Text = ListView4.Items(0).SubItems(2).Text
+
+            Randomize()
+            Nombre1.Text = Int(10000 * Rnd() + 0)
+            Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
+
+            'le nombre ne peut pas etre superieur au nombre de choix
+
+            i = ListView5.Items.Count - 1
+            y = ListView6.Items.Count - 1
+            z = ListView7.Items.Count - 1
+            k = ListView8.Items.Count - 1
+            x = ListView9.Items.Count - 1
+            p = ListView10.Items.Count - 1
+            m = ListView11.Items.Count - 1
+            n = ListView12.Items.Count - 1
+            o = ListView13.Items.Count - 1
+            q = ListView14.Items.Count - 1
+            r = ListView15.Items.Count - 1
+            u = ListView16.Items.Count - 1
+
+            i = Int(i * Rnd() + 0)
+            y = Int(y * Rnd() + 0)
+            z = Int(z * Rnd() + 0)
+            k = Int(k * Rnd() + 0)
+            x = Int(x * Rnd() + 0)
+            p = Int(p * Rnd() + 0)
+            m = Int(m * Rnd() + 0)
+            n = Int(n * Rnd() + 0)
+            o = Int(o * Rnd() + 0)
+            q = Int(q * Rnd() + 0)
+            r = Int(r * Rnd() + 0)
+            u = Int(u * Rnd() + 0)
+
+            QuestionLettreMot = ListView5.Items(i)
+            OperationFait.Text = QuestionLettreMot.SubItems(7).Text + QuestionLettreMot.SubItems(6).Text
+            Tampon1Ok.Text = QuestionLettreMot.SubItems(8).Text
+
+            'masquage des elements
+
+            ImageRater.Visible = False
+            ImageTrouver.Visible = False
+            TexteRater.Visible = False
+            TexteTrouver.Visible = False
+            TempsFini.Visible = False
+            Reponse.Enabled = True
+            Reste.Enabled = True
+            Reste.Visible = False
+            masquer.Visible = False
+            BtnOperation.Enabled = False
+            BtnReponse.Enabled = False
+            NiveauFait.Enabled = False
+            Chrono.Visible = True
+            ReponseOk.Text = ""
+            Reponse.Text = ""
+            Reste.Text = ""
+        End If
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Chrono.Text = Chrono.Text - 1
+        If Chrono.Text = 0 Then
+            Timer1.Stop()
+
+            If NiveauFait.SelectedIndex = 0 Then
+                ReponseOk.Text = Tampon1Ok.Text
+                EnonceFait.Text = QuestionLettreMot.SubItems(2).Text + Reponse.Text
+                ReponseEnonce.Text = QuestionLettreMot.SubItems(2).Text + ReponseOk.Text
+            End If
+
+            If NiveauFait.SelectedIndex = 1 Then
+                ReponseOk.Text = Tampon1Ok.Text
+                EnonceFait.Text = QuestionLettreMot.SubItems(5).Text + Reponse.Text
+                ReponseEnonce.Text = QuestionLettreMot.SubItems(5).Text + ReponseOk.Text
+            End If
+
+            If NiveauFait.SelectedIndex = 2 Then
+                ReponseOk.Text = Tampon1Ok.Text
+                EnonceFait.Text = QuestionLettreMot.SubItems(9).Text + Reponse.Text
+                ReponseEnonce.Text = QuestionLettreMot.SubItems(9).Text + ReponseOk.Text
+            End If
+
+            ImageRater.Visible = True
+            TempsFini.Visible = True
+            ImageTrouver.Visible = False
+            TexteTrouver.Visible = False
+            Reponse.Enabled = False
+            NiveauFait.Enabled = True
+
+            Observation.Text = ListView4.Items(1).SubItems(0).Text
+            Point.Text = ListView4.Items(1).SubItems(1).Text
+            Temps.Text = ListView4.Items(0).SubItems(2).Text - Chrono.Text
+
+            If ListView1.Items.Count = 0 Then
+                With ListView1.Items.Add(DateDuJour.Text)
+                    .SubItems.Add(NomUtilisateur.Text)
+                    .SubItems.Add(MatiereFait.Text)
+                    .SubItems.Add(LessonFait.Text)
+                    .SubItems.Add(NiveauFait.Text)
+                    .SubItems.Add(OperationFait.Text)
+
+                    'cryptage de la reponse
+
+                    Dim DES As New DESCryptoServiceProvider
+                    Dim cle() As Byte
+                    Dim chaine_a_coder() As Byte
+
+                    chaine_a_coder = System.Text.Encoding.UTF8.GetBytes((Reponse.Text))
+                    cle = System.Text.Encoding.UTF8.GetBytes("abcde123")
+
+                    DES.Key = cle
+                    DES.IV = cle
+
+                    Dim algo As ICryptoTransform = DES.CreateEncryptor
+                    Dim crypte() As Byte = algo.TransformFinalBlock(chaine_a_coder, 0, chaine_a_coder.Length)
+                    reponseCoder = Convert.ToBase64String(crypte)
+
+                    .SubItems.Add(reponseCoder)
+
+                    ' cryptage de la reponse ok
+
+                    Dim DES1 As New DESCryptoServiceProvider
+                    Dim cle1() As Byte
+                    Dim chaine_a_coder1() As Byte
+
+                    chaine_a_coder1 = System.Text.Encoding.UTF8.GetBytes((ReponseOk.Text))
+                    cle1 = System.Text.Encoding.UTF8.GetBytes("abcde123")
+
+                    DES1.Key = cle1
+                    DES1.IV = cle1
+
+                    Dim algo1 As ICryptoTransform = DES1.CreateEncryptor
+                    Dim crypte1() As Byte = algo.TransformFinalBlock(chaine_a_coder1, 0, chaine_a_coder1.Length)
+                    reponseOkCoder = Convert.ToBase64String(crypte1)
+
+                    .SubItems.Add(reponseOkCoder)
+
+                    .SubItems.Add(EnonceFait.Text)
+                    .SubItems.Add(ReponseEnonce.Text)
+                    .SubItems.Add(Observation.Text)
+                    .SubItems.Add(Temps.Text)
+                    .SubItems.Add(Point.Text)
+                    .SubItems.Add(Reste.Text)
+                    .SubItems.Add(ResteOk.Text)
+                End With
+            Else
+                With ListView1.Items.Add(DateDuJour.Text)
+                    .SubItems.Add(NomUtilisateur.Text)
+                    .SubItems.Add(MatiereFait.Text)
+                    .SubItems.Add(LessonFait.Text)
+                    .SubItems.Add(NiveauFait.Text)
+                    .SubItems.Add(OperationFait.Text)
+
+                    'cryptage de la reponse
+
+                    Dim DES As New DESCryptoServiceProvider
+                    Dim cle() As Byte
+                    Dim chaine_a_coder() As Byte
+
+                    chaine_a_coder = System.Text.Encoding.UTF8.GetBytes((Reponse.Text))
+                    cle = System.Text.Encoding.UTF8.GetBytes("abcde123")
+
+                    DES.Key = cle
+                    DES.IV = cle
+
+                    Dim algo As ICryptoTransform = DES.CreateEncryptor
+                    Dim crypte() As Byte = algo.TransformFinalBlock(chaine_a_coder, 0, chaine_a_coder.Length)
+                    reponseCoder = Convert.ToBase64String(crypte)
+
+                    .SubItems.Add(reponseCoder)
+
+                    ' cryptage de la reponse ok
+
+                    Dim DES1 As New DESCryptoServiceProvider
+                    Dim cle1() As Byte
+                    Dim chaine_a_coder1() As Byte
+
+                    chaine_a_coder1 = System.Text.Encoding.UTF8.GetBytes((ReponseOk.Text))
+                    cle1 = System.Text.Encoding.UTF8.GetBytes("abcde123")
+
+                    DES1.Key = cle1
+                    DES1.IV = cle1
+
+                    Dim algo1 As ICryptoTransform = DES1.CreateEncryptor
+                    Dim crypte1() As Byte = algo.TransformFinalBlock(chaine_a_coder1, 0, chaine_a_coder1.Length)
+                    reponseOkCoder = Convert.ToBase64String(crypte1)
+
+                    .SubItems.Add(reponseOkCoder)
+
+                    .SubItems.Add(EnonceFait.Text)
+                    .SubItems.Add(ReponseEnonce.Text)
+                    .SubItems.Add(Observation.Text)
+                    .SubItems.Add(Temps.Text)
+                    .SubItems.Add(Point.Text)
+                    .SubItems.Add(Reste.Text)
+                    .SubItems.Add(ResteOk.Text)
+                End With
+            End If
+
+            DateDuJour.Text = Date.Now
+            NomUtilisateur.Text = Identification.Login.Text
+            OperationFait.Text = ""
+            Reponse.Text = ""
+            ReponseOk.Text = ""
+            EnonceFait.Text = ""
+            ReponseEnonce.Text = ""
+            Observation.Text = ""
+            Point.Text = ""
+            Reste.Text = ""
+            Nombre1.Text = ""
+            Nombre2.Text = ""
+
+            Dim objStreamWriter As StreamWriter
+            objStreamWriter = New StreamWriter(textfile1)
+            For Each itm As ListViewItem In ListView1.Items
+                objStreamWriter.WriteLine(itm.Text _
+                  & "|" & itm.SubItems(1).Text _
+                  & "|" & itm.SubItems(2).Text _
+                  & "|" & itm.SubItems(3).Text _
+                  & "|" & itm.SubItems(4).Text _
+                  & "|" & itm.SubItems(5).Text _
+                  & "|" & itm.SubItems(6).Text _
+                  & "|" & itm.SubItems(7).Text _
+                  & "|" & itm.SubItems(8).Text _
+                  & "|" & itm.SubItems(9).Text _
+                  & "|" & itm.SubItems(10).Text _
+                  & "|" & itm.SubItems(11).Text _
+                  & "|" & itm.SubItems(12).Text _
+                  & "|" & itm.SubItems(13).Text _
+                  & "|" & itm.SubItems(14).Text)
+            Next
+
+            objStreamWriter.Close()
+
+            BtnReponse.Enabled = False
+            BtnOperation.Enabled = True
+        End If
+    End Sub
+
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        BtnReponse.Enabled = True
+    End Sub
+
+End Class

@@ -1,0 +1,103 @@
+Partial Class PrimaireEnglishDevoirPastTense
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' These headers and every other ColumnHeader here are declared loose. Declaration order does
+    ''' not attach a header to the list below it. A header belongs to the ListView whose Columns
+    ''' collection it is added to, so moving a declaration changes nothing on screen.
+    ''' </summary>
+    Friend WithEvents ColumnHeader312 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader313 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader314 As System.Windows.Forms.ColumnHeader
+    ''' <summary>
+    ''' WithEvents wraps the field in a property. Assigning a new ListView to it moves any
+    ''' Handles-bound event handlers to the new instance, and setting it to Nothing detaches them.
+    ''' </summary>
+    Friend WithEvents ListView25 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader315 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader316 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader317 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader318 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader319 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader320 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader321 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader322 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader323 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader324 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader325 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader326 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader327 As System.Windows.Forms.ColumnHeader
+    ''' <summary>
+    ''' Each of the five lists is followed by thirteen header fields. Keep that count in step with
+    ''' the columns each list shows when adding or removing one.
+    ''' </summary>
+    Friend WithEvents ListView26 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader328 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader329 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader330 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader331 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader332 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader333 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader334 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader335 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader336 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader337 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader338 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader339 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader340 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListView27 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader341 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader342 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader343 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader344 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader345 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader346 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader347 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader348 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader349 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader350 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader351 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader352 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader353 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListView28 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader354 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader355 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader356 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader357 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader358 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader359 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader360 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader361 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader362 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader363 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader364 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader365 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader366 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListView29 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader367 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader368 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader369 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader370 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader371 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader372 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader373 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader374 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader375 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader376 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader377 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader378 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader379 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    ''' <summary>
+    ''' Friend lets any code in the same assembly read or overwrite this box. Its Text property
+    ''' returns an empty string rather than Nothing when empty, so comparisons against it need no
+    ''' null check.
+    ''' </summary>
+    Friend WithEvents Tampon1Ok As System.Windows.Forms.TextBox
+    Friend WithEvents Tampon2Ok As System.Windows.Forms.TextBox
+    ''' <summary>
+    ''' Reponse2 is a separate TextBox from Tampon1Ok and Tampon2Ok. Whatever the user types here
+    ''' does not change their Text.
+    ''' </summary>
+    Friend WithEvents Reponse2 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,66 @@
+Partial Public Class PrimaryDevoirDecimaux
+    Inherits System.Windows.Forms.Form
+
+    'Requise par le Concepteur Windows Form
+    Private components As System.ComponentModel.IContainer
+
+    ''' <summary>
+    ''' Field initializers run in declaration order before the constructor body, and chemin holds no
+    ''' value yet; VB's &amp; treats Nothing as empty, so each path starts with "\SYVEBEX" and
+    ''' resolves from the current drive root.
+    ''' </summary>
+    Dim chemin As String
+    Dim textfile1 As String = chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt"
+    Dim textfile2 As String = chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt"
+    Dim textfile3 As String = chemin & "\SYVEBEX\Questionnaire\Devoir\Lecon.txt"
+    Dim textfile4 As String = chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt"
+    Dim textfile5 As String = chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionAddition.txt"
+    Dim textfile6 As String = chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionAdditionN3.txt"
+    Dim textfile7 As String = chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionMultiplication.txt"
+    Dim textfile8 As String = chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionMultiplicationN3.txt"
+    Dim textfile9 As String = chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionSoustraction.txt"
+    Dim textfile10 As String = chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionSoustractionN3.txt"
+    Dim textfile11 As String = chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionDivision.txt"
+    Dim textfile12 As String = chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionDivisionN3.txt"
+    Dim textfile13 As String = chemin & "\SYVEBEX\Questionnaire\Devoir\PrimaryQuestionNombreDecimal.txt"
+    Dim textfile14 As String = chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionChampN3.txt"
+    Dim textfile15 As String = chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionCommerce.txt"
+    Dim textfile16 As String = chemin & "\SYVEBEX\Questionnaire\Devoir\Devoir\Nom.txt"
+    ''' <summary>
+    ''' These reads run during construction, before InitializeComponent; a missing or unreadable
+    ''' file throws out of New and the form is never created.
+    ''' </summary>
+    Dim Matiere() As String = System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt")
+    Dim Lecon() As String = System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\Lecon.txt")
+    Dim OptionResultat() As String = System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt")
+    Dim Nom As ListViewItem
+    Dim QuestionAddition As ListViewItem
+    Dim QuestionAdditionN3 As ListViewItem
+    Dim QuestionSoustraction As ListViewItem
+    Dim QuestionSoustractionN3 As ListViewItem
+    Dim QuestionMultiplication As ListViewItem
+    Dim QuestionMultiplicationN3 As ListViewItem
+    Dim QuestionDivision As ListViewItem
+    Dim QuestionDivisionN3 As ListViewItem
+    Dim QuestionChampN3 As ListViewItem
+    Dim QuestionCommerce As ListViewItem
+    Dim PrimaryQuestionNombreDecimal As ListViewItem
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form remplace la méthode Dispose pour nettoyer la liste des composants.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            ' components stays Nothing when the designer registered no components.
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            ' Kept in Finally so the base form is disposed even if disposing components throws.
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+End Class

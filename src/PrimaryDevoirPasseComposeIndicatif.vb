@@ -1,0 +1,46 @@
+Imports AxWMPLib
+Imports WMPLib
+Imports System.IO
+Partial Public Class PrimaryDevoirPasseComposeIndicatif
+    Inherits System.Windows.Forms.Form
+
+    'Requise par le Concepteur Windows Form
+    Private components As System.ComponentModel.IContainer
+
+    ''' <summary>
+    ''' Initializers run in declaration order before the body of New, so setting chemin in New never
+    ''' changes these paths.
+    ''' </summary>
+    Dim chemin As String
+    Dim textfile1 As String = chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt"
+    Dim textfile2 As String = chemin + "\SYVEBEX\Questionnaire\Devoir\Matiere.txt"
+    Dim textfile3 As String = chemin + "\SYVEBEX\Questionnaire\Devoir\Lecon.txt"
+    Dim textfile4 As String = chemin + "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt"
+    Dim textfile5 As String = chemin + "\SYVEBEX\Questionnaire\Devoir\QuestionPasseComposeIndicatif.txt"
+    ''' <summary>
+    ''' These files are read during construction, before InitializeComponent; a missing file throws
+    ''' and the form is not created.
+    ''' </summary>
+    Dim Matiere() As String = System.IO.File.ReadAllLines(chemin + "\SYVEBEX\Questionnaire\Devoir\Matiere.txt")
+    Dim Lecon() As String = System.IO.File.ReadAllLines(chemin + "\SYVEBEX\Questionnaire\Devoir\Lecon.txt")
+    Dim OptionResultat() As String = System.IO.File.ReadAllLines(chemin + "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt")
+    Dim QuestionPasseComposeIndicatif As ListViewItem
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form remplace la méthode Dispose pour nettoyer la liste des composants.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            ' In Finally so the base form is disposed even if components.Dispose throws.
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,366 @@
+Imports VB = Microsoft.VisualBasic
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class PrimaryDevoirTICN2
+    Inherits System.Windows.Forms.Form
+
+    'Requise par le concepteur Windows Form
+    Private components As System.ComponentModel.IContainer
+
+
+    ''' <summary>
+    ''' The controls are declared WithEvents so that Handles clauses can bind to them. If one is
+    ''' renamed here by hand, every Handles clause that still names the old field stops compiling.
+    ''' Friend access lets any code in the same assembly reach these controls.
+    ''' </summary>
+    Friend WithEvents Nombre1 As TextBox
+    ''' <summary>
+    ''' Text on a TextBox is always a String. An empty or non-numeric value cannot become a number,
+    ''' so a direct conversion throws and a TryParse returns False.
+    ''' </summary>
+    Friend WithEvents Nombre2 As TextBox
+    Friend WithEvents Signe As Label
+    Friend WithEvents Egal As Label
+    Friend WithEvents ReponseOk As TextBox
+    Friend WithEvents BtnReponse As Button
+    Friend WithEvents BtnOperation As Button
+    Friend WithEvents Reponse As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents NiveauFait As ComboBox
+    Friend WithEvents ImageTrouver As PictureBox
+    Friend WithEvents ImageRater As PictureBox
+    Friend WithEvents TexteRater As Label
+    Friend WithEvents TexteTrouver As Label
+    ''' <summary>
+    ''' As a component, Timer1 is held on this form, and the form disposes of it along with the
+    ''' form's other components.
+    ''' </summary>
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents Chrono As TextBox
+    Friend WithEvents TempsFini As Label
+    Friend WithEvents masquer As TextBox
+    Friend WithEvents NomUtilisateur As Label
+    Friend WithEvents MatiereFait As ComboBox
+    Friend WithEvents LessonFait As ComboBox
+    Friend WithEvents DateDuJour As Label
+    Friend WithEvents EnonceFait As RichTextBox
+    Friend WithEvents ReponseEnonce As TextBox
+    Friend WithEvents ListView1 As ListView
+    Friend WithEvents Observation As TextBox
+    Friend WithEvents ColumnHeader1 As ColumnHeader
+    Friend WithEvents ColumnHeader2 As ColumnHeader
+    Friend WithEvents ColumnHeader3 As ColumnHeader
+    Friend WithEvents ColumnHeader4 As ColumnHeader
+    Friend WithEvents ColumnHeader5 As ColumnHeader
+    Friend WithEvents ColumnHeader6 As ColumnHeader
+    Friend WithEvents ColumnHeader7 As ColumnHeader
+    Friend WithEvents ColumnHeader8 As ColumnHeader
+    Friend WithEvents ColumnHeader9 As ColumnHeader
+    Friend WithEvents ColumnHeader10 As ColumnHeader
+    Friend WithEvents ColumnHeader11 As ColumnHeader
+    Friend WithEvents ColumnHeader12 As ColumnHeader
+    Friend WithEvents Point As TextBox
+    Friend WithEvents ColumnHeader14 As ColumnHeader
+    Friend WithEvents OperationFait As TextBox
+    Friend WithEvents ListView2 As ListView
+    Friend WithEvents ColumnHeader13 As ColumnHeader
+    Friend WithEvents ColumnHeader15 As ColumnHeader
+    Friend WithEvents ColumnHeader16 As ColumnHeader
+    Friend WithEvents ColumnHeader17 As ColumnHeader
+    Friend WithEvents ColumnHeader18 As ColumnHeader
+    Friend WithEvents ColumnHeader19 As ColumnHeader
+    Friend WithEvents ColumnHeader20 As ColumnHeader
+    Friend WithEvents ColumnHeader21 As ColumnHeader
+    Friend WithEvents ColumnHeader22 As ColumnHeader
+    Friend WithEvents ColumnHeader23 As ColumnHeader
+    Friend WithEvents ColumnHeader24 As ColumnHeader
+    Friend WithEvents ColumnHeader25 As ColumnHeader
+    Friend WithEvents ColumnHeader26 As ColumnHeader
+    Friend WithEvents ListView3 As ListView
+    Friend WithEvents ColumnHeader27 As ColumnHeader
+    Friend WithEvents ColumnHeader28 As ColumnHeader
+    Friend WithEvents ColumnHeader29 As ColumnHeader
+    Friend WithEvents ColumnHeader30 As ColumnHeader
+    Friend WithEvents ColumnHeader31 As ColumnHeader
+    Friend WithEvents ColumnHeader32 As ColumnHeader
+    Friend WithEvents ColumnHeader33 As ColumnHeader
+    Friend WithEvents ColumnHeader34 As ColumnHeader
+    Friend WithEvents ColumnHeader35 As ColumnHeader
+    Friend WithEvents ColumnHeader36 As ColumnHeader
+    Friend WithEvents ColumnHeader37 As ColumnHeader
+    Friend WithEvents ColumnHeader38 As ColumnHeader
+    Friend WithEvents ColumnHeader39 As ColumnHeader
+    Friend WithEvents ListView4 As ListView
+    Friend WithEvents ColumnHeader40 As ColumnHeader
+    Friend WithEvents ColumnHeader41 As ColumnHeader
+    Friend WithEvents ColumnHeader42 As ColumnHeader
+    Friend WithEvents ColumnHeader43 As ColumnHeader
+    Friend WithEvents ColumnHeader44 As ColumnHeader
+    Friend WithEvents ColumnHeader45 As ColumnHeader
+    Friend WithEvents ColumnHeader46 As ColumnHeader
+    Friend WithEvents ColumnHeader47 As ColumnHeader
+    Friend WithEvents ColumnHeader48 As ColumnHeader
+    Friend WithEvents ColumnHeader49 As ColumnHeader
+    Friend WithEvents ColumnHeader50 As ColumnHeader
+    Friend WithEvents ColumnHeader51 As ColumnHeader
+    Friend WithEvents ColumnHeader52 As ColumnHeader
+    Friend WithEvents Temps As TextBox
+    Friend WithEvents ResteOk As TextBox
+    Friend WithEvents Reste As TextBox
+    Friend WithEvents ColumnHeader53 As ColumnHeader
+    Friend WithEvents ColumnHeader54 As ColumnHeader
+    Friend WithEvents ListView19 As ListView
+    Friend WithEvents ColumnHeader235 As ColumnHeader
+    Friend WithEvents ColumnHeader236 As ColumnHeader
+    Friend WithEvents ColumnHeader237 As ColumnHeader
+    Friend WithEvents ColumnHeader238 As ColumnHeader
+    Friend WithEvents ColumnHeader239 As ColumnHeader
+    Friend WithEvents ColumnHeader240 As ColumnHeader
+    Friend WithEvents ColumnHeader241 As ColumnHeader
+    Friend WithEvents ColumnHeader242 As ColumnHeader
+    Friend WithEvents ColumnHeader243 As ColumnHeader
+    Friend WithEvents ColumnHeader244 As ColumnHeader
+    Friend WithEvents ColumnHeader245 As ColumnHeader
+    Friend WithEvents ColumnHeader246 As ColumnHeader
+    Friend WithEvents ColumnHeader247 As ColumnHeader
+    Friend WithEvents ListView18 As ListView
+    Friend WithEvents ColumnHeader222 As ColumnHeader
+    Friend WithEvents ColumnHeader223 As ColumnHeader
+    Friend WithEvents ColumnHeader224 As ColumnHeader
+    Friend WithEvents ColumnHeader225 As ColumnHeader
+    Friend WithEvents ColumnHeader226 As ColumnHeader
+    Friend WithEvents ColumnHeader227 As ColumnHeader
+    Friend WithEvents ColumnHeader228 As ColumnHeader
+    Friend WithEvents ColumnHeader229 As ColumnHeader
+    Friend WithEvents ColumnHeader230 As ColumnHeader
+    Friend WithEvents ColumnHeader231 As ColumnHeader
+    Friend WithEvents ColumnHeader232 As ColumnHeader
+    Friend WithEvents ColumnHeader233 As ColumnHeader
+    Friend WithEvents ColumnHeader234 As ColumnHeader
+    Friend WithEvents ListView17 As ListView
+    Friend WithEvents ColumnHeader209 As ColumnHeader
+    Friend WithEvents ColumnHeader210 As ColumnHeader
+    Friend WithEvents ColumnHeader211 As ColumnHeader
+    Friend WithEvents ColumnHeader212 As ColumnHeader
+    Friend WithEvents ColumnHeader213 As ColumnHeader
+    Friend WithEvents ColumnHeader214 As ColumnHeader
+    Friend WithEvents ColumnHeader215 As ColumnHeader
+    Friend WithEvents ColumnHeader216 As ColumnHeader
+    Friend WithEvents ColumnHeader217 As ColumnHeader
+    Friend WithEvents ColumnHeader218 As ColumnHeader
+    Friend WithEvents ColumnHeader219 As ColumnHeader
+    Friend WithEvents ColumnHeader220 As ColumnHeader
+    Friend WithEvents ColumnHeader221 As ColumnHeader
+    Friend WithEvents ListView16 As ListView
+    Friend WithEvents ColumnHeader196 As ColumnHeader
+    Friend WithEvents ColumnHeader197 As ColumnHeader
+    Friend WithEvents ColumnHeader198 As ColumnHeader
+    Friend WithEvents ColumnHeader199 As ColumnHeader
+    Friend WithEvents ColumnHeader200 As ColumnHeader
+    Friend WithEvents ColumnHeader201 As ColumnHeader
+    Friend WithEvents ColumnHeader202 As ColumnHeader
+    Friend WithEvents ColumnHeader203 As ColumnHeader
+    Friend WithEvents ColumnHeader204 As ColumnHeader
+    Friend WithEvents ColumnHeader205 As ColumnHeader
+    Friend WithEvents ColumnHeader206 As ColumnHeader
+    Friend WithEvents ColumnHeader207 As ColumnHeader
+    Friend WithEvents ColumnHeader208 As ColumnHeader
+    Friend WithEvents ListView15 As ListView
+    Friend WithEvents ColumnHeader183 As ColumnHeader
+    Friend WithEvents ColumnHeader184 As ColumnHeader
+    Friend WithEvents ColumnHeader185 As ColumnHeader
+    Friend WithEvents ColumnHeader186 As ColumnHeader
+    Friend WithEvents ColumnHeader187 As ColumnHeader
+    Friend WithEvents ColumnHeader188 As ColumnHeader
+    Friend WithEvents ColumnHeader189 As ColumnHeader
+    Friend WithEvents ColumnHeader190 As ColumnHeader
+    Friend WithEvents ColumnHeader191 As ColumnHeader
+    Friend WithEvents ColumnHeader192 As ColumnHeader
+    Friend WithEvents ColumnHeader193 As ColumnHeader
+    Friend WithEvents ColumnHeader194 As ColumnHeader
+    Friend WithEvents ColumnHeader195 As ColumnHeader
+    Friend WithEvents ListView14 As ListView
+    Friend WithEvents ColumnHeader170 As ColumnHeader
+    Friend WithEvents ColumnHeader171 As ColumnHeader
+    Friend WithEvents ColumnHeader172 As ColumnHeader
+    Friend WithEvents ColumnHeader173 As ColumnHeader
+    Friend WithEvents ColumnHeader174 As ColumnHeader
+    Friend WithEvents ColumnHeader175 As ColumnHeader
+    Friend WithEvents ColumnHeader176 As ColumnHeader
+    Friend WithEvents ColumnHeader177 As ColumnHeader
+    Friend WithEvents ColumnHeader178 As ColumnHeader
+    Friend WithEvents ColumnHeader179 As ColumnHeader
+    Friend WithEvents ColumnHeader180 As ColumnHeader
+    Friend WithEvents ColumnHeader181 As ColumnHeader
+    Friend WithEvents ColumnHeader182 As ColumnHeader
+    Friend WithEvents ListView13 As ListView
+    Friend WithEvents ColumnHeader157 As ColumnHeader
+    Friend WithEvents ColumnHeader158 As ColumnHeader
+    Friend WithEvents ColumnHeader159 As ColumnHeader
+    Friend WithEvents ColumnHeader160 As ColumnHeader
+    Friend WithEvents ColumnHeader161 As ColumnHeader
+    Friend WithEvents ColumnHeader162 As ColumnHeader
+    Friend WithEvents ColumnHeader163 As ColumnHeader
+    Friend WithEvents ColumnHeader164 As ColumnHeader
+    Friend WithEvents ColumnHeader165 As ColumnHeader
+    Friend WithEvents ColumnHeader166 As ColumnHeader
+    Friend WithEvents ColumnHeader167 As ColumnHeader
+    Friend WithEvents ColumnHeader168 As ColumnHeader
+    Friend WithEvents ColumnHeader169 As ColumnHeader
+    Friend WithEvents ListView12 As ListView
+    Friend WithEvents ColumnHeader144 As ColumnHeader
+    Friend WithEvents ColumnHeader145 As ColumnHeader
+    Friend WithEvents ColumnHeader146 As ColumnHeader
+    Friend WithEvents ColumnHeader147 As ColumnHeader
+    Friend WithEvents ColumnHeader148 As ColumnHeader
+    Friend WithEvents ColumnHeader149 As ColumnHeader
+    Friend WithEvents ColumnHeader150 As ColumnHeader
+    Friend WithEvents ColumnHeader151 As ColumnHeader
+    Friend WithEvents ColumnHeader152 As ColumnHeader
+    Friend WithEvents ColumnHeader153 As ColumnHeader
+    Friend WithEvents ColumnHeader154 As ColumnHeader
+    Friend WithEvents ColumnHeader155 As ColumnHeader
+    Friend WithEvents ColumnHeader156 As ColumnHeader
+    Friend WithEvents ListView11 As ListView
+    Friend WithEvents ColumnHeader131 As ColumnHeader
+    Friend WithEvents ColumnHeader132 As ColumnHeader
+    Friend WithEvents ColumnHeader133 As ColumnHeader
+    Friend WithEvents ColumnHeader134 As ColumnHeader
+    Friend WithEvents ColumnHeader135 As ColumnHeader
+    Friend WithEvents ColumnHeader136 As ColumnHeader
+    Friend WithEvents ColumnHeader137 As ColumnHeader
+    Friend WithEvents ColumnHeader138 As ColumnHeader
+    Friend WithEvents ColumnHeader139 As ColumnHeader
+    Friend WithEvents ColumnHeader140 As ColumnHeader
+    Friend WithEvents ColumnHeader141 As ColumnHeader
+    Friend WithEvents ColumnHeader142 As ColumnHeader
+    Friend WithEvents ColumnHeader143 As ColumnHeader
+    Friend WithEvents ListView10 As ListView
+    Friend WithEvents ColumnHeader118 As ColumnHeader
+    Friend WithEvents ColumnHeader119 As ColumnHeader
+    Friend WithEvents ColumnHeader120 As ColumnHeader
+    Friend WithEvents ColumnHeader121 As ColumnHeader
+    Friend WithEvents ColumnHeader122 As ColumnHeader
+    Friend WithEvents ColumnHeader123 As ColumnHeader
+    Friend WithEvents ColumnHeader124 As ColumnHeader
+    Friend WithEvents ColumnHeader125 As ColumnHeader
+    Friend WithEvents ColumnHeader126 As ColumnHeader
+    Friend WithEvents ColumnHeader127 As ColumnHeader
+    Friend WithEvents ColumnHeader128 As ColumnHeader
+    Friend WithEvents ColumnHeader129 As ColumnHeader
+    Friend WithEvents ColumnHeader130 As ColumnHeader
+    Friend WithEvents ListView9 As ListView
+    Friend WithEvents ColumnHeader105 As ColumnHeader
+    Friend WithEvents ColumnHeader106 As ColumnHeader
+    Friend WithEvents ColumnHeader107 As ColumnHeader
+    Friend WithEvents ColumnHeader108 As ColumnHeader
+    Friend WithEvents ColumnHeader109 As ColumnHeader
+    Friend WithEvents ColumnHeader110 As ColumnHeader
+    Friend WithEvents ColumnHeader111 As ColumnHeader
+    Friend WithEvents ColumnHeader112 As ColumnHeader
+    Friend WithEvents ColumnHeader113 As ColumnHeader
+    Friend WithEvents ColumnHeader114 As ColumnHeader
+    Friend WithEvents ColumnHeader115 As ColumnHeader
+    Friend WithEvents ColumnHeader116 As ColumnHeader
+    Friend WithEvents ColumnHeader117 As ColumnHeader
+    Friend WithEvents ListView8 As ListView
+    Friend WithEvents ColumnHeader92 As ColumnHeader
+    Friend WithEvents ColumnHeader93 As ColumnHeader
+    Friend WithEvents ColumnHeader94 As ColumnHeader
+    Friend WithEvents ColumnHeader95 As ColumnHeader
+    Friend WithEvents ColumnHeader96 As ColumnHeader
+    Friend WithEvents ColumnHeader97 As ColumnHeader
+    Friend WithEvents ColumnHeader98 As ColumnHeader
+    Friend WithEvents ColumnHeader99 As ColumnHeader
+    Friend WithEvents ColumnHeader100 As ColumnHeader
+    Friend WithEvents ColumnHeader101 As ColumnHeader
+    Friend WithEvents ColumnHeader102 As ColumnHeader
+    Friend WithEvents ColumnHeader103 As ColumnHeader
+    Friend WithEvents ColumnHeader104 As ColumnHeader
+    Friend WithEvents ListView7 As ListView
+    Friend WithEvents ColumnHeader79 As ColumnHeader
+    Friend WithEvents ColumnHeader80 As ColumnHeader
+    Friend WithEvents ColumnHeader81 As ColumnHeader
+    Friend WithEvents ColumnHeader82 As ColumnHeader
+    Friend WithEvents ColumnHeader83 As ColumnHeader
+    Friend WithEvents ColumnHeader84 As ColumnHeader
+    Friend WithEvents ColumnHeader85 As ColumnHeader
+    Friend WithEvents ColumnHeader86 As ColumnHeader
+    Friend WithEvents ColumnHeader87 As ColumnHeader
+    Friend WithEvents ColumnHeader88 As ColumnHeader
+    Friend WithEvents ColumnHeader89 As ColumnHeader
+    Friend WithEvents ColumnHeader90 As ColumnHeader
+    Friend WithEvents ColumnHeader91 As ColumnHeader
+    Friend WithEvents ListView6 As ListView
+    Friend WithEvents ColumnHeader66 As ColumnHeader
+    Friend WithEvents ColumnHeader67 As ColumnHeader
+    Friend WithEvents ColumnHeader68 As ColumnHeader
+    Friend WithEvents ColumnHeader69 As ColumnHeader
+    Friend WithEvents ColumnHeader70 As ColumnHeader
+    Friend WithEvents ColumnHeader71 As ColumnHeader
+    Friend WithEvents ColumnHeader72 As ColumnHeader
+    Friend WithEvents ColumnHeader73 As ColumnHeader
+    Friend WithEvents ColumnHeader74 As ColumnHeader
+    Friend WithEvents ColumnHeader75 As ColumnHeader
+    Friend WithEvents ColumnHeader76 As ColumnHeader
+    Friend WithEvents ColumnHeader77 As ColumnHeader
+    Friend WithEvents ColumnHeader78 As ColumnHeader
+    Friend WithEvents ListView5 As ListView
+    Friend WithEvents ColumnHeader55 As ColumnHeader
+    Friend WithEvents ColumnHeader56 As ColumnHeader
+    Friend WithEvents ColumnHeader57 As ColumnHeader
+    Friend WithEvents ColumnHeader58 As ColumnHeader
+    Friend WithEvents ColumnHeader59 As ColumnHeader
+    Friend WithEvents ColumnHeader60 As ColumnHeader
+    Friend WithEvents ColumnHeader61 As ColumnHeader
+    Friend WithEvents ColumnHeader62 As ColumnHeader
+    Friend WithEvents ColumnHeader63 As ColumnHeader
+    Friend WithEvents ColumnHeader64 As ColumnHeader
+    Friend WithEvents ColumnHeader65 As ColumnHeader
+    Friend WithEvents ColumnHeader300 As ColumnHeader
+    Friend WithEvents ColumnHeader301 As ColumnHeader
+    Friend WithEvents ListView24 As ListView
+    Friend WithEvents ColumnHeader302 As ColumnHeader
+    Friend WithEvents ColumnHeader303 As ColumnHeader
+    Friend WithEvents ColumnHeader304 As ColumnHeader
+    Friend WithEvents ColumnHeader305 As ColumnHeader
+    Friend WithEvents ColumnHeader306 As ColumnHeader
+    Friend WithEvents ColumnHeader307 As ColumnHeader
+    Friend WithEvents ColumnHeader308 As ColumnHeader
+    Friend WithEvents ColumnHeader309 As ColumnHeader
+    Friend WithEvents ColumnHeader310 As ColumnHeader
+    Friend WithEvents ColumnHeader311 As ColumnHeader
+
+    ''' <summary>
+    ''' All six names are String and each is Nothing until assigned. Calling a member such as Length
+    ''' on one before it is set throws NullReferenceException.
+    ''' </summary>
+    Dim chemin, textfile1, textfile2, textfile3, textfile4, textfile5 As String
+    ''' <summary>
+    ''' This array has no bounds, so it is Nothing until assigned or ReDim'd. Reading Length or an
+    ''' element before then throws NullReferenceException. The same holds for Lecon and
+    ''' OptionResultat below.
+    ''' </summary>
+    Dim Matiere() As String
+    Dim Lecon() As String
+    Dim OptionResultat() As String
+    ''' <summary>
+    ''' VB.NET applies the As clause to every name in the list, so all of these are Integer. As
+    ''' class fields they start at 0 and keep their value from one event to the next, and nothing
+    ''' here resets them. With default project settings, going past the Integer range throws
+    ''' OverflowException rather than wrapping.
+    ''' </summary>
+    Dim i, i1, y, y1, z, z1, p, p1, q, q1, k, k1, m, m1, n, n1, o, o1, x, x1, r, u, d As Integer
+    ''' <summary>
+    ''' All nine names are ListViewItem and stay Nothing until an item is created. A ListViewItem
+    ''' can belong to only one ListView at a time. Adding the same instance to a second list throws
+    ''' ArgumentException, so each list needs its own item or a Clone.
+    ''' </summary>
+    Dim item1, item2, item3, item4, item5, item6, item7, Nom, PrimaryQuestionTICN2 As ListViewItem
+    ''' <summary>
+    ''' These are Nothing until assigned. Concatenating them is fine, but calling a String method on
+    ''' one before it is set throws NullReferenceException.
+    ''' </summary>
+    Dim reponseCoder, reponseOkCoder, observationCoder As String
+
+End Class

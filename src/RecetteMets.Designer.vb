@@ -1,0 +1,563 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class RecetteMets
+    Inherits System.Windows.Forms.Form
+
+    'Form remplace la méthode Dispose pour nettoyer la liste des composants.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requise par le Concepteur Windows Form
+    Private components As System.ComponentModel.IContainer
+
+    'REMARQUE : la procédure suivante est requise par le Concepteur Windows Form
+    'Elle peut être modifiée à l'aide du Concepteur Windows Form.  
+    'Ne la modifiez pas à l'aide de l'éditeur de code.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(RecetteMets))
+        Me.BtnModifier = New System.Windows.Forms.Button()
+        Me.BtnDelete = New System.Windows.Forms.Button()
+        Me.BtnSave = New System.Windows.Forms.Button()
+        Me.BtnAdd = New System.Windows.Forms.Button()
+        Me.Colonne5 = New System.Windows.Forms.TextBox()
+        Me.Colonne4 = New System.Windows.Forms.TextBox()
+        Me.Colonne3 = New System.Windows.Forms.TextBox()
+        Me.Colonne1 = New System.Windows.Forms.ComboBox()
+        Me.Image3 = New System.Windows.Forms.PictureBox()
+        Me.Image2 = New System.Windows.Forms.PictureBox()
+        Me.Image1 = New System.Windows.Forms.PictureBox()
+        Me.ListView1 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader3 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader14 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader15 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader9 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader10 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader11 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.TempsPreparation = New System.Windows.Forms.Button()
+        Me.Colonne2 = New System.Windows.Forms.TextBox()
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
+        Me.OpenFileDialog2 = New System.Windows.Forms.OpenFileDialog()
+        Me.OpenFileDialog3 = New System.Windows.Forms.OpenFileDialog()
+        Me.ListView2 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader4 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader5 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader6 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader7 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader8 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader12 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader13 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader16 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.TempsCuison = New System.Windows.Forms.Button()
+        Me.ImagePrepa2 = New System.Windows.Forms.PictureBox()
+        Me.ImagePrepa3 = New System.Windows.Forms.PictureBox()
+        Me.ImagePrepa1 = New System.Windows.Forms.PictureBox()
+        Me.ImagePrepa5 = New System.Windows.Forms.PictureBox()
+        Me.ImagePrepa6 = New System.Windows.Forms.PictureBox()
+        Me.ImagePrepa4 = New System.Windows.Forms.PictureBox()
+        Me.Ingredients = New System.Windows.Forms.TextBox()
+        Me.Preparation = New System.Windows.Forms.TextBox()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.Button3 = New System.Windows.Forms.Button()
+        Me.Label1 = New System.Windows.Forms.Label()
+        CType(Me.Image3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Image2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Image1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ImagePrepa2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ImagePrepa3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ImagePrepa1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ImagePrepa5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ImagePrepa6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ImagePrepa4, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BtnModifier
+        '
+        Me.BtnModifier.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.BtnModifier.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnModifier.ForeColor = System.Drawing.Color.White
+        Me.BtnModifier.Location = New System.Drawing.Point(751, 626)
+        Me.BtnModifier.Name = "BtnModifier"
+        Me.BtnModifier.Size = New System.Drawing.Size(75, 23)
+        Me.BtnModifier.TabIndex = 74
+        Me.BtnModifier.Text = "Modifier"
+        Me.BtnModifier.UseVisualStyleBackColor = False
+        Me.BtnModifier.Visible = False
+        '
+        'BtnDelete
+        '
+        Me.BtnDelete.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.BtnDelete.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnDelete.ForeColor = System.Drawing.Color.White
+        Me.BtnDelete.Location = New System.Drawing.Point(695, 635)
+        Me.BtnDelete.Name = "BtnDelete"
+        Me.BtnDelete.Size = New System.Drawing.Size(82, 23)
+        Me.BtnDelete.TabIndex = 75
+        Me.BtnDelete.Text = "Remove"
+        Me.BtnDelete.UseVisualStyleBackColor = False
+        Me.BtnDelete.Visible = False
+        '
+        'BtnSave
+        '
+        Me.BtnSave.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.BtnSave.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnSave.ForeColor = System.Drawing.Color.White
+        Me.BtnSave.Location = New System.Drawing.Point(663, 626)
+        Me.BtnSave.Name = "BtnSave"
+        Me.BtnSave.Size = New System.Drawing.Size(82, 23)
+        Me.BtnSave.TabIndex = 73
+        Me.BtnSave.Text = "Save"
+        Me.BtnSave.UseVisualStyleBackColor = False
+        Me.BtnSave.Visible = False
+        '
+        'BtnAdd
+        '
+        Me.BtnAdd.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.BtnAdd.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnAdd.ForeColor = System.Drawing.Color.White
+        Me.BtnAdd.Location = New System.Drawing.Point(582, 626)
+        Me.BtnAdd.Name = "BtnAdd"
+        Me.BtnAdd.Size = New System.Drawing.Size(75, 23)
+        Me.BtnAdd.TabIndex = 72
+        Me.BtnAdd.Text = "Add"
+        Me.BtnAdd.UseVisualStyleBackColor = False
+        Me.BtnAdd.Visible = False
+        '
+        'Colonne5
+        '
+        Me.Colonne5.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Colonne5.Location = New System.Drawing.Point(795, 605)
+        Me.Colonne5.Name = "Colonne5"
+        Me.Colonne5.Size = New System.Drawing.Size(76, 26)
+        Me.Colonne5.TabIndex = 71
+        Me.Colonne5.Visible = False
+        '
+        'Colonne4
+        '
+        Me.Colonne4.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Colonne4.Location = New System.Drawing.Point(716, 606)
+        Me.Colonne4.Name = "Colonne4"
+        Me.Colonne4.Size = New System.Drawing.Size(76, 26)
+        Me.Colonne4.TabIndex = 70
+        Me.Colonne4.Visible = False
+        '
+        'Colonne3
+        '
+        Me.Colonne3.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Colonne3.Location = New System.Drawing.Point(826, 573)
+        Me.Colonne3.Name = "Colonne3"
+        Me.Colonne3.Size = New System.Drawing.Size(76, 26)
+        Me.Colonne3.TabIndex = 69
+        Me.Colonne3.Visible = False
+        '
+        'Colonne1
+        '
+        Me.Colonne1.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
+        Me.Colonne1.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
+        Me.Colonne1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Colonne1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Colonne1.FormattingEnabled = True
+        Me.Colonne1.Location = New System.Drawing.Point(7, 7)
+        Me.Colonne1.Name = "Colonne1"
+        Me.Colonne1.Size = New System.Drawing.Size(299, 28)
+        Me.Colonne1.TabIndex = 68
+        Me.Colonne1.Text = "Search - Recherche"
+        '
+        'Image3
+        '
+        Me.Image3.Image = CType(resources.GetObject("Image3.Image"), System.Drawing.Image)
+        Me.Image3.Location = New System.Drawing.Point(506, 45)
+        Me.Image3.Name = "Image3"
+        Me.Image3.Size = New System.Drawing.Size(154, 134)
+        Me.Image3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.Image3.TabIndex = 64
+        Me.Image3.TabStop = False
+        '
+        'Image2
+        '
+        Me.Image2.Image = CType(resources.GetObject("Image2.Image"), System.Drawing.Image)
+        Me.Image2.Location = New System.Drawing.Point(346, 47)
+        Me.Image2.Name = "Image2"
+        Me.Image2.Size = New System.Drawing.Size(154, 134)
+        Me.Image2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.Image2.TabIndex = 65
+        Me.Image2.TabStop = False
+        '
+        'Image1
+        '
+        Me.Image1.Image = CType(resources.GetObject("Image1.Image"), System.Drawing.Image)
+        Me.Image1.Location = New System.Drawing.Point(172, 47)
+        Me.Image1.Name = "Image1"
+        Me.Image1.Size = New System.Drawing.Size(168, 132)
+        Me.Image1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.Image1.TabIndex = 66
+        Me.Image1.TabStop = False
+        '
+        'ListView1
+        '
+        Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader14, Me.ColumnHeader15, Me.ColumnHeader9, Me.ColumnHeader10, Me.ColumnHeader11})
+        Me.ListView1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ListView1.GridLines = True
+        Me.ListView1.Location = New System.Drawing.Point(7, 47)
+        Me.ListView1.Name = "ListView1"
+        Me.ListView1.Size = New System.Drawing.Size(159, 415)
+        Me.ListView1.TabIndex = 76
+        Me.ListView1.UseCompatibleStateImageBehavior = False
+        Me.ListView1.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = "Objet"
+        Me.ColumnHeader1.Width = 5
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = "Nom"
+        Me.ColumnHeader2.Width = 150
+        '
+        'ColumnHeader3
+        '
+        Me.ColumnHeader3.Text = "Image1"
+        Me.ColumnHeader3.Width = 0
+        '
+        'ColumnHeader14
+        '
+        Me.ColumnHeader14.Text = "Image2"
+        Me.ColumnHeader14.Width = 0
+        '
+        'ColumnHeader15
+        '
+        Me.ColumnHeader15.Text = "Image3"
+        Me.ColumnHeader15.Width = 0
+        '
+        'ColumnHeader9
+        '
+        Me.ColumnHeader9.Text = "Name"
+        Me.ColumnHeader9.Width = 0
+        '
+        'ColumnHeader10
+        '
+        Me.ColumnHeader10.Width = 0
+        '
+        'ColumnHeader11
+        '
+        Me.ColumnHeader11.Width = 0
+        '
+        'TempsPreparation
+        '
+        Me.TempsPreparation.BackColor = System.Drawing.Color.White
+        Me.TempsPreparation.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TempsPreparation.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.TempsPreparation.Location = New System.Drawing.Point(680, 78)
+        Me.TempsPreparation.Name = "TempsPreparation"
+        Me.TempsPreparation.Size = New System.Drawing.Size(301, 32)
+        Me.TempsPreparation.TabIndex = 67
+        Me.TempsPreparation.UseVisualStyleBackColor = False
+        '
+        'Colonne2
+        '
+        Me.Colonne2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Colonne2.Location = New System.Drawing.Point(383, 623)
+        Me.Colonne2.Name = "Colonne2"
+        Me.Colonne2.Size = New System.Drawing.Size(193, 26)
+        Me.Colonne2.TabIndex = 69
+        Me.Colonne2.Visible = False
+        '
+        'OpenFileDialog1
+        '
+        Me.OpenFileDialog1.FileName = "OpenFileDialog1"
+        '
+        'OpenFileDialog2
+        '
+        Me.OpenFileDialog2.FileName = "OpenFileDialog2"
+        '
+        'OpenFileDialog3
+        '
+        Me.OpenFileDialog3.FileName = "OpenFileDialog3"
+        '
+        'ListView2
+        '
+        Me.ListView2.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader7, Me.ColumnHeader8, Me.ColumnHeader12, Me.ColumnHeader13, Me.ColumnHeader16})
+        Me.ListView2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ListView2.GridLines = True
+        Me.ListView2.Location = New System.Drawing.Point(811, 575)
+        Me.ListView2.Name = "ListView2"
+        Me.ListView2.Size = New System.Drawing.Size(70, 45)
+        Me.ListView2.TabIndex = 76
+        Me.ListView2.UseCompatibleStateImageBehavior = False
+        Me.ListView2.View = System.Windows.Forms.View.Details
+        Me.ListView2.Visible = False
+        '
+        'ColumnHeader4
+        '
+        Me.ColumnHeader4.Text = "Nom"
+        Me.ColumnHeader4.Width = 0
+        '
+        'ColumnHeader5
+        '
+        Me.ColumnHeader5.Text = "Liste"
+        Me.ColumnHeader5.Width = 160
+        '
+        'ColumnHeader6
+        '
+        Me.ColumnHeader6.Width = 0
+        '
+        'ColumnHeader7
+        '
+        Me.ColumnHeader7.Width = 0
+        '
+        'ColumnHeader8
+        '
+        Me.ColumnHeader8.Width = 0
+        '
+        'TempsCuison
+        '
+        Me.TempsCuison.BackColor = System.Drawing.Color.White
+        Me.TempsCuison.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TempsCuison.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.TempsCuison.Location = New System.Drawing.Point(680, 147)
+        Me.TempsCuison.Name = "TempsCuison"
+        Me.TempsCuison.Size = New System.Drawing.Size(301, 32)
+        Me.TempsCuison.TabIndex = 67
+        Me.TempsCuison.UseVisualStyleBackColor = False
+        '
+        'ImagePrepa2
+        '
+        Me.ImagePrepa2.Image = CType(resources.GetObject("ImagePrepa2.Image"), System.Drawing.Image)
+        Me.ImagePrepa2.Location = New System.Drawing.Point(346, 190)
+        Me.ImagePrepa2.Name = "ImagePrepa2"
+        Me.ImagePrepa2.Size = New System.Drawing.Size(154, 134)
+        Me.ImagePrepa2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.ImagePrepa2.TabIndex = 65
+        Me.ImagePrepa2.TabStop = False
+        '
+        'ImagePrepa3
+        '
+        Me.ImagePrepa3.Image = CType(resources.GetObject("ImagePrepa3.Image"), System.Drawing.Image)
+        Me.ImagePrepa3.Location = New System.Drawing.Point(506, 188)
+        Me.ImagePrepa3.Name = "ImagePrepa3"
+        Me.ImagePrepa3.Size = New System.Drawing.Size(154, 134)
+        Me.ImagePrepa3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.ImagePrepa3.TabIndex = 64
+        Me.ImagePrepa3.TabStop = False
+        '
+        'ImagePrepa1
+        '
+        Me.ImagePrepa1.Image = CType(resources.GetObject("ImagePrepa1.Image"), System.Drawing.Image)
+        Me.ImagePrepa1.Location = New System.Drawing.Point(172, 190)
+        Me.ImagePrepa1.Name = "ImagePrepa1"
+        Me.ImagePrepa1.Size = New System.Drawing.Size(168, 132)
+        Me.ImagePrepa1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.ImagePrepa1.TabIndex = 66
+        Me.ImagePrepa1.TabStop = False
+        '
+        'ImagePrepa5
+        '
+        Me.ImagePrepa5.Image = CType(resources.GetObject("ImagePrepa5.Image"), System.Drawing.Image)
+        Me.ImagePrepa5.Location = New System.Drawing.Point(346, 328)
+        Me.ImagePrepa5.Name = "ImagePrepa5"
+        Me.ImagePrepa5.Size = New System.Drawing.Size(154, 134)
+        Me.ImagePrepa5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.ImagePrepa5.TabIndex = 65
+        Me.ImagePrepa5.TabStop = False
+        '
+        'ImagePrepa6
+        '
+        Me.ImagePrepa6.Image = CType(resources.GetObject("ImagePrepa6.Image"), System.Drawing.Image)
+        Me.ImagePrepa6.Location = New System.Drawing.Point(506, 326)
+        Me.ImagePrepa6.Name = "ImagePrepa6"
+        Me.ImagePrepa6.Size = New System.Drawing.Size(154, 134)
+        Me.ImagePrepa6.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.ImagePrepa6.TabIndex = 64
+        Me.ImagePrepa6.TabStop = False
+        '
+        'ImagePrepa4
+        '
+        Me.ImagePrepa4.Image = CType(resources.GetObject("ImagePrepa4.Image"), System.Drawing.Image)
+        Me.ImagePrepa4.Location = New System.Drawing.Point(172, 328)
+        Me.ImagePrepa4.Name = "ImagePrepa4"
+        Me.ImagePrepa4.Size = New System.Drawing.Size(168, 132)
+        Me.ImagePrepa4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.ImagePrepa4.TabIndex = 66
+        Me.ImagePrepa4.TabStop = False
+        '
+        'Ingredients
+        '
+        Me.Ingredients.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Ingredients.ForeColor = System.Drawing.Color.Teal
+        Me.Ingredients.Location = New System.Drawing.Point(678, 226)
+        Me.Ingredients.Multiline = True
+        Me.Ingredients.Name = "Ingredients"
+        Me.Ingredients.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.Ingredients.Size = New System.Drawing.Size(303, 236)
+        Me.Ingredients.TabIndex = 69
+        '
+        'Preparation
+        '
+        Me.Preparation.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Preparation.ForeColor = System.Drawing.Color.Purple
+        Me.Preparation.Location = New System.Drawing.Point(7, 468)
+        Me.Preparation.Multiline = True
+        Me.Preparation.Name = "Preparation"
+        Me.Preparation.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.Preparation.Size = New System.Drawing.Size(974, 181)
+        Me.Preparation.TabIndex = 69
+        '
+        'Button1
+        '
+        Me.Button1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button1.ForeColor = System.Drawing.Color.White
+        Me.Button1.Location = New System.Drawing.Point(680, 45)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(301, 32)
+        Me.Button1.TabIndex = 67
+        Me.Button1.Text = "Temps de Préparation"
+        Me.Button1.UseVisualStyleBackColor = False
+        '
+        'Button2
+        '
+        Me.Button2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Button2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button2.ForeColor = System.Drawing.Color.White
+        Me.Button2.Location = New System.Drawing.Point(680, 111)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(301, 32)
+        Me.Button2.TabIndex = 67
+        Me.Button2.Text = "Temps de Cuisson"
+        Me.Button2.UseVisualStyleBackColor = False
+        '
+        'Button3
+        '
+        Me.Button3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Button3.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button3.ForeColor = System.Drawing.Color.White
+        Me.Button3.Location = New System.Drawing.Point(680, 188)
+        Me.Button3.Name = "Button3"
+        Me.Button3.Size = New System.Drawing.Size(301, 32)
+        Me.Button3.TabIndex = 67
+        Me.Button3.Text = "Ingrédients"
+        Me.Button3.UseVisualStyleBackColor = False
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 21.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.Fuchsia
+        Me.Label1.Location = New System.Drawing.Point(339, 3)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(582, 32)
+        Me.Label1.TabIndex = 77
+        Me.Label1.Text = "Mets et patisserie de l'Afrique et d'ailleurs"
+        '
+        'RecetteMets
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(984, 661)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Preparation)
+        Me.Controls.Add(Me.ListView1)
+        Me.Controls.Add(Me.ImagePrepa4)
+        Me.Controls.Add(Me.Image1)
+        Me.Controls.Add(Me.ImagePrepa6)
+        Me.Controls.Add(Me.Image3)
+        Me.Controls.Add(Me.ImagePrepa5)
+        Me.Controls.Add(Me.Image2)
+        Me.Controls.Add(Me.BtnModifier)
+        Me.Controls.Add(Me.BtnSave)
+        Me.Controls.Add(Me.BtnAdd)
+        Me.Controls.Add(Me.Ingredients)
+        Me.Controls.Add(Me.Colonne2)
+        Me.Controls.Add(Me.Colonne1)
+        Me.Controls.Add(Me.Button3)
+        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.TempsCuison)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.TempsPreparation)
+        Me.Controls.Add(Me.BtnDelete)
+        Me.Controls.Add(Me.Colonne5)
+        Me.Controls.Add(Me.Colonne4)
+        Me.Controls.Add(Me.ImagePrepa1)
+        Me.Controls.Add(Me.ImagePrepa3)
+        Me.Controls.Add(Me.ImagePrepa2)
+        Me.Controls.Add(Me.Colonne3)
+        Me.Controls.Add(Me.ListView2)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximumSize = New System.Drawing.Size(1000, 700)
+        Me.MinimumSize = New System.Drawing.Size(1000, 700)
+        Me.Name = "RecetteMets"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Recette des Mets et Patisserie"
+        CType(Me.Image3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Image2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Image1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ImagePrepa2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ImagePrepa3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ImagePrepa1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ImagePrepa5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ImagePrepa6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ImagePrepa4, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents BtnModifier As System.Windows.Forms.Button
+    Friend WithEvents BtnDelete As System.Windows.Forms.Button
+    Friend WithEvents BtnSave As System.Windows.Forms.Button
+    Friend WithEvents BtnAdd As System.Windows.Forms.Button
+    Friend WithEvents Colonne5 As System.Windows.Forms.TextBox
+    Friend WithEvents Colonne4 As System.Windows.Forms.TextBox
+    Friend WithEvents Colonne3 As System.Windows.Forms.TextBox
+    Friend WithEvents Colonne1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Image3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Image2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Image1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ListView1 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader14 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader15 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TempsPreparation As System.Windows.Forms.Button
+    Friend WithEvents Colonne2 As System.Windows.Forms.TextBox
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents OpenFileDialog2 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents OpenFileDialog3 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents ListView2 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader11 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader12 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader13 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader16 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TempsCuison As System.Windows.Forms.Button
+    Friend WithEvents ImagePrepa2 As System.Windows.Forms.PictureBox
+    Friend WithEvents ImagePrepa3 As System.Windows.Forms.PictureBox
+    Friend WithEvents ImagePrepa1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ImagePrepa5 As System.Windows.Forms.PictureBox
+    Friend WithEvents ImagePrepa6 As System.Windows.Forms.PictureBox
+    Friend WithEvents ImagePrepa4 As System.Windows.Forms.PictureBox
+    Friend WithEvents Ingredients As System.Windows.Forms.TextBox
+    Friend WithEvents Preparation As System.Windows.Forms.TextBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+End Class
