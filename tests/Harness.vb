@@ -1,0 +1,86 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Drives the program's forms as a user does: open, type, click, let a timer tick.
+''' The tests run with the data folder mounted at \SYVEBEX (see tests/run).
+''' </summary>
+Public Module Harness
+
+    Public Const Data As String = "\SYVEBEX\"
+
+    ''' <summary>The control of that name anywhere on the form.</summary>
+    Public Function Ctl(ByVal form As Form, ByVal name As String) As Control
+        Dim found = form.Controls.Find(name, True)
+        Assert.True(found.Length > 0, form.Name & " has no control " & name)
+        Return found(0)
+    End Function
+
+    ''' <summary>Shows the form (through the program's own default instance when it is one).</summary>
+    Public Function Open(ByVal form As Form) As Form
+        form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    ''' <summary>Clicks a button or other control as the user does.</summary>
+    Public Sub Click(ByVal form As Form, ByVal name As String)
+        Dim c = Ctl(form, name)
+        If TypeOf c Is Button Then
+            DirectCast(c, Button).PerformClick()
+        Else
+            Raise(c, "OnClick", EventArgs.Empty)
+        End If
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Types a text into a box (raises TextChanged as typing does).</summary>
+    Public Sub Type(ByVal form As Form, ByVal name As String, ByVal text As String)
+        Ctl(form, name).Text = text
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Picks an entry of a combo or list box by its text.</summary>
+    Public Sub Pick(ByVal form As Form, ByVal name As String, ByVal text As String)
+        Dim c = Ctl(form, name)
+        If TypeOf c Is ComboBox Then
+            Dim cb = DirectCast(c, ComboBox)
+            cb.SelectedIndex = cb.FindStringExact(text)
+            If cb.SelectedIndex < 0 Then cb.Text = text
+        Else
+            Dim lb = DirectCast(c, ListBox)
+            lb.SelectedIndex = lb.FindStringExact(text)
+        End If
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Lets a form's Windows.Forms timer tick once, as its interval elapsing does.</summary>
+    Public Sub Tick(ByVal form As Form, ByVal timerName As String, Optional ByVal times As Integer = 1)
+        Dim f = form.GetType().GetField("_" & timerName, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Dim t = DirectCast(f.GetValue(form), Timer)
+        For i = 1 To times
+            Raise(t, "OnTick", EventArgs.Empty)
+        Next
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Calls a protected On... event raiser of a component.</summary>
+    Public Sub Raise(ByVal target As Object, ByVal raiser As String, ByVal e As EventArgs)
+        target.GetType().GetMethod(raiser, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+    End Sub
+
+    ''' <summary>The forms open now whose type is T.</summary>
+    Public Function OpenForm(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().LastOrDefault()
+    End Function
+
+    ''' <summary>Closes every open form, so that each test starts alone.</summary>
+    Public Sub CloseAll()
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
+        Application.DoEvents()
+    End Sub
+
+End Module
