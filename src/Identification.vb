@@ -135,12 +135,12 @@ Public Class Identification
 
         '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
         '++++++++ Démarrer le Time Pour Calculer le Temps de Travaille
-        InterfaceConnexion.Timer2.Start()
+        InterfaceConnexionstsh.Timer2.Start()
         '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
         '++++++++ Compte à Rebours Temps de Connexion Equiv à Temps de Travaille
-        InterfaceConnexion.TempsDeConnection.Text = Val(TempsConnexion.Text) * 60
+        InterfaceConnexionstsh.TempsDeConnection.Text = Val(TempsConnexion.Text) * 60
         '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
-        InterfaceConnexion.Visible = True
+        InterfaceConnexionstsh.Visible = True
         Me.Visible = False
 
 
@@ -173,43 +173,49 @@ Public Class Identification
 
             If Login.Text = identifiant And Mdp.Text = MotPasse And NiveauAcces = "Maternelle/Nursery" Then
                 '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
-                InterfaceConnexion.BtnMaternelle.Enabled = True
+                InterfaceConnexionstsh.BtnMF.Enabled = True
+                InterfaceConnexionstsh.BtnNursery.Enabled = True
                 Me.Visible = False
             End If   '++++++++++++++++++++
 
             If Login.Text = identifiant And Mdp.Text = MotPasse And NiveauAcces = "Primaire/Primary" Then
                 '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
-                InterfaceConnexion.BtnPrimaire.Enabled = True
+                InterfaceConnexionstsh.BtnPF.Enabled = True
+                InterfaceConnexionstsh.BtnPrimary.Enabled = True
                 Me.Visible = False
             End If
             If Login.Text = identifiant And Mdp.Text = MotPasse And NiveauAcces = "Secondaire/Secondary" Then
                 '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
-                InterfaceConnexion.BtnSecondaire.Enabled = True
+                InterfaceConnexionstsh.BtnC1.Enabled = True
+                InterfaceConnexionstsh.BtnF1F5.Enabled = True
                 Me.Visible = False
             End If
             If Login.Text = identifiant And Mdp.Text = MotPasse And NiveauAcces = "Formation" Then
                 '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
-                InterfaceConnexion.BtnFormation.Enabled = True
+                InterfaceConnexionstsh.BtnInterfaceFormation.Enabled = True
                 Me.Visible = False
             End If
             If Login.Text = identifiant And Mdp.Text = MotPasse And NiveauAcces = "Questionnaire" Then
                 '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
-                InterfaceConnexion.BtnQuestionnaire.Enabled = True
+                InterfaceConnexionstsh.BtnQuestionnaire.Enabled = True
                 Me.Visible = False
             End If
             If Login.Text = identifiant And Mdp.Text = MotPasse And NiveauAcces = "Admin" Then
                 '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
-                InterfaceConnexion.BtnMaternelle.Enabled = True ' Rendre les Boutons Active sur Cette Form juste si Admin est la
-                InterfaceConnexion.BtnPrimaire.Enabled = True
-                InterfaceConnexion.BtnSecondaire.Enabled = True
-                InterfaceConnexion.BtnFormation.Enabled = True
-                InterfaceConnexion.BtnQuestionnaire.Enabled = True
+                InterfaceConnexionstsh.BtnMF.Enabled = True ' Rendre les Boutons Active sur Cette Form juste si Admin est la
+                InterfaceConnexionstsh.BtnNursery.Enabled = True
+                InterfaceConnexionstsh.BtnPF.Enabled = True
+                InterfaceConnexionstsh.BtnPrimary.Enabled = True
+                InterfaceConnexionstsh.BtnC1.Enabled = True
+                InterfaceConnexionstsh.BtnF1F5.Enabled = True
+                InterfaceConnexionstsh.BtnInterfaceFormation.Enabled = True
+                InterfaceConnexionstsh.BtnQuestionnaire.Enabled = True
                 '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
-                InterfaceConnexion.BtnAdmin.Enabled = True
+                InterfaceConnexionstsh.BtnAdministration.Enabled = True
                 '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
-                InterfaceConnexion.BtnQuestionnaire.Enabled = True
+                InterfaceConnexionstsh.BtnQuestionnaire.Enabled = True
                 '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
-                InterfaceConnexion.BtnEmploiTemps.Enabled = True
+                InterfaceConnexionstsh.BtnGestionEmploiTemps.Enabled = True
                 '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
                 Me.Visible = False
             End If

@@ -224,7 +224,7 @@ Public Class InterfaceConnexionstsh
     End Sub
 
     Private Sub AproposZallaza_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        AproposDeZallaza.Visible = True
+        AproposDeClearning.Visible = True
     End Sub
 
     Private Sub NosPartenaires_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -257,14 +257,14 @@ Public Class InterfaceConnexionstsh
         TempsConnection.Text = "Connected since:"
 
         'INTERFACE A PROPOS
-        AproposDeZallaza.TextBox1.Text = "EduPlus is one of the products of Company SYVEBEX"
-        AproposDeZallaza.TextBox2.Text = "It was initiated in 2007 by the Young African Camerounais Paul Martin. EduPlus Exists to mitigate the following problems:"
-        AproposDeZallaza.TextBox4.Text = "The pupils are increasingly lazy, the results and the school performances only go decreasing, the parents are with the search for the solutions for better following the children to the house. The teachers and the heads of establishments are with the search of the innovations for the good formation of learning."
-        AproposDeZallaza.TextBox5.Text = "For the wellbeing of all the educational community, a strong team of teachers, data processing specialists and Organizers Teaching work permanently."
-        AproposDeZallaza.TextBox6.Text = "Promoter"
-        AproposDeZallaza.TextBox3.Text = "Principal"
-        AproposDeZallaza.TextBox7.Text = "Stimulating Teaching"
-        AproposDeZallaza.TextBox12.Text = "General secretary"
+        AproposDeClearning.TextBox1.Text = "EduPlus is one of the products of Company SYVEBEX"
+        AproposDeClearning.TextBox2.Text = "It was initiated in 2007 by the Young African Camerounais Paul Martin. EduPlus Exists to mitigate the following problems:"
+        AproposDeClearning.TextBox4.Text = "The pupils are increasingly lazy, the results and the school performances only go decreasing, the parents are with the search for the solutions for better following the children to the house. The teachers and the heads of establishments are with the search of the innovations for the good formation of learning."
+        AproposDeClearning.TextBox5.Text = "For the wellbeing of all the educational community, a strong team of teachers, data processing specialists and Organizers Teaching work permanently."
+        AproposDeClearning.TextBox6.Text = "Promoter"
+        AproposDeClearning.TextBox3.Text = "Principal"
+        AproposDeClearning.TextBox7.Text = "Stimulating Teaching"
+        AproposDeClearning.TextBox12.Text = "General secretary"
 
         'INTERFACE NOS PARTENAIRES
         NosPartenaire.TextBox1.Text = "EduPlus has several partners of which here some"
@@ -350,7 +350,7 @@ Public Class InterfaceConnexionstsh
     End Sub
 
     Private Sub BtnNursery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNursery.Click
-        InterfaceNursery.Visible = True
+        MAMaternelle.Visible = True
     End Sub
 
     Private Sub BtnPrimary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrimary.Click

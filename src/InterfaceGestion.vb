@@ -34,7 +34,7 @@ Public Class InterfaceGestion
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        Usager.Visible = True
+        EnregistrerUsers.Visible = True
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click

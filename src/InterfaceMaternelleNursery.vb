@@ -9,7 +9,7 @@ Public Class InterfaceMaternelleNursery
 
     Private Sub BtnNursery_Click(sender As Object, e As EventArgs) Handles BtnNursery.Click
 
-        InterfaceNursery.Visible = True
+        MAMaternelle.Visible = True
         Visible = False
     End Sub
 

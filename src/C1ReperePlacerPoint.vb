@@ -1,0 +1,4 @@
+' SKELETON (issue 7): not written yet; issue 7 replaces this file with the real form.
+Public Class C1ReperePlacerPoint
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,4 @@
+' SKELETON (issue 11): not written yet; issue 11 replaces this file with the real form.
+Public Class ConstructionGestion
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,4 @@
+' SKELETON (issue 7): not written yet; issue 7 replaces this file with the real form.
+Public Class FC1DefPhysics
+    Inherits System.Windows.Forms.Form
+End Class
