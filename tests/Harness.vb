@@ -10,6 +10,30 @@ Public Module Harness
 
     Public Const Data As String = "\SYVEBEX\"
 
+    ''' <summary>The texts of the message boxes that the program showed; each is answered at once with its default button.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    Private WithEvents Answerer As Timer
+
+    ''' <summary>From now on, every message box that opens is read into Messages and closed.</summary>
+    Public Sub AnswerMessageBoxes()
+        Messages.Clear()
+        If Answerer Is Nothing Then
+            Answerer = New Timer With {.Interval = 50}
+            Answerer.Start()
+        End If
+    End Sub
+
+    Private Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
+                Dim t = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                Messages.Add(If(t Is Nothing, f.Text, CStr(t.GetValue(f))))
+                f.DialogResult = DialogResult.OK
+                f.Close()
+            End If
+        Next
+    End Sub
+
     ''' <summary>The control of that name anywhere on the form.</summary>
     Public Function Ctl(ByVal form As Form, ByVal name As String) As Control
         Dim found = form.Controls.Find(name, True)
