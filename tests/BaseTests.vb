@@ -12,4 +12,12 @@ Public Class BaseTests
         Assert.True(f.Visible)
     End Sub
 
+    <Fact>
+    Public Sub ReadingAloudReachesTheSpeechStandIn()
+        Dim f = Open(New WindowsApplication1.MFLecture())
+        Type(f, "Text_a_Lire", "Le chat dort.")
+        Click(f, "btn_lire")
+        Assert.Equal("Le chat dort.", WindowsApplication1.SpVoice.LastSpoken)
+    End Sub
+
 End Class
