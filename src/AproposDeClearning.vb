@@ -1,12 +1,3 @@
-' SKELETON (issue 3): not written yet; issue 3 replaces this file with the real form.
 Public Class AproposDeClearning
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents TextBox1 As New System.Windows.Forms.TextBox
-    Friend WithEvents TextBox2 As New System.Windows.Forms.TextBox
-    Friend WithEvents TextBox3 As New System.Windows.Forms.TextBox
-    Friend WithEvents TextBox4 As New System.Windows.Forms.TextBox
-    Friend WithEvents TextBox5 As New System.Windows.Forms.TextBox
-    Friend WithEvents TextBox6 As New System.Windows.Forms.TextBox
-    Friend WithEvents TextBox7 As New System.Windows.Forms.TextBox
-    Friend WithEvents TextBox12 As New System.Windows.Forms.TextBox
+
 End Class

@@ -137,7 +137,7 @@ Public Class EnregistrerUsers
             Colonne4.Text = li.SubItems(3).Text
             'pour décrypter
             Dim plaintext As Byte() = System.Convert.FromBase64String(li.SubItems(4).Text)
-            Dim encKey As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME") ' cle dans la methode
+            Dim encKey As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123") ' cle dans la methode
             Dim myDES As New DESCryptoServiceProvider ' creer un cryptage de type DES
             myDES.Key = encKey ' affecter a DES la cle de cryptage que nous avons dans la methode encKey
             myDES.IV = encKey ' pour DES la cle est a fois de cryptage est de decryptage --> obligatoire pour cet algo
@@ -163,7 +163,7 @@ Public Class EnregistrerUsers
                 item1.SubItems.Add(Colonne2.Text)
                 item1.SubItems.Add(Colonne3.Text)
                 item1.SubItems.Add(Colonne4.Text)
-                Dim encKey As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME") ' cle dans la methode
+                Dim encKey As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123") ' cle dans la methode
                 Dim myDES As New DESCryptoServiceProvider ' creer un cryptage de type DES
                 myDES.Key = encKey ' affecter a DES la cle de cryptage que nous avons dans la methode encKey
                 myDES.IV = encKey ' pour DES la cle est a fois de cryptage est de decryptage --> obligatoire pour cet algo
@@ -181,7 +181,7 @@ Public Class EnregistrerUsers
                 item1.SubItems.Add(Colonne2.Text)
                 item1.SubItems.Add(Colonne3.Text)
                 item1.SubItems.Add(Colonne4.Text)
-                Dim encKey As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME") ' cle dans la methode
+                Dim encKey As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123") ' cle dans la methode
                 Dim myDES As New DESCryptoServiceProvider ' creer un cryptage de type DES
                 myDES.Key = encKey ' affecter a DES la cle de cryptage que nous avons dans la methode encKey
                 myDES.IV = encKey ' pour DES la cle est a fois de cryptage est de decryptage --> obligatoire pour cet algo
@@ -231,7 +231,7 @@ Public Class EnregistrerUsers
             li.SubItems(2).Text = Colonne3.Text
             li.SubItems(3).Text = Colonne4.Text
             'pour crypter
-            Dim encKey As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME") ' cle dans la methode
+            Dim encKey As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123") ' cle dans la methode
             Dim myDES As New DESCryptoServiceProvider ' creer un cryptage de type DES
             myDES.Key = encKey ' affecter a DES la cle de cryptage que nous avons dans la methode encKey
             myDES.IV = encKey ' pour DES la cle est a fois de cryptage est de decryptage --> obligatoire pour cet algo
