@@ -1,0 +1,128 @@
+Imports System.Reflection
+Imports WindowsApplication1
+
+''' <summary>The welcome screen and the way from it to the main menu and its pages.</summary>
+Public Class WelcomeTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub TheProgramStartsAtTheWelcomeScreenWhoseButtonsOpenTheMainMenuAndItsPages()
+        Dim app = WindowsApplication1.My.MyProject.Application
+        Const Hidden = BindingFlags.Instance Or BindingFlags.NonPublic
+        app.GetType().GetMethod("OnCreateMainForm", Hidden).Invoke(app, Nothing)
+        Dim welcome = Open(app.GetType().GetProperty("MainForm", Hidden).GetValue(app))
+        Assert.IsType(Of InterfaceGenerale)(welcome)
+
+        Click(welcome, "Button1")
+        Assert.True(OpenForm(Of InterfaceConnexionstsh)().Visible)
+        Click(welcome, "AproposDeNous")
+        Assert.True(OpenForm(Of NosPartenaire)().Visible)
+        Click(welcome, "ProduitService")
+        Assert.True(OpenForm(Of RecherchePartenaire)().Visible)
+    End Sub
+
+End Class
+
+''' <summary>The activation check of the main menu stays in force.</summary>
+Public Class MainMenuTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub AWrongActivationCodeIsRefusedAndTheGuardedButtonsStayDisabled()
+        Dim menu = Open(WindowsApplication1.My.MyProject.Forms.InterfaceConnexionstsh)
+        Type(menu, "code", "12345")
+        Click(menu, "ValiderMdp")
+
+        Assert.Equal(Color.Red, Ctl(menu, "Accepter").BackColor)
+        For Each b In {"BtnIdentification", "BtnCalculatriceSYVEBEX", "Btnculture", "BtnMoteurRecherche", "BtnJeuxEducatif",
+                       "BtnQuestionnaire", "BtnGestion", "BtnMF", "BtnPF", "BtnC1", "BtnNursery", "BtnPrimary", "BtnF1F5", "BtnAdministration"}
+            Assert.False(Ctl(menu, b).Enabled, b)
+        Next
+    End Sub
+
+End Class
+
+''' <summary>Login behind the check, the connection log, and the accounts made by the administration forms.</summary>
+Public Class LoginTests
+    Implements IDisposable
+
+    Private Shared ReadOnly LevelButtons As String() = {"BtnMF", "BtnNursery", "BtnPF", "BtnPrimary", "BtnC1", "BtnF1F5", "BtnInterfaceFormation", "BtnAdministration"}
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    ''' <summary>Logs in as BtnIdentification's form does and returns the main menu it shows.</summary>
+    Private Shared Function LogIn(ByVal user As String, ByVal password As String) As Form
+        Dim ident = Open(WindowsApplication1.My.MyProject.Forms.Identification)
+        Type(ident, "Login", user)
+        Type(ident, "Mdp", password)
+        Click(ident, "BtnValiderIdentification")
+        Return WindowsApplication1.My.MyProject.Forms.InterfaceConnexionstsh
+    End Function
+
+    Private Shared Function Enabled(ByVal menu As Form) As String()
+        Return LevelButtons.Where(Function(b) Ctl(menu, b).Enabled).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub TheShippedAdminAccountEnablesTheAdminAndLevelButtonsAndIsLogged()
+        Dim menu = LogIn("Admin Ecole", "admin2024")
+        Assert.Equal(LevelButtons, Enabled(menu))
+        Assert.True(Ctl(menu, "BtnGestionEmploiTemps").Enabled)
+
+        Assert.StartsWith("Admin Ecole|", File.ReadAllLines(Data & "JournalConnexion.txt").Last())
+        Dim recap = Open(WindowsApplication1.My.MyProject.Forms.RecapConnexion)
+        Dim rows = DirectCast(Ctl(recap, "ListView1"), ListView).Items
+        Assert.Equal("Admin Ecole", rows(rows.Count - 1).Text)
+    End Sub
+
+    <Fact>
+    Public Sub AWrongPasswordEnablesNoButton()
+        Dim menu = LogIn("Admin Ecole", "wrong")
+        Assert.Empty(Enabled(menu))
+        Assert.False(Ctl(menu, "BtnGestionEmploiTemps").Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub AUserAddedInTheAccountFormLogsInWithHisLevelButtons()
+        Dim admin = Open(WindowsApplication1.My.MyProject.Forms.InterfaceAdministration)
+        Click(admin, "Button1")
+        Dim users = OpenForm(Of EnregistrerUsers)()
+        Type(users, "Colonne2", "Paul Eleve")
+        Pick(users, "Colonne3", "Primaire/Primary")
+        Type(users, "Colonne5", "pa55")
+        Click(users, "BtnAdd")
+        Click(users, "BtnSave")
+        CloseAll()
+
+        Dim menu = LogIn("Paul Eleve", "pa55")
+        Assert.Equal({"BtnPF", "BtnPrimary"}, Enabled(menu))
+    End Sub
+
+    <Fact>
+    Public Sub APersonRegisteredIsOfferedInTheAccountForm()
+        Dim admin = Open(WindowsApplication1.My.MyProject.Forms.InterfaceAdministration)
+        Click(admin, "BtnEnregistrerEnfant")
+        Dim persons = OpenForm(Of EnregistrementEnfant)()
+        Type(persons, "Colonne2", "Nkemi")
+        Type(persons, "Colonne3", "Alice")
+        Click(persons, "BtnAdd")
+        Click(persons, "BtnSave")
+        persons.Close()
+
+        Open(admin)
+        Click(admin, "Button1")
+        Dim users = OpenForm(Of EnregistrerUsers)()
+        Assert.Contains("Nkemi Alice", DirectCast(Ctl(users, "Colonne2"), ComboBox).Items.Cast(Of String)())
+    End Sub
+
+End Class
