@@ -635,7 +635,7 @@ Public Class InterfaceSecondaire
         End If
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         C1PCT1.Visible = True
     End Sub
 

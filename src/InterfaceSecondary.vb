@@ -197,10 +197,6 @@ Public Class InterfaceSecondary
         End If
     End Sub
 
-    Private Sub DefComputer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        FC1DefInfo.Visible = True
-    End Sub
-
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         FSearch.Visible = True
     End Sub

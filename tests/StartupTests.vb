@@ -126,3 +126,69 @@ Public Class LoginTests
     End Sub
 
 End Class
+
+''' <summary>Each level menu opens each of its forms: every button and every entry of its lists opens a form of its own.</summary>
+Public Class LevelMenuTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    ''' <summary>Uses every entry of the menu in turn and returns the type of the one form that each opened.</summary>
+    Private Shared Function Walk(ByVal menu As Form) As List(Of String)
+        Dim opened As New List(Of String)
+        Dim entries = AllControls(menu).Where(Function(c) TypeOf c Is Button OrElse TypeOf c Is ComboBox).ToList()
+        Dim use = Sub(act As Action)
+                      Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+                      act()
+                      Dim news = Application.OpenForms.Cast(Of Form)().Except(before).ToList()
+                      Assert.Single(news)
+                      opened.Add(news(0).GetType().Name)
+                      news(0).Dispose()
+                  End Sub
+        AnswerMessageBoxes()
+        For Each c In entries
+            Dim name = c.Name
+            If TypeOf c Is Button Then
+                use(Sub() Click(menu, name))
+            Else
+                Dim cb = DirectCast(c, ComboBox)
+                For i = 1 To cb.Items.Count - 1
+                    use(Sub() cb.SelectedIndex = i)
+                    cb.SelectedIndex = 0
+                Next
+            End If
+        Next
+        Return opened
+    End Function
+
+    Private Shared Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    <Fact>
+    Public Sub MaternelleOpensEachOfItsForms()
+        Dim opened = Walk(Open(WindowsApplication1.My.MyProject.Forms.InterfaceMaternelle))
+        Assert.Equal(39, opened.Distinct().Count())
+    End Sub
+
+    <Fact>
+    Public Sub PrimaireOpensEachOfItsForms()
+        Dim opened = Walk(Open(WindowsApplication1.My.MyProject.Forms.InterfacePrimaire))
+        Assert.Equal(22, opened.Distinct().Count())
+    End Sub
+
+    <Fact>
+    Public Sub PrimaryOpensEachOfItsForms()
+        Dim opened = Walk(Open(WindowsApplication1.My.MyProject.Forms.InterfacePrimary))
+        Assert.Equal(33, opened.Distinct().Count())
+    End Sub
+
+    <Fact>
+    Public Sub JeuxEducatifsOpensEachOfItsForms()
+        Dim opened = Walk(Open(WindowsApplication1.My.MyProject.Forms.InterfaceJeuxEducatifs))
+        Assert.Equal(16, opened.Distinct().Count())
+    End Sub
+
+End Class
