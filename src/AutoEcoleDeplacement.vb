@@ -272,10 +272,9 @@ Public Class AutoEcoleDeplacement
         End If
         ''''' AVANCER '''''
         If e.KeyCode = Keys.Left Then
-            ' The indicator test reads Visible, which Timer4 or Timer5 toggles on every tick. A
-            ' key press made during the hidden half of the blink therefore fails and stops Timer2.
+            ' An indicator is on while Timer4 or Timer5 blinks it (its Visible flips on every tick).
             ' Gear must be exactly "1", and MarcherA "Oui" selects this direction.
-            If (ClignotantD.Visible Or ClignotantG.Visible) And FreinerParking.Text = "Oui" And Contacter.Text = "Oui" And AC.Text = "Oui" And Demarrer.Text = "Oui" And Embrayer.Text = "E" And Freiner.Text = "Oui" And Ceinturer.Text = "Oui" And Retroviser.Text = "Oui" And Patiner.Text = "Oui" And Vitesser.Text = "1" And MarcherA.Text = "Oui" Then
+            If (Timer4.Enabled Or Timer5.Enabled) And FreinerParking.Text = "Oui" And Contacter.Text = "Oui" And AC.Text = "Oui" And Demarrer.Text = "Oui" And Embrayer.Text = "E" And Freiner.Text = "Oui" And Ceinturer.Text = "Oui" And Retroviser.Text = "Oui" And Patiner.Text = "Oui" And Vitesser.Text = "1" And MarcherA.Text = "Oui" Then
                 Timer2.Start()
                 ' The step is v1 pixels. v1 starts at 0 and gains 1 per Timer2 tick, one second
                 ' apart. After 5 ticks each press moves the car 5 px.
@@ -292,7 +291,7 @@ Public Class AutoEcoleDeplacement
         ''''' RECULER '''''
         If e.KeyCode = Keys.Right Then
             ' Same checks as the move to the left, but MarcherA must read "Non".
-            If (ClignotantD.Visible Or ClignotantG.Visible) And FreinerParking.Text = "Oui" And Contacter.Text = "Oui" And AC.Text = "Oui" And Demarrer.Text = "Oui" And Embrayer.Text = "E" And Freiner.Text = "Oui" And Ceinturer.Text = "Oui" And Retroviser.Text = "Oui" And Patiner.Text = "Oui" And Vitesser.Text = "1" And MarcherA.Text = "Non" Then
+            If (Timer4.Enabled Or Timer5.Enabled) And FreinerParking.Text = "Oui" And Contacter.Text = "Oui" And AC.Text = "Oui" And Demarrer.Text = "Oui" And Embrayer.Text = "E" And Freiner.Text = "Oui" And Ceinturer.Text = "Oui" And Retroviser.Text = "Oui" And Patiner.Text = "Oui" And Vitesser.Text = "1" And MarcherA.Text = "Non" Then
 
                 Timer2.Start()
                 VoiturePrincipale1.Left += v1

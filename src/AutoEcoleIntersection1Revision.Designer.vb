@@ -540,6 +540,7 @@ Partial Class AutoEcoleIntersection1Revision
         Me.Enoncer.BackColor = System.Drawing.Color.White
         Me.Enoncer.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.Enoncer.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Enoncer.Enabled = False
         Me.Enoncer.Location = New System.Drawing.Point(3, 0)
         Me.Enoncer.Multiline = True
         Me.Enoncer.Name = "Enoncer"

@@ -71,6 +71,7 @@ Public Class AutoEcoleIntersection2
         ' Timer1 ticks every 1000 ms, so 120 ticks make the two-minute round.
         chronometre = 120  ' Chrono's time
         Chrono.Text = chronometre 'time displayed
+        Timer1.Start()
 
         ' This seeds Rnd from the clock, so each new form can draw a different scenario, picture
         ' row and sound.

@@ -70,6 +70,7 @@ Public Class AutoEcoleIntersection2Revision
 
         chronometre = 120
         Chrono.Text = chronometre
+        Timer1.Start()
         Randomize() 'Initialise le générateur aléatoire avec une nouvelle valeur
         i = ListView1.Items.Count
         ' Rnd returns a value in [0, 1), so Int(count * Rnd) is 0 to count - 1. With 5 rows and

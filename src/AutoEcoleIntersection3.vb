@@ -44,6 +44,7 @@ Public Class AutoEcoleIntersection3
         ' The countdown starts at 120. Timer1_Tick then counts down on Chrono.Text itself.
         chronometre = 120
         Chrono.Text = chronometre
+        Timer1.Start()
         Randomize()
 
         i = ListView1.Items.Count

@@ -81,6 +81,7 @@ Public Class AutoEcoleIntersection3Revision
         Call Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|")
         chronometre = 120
         Chrono.Text = chronometre
+        Timer1.Start()
 
         ' Randomize seeds Rnd from the system timer, so each new form draws a different scenario
         ' and pictures.

@@ -7,11 +7,11 @@ Namespace Global.AxWMPLib
         Inherits System.Windows.Forms.Control
         Implements System.ComponentModel.ISupportInitialize
 
-        Private ReadOnly _ctlcontrols As New Controls()
+        Private ReadOnly _ctlcontrols As New PlayerControls()
 
         Public Property OcxState As System.Windows.Forms.AxHost.State
 
-        Public ReadOnly Property Ctlcontrols As Controls
+        Public ReadOnly Property Ctlcontrols As PlayerControls
             Get
                 Return _ctlcontrols
             End Get
@@ -24,7 +24,7 @@ Namespace Global.AxWMPLib
         End Sub
 
         ''' <summary>The player's transport controls; stop() ends the (absent) playback.</summary>
-        Public Class Controls
+        Public Class PlayerControls
             Public Property Playing As Boolean
 
             Public Sub [stop]()

@@ -1,0 +1,150 @@
+Imports System.Reflection
+Imports WindowsApplication1
+
+''' <summary>The driving-school part, from its menu InterfaceAutoEcole (which InterfaceFormation opens).</summary>
+Public Class AutoEcoleTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    Private Shared Function FromMenu(Of T As Form)(ByVal button As String) As T
+        Click(Open(WindowsApplication1.My.MyProject.Forms.InterfaceAutoEcole), button)
+        Return OpenForm(Of T)()
+    End Function
+
+    Private Shared Function Field(ByVal f As Form, ByVal name As String) As Object
+        Return f.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)
+    End Function
+
+    Private Shared Sub Key(ByVal f As Form, ByVal k As Keys)
+        Raise(f, "OnKeyDown", New KeyEventArgs(k))
+    End Sub
+
+    ''' <summary>Draws questions of topic 1 until one of 51-55 (key P2) comes, then ticks the option.</summary>
+    Private Shared Function AnswerTopic1(ByVal choice As String) As Form
+        Dim f = FromMenu(Of AutoEcoleEvaluation)("BtnAutoEcoleEva")
+        Pick(f, "ChoixCours", CType(Ctl(f, "ChoixCours"), ComboBox).Items(1).ToString())
+        For i = 1 To 1000
+            Click(f, "BtnOperation")
+            If {"51", "52", "53", "54", "55"}.Contains(Ctl(f, "Tampon2Solution").Text) Then Exit For
+        Next
+        CType(Ctl(f, choice), RadioButton).Checked = True
+        Click(f, "BtnReponse")
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub TheRightChoiceIsPraisedAndAWrongOneFails()
+        Dim f = AnswerTopic1("P2")
+        Assert.True(Ctl(f, "TexteTrouver").Visible)
+        Assert.Equal("Bravoo, tu as trouvé !!!", Ctl(f, "TexteTrouver").Text)
+        CloseAll()
+        f = AnswerTopic1("P1")
+        Assert.True(Ctl(f, "TexteRater").Visible)
+        Assert.False(Ctl(f, "TexteTrouver").Visible)
+    End Sub
+
+    <Fact>
+    Public Sub TheTenQuestionTestEndsWithTheScore()
+        AnswerMessageBoxes()
+        Dim f = FromMenu(Of AutoEcoleEvaluation)("BtnAutoEcoleEva")
+        Pick(f, "ChoixCours", CType(Ctl(f, "ChoixCours"), ComboBox).Items(7).ToString())
+        For i = 1 To 10
+            Click(f, "BtnOperation")
+            CType(Ctl(f, "P1"), RadioButton).Checked = True
+            Click(f, "BtnReponse")
+        Next
+        Assert.Contains(Messages, Function(m) m.StartsWith("Tu as ") AndAlso m.Contains(" point(s)/10"))
+    End Sub
+
+    <Fact>
+    Public Sub TypingATermListsItsLinesAndAPickShowsTheDefinition()
+        Dim f = FromMenu(Of RechercheAutoEcole)("BtnAutoEcoleRecher")
+        Type(f, "Colonne1", "permis")
+        Dim list = CType(Ctl(f, "ListView1"), ListView)
+        Assert.Equal(1, list.Items.Count)
+        list.Items(0).Selected = True
+        Application.DoEvents()
+        Assert.StartsWith("Document qui autorise", Ctl(f, "Definition").Text)
+    End Sub
+
+    <Fact>
+    Public Sub TheSimulatorMenuOpensTheTenScenes()
+        Dim menu = FromMenu(Of AutoEcoleSimulateur)("Button1")
+        For Each b In menu.Controls.OfType(Of Button)().ToList()
+            Dim before = Application.OpenForms.Count
+            b.PerformClick()
+            Application.DoEvents()
+            Assert.Equal(before + 1, Application.OpenForms.Count)
+        Next
+        Assert.Equal(10, menu.Controls.OfType(Of Button)().Count())
+    End Sub
+
+    <Fact>
+    Public Sub TheArrowKeysSteerTheLearnersCar()
+        Dim f = Open(New AutoEcoleCroisement())
+        Dim car = Ctl(f, "VoiturePrincipale1")
+        Dim top = car.Top
+        Key(f, Keys.Up)
+        Assert.Equal(top - 10, car.Top)
+        Dim g = Open(New AutoEcoleIntersection1Revision())
+        Assert.False(Ctl(g, "Enoncer").Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub TheCarMovesOnlyWhenEveryControlIsSet()
+        Dim f = Open(New AutoEcoleDeplacement())
+        Dim car = Ctl(f, "VoiturePrincipale1")
+        Dim left = car.Left
+        For Each c In {"FreinerParking", "Contacter", "AC", "Demarrer", "Freiner", "Ceinturer", "Retroviser", "Patiner", "MarcherA"}
+            Ctl(f, c).Text = "Oui"
+        Next
+        Ctl(f, "Embrayer").Text = "E"
+        Ctl(f, "Vitesser").Text = "1"
+        Key(f, Keys.Left)
+        Tick(f, "Timer2")
+        Key(f, Keys.Left)
+        Assert.Equal(left, car.Left)
+        Click(f, "ClignoterD")
+        Key(f, Keys.Left)
+        Tick(f, "Timer2")
+        Key(f, Keys.Left)
+        Assert.True(car.Left < left)
+    End Sub
+
+    <Fact>
+    Public Sub TheCrossroadsCountDownAndDriveTheScene()
+        Dim f = Open(New AutoEcoleIntersection2())
+        Assert.True(CType(Field(f, "_Timer1"), Timer).Enabled)
+        Dim cars = {"VoitureHDG1", "VoitureVHB1", "VoitureVBH1", "VoitureHGD1"}.Select(Function(n) Ctl(f, n)).ToList()
+        Dim places = cars.Select(Function(c) c.Location).ToList()
+        Click(f, "Lancer")
+        For Each t In {"TimerGD", "TimerHB", "TimerDG", "TimerBH"}
+            If CType(Field(f, "_" & t), Timer).Enabled Then Tick(f, t, 5)
+        Next
+        Assert.NotEqual(places, cars.Select(Function(c) c.Location).ToList())
+        Assert.True(CType(Field(Open(New AutoEcoleIntersection3()), "_Timer1"), Timer).Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub ATypedPassingOrderIsMarked()
+        Dim keys As New Dictionary(Of Double, String()) From {{0, {"2", "1"}}, {1, {"3", "2"}}, {2, {"4", "3"}}}
+        Dim f As Form = Nothing
+        For i = 1 To 200
+            f = Open(New AutoEcoleIntersection2Revision())
+            If keys.ContainsKey(CDbl(Field(f, "k"))) Then Exit For
+            f.Dispose()
+        Next
+        Dim right = keys(CDbl(Field(f, "k")))
+        Type(f, "Ordre1", right(0))
+        Type(f, "Ordre2", right(1))
+        Click(f, "Lancer")
+        Assert.Equal("Bravooo !!!", Ctl(f, "Observation").Text)
+        Type(f, "Ordre1", "9")
+        Click(f, "Lancer")
+        Assert.Equal("Révise encore.", Ctl(f, "Observation").Text)
+    End Sub
+
+End Class
