@@ -104,7 +104,7 @@ Public Class BDRecherche
             'Display list item1 with item1 identical reference Keypass       ****** Décryptage       ******
 
             Dim b1() As Byte = Convert.FromBase64String(item1.Text)
-            Dim dckey1() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim dckey1() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCrypto1 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCrypto1.Key = dckey1
@@ -117,7 +117,7 @@ Public Class BDRecherche
             Colonne1.Text = System.Text.Encoding.UTF8.GetString(c1)
 
             Dim b2() As Byte = Convert.FromBase64String(item1.SubItems.Item(1).Text)
-            Dim dckey2() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim dckey2() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCrypto2 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCrypto2.Key = dckey2
@@ -130,7 +130,7 @@ Public Class BDRecherche
             Colonne2.Text = System.Text.Encoding.UTF8.GetString(c2)
 
             Dim b3() As Byte = Convert.FromBase64String(item1.SubItems.Item(2).Text)
-            Dim dckey3() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim dckey3() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCrypto3 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCrypto3.Key = dckey3
@@ -143,7 +143,7 @@ Public Class BDRecherche
             Colonne3.Text = System.Text.Encoding.UTF8.GetString(c3)
 
             Dim b4() As Byte = Convert.FromBase64String(item1.SubItems.Item(3).Text)
-            Dim dckey4() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim dckey4() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCrypto4 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCrypto4.Key = dckey4
@@ -156,7 +156,7 @@ Public Class BDRecherche
             Colonne4.Text = System.Text.Encoding.UTF8.GetString(c4)
 
             Dim b5() As Byte = Convert.FromBase64String(item1.SubItems.Item(4).Text)
-            Dim dckey5() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim dckey5() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCrypto5 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCrypto5.Key = dckey5
@@ -169,7 +169,7 @@ Public Class BDRecherche
             Colonne5.Text = System.Text.Encoding.UTF8.GetString(c5)
 
             Dim b6() As Byte = Convert.FromBase64String(item1.SubItems.Item(5).Text)
-            Dim dckey6() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim dckey6() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCrypto6 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCrypto6.Key = dckey6
@@ -206,7 +206,7 @@ Public Class BDRecherche
             'Transform wich is in 
             Dim c1() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne1.Text)
             'Key 
-            Dim b1() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b1() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow1 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow1.Key = b1
@@ -221,7 +221,7 @@ Public Class BDRecherche
             'Wich is colonne2.text control text for encrypt 
 
             Dim c2() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne2.Text)
-            Dim b2() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b2() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow2 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow2.Key = b2
@@ -236,7 +236,7 @@ Public Class BDRecherche
             'Wich is colonne3.text control text for encrypt 
 
             Dim c3() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne3.Text)
-            Dim b3() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b3() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow3 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow3.Key = b3
@@ -251,7 +251,7 @@ Public Class BDRecherche
             'Wich is colonne4.text control text for encrypt 
 
             Dim c4() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne4.Text)
-            Dim b4() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b4() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow4 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow4.Key = b4
@@ -266,7 +266,7 @@ Public Class BDRecherche
             'Wich is colonne5.text control text for encrypt 
 
             Dim c5() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne5.Text)
-            Dim b5() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b5() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow5 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow5.Key = b5
@@ -281,7 +281,7 @@ Public Class BDRecherche
             'Wich is colonne6.text control text for encrypt 
 
             Dim c6() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne6.Text)
-            Dim b6() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b6() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow6 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow6.Key = b6
@@ -307,7 +307,7 @@ Public Class BDRecherche
             'Transform wich is in 
             Dim c1() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne1.Text)
             'Key 
-            Dim b1() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b1() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow1 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow1.Key = b1
@@ -322,7 +322,7 @@ Public Class BDRecherche
             'Wich is colonne2.text control text for encrypt 
 
             Dim c2() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne2.Text)
-            Dim b2() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b2() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow2 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow2.Key = b2
@@ -337,7 +337,7 @@ Public Class BDRecherche
             'Wich is colonne3.text control text for encrypt 
 
             Dim c3() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne3.Text)
-            Dim b3() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b3() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow3 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow3.Key = b3
@@ -352,7 +352,7 @@ Public Class BDRecherche
             'Wich is colonne4.text control text for encrypt 
 
             Dim c4() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne4.Text)
-            Dim b4() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b4() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow4 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow4.Key = b4
@@ -367,7 +367,7 @@ Public Class BDRecherche
             'Wich is colonne5.text control text for encrypt 
 
             Dim c5() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne5.Text)
-            Dim b5() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b5() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow5 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow5.Key = b5
@@ -382,7 +382,7 @@ Public Class BDRecherche
             'Wich is colonne6.text control text for encrypt 
 
             Dim c6() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne6.Text)
-            Dim b6() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b6() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow6 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow6.Key = b6
@@ -422,7 +422,7 @@ Public Class BDRecherche
         objlecture = New System.IO.StreamWriter(textfile1)
         Dim item1 As ListViewItem
         For Each item1 In ListView1.Items
-            objlecture.WriteLine(item1.Text + "|" + item1.SubItems.Item(1).Text + "|" + item1.SubItems.Item(2).Text + "|" + item1.SubItems.Item(3).Text + "|" + item1.SubItems.Item(4).Text + "|" + item1.SubItems.Item(5).Text)
+            objlecture.WriteLine(item1.Text + "|" + item1.SubItems.Item(1).Text + "|" + item1.SubItems.Item(2).Text + "|" + item1.SubItems.Item(3).Text + "|" + item1.SubItems.Item(4).Text + "|" + item1.SubItems.Item(5).Text + "|" + item1.SubItems.Item(5).Text + "|" + item1.SubItems.Item(5).Text + "|" + item1.SubItems.Item(5).Text + "|" + item1.SubItems.Item(5).Text)
         Next
 
         objlecture.Close()
@@ -455,7 +455,7 @@ Public Class BDRecherche
             'Transform wich is in 
             Dim c1() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne1.Text)
             'Key 
-            Dim b1() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b1() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow1 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow1.Key = b1
@@ -470,7 +470,7 @@ Public Class BDRecherche
             'Wich is colonne2.text control text for encrypt 
 
             Dim c2() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne2.Text)
-            Dim b2() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b2() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow2 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow2.Key = b2
@@ -485,7 +485,7 @@ Public Class BDRecherche
             'Wich is colonne3.text control text for encrypt 
 
             Dim c3() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne3.Text)
-            Dim b3() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b3() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow3 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow3.Key = b3
@@ -500,7 +500,7 @@ Public Class BDRecherche
             'Wich is colonne4.text control text for encrypt 
 
             Dim c4() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne4.Text)
-            Dim b4() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b4() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow4 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow4.Key = b4
@@ -515,7 +515,7 @@ Public Class BDRecherche
             'Wich is colonne5.text control text for encrypt 
 
             Dim c5() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne5.Text)
-            Dim b5() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b5() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow5 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow5.Key = b5
@@ -530,7 +530,7 @@ Public Class BDRecherche
             'Wich is colonne6.text control text for encrypt 
 
             Dim c6() As Byte = System.Text.Encoding.UTF8.GetBytes(Colonne6.Text)
-            Dim b6() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim b6() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESCryptow6 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESCryptow6.Key = b6

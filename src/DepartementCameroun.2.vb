@@ -139,8 +139,8 @@ Partial Public Class DepartementCameroun
         If nombreAleatoire1 = 1 Then Tampon1.Text = "LogonEtChari"
         If nombreAleatoire1 = 2 Then Tampon1.Text = "MayoSava"
         If nombreAleatoire1 = 3 Then Tampon1.Text = "MayoTsanaga"
-        If nombreAleatoire1 = 4 Then Tampon1.Text = "Diame"
-        If nombreAleatoire1 = 5 Then Tampon1.Text = "Mayokani"
+        If nombreAleatoire1 = 4 Then Tampon1.Text = "Diamare"
+        If nombreAleatoire1 = 5 Then Tampon1.Text = "MayoKani"
         If nombreAleatoire1 = 6 Then Tampon1.Text = "MayoDanay"
         If nombreAleatoire1 = 7 Then Tampon1.Text = "MayoLouti"
         If nombreAleatoire1 = 8 Then Tampon1.Text = "Benoue"
@@ -179,7 +179,7 @@ Partial Public Class DepartementCameroun
         If nombreAleatoire1 = 41 Then Tampon1.Text = "HautNkam"
         If nombreAleatoire1 = 42 Then Tampon1.Text = "HautsPlateaux"
         If nombreAleatoire1 = 43 Then Tampon1.Text = "Mifi"
-        If nombreAleatoire1 = 44 Then Tampon1.Text = "Koungkhi"
+        If nombreAleatoire1 = 44 Then Tampon1.Text = "KoungKhi"
         If nombreAleatoire1 = 45 Then Tampon1.Text = "Nde"
         If nombreAleatoire1 = 46 Then Tampon1.Text = "Menchum"
         If nombreAleatoire1 = 47 Then Tampon1.Text = "Momo"
@@ -192,7 +192,7 @@ Partial Public Class DepartementCameroun
         If nombreAleatoire1 = 54 Then Tampon1.Text = "Ndian"
         If nombreAleatoire1 = 55 Then Tampon1.Text = "Fako"
         If nombreAleatoire1 = 56 Then Tampon1.Text = "Meme"
-        If nombreAleatoire1 = 57 Then Tampon1.Text = "KupeManengouba"
+        If nombreAleatoire1 = 57 Then Tampon1.Text = "KupeManenguba"
         If nombreAleatoire1 = 58 Then Tampon1.Text = "Lebialem"
 
     End Sub

@@ -48,8 +48,8 @@ Public Class FCultureMonde
 
         ' The lists are hidden controls that serve as the question store. They must be filled
         ' here, before topic 1 or 2 can be chosen.
-        Fill_TreeView1("C:\STSHENGLISH\Questionnaire\Culture\PaysEtSuperficie.txt", "|")
-        Fill_TreeView2("C:\STSHENGLISH\Questionnaire\Culture\PaysDuMonde.txt", "|")
+        Fill_TreeView1(textfile1, "|")
+        Fill_TreeView2(textfile2, "|")
     End Sub
     Private Function Fill_TreeView1(Optional ByVal sPath As String = "C:\STSHENGLISH\Questionnaire\Culture\PaysEtSuperficie.txt", Optional ByVal sSeperator As String = "|") As Boolean
         Dim items As New ArrayList

@@ -122,8 +122,8 @@ Partial Public Class FDepartementCameroun
         If nombreAleatoire = 1 Then Tampon1.Text = "LogonEtChari"
         If nombreAleatoire = 2 Then Tampon1.Text = "MayoSava"
         If nombreAleatoire = 3 Then Tampon1.Text = "MayoTsanaga"
-        If nombreAleatoire = 4 Then Tampon1.Text = "Diame"
-        If nombreAleatoire = 5 Then Tampon1.Text = "Mayokani"
+        If nombreAleatoire = 4 Then Tampon1.Text = "Diamare"
+        If nombreAleatoire = 5 Then Tampon1.Text = "MayoKani"
         If nombreAleatoire = 6 Then Tampon1.Text = "MayoDanay"
         If nombreAleatoire = 7 Then Tampon1.Text = "MayoLouti"
         If nombreAleatoire = 8 Then Tampon1.Text = "Benoue"
@@ -162,7 +162,7 @@ Partial Public Class FDepartementCameroun
         If nombreAleatoire = 41 Then Tampon1.Text = "HautNkam"
         If nombreAleatoire = 42 Then Tampon1.Text = "HautsPlateaux"
         If nombreAleatoire = 43 Then Tampon1.Text = "Mifi"
-        If nombreAleatoire = 44 Then Tampon1.Text = "Koungkhi"
+        If nombreAleatoire = 44 Then Tampon1.Text = "KoungKhi"
         If nombreAleatoire = 45 Then Tampon1.Text = "Nde"
         If nombreAleatoire = 46 Then Tampon1.Text = "Menchum"
         If nombreAleatoire = 47 Then Tampon1.Text = "Momo"
@@ -175,7 +175,7 @@ Partial Public Class FDepartementCameroun
         If nombreAleatoire = 54 Then Tampon1.Text = "Ndian"
         If nombreAleatoire = 55 Then Tampon1.Text = "Fako"
         If nombreAleatoire = 56 Then Tampon1.Text = "Meme"
-        If nombreAleatoire = 57 Then Tampon1.Text = "KupeManengouba"
+        If nombreAleatoire = 57 Then Tampon1.Text = "KupeManenguba"
         If nombreAleatoire = 58 Then Tampon1.Text = "Lebialem"
     End Sub
 

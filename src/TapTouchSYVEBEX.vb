@@ -209,14 +209,16 @@ Public Class TapTouchSYVEBEX
         If ListView1.Items.Count = 0 Then
             Dim item = ListView1.Items.Add(Colonne1.Text)
             item.SubItems.Add(MotASaisir.Text)
-            item.SubItems.Add(EspaceSaisir1.Text)
-            item.SubItems.Add(Niveau.Text)
+            item.SubItems.Add(MotASaisir.Text)
+            item.SubItems.Add(MotASaisir.Text)
+            item.SubItems.Add(MotASaisir.Text)
             item = Nothing
         Else
             Dim item = ListView1.Items.Add(Colonne1.Text)
             item.SubItems.Add(MotASaisir.Text)
-            item.SubItems.Add(EspaceSaisir1.Text)
-            item.SubItems.Add(Niveau.Text)
+            item.SubItems.Add(MotASaisir.Text)
+            item.SubItems.Add(MotASaisir.Text)
+            item.SubItems.Add(MotASaisir.Text)
             item = Nothing
         End If
         ' Renumbers every row 1 to n by position so Ids stay contiguous; afterwards i is n and
@@ -235,9 +237,9 @@ Public Class TapTouchSYVEBEX
         Dim writer As New System.IO.StreamWriter(textfile1)
 
         For Each eachItem As ListViewItem In ListView1.Items
-            ' Overwrites the file with one row per line in the same bar-separated layout that
-            ' Fill_TreeView reads, with a trailing bar.
-            writer.WriteLine(eachItem.Text + "|" + eachItem.SubItems(1).Text + "|" + eachItem.SubItems(2).Text + "|" + eachItem.SubItems(3).Text + "|")
+            ' Overwrites the file with one row per line in the bar-separated layout that
+            ' Fill_TreeView reads: Id, then the target of levels 0 to 3 (a new line is a target at each).
+            writer.WriteLine(String.Join("|", eachItem.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(c) c.Text)))
 
         Next
 

@@ -20,4 +20,16 @@ Public Class BaseTests
         Assert.Equal("Le chat dort.", WindowsApplication1.SpVoice.LastSpoken)
     End Sub
 
+    <Fact>
+    Public Sub TheCalculatorGivesTheAreaOfAShape()
+        AnswerMessageBoxes()
+        Dim f = Open(WindowsApplication1.My.MyProject.Forms.CalculatriceSYVEBEX)
+        Pick(f, "Choix", "Carré")
+        Pick(f, "ValeurACalculer", "Calcul de la surface ou aire")
+        Type(f, "Nbre1", "5")
+        Click(f, "BtnValider")
+        Click(f, "BtnReponse")
+        Assert.Equal("25", Ctl(f, "Reponse").Text)
+    End Sub
+
 End Class
