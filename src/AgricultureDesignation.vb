@@ -1,4 +1,10 @@
-' SKELETON (issue 11): not written yet; issue 11 replaces this file with the real form.
+''' <summary>
+''' Catalogue of AgricultureGestionMateriel: Id|Date|Désignation|Prix d'achat|Stock alerte|Conditionnement|Fournisseur.
+''' </summary>
 Public Class AgricultureDesignation
-    Inherits System.Windows.Forms.Form
+
+    Private Sub AgricultureDesignation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        textfile1 = "\SYVEBEX\Gestion\AgricultureDesignation.txt"
+    End Sub
+
 End Class

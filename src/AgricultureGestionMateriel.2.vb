@@ -239,7 +239,7 @@ Partial Public Class AgricultureGestionMateriel
             MsgBox("Stock insuffisant")
             BtnAdd.Enabled = False
         Else
-            Colonne16.Text = Val(Colonne4.Text) * Val(Colonne15.Text)
+            Colonne9.Text = Val(Colonne7.Text) * Val(Colonne8.Text)
         End If
     End Sub
 
@@ -366,7 +366,7 @@ Partial Public Class AgricultureGestionMateriel
     End Sub
 
 
-    Private Sub Colonne15_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Colonne15_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Colonne15.TextChanged
         If Val(Colonne15.Text) > Val(EnStock.Text) Or Val(Colonne15.Text) < 0 Then
             MsgBox("Stock insuffisant")
             BtnAdd.Enabled = False
@@ -382,6 +382,59 @@ Partial Public Class AgricultureGestionMateriel
 
         Colonne9.Text = Val(Colonne7.Text) * Val(Colonne8.Text)
 
+    End Sub
+
+    ''' <summary>
+    ''' Reads the movements saved by BtnSave into ListView1 and GestionMaterielProduction, and the
+    ''' catalogue that AgricultureDesignation writes into ListView2 and Colonne3, row i = item i.
+    ''' </summary>
+    Private Sub AgricultureGestionMateriel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        textfile1 = "\SYVEBEX\Gestion\AgricultureGestionMateriel.txt"
+        GestionMaterielProduction = IO.File.ReadAllLines(textfile1)
+        For Each line As String In GestionMaterielProduction
+            ListView1.Items.Add(New ListViewItem(Split(line, "|")))
+        Next
+        For Each line As String In IO.File.ReadAllLines("\SYVEBEX\Gestion\AgricultureDesignation.txt")
+            Dim designation As String() = Split(line, "|")
+            ListView2.Items.Add(New ListViewItem(designation))
+            Colonne3.Items.Add(designation(2))
+        Next
+        Colonne1.Text = ListView1.Items.Count + 1
+        Colonne2.Text = DateTime.Now
+    End Sub
+
+    ''' <summary>
+    ''' Picking a row fills the fields; Colonne3 first, since choosing it clears the quantities.
+    ''' </summary>
+    Private Sub ListView1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.Click
+        BtnAdd.Enabled = False
+        If ListView1.SelectedItems.Count > 0 Then
+            Dim item As ListViewItem = ListView1.SelectedItems(0)
+            Colonne1.Text = item.Text
+            Colonne2.Text = item.SubItems(1).Text
+            Colonne3.Text = item.SubItems(2).Text
+            Colonne4.Text = item.SubItems(3).Text
+            Colonne5.Text = item.SubItems(4).Text
+            Colonne6.Text = item.SubItems(5).Text
+            Colonne7.Text = item.SubItems(6).Text
+            Colonne8.Text = item.SubItems(7).Text
+            Colonne9.Text = item.SubItems(8).Text
+            Colonne10.Text = item.SubItems(9).Text
+            Colonne11.Text = item.SubItems(10).Text
+            Colonne12.Text = item.SubItems(11).Text
+            Colonne13.Text = item.SubItems(12).Text
+            Colonne14.Text = item.SubItems(13).Text
+            Colonne15.Text = item.SubItems(14).Text
+            Colonne16.Text = item.SubItems(15).Text
+            Colonne17.Text = item.SubItems(16).Text
+            Colonne18.Text = item.SubItems(17).Text
+            Colonne19.Text = item.SubItems(18).Text
+            Colonne20.Text = item.SubItems(19).Text
+            Colonne21.Text = item.SubItems(20).Text
+            Colonne22.Text = item.SubItems(21).Text
+            Colonne23.Text = item.SubItems(22).Text
+            Colonne24.Text = item.SubItems(23).Text
+        End If
     End Sub
 
 End Class

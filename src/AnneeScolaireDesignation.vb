@@ -1,4 +1,10 @@
-' SKELETON (issue 11): not written yet; issue 11 replaces this file with the real form.
+''' <summary>
+''' The designations that AnneeScolaireGestion offers.
+''' </summary>
 Public Class AnneeScolaireDesignation
-    Inherits System.Windows.Forms.Form
+
+    Private Sub AnneeScolaireDesignation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        textfile1 = "\SYVEBEX\Gestion\AnneeScolaireDesignation.txt"
+    End Sub
+
 End Class

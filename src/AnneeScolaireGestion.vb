@@ -1,4 +1,13 @@
-' SKELETON (issue 11): not written yet; issue 11 replaces this file with the real form.
+''' <summary>
+''' Ledger of income and expenses: Id|Date|Désignation|Recette|Dépense|Observation.
+''' </summary>
 Public Class AnneeScolaireGestion
-    Inherits System.Windows.Forms.Form
+
+    Private Sub AnneeScolaireGestion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        textfile1 = "\SYVEBEX\Gestion\AnneeScolaireGestion.txt"
+        For Each ligne As String() In Lire("\SYVEBEX\Gestion\AnneeScolaireDesignation.txt")
+            Colonne3.Items.Add(ligne(2))
+        Next
+    End Sub
+
 End Class

@@ -1,4 +1,10 @@
-' SKELETON (issue 11): not written yet; issue 11 replaces this file with the real form.
+''' <summary>
+''' The designations that BudgetFamilialGestion offers.
+''' </summary>
 Public Class BudgetFamilialDesignation
-    Inherits System.Windows.Forms.Form
+
+    Private Sub BudgetFamilialDesignation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        textfile1 = "\SYVEBEX\Gestion\BudgetFamilialDesignation.txt"
+    End Sub
+
 End Class

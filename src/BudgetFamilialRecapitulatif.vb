@@ -1,4 +1,18 @@
-' SKELETON (issue 11): not written yet; issue 11 replaces this file with the real form.
+''' <summary>
+''' Totals of the ledger that BudgetFamilialGestion saves.
+''' </summary>
 Public Class BudgetFamilialRecapitulatif
-    Inherits System.Windows.Forms.Form
+
+    Private Sub BudgetFamilialRecapitulatif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim recettes, depenses As Double
+        For Each ligne As String() In GestionRegistre.Lire("\SYVEBEX\Gestion\BudgetFamilialGestion.txt")
+            ListView1.Items.Add(New ListViewItem(ligne))
+            recettes += Val(ligne(3))
+            depenses += Val(ligne(4))
+        Next
+        TotalRecette.Text = recettes
+        TotalDepense.Text = depenses
+        Solde.Text = recettes - depenses
+    End Sub
+
 End Class

@@ -1,4 +1,10 @@
-' SKELETON (issue 11): not written yet; issue 11 replaces this file with the real form.
+''' <summary>
+''' Catalogue of ConstructionGestionMateriel: Id|Date|Désignation|Prix d'achat|Stock alerte|Conditionnement|Fournisseur.
+''' </summary>
 Public Class ConstructionDesignation
-    Inherits System.Windows.Forms.Form
+
+    Private Sub ConstructionDesignation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        textfile1 = "\SYVEBEX\Gestion\ConstructionDesignation.txt"
+    End Sub
+
 End Class

@@ -1,4 +1,14 @@
-' SKELETON (issue 11): not written yet; issue 11 replaces this file with the real form.
+''' <summary>
+''' Deposits and withdrawals on the accounts of ListeComptebancaire.txt: Id|Date|N° compte|Versement|Retrait|Observation.
+''' </summary>
 Public Class EpargneGestion
-    Inherits System.Windows.Forms.Form
+
+    Private Sub EpargneGestion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        textfile1 = "\SYVEBEX\ENTREPRISE\ListeOperationBancaire.txt"
+        For Each ligne As String() In Lire("\SYVEBEX\ENTREPRISE\ListeComptebancaire.txt")
+            Colonne3.Items.Add(ligne(1))
+        Next
+        Requis.Add(Colonne3)
+    End Sub
+
 End Class

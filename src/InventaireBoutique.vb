@@ -1,4 +1,11 @@
-' SKELETON (issue 11): not written yet; issue 11 replaces this file with the real form.
+''' <summary>
+''' The shop inventory: InventaireMateriel on the shop's files.
+''' </summary>
 Public Class InventaireBoutique
-    Inherits System.Windows.Forms.Form
+    Inherits InventaireMateriel
+
+    Public Sub New()
+        MyBase.New("\SYVEBEX\Gestion\InventaireBoutique.txt", "\SYVEBEX\Gestion\DesignationInventaireBoutique.txt")
+    End Sub
+
 End Class

@@ -1,4 +1,11 @@
-' SKELETON (issue 11): not written yet; issue 11 replaces this file with the real form.
+''' <summary>
+''' Summary of the shop inventory that InventaireBoutique saves.
+''' </summary>
 Public Class InventaireBoutiqueImprimer
-    Inherits System.Windows.Forms.Form
+    Inherits InventaireMaterielImprimer
+
+    Public Sub New()
+        textfile1 = "\SYVEBEX\Gestion\InventaireBoutique.txt"
+    End Sub
+
 End Class

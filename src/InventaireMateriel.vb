@@ -14,11 +14,26 @@ Public Class InventaireMateriel
     Dim item2 As ListViewItem
     Dim item3 As ListViewItem
     Dim item5 As ListViewItem
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    ''' <summary>
+    ''' The shop inventory (InventaireBoutique) is this form on its own inventory and article files.
+    ''' </summary>
+    Protected Sub New(ByVal inventaire As String, ByVal articles As String)
+        InitializeComponent()
+        textfile1 = inventaire
+        textfile2 = articles
+        listeArticle = IO.File.ReadAllLines(articles)
+        GestionBoutique = IO.File.ReadAllLines(inventaire)
+    End Sub
+
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView(chemin + "\SYVEBEX\Gestion\InventaireMateriel.txt", "|") 'POUR LA LISTE DES ARTICLES
+        Fill_TreeView(textfile1, "|") 'POUR LA LISTE DES ARTICLES
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView2(chemin + "\SYVEBEX\Gestion\DesignationInventaireMateriel.txt", "|") 'POUR LA LISTE DES ARTICLES
+        Fill_TreeView2(textfile2, "|") 'POUR LA LISTE DES ARTICLES
 
         ' The combo is filled in file order, matching the rows Fill_TreeView2 put in ListView2.
         For Each line As String In listeArticle

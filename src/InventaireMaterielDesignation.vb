@@ -1,4 +1,11 @@
-' SKELETON (issue 11): not written yet; issue 11 replaces this file with the real form.
+''' <summary>
+''' Writes the designations that InventaireMateriel reads: field 1 the designation, 3 the final unit price, 4 the unit price, 8 the stock alert.
+''' </summary>
 Public Class InventaireMaterielDesignation
-    Inherits System.Windows.Forms.Form
+
+    Private Sub InventaireMaterielDesignation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        textfile1 = "\SYVEBEX\Gestion\DesignationInventaireMateriel.txt"
+        ColonneDate = 3
+    End Sub
+
 End Class

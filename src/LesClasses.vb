@@ -1,4 +1,7 @@
-' SKELETON (issue 11): not written yet; issue 11 replaces this file with the real form.
 Public Class LesClasses
-    Inherits System.Windows.Forms.Form
+
+    Private Sub LesClasses_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        textfile1 = "\SYVEBEX\EmploiTemps\Classes.txt"
+    End Sub
+
 End Class
