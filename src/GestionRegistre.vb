@@ -50,6 +50,7 @@ Public MustInherit Class GestionRegistre
             ListView1.Items(i).Text = i + 1
         Next
         For Each c As Control In Colonnes
+            If TypeOf c Is ComboBox Then CType(c, ComboBox).SelectedIndex = -1
             c.Text = ""
         Next
         Colonnes(0).Text = i + 1
