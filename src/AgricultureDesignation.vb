@@ -1,5 +1,6 @@
 ''' <summary>
-''' Catalogue of AgricultureGestionMateriel: Id|Date|Désignation|Prix d'achat|Stock alerte|Conditionnement|Fournisseur.
+''' Catalogue of AgricultureGestionMateriel: Id|Date|Désignation|Prix d'achat|Stock
+''' alerte|Conditionnement|Fournisseur.
 ''' </summary>
 Public Class AgricultureDesignation
 

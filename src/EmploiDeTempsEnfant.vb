@@ -1,5 +1,6 @@
 ''' <summary>
-''' The timetable of each class: Id|Classe|Jour|Heure|Matière, classes and subjects taken from LesClasses and MatiereEmploiTemps.
+''' The timetable of each class: Id|Classe|Jour|Heure|Matière, classes and subjects taken from
+''' LesClasses and MatiereEmploiTemps.
 ''' </summary>
 Public Class EmploiDeTempsEnfant
 

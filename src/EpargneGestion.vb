@@ -1,5 +1,6 @@
 ''' <summary>
-''' Deposits and withdrawals on the accounts of ListeComptebancaire.txt: Id|Date|N° compte|Versement|Retrait|Observation.
+''' Deposits and withdrawals on the accounts of ListeComptebancaire.txt: Id|Date|N°
+''' compte|Versement|Retrait|Observation.
 ''' </summary>
 Public Class EpargneGestion
 

@@ -2,7 +2,8 @@
 ''' Common code of the management registers (designations, suppliers, ledgers, bank operations,
 ''' subjects, classes, timetables), on the pattern of the savings registers: Add, Modifier or Remove
 ''' a row of ListView1, Save rewrites the "|" file. Each form names its file (textfile1) in its own
-''' Load, which runs before the file is read; its fields are Colonne1, Colonne2... in the order of the
+''' Load, which runs before the file is read; its fields are Colonne1, Colonne2... in the order of
+''' the
 ''' file's columns. Colonne1 is the Id, renumbered from 1.
 ''' </summary>
 Public MustInherit Class GestionRegistre

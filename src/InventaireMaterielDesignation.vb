@@ -1,5 +1,6 @@
 ''' <summary>
-''' Writes the designations that InventaireMateriel reads: field 1 the designation, 3 the final unit price, 4 the unit price, 8 the stock alert.
+''' Writes the designations that InventaireMateriel reads: field 1 the designation, 3 the final unit
+''' price, 4 the unit price, 8 the stock alert.
 ''' </summary>
 Public Class InventaireMaterielDesignation
 
