@@ -2,17 +2,22 @@ Imports WindowsApplication1
 
 ''' <summary>Opens the management screens as the program does: from InterfaceGestion (which the main
 ''' menu's "Gestion et comptabilité" opens) or GestionEmploiTemps, through their sub-menus.</summary>
-Public Module GestionMenus
+Public MustInherit Class GestionTestBase
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
 
     ''' <summary>The open form of that class name shown last.</summary>
-    Public Function Shown(ByVal name As String) As Form
+    Protected Shared Function Shown(ByVal name As String) As Form
         Dim f = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.GetType().Name = name AndAlso x.Visible)
         Assert.True(f IsNot Nothing, name & " is not open")
         Return f
     End Function
 
     ''' <summary>Clicks the button of InterfaceGestion, then each following button on the screen it opened.</summary>
-    Public Function FromGestion(ByVal ParamArray path() As String) As Form
+    Protected Shared Function FromGestion(ByVal ParamArray path() As String) As Form
         Dim f As Form = Open(WindowsApplication1.My.MyProject.Forms.InterfaceGestion)
         For k = 0 To path.Length - 1 Step 2
             Click(f, path(k))
@@ -22,7 +27,7 @@ Public Module GestionMenus
     End Function
 
     ''' <summary>Types the texts into Colonne1, Colonne2... (Nothing skips a field; a combo is picked).</summary>
-    Public Sub Fill(ByVal f As Form, ByVal ParamArray texts() As String)
+    Protected Shared Sub Fill(ByVal f As Form, ByVal ParamArray texts() As String)
         For k = 0 To texts.Length - 1
             If texts(k) Is Nothing Then Continue For
             If TypeOf Ctl(f, "Colonne" & (k + 1)) Is ComboBox Then
@@ -33,34 +38,30 @@ Public Module GestionMenus
         Next
     End Sub
 
-    Public Function Rows(ByVal f As Form) As List(Of String())
+    Protected Shared Function Rows(ByVal f As Form) As List(Of String())
         Return CType(Ctl(f, "ListView1"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray()).ToList()
     End Function
 
-    Public Function Row(ByVal f As Form, ByVal column As Integer, ByVal text As String) As String()
+    Protected Shared Function Row(ByVal f As Form, ByVal column As Integer, ByVal text As String) As String()
         Dim r = Rows(f).FirstOrDefault(Function(x) x(column) = text)
         Assert.True(r IsNot Nothing, f.Name & " lists no " & text)
         Return r
     End Function
 
-    Public Sub PickRow(ByVal f As Form, ByVal column As Integer, ByVal text As String)
+    Protected Shared Sub PickRow(ByVal f As Form, ByVal column As Integer, ByVal text As String)
         Dim list = CType(Ctl(f, "ListView1"), ListView)
         list.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(column).Text = text).Selected = True
         Click(f, "ListView1")
     End Sub
 
-    Public Function Lines(ByVal file As String) As String()
+    Protected Shared Function Lines(ByVal file As String) As String()
         Return IO.File.ReadAllLines(Data & file)
     End Function
 
-End Module
+End Class
 
 Public Class SavingsTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits GestionTestBase
 
     <Fact>
     Public Sub ABankAManagerAnAccountAndItsOperationsMakeItsTotal()
@@ -103,11 +104,7 @@ Public Class SavingsTests
 End Class
 
 Public Class InventoryTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits GestionTestBase
 
     ''' <summary>New article, its count (price 500, 10 at the start, 7 at the end, final price 400), the summary.</summary>
     Private Shared Sub CountAnArticle(ByVal button As String, ByVal menu As String, ByVal article As String, ByVal form As String, ByVal summary As String, ByVal name As String)
@@ -164,11 +161,7 @@ Public Class InventoryTests
 End Class
 
 Public Class EquipmentStockTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits GestionTestBase
 
     <Theory>
     <InlineData("BtnInterfaceAgriculture", "InterfaceGestionAgricuture", "Agriculture")>
@@ -217,11 +210,7 @@ Public Class EquipmentStockTests
 End Class
 
 Public Class LedgerTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits GestionTestBase
 
     ''' <summary>Each ledger ships one row (recette, dépense); a new income of 1000 and expense of 400 add to it.</summary>
     <Theory>
@@ -270,11 +259,7 @@ Public Class LedgerTests
 End Class
 
 Public Class TimetableTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits GestionTestBase
 
     Private Shared Function FromMenu(ByVal button As String, ByVal form As String) As Form
         Click(Open(WindowsApplication1.My.MyProject.Forms.GestionEmploiTemps), button)
