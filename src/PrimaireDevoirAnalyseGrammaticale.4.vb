@@ -224,8 +224,8 @@ Partial Public Class PrimaireDevoirAnalyseGrammaticale
                     .SubItems.Add(LessonFait.Text)
                     .SubItems.Add(NiveauFait.Text)
                     .SubItems.Add(OperationFait.Text)
-                    Dim sssss As Byte() = Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                    Dim refkey As Byte() = Text.Encoding.UTF8.GetBytes("abcde123")
+                    Dim sssss As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
+                    Dim refkey As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     Dim desprovider As New System.Security.Cryptography.DESCryptoServiceProvider
                     desprovider.Key = refkey
                     desprovider.IV = refkey
@@ -235,8 +235,8 @@ Partial Public Class PrimaireDevoirAnalyseGrammaticale
                     reponseCoder = System.Convert.ToBase64String(finalcoder)
                     .SubItems.Add(reponseCoder)
 
-                    Dim sssssOk As Byte() = Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                    Dim refkeyOk As Byte() = Text.Encoding.UTF8.GetBytes("abcde123")
+                    Dim sssssOk As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
+                    Dim refkeyOk As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     Dim desproviderOk As New System.Security.Cryptography.DESCryptoServiceProvider
                     desproviderOk.Key = refkeyOk
                     desproviderOk.IV = refkeyOk
@@ -261,8 +261,8 @@ Partial Public Class PrimaireDevoirAnalyseGrammaticale
                     .SubItems.Add(LessonFait.Text)
                     .SubItems.Add(NiveauFait.Text)
                     .SubItems.Add(OperationFait.Text)
-                    Dim sssss As Byte() = Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                    Dim refkey As Byte() = Text.Encoding.UTF8.GetBytes("abcde123")
+                    Dim sssss As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
+                    Dim refkey As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     Dim desprovider As New System.Security.Cryptography.DESCryptoServiceProvider
                     desprovider.Key = refkey
                     desprovider.IV = refkey
@@ -272,8 +272,8 @@ Partial Public Class PrimaireDevoirAnalyseGrammaticale
                     reponseCoder = System.Convert.ToBase64String(finalcoder)
                     .SubItems.Add(reponseCoder)
 
-                    Dim sssssOk As Byte() = Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                    Dim refkeyOk As Byte() = Text.Encoding.UTF8.GetBytes("abcde123")
+                    Dim sssssOk As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
+                    Dim refkeyOk As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     Dim desproviderOk As New System.Security.Cryptography.DESCryptoServiceProvider
                     desproviderOk.Key = refkeyOk
                     desproviderOk.IV = refkeyOk

@@ -5,6 +5,9 @@ Imports System.Text
 
 Partial Public Class PrimaireDevoirAnglaisFrancais
     Inherits System.Windows.Forms.Form
+
+    Dim i As Integer
+    Dim reponseCoder, reponseOkCoder As String
     
     Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
@@ -461,7 +464,6 @@ Partial Public Class PrimaireDevoirAnglaisFrancais
             Reponse.Enabled = False
             NiveauFait.Enabled = True
             '
-            item4 = ListView4.Items(i)
             Observation.Text = ListView4.Items.Item(1).SubItems(0).Text
             Point.Text = ListView4.Items.Item(1).SubItems(1).Text
             Temps.Text = ListView4.Items.Item(0).SubItems(2).Text - Chrono.Text

@@ -19,6 +19,8 @@ Partial Public Class PrimaireDevoirCommerce
 
     Dim x As Integer
     Dim PrixAchat, PV, FraisDivers, PrixVente, PrixRevient, quantite, PA As Integer
+    Dim Benefice As Integer
+    Dim i, y, z, k, p, m, n, o, u As Integer
     Dim FD1, FD2, QuantiteGate, QuantiteRestant As Integer
     Dim reponseCoder, reponseOkCoder As String
 

@@ -35,6 +35,7 @@ Partial Public Class PrimaireDevoirConversion
     Dim x As Integer
     Dim r As Integer
     Dim u As Integer
+    Dim k As Integer
 
     ''' <summary>
     ''' Draws a new conversion question for the chosen level. Index 0 uses units of length, 1 of

@@ -42,7 +42,6 @@ Partial Public Class PrimaireDevoirConversion
                 '-----Observation et point dans le ChangeLabel la table "tblQuestionnaire"---------
 
                 'Ecrire Observation dans la table "tblQuestionnaire"
-                item4 = ListView4.Items.Item(i)
                 Observation.Text = ListView4.Items.Item(0).SubItems.Item(0).Text
 
                 'Ecrire les points dans la table "tblQuestionnaire"
@@ -99,7 +98,6 @@ Partial Public Class PrimaireDevoirConversion
                 '-----Observation et point dans le ChangeLabel la table "tblQuestionnaire"---------
 
                 'Ecrire Observation dans la table "tblQuestionnaire"
-                item4 = ListView4.Items.Item(i)
                 Observation.Text = ListView4.Items.Item(0).SubItems.Item(0).Text
 
                 'Ecrire les points dans la table "tblQuestionnaire"
@@ -155,7 +153,6 @@ Partial Public Class PrimaireDevoirConversion
                 '-----Observation et point dans le ChangeLabel la table "tblQuestionnaire"---------
 
                 'Ecrire Observation dans la table "tblQuestionnaire"
-                item4 = ListView4.Items.Item(i)
                 Observation.Text = ListView4.Items.Item(0).SubItems.Item(0).Text
 
                 'Ecrire les points dans la table "tblQuestionnaire"

@@ -1,6 +1,9 @@
 Partial Public Class PrimaireDevoirCultureGeneraleN2
     Inherits System.Windows.Forms.Form
 
+    Dim i As Integer
+    Dim reponseCoder, reponseOkCoder As String
+
     Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
@@ -589,7 +592,6 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
             TexteTrouver.Visible = False
             Reponse.Enabled = False
             NiveauFait.Enabled = True
-            item4 = ListView4.Items.Item(i)
 
             Observation.Text = ListView4.Items(1).SubItems(0).Text
             Point.Text = ListView4.Items(1).SubItems(1).Text

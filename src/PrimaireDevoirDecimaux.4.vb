@@ -11,6 +11,8 @@ Partial Public Class PrimaireDevoirDecimaux
     Private x As Integer
     Private r As Integer
     Private u As Integer
+    Private m As Integer
+    Private n As Integer
 
     Friend WithEvents Nombre1 As System.Windows.Forms.TextBox
     Friend WithEvents Nombre2 As System.Windows.Forms.TextBox

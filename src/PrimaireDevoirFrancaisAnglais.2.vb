@@ -5,6 +5,9 @@ Imports System.Text
 Partial Public Class PrimaireDevoirFrancaisAnglais
     Inherits Form
 
+    Dim i As Integer
+    Dim reponseCoder, reponseOkCoder As String
+
     Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
@@ -419,7 +422,6 @@ Partial Public Class PrimaireDevoirFrancaisAnglais
             TexteTrouver.Visible = False
             Reponse.Enabled = False
             NiveauFait.Enabled = True
-            item4 = ListView4.Items(i)
             Observation.Text = ListView4.Items(1).SubItems(0).Text
             Point.Text = ListView4.Items(1).SubItems(1).Text
             Temps.Text = ListView4.Items(0).SubItems(2).Text - Chrono.Text

@@ -6,7 +6,6 @@ Partial Public Class PrimaireDevoirLettreMot
     Inherits System.Windows.Forms.Form
 
     Dim i, y, z, p, q, k, m, n, o, x, r, u, d As Integer
-    Dim QuestionLettreMot As ListViewItem
 
     Friend WithEvents Nombre1 As System.Windows.Forms.TextBox
     Friend WithEvents Nombre2 As System.Windows.Forms.TextBox

@@ -200,7 +200,6 @@ Partial Public Class PrimaireDevoirLettreMot
             TexteTrouver.Visible = False
             Reponse.Enabled = False
             NiveauFait.Enabled = True
-            item4 = ListView4.Items(i) 'variable choisit aléatoirement
 
             Observation.Text = ListView4.Items(1).SubItems(0).Text
             Point.Text = ListView4.Items(1).SubItems(1).Text

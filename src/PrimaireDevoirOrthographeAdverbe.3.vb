@@ -1,4 +1,3 @@
-Imports System.IO.StreamWriter 'pour ecriture fichier
 Imports System.IO
 Imports System.Text 'chiffrement DES
 Imports System.Security.Cryptography 'chiffrement DES

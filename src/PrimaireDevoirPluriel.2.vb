@@ -3,6 +3,9 @@ Imports System.IO
 Partial Public Class PrimaireDevoirPluriel
     Inherits System.Windows.Forms.Form
 
+    Dim i As Integer
+    Dim reponseCoder, reponseOkCoder As String
+
     Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt")

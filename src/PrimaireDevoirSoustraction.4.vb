@@ -270,7 +270,6 @@ Partial Public Class PrimaireDevoirSoustraction
             Reponse.Enabled = False
             BtnOperation.Enabled = True
             NiveauFait.Enabled = True
-            item4 = ListView4.Items.Item(i)
             Observation.Text = ListView4.Items.Item(0).SubItems.Item(0).Text
             Point.Text = ListView4.Items.Item(0).SubItems.Item(1).Text
             Temps.Text = CDbl(ListView4.Items.Item(0).SubItems.Item(2).Text) - Chrono.Text

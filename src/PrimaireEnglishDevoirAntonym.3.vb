@@ -1,6 +1,9 @@
 Partial Public Class PrimaireEnglishDevoirAntonym
     Inherits System.Windows.Forms.Form
 
+    Dim i As Integer
+    Dim reponseCoder, reponseOkCoder As String
+
     Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Call Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt")

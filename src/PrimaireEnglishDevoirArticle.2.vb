@@ -2,6 +2,9 @@ Imports System.IO
 Partial Public Class PrimaireEnglishDevoirArticle
     Inherits System.Windows.Forms.Form
 
+    Dim i As Integer
+    Dim reponseCoder, reponseOkCoder As String
+
     Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 

@@ -7,6 +7,9 @@ Imports System.Media
 Partial Public Class PrimaireEnglishDevoirPastParticiple
     Inherits System.Windows.Forms.Form
 
+    Dim i As Integer
+    Dim reponseCoder, reponseOkCoder As String
+
 
     Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -7,6 +7,10 @@ Imports WMPLib
 Partial Public Class PrimaireEnglishDevoirPresent
     Inherits System.Windows.Forms.Form
 
+    Dim i As Integer
+    Dim reponseCoder, reponseOkCoder As String
+    Dim EnglishQuestionDevoirArticle As ListViewItem
+
     Private Sub MFAddition_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt")
