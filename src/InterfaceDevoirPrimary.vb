@@ -158,9 +158,7 @@ Public Class InterfaceDevoirPrimary
     End Sub
 
     Private Sub BtnCultureGenerale2_Click(sender As System.Object, e As System.EventArgs) Handles BtnCultureGenerale2.Click
-        ' This target's name starts with Primaire rather than Primary. It must match the class
-        ' name exactly as it stands.
-        PrimaireDevoirCultureGeneraleN2.Visible = True
+        PrimaryDevoirCultureGeneraleN2.Visible = True
     End Sub
 
     Private Sub BtnTicN2_Click(sender As System.Object, e As System.EventArgs) Handles BtnTicN2.Click

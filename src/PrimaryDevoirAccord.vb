@@ -14,6 +14,9 @@ Partial Public Class PrimaryDevoirAccord
     Private Lecon() As String = System.IO.File.ReadAllLines(chemin + "\SYVEBEX\Questionnaire\Devoir\Lecon.txt")
     Private OptionResultat() As String = System.IO.File.ReadAllLines(chemin + "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt")
     Private QuestionAccord As ListViewItem
+    Dim i As Integer
+    Private reponseCoder As String
+    Private reponseOkCoder As String
 
     ''' <summary>
     ''' The lists are read before InitializeComponent runs; a missing file throws and no form is

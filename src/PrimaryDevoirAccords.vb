@@ -23,6 +23,9 @@ Partial Public Class PrimaryDevoirAccords
     Dim Lecon() As String = IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\Lecon.txt")
     Dim OptionResultat() As String = IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt")
     Dim QuestionAccord As ListViewItem
+    Dim i As Integer
+    Private reponseCoder As String
+    Private reponseOkCoder As String
 
     Public Sub New()
         InitializeComponent()

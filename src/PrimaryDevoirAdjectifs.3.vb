@@ -5,7 +5,6 @@ Partial Public Class PrimaryDevoirAdjectifs
     Inherits System.Windows.Forms.Form
 
     Private i, y, z, p, q, k, m, n, o, x, r, u, d As Integer
-    Private QuestionLettreMot As ListViewItem
     Private reponseCoder As String
     Private reponseOkCoder As String
 

@@ -14,6 +14,9 @@ Partial Public Class PrimaryDevoirAnglaisFrancais
     Dim Lecon As String()
     Dim OptionResultat As String()
     Dim QuestionAnglaisFrancais As ListViewItem
+    Dim i As Integer
+    Private reponseCoder As String
+    Private reponseOkCoder As String
 
 
     Public Sub New()

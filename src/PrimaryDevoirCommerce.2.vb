@@ -41,8 +41,8 @@ Partial Public Class PrimaryDevoirCommerce
     ''' set before Load runs, so the first row is picked by default.
     ''' </summary>
     Dim q, r As Integer
-    Dim Nom, QuestionChamp, QuestionCercle, QuestionTrapeze, _
-    QuestionPave, QuestionLosange, QuestionTriangle, QuestionSphere, QuestionCylindre, PrimaryQuestionCommerce As ListViewItem
+    Dim i, y, z, k, p, m, n, o, u As Integer
+    Dim Nom As ListViewItem
 
     Private Sub MFAddition_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName

@@ -11,6 +11,7 @@ Partial Public Class PrimaryDevoirCommerce
     Dim FraisDivers As Integer
     Dim PrixVente As Integer
     Dim PrixRevient As Integer
+    Dim BENEFICE, PERTE As Integer
 
     Dim quantite As Integer
 

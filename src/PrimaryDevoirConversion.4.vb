@@ -24,7 +24,7 @@ Partial Public Class PrimaryDevoirConversion
     Friend WithEvents TamponGrand As System.Windows.Forms.TextBox
     Friend WithEvents Reponse2Ok As System.Windows.Forms.TextBox
 
-    Private i, y, z, p, q, m, n, o, x, r, u As Integer
+    Private i, y, z, p, q, k, m, n, o, x, r, u As Integer
 
     ''' <summary>
     ''' Builds a new conversion question for the chosen level (0 length, 1 mass, 2 capacity) and

@@ -35,7 +35,6 @@ Partial Public Class PrimaryDevoirConversion
                 Reponse.Enabled = False
                 Reponse2.Enabled = False
                 Nombre2.Visible = True
-                item4 = ListView4.Items(i)
                 Observation.Text = ListView4.Items(0).SubItems(0).Text
                 Point.Text = ListView4.Items(0).SubItems(1).Text
                 Temps.Text = ListView4.Items(0).SubItems(2).Text - Chrono.Text
@@ -71,7 +70,6 @@ Partial Public Class PrimaryDevoirConversion
                 TempsFini.Visible = False
                 Reponse.Enabled = False
                 Reponse2.Enabled = False
-                item4 = ListView4.Items(i)
                 Observation.Text = ListView4.Items(0).SubItems(0).Text
                 Point.Text = ListView4.Items(0).SubItems(1).Text
                 Temps.Text = ListView4.Items(0).SubItems(2).Text - Chrono.Text
@@ -107,7 +105,6 @@ Partial Public Class PrimaryDevoirConversion
                 TempsFini.Visible = False
                 Reponse.Enabled = False
                 Reponse2.Enabled = False
-                item4 = ListView4.Items(i)
                 Observation.Text = ListView4.Items(0).SubItems(0).Text
                 Point.Text = ListView4.Items(0).SubItems(1).Text
                 Temps.Text = ListView4.Items(0).SubItems(2).Text - Chrono.Text

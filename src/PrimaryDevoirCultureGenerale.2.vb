@@ -507,7 +507,6 @@ Partial Public Class PrimaryDevoirCultureGenerale
 			NiveauFait.Enabled = True
 
 			Dim item As ListViewItem
-			item4 = ListView4.Items(i)
 
 			Observation.Text = ListView4.Items(1).SubItems(0).Text
 			Point.Text = ListView4.Items(1).SubItems(1).Text

@@ -23,6 +23,9 @@ Partial Public Class PrimaryDevoirCultureGenerale
     Private Lecon As String() = IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\Lecon.txt")
     Private OptionResultat As String() = IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt")
     Private PrimaryQuestionCultureGenerale As ListViewItem
+    Dim i As Integer
+    Private reponseCoder As String
+    Private reponseOkCoder As String
 
     Public Sub New()
 

@@ -568,7 +568,6 @@ Partial Public Class PrimaryDevoirCultureGeneraleN2
             NiveauFait.Enabled = True
 
 
-            item4 = ListView4.Items(i)
 
             Observation.Text = ListView4.Items(1).SubItems(0).Text
 

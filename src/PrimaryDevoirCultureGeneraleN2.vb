@@ -5,6 +5,9 @@ Partial Public Class PrimaryDevoirCultureGeneraleN2
     Private chemin, textfile1, textfile2, textfile3, textfile4, textfile5 As String
     Private Matiere, Lecon, OptionResultat As String()
     Private PrimaryQuestionCultureGeneraleN2 As ListViewItem
+    Dim i As Integer
+    Private reponseCoder As String
+    Private reponseOkCoder As String
 
     Public Sub New()
         ' The files read below use their own copies of these paths, so changing a path here does

@@ -1,7 +1,7 @@
 Partial Public Class PrimaryDevoirDecimaux
     Inherits System.Windows.Forms.Form
 
-    Dim i, y, z, p, q, k, r, o, x, u As Integer
+    Dim i, y, z, p, q, k, m, n, r, o, x, u As Integer
 
     Friend WithEvents Nombre1 As System.Windows.Forms.TextBox
     Friend WithEvents Nombre2 As System.Windows.Forms.TextBox

@@ -27,6 +27,9 @@ Partial Public Class PrimaryDevoirFrancaisAnglais
     Dim OptionResultat() As String = File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt")
 
     Dim QuestionFrancaisAnglais As ListViewItem
+    Dim i As Integer
+    Private reponseCoder As String
+    Private reponseOkCoder As String
 
     Public Sub New()
         InitializeComponent()

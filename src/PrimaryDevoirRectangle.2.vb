@@ -48,21 +48,6 @@ Partial Public Class PrimaryDevoirRectangle
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader379 As System.Windows.Forms.ColumnHeader
 
-    Dim textfile2 As String
-    Dim textfile3 As String
-    Dim textfile4 As String
-    Dim textfile5 As String
-    Dim textfile6 As String
-    Dim textfile7 As String
-    Dim textfile8 As String
-    Dim textfile9 As String
-    Dim textfile10 As String
-    Dim textfile11 As String
-    Dim textfile12 As String
-    Dim textfile13 As String
-    Dim textfile14 As String
-    Dim textfile15 As String
-    Dim textfile16 As String
 
     Dim Longueur As Integer
 

@@ -45,7 +45,7 @@ Partial Public Class PrimaryDevoirSoustraction
 #Region "Initialization"
     Dim reponseCoder As String
     Dim reponseOkCoder As String
-    Dim i, y, z, p, q, m, n, o, x, r, u As Integer
+    Dim i, y, z, p, q, k, m, n, o, x, r, u As Integer
     Dim item4 As ListViewItem
     Private Function Fill_TreeView16( _
         Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", _
@@ -324,7 +324,6 @@ Partial Public Class PrimaryDevoirSoustraction
             Reponse.Enabled = False
             BtnOperation.Enabled = True
             NiveauFait.Enabled = True
-            item4 = ListView4.Items(i)
             Observation.Text = ListView4.Items(0).SubItems(0).Text
             Point.Text = ListView4.Items(0).SubItems(1).Text
             Temps.Text = ListView4.Items(0).SubItems(2).Text - Chrono.Text

@@ -561,7 +561,6 @@ Partial Public Class PrimaryDevoirTIC
 
             NiveauFait.Enabled = True
 
-            item4 = ListView4.Items.Item(i)
 
             Observation.Text = ListView4.Items.Item(1).SubItems(0).Text
             Point.Text = ListView4.Items.Item(1).SubItems(1).Text

@@ -534,7 +534,6 @@ Partial Public Class PrimaryDevoirTICN2
             TexteTrouver.Visible = False
             Reponse.Enabled = False
             NiveauFait.Enabled = True
-            item4 = ListView4.Items.Item(i)
             Observation.Text = ListView4.Items.Item(1).SubItems.Item(0).Text
             Point.Text = ListView4.Items.Item(1).SubItems.Item(1).Text
             Temps.Text = ListView4.Items.Item(0).SubItems.Item(2).Text - Chrono.Text

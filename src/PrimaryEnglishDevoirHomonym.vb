@@ -17,6 +17,9 @@ Partial Public Class PrimaryEnglishDevoirHomonym
 
     Private Matiere(), Lecon(), OptionResultat() As String
     Private EnglishQuestionDevoirHomonym As ListViewItem
+    Dim i As Integer
+    Private reponseCoder As String
+    Private reponseOkCoder As String
 
     Public Sub New()
         ' ReadAllLines throws if a file is missing, so the form is never created. Each array holds

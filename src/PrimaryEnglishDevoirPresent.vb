@@ -23,6 +23,10 @@ Partial Public Class PrimaryEnglishDevoirPresent
     Dim Matiere As String() = System.IO.File.ReadAllLines(chemin + "\SYVEBEX\Questionnaire\Devoir\Matiere.txt")
     Dim Lecon As String() = System.IO.File.ReadAllLines(chemin + "\SYVEBEX\Questionnaire\Devoir\Lecon.txt")
     Dim OptionResultat As String() = System.IO.File.ReadAllLines(chemin + "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt")
+    Dim EnglishQuestionDevoirArticle As ListViewItem
+    Dim i As Integer
+    Private ReponseCoder As String
+    Private ReponseOkCoder As String
 
     Public Sub New()
         InitializeComponent()
