@@ -58,6 +58,10 @@ Partial Class InterfaceDevoirPrimary
         Me.BtnCultureGenerale2 = New System.Windows.Forms.Button()
         Me.BtnTicN1 = New System.Windows.Forms.Button()
         Me.BtnTicN2 = New System.Windows.Forms.Button()
+        Me.BtnAccordPrimaire = New System.Windows.Forms.Button()
+        Me.BtnAdjectifsPrimaire = New System.Windows.Forms.Button()
+        Me.BtnAnalyseGrammaticalePrimaire = New System.Windows.Forms.Button()
+        Me.BtnOrthographeAdverbePrimaire = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'BtnEnglishPresentTensePrimary
@@ -480,12 +484,64 @@ Partial Class InterfaceDevoirPrimary
         Me.BtnTicN2.Text = "ICT N2"
         Me.BtnTicN2.UseVisualStyleBackColor = False
         '
+        'BtnAccordPrimaire
+        '
+        Me.BtnAccordPrimaire.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.BtnAccordPrimaire.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnAccordPrimaire.ForeColor = System.Drawing.Color.White
+        Me.BtnAccordPrimaire.Location = New System.Drawing.Point(487, 243)
+        Me.BtnAccordPrimaire.Name = "BtnAccordPrimaire"
+        Me.BtnAccordPrimaire.Size = New System.Drawing.Size(367, 33)
+        Me.BtnAccordPrimaire.TabIndex = 26
+        Me.BtnAccordPrimaire.Text = "L'accord"
+        Me.BtnAccordPrimaire.UseVisualStyleBackColor = False
+        '
+        'BtnAdjectifsPrimaire
+        '
+        Me.BtnAdjectifsPrimaire.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.BtnAdjectifsPrimaire.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnAdjectifsPrimaire.ForeColor = System.Drawing.Color.White
+        Me.BtnAdjectifsPrimaire.Location = New System.Drawing.Point(487, 283)
+        Me.BtnAdjectifsPrimaire.Name = "BtnAdjectifsPrimaire"
+        Me.BtnAdjectifsPrimaire.Size = New System.Drawing.Size(367, 33)
+        Me.BtnAdjectifsPrimaire.TabIndex = 27
+        Me.BtnAdjectifsPrimaire.Text = "Les adjectifs"
+        Me.BtnAdjectifsPrimaire.UseVisualStyleBackColor = False
+        '
+        'BtnAnalyseGrammaticalePrimaire
+        '
+        Me.BtnAnalyseGrammaticalePrimaire.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.BtnAnalyseGrammaticalePrimaire.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnAnalyseGrammaticalePrimaire.ForeColor = System.Drawing.Color.White
+        Me.BtnAnalyseGrammaticalePrimaire.Location = New System.Drawing.Point(487, 322)
+        Me.BtnAnalyseGrammaticalePrimaire.Name = "BtnAnalyseGrammaticalePrimaire"
+        Me.BtnAnalyseGrammaticalePrimaire.Size = New System.Drawing.Size(367, 33)
+        Me.BtnAnalyseGrammaticalePrimaire.TabIndex = 28
+        Me.BtnAnalyseGrammaticalePrimaire.Text = "L'analyse grammaticale"
+        Me.BtnAnalyseGrammaticalePrimaire.UseVisualStyleBackColor = False
+        '
+        'BtnOrthographeAdverbePrimaire
+        '
+        Me.BtnOrthographeAdverbePrimaire.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.BtnOrthographeAdverbePrimaire.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnOrthographeAdverbePrimaire.ForeColor = System.Drawing.Color.White
+        Me.BtnOrthographeAdverbePrimaire.Location = New System.Drawing.Point(487, 361)
+        Me.BtnOrthographeAdverbePrimaire.Name = "BtnOrthographeAdverbePrimaire"
+        Me.BtnOrthographeAdverbePrimaire.Size = New System.Drawing.Size(367, 33)
+        Me.BtnOrthographeAdverbePrimaire.TabIndex = 29
+        Me.BtnOrthographeAdverbePrimaire.Text = "L'orthographe des adverbes"
+        Me.BtnOrthographeAdverbePrimaire.UseVisualStyleBackColor = False
+        '
         'InterfaceDevoirPrimary
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(884, 511)
+        Me.Controls.Add(Me.BtnAccordPrimaire)
+        Me.Controls.Add(Me.BtnAdjectifsPrimaire)
+        Me.Controls.Add(Me.BtnAnalyseGrammaticalePrimaire)
+        Me.Controls.Add(Me.BtnOrthographeAdverbePrimaire)
         Me.Controls.Add(Me.BtnLesAccords)
         Me.Controls.Add(Me.BtnLesVerbes)
         Me.Controls.Add(Me.BtnPasseComposeIndicaPrimaire)
@@ -567,4 +623,8 @@ Partial Class InterfaceDevoirPrimary
     Friend WithEvents BtnCultureGenerale2 As System.Windows.Forms.Button
     Friend WithEvents BtnTicN1 As System.Windows.Forms.Button
     Friend WithEvents BtnTicN2 As System.Windows.Forms.Button
+    Friend WithEvents BtnAccordPrimaire As System.Windows.Forms.Button
+    Friend WithEvents BtnAdjectifsPrimaire As System.Windows.Forms.Button
+    Friend WithEvents BtnAnalyseGrammaticalePrimaire As System.Windows.Forms.Button
+    Friend WithEvents BtnOrthographeAdverbePrimaire As System.Windows.Forms.Button
 End Class

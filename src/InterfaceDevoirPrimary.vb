@@ -165,4 +165,20 @@ Public Class InterfaceDevoirPrimary
         PrimaryDevoirTICN2.Visible = True
     End Sub
 
+    Private Sub BtnAccordPrimaire_Click(sender As System.Object, e As System.EventArgs) Handles BtnAccordPrimaire.Click
+        PrimaryDevoirAccord.Visible = True
+    End Sub
+
+    Private Sub BtnAdjectifsPrimaire_Click(sender As System.Object, e As System.EventArgs) Handles BtnAdjectifsPrimaire.Click
+        PrimaryDevoirAdjectifs.Visible = True
+    End Sub
+
+    Private Sub BtnAnalyseGrammaticalePrimaire_Click(sender As System.Object, e As System.EventArgs) Handles BtnAnalyseGrammaticalePrimaire.Click
+        PrimaryDevoirAnalyseGrammaticale.Visible = True
+    End Sub
+
+    Private Sub BtnOrthographeAdverbePrimaire_Click(sender As System.Object, e As System.EventArgs) Handles BtnOrthographeAdverbePrimaire.Click
+        PrimaryDevoirOrthographeAdverbe.Visible = True
+    End Sub
+
 End Class

@@ -350,7 +350,7 @@ Partial Public Class PrimaryDevoirAccords
 
     End Function
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = QuestionAccord.SubItems(1).Text & Reponse.Text & QuestionAccord.SubItems(4).Text
@@ -411,7 +411,7 @@ Partial Public Class PrimaryDevoirAccords
             item.SubItems.Add(OperationFait.Text)
 
             Dim sampleTextBytes_OK As Byte() = Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim MyDESKey As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+            Dim MyDESKey As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim cryptoED1 As New DESCryptoServiceProvider
 
             cryptoED1.Key = MyDESKey
@@ -422,7 +422,7 @@ Partial Public Class PrimaryDevoirAccords
             item.SubItems.Add(reponseCoder)
 
             Dim sampleTextBytes2 As Byte() = Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim MyDESKey2 As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+            Dim MyDESKey2 As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim cryptoED2 As New DESCryptoServiceProvider
 
             cryptoED2.Key = MyDESKey2
@@ -449,7 +449,7 @@ Partial Public Class PrimaryDevoirAccords
             item.SubItems.Add(OperationFait.Text)
 
             Dim sampleTextBytes_OK As Byte() = Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim MyDESKey As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+            Dim MyDESKey As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim cryptoED1 As New DESCryptoServiceProvider
 
             cryptoED1.Key = MyDESKey
@@ -460,7 +460,7 @@ Partial Public Class PrimaryDevoirAccords
             item.SubItems.Add(reponseCoder)
 
             Dim sampleTextBytes2 As Byte() = Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim MyDESKey2 As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+            Dim MyDESKey2 As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim cryptoED2 As New DESCryptoServiceProvider
 
             cryptoED2.Key = MyDESKey2
@@ -507,7 +507,7 @@ Partial Public Class PrimaryDevoirAccords
     End Sub
 
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         Timer1.Start()
 
@@ -551,7 +551,7 @@ Partial Public Class PrimaryDevoirAccords
 
 
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
 
@@ -582,7 +582,7 @@ Partial Public Class PrimaryDevoirAccords
                 item.SubItems.Add(OperationFait.Text)
 
                 Dim sampleTextBytes_OK As Byte() = Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim MyDESKey As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim MyDESKey As Byte() = Encoding.UTF8.GetBytes("abcde123")
                 Dim cryptoED1 As New DESCryptoServiceProvider
 
                 cryptoED1.Key = MyDESKey
@@ -593,7 +593,7 @@ Partial Public Class PrimaryDevoirAccords
                 item.SubItems.Add(reponseCoder)
 
                 Dim sampleTextBytes2 As Byte() = Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim MyDESKey2 As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim MyDESKey2 As Byte() = Encoding.UTF8.GetBytes("abcde123")
                 Dim cryptoED2 As New DESCryptoServiceProvider
 
                 cryptoED2.Key = MyDESKey2
@@ -620,7 +620,7 @@ Partial Public Class PrimaryDevoirAccords
                 item.SubItems.Add(OperationFait.Text)
 
                 Dim sampleTextBytes_OK As Byte() = Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim MyDESKey As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim MyDESKey As Byte() = Encoding.UTF8.GetBytes("abcde123")
                 Dim cryptoED1 As New DESCryptoServiceProvider
 
                 cryptoED1.Key = MyDESKey
@@ -631,7 +631,7 @@ Partial Public Class PrimaryDevoirAccords
                 item.SubItems.Add(reponseCoder)
 
                 Dim sampleTextBytes2 As Byte() = Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim MyDESKey2 As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim MyDESKey2 As Byte() = Encoding.UTF8.GetBytes("abcde123")
                 Dim cryptoED2 As New DESCryptoServiceProvider
 
                 cryptoED2.Key = MyDESKey2
@@ -679,7 +679,7 @@ Partial Public Class PrimaryDevoirAccords
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

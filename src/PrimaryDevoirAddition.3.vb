@@ -549,7 +549,7 @@ Partial Public Class PrimaryDevoirAddition
     ''' draws two numbers, picks a random row from each question list and writes the worded sum into
     ''' OperationFait. A SelectedIndex of -1 or above 2 matches no branch, so nothing happens.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         If NiveauFait.SelectedIndex = 0 Then
 

@@ -4,7 +4,7 @@ Imports System.Security.Cryptography
 Partial Public Class PrimaryDevoirAddition
     Inherits System.Windows.Forms.Form
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         'COMPTE A REBOURS DU CHRONO        
         Chrono.Text -= 1
 
@@ -138,7 +138,7 @@ Partial Public Class PrimaryDevoirAddition
             BtnOperation.Enabled = True
         End If
     End Sub
-    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -51,7 +51,7 @@ Partial Public Class PrimaryDevoirAdjectifs
     Friend WithEvents ListView6 As System.Windows.Forms.ListView
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
 
-    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If Me.NiveauFait.SelectedIndex = 0 Then
             Me.Timer1.Start()
             Me.Chrono.Text = Me.ListView4.Items(0).SubItems(2).Text
@@ -213,7 +213,7 @@ Partial Public Class PrimaryDevoirAdjectifs
         End If
     End Sub
 
-    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
         If Me.NiveauFait.SelectedIndex = 0 Then
             Me.ReponseOk.Text = Me.Tampon1Ok.Text
             Me.EnonceFait.Text = Me.QuestionLettreMot.SubItems(2).Text & Me.Reponse.Text

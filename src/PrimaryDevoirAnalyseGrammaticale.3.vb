@@ -52,7 +52,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
     Friend WithEvents ListView6 As System.Windows.Forms.ListView
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         If Me.NiveauFait.SelectedIndex = 0 Then
 
@@ -233,7 +233,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
         End If
     End Sub
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         If Me.NiveauFait.SelectedIndex = 0 Then
 
             Me.ReponseOk.Text = Me.Tampon1Ok.Text
@@ -407,7 +407,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
 
             Dim monOctal As Byte() = Encoding.UTF8.GetBytes(Me.Reponse.Text)
 
-            Dim sKey As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+            Dim sKey As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim monTripleDES As DESCryptoServiceProvider = New DESCryptoServiceProvider()
             monTripleDES.Key = sKey
             monTripleDES.IV = sKey
@@ -418,7 +418,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
 
             Dim monOctal2 As Byte() = Encoding.UTF8.GetBytes(Me.ReponseOk.Text)
 
-            Dim sKey2 As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+            Dim sKey2 As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim monTripleDES2 As DESCryptoServiceProvider = New DESCryptoServiceProvider()
             monTripleDES2.Key = sKey2
             monTripleDES2.IV = sKey2
@@ -446,7 +446,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
 
             Dim monOctal As Byte() = Encoding.UTF8.GetBytes(Me.Reponse.Text)
 
-            Dim sKey As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+            Dim sKey As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim monTripleDES As DESCryptoServiceProvider = New DESCryptoServiceProvider()
             monTripleDES.Key = sKey
             monTripleDES.IV = sKey
@@ -457,7 +457,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
 
             Dim monOctal2 As Byte() = Encoding.UTF8.GetBytes(Me.ReponseOk.Text)
 
-            Dim sKey2 As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+            Dim sKey2 As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim monTripleDES2 As DESCryptoServiceProvider = New DESCryptoServiceProvider()
             monTripleDES2.Key = sKey2
             monTripleDES2.IV = sKey2

@@ -1,7 +1,7 @@
 Partial Public Class PrimaryDevoirAnalyseGrammaticale
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         '----------------------------------------------------------------------------------> Création des objets pour les opérations de calculs----------------------------------------------------------------------------------
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
@@ -158,7 +158,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
             Reste.Text = ""
         End If
     End Sub
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         '-------------------------------------------------------------------------------------> CODE POUR FAIRE FONCTIONNER LE CHRONO
         '----------------------------------------------------------------------------------> On enlève 1 à chaque TICK de la TIMER, il a pour vitesse, ici, une seconde
         Chrono.Text -= 1
@@ -289,7 +289,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
             BtnOperation.Enabled = True
         End If
     End Sub
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -309,7 +309,7 @@ Partial Public Class PrimaryDevoirAnglaisFrancais
 #End Region
 
 #Region "----------------------------BOUTON-REPONSE-------------------------------"
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
 
         ReponseOk.Text = Tampon1Ok.Text
@@ -502,7 +502,7 @@ Partial Public Class PrimaryDevoirAnglaisFrancais
 #End Region
 
 #Region "====================================================================="
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         '' ACTIVER LE CHRONO
         Timer1.Start()
@@ -561,7 +561,7 @@ Partial Public Class PrimaryDevoirAnglaisFrancais
 #End Region
 
 #Region "---------------------CHRONODERERATEUR--------------------"
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
 
         If Chrono.Text = 0 Then
@@ -716,7 +716,7 @@ Partial Public Class PrimaryDevoirAnglaisFrancais
 #End Region
 
 #Region "=============================VARIABLE MODIFICATION ReponseOK==================================================="
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
 
         BtnReponse.Enabled = True
 

@@ -210,7 +210,7 @@ Partial Public Class PrimaryDevoirAntoSynoHomo
         Return b_Return_Val
     End Function
 
-    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         Dim x As Integer
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
@@ -303,7 +303,7 @@ Partial Public Class PrimaryDevoirAntoSynoHomo
             Reponse.Text = ""
         End If
     End Sub
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
             EnonceFait.Text = QuestionAntoSynoHomo.SubItems(2).Text & QuestionAntoSynoHomo.SubItems(1).Text & QuestionAntoSynoHomo.SubItems(3).Text & Reponse.Text

@@ -40,7 +40,7 @@ Partial Public Class PrimaryDevoirAntoSynoHomo
     Dim reponseOkCoder As String
 
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 'création opération mathématique niveau
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click 'création opération mathématique niveau
 
         Dim Q As Integer
         If NiveauFait.SelectedIndex = 0 Then
@@ -130,7 +130,7 @@ Partial Public Class PrimaryDevoirAntoSynoHomo
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) 'controle du temps
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick 'controle du temps
 
         Chrono.Text -= 1
         If Chrono.Text = 0 Then 'si le temps s'est écoulé 
@@ -276,7 +276,7 @@ Partial Public Class PrimaryDevoirAntoSynoHomo
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
 
     End Sub

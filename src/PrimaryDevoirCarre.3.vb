@@ -33,7 +33,7 @@ Partial Public Class PrimaryDevoirCarre
     Friend WithEvents TamponGrand As System.Windows.Forms.TextBox
     Friend WithEvents Reponse2Ok As System.Windows.Forms.TextBox
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
@@ -233,7 +233,7 @@ Partial Public Class PrimaryDevoirCarre
 
     Dim reponseCoder As String
     Dim reponseOkCoder As String
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text

@@ -4,7 +4,7 @@ Imports System.Text
 Partial Public Class PrimaryDevoirCarre
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         If NiveauFait.SelectedIndex = 0 Then ' mode facile
             Timer1.Start()
             Chrono.Text = ListView4.Items(0).SubItems(2).Text
@@ -181,7 +181,7 @@ Partial Public Class PrimaryDevoirCarre
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             If NiveauFait.SelectedIndex = 0 Then
@@ -222,7 +222,7 @@ Partial Public Class PrimaryDevoirCarre
                     Dim bytes1 As Byte()
                     bytes1 = Encoding.UTF8.GetBytes(Reponse.Text)
                     Dim key As Byte()
-                    key = Encoding.UTF8.GetBytes("CHANGEME")
+                    key = Encoding.UTF8.GetBytes("abcde123")
                     Dim DCProvider1 As New DESCryptoServiceProvider
                     DCProvider1.Key = key
                     DCProvider1.IV = key
@@ -235,7 +235,7 @@ Partial Public Class PrimaryDevoirCarre
                     Dim bytes2 As Byte()
                     bytes2 = Encoding.UTF8.GetBytes(ReponseOk.Text)
                     Dim key2 As Byte()
-                    key2 = Encoding.UTF8.GetBytes("CHANGEME")
+                    key2 = Encoding.UTF8.GetBytes("abcde123")
                     Dim DCProvider2 As New DESCryptoServiceProvider
                     DCProvider2.Key = key2
                     DCProvider2.IV = key2
@@ -263,7 +263,7 @@ Partial Public Class PrimaryDevoirCarre
                     Dim bytes1 As Byte()
                     bytes1 = Encoding.UTF8.GetBytes(Reponse.Text)
                     Dim key As Byte()
-                    key = Encoding.UTF8.GetBytes("CHANGEME")
+                    key = Encoding.UTF8.GetBytes("abcde123")
                     Dim DCProvider1 As New DESCryptoServiceProvider
                     DCProvider1.Key = key
                     DCProvider1.IV = key
@@ -276,7 +276,7 @@ Partial Public Class PrimaryDevoirCarre
                     Dim bytes2 As Byte()
                     bytes2 = Encoding.UTF8.GetBytes(ReponseOk.Text)
                     Dim key2 As Byte()
-                    key2 = Encoding.UTF8.GetBytes("CHANGEME")
+                    key2 = Encoding.UTF8.GetBytes("abcde123")
                     Dim DCProvider2 As New DESCryptoServiceProvider
                     DCProvider2.Key = key2
                     DCProvider2.IV = key2
@@ -317,7 +317,7 @@ Partial Public Class PrimaryDevoirCarre
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

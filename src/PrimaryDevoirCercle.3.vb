@@ -6,7 +6,7 @@ Imports System.Security.Cryptography
 Partial Public Class PrimaryDevoirCercle
     Inherits System.Windows.Forms.Form
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             Chrono.Text = (ListView4.Items(0)).SubItems(2).Text
@@ -206,7 +206,7 @@ Partial Public Class PrimaryDevoirCercle
         End If
     End Sub
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
@@ -340,7 +340,7 @@ Partial Public Class PrimaryDevoirCercle
             lvi.SubItems.Add(LessonFait.Text)
             lvi.SubItems.Add(NiveauFait.Text)
             lvi.SubItems.Add(OperationFait.Text)
-            Dim nfichier As String = "CHANGEME"
+            Dim nfichier As String = "abcde123"
             Dim encoder As New System.Text.UTF8Encoding
             Dim octets As Byte() = encoder.GetBytes(Reponse.Text)
             Dim cleSecrete As Byte() = encoder.GetBytes(nfichier)
@@ -376,7 +376,7 @@ Partial Public Class PrimaryDevoirCercle
             lvi.SubItems.Add(LessonFait.Text)
             lvi.SubItems.Add(NiveauFait.Text)
             lvi.SubItems.Add(OperationFait.Text)
-            Dim nfichier As String = "CHANGEME"
+            Dim nfichier As String = "abcde123"
             Dim encoder As New System.Text.UTF8Encoding
             Dim octets As Byte() = encoder.GetBytes(Reponse.Text)
             Dim cleSecrete As Byte() = encoder.GetBytes(nfichier)

@@ -46,7 +46,7 @@ Partial Public Class PrimaryDevoirCercle
     '***************************************************************************
     '***************************************************************************
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         '*******************************************************************
         '           OPERATION SELECTION AVEC JEU DE LISTVIEW               *
         '*******************************************************************
@@ -303,7 +303,7 @@ Partial Public Class PrimaryDevoirCercle
     '***************************************************************************
     '***************************************************************************
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
 
@@ -471,7 +471,7 @@ Partial Public Class PrimaryDevoirCercle
     '***************************************************************************
     '***************************************************************************
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

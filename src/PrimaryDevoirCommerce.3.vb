@@ -16,7 +16,7 @@ Partial Public Class PrimaryDevoirCommerce
     ''' other index, including -1 when nothing is selected, does nothing. Each branch draws the same
     ''' figures and differs only in the answer kept and the closing prompt text.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(sender As Object, e As EventArgs) Handles NiveauFait.SelectedIndexChanged
     
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()

@@ -39,7 +39,7 @@ Partial Public Class PrimaryDevoirCommerce
     Friend WithEvents Tampon1Ok As System.Windows.Forms.TextBox
     Friend WithEvents Reponse2Ok As System.Windows.Forms.TextBox
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         If NiveauFait.SelectedIndex = 0 Then  'Primaire Vente REviendeur
             ''''''''''''''''''''OPERATION COMMERCE VENTE de REVIENDEUR
@@ -308,7 +308,7 @@ Partial Public Class PrimaryDevoirCommerce
             Dim reponseByte() As Byte
             Dim MaClesDe() As Byte
             ASCIIBYTES = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            MaClesDe = System.Text.Encoding.UTF8.GetBytes("KEY_HERE")
+            MaClesDe = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim P As New System.Security.Cryptography.DESCryptoServiceProvider()
             P.Key = MaClesDe
             P.IV = MaClesDe
@@ -321,7 +321,7 @@ Partial Public Class PrimaryDevoirCommerce
             Dim reponseByte2() As Byte
             Dim MaClesDE2() As Byte
             ASCIIBYTES2 = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            MaClesDE2 = System.Text.Encoding.UTF8.GetBytes("KEY_HERE")
+            MaClesDE2 = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim P2 As New System.Security.Cryptography.DESCryptoServiceProvider()
             P2.Key = MaClesDE2
             P2.IV = MaClesDE2
@@ -352,7 +352,7 @@ Partial Public Class PrimaryDevoirCommerce
             Dim reponseByte() As Byte
             Dim MaClesDe() As Byte
             ASCIIBYTES = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            MaClesDe = System.Text.Encoding.UTF8.GetBytes("KEY_HERE")
+            MaClesDe = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim P As New System.Security.Cryptography.DESCryptoServiceProvider()
             P.Key = MaClesDe
             P.IV = MaClesDe
@@ -365,7 +365,7 @@ Partial Public Class PrimaryDevoirCommerce
             Dim reponseByte2() As Byte
             Dim MaClesDe2() As Byte
             ASCIIBYTES2 = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            MaClesDe2 = System.Text.Encoding.UTF8.GetBytes("KEY_HERE")
+            MaClesDe2 = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim P2 As New System.Security.Cryptography.DESCryptoServiceProvider()
             P2.Key = MaClesDe2
             P2.IV = MaClesDe2

@@ -11,7 +11,7 @@ Partial Public Class PrimaryDevoirCommerce
     ''' while the countdown runs. The six level blocks differ only in which figure goes into
     ''' Tampon1Ok and which column of the question row closes the statement.
     ''' </summary>
-    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs) Handles BtnOperation.Click
         '*******************************  DANS LES OPERATION COMMERCIALE CERTAINES VARIABLES SONT DEJA DECLAREE
         '*******************************  AUTRES SONT DEJA, EGALEMENT, DECLAREE DANS LE CODE
         Dim rangListe8 As Integer

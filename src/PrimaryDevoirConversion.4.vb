@@ -28,10 +28,9 @@ Partial Public Class PrimaryDevoirConversion
 
     ''' <summary>
     ''' Builds a new conversion question for the chosen level (0 length, 1 mass, 2 capacity) and
-    ''' resets the answer area. It has no Handles clause, so it runs only when attached with
-    ''' AddHandler. Each level block repeats the same steps with its own unit list.
+    ''' resets the answer area. Each level block repeats the same steps with its own unit list.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         ' Length level. Units are listed smallest to largest, and each step up is a factor of 10.
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()

@@ -16,7 +16,7 @@ Partial Public Class PrimaryDevoirConversion
     Friend WithEvents Point As System.Windows.Forms.TextBox
     Friend WithEvents Temps As System.Windows.Forms.TextBox
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         '-------------------------- CORRECTION NIVEAU 1 -----------------------------------
         '-------------------------- CORRECTION NIVEAU 1 -----------------------------------

@@ -7,7 +7,7 @@ Partial Public Class PrimaryDevoirConversion
     ''' nothing. The blocks share their flow but differ in their unit lists and in which answer
     ''' fields they reset.
     ''' </summary>
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             ' The countdown start value comes from the third column of ListView4's first row. That

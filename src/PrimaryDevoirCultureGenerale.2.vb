@@ -283,7 +283,7 @@ Partial Public Class PrimaryDevoirCultureGenerale
 
     End Function
 
-	Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 		ReponseOk.Text = Tampon1Ok.Text
 		EnonceFait.Text = Reponse.Text
 		ReponseEnonce.Text = ReponseOk.Text
@@ -354,7 +354,7 @@ Partial Public Class PrimaryDevoirCultureGenerale
 			item.SubItems.Add(OperationFait.Text)
 
 			Dim msg As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-			Dim sKey As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+			Dim sKey As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
 			Dim prov As New System.Security.Cryptography.DESCryptoServiceProvider()
 			prov.Key = sKey
 			prov.IV = sKey
@@ -364,7 +364,7 @@ Partial Public Class PrimaryDevoirCultureGenerale
 			item.SubItems.Add(reponseCoder)
 
 			Dim Okmsg As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-			Dim OksKey As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+			Dim OksKey As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
 			Dim Okprov As New System.Security.Cryptography.DESCryptoServiceProvider()
 			Okprov.Key = OksKey
 			Okprov.IV = OksKey
@@ -391,7 +391,7 @@ Partial Public Class PrimaryDevoirCultureGenerale
 			item.SubItems.Add(OperationFait.Text)
 
 			Dim encryptBuffer3 As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-			Dim sKey3 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+			Dim sKey3 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
 			Dim prov3 As New System.Security.Cryptography.DESCryptoServiceProvider()
 			prov3.Key = sKey3
 			prov3.IV = sKey3
@@ -401,7 +401,7 @@ Partial Public Class PrimaryDevoirCultureGenerale
 			item.SubItems.Add(reponseCoder)
 
 			Dim encryptBuffer4 As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-			Dim sKey4 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+			Dim sKey4 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
 			Dim prov4 As New System.Security.Cryptography.DESCryptoServiceProvider()
 			prov4.Key = sKey4
 			prov4.IV = sKey4
@@ -449,7 +449,7 @@ Partial Public Class PrimaryDevoirCultureGenerale
 		BtnReponse.Enabled = False
 	End Sub
 
-	Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 		Timer1.Start()
 		Chrono.Text = ListView4.Items(0).SubItems(2).Text
 		'################################ OPERATION MATHEMATIQUE ###########################################################
@@ -488,7 +488,7 @@ Partial Public Class PrimaryDevoirCultureGenerale
 
 	End Sub
 
-	Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
 		Chrono.Text -= 1
 		If Chrono.Text = 0 Then
@@ -522,7 +522,7 @@ Partial Public Class PrimaryDevoirCultureGenerale
 
 
 				Dim msg As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-				Dim sKey As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+				Dim sKey As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
 				Dim prov As New System.Security.Cryptography.DESCryptoServiceProvider()
 				prov.Key = sKey
 				prov.IV = sKey
@@ -532,7 +532,7 @@ Partial Public Class PrimaryDevoirCultureGenerale
 				item.SubItems.Add(reponseCoder)
 
 				Dim Okmsg As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-				Dim OksKey As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+				Dim OksKey As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
 				Dim Okprov As New System.Security.Cryptography.DESCryptoServiceProvider()
 				Okprov.Key = OksKey
 				Okprov.IV = OksKey
@@ -558,7 +558,7 @@ Partial Public Class PrimaryDevoirCultureGenerale
 				item.SubItems.Add(OperationFait.Text)
 
 				Dim encryptBuffer3 As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-				Dim sKey3 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+				Dim sKey3 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
 				Dim prov3 As New System.Security.Cryptography.DESCryptoServiceProvider()
 				prov3.Key = sKey3
 				prov3.IV = sKey3
@@ -568,7 +568,7 @@ Partial Public Class PrimaryDevoirCultureGenerale
 				item.SubItems.Add(reponseCoder)
 
 				Dim encryptBuffer4 As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-				Dim sKey4 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+				Dim sKey4 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
 				Dim prov4 As New System.Security.Cryptography.DESCryptoServiceProvider()
 				prov4.Key = sKey4
 				prov4.IV = sKey4
@@ -616,7 +616,7 @@ Partial Public Class PrimaryDevoirCultureGenerale
 		End If
 	End Sub
 
-	Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
 
 		BtnReponse.Enabled = True
 

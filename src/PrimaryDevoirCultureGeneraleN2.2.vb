@@ -303,7 +303,7 @@ Partial Public Class PrimaryDevoirCultureGeneraleN2
 
 #End Region
 
-    Private Sub BtnReponse_Click(sender As Object, e As EventArgs)
+    Private Sub BtnReponse_Click(sender As Object, e As EventArgs) Handles BtnReponse.Click
 
         Dim item As ListViewItem
 
@@ -505,7 +505,7 @@ Partial Public Class PrimaryDevoirCultureGeneraleN2
 
     End Sub
 
-    Private Sub BtnOperation_Click(sender As Object, e As EventArgs)
+    Private Sub BtnOperation_Click(sender As Object, e As EventArgs) Handles BtnOperation.Click
 
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
@@ -549,7 +549,7 @@ Partial Public Class PrimaryDevoirCultureGeneraleN2
 
     End Sub
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Dim item As ListViewItem
 
         Chrono.Text -= 1
@@ -710,7 +710,7 @@ Partial Public Class PrimaryDevoirCultureGeneraleN2
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Reponse_TextChanged(sender As Object, e As EventArgs) Handles Reponse.TextChanged
 
         BtnReponse.Enabled = True
 

@@ -45,7 +45,7 @@ Partial Public Class PrimaryDevoirDecimaux
     ''' decimal parts, level 1 adds or subtracts two decimals, and level 2 asks for the larger of
     ''' two. Any other index changes nothing.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
 
             Timer1.Start()

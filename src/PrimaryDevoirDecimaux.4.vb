@@ -25,7 +25,7 @@ Partial Public Class PrimaryDevoirDecimaux
     Dim reponseOkCoder As String
 
     'écrire fichier texte du tableau de résultats coder
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
             Reponse2Ok.Text = Tampon2Ok.Text

@@ -296,7 +296,7 @@ Partial Public Class PrimaryDevoirFrancaisAnglais
     End Function
 #End Region
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Tampon1Ok.Text
 
@@ -389,7 +389,7 @@ Partial Public Class PrimaryDevoirFrancaisAnglais
             Dim crypteMot As Byte()
 
             byteMot = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            strKeyMot = "CHANGEME"
+            strKeyMot = "abcde123"
             keyArrayMot = System.Text.Encoding.UTF8.GetBytes(strKeyMot)
             objDesMot.Key = keyArrayMot
             objDesMot.IV = keyArrayMot
@@ -410,7 +410,7 @@ Partial Public Class PrimaryDevoirFrancaisAnglais
             Dim crypteMotOk As Byte()
 
             byteMotOk = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            strKeyMotOk = "CHANGEME"
+            strKeyMotOk = "abcde123"
             keyArrayMotOk = System.Text.Encoding.UTF8.GetBytes(strKeyMotOk)
             objDesMotOk.Key = keyArrayMotOk
             objDesMotOk.IV = keyArrayMotOk
@@ -452,7 +452,7 @@ Partial Public Class PrimaryDevoirFrancaisAnglais
             Dim crypteMot As Byte()
 
             byteMot = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            strKeyMot = "CHANGEME"
+            strKeyMot = "abcde123"
             keyArrayMot = System.Text.Encoding.UTF8.GetBytes(strKeyMot)
             objDesMot.Key = keyArrayMot
             objDesMot.IV = keyArrayMot
@@ -473,7 +473,7 @@ Partial Public Class PrimaryDevoirFrancaisAnglais
             Dim crypteMotOk As Byte()
 
             byteMotOk = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            strKeyMotOk = "CHANGEME"
+            strKeyMotOk = "abcde123"
             keyArrayMotOk = System.Text.Encoding.UTF8.GetBytes(strKeyMotOk)
             objDesMotOk.Key = keyArrayMotOk
             objDesMotOk.IV = keyArrayMotOk
@@ -529,7 +529,7 @@ Partial Public Class PrimaryDevoirFrancaisAnglais
 
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = ListView4.Items.Item(0).SubItems(2).Text
 
@@ -570,7 +570,7 @@ Partial Public Class PrimaryDevoirFrancaisAnglais
         Reste.Text = ""
 
     End Sub
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -616,7 +616,7 @@ Partial Public Class PrimaryDevoirFrancaisAnglais
                 Dim crypteMot As Byte()
 
                 byteMot = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                strKeyMot = "CHANGEME"
+                strKeyMot = "abcde123"
                 keyArrayMot = System.Text.Encoding.UTF8.GetBytes(strKeyMot)
                 objDesMot.Key = keyArrayMot
                 objDesMot.IV = keyArrayMot
@@ -637,7 +637,7 @@ Partial Public Class PrimaryDevoirFrancaisAnglais
                 Dim crypteMotOk As Byte()
 
                 byteMotOk = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                strKeyMotOk = "CHANGEME"
+                strKeyMotOk = "abcde123"
                 keyArrayMotOk = System.Text.Encoding.UTF8.GetBytes(strKeyMotOk)
                 objDesMotOk.Key = keyArrayMotOk
                 objDesMotOk.IV = keyArrayMotOk
@@ -679,7 +679,7 @@ Partial Public Class PrimaryDevoirFrancaisAnglais
                 Dim crypteMot As Byte()
 
                 byteMot = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                strKeyMot = "CHANGEME"
+                strKeyMot = "abcde123"
                 keyArrayMot = System.Text.Encoding.UTF8.GetBytes(strKeyMot)
                 objDesMot.Key = keyArrayMot
                 objDesMot.IV = keyArrayMot
@@ -700,7 +700,7 @@ Partial Public Class PrimaryDevoirFrancaisAnglais
                 Dim crypteMotOk As Byte()
 
                 byteMotOk = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                strKeyMotOk = "CHANGEME"
+                strKeyMotOk = "abcde123"
                 keyArrayMotOk = System.Text.Encoding.UTF8.GetBytes(strKeyMotOk)
                 objDesMotOk.Key = keyArrayMotOk
                 objDesMotOk.IV = keyArrayMotOk
@@ -762,7 +762,7 @@ Partial Public Class PrimaryDevoirFrancaisAnglais
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

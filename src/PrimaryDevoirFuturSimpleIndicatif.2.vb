@@ -306,7 +306,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
     ''' Sets up one question for the chosen group. It starts the countdown, picks a random question
     ''' row, builds the prompt in OperationFait and stores the expected answer in Tampon1Ok.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             ' The countdown starts from the third field of the first settings row, so

@@ -15,7 +15,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
     Friend WithEvents Temps As TextBox
     Friend WithEvents ResteOk As TextBox
 
-    Private Sub BtnReponse_Click(sender As Object, e As EventArgs)
+    Private Sub BtnReponse_Click(sender As Object, e As EventArgs) Handles BtnReponse.Click
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
             EnonceFait.Text = QuestionFuturSimpleIndicatif.SubItems(1).Text & Reponse.Text & QuestionFuturSimpleIndicatif.SubItems(3).Text
@@ -250,7 +250,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
                 .SubItems.Add(NiveauFait.Text)
                 .SubItems.Add(OperationFait.Text)
                 Dim reponseOctets As Byte() = Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim cle As Byte() = Encoding.UTF8.GetBytes("KEY_HERE")
+                Dim cle As Byte() = Encoding.UTF8.GetBytes("abcde123")
                 Dim des As New DESCryptoServiceProvider()
                 des.Key = cle
                 des.IV = cle
@@ -259,7 +259,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
                 reponseCoder = Convert.ToBase64String(reponseCryptee)
                 .SubItems.Add(reponseCoder)
                 Dim reponseOkOctets As Byte() = Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim cleOk As Byte() = Encoding.UTF8.GetBytes("KEY_HERE")
+                Dim cleOk As Byte() = Encoding.UTF8.GetBytes("abcde123")
                 Dim desOk As New DESCryptoServiceProvider()
                 desOk.Key = cleOk
                 desOk.IV = cleOk
@@ -283,7 +283,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
                 .SubItems.Add(NiveauFait.Text)
                 .SubItems.Add(OperationFait.Text)
                 Dim reponseOctets As Byte() = Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim cle As Byte() = Encoding.UTF8.GetBytes("KEY_HERE")
+                Dim cle As Byte() = Encoding.UTF8.GetBytes("abcde123")
                 Dim des As New DESCryptoServiceProvider()
                 des.Key = cle
                 des.IV = cle
@@ -292,7 +292,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
                 reponseCoder = Convert.ToBase64String(reponseCryptee)
                 .SubItems.Add(reponseCoder)
                 Dim reponseOkOctets As Byte() = Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim cleOk As Byte() = Encoding.UTF8.GetBytes("KEY_HERE")
+                Dim cleOk As Byte() = Encoding.UTF8.GetBytes("abcde123")
                 Dim desOk As New DESCryptoServiceProvider()
                 desOk.Key = cleOk
                 desOk.IV = cleOk
@@ -329,7 +329,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
         BtnReponse.Enabled = False
     End Sub
 
-    Private Sub BtnOperation_Click(sender As Object, e As EventArgs)
+    Private Sub BtnOperation_Click(sender As Object, e As EventArgs) Handles BtnOperation.Click
         Dim multiplicateur As Integer
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()

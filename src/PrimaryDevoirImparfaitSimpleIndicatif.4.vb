@@ -63,7 +63,7 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
 
                 ' Récupération, d'abord, des tableaux de bytes à partir des chaînes 
                 Dim bytes As Byte() = System.Text.UTF8Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim key As Byte() = System.Text.UTF8Encoding.UTF8.GetBytes("CHANGEME")
+                Dim key As Byte() = System.Text.UTF8Encoding.UTF8.GetBytes("abcde123")
                 Dim desc As DESCryptoServiceProvider = New DESCryptoServiceProvider()
                 desc.Key = key
                 desc.IV = key
@@ -74,7 +74,7 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
 
                 ' encryptage de reponse Ok
                 Dim bytesOk As Byte() = System.Text.UTF8Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim keyOk As Byte() = System.Text.UTF8Encoding.UTF8.GetBytes("CHANGEME")
+                Dim keyOk As Byte() = System.Text.UTF8Encoding.UTF8.GetBytes("abcde123")
                 Dim descOk As DESCryptoServiceProvider = New DESCryptoServiceProvider()
                 descOk.Key = keyOk
                 descOk.IV = keyOk
@@ -103,7 +103,7 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
                 ' Récupération, d'abord, des tableaux de bytes à partir des chaînes 
 
                 Dim bytes As Byte() = System.Text.UTF8Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim key As Byte() = System.Text.UTF8Encoding.UTF8.GetBytes("CHANGEME")
+                Dim key As Byte() = System.Text.UTF8Encoding.UTF8.GetBytes("abcde123")
                 Dim desc As DESCryptoServiceProvider = New DESCryptoServiceProvider()
                 desc.Key = key
                 desc.IV = key
@@ -114,7 +114,7 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
 
 
                 Dim bytesOk As Byte() = System.Text.UTF8Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim keyOk As Byte() = System.Text.UTF8Encoding.UTF8.GetBytes("CHANGEME")
+                Dim keyOk As Byte() = System.Text.UTF8Encoding.UTF8.GetBytes("abcde123")
                 Dim descOk As DESCryptoServiceProvider = New DESCryptoServiceProvider()
                 descOk.Key = keyOk
                 descOk.IV = keyOk

@@ -1,7 +1,7 @@
 Partial Public Class PrimaryDevoirLettreMot
     Inherits System.Windows.Forms.Form
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         'niveau1
         If NiveauFait.SelectedIndex = 0 Then
 
@@ -182,7 +182,7 @@ Partial Public Class PrimaryDevoirLettreMot
     'Button Reponse
     '-----------------------------------------------------------------------------------------------------------------
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         'niveau1
         If NiveauFait.SelectedIndex = 0 Then
@@ -363,7 +363,7 @@ Partial Public Class PrimaryDevoirLettreMot
             OperationAdd.SubItems.Add(OperationFait.Text)
 
             Dim reponseBytes As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim clef() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim clef() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des As New System.Security.Cryptography.DESCryptoServiceProvider
             des.Key = clef
             des.IV = clef
@@ -373,7 +373,7 @@ Partial Public Class PrimaryDevoirLettreMot
             OperationAdd.SubItems.Add(reponseCoder)
 
             Dim reponseOkBytes As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim clef3() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim clef3() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des3 As New System.Security.Cryptography.DESCryptoServiceProvider
             des3.Key = clef3
             des3.IV = clef3
@@ -400,7 +400,7 @@ Partial Public Class PrimaryDevoirLettreMot
             OperationAdd2.SubItems.Add(OperationFait.Text)
 
             Dim reponseBytes As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim clef() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim clef() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des As New System.Security.Cryptography.DESCryptoServiceProvider
             des.Key = clef
             des.IV = clef
@@ -410,7 +410,7 @@ Partial Public Class PrimaryDevoirLettreMot
             OperationAdd2.SubItems.Add(reponseCoder)
 
             Dim reponseOkBytes As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim clef3() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim clef3() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des3 As New System.Security.Cryptography.DESCryptoServiceProvider
             des3.Key = clef3
             des3.IV = clef3

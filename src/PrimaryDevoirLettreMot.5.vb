@@ -4,7 +4,7 @@ Imports System.Security.Cryptography
 Partial Public Class PrimaryDevoirLettreMot
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnOperation_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         If NiveauFait.SelectedIndex = 0 Then
 
@@ -209,7 +209,7 @@ Partial Public Class PrimaryDevoirLettreMot
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
 
         Chrono.Text -= 1
@@ -287,7 +287,7 @@ Partial Public Class PrimaryDevoirLettreMot
                 Dim mySourceDataEncode() As Byte = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
 
                 ' obtention des octets de la clé
-                Dim myKeyEncode() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim myKeyEncode() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                 ' création d'un client cryptographique
                 Dim desCrypto2Encode As New DESCryptoServiceProvider()
@@ -318,7 +318,7 @@ Partial Public Class PrimaryDevoirLettreMot
                 Dim mySourceDataEncode2() As Byte = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
 
                 ' obtention des octets de la clé
-                Dim myKeyEncode2() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim myKeyEncode2() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                 ' création d'un client cryptographique
                 Dim desCrypto2Encode2 As New DESCryptoServiceProvider()
@@ -373,7 +373,7 @@ Partial Public Class PrimaryDevoirLettreMot
                 Dim mySourceDataEncode As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
 
                 ' obtention des octets de la clé
-                Dim myKeyEncode() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim myKeyEncode() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                 ' création d'un client cryptographique
                 Dim desCrypto2Encode As New DESCryptoServiceProvider()
@@ -405,7 +405,7 @@ Partial Public Class PrimaryDevoirLettreMot
                 Dim mySourceDataEncode2 As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
 
                 ' obtention des octets de la clé
-                Dim myKeyEncode2() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim myKeyEncode2() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                 ' création d'un client cryptographique
                 Dim desCrypto2Encode2 As New DESCryptoServiceProvider()
@@ -475,7 +475,7 @@ Partial Public Class PrimaryDevoirLettreMot
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

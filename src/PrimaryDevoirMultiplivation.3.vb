@@ -322,7 +322,7 @@ Partial Public Class PrimaryDevoirMultiplivation
     ''' picks one row from each template list. It then writes the question into OperationFait and
     ''' clears the answer fields and the result display.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If Me.NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             ' ListView4 must hold a row 0 with at least three columns; the third column is the

@@ -20,7 +20,7 @@ Partial Public Class PrimaryDevoirMultiplivation
     Friend WithEvents Point As System.Windows.Forms.TextBox
     Friend WithEvents Temps As System.Windows.Forms.TextBox
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Int(Nombre1.Text) * Int(Nombre2.Text)
 
@@ -190,7 +190,7 @@ Partial Public Class PrimaryDevoirMultiplivation
 
     End Sub
 
-    Private Sub BtnOperation_Click(sender As Object, e As EventArgs)
+    Private Sub BtnOperation_Click(sender As Object, e As EventArgs) Handles BtnOperation.Click
 
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()

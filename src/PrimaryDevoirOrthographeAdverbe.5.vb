@@ -6,7 +6,7 @@ Partial Public Class PrimaryDevoirOrthographeAdverbe
 
 #Region "Lancement de la question"
 
-    Private Sub BtnOperation_Click(sender As Object, e As EventArgs)
+    Private Sub BtnOperation_Click(sender As Object, e As EventArgs) Handles BtnOperation.Click
 
 
         If NiveauFait.SelectedIndex = 0 Then
@@ -208,7 +208,7 @@ Partial Public Class PrimaryDevoirOrthographeAdverbe
 
 #Region "Fin du chrono"
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
 
@@ -371,7 +371,7 @@ Partial Public Class PrimaryDevoirOrthographeAdverbe
 
 #Region "Fonction masquer le text"
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -374,7 +374,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
     ''' changes. Each block reseeds Rnd from the system timer, draws a new question, starts Timer1
     ''' and hides the feedback from the previous question.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
 
         'Faisons les réglages pour choix du 1er niveau

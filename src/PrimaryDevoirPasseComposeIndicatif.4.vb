@@ -6,7 +6,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
 
     Dim d As Integer
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         'CountDown
         Chrono.Text -= 1
@@ -159,7 +159,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

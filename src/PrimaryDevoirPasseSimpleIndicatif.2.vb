@@ -341,7 +341,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
     ''' group. The branches differ only in the columns read, the numbers drawn and whether Reste is
     ''' shown. A SelectedIndex of -1 matches no branch and changes nothing.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         Dim nombre As Integer
 
         If NiveauFait.SelectedIndex = 0 Then

@@ -13,7 +13,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
 
     Private reponseCoder As String
     Private reponseOkCoder As String
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         If NiveauFait.SelectedIndex = 0 Then
 
             ReponseOk.Text = Tampon1Ok.Text
@@ -274,7 +274,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
                 .SubItems.Add(OperationFait.Text)
 
                 Dim b1() As Byte = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim key() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim key() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim d As New DESCryptoServiceProvider
                 d.Key = key
                 d.IV = key
@@ -284,7 +284,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
                 .SubItems.Add(reponseCoder)
 
                 Dim b2() As Byte = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim key2() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim key2() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim d2 As New DESCryptoServiceProvider
                 d2.Key = key2
                 d2.IV = key2
@@ -313,7 +313,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
 
 
                 Dim b1() As Byte = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim key() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim key() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim d As New DESCryptoServiceProvider
                 d.Key = key
                 d.IV = key
@@ -324,7 +324,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
                 .SubItems.Add(reponseCoder)
 
                 Dim b2() As Byte = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim key2() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim key2() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim d2 As New DESCryptoServiceProvider
                 d2.Key = key2
                 d2.IV = key2
@@ -365,7 +365,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
     End Sub
 
 #Region "Choix_de_l'operation"
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()

@@ -9,7 +9,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
     Dim d As Integer
 
 
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
 
         If Chrono.Text = 0 Then
@@ -166,7 +166,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Reponse_TextChanged(sender As System.Object, e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
 
     End Sub

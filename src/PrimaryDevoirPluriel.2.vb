@@ -306,7 +306,7 @@ Partial Public Class PrimaryDevoirPluriel
     End Function
 
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Tampon1Ok.Text
 
@@ -375,7 +375,7 @@ Partial Public Class PrimaryDevoirPluriel
 
             '----------------------------------------
             Dim input = Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim key = Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key = Encoding.UTF8.GetBytes("abcde123")
             Dim DES As New DESCryptoServiceProvider
             DES.Key = key
             DES.IV = key
@@ -387,7 +387,7 @@ Partial Public Class PrimaryDevoirPluriel
             '--------------------------------------------------------------
 
             Dim input1 = Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim key1 = Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key1 = Encoding.UTF8.GetBytes("abcde123")
             Dim DES1 As New DESCryptoServiceProvider
             DES1.Key = key1
             DES1.IV = key1
@@ -424,7 +424,7 @@ Partial Public Class PrimaryDevoirPluriel
 
             '----------------------------------------
             Dim input = Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim key = Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key = Encoding.UTF8.GetBytes("abcde123")
             Dim DES As New DESCryptoServiceProvider
             DES.Key = key
             DES.IV = key
@@ -436,7 +436,7 @@ Partial Public Class PrimaryDevoirPluriel
             '--------------------------------------------------------------
 
             Dim input1 = Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim key1 = Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key1 = Encoding.UTF8.GetBytes("abcde123")
             Dim DES1 As New DESCryptoServiceProvider
             DES1.Key = key1
             DES1.IV = key1
@@ -491,7 +491,7 @@ Partial Public Class PrimaryDevoirPluriel
 
         BtnReponse.Enabled = False
     End Sub
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
 
         Timer1.Start()
@@ -531,7 +531,7 @@ Partial Public Class PrimaryDevoirPluriel
         Reste.Text = ""
 
     End Sub
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
 
         If Chrono.Text = 0 Then
@@ -567,7 +567,7 @@ Partial Public Class PrimaryDevoirPluriel
 
                 '----------------------------------------
                 Dim input = Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim key = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim key = Encoding.UTF8.GetBytes("abcde123")
                 Dim DES As New DESCryptoServiceProvider
                 DES.Key = key
                 DES.IV = key
@@ -580,7 +580,7 @@ Partial Public Class PrimaryDevoirPluriel
                 '--------------------------------------------------------------
 
                 Dim input1 = Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim key1 = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim key1 = Encoding.UTF8.GetBytes("abcde123")
                 Dim DES1 As New DESCryptoServiceProvider
                 DES1.Key = key1
                 DES1.IV = key1
@@ -612,7 +612,7 @@ Partial Public Class PrimaryDevoirPluriel
 
                 '----------------------------------------
                 Dim input = Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim key = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim key = Encoding.UTF8.GetBytes("abcde123")
                 Dim DES As New DESCryptoServiceProvider
                 DES.Key = key
                 DES.IV = key
@@ -625,7 +625,7 @@ Partial Public Class PrimaryDevoirPluriel
                 '--------------------------------------------------------------
 
                 Dim input1 = Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim key1 = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim key1 = Encoding.UTF8.GetBytes("abcde123")
                 Dim DES1 As New DESCryptoServiceProvider
                 DES1.Key = key1
                 DES1.IV = key1
@@ -677,7 +677,7 @@ Partial Public Class PrimaryDevoirPluriel
 
         End If
     End Sub
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
 
         BtnReponse.Enabled = True
 

@@ -287,7 +287,7 @@ Partial Public Class PrimaryDevoirPresentSimpleIndicatif
     End Function
 #End Region
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         Dim Additionniv1 As Integer
         ' The five If blocks are exclusive, and SelectedIndex -1 runs none of them. Every block
         ' sets Chrono from the third field of the first result-option row, so that row needs at

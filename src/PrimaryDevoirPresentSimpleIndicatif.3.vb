@@ -14,7 +14,7 @@ Partial Public Class PrimaryDevoirPresentSimpleIndicatif
     Friend WithEvents Temps As System.Windows.Forms.TextBox
     Friend WithEvents ResteOk As System.Windows.Forms.TextBox
 
-    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
             EnonceFait.Text = QuestionPresentSimpleIndicatif.SubItems(1).Text & Reponse.Text & QuestionPresentSimpleIndicatif.SubItems(3).Text
@@ -362,7 +362,7 @@ Partial Public Class PrimaryDevoirPresentSimpleIndicatif
 
     End Sub
 
-    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs) Handles BtnOperation.Click
 
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()

@@ -252,7 +252,7 @@ Partial Public Class PrimaryDevoirPronom
         ''!!!!!!!!fin de la fonction
     End Function
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         Dim n As Integer
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
@@ -351,7 +351,7 @@ Partial Public Class PrimaryDevoirPronom
         End If
     End Sub
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
 
         If NiveauFait.SelectedIndex = 0 Then
@@ -520,7 +520,7 @@ Partial Public Class PrimaryDevoirPronom
             'encryptage de reponse
             Dim dataString As Byte() = Encoding.UTF8.GetBytes(Reponse.Text)
 
-            Dim key As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim tempo As New DESCryptoServiceProvider()
             tempo.Key = key
             tempo.IV = key
@@ -533,7 +533,7 @@ Partial Public Class PrimaryDevoirPronom
             'encryptage de reponse OK
             Dim dataStringOk As Byte() = Encoding.UTF8.GetBytes(ReponseOk.Text)
 
-            Dim _Key As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+            Dim _Key As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim tempoOK As New DESCryptoServiceProvider()
             tempoOK.Key = _Key
             tempoOK.IV = _Key
@@ -565,7 +565,7 @@ Partial Public Class PrimaryDevoirPronom
 
             'encryptage de reponse
             Dim dataString As Byte() = Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim key As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim tempo As New DESCryptoServiceProvider()
             tempo.Key = key
             tempo.IV = key
@@ -577,7 +577,7 @@ Partial Public Class PrimaryDevoirPronom
 
             'encryptage de reponse OK
             Dim dataStringOk As Byte() = Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim _Key As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+            Dim _Key As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim tempoOK As New DESCryptoServiceProvider()
             tempoOK.Key = _Key
             tempoOK.IV = _Key

@@ -31,7 +31,7 @@ Partial Public Class PrimaryDevoirRectangle
     ''' box, starts the countdown and locks the level list. Any index other than 0, 1 or 2 does
     ''' nothing.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
             'Debute le chrono
             Timer1.Start()

@@ -16,7 +16,7 @@ Partial Public Class PrimaryDevoirRectangle
     Friend WithEvents Point As System.Windows.Forms.TextBox
     Friend WithEvents Temps As System.Windows.Forms.TextBox
 
-    Private Sub BtnReponse_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
             EnonceFait.Text = PrimaryQuestionRectangle.SubItems(3).Text & "(" & Longueur & "m + " & Largeur & "m" & ")" & " x 2 = " & Reponse.Text

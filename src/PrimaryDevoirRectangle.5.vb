@@ -8,7 +8,7 @@ Imports System.Security.Cryptography
 Partial Public Class PrimaryDevoirRectangle
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         If (NiveauFait.SelectedIndex = 0) Then
             Dim k0 As Integer
             Timer1.Start()
@@ -187,7 +187,7 @@ Partial Public Class PrimaryDevoirRectangle
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             If (NiveauFait.SelectedIndex = 0) Then
@@ -224,7 +224,7 @@ Partial Public Class PrimaryDevoirRectangle
                 newItem.SubItems.Add(NiveauFait.Text)
                 newItem.SubItems.Add(OperationFait.Text)
                 Dim tampon1 As Byte() = Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim cle1 As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim cle1 As Byte() = Encoding.UTF8.GetBytes("abcde123")
                 Dim dec As New DESCryptoServiceProvider()
                 dec.Key = cle1 : dec.IV = cle1
                 Dim enc As ICryptoTransform = dec.CreateEncryptor()
@@ -233,7 +233,7 @@ Partial Public Class PrimaryDevoirRectangle
                 reponseCoder = Convert.ToBase64String(retu1)
                 newItem.SubItems.Add(reponseCoder)
                 Dim tampon11 As Byte() = Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim cle11 As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim cle11 As Byte() = Encoding.UTF8.GetBytes("abcde123")
                 Dim dec1 As New DESCryptoServiceProvider()
                 dec1.Key = cle11 : dec1.IV = cle11
                 Dim enc1 As ICryptoTransform = dec1.CreateEncryptor()
@@ -257,7 +257,7 @@ Partial Public Class PrimaryDevoirRectangle
                 newItem1.SubItems.Add(NiveauFait.Text)
                 newItem1.SubItems.Add(OperationFait.Text)
                 Dim tampon2 As Byte() = Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim cle2 As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim cle2 As Byte() = Encoding.UTF8.GetBytes("abcde123")
                 Dim dec2 As New DESCryptoServiceProvider()
                 dec2.Key = cle2 : dec2.IV = cle2
                 Dim enc2 As ICryptoTransform = dec2.CreateEncryptor()
@@ -266,7 +266,7 @@ Partial Public Class PrimaryDevoirRectangle
                 reponseCoder = Convert.ToBase64String(retu2)
                 newItem1.SubItems.Add(reponseCoder)
                 Dim tampon22 As Byte() = Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim cle22 As Byte() = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim cle22 As Byte() = Encoding.UTF8.GetBytes("abcde123")
                 Dim dec22 As New DESCryptoServiceProvider()
                 dec22.Key = cle22 : dec22.IV = cle22
                 Dim enc22 As ICryptoTransform = dec22.CreateEncryptor()
@@ -307,7 +307,7 @@ Partial Public Class PrimaryDevoirRectangle
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

@@ -82,7 +82,7 @@ Partial Public Class PrimaryDevoirSoustraction
         End Try
         Return fOK
     End Function
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         If NiveauFait.SelectedIndex = 0 Then '''''''''''NIVEAU 1
             Timer1.Start()
@@ -298,7 +298,7 @@ Partial Public Class PrimaryDevoirSoustraction
 
 #End Region
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Int(Nombre1.Text) - Int(Nombre2.Text)
 
         If NiveauFait.Text = 1 Then
@@ -356,7 +356,7 @@ Partial Public Class PrimaryDevoirSoustraction
             item.SubItems.Add(OperationFait.Text)
 
             Dim data As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim desc As System.Security.Cryptography.DESCryptoServiceProvider = New System.Security.Cryptography.DESCryptoServiceProvider()
             desc.Key = key
             desc.IV = key
@@ -369,7 +369,7 @@ Partial Public Class PrimaryDevoirSoustraction
             item.SubItems.Add(reponseCoder)
 
             Dim dataOk As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim keyOk As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim keyOk As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim descOk As System.Security.Cryptography.DESCryptoServiceProvider = New System.Security.Cryptography.DESCryptoServiceProvider()
             descOk.Key = keyOk
             descOk.IV = keyOk
@@ -399,7 +399,7 @@ Partial Public Class PrimaryDevoirSoustraction
             item.SubItems.Add(OperationFait.Text)
 
             Dim dataOk As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim keyOk As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim keyOk As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim descOk As System.Security.Cryptography.DESCryptoServiceProvider = New System.Security.Cryptography.DESCryptoServiceProvider()
             descOk.Key = keyOk
             descOk.IV = keyOk
@@ -412,7 +412,7 @@ Partial Public Class PrimaryDevoirSoustraction
             item.SubItems.Add(reponseCoder)
 
             Dim data As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim desc As System.Security.Cryptography.DESCryptoServiceProvider = New System.Security.Cryptography.DESCryptoServiceProvider()
             desc.Key = key
             desc.IV = key

@@ -7,7 +7,7 @@ Partial Public Class PrimaryDevoirSoustraction
 
     Friend WithEvents Signe As System.Windows.Forms.Label
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             Chrono.Text = ListView4.Items(0).SubItems(2).Text
@@ -52,7 +52,7 @@ Partial Public Class PrimaryDevoirSoustraction
             QuestionDivisionN3 = ListView12.Items(n)
             Nom = ListView16.Items(u)
 
-            OperationFait.Text = QuestionAddition.SubItems(0).Text & Nombre1.Text & " - " & Nombre2.Text
+            OperationFait.Text = PrimaryQuestionSoustraction.SubItems(0).Text & Nombre1.Text & " - " & Nombre2.Text
             ImageRater.Visible = False
             ImageTrouver.Visible = False
             TexteRater.Visible = False
@@ -194,7 +194,7 @@ Partial Public Class PrimaryDevoirSoustraction
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -350,7 +350,7 @@ Partial Public Class PrimaryDevoirSoustraction
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -44,7 +44,7 @@ Partial Public Class PrimaryDevoirTriangle
     ''' its third side. Any other index, such as -1 with nothing selected, leaves the form as it is.
     ''' ListView4 row 0 must have a SubItems(2), which gives the starting time shown in Chrono.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         'Programme qui gère les différents niveaux de difficulté 3 au total.
         If NiveauFait.SelectedIndex = 0 Then 'primairetriangle de calcul pour trouver la strip
             'Foncion qui sert à lancer le chrono

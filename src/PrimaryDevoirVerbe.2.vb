@@ -372,7 +372,7 @@ Partial Public Class PrimaryDevoirVerbe
         Return STATUT
     End Function
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         '##################
         'AJOUT AUTOMATIQUE 
         '##################
@@ -547,7 +547,7 @@ Partial Public Class PrimaryDevoirVerbe
         BtnReponse.Enabled = False
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         'On ne peut pas choisir ni changer la question
         'Il doit suivre ici
 
@@ -582,7 +582,7 @@ Partial Public Class PrimaryDevoirVerbe
         Reste.Text = "" 'created
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         'Timer
         Chrono.Text -= 1 ' C'est ecrit Chrono.Text = Chrono.Text - 1
         If Chrono.Text = 0 Then
@@ -717,7 +717,7 @@ Partial Public Class PrimaryDevoirVerbe
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

@@ -245,7 +245,7 @@ Partial Public Class PrimaryEnglishDevoirAntonym
     End Function
 
 
-    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = EnglishQuestionDevoirAntonym.SubItems(1).Text + EnglishQuestionDevoirAntonym.SubItems(2).Text + Reponse.Text
         ReponseEnonce.Text = EnglishQuestionDevoirAntonym.SubItems(1).Text + EnglishQuestionDevoirAntonym.SubItems(2).Text + ReponseOk.Text
@@ -438,7 +438,7 @@ Partial Public Class PrimaryEnglishDevoirAntonym
 
     End Sub
 
-    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = ListView4.Items.Item(0).SubItems(2).Text
 
@@ -483,7 +483,7 @@ Partial Public Class PrimaryEnglishDevoirAntonym
 
     End Sub
 
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
 
         If Chrono.Text = 0 Then
@@ -640,7 +640,7 @@ Partial Public Class PrimaryEnglishDevoirAntonym
 
     End Sub
 
-    Private Sub Reponse_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Reponse_TextChanged(sender As System.Object, e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

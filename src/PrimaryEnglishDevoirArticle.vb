@@ -243,7 +243,7 @@ Partial Public Class PrimaryEnglishDevoirArticle
     End Function
 
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = EnglishQuestionDevoirArticle.SubItems(1).Text & Reponse.Text & EnglishQuestionDevoirArticle.SubItems(4).Text
         ReponseEnonce.Text = EnglishQuestionDevoirArticle.SubItems(1).Text & ReponseOk.Text & EnglishQuestionDevoirArticle.SubItems(4).Text
@@ -307,7 +307,7 @@ Partial Public Class PrimaryEnglishDevoirArticle
             reponseEncode = UTF8Encoding.UTF8.GetBytes(Reponse.Text)
 
             Dim clef As Byte()
-            clef = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+            clef = UTF8Encoding.UTF8.GetBytes("abcde123")
             Dim ObjetCryptage As New DESCryptoServiceProvider()
             ObjetCryptage.Key = clef
             ObjetCryptage.IV = clef
@@ -326,7 +326,7 @@ Partial Public Class PrimaryEnglishDevoirArticle
             reponseEncode1 = UTF8Encoding.UTF8.GetBytes(ReponseOk.Text)
 
             Dim clef1 As Byte()
-            clef1 = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+            clef1 = UTF8Encoding.UTF8.GetBytes("abcde123")
             Dim ObjetCryptage1 As New DESCryptoServiceProvider()
             ObjetCryptage1.Key = clef1
             ObjetCryptage1.IV = clef1
@@ -361,7 +361,7 @@ Partial Public Class PrimaryEnglishDevoirArticle
             reponseEncode = UTF8Encoding.UTF8.GetBytes(Reponse.Text)
 
             Dim clef As Byte()
-            clef = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+            clef = UTF8Encoding.UTF8.GetBytes("abcde123")
             Dim ObjetCryptage As New DESCryptoServiceProvider()
             ObjetCryptage.Key = clef
             ObjetCryptage.IV = clef
@@ -380,7 +380,7 @@ Partial Public Class PrimaryEnglishDevoirArticle
             reponseEncode1 = UTF8Encoding.UTF8.GetBytes(ReponseOk.Text)
 
             Dim clef1 As Byte()
-            clef1 = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+            clef1 = UTF8Encoding.UTF8.GetBytes("abcde123")
             Dim ObjetCryptage1 As New DESCryptoServiceProvider()
             ObjetCryptage1.Key = clef1
             ObjetCryptage1.IV = clef1
@@ -436,7 +436,7 @@ Partial Public Class PrimaryEnglishDevoirArticle
         objstreamwriter.Close()
         BtnReponse.Enabled = False
     End Sub
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Dim op As Integer
         Timer1.Start()
 
@@ -471,7 +471,7 @@ Partial Public Class PrimaryEnglishDevoirArticle
         Reste.Text = ""
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -500,7 +500,7 @@ Partial Public Class PrimaryEnglishDevoirArticle
                 reponseEncode = UTF8Encoding.UTF8.GetBytes(Reponse.Text)
 
                 Dim clef As Byte()
-                clef = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+                clef = UTF8Encoding.UTF8.GetBytes("abcde123")
                 Dim ObjetCryptage As New DESCryptoServiceProvider()
                 ObjetCryptage.Key = clef
                 ObjetCryptage.IV = clef
@@ -519,7 +519,7 @@ Partial Public Class PrimaryEnglishDevoirArticle
                 reponseEncode1 = UTF8Encoding.UTF8.GetBytes(ReponseOk.Text)
 
                 Dim clef1 As Byte()
-                clef1 = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+                clef1 = UTF8Encoding.UTF8.GetBytes("abcde123")
                 Dim ObjetCryptage1 As New DESCryptoServiceProvider()
                 ObjetCryptage1.Key = clef1
                 ObjetCryptage1.IV = clef1
@@ -554,7 +554,7 @@ Partial Public Class PrimaryEnglishDevoirArticle
                 reponseEncode = UTF8Encoding.UTF8.GetBytes(Reponse.Text)
 
                 Dim clef As Byte()
-                clef = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+                clef = UTF8Encoding.UTF8.GetBytes("abcde123")
                 Dim ObjetCryptage As New DESCryptoServiceProvider()
                 ObjetCryptage.Key = clef
                 ObjetCryptage.IV = clef
@@ -573,7 +573,7 @@ Partial Public Class PrimaryEnglishDevoirArticle
                 reponseEncode1 = UTF8Encoding.UTF8.GetBytes(ReponseOk.Text)
 
                 Dim clef1 As Byte()
-                clef1 = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+                clef1 = UTF8Encoding.UTF8.GetBytes("abcde123")
                 Dim ObjetCryptage1 As New DESCryptoServiceProvider()
                 ObjetCryptage1.Key = clef1
                 ObjetCryptage1.IV = clef1
@@ -634,7 +634,7 @@ Partial Public Class PrimaryEnglishDevoirArticle
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -247,7 +247,7 @@ Partial Public Class PrimaryEnglishDevoirHomonym
         Return bRet
     End Function
 
-    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Tampon1Ok.Text 'On affecte directement cette valeur "A" à cette zone de texte invisible à l'utilisateur
         EnonceFait.Text = EnglishQuestionDevoirHomonym.SubItems(1).Text + EnglishQuestionDevoirHomonym.SubItems(2).Text + Reponse.Text
@@ -401,7 +401,7 @@ Partial Public Class PrimaryEnglishDevoirHomonym
         BtnReponse.Enabled = False
     End Sub
 
-    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = ListView4.Items.Item(0).SubItems(2).Text 'Chronométrage affecté à la question
         Randomize()
@@ -433,7 +433,7 @@ Partial Public Class PrimaryEnglishDevoirHomonym
         Reste.Text = ""
     End Sub
 
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text = Chrono.Text - 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -560,7 +560,7 @@ Partial Public Class PrimaryEnglishDevoirHomonym
 
     End Sub
 
-    Private Sub Reponse_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Reponse_TextChanged(sender As System.Object, e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -284,7 +284,7 @@ Partial Public Class PrimaryEnglishDevoirPastParticiple
         Return bRet
 
     End Function
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         '################### VALEUR REPONSE OK ######################
         ReponseOk.Text = Tampon1Ok.Text
 
@@ -383,7 +383,7 @@ Partial Public Class PrimaryEnglishDevoirPastParticiple
 
             '########################## DEBUTCODAGE 1 ########################################
             Dim reponseOctets As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim testValue1 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim testValue1 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim testProvider1 As New DESCryptoServiceProvider
             testProvider1.Key = testValue1
             testProvider1.IV = testValue1
@@ -396,7 +396,7 @@ Partial Public Class PrimaryEnglishDevoirPastParticiple
             '########################## DEBUTCODAGE 2 ########################################
 
             Dim reponseOkOctets As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim testValue2 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim testValue2 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim testProvider2 As New DESCryptoServiceProvider
             testProvider2.Key = testValue2
             testProvider2.IV = testValue2
@@ -426,7 +426,7 @@ Partial Public Class PrimaryEnglishDevoirPastParticiple
 
             '########################## DEBUTCODAGE 1 ########################################
             Dim reponseOctets As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim testValue1 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim testValue1 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim testProvider1 As New DESCryptoServiceProvider
             testProvider1.Key = testValue1
             testProvider1.IV = testValue1
@@ -439,7 +439,7 @@ Partial Public Class PrimaryEnglishDevoirPastParticiple
             '########################## DEBUTCODAGE 2 ########################################
 
             Dim reponseOkOctets As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim testValue2 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim testValue2 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim testProvider2 As New DESCryptoServiceProvider
             testProvider2.Key = testValue2
             testProvider2.IV = testValue2
@@ -485,11 +485,11 @@ Partial Public Class PrimaryEnglishDevoirPastParticiple
         BtnReponse.Enabled = False
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = ListView4.Items.Item(0).SubItems.Item(2).Text
         '############### PROGRAMME OPERATION #############################################
@@ -539,7 +539,7 @@ Partial Public Class PrimaryEnglishDevoirPastParticiple
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -580,7 +580,7 @@ Partial Public Class PrimaryEnglishDevoirPastParticiple
 
                 '########################## DEBUTCODAGE 1 ########################################
                 Dim reponseOctets As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim testValue1 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim testValue1 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim testProvider1 As New DESCryptoServiceProvider
                 testProvider1.Key = testValue1
                 testProvider1.IV = testValue1
@@ -593,7 +593,7 @@ Partial Public Class PrimaryEnglishDevoirPastParticiple
                 '########################## DEBUTCODAGE 2 ########################################
 
                 Dim reponseOkOctets As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim testValue2 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim testValue2 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim testProvider2 As New DESCryptoServiceProvider
                 testProvider2.Key = testValue2
                 testProvider2.IV = testValue2
@@ -623,7 +623,7 @@ Partial Public Class PrimaryEnglishDevoirPastParticiple
 
                 '########################## DEBUTCODAGE 1 ########################################
                 Dim reponseOctets As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim testValue1 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim testValue1 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim testProvider1 As New DESCryptoServiceProvider
                 testProvider1.Key = testValue1
                 testProvider1.IV = testValue1
@@ -636,7 +636,7 @@ Partial Public Class PrimaryEnglishDevoirPastParticiple
                 '########################## DEBUTCODAGE 2 ########################################
 
                 Dim reponseOkOctets As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim testValue2 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim testValue2 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim testProvider2 As New DESCryptoServiceProvider
                 testProvider2.Key = testValue2
                 testProvider2.IV = testValue2

@@ -333,7 +333,7 @@ Partial Public Class PrimaryEnglishDevoirPresent
         Return bRetVal
     End Function
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Tampon1Ok.Text
 
@@ -581,7 +581,7 @@ Partial Public Class PrimaryEnglishDevoirPresent
         BtnReponse.Enabled = (False)
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         Timer1.Start()
         Chrono.Text = (ListView4.Items.Item(0).SubItems.Item(2).Text)
@@ -615,7 +615,7 @@ Partial Public Class PrimaryEnglishDevoirPresent
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text = Chrono.Text - 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -835,7 +835,7 @@ Partial Public Class PrimaryEnglishDevoirPresent
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 
