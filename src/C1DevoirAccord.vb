@@ -13,6 +13,9 @@ Partial Public Class C1DevoirAccord
     Dim Lecon() As String
     Dim OptionResultat() As String
     Dim QuestionAccord As System.Windows.Forms.ListViewItem
+    Dim i As Integer
+    Dim reponseCoder As String
+    Dim reponseOkCoder As String
 
     Public Sub New()
         textfile1 = chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt"

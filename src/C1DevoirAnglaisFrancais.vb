@@ -6,6 +6,10 @@ Partial Public Class C1DevoirAnglaisFrancais
     Dim chemin As String
     Dim textfile1, textfile2, textfile3, textfile4, textfile5 As String
     Dim Matiere, Lecon, OptionResultat As String()
+    Dim i As Integer
+    Dim reponseCoder As String
+    Dim reponseOkCoder As String
+    Dim item4 As ListViewItem
 
 
     Public Sub New()

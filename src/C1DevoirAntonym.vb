@@ -20,6 +20,9 @@ Partial Public Class C1DevoirAntonym
     Private Lecon As String() = System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\Lecon.txt")
     Private OptionResultat As String() = System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt")
     Private EnglishQuestionDevoirAntonym As ListViewItem
+    Private i As Integer
+    Private reponseCoder As String
+    Private reponseOkCoder As String
 #End Region
 
     Public Sub New()

@@ -15,6 +15,9 @@ Partial Public Class C1DevoirArticle
     Dim Lecon() As String
     Dim OptionResultat() As String
     Dim EnglishQuestionDevoirArticle As System.Windows.Forms.ListViewItem
+    Dim i As Integer
+    Dim reponseCoder As String
+    Dim reponseOkCoder As String
 
     Sub New()
         textfile1 = chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt"

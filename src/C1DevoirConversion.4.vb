@@ -35,6 +35,7 @@ Partial Public Class C1DevoirConversion
     Dim x As Integer
     Dim r As Integer
     Dim u As Integer
+    Dim k As Integer
 
     ''' <summary>
     ''' Draws a conversion question for the selected level: 0 is length (mm to km), 1 is mass (mg to

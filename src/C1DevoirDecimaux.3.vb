@@ -15,6 +15,8 @@ Partial Public Class C1DevoirDecimaux
     Dim x As Int32 'pour parcourir le dataset en cyclique
     Dim r As Int32 'pour parcourir le dataset en cyclique
     Dim u As Int32 'pour parcourir le dataset en cyclique
+    Dim m As Int32
+    Dim n As Int32
 
     Friend WithEvents Nombre1 As System.Windows.Forms.TextBox
     Friend WithEvents Nombre2 As System.Windows.Forms.TextBox

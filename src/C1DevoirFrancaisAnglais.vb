@@ -22,6 +22,10 @@ Partial Public Class C1DevoirFrancaisAnglais
     Dim Lecon() As String = System.IO.File.ReadAllLines(chemin + "\SYVEBEX\Questionnaire\Devoir\Lecon.txt")
     Dim OptionResultat() As String = System.IO.File.ReadAllLines(chemin + "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt")
     Dim QuestionFrancaisAnglais As ListViewItem
+    Dim i As Integer
+    Dim reponseCoder As String
+    Dim reponseOkCoder As String
+    Dim item4 As ListViewItem
 
     Public Sub New()
         InitializeComponent()

@@ -25,6 +25,9 @@ Partial Public Class C1DevoirHomonym
     Dim OptionResultat As String() = System.IO.File.ReadAllLines(chemin + "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt")
 
     Dim EnglishQuestionDevoirHomonym As ListViewItem
+    Dim i As Integer
+    Dim reponseCoder As String
+    Dim reponseOkCoder As String
 
     Public Sub New()
         InitializeComponent()

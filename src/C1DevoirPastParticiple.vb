@@ -23,6 +23,9 @@ Partial Public Class C1DevoirPastParticiple
     Dim Lecon() As String = System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\Lecon.txt")
     Dim OptionResultat() As String = System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt")
     Private EnglishQuestionDevoirPastParticiple As ListViewItem
+    Private i As Integer
+    Private reponseCoder As String
+    Private reponseOkCoder As String
 
     Public Sub New()
         InitializeComponent()

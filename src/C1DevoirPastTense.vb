@@ -16,6 +16,9 @@ Partial Public Class C1DevoirPastTense
     Dim Lecon As String() = System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\Lecon.txt") 'contains all values of the lessons
     Dim OptionResultat As String() = System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt") 'contains the list of all possible given answer for the MCQ
     Dim EnglishQuestionDevoirPastTense As System.Windows.Forms.ListViewItem
+    Dim i As Integer
+    Dim reponseCoder As String
+    Dim reponseOkCoder As String
 
     Public Sub New()
         InitializeComponent()

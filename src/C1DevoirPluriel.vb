@@ -22,6 +22,9 @@ Partial Public Class C1DevoirPluriel
     Private Lecon() As String = System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\Lecon.txt")
     Private OptionResultat() As String = System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt")
     Private QuestionPluriel As ListViewItem
+    Private i As Integer
+    Private reponseCoder As String
+    Private reponseOkCoder As String
 
     Public Sub New()
         InitializeComponent()

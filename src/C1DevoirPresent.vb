@@ -17,6 +17,10 @@ Partial Public Class C1DevoirPresent
     Dim Matiere() As String = System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt")
     Dim Lecon() As String = System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\Lecon.txt")
     Dim OptionResultat() As String = System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt")
+    Dim i As Integer
+    Dim reponseCoder As String
+    Dim reponseOkCoder As String
+    Dim EnglishQuestionDevoirArticle As ListViewItem
 
     Public Sub New()
         InitializeComponent()

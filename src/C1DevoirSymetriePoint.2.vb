@@ -385,27 +385,27 @@ Partial Public Class C1DevoirSymetriePoint
             itslv1.SubItems.Add(OperationFait.Text)
             Dim key() As Byte
             Dim texte_a_crypter() As Byte
-            key = Encoding.UTF8.GetBytes("KEY_HERE")
+            key = System.Text.Encoding.UTF8.GetBytes("KEY_HERE")
             Dim des1 As New DESCryptoServiceProvider
             des1.Key = key
             des1.IV = key
             Dim crypto1 As ICryptoTransform
             crypto1 = des1.CreateEncryptor
             Dim text_crypte() As Byte
-            texte_a_crypter = Encoding.UTF8.GetBytes(Reponse.Text)
+            texte_a_crypter = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
             text_crypte = crypto1.TransformFinalBlock(texte_a_crypter, 0, texte_a_crypter.Length)
             reponseCoder = Convert.ToBase64String(text_crypte)
             itslv1.SubItems.Add(reponseCoder)
             Dim key2() As Byte
             Dim texte_a_crypter2() As Byte
-            key2 = Encoding.UTF8.GetBytes("KEY_HERE")
+            key2 = System.Text.Encoding.UTF8.GetBytes("KEY_HERE")
             Dim des2 As New DESCryptoServiceProvider
             des2.Key = key2
             des2.IV = key2
             Dim crypto2 As ICryptoTransform
             crypto2 = des2.CreateEncryptor
             Dim text_crypte2() As Byte
-            texte_a_crypter2 = Encoding.UTF8.GetBytes(ReponseOk.Text)
+            texte_a_crypter2 = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
             text_crypte2 = crypto1.TransformFinalBlock(texte_a_crypter2, 0, texte_a_crypter2.Length)
             reponseOkCoder = Convert.ToBase64String(text_crypte2)
             itslv1.SubItems.Add(reponseOkCoder)
@@ -428,28 +428,28 @@ Partial Public Class C1DevoirSymetriePoint
             '***************************************
             Dim key3() As Byte
             Dim texte_a_crypter3() As Byte
-            key3 = Encoding.UTF8.GetBytes("KEY_HERE")
+            key3 = System.Text.Encoding.UTF8.GetBytes("KEY_HERE")
             Dim des3 As New DESCryptoServiceProvider
             des3.Key = key3
             des3.IV = key3
             Dim crypto1 As ICryptoTransform
             crypto1 = des3.CreateEncryptor
             Dim text_crypte3() As Byte
-            texte_a_crypter3 = Encoding.UTF8.GetBytes(Reponse.Text)
+            texte_a_crypter3 = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
             text_crypte3 = crypto1.TransformFinalBlock(texte_a_crypter3, 0, texte_a_crypter3.Length)
             reponseCoder = Convert.ToBase64String(text_crypte3)
             itslv2.SubItems.Add(reponseCoder)
             '*************************************
             Dim key4() As Byte
             Dim texte_a_crypter4() As Byte
-            key4 = Encoding.UTF8.GetBytes("KEY_HERE")
+            key4 = System.Text.Encoding.UTF8.GetBytes("KEY_HERE")
             Dim des4 As New DESCryptoServiceProvider
             des4.Key = key4
             des4.IV = key4
             Dim crypto2 As ICryptoTransform
             crypto2 = des4.CreateEncryptor
             Dim text_crypte4() As Byte
-            texte_a_crypter4 = Encoding.UTF8.GetBytes(ReponseOk.Text)
+            texte_a_crypter4 = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
             text_crypte4 = crypto1.TransformFinalBlock(texte_a_crypter4, 0, texte_a_crypter4.Length)
             reponseOkCoder = Convert.ToBase64String(text_crypte4)
             itslv2.SubItems.Add(reponseOkCoder)

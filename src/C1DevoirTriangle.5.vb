@@ -4,6 +4,7 @@ Partial Public Class C1DevoirTriangle
     Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs)
         Dim OperationTriangleNiv2, SolutionAleaNiv2, CoteAlea1Niv1, CoteAlea2Niv1, CoteAlea3Niv1, HauteurAleaNiv2, CoteAlea1Niv2 As Integer
         Dim CoteAlea2Niv2, CoteAlea3Niv2, HauteurAleaNiv3, CoteAlea1Niv3, CoteAlea2Niv3, CoteAlea3Niv3 As Integer
+        Dim EnonceTriangleNiv2, EnonceTriangleNiv3, OperationTriangleNiv1, OperationAlea, TriangleAlea, EnonceAlea, MaisonAlea, NomAlea, ConversionAlea, SolutionAleaNiv3, PersonneAlea, FinAlea As Integer
 
         If Me.NiveauFait.SelectedIndex = 0 Then
             Me.Timer1.Start()
