@@ -95,6 +95,8 @@ Public Class InterfaceSecondaire
         DevoirsFrancais65.Items.Add("Le passé composé de l'indicatif")
         DevoirsFrancais65.Items.Add("Les verbes")
         DevoirsFrancais65.Items.Add("Les accords")
+        DevoirsFrancais65.Items.Add("L'analyse grammaticale")
+        DevoirsFrancais65.Items.Add("L'orthographe des adverbes")
 
         DevoirsAnglais65.Items.Add("Devoirs d'anglais")
         DevoirsAnglais65.Items.Add("Articles")
@@ -370,7 +372,7 @@ Public Class InterfaceSecondaire
     End Sub
 
     ''' <summary>
-    ''' Indexes 1 to 11 follow the Add order in Load.
+    ''' Indexes 1 to 13 follow the Add order in Load.
     ''' </summary>
     Private Sub DevoirsFrancais65_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DevoirsFrancais65.SelectedIndexChanged
         If DevoirsFrancais65.SelectedIndex = 1 Then
@@ -390,7 +392,7 @@ Public Class InterfaceSecondaire
         End If
 
         If DevoirsFrancais65.SelectedIndex = 5 Then
-            C1DevoirPresent.Visible = True
+            C1DevoirPresentSimpleIndicatif.Visible = True
         End If
 
         If DevoirsFrancais65.SelectedIndex = 6 Then
@@ -417,12 +419,19 @@ Public Class InterfaceSecondaire
             C1DevoirAccord.Visible = True
         End If
 
+        If DevoirsFrancais65.SelectedIndex = 12 Then
+            C1DevoirAnalyseGrammaticale.Visible = True
+        End If
+
+        If DevoirsFrancais65.SelectedIndex = 13 Then
+            C1DevoirOrthographeAdverbe.Visible = True
+        End If
+
 
     End Sub
 
     ''' <summary>
-    ''' Index 4 ("Present tense") opens C1DevoirPresent, the same window as index 5 of
-    ''' DevoirsFrancais65.
+    ''' Index 4 ("Present tense") opens C1DevoirPresent.
     ''' </summary>
     Private Sub DevoirsAnglais65_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DevoirsAnglais65.SelectedIndexChanged
         If DevoirsAnglais65.SelectedIndex = 1 Then
