@@ -268,7 +268,7 @@ Partial Public Class C1DevoirAccord
     End Function
 
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = QuestionAccord.SubItems(1).Text & Reponse.Text & QuestionAccord.SubItems(4).Text
         ReponseEnonce.Text = QuestionAccord.SubItems(1).Text & ReponseOk.Text & QuestionAccord.SubItems(4).Text
@@ -431,7 +431,7 @@ Partial Public Class C1DevoirAccord
 
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         Timer1.Start()
 
@@ -471,7 +471,7 @@ Partial Public Class C1DevoirAccord
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -609,7 +609,7 @@ Partial Public Class C1DevoirAccord
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
 
     End Sub

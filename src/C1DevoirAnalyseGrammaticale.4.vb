@@ -6,7 +6,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         If NiveauFait.SelectedIndex = 0 Then 'niveau4e
             Timer1.Start()
@@ -187,7 +187,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
     End Sub
 
 
-    Private Sub BtnReponse_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         Dim SWSignatureEnabled As StreamWriter
 
@@ -352,7 +352,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
 
             Dim Algo As New System.Security.Cryptography.DESCryptoServiceProvider 'déclaration du type de cryptage symétrique
             'clé 8 octets
-            Dim mcleCryptage As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME") 'récupération des octets de notre clé de cryptage par la méthode UTF8.GetBytes
+            Dim mcleCryptage As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123") 'récupération des octets de notre clé de cryptage par la méthode UTF8.GetBytes
             'init Algo et enc
             Algo.Key = mcleCryptage 'initialisation de la clé de cryptage dans l'algo symétrique
             Algo.IV = mcleCryptage 'de même pour le vecteur d'initialisation
@@ -369,7 +369,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
 
 
             Dim Algo1 As New System.Security.Cryptography.DESCryptoServiceProvider 'déclaration du type de cryptage symétrique
-            Dim mcleCryptage1() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME") 'récupération des octets de notre clé de cryptage par la méthode UTF8.GetBytes
+            Dim mcleCryptage1() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123") 'récupération des octets de notre clé de cryptage par la méthode UTF8.GetBytes
             'init Algo et enc
             Algo1.Key = mcleCryptage1 'initialisation de la clé de cryptage dans l'algo symétrique
             Algo1.IV = mcleCryptage1 'de même pour le vecteur d'initialisation
@@ -405,7 +405,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
 
 
             Dim Algo As New System.Security.Cryptography.DESCryptoServiceProvider 'déclaration du type de cryptage symétrique
-            Dim mcleCryptage() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME") 'récupération des octets de notre clé de cryptage par la méthode UTF8.GetBytes 
+            Dim mcleCryptage() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123") 'récupération des octets de notre clé de cryptage par la méthode UTF8.GetBytes 
             'init Algo et enc
             Algo.Key = mcleCryptage 'initialisation de la clé de cryptage dans l'algo symétrique
             Algo.IV = mcleCryptage 'de même pour le vecteur d'initialisation
@@ -421,7 +421,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             listres.SubItems.Add(reponseCoder)
 
             Dim Algo1 As New System.Security.Cryptography.DESCryptoServiceProvider 'déclaration du type de cryptage symétrique
-            Dim mcleCryptage1() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME") 'récupération des octets de notre clé de cryptage par la méthode UTF8.GetBytes
+            Dim mcleCryptage1() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123") 'récupération des octets de notre clé de cryptage par la méthode UTF8.GetBytes
             'init Algo et enc
             Algo1.Key = mcleCryptage1 'initialisation de la clé de cryptage dans l'algo symétrique
             Algo1.IV = mcleCryptage1 'de même pour le vecteur d'initialisation

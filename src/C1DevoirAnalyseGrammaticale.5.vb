@@ -7,7 +7,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
 
     'CryptageDécryptage
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         'reinitialisation des Réponeses utilisateur
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
@@ -218,7 +218,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         'décrémenter le chrono
         Chrono.Text -= 1
         'Temps d'affichage de la réponse
@@ -379,7 +379,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

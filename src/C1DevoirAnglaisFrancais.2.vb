@@ -297,7 +297,7 @@ Partial Public Class C1DevoirAnglaisFrancais
     End Function
 
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Tampon1Ok.Text
 
@@ -497,7 +497,7 @@ Partial Public Class C1DevoirAnglaisFrancais
         BtnReponse.Enabled = False
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
 
@@ -536,7 +536,7 @@ Partial Public Class C1DevoirAnglaisFrancais
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
@@ -702,7 +702,7 @@ Partial Public Class C1DevoirAnglaisFrancais
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -90,7 +90,7 @@ Partial Public Class C1DevoirAngle
         Return rReturn
     End Function
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         If Indice1.Text = 0 And Indice2.Text = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
             EnonceFait.Text = Reponse.Text

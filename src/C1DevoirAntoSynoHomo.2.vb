@@ -7,7 +7,7 @@ Partial Public Class C1DevoirAntoSynoHomo
     ''' chemin is still Nothing here, so each path begins with \SYVEBEX and resolves from the root of
     ''' the current drive.
     ''' </summary>
-    Dim textfile1 As String = (chemin + "\SYVEBEX\Questionnaire\Devoir\GGestionDevoirCycle1.txt")
+    Dim textfile1 As String = (chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt")
     Dim textfile2 As String = (chemin + "\SYVEBEX\Questionnaire\Devoir\Matiere.txt")
     Dim textfile3 As String = (chemin + "\SYVEBEX\Questionnaire\Devoir\Lecon.txt")
     Dim textfile4 As String = (chemin + "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt")

@@ -241,7 +241,7 @@ Partial Public Class C1DevoirAntoSynoHomo
     End Function
 #End Region
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         Dim operateur As Integer
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
@@ -332,7 +332,7 @@ Partial Public Class C1DevoirAntoSynoHomo
         End If
     End Sub
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
             EnonceFait.Text = QuestionAntoSynoHomo.SubItems(2).Text & QuestionAntoSynoHomo.SubItems(1).Text & QuestionAntoSynoHomo.SubItems(3).Text & Reponse.Text

@@ -3,7 +3,7 @@ Imports System.IO
 Partial Public Class C1DevoirAntoSynoHomo
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Dim facteur As Integer
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
@@ -98,7 +98,7 @@ Partial Public Class C1DevoirAntoSynoHomo
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -229,7 +229,7 @@ Partial Public Class C1DevoirAntoSynoHomo
             BtnOperation.Enabled = True
         End If
     End Sub
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
 
     End Sub

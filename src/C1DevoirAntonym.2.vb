@@ -334,7 +334,7 @@ Partial Public Class C1DevoirAntonym
     'Fin Fill_TreeView
 
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Tampon1Ok.Text
 
@@ -522,7 +522,7 @@ Partial Public Class C1DevoirAntonym
         BtnReponse.Enabled = False
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
 
         Timer1.Start()
@@ -564,7 +564,7 @@ Partial Public Class C1DevoirAntonym
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
 
         If Chrono.Text = 0.0 Then
@@ -717,7 +717,7 @@ Partial Public Class C1DevoirAntonym
     End Sub
 
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

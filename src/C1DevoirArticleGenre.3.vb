@@ -11,7 +11,7 @@ Partial Public Class C1DevoirArticleGenre
         ' Every list is filled before the code below reads ListView2, ListView3 and ListView6. A
         ' failed load only returns False, which is not checked here, so an empty list shows up
         ' later as an index error.
-        Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\GestionDevoirCycle1.txt", "|")
+        Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|")
         Me.Text = My.Application.Info.AssemblyName

@@ -51,7 +51,7 @@ Partial Public Class C1DevoirArticleGenre
     Friend WithEvents ListView6 As System.Windows.Forms.ListView
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
 
-    Private Sub Niveau_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(sender As Object, e As EventArgs) Handles NiveauFait.SelectedIndexChanged
         Dim l1 As Integer
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
@@ -209,7 +209,7 @@ Partial Public Class C1DevoirArticleGenre
 
     End Sub
 
-    Private Sub BtnReponse_Click(sender As Object, e As EventArgs)
+    Private Sub BtnReponse_Click(sender As Object, e As EventArgs) Handles BtnReponse.Click
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
             EnonceFait.Text = Reponse.Text + " " + QuestionArticleGenre.SubItems(11).Text

@@ -5,7 +5,7 @@ Imports System.Text
 Partial Public Class C1DevoirArticleGenre
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         If NiveauFait.SelectedIndex() = 0 Then
             Timer1.Start()
             Chrono.Text = ListView4.Items(0).SubItems(2).Text
@@ -171,7 +171,7 @@ Partial Public Class C1DevoirArticleGenre
             Reste.Text = ""
         End If
     End Sub
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -218,7 +218,7 @@ Partial Public Class C1DevoirArticleGenre
                     Dim reponseAlacon As [Byte]() = Encoding.UTF8.GetBytes(Reponse.Text)
 
                     '2. Choix du mot de passe à la création de la clé
-                    Dim motdepasse As [Byte]() = Encoding.UTF8.GetBytes("CLE_SECR")
+                    Dim motdepasse As [Byte]() = Encoding.UTF8.GetBytes("abcde123")
 
                     Dim crypto As New DESCryptoServiceProvider()
 
@@ -242,7 +242,7 @@ Partial Public Class C1DevoirArticleGenre
                     Dim reponseOkAlacon As [Byte]() = Encoding.UTF8.GetBytes(ReponseOk.Text)
 
                     '2. Choix du mot de passe à la création de la clé
-                    Dim motdepasse2 As [Byte]() = Encoding.UTF8.GetBytes("CLE_SECR")
+                    Dim motdepasse2 As [Byte]() = Encoding.UTF8.GetBytes("abcde123")
 
                     Dim crypto2 As New DESCryptoServiceProvider()
 
@@ -292,7 +292,7 @@ Partial Public Class C1DevoirArticleGenre
                     Dim reponseAlacon As [Byte]() = Encoding.UTF8.GetBytes(Reponse.Text)
 
                     '2. Choix du mot de passe à la création de la clé
-                    Dim motdepasse As [Byte]() = Encoding.UTF8.GetBytes("CLE_SECR")
+                    Dim motdepasse As [Byte]() = Encoding.UTF8.GetBytes("abcde123")
 
                     Dim crypto As New DESCryptoServiceProvider()
 
@@ -316,7 +316,7 @@ Partial Public Class C1DevoirArticleGenre
                     Dim reponseOkAlacon As [Byte]() = Encoding.UTF8.GetBytes(ReponseOk.Text)
 
                     '2. Choix du mot de passe à la création de la clé
-                    Dim motdepasse2 As [Byte]() = Encoding.UTF8.GetBytes("CLE_SECR")
+                    Dim motdepasse2 As [Byte]() = Encoding.UTF8.GetBytes("abcde123")
 
                     Dim crypto2 As New DESCryptoServiceProvider()
 
@@ -379,7 +379,7 @@ Partial Public Class C1DevoirArticleGenre
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
 
     End Sub

@@ -34,7 +34,7 @@ Partial Public Class C1DevoirCalculLitte
     ''' answer goes into Tampon1Ok. Any other index, including -1 when nothing is selected, does
     ''' nothing.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         ' Dim X(2) gives indexes 0 to 2. The sign tables only use 0 and 1.
         Dim Operation(2), nbre1(2), Operation2(2), nbre2(2) As String

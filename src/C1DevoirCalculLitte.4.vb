@@ -21,7 +21,7 @@ Partial Public Class C1DevoirCalculLitte
     Friend WithEvents Temps As System.Windows.Forms.TextBox
 
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         'verification du niveau1
         If NiveauFait.SelectedIndex = 0 Then

@@ -4,7 +4,7 @@ Imports System.Text
 Partial Public Class C1DevoirCalculLitte
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Dim tableau_signe(2) As String
         Dim tableau_signe1(2) As String
         Dim tableau_signe2(2) As String
@@ -378,7 +378,7 @@ Partial Public Class C1DevoirCalculLitte
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text = Chrono.Text - 1
         If Chrono.Text = 0 Then

@@ -36,7 +36,7 @@ Partial Public Class C1DevoirCarre
     Friend WithEvents Reponse2Ok As System.Windows.Forms.TextBox
 
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
@@ -251,7 +251,7 @@ Partial Public Class C1DevoirCarre
 
     End Sub
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
 
 

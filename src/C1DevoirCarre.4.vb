@@ -5,7 +5,7 @@ Imports System.Text
 Partial Public Class C1DevoirCarre
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Dim z1 As Integer
         Dim DivisionSplit() As String
 
@@ -227,7 +227,7 @@ Partial Public Class C1DevoirCarre
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Dim sw As StreamWriter
         Dim item As ListViewItem
@@ -424,7 +424,7 @@ Partial Public Class C1DevoirCarre
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
 
         BtnReponse.Enabled = True
 

@@ -8,7 +8,7 @@ Imports System.Text
 Partial Public Class C1DevoirCercle
     Inherits System.Windows.Forms.Form
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             Chrono.Text = ListView4.Items(0).SubItems(2).Text
@@ -188,7 +188,7 @@ Partial Public Class C1DevoirCercle
         End If
     End Sub
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
             EnonceFait.Text = QuestionCercle.SubItems(9).Text & rayon & "m x " & 2 & " = " & Reponse.Text

@@ -40,7 +40,7 @@ Partial Public Class C1DevoirCercle
     Friend WithEvents TamponGrand As System.Windows.Forms.TextBox
     Friend WithEvents Reponse2Ok As System.Windows.Forms.TextBox
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         If (NiveauFait.SelectedIndex = 0) Then
             Dim k As Integer
             Timer1.Start()
@@ -249,7 +249,7 @@ Partial Public Class C1DevoirCercle
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
 
         If (Chrono.Text = 0) Then
@@ -430,7 +430,7 @@ Partial Public Class C1DevoirCercle
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -43,7 +43,7 @@ Partial Public Class C1DevoirConversion
     ''' quantity. It stores the expected value in the hidden Tampon1Ok, draws one item from each
     ''' question list and resets the feedback controls. An index outside 0 to 2 changes nothing.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
 
         If NiveauFait.SelectedIndex = 0 Then

@@ -22,7 +22,7 @@ Partial Public Class C1DevoirConversion
     Friend WithEvents Point As System.Windows.Forms.TextBox
     Friend WithEvents Temps As System.Windows.Forms.TextBox
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text & Nombre2.Text
@@ -120,7 +120,7 @@ Partial Public Class C1DevoirConversion
                 .SubItems.Add(NiveauFait.Text)
                 .SubItems.Add(OperationFait.Text)
                 Dim myByte() As Byte = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim mydesKey() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME") 'Cle de cryptage
+                Dim mydesKey() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123") 'Cle de cryptage
                 Dim des As New System.Security.Cryptography.DESCryptoServiceProvider()
                 des.Key = mydesKey
                 des.IV = mydesKey
@@ -130,7 +130,7 @@ Partial Public Class C1DevoirConversion
                 .SubItems.Add(reponseCoder)
                 'Cryptage ReponseOk
                 Dim myByte2() As Byte = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim mydesKey2() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME") 'Cle de cryptage
+                Dim mydesKey2() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123") 'Cle de cryptage
                 Dim des2 As New System.Security.Cryptography.DESCryptoServiceProvider()
                 des2.Key = mydesKey2
                 des2.IV = mydesKey2
@@ -154,7 +154,7 @@ Partial Public Class C1DevoirConversion
                 .SubItems.Add(NiveauFait.Text)
                 .SubItems.Add(OperationFait.Text)
                 Dim myByte() As Byte = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim mydesKey() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME") 'Cle de cryptage
+                Dim mydesKey() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123") 'Cle de cryptage
                 Dim des As New System.Security.Cryptography.DESCryptoServiceProvider()
                 des.Key = mydesKey
                 des.IV = mydesKey
@@ -164,7 +164,7 @@ Partial Public Class C1DevoirConversion
                 .SubItems.Add(reponseCoder)
                 'Cryptage ReponseOk
                 Dim myByte2() As Byte = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim mydesKey2() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME") 'Cle de cryptage
+                Dim mydesKey2() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123") 'Cle de cryptage
                 Dim des2 As New System.Security.Cryptography.DESCryptoServiceProvider()
                 des2.Key = mydesKey2
                 des2.IV = mydesKey2

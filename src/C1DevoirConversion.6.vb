@@ -6,7 +6,7 @@ Partial Public Class C1DevoirConversion
 ''' 2 is volumes. Any other SelectedIndex, including -1 when nothing is selected, leaves the form
 ''' unchanged.
 ''' </summary>
-Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
        'niveau facile'
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()

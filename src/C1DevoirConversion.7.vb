@@ -5,7 +5,7 @@ Imports System.IO
 Partial Public Class C1DevoirConversion
     Inherits System.Windows.Forms.Form
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) ' temporalisation >>>>>>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick ' temporalisation >>>>>>
 
         Chrono.Text -= 1
 
@@ -47,7 +47,7 @@ Partial Public Class C1DevoirConversion
                 item1.SubItems.Add(NiveauFait.Text)
                 item1.SubItems.Add(OperationFait.Text)
                 Dim tous3 As Byte() = UTF8Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim passifAuth2 As Byte() = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+                Dim passifAuth2 As Byte() = UTF8Encoding.UTF8.GetBytes("abcde123")
                 Dim des2 As New DESCryptoServiceProvider
                 des2.Key = passifAuth2
                 des2.IV = passifAuth2
@@ -57,7 +57,7 @@ Partial Public Class C1DevoirConversion
                 item1.SubItems.Add(reponseCoder)
                 '-----------------------------------------------------------------------------------------
                 Dim tousOk3 As Byte() = UTF8Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim passifAuth2Ok As Byte() = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+                Dim passifAuth2Ok As Byte() = UTF8Encoding.UTF8.GetBytes("abcde123")
                 Dim des2Ok As New DESCryptoServiceProvider
                 des2Ok.Key = passifAuth2Ok
                 des2Ok.IV = passifAuth2Ok
@@ -83,7 +83,7 @@ Partial Public Class C1DevoirConversion
                 item2.SubItems.Add(NiveauFait.Text)
                 item2.SubItems.Add(OperationFait.Text)
                 Dim tous4 As Byte() = UTF8Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim passifAuth3 As Byte() = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+                Dim passifAuth3 As Byte() = UTF8Encoding.UTF8.GetBytes("abcde123")
                 Dim des3 As New DESCryptoServiceProvider
                 des3.Key = passifAuth3
                 des3.IV = passifAuth3
@@ -93,7 +93,7 @@ Partial Public Class C1DevoirConversion
                 item2.SubItems.Add(reponseCoder)
                 '-----------------------------------------------------------------------------------------
                 Dim tousOk4 As Byte() = UTF8Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim passifAuth4Ok As Byte() = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+                Dim passifAuth4Ok As Byte() = UTF8Encoding.UTF8.GetBytes("abcde123")
                 Dim des4Ok As New DESCryptoServiceProvider
                 des4Ok.Key = passifAuth4Ok
                 des4Ok.IV = passifAuth4Ok
@@ -138,7 +138,7 @@ Partial Public Class C1DevoirConversion
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) ' Activer le bouton Reponse
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged ' Activer le bouton Reponse
         BtnReponse.Enabled = True
     End Sub
 

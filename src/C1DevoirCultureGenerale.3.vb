@@ -439,7 +439,7 @@ Partial Public Class C1DevoirCultureGenerale
     End Function
 
     Private Sub BtnReponse_Click(ByVal sender As System.Object,
-             ByVal e As System.EventArgs)
+             ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ''''FORMULE A COPIER POUR  NE  PAS VIDER LE TABLEAU
         ReponseOk.Text = Tampon1Ok.Text
@@ -623,7 +623,7 @@ Partial Public Class C1DevoirCultureGenerale
     End Sub
 
     Private Sub BtnOperation_Click(ByVal sender As System.Object,
-              ByVal e As System.EventArgs)
+              ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         Timer1.Start()
         Chrono.Text = ListView4.Items.Item(0).SubItems(2).Text
@@ -670,7 +670,7 @@ Partial Public Class C1DevoirCultureGenerale
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object,
-            ByVal e As System.EventArgs)
+            ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
 
@@ -824,7 +824,7 @@ Partial Public Class C1DevoirCultureGenerale
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
 
         BtnReponse.Enabled = True
 

@@ -59,7 +59,7 @@ Partial Public Class C1DevoirDecimaux
     ''' Only one block runs, for SelectedIndex 0, 1 or 2; any other index, such as -1 when cleared,
     ''' changes nothing.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             ' The countdown start comes from the third column of ListView4's first row, so that

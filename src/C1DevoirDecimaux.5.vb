@@ -4,7 +4,7 @@ Imports System.Security.Cryptography
 Partial Public Class C1DevoirDecimaux
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         If NiveauFait.SelectedIndex = 0 Then
 
@@ -301,7 +301,7 @@ Partial Public Class C1DevoirDecimaux
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
         If CDbl(Chrono.Text) = 0 Then
@@ -347,7 +347,7 @@ Partial Public Class C1DevoirDecimaux
                 historique1.SubItems.Add(NiveauFait.Text)
                 historique1.SubItems.Add(OperationFait.Text)
                 Dim bytesAEncoder As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim clePriveeBytes As Byte() = System.Text.Encoding.UTF8.GetBytes("KEY_HERE")
+                Dim clePriveeBytes As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim tripleDesCsp As New System.Security.Cryptography.DESCryptoServiceProvider
                 tripleDesCsp.Key = clePriveeBytes
                 tripleDesCsp.IV = clePriveeBytes
@@ -356,7 +356,7 @@ Partial Public Class C1DevoirDecimaux
                 reponseCoder = Convert.ToBase64String(bytesEncodes)
                 historique1.SubItems.Add(reponseCoder)
                 Dim bytes2AEncoder As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim cle2PriveeBytes As Byte() = System.Text.Encoding.UTF8.GetBytes("KEY_HERE")
+                Dim cle2PriveeBytes As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim tripleDes2Csp As New System.Security.Cryptography.DESCryptoServiceProvider
                 tripleDes2Csp.Key = cle2PriveeBytes
                 tripleDes2Csp.IV = cle2PriveeBytes
@@ -383,7 +383,7 @@ Partial Public Class C1DevoirDecimaux
                 historique2.SubItems.Add(NiveauFait.Text)
                 historique2.SubItems.Add(OperationFait.Text)
                 Dim bytesAEncoder As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim clePriveeBytes As Byte() = System.Text.Encoding.UTF8.GetBytes("KEY_HERE")
+                Dim clePriveeBytes As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim tripleDesCsp As New System.Security.Cryptography.DESCryptoServiceProvider
                 tripleDesCsp.Key = clePriveeBytes
                 tripleDesCsp.IV = clePriveeBytes
@@ -392,7 +392,7 @@ Partial Public Class C1DevoirDecimaux
                 reponseCoder = Convert.ToBase64String(bytesEncodes)
                 historique2.SubItems.Add(reponseCoder)
                 Dim bytes2AEncoder As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim cle2PriveeBytes As Byte() = System.Text.Encoding.UTF8.GetBytes("KEY_HERE")
+                Dim cle2PriveeBytes As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim tripleDes2Csp As New System.Security.Cryptography.DESCryptoServiceProvider
                 tripleDes2Csp.Key = cle2PriveeBytes
                 tripleDes2Csp.IV = cle2PriveeBytes
@@ -457,7 +457,7 @@ Partial Public Class C1DevoirDecimaux
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -12,7 +12,7 @@ Partial Public Class C1DevoirDevelop
     Friend WithEvents TamponGrand As System.Windows.Forms.TextBox
     Friend WithEvents Reponse2Ok As System.Windows.Forms.TextBox
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
             Dim i, mil2 As Integer
             Dim Sig1(2), Sig2(2), Sig3(2), Sig4(2), Sig5(2), Nom(3), Reponse1, Reponse2Bis, Reponse3, Reponse4, Terme1, Terme2, Terme3, Terme4 As String

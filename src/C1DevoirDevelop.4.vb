@@ -17,7 +17,7 @@ Partial Public Class C1DevoirDevelop
     Friend WithEvents Temps As TextBox
 
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         'si niveau facile
         If NiveauFait.SelectedIndex = 0 Then
 

@@ -2,7 +2,7 @@ Partial Public Class C1DevoirDevelop
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         Dim signeduplu1(2) As String
         Dim signeduplu2(2) As String
@@ -228,7 +228,7 @@ Partial Public Class C1DevoirDevelop
     End Sub
 
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
@@ -385,7 +385,7 @@ Partial Public Class C1DevoirDevelop
     End Sub
 
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

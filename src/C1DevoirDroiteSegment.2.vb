@@ -354,7 +354,7 @@ Partial Public Class C1DevoirDroiteSegment
             Dim ok2 As Byte()
 
             array = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            arraykey = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            arraykey = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             des = New DESCryptoServiceProvider
             des.Key = arraykey
@@ -366,7 +366,7 @@ Partial Public Class C1DevoirDroiteSegment
             liste.SubItems.Add(reponseCoder)
 
             arrayOk = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            arraykey = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            arraykey = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             des2 = New DESCryptoServiceProvider
             des2.Key = arraykey
@@ -408,7 +408,7 @@ Partial Public Class C1DevoirDroiteSegment
             Dim ok2 As Byte()
 
             array = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            arraykey = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            arraykey = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             des = New DESCryptoServiceProvider
             des.Key = arraykey
@@ -420,7 +420,7 @@ Partial Public Class C1DevoirDroiteSegment
             liste.SubItems.Add(reponseCoder)
 
             arrayOk = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            arraykey = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            arraykey = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             des2 = New DESCryptoServiceProvider
             des2.Key = arraykey

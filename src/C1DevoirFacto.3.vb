@@ -19,7 +19,7 @@ Partial Public Class C1DevoirFacto
     ''' gives squares. It starts the countdown, stores the expected factorisation in Tampon1Ok and
     ''' resets the answer fields and result pictures. Any other index changes nothing.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         Dim n As String
         Dim n2 As String
         Dim n3 As String

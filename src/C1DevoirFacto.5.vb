@@ -2,7 +2,7 @@ Partial Public Class C1DevoirFacto
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs) Handles BtnOperation.Click
 
         Dim rep1, rep2, rep3, rep4, rep5, rep6, rep7, rep8 As String
         Dim o1, o2, o3 As Integer
@@ -272,7 +272,7 @@ Partial Public Class C1DevoirFacto
 
     End Sub
 
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
 
@@ -424,7 +424,7 @@ Partial Public Class C1DevoirFacto
 
     End Sub
 
-    Private Sub Reponse_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Reponse_TextChanged(sender As System.Object, e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -376,7 +376,7 @@ Partial Public Class C1DevoirFrancaisAnglais
 
     End Function
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = QuestionFrancaisAnglais.SubItems(2).Text + " = " + Reponse.Text
@@ -547,7 +547,7 @@ Partial Public Class C1DevoirFrancaisAnglais
 
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
@@ -585,7 +585,7 @@ Partial Public Class C1DevoirFrancaisAnglais
     End Sub
 
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
@@ -732,7 +732,7 @@ Partial Public Class C1DevoirFrancaisAnglais
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
 
     End Sub

@@ -256,7 +256,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
     ''' Every branch follows the same order: start the timer, load the countdown, draw a question,
     ''' then reset the result display and lock the category choice.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         'Fonction Auxiliaire être
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()

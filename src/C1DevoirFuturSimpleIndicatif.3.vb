@@ -15,7 +15,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
     Friend WithEvents Temps As System.Windows.Forms.TextBox
     Friend WithEvents ResteOk As System.Windows.Forms.TextBox
 
-    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
 
 
         If NiveauFait.SelectedIndex = 0 Then
@@ -345,7 +345,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
             'La Réponse de l'éleve'
 
             Dim Reponse1() As Byte = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim keyArray() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim keyArray() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des As New DESCryptoServiceProvider()
             des.Key = keyArray
             des.IV = keyArray
@@ -357,7 +357,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
             'La Réponse juste'
 
             Dim ReponseOk1() As Byte = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim keyArray1() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim keyArray1() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des1 As New DESCryptoServiceProvider()
             des1.Key = keyArray1
             des1.IV = keyArray1
@@ -391,7 +391,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
 
 
             Dim Reponse1() As Byte = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim keyArray() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim keyArray() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des As New DESCryptoServiceProvider()
             des.Key = keyArray
             des.IV = keyArray
@@ -403,7 +403,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
             'La Réponse juste'
 
             Dim ReponseOk1() As Byte = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim keyArray1() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim keyArray1() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des1 As New DESCryptoServiceProvider()
             des1.Key = keyArray1
             des1.IV = keyArray1
@@ -447,7 +447,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
     End Sub
 
 
-    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs) Handles BtnOperation.Click
 
         If NiveauFait.SelectedIndex = 0 Then
 

@@ -9,7 +9,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
 
     Dim d As Integer
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' ***************   DECOMPTE DU CHRONO  *******************
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
@@ -167,7 +167,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

@@ -315,7 +315,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
 #End Region
     '============================================================================================================
     '============================================================================================================
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         ' Starts a question for the chosen group. It starts Timer1, sets Chrono, draws a random
         ' row from ListView5, builds the sentence and stores the expected answer in Tampon1Ok. It
         ' then locks NiveauFait so the group cannot change mid-question.

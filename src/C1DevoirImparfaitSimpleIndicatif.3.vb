@@ -8,7 +8,7 @@ Imports System.Security.Cryptography
 Partial Public Class C1DevoirImparfaitSimpleIndicatif
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         If (NiveauFait.SelectedIndex = 0) Then
             ReponseOk.Text = Tampon1Ok.Text
             EnonceFait.Text = QuestionImparfaitSimpleIndicatif.SubItems(1).Text & Reponse.Text & QuestionImparfaitSimpleIndicatif.SubItems(3).Text
@@ -344,7 +344,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
         BtnReponse.Enabled = False
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         If (NiveauFait.SelectedIndex = 0) Then
             Timer1.Start()

@@ -18,7 +18,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
     Private reponseCoder As String
     Private reponseOkCoder As String
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         ' la valeur du temps est enlevée 1 par 1
         Chrono.Text -= 1
@@ -179,7 +179,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

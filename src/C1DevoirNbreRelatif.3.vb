@@ -18,7 +18,7 @@ Partial Public Class C1DevoirNbreRelatif
 #Region "Bloc Commun"
 
 
-    Private Sub BtnReponse_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
 
         ' ****************************************  EXECUTION EXERCICE  ****************************************************************
@@ -271,7 +271,7 @@ Partial Public Class C1DevoirNbreRelatif
 
 #Region "Démarrer Execice"
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         ' ***********************************************  DEMARRER EXERCICE  *****************************************************
 
         Timer1.Start()

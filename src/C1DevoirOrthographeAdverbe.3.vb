@@ -63,7 +63,7 @@ Partial Public Class C1DevoirOrthographeAdverbe
     Friend WithEvents ListView6 As System.Windows.Forms.ListView
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
 
-    Private Sub Niveau_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(sender As Object, e As EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
 
             Timer1.Start()
@@ -242,7 +242,7 @@ Partial Public Class C1DevoirOrthographeAdverbe
 
     End Sub
 
-    Private Sub BtnReponse_Click(sender As Object, e As EventArgs)
+    Private Sub BtnReponse_Click(sender As Object, e As EventArgs) Handles BtnReponse.Click
 
         If NiveauFait.SelectedIndex = 0 Then
 

@@ -4,7 +4,7 @@ Imports System.Security.Cryptography
 Partial Public Class C1DevoirOrthographeAdverbe
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         If (NiveauFait.SelectedIndex = 0) Then   'ajout des plus
 
@@ -215,7 +215,7 @@ Partial Public Class C1DevoirOrthographeAdverbe
         End If
 
     End Sub
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
         If CDbl(Chrono.Text) = 0 Then
@@ -360,7 +360,7 @@ Partial Public Class C1DevoirOrthographeAdverbe
         End If
 
     End Sub
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
 
     End Sub

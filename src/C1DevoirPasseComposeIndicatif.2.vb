@@ -283,7 +283,7 @@ Partial Public Class C1DevoirPasseComposeIndicatif
     ''' Starts a question for the chosen verb group. It starts Timer1, fills the countdown, draws a
     ''' random row from ListView5 and resets the result display.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         Dim Ordre As Integer
         ' The five tests are separate, but only one can match. SelectedIndex -1 (nothing chosen)

@@ -12,7 +12,7 @@ Partial Public Class C1DevoirPasseComposeIndicatif
     Dim reponseCoder As String
     Dim reponseOkCoder As String
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         'Crypte la réponse de l'élève et la réponse juste
         If NiveauFait.SelectedIndex = 0 Then
@@ -395,7 +395,7 @@ Partial Public Class C1DevoirPasseComposeIndicatif
 
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
 
         If NiveauFait.SelectedIndex = 0 Then

@@ -319,7 +319,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
     ''' random question line, shows the prompt, keeps the expected answer in Tampon1Ok, and locks
     ''' the level list.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         Dim del As Integer
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()

@@ -15,7 +15,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
     Dim reponseCoder As String
     Dim reponseOkCoder As String
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         'Si tout a été découpé par phrase
         If NiveauFait.SelectedIndex = 0 Then
@@ -263,7 +263,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             listresultat.SubItems.Add(NiveauFait.Text)
             listresultat.SubItems.Add(OperationFait.Text)
             Dim datas As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des As DESCryptoServiceProvider = New DESCryptoServiceProvider
             des.Key = key
             des.IV = key
@@ -272,7 +272,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             reponseCoder = Convert.ToBase64String(result)
             listresultat.SubItems.Add(reponseCoder)
             Dim datasok As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim keyok As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim keyok As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim desok As DESCryptoServiceProvider = New DESCryptoServiceProvider
             desok.Key = keyok
             desok.IV = keyok
@@ -296,7 +296,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             listresultat2.SubItems.Add(NiveauFait.Text)
             listresultat2.SubItems.Add(OperationFait.Text)
             Dim datas As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des As DESCryptoServiceProvider = New DESCryptoServiceProvider
             des.Key = key
             des.IV = key
@@ -305,7 +305,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             reponseCoder = Convert.ToBase64String(result)
             listresultat2.SubItems.Add(reponseCoder)
             Dim datasok As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim keyok As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim keyok As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim desok As DESCryptoServiceProvider = New DESCryptoServiceProvider
             desok.Key = keyok
             desok.IV = keyok
@@ -344,7 +344,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
 
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         'Solution : Phrase
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()

@@ -284,7 +284,7 @@ Partial Public Class C1DevoirPastParticiple
 
     End Function
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = EnglishQuestionDevoirPastParticiple.SubItems(1).Text & EnglishQuestionDevoirPastParticiple.SubItems(2).Text & Reponse.Text
         ReponseEnonce.Text = EnglishQuestionDevoirPastParticiple.SubItems(1).Text & EnglishQuestionDevoirPastParticiple.SubItems(2).Text & ReponseOk.Text
@@ -428,7 +428,7 @@ Partial Public Class C1DevoirPastParticiple
 
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = ListView4.Items.Item(0).SubItems(2).Text
         Randomize()
@@ -459,7 +459,7 @@ Partial Public Class C1DevoirPastParticiple
         Reste.Text = ""
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -577,7 +577,7 @@ Partial Public Class C1DevoirPastParticiple
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

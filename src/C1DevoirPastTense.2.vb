@@ -495,7 +495,7 @@ Partial Public Class C1DevoirPastTense
 
 
     'Bouton réponse
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
 
         ReponseOk.Text = Tampon1Ok.Text
@@ -584,7 +584,7 @@ Partial Public Class C1DevoirPastTense
 
                 ' CLé secrete, elle doit comprendre 8 chiffre
 
-                Dim cleSecreee As Byte() = System.Text.Encoding.UTF8.GetBytes("XXXXXXXX")
+                Dim cleSecreee As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 ' Créer un fournisseur DES
 
                 Dim desProvidereer As DESCryptoServiceProvider = New DESCryptoServiceProvider()
@@ -611,7 +611,7 @@ Partial Public Class C1DevoirPastTense
 
                 ' CLé secrete, elle doit comprendre 8 chiffre
 
-                Dim cleSecreees As Byte() = System.Text.Encoding.UTF8.GetBytes("XXXXXXXX")
+                Dim cleSecreees As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 ' Créer un fournisseur DES
 
                 Dim desProvidereers As DESCryptoServiceProvider = New DESCryptoServiceProvider()
@@ -658,7 +658,7 @@ Partial Public Class C1DevoirPastTense
 
                 ' CLé secrete, elle doit comprendre 8 chiffre
 
-                Dim cleSecreee As Byte() = System.Text.Encoding.UTF8.GetBytes("XXXXXXXX")
+                Dim cleSecreee As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 ' Créer un fournisseur DES
 
                 Dim desProvidereer As DESCryptoServiceProvider = New DESCryptoServiceProvider()
@@ -685,7 +685,7 @@ Partial Public Class C1DevoirPastTense
 
                 ' CLé secrete, elle doit comprendre 8 chiffre
 
-                Dim cleSecreees As Byte() = System.Text.Encoding.UTF8.GetBytes("XXXXXXXX")
+                Dim cleSecreees As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 ' Créer un fournisseur DES
 
                 Dim desProvidereers As DESCryptoServiceProvider = New DESCryptoServiceProvider()
@@ -745,7 +745,7 @@ Partial Public Class C1DevoirPastTense
     End Sub
 
     'Bouton operation
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
@@ -792,7 +792,7 @@ Partial Public Class C1DevoirPastTense
     End Sub
 
     'Temp
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
 
@@ -834,7 +834,7 @@ Partial Public Class C1DevoirPastTense
 
                     ' CLé secrete, elle doit comprendre 8 chiffre
 
-                    Dim cleSecreee As Byte() = System.Text.Encoding.UTF8.GetBytes("XXXXXXXX")
+                    Dim cleSecreee As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     ' Créer un fournisseur DES
 
                     Dim desProvidereer As DESCryptoServiceProvider = New DESCryptoServiceProvider()
@@ -861,7 +861,7 @@ Partial Public Class C1DevoirPastTense
 
                     ' CLé secrete, elle doit comprendre 8 chiffre
 
-                    Dim cleSecreees As Byte() = System.Text.Encoding.UTF8.GetBytes("XXXXXXXX")
+                    Dim cleSecreees As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     ' Créer un fournisseur DES
 
                     Dim desProvidereers As DESCryptoServiceProvider = New DESCryptoServiceProvider()
@@ -908,7 +908,7 @@ Partial Public Class C1DevoirPastTense
 
                     ' CLé secrete, elle doit comprendre 8 chiffre
 
-                    Dim cleSecreee As Byte() = System.Text.Encoding.UTF8.GetBytes("XXXXXXXX")
+                    Dim cleSecreee As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     ' Créer un fournisseur DES
 
                     Dim desProvidereer As DESCryptoServiceProvider = New DESCryptoServiceProvider()
@@ -935,7 +935,7 @@ Partial Public Class C1DevoirPastTense
 
                     ' CLé secrete, elle doit comprendre 8 chiffre
 
-                    Dim cleSecreees As Byte() = System.Text.Encoding.UTF8.GetBytes("XXXXXXXX")
+                    Dim cleSecreees As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     ' Créer un fournisseur DES
 
                     Dim desProvidereers As DESCryptoServiceProvider = New DESCryptoServiceProvider()
@@ -998,7 +998,7 @@ Partial Public Class C1DevoirPastTense
     End Sub
 
     'btn activable
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

@@ -336,7 +336,7 @@ Partial Public Class C1DevoirPluriel
     ' **************************************************************************
     '   CONFIGURER CE QUI ARRIVE EN UN APPUI SUR LE BUTTTON REPONSE 
     ' **************************************************************************
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Tampon1Ok.Text
 
         '  AFFICHAGE DE L'ENONCE DE LA QUESTION FAIT
@@ -582,7 +582,7 @@ Partial Public Class C1DevoirPluriel
     ' *************************************************
     '   CONFIGURER CE QUI ARRIVE EN UN APPUI SUR LE BUTTTON NOUVEAU CALCUL 
     ' *************************************************
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         '***** DEBUT DU CHRONO DE LA QUESTION ***************
 
@@ -649,7 +649,7 @@ Partial Public Class C1DevoirPluriel
     ' *******************************************
     '   CHRONO   
     ' *******************************************
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         '***** POSITION POUR LECTURE CHRONO DEMARRER ***************
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
@@ -855,7 +855,7 @@ Partial Public Class C1DevoirPluriel
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -14,7 +14,7 @@ Partial Public Class C1DevoirPresent
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\EnglishQuestionDevoirArticle.txt", "|")
+        Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\EnglishQuestionDevoirPresent.txt", "|")
 
         NiveauFait.Items.Add("Articles")
         NiveauFait.Text = NiveauFait.Items(0)
@@ -262,7 +262,7 @@ Partial Public Class C1DevoirPresent
 
     End Function
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = EnglishQuestionDevoirArticle.SubItems(1).Text & Reponse.Text & EnglishQuestionDevoirArticle.SubItems(4).Text
         ReponseEnonce.Text = EnglishQuestionDevoirArticle.SubItems(1).Text & ReponseOk.Text & EnglishQuestionDevoirArticle.SubItems(4).Text
@@ -320,7 +320,7 @@ Partial Public Class C1DevoirPresent
             item.SubItems.Add(NiveauFait.Text)
             item.SubItems.Add(OperationFait.Text)
             Dim plainText As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des As DESCryptoServiceProvider = New DESCryptoServiceProvider()
             des.Key = key
             des.IV = key
@@ -330,7 +330,7 @@ Partial Public Class C1DevoirPresent
             item.SubItems.Add(reponseCoder)
 
             Dim plainText2 As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des2 As DESCryptoServiceProvider = New DESCryptoServiceProvider()
             des2.Key = key2
             des2.IV = key2
@@ -355,7 +355,7 @@ Partial Public Class C1DevoirPresent
             item.SubItems.Add(NiveauFait.Text)
             item.SubItems.Add(OperationFait.Text)
             Dim plainText As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des As DESCryptoServiceProvider = New DESCryptoServiceProvider()
             des.Key = key
             des.IV = key
@@ -365,7 +365,7 @@ Partial Public Class C1DevoirPresent
             item.SubItems.Add(reponseCoder)
 
             Dim plainText2 As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des2 As DESCryptoServiceProvider = New DESCryptoServiceProvider()
             des2.Key = key2
             des2.IV = key2
@@ -405,7 +405,7 @@ Partial Public Class C1DevoirPresent
         BtnReponse.Enabled = False
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
 
@@ -442,7 +442,7 @@ Partial Public Class C1DevoirPresent
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text = Chrono.Text - 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -466,7 +466,7 @@ Partial Public Class C1DevoirPresent
                 item.SubItems.Add(NiveauFait.Text)
                 item.SubItems.Add(OperationFait.Text)
                 Dim plainText As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim des As DESCryptoServiceProvider = New DESCryptoServiceProvider()
                 des.Key = key
                 des.IV = key
@@ -476,7 +476,7 @@ Partial Public Class C1DevoirPresent
                 item.SubItems.Add(reponseCoder)
 
                 Dim plainText2 As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim des2 As DESCryptoServiceProvider = New DESCryptoServiceProvider()
                 des2.Key = key2
                 des2.IV = key2
@@ -500,7 +500,7 @@ Partial Public Class C1DevoirPresent
                 item.SubItems.Add(NiveauFait.Text)
                 item.SubItems.Add(OperationFait.Text)
                 Dim plainText As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim des As DESCryptoServiceProvider = New DESCryptoServiceProvider()
                 des.Key = key
                 des.IV = key
@@ -510,7 +510,7 @@ Partial Public Class C1DevoirPresent
                 item.SubItems.Add(reponseCoder)
 
                 Dim plainText2 As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim des2 As DESCryptoServiceProvider = New DESCryptoServiceProvider()
                 des2.Key = key2
                 des2.IV = key2
@@ -552,7 +552,7 @@ Partial Public Class C1DevoirPresent
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

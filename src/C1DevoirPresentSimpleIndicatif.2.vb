@@ -265,7 +265,7 @@ Partial Public Class C1DevoirPresentSimpleIndicatif
     ''' answer in Tampon1Ok. It also clears the previous result and input and disables the category
     ''' list.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             ' The time limit comes from the third field of the first OptionResultat.txt line, so

@@ -15,7 +15,7 @@ Partial Public Class C1DevoirPresentSimpleIndicatif
     Friend WithEvents Temps As System.Windows.Forms.TextBox
     Friend WithEvents ResteOk As System.Windows.Forms.TextBox
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         If NiveauFait.SelectedIndex = 0 Then
 
@@ -443,7 +443,7 @@ Partial Public Class C1DevoirPresentSimpleIndicatif
 
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         If NiveauFait.SelectedIndex = 0 Then
 

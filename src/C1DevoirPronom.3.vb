@@ -225,7 +225,7 @@ Partial Public Class C1DevoirPronom
     End Function
 
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
@@ -339,7 +339,7 @@ Partial Public Class C1DevoirPronom
 
     Dim reponseCoder As String
     Dim reponseOkCoder As String
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
 
         If NiveauFait.SelectedIndex = 0 Then
@@ -506,7 +506,7 @@ Partial Public Class C1DevoirPronom
                 'Encrypter la reponse de l'utilisateur
 
                 Dim StrEncoder() As Byte = Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim CleEncodage() As Byte = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim CleEncodage() As Byte = Encoding.UTF8.GetBytes("abcde123")
                 Dim objDES As New DESCryptoServiceProvider
                 objDES.Key = CleEncodage
                 objDES.IV = CleEncodage
@@ -521,7 +521,7 @@ Partial Public Class C1DevoirPronom
                 'Encrypter la reponse attendue
 
                 Dim StrEncoder2() As Byte = Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim CleEncodage2() As Byte = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim CleEncodage2() As Byte = Encoding.UTF8.GetBytes("abcde123")
                 Dim objDES2 As New DESCryptoServiceProvider
                 objDES2.Key = CleEncodage2
                 objDES2.IV = CleEncodage2
@@ -555,7 +555,7 @@ Partial Public Class C1DevoirPronom
                 'Encrypter la reponse de l'utilisateur
 
                 Dim StrEncoder() As Byte = Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim CleEncodage() As Byte = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim CleEncodage() As Byte = Encoding.UTF8.GetBytes("abcde123")
                 Dim objDES As New DESCryptoServiceProvider
                 objDES.Key = CleEncodage
                 objDES.IV = CleEncodage
@@ -570,7 +570,7 @@ Partial Public Class C1DevoirPronom
                 'Encrypter la reponse attendue
 
                 Dim StrEncoder2() As Byte = Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim CleEncodage2() As Byte = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim CleEncodage2() As Byte = Encoding.UTF8.GetBytes("abcde123")
                 Dim objDES2 As New DESCryptoServiceProvider
                 objDES2.Key = CleEncodage2
                 objDES2.IV = CleEncodage2

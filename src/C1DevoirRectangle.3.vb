@@ -32,7 +32,7 @@ Partial Public Class C1DevoirRectangle
     ''' resets the answer display. Index 0 is the perimeter, 1 the area and 2 the length from a
     ''' perimeter. Any other index, including -1 when nothing is selected, does nothing.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         If NiveauFait.SelectedIndex = 0 Then
 

@@ -16,7 +16,7 @@ Partial Public Class C1DevoirRectangle
     Friend WithEvents Point As System.Windows.Forms.TextBox
     Friend WithEvents Temps As System.Windows.Forms.TextBox
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
 
         If NiveauFait.SelectedIndex = 0 Then
@@ -233,7 +233,7 @@ Partial Public Class C1DevoirRectangle
 
 
             Dim clearBytes As Byte() = Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim key As Byte() = Encoding.UTF8.GetBytes("YOUR_KEY")
+            Dim key As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim des As New DESCryptoServiceProvider()
             des.Key = key
             des.IV = key
@@ -243,7 +243,7 @@ Partial Public Class C1DevoirRectangle
             item.SubItems.Add(reponseCoder)
 
             Dim clearByteOk As Byte() = Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim Okkey As Byte() = Encoding.UTF8.GetBytes("YOUR_KEY")
+            Dim Okkey As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim desOk As New DESCryptoServiceProvider()
             desOk.Key = Okkey
             desOk.IV = Okkey
@@ -273,7 +273,7 @@ Partial Public Class C1DevoirRectangle
 
 
             Dim clearBytes As Byte() = Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim key As Byte() = Encoding.UTF8.GetBytes("YOUR_KEY")
+            Dim key As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim des As New DESCryptoServiceProvider()
             des.Key = key
             des.IV = key
@@ -283,7 +283,7 @@ Partial Public Class C1DevoirRectangle
             item.SubItems.Add(reponseCoder)
 
             Dim clearByteOk As Byte() = Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim Okkey As Byte() = Encoding.UTF8.GetBytes("YOUR_KEY")
+            Dim Okkey As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim desOk As New DESCryptoServiceProvider()
             desOk.Key = Okkey
             desOk.IV = Okkey

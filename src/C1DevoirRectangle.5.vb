@@ -7,7 +7,7 @@ Partial Public Class C1DevoirRectangle
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub BtnOperation_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnOperation.Click
 
         If NiveauFait.SelectedIndex = 0 Then
 
@@ -217,7 +217,7 @@ Partial Public Class C1DevoirRectangle
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If (Chrono.Text = 0) Then
             If NiveauFait.SelectedIndex = 0 Then
@@ -375,7 +375,7 @@ Partial Public Class C1DevoirRectangle
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
 
     End Sub

@@ -350,7 +350,7 @@ Partial Public Class C1DevoirSymetrieDroite
 
     End Function
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Tampon1Ok.Text
 
         If k = 0 Then
@@ -514,7 +514,7 @@ Partial Public Class C1DevoirSymetrieDroite
 
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
 

@@ -385,7 +385,7 @@ Partial Public Class C1DevoirSymetriePoint
             itslv1.SubItems.Add(OperationFait.Text)
             Dim key() As Byte
             Dim texte_a_crypter() As Byte
-            key = System.Text.Encoding.UTF8.GetBytes("KEY_HERE")
+            key = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des1 As New DESCryptoServiceProvider
             des1.Key = key
             des1.IV = key
@@ -398,7 +398,7 @@ Partial Public Class C1DevoirSymetriePoint
             itslv1.SubItems.Add(reponseCoder)
             Dim key2() As Byte
             Dim texte_a_crypter2() As Byte
-            key2 = System.Text.Encoding.UTF8.GetBytes("KEY_HERE")
+            key2 = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des2 As New DESCryptoServiceProvider
             des2.Key = key2
             des2.IV = key2
@@ -428,7 +428,7 @@ Partial Public Class C1DevoirSymetriePoint
             '***************************************
             Dim key3() As Byte
             Dim texte_a_crypter3() As Byte
-            key3 = System.Text.Encoding.UTF8.GetBytes("KEY_HERE")
+            key3 = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des3 As New DESCryptoServiceProvider
             des3.Key = key3
             des3.IV = key3
@@ -442,7 +442,7 @@ Partial Public Class C1DevoirSymetriePoint
             '*************************************
             Dim key4() As Byte
             Dim texte_a_crypter4() As Byte
-            key4 = System.Text.Encoding.UTF8.GetBytes("KEY_HERE")
+            key4 = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des4 As New DESCryptoServiceProvider
             des4.Key = key4
             des4.IV = key4

@@ -375,7 +375,7 @@ Partial Public Class C1DevoirTIC
 
 #Region "Btn Réponse"
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = Reponse.Text
@@ -453,7 +453,7 @@ Partial Public Class C1DevoirTIC
             Dim donneesAChiffrerEnByte() As Byte = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
 
             'Cle
-            Dim maCleEnByte() As Byte = System.Text.Encoding.UTF8.GetBytes("CLE_DES8")
+            Dim maCleEnByte() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             'On va utiliser un objet "DESCryptoServiceProvider"
             ' ce dernier accepte en entree des informations en binaire
@@ -491,7 +491,7 @@ Partial Public Class C1DevoirTIC
             Dim donneesAChiffrerEnByte2() As Byte = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
 
             'Cle
-            Dim maCleEnByte2() As Byte = System.Text.Encoding.UTF8.GetBytes("CLE_DES8")
+            Dim maCleEnByte2() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             ' on va utiliser un objet "DESCryptoServiceProvider"
             ' ce dernier accepte en entrée des informations en binaire
@@ -531,7 +531,7 @@ Partial Public Class C1DevoirTIC
             Dim donneesAChiffrerEnByte As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
 
             'Cle
-            Dim maCleEnByte As Byte() = System.Text.Encoding.UTF8.GetBytes("CLE_DES8")
+            Dim maCleEnByte As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
 
 
@@ -554,7 +554,7 @@ Partial Public Class C1DevoirTIC
 
             Dim donneesAChiffrerEnByte2 As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
 
-            Dim maCleEnByte2 As Byte() = System.Text.Encoding.UTF8.GetBytes("CLE_DES8")
+            Dim maCleEnByte2 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim monChiffreur4 As DESCryptoServiceProvider = New DESCryptoServiceProvider()
 
@@ -613,7 +613,7 @@ Partial Public Class C1DevoirTIC
 
 #Region "BtnOpération"
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
@@ -660,7 +660,7 @@ Partial Public Class C1DevoirTIC
 
 #Region "Temps"
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
 
@@ -700,7 +700,7 @@ Partial Public Class C1DevoirTIC
                 Dim donneesAChiffrerEnByte() As Byte = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
 
                 'Cle
-                Dim maCleEnByte() As Byte = System.Text.Encoding.UTF8.GetBytes("CLE_DES8")
+                Dim maCleEnByte() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                 '////////////////////////////////////////////////////////////////////////
 
@@ -739,7 +739,7 @@ Partial Public Class C1DevoirTIC
                 Dim donneesAChiffrerEnByte2() As Byte = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
 
                 'Cle
-                Dim maCleEnByte2() As Byte = System.Text.Encoding.UTF8.GetBytes("CLE_DES8")
+                Dim maCleEnByte2() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                 '////////////////////////////////////////////////////////////////////////
 
@@ -795,7 +795,7 @@ Partial Public Class C1DevoirTIC
                 Dim donneesAChiffrerEnByte3() As Byte = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
 
                 'Cle
-                Dim maCleEnByte3() As Byte = System.Text.Encoding.UTF8.GetBytes("CLE_DES8")
+                Dim maCleEnByte3() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                 ' on va utiliser un objet "DESCryptoServiceProvider"
                 ' ce dernier accepte en entrée des informations en binaire
@@ -829,7 +829,7 @@ Partial Public Class C1DevoirTIC
                 Dim donneesAChiffrerEnByte4() As Byte = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
 
                 'Cle
-                Dim maCleEnByte4() As Byte = System.Text.Encoding.UTF8.GetBytes("CLE_DES8")
+                Dim maCleEnByte4() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                 '////////////////////////////////////////////////////////////////////////
 
@@ -908,7 +908,7 @@ Partial Public Class C1DevoirTIC
 
 #Region "Reponse"
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -28,7 +28,7 @@ Partial Public Class C1DevoirTriangle
     ''' the missing third side. Each branch draws its own triangle, so every pick gives fresh
     ''' numbers. Any other index, including -1 when nothing is selected, leaves the form unchanged.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then                 ''vue1 périmètre
             Timer1.Start()                                   '''lancement du chrono
             ' ListView4 must hold at least one row with three subitems, or this read throws.

@@ -14,7 +14,7 @@ Partial Public Class C1DevoirTriangle
     Friend WithEvents Point As System.Windows.Forms.TextBox
     Friend WithEvents Temps As System.Windows.Forms.TextBox
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
             EnonceFait.Text = QuestionTriangle.SubItems(4).Text & cote1 & "m + " & cote2 & "m + " & cote3 & "m = " & Reponse.Text
@@ -169,7 +169,7 @@ Partial Public Class C1DevoirTriangle
             reponseBytes = Encoding.UTF8.GetBytes(Reponse.Text)
 
             Dim keys As Byte()
-            keys = Encoding.UTF8.GetBytes("XXXXXXXX")
+            keys = Encoding.UTF8.GetBytes("abcde123")
             Dim des = New DESCryptoServiceProvider
             des.Key = keys
             des.IV = keys
@@ -181,7 +181,7 @@ Partial Public Class C1DevoirTriangle
             Dim reponseOkBytes As Byte()
             reponseOkBytes = Encoding.UTF8.GetBytes(ReponseOk.Text)
 
-            keys = Encoding.UTF8.GetBytes("XXXXXXXX")
+            keys = Encoding.UTF8.GetBytes("abcde123")
             Dim des1 = New DESCryptoServiceProvider
             des1.Key = keys
             des1.IV = keys
@@ -213,7 +213,7 @@ Partial Public Class C1DevoirTriangle
             reponseBytes = Encoding.UTF8.GetBytes(Reponse.Text)
 
             Dim keys As Byte()
-            keys = Encoding.UTF8.GetBytes("XXXXXXXX")
+            keys = Encoding.UTF8.GetBytes("abcde123")
             Dim des = New DESCryptoServiceProvider
             des.Key = keys
             des.IV = keys
@@ -225,7 +225,7 @@ Partial Public Class C1DevoirTriangle
             Dim reponseOkBytes As Byte()
             reponseOkBytes = Encoding.UTF8.GetBytes(ReponseOk.Text)
 
-            keys = Encoding.UTF8.GetBytes("XXXXXXXX")
+            keys = Encoding.UTF8.GetBytes("abcde123")
             Dim des1 = New DESCryptoServiceProvider
             des1.Key = keys
             des1.IV = keys

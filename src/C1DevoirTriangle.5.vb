@@ -1,7 +1,7 @@
 Partial Public Class C1DevoirTriangle
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs) Handles BtnOperation.Click
         Dim OperationTriangleNiv2, SolutionAleaNiv2, CoteAlea1Niv1, CoteAlea2Niv1, CoteAlea3Niv1, HauteurAleaNiv2, CoteAlea1Niv2 As Integer
         Dim CoteAlea2Niv2, CoteAlea3Niv2, HauteurAleaNiv3, CoteAlea1Niv3, CoteAlea2Niv3, CoteAlea3Niv3 As Integer
         Dim EnonceTriangleNiv2, EnonceTriangleNiv3, OperationTriangleNiv1, OperationAlea, TriangleAlea, EnonceAlea, MaisonAlea, NomAlea, ConversionAlea, SolutionAleaNiv3, PersonneAlea, FinAlea As Integer
@@ -242,7 +242,7 @@ Partial Public Class C1DevoirTriangle
 
     End Sub
 
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         Dim wd As System.IO.StreamWriter
 
         'décrémentation du compteur
@@ -419,7 +419,7 @@ Partial Public Class C1DevoirTriangle
 
     End Sub
 
-    Private Sub Reponse_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Reponse_TextChanged(sender As System.Object, e As System.EventArgs) Handles Reponse.TextChanged
         Me.BtnReponse.Enabled = True
     End Sub
 

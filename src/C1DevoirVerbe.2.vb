@@ -395,7 +395,7 @@ Optional ByVal sSeperator As String = "|") As Boolean
 
     End Function
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = Reponse.Text
         ReponseEnonce.Text = ReponseOk.Text
@@ -563,7 +563,7 @@ Optional ByVal sSeperator As String = "|") As Boolean
 
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
 
         Timer1.Start()
@@ -607,7 +607,7 @@ Optional ByVal sSeperator As String = "|") As Boolean
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
 
         If Chrono.Text = 0 Then
@@ -738,7 +738,7 @@ Optional ByVal sSeperator As String = "|") As Boolean
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class
