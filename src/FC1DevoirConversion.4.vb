@@ -13,6 +13,7 @@ Partial Public Class FC1DevoirConversion
     Dim q As Integer
     Dim m As Integer
     Dim n As Integer
+    Dim k As Integer
     Dim o As Integer
     Dim x As Integer
     Dim r As Integer

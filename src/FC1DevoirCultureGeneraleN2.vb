@@ -34,6 +34,10 @@ Partial Public Class FC1DevoirCultureGeneraleN2
 
     'DECALARATION D'UNE LISTE
     Dim FQuestionCultureGeneraleN2 As ListViewItem
+    Dim i As Integer
+    Dim item4 As ListViewItem
+    Dim reponseCoder As String
+    Dim reponseOkCoder As String
 
     'Requise par le Concepteur Windows Form
     Private components As System.ComponentModel.IContainer

@@ -44,6 +44,8 @@ Partial Public Class FC1DevoirDecimaux
     Dim p As Integer
     Dim q As Integer
     Dim k As Integer
+    Dim m As Integer
+    Dim n As Integer
     Dim o As Integer
     Dim x As Integer
     Dim r As Integer
