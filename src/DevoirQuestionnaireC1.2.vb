@@ -345,7 +345,7 @@ Partial Public Class DevoirQuestionnaireC1
         Return bRet
     End Function
 
-    Private Sub NiveauFait_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NiveauFait_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         NiveauFait.Enabled = False
         BtnReponse.Enabled = False
@@ -399,7 +399,7 @@ Partial Public Class DevoirQuestionnaireC1
     Dim reponseCoder As String
     Dim reponseOkCoder As String
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = Reponse.Text
@@ -597,7 +597,7 @@ Partial Public Class DevoirQuestionnaireC1
 
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         Timer1.Start()
 

@@ -6,7 +6,7 @@ Partial Public Class DevoirQuestionnaireC1
 
     Dim d As Integer
 
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             ' on arrete le minuteur
@@ -130,7 +130,7 @@ Partial Public Class DevoirQuestionnaireC1
 
     End Sub
 
-    Private Sub Reponse_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Reponse_TextChanged(sender As System.Object, e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
 
     End Sub

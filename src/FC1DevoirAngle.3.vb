@@ -105,7 +105,7 @@ Partial Public Class FC1DevoirAngle
     '    ------------------------------------------------- Operation Adjacent Complementary angle ------------------------------
     ' Context : When the user validates an answer, the explanation, the result and the stored data are updated
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         '  All the answer can depend on the type 
         If Indice1.Text = 0 And Indice2.Text = 0 Then
 

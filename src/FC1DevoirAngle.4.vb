@@ -6,7 +6,7 @@ Partial Public Class FC1DevoirAngle
     Friend WithEvents masquer As System.Windows.Forms.TextBox
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         Timer1.Start()
         ' ListView4 needs at least one item with three subitems, or this throws after the timer

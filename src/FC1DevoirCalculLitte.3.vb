@@ -32,7 +32,7 @@ Partial Public Class FC1DevoirCalculLitte
     ''' Tampon1Ok. Only indexes 0, 1 and 2 do anything. Each level block runs on its own, so a
     ''' change to the shared generation steps has to be made in all three.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) 'on créé une sub
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged 'on créé une sub
         Dim EntierX1, NombreX2, EntierY1, NombreY2, EntierA2, NombreA2, EntierB2, NombreB2 As String 'on créé les parties de l'expression sous forme de texte
         Dim element As Integer = 0 ' on créé element pour l'indexation (voir plus loin)
         ' VB array bounds are upper indexes, so (2) gives slots 0 to 2. Only slots 0 and 1 get a

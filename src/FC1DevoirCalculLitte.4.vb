@@ -23,7 +23,7 @@ Partial Public Class FC1DevoirCalculLitte
     Friend WithEvents Point As System.Windows.Forms.TextBox
     Friend WithEvents Temps As System.Windows.Forms.TextBox
 
-    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
 
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text

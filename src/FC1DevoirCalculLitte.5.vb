@@ -4,7 +4,7 @@ Imports System.Security.Cryptography
 Partial Public Class FC1DevoirCalculLitte
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         Dim NombreX1 As String
         Dim NombreY1 As String
@@ -376,7 +376,7 @@ Partial Public Class FC1DevoirCalculLitte
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Dim i As ListViewItem
 

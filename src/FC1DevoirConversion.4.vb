@@ -47,7 +47,7 @@ Partial Public Class FC1DevoirConversion
     ''' Sets up one timed round for the chosen level: index 0 is length, 1 is mass and 2 is
     ''' capacity. Any other index, including -1 when nothing is selected, leaves the form unchanged.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) 'changement de choix
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged 'changement de choix
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             ' ListView4 must have a first row with at least three columns, because the third

@@ -8,7 +8,7 @@ Partial Public Class FC1DevoirConversion
     ''' answer in Tampon1Ok, builds the question text, starts the countdown and resets the answer
     ''' fields and feedback.
     ''' </summary>
-    Private Sub BtnOperation_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         ' The three levels are separate If blocks. Only one can match, and with no level selected
         ' (index -1) no round starts.

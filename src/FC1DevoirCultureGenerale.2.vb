@@ -341,7 +341,7 @@ Partial Public Class FC1DevoirCultureGenerale
         End Try
         Return b
     End Function
-    Private Sub BtnReponse_Click(sender As Object, e As System.EventArgs)
+    Private Sub BtnReponse_Click(sender As Object, e As System.EventArgs) Handles BtnReponse.Click
         Dim ecrivain As StreamWriter
         'cette procédure sert à vérifier la réponse que l'enfant doit donner, et afficher une image
         'apres une reponse correcte, une image de rater apres une reponse fausse
@@ -409,7 +409,7 @@ Partial Public Class FC1DevoirCultureGenerale
             item1.SubItems.Add(OperationFait.Text)
             'reponse de l'enfant codée
             Dim Reponse4 As Byte() = Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim Key3 As Byte() = Encoding.UTF8.GetBytes("XXXXXXXX")
+            Dim Key3 As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim Des1 As New DESCryptoServiceProvider()
             Des1.Key = Key3
             Des1.IV = Key3
@@ -424,7 +424,7 @@ Partial Public Class FC1DevoirCultureGenerale
             item1.SubItems.Add(reponseCoder)
             'ReponseOk
             Dim Reponse3 As Byte() = Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim Key2 As Byte() = Encoding.UTF8.GetBytes("XXXXXXXX")
+            Dim Key2 As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim Des2 As New DESCryptoServiceProvider()
             Des2.Key = Key2
             Des2.IV = Key2
@@ -457,7 +457,7 @@ Partial Public Class FC1DevoirCultureGenerale
             items.SubItems.Add(OperationFait.Text)
             'reponse enonc cod
             Dim Reponse4 As Byte() = Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim Key3 As Byte() = Encoding.UTF8.GetBytes("XXXXXXXX")
+            Dim Key3 As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim Des1 As New DESCryptoServiceProvider()
             Des1.Key = Key3
             Des1.IV = Key3
@@ -472,7 +472,7 @@ Partial Public Class FC1DevoirCultureGenerale
             items.SubItems.Add(reponseCoder)
             'bonn reponse ccoderr
             Dim Reponse3 As Byte() = Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim Key2 As Byte() = Encoding.UTF8.GetBytes("XXXXXXXX")
+            Dim Key2 As Byte() = Encoding.UTF8.GetBytes("abcde123")
             Dim Des2 As New DESCryptoServiceProvider()
             Des2.Key = Key2
             Des2.IV = Key2
@@ -530,7 +530,7 @@ Partial Public Class FC1DevoirCultureGenerale
     ' cette procédure sert à afficher une nouvelle question tirée au hasard
     'le chronomètre est relancé
     'Tous les composants de réponse seront vidés
-    Private Sub BtnOperation_Click(sender As Object, e As System.EventArgs)
+    Private Sub BtnOperation_Click(sender As Object, e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
         '------------------------------------------------------------------------------------------------
@@ -575,7 +575,7 @@ Partial Public Class FC1DevoirCultureGenerale
 
     End Sub
     ' cette procédure sert à lancer un minuteur de compte à rebours en montrant l'écoulement du temps dans une TextBox
-    Private Sub Timer1_Tick(sender As Object, e As System.EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As System.EventArgs) Handles Timer1.Tick
         '-------------------------------------------------------------------------------------------------
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
@@ -609,7 +609,7 @@ Partial Public Class FC1DevoirCultureGenerale
                 item2.SubItems.Add(OperationFait.Text)
                 'reponse de l'enfant codée
                 Dim Reponse4 As Byte() = Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim Key3 As Byte() = Encoding.UTF8.GetBytes("XXXXXXXX")
+                Dim Key3 As Byte() = Encoding.UTF8.GetBytes("abcde123")
                 Dim Des1 As New DESCryptoServiceProvider()
                 Des1.Key = Key3
                 Des1.IV = Key3
@@ -624,7 +624,7 @@ Partial Public Class FC1DevoirCultureGenerale
                 item2.SubItems.Add(reponseCoder)
                 'ReponseOk
                 Dim Reponse3 As Byte() = Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim Key2 As Byte() = Encoding.UTF8.GetBytes("XXXXXXXX")
+                Dim Key2 As Byte() = Encoding.UTF8.GetBytes("abcde123")
                 Dim Des2 As New DESCryptoServiceProvider()
                 Des2.Key = Key2
                 Des2.IV = Key2
@@ -656,7 +656,7 @@ Partial Public Class FC1DevoirCultureGenerale
                 items2.SubItems.Add(OperationFait.Text)
                 'reponse enonc cod
                 Dim Reponse4 As Byte() = Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim Key3 As Byte() = Encoding.UTF8.GetBytes("XXXXXXXX")
+                Dim Key3 As Byte() = Encoding.UTF8.GetBytes("abcde123")
                 Dim Des1 As New DESCryptoServiceProvider()
                 Des1.Key = Key3
                 Des1.IV = Key3
@@ -671,7 +671,7 @@ Partial Public Class FC1DevoirCultureGenerale
                 items2.SubItems.Add(reponseCoder)
                 'bonn reponse ccoderr
                 Dim Reponse3 As Byte() = Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim Key2 As Byte() = Encoding.UTF8.GetBytes("XXXXXXXX")
+                Dim Key2 As Byte() = Encoding.UTF8.GetBytes("abcde123")
                 Dim Des2 As New DESCryptoServiceProvider()
                 Des2.Key = Key2
                 Des2.IV = Key2
@@ -731,7 +731,7 @@ Partial Public Class FC1DevoirCultureGenerale
             '-----------------------------------------------
         End If
     End Sub
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
 
         BtnReponse.Enabled = True
     End Sub

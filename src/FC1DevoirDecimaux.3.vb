@@ -57,7 +57,7 @@ Partial Public Class FC1DevoirDecimaux
     ''' Each level has its own independent If block, so a SelectedIndex outside 0 to 2, including -1
     ''' when nothing is selected, changes nothing on the form.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
 
         ' /**************************************************************************************************************************************

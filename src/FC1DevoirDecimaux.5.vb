@@ -5,7 +5,7 @@ Partial Public Class FC1DevoirDecimaux
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub BtnOperation_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             Chrono.Text = ListView4.Items(0).SubItems(2).Text
@@ -239,7 +239,7 @@ Partial Public Class FC1DevoirDecimaux
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
@@ -290,7 +290,7 @@ Partial Public Class FC1DevoirDecimaux
                     'coder recherche
 
                     Dim plaintextBytes() As Byte = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                    Dim key() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                    Dim key() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     Dim des As DESCryptoServiceProvider = New DESCryptoServiceProvider()
                     des.Key = key
                     des.IV = key
@@ -300,7 +300,7 @@ Partial Public Class FC1DevoirDecimaux
                     .SubItems.Add(reponseCoder)
 
                     Dim plaintextBytes2() As Byte = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                    Dim key2() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                    Dim key2() As Byte = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     Dim des2 As DESCryptoServiceProvider = New DESCryptoServiceProvider()
                     des2.Key = key2
                     des2.IV = key2
@@ -326,7 +326,7 @@ Partial Public Class FC1DevoirDecimaux
                     .SubItems.Add(OperationFait.Text)
 
                     Dim plaintextBytes() As Byte = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                    Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                    Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                     Dim des As New DESCryptoServiceProvider
                     des.Key = key
@@ -337,7 +337,7 @@ Partial Public Class FC1DevoirDecimaux
                     .SubItems.Add(reponseCoder)
 
                     Dim plaintextBytes2() As Byte = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                    Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                    Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                     Dim des2 As New DESCryptoServiceProvider
                     des2.Key = key2
@@ -385,7 +385,7 @@ Partial Public Class FC1DevoirDecimaux
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

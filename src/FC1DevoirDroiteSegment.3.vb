@@ -9,7 +9,7 @@ Partial Public Class FC1DevoirDroiteSegment
 
     Private item4 As ListViewItem
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
 
@@ -43,7 +43,7 @@ Partial Public Class FC1DevoirDroiteSegment
                 item3.SubItems.Add(OperationFait.Text)
 
                 Dim clearreponse As [Byte]() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim key As [Byte]() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim key As [Byte]() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim tripleDESo As New DESCryptoServiceProvider()
                 tripleDESo.Key = key
                 tripleDESo.IV = key
@@ -54,7 +54,7 @@ Partial Public Class FC1DevoirDroiteSegment
                 item3.SubItems.Add(reponseCoder)
 
                 Dim clearreponseOk As [Byte]() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim keyOk As [Byte]() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim keyOk As [Byte]() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim tripleDESoOk As New DESCryptoServiceProvider()
                 tripleDESoOk.Key = keyOk
                 tripleDESoOk.IV = keyOk
@@ -81,7 +81,7 @@ Partial Public Class FC1DevoirDroiteSegment
                 item44.SubItems.Add(OperationFait.Text)
 
                 Dim clearreponse As [Byte]() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim key As [Byte]() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim key As [Byte]() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim tripleDESo As New DESCryptoServiceProvider()
                 tripleDESo.Key = key
                 tripleDESo.IV = key
@@ -92,7 +92,7 @@ Partial Public Class FC1DevoirDroiteSegment
                 item44.SubItems.Add(reponseCoder)
 
                 Dim clearreponseOk As [Byte]() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim keyOk As [Byte]() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim keyOk As [Byte]() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim tripleDESoOk As New DESCryptoServiceProvider()
                 tripleDESoOk.Key = keyOk
                 tripleDESoOk.IV = keyOk

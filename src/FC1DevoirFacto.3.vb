@@ -17,7 +17,7 @@ Partial Public Class FC1DevoirFacto
     ''' Builds a new exercise for the chosen level, stores the expected factorisation hidden in
     ''' Tampon1Ok and starts the timer. Only indices 0 and 1 produce an exercise.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles NiveauFait.SelectedIndexChanged
         Dim CAA, CAB, CAC, CAD, CAE, cacalcul1, CF, CG As String
         Dim SA, SB, SC, SD, CBI, CDiv, SE As Integer
         Dim T2, T3, T4, T5, TA, TB As Integer

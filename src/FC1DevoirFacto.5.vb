@@ -6,7 +6,7 @@ Partial Public Class FC1DevoirFacto
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         'DEVOIR DE FACTORISATION niveaux 1 - 2 (k à z) 
         Dim F As String
         Dim G As String
@@ -322,7 +322,7 @@ Partial Public Class FC1DevoirFacto
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         'PARTIE PROGRAMMATION POUR LE REMPLISSAGE AUTO DU FICHIER TXT VIA VB.NET
         Dim sw As StreamWriter 'declaration du fichier txt
@@ -376,7 +376,7 @@ Partial Public Class FC1DevoirFacto
                 ' Code the string to a byte array.
                 Dim Msg() As Byte = Encoding.UTF8.GetBytes(Me.Reponse.Text)
 
-                Dim Key() As Byte = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim Key() As Byte = Encoding.UTF8.GetBytes("abcde123")
                 Dim DES As New DESCryptoServiceProvider
                 Dim Encrypt As ICryptoTransform
 
@@ -392,7 +392,7 @@ Partial Public Class FC1DevoirFacto
                 'La réponse Ok
                 Dim Msg2() As Byte = Encoding.UTF8.GetBytes(Me.ReponseOk.Text)
 
-                Dim Key2() As Byte = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim Key2() As Byte = Encoding.UTF8.GetBytes("abcde123")
                 Dim DES2 As New DESCryptoServiceProvider
                 Dim Encrypt2 As ICryptoTransform
 
@@ -435,7 +435,7 @@ Partial Public Class FC1DevoirFacto
                 ' Code the string to a byte array.
                 Dim Msg1() As Byte = Encoding.UTF8.GetBytes(Me.Reponse.Text)
 
-                Dim Key1() As Byte = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim Key1() As Byte = Encoding.UTF8.GetBytes("abcde123")
                 Dim DES1 As New DESCryptoServiceProvider
                 Dim Encrypt1 As ICryptoTransform
 
@@ -451,7 +451,7 @@ Partial Public Class FC1DevoirFacto
                 'La réponse Ok
                 Dim Msg3() As Byte = Encoding.UTF8.GetBytes(Me.ReponseOk.Text)
 
-                Dim Key3() As Byte = Encoding.UTF8.GetBytes("CHANGEME")
+                Dim Key3() As Byte = Encoding.UTF8.GetBytes("abcde123")
                 Dim DES3 As New DESCryptoServiceProvider
                 Dim Encrypt3 As ICryptoTransform
 
@@ -514,7 +514,7 @@ Partial Public Class FC1DevoirFacto
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         Me.BtnReponse.Enabled = True
     End Sub
 

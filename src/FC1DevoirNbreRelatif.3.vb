@@ -19,7 +19,7 @@ Partial Public Class FC1DevoirNbreRelatif
 
 #Region "bouton reponse"
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
 
         ReponseOk.Text = Tampon1Ok.Text
@@ -214,7 +214,7 @@ Partial Public Class FC1DevoirNbreRelatif
 #End Region
 
 #Region "Bouton operation"
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = (ListView4.Items.Item(0).SubItems(2).Text)
 

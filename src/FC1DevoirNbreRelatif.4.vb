@@ -9,7 +9,7 @@ Partial Public Class FC1DevoirNbreRelatif
     Dim item4 As ListViewItem
 
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
 

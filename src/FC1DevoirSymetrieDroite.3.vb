@@ -450,7 +450,7 @@ Partial Public Class FC1DevoirSymetrieDroite
         Return bolRtn
 
     End Function
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
 
         'la reponse correcte
@@ -522,7 +522,7 @@ Partial Public Class FC1DevoirSymetrieDroite
             ' les Données du textbox Reponse   "NombreFait1"
             Dim result() As Byte
             Dim cle() As Byte
-            cle = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            cle = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim descsp As New System.Security.Cryptography.DESCryptoServiceProvider()
 
             descsp.Key = cle
@@ -541,7 +541,7 @@ Partial Public Class FC1DevoirSymetrieDroite
             lsvItem.SubItems.Add(reponseCoder)
             Dim result2() As Byte
             Dim cle2() As Byte
-            cle2 = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            cle2 = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim descsp2 As New System.Security.Cryptography.DESCryptoServiceProvider()
 
             descsp2.Key = cle2
@@ -580,7 +580,7 @@ Partial Public Class FC1DevoirSymetrieDroite
             ' les Données du textbox Reponse   "NombreFait1"
             Dim result() As Byte
             Dim cle() As Byte
-            cle = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            cle = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim descsp As New System.Security.Cryptography.DESCryptoServiceProvider()
 
             descsp.Key = cle
@@ -599,7 +599,7 @@ Partial Public Class FC1DevoirSymetrieDroite
             lsvItem.SubItems.Add(reponseCoder)
             Dim result2() As Byte
             Dim cle2() As Byte
-            cle2 = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            cle2 = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim descsp2 As New System.Security.Cryptography.DESCryptoServiceProvider()
 
             descsp2.Key = cle2
@@ -660,7 +660,7 @@ Partial Public Class FC1DevoirSymetrieDroite
     End Sub
 
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
 
         Timer1.Start()

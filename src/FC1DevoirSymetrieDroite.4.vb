@@ -10,7 +10,7 @@ Partial Public Class FC1DevoirSymetrieDroite
     'Variable code réponses utilisateur'
     'Variable code réponse attendu'
     '____________________________________________________________
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         'Si le temps est écoulé
         If Chrono.Text = 0 Then

@@ -4,7 +4,7 @@ Partial Public Class FC1DevoirSymetriePoint
     Dim d As Integer
     Dim item4 As ListViewItem
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text = Chrono.Text - 1
         If Chrono.Text = 0 Then

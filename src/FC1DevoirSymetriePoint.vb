@@ -374,7 +374,7 @@ Partial Public Class FC1DevoirSymetriePoint
         Return blnRet
     End Function
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Tampon1Ok.Text
 
@@ -549,7 +549,7 @@ Partial Public Class FC1DevoirSymetriePoint
         BtnReponse.Enabled = False
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
 
         Timer1.Start()

@@ -370,7 +370,7 @@ Partial Public Class FC1DevoirTICN2
         Return bReturn
     End Function
 
-    Private Sub BtnReponse_Click(sender As Object, e As EventArgs)
+    Private Sub BtnReponse_Click(sender As Object, e As EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = Reponse.Text
@@ -444,7 +444,7 @@ Partial Public Class FC1DevoirTICN2
             'Chiffrement
             'La réponse de la réponse 1
             Dim bufferMessage1() As Byte = UTF8Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim bufferkey1() As Byte = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+            Dim bufferkey1() As Byte = UTF8Encoding.UTF8.GetBytes("abcde123")
 
             'Déclare le paramètre du cryptage DES
             Dim DESObjet1 As New DESCryptoServiceProvider()
@@ -463,7 +463,7 @@ Partial Public Class FC1DevoirTICN2
 
             'La réponse ok de la réponse 1
             Dim bufferMessage2() As Byte = UTF8Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim bufferkey2() As Byte = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+            Dim bufferkey2() As Byte = UTF8Encoding.UTF8.GetBytes("abcde123")
 
             'Déclare le paramètre du cryptage DES
             Dim DESObjet2 As New DESCryptoServiceProvider()
@@ -505,7 +505,7 @@ Partial Public Class FC1DevoirTICN2
             'Chiffrement
             'La réponse de la réponse 1
             Dim bufferMessage5() As Byte = UTF8Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim bufferkey5() As Byte = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+            Dim bufferkey5() As Byte = UTF8Encoding.UTF8.GetBytes("abcde123")
 
             'Déclare le paramètre du cryptage DES
             Dim DESObjet5 As New DESCryptoServiceProvider()
@@ -524,7 +524,7 @@ Partial Public Class FC1DevoirTICN2
 
             'La réponse ok de la réponse 1
             Dim bufferMessage6() As Byte = UTF8Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim bufferkey6() As Byte = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+            Dim bufferkey6() As Byte = UTF8Encoding.UTF8.GetBytes("abcde123")
 
             'Déclare le paramètre du cryptage DES
             Dim DESObjet6 As New DESCryptoServiceProvider()
@@ -585,7 +585,7 @@ Partial Public Class FC1DevoirTICN2
 
     End Sub
 
-    Private Sub BtnOperation_Click(sender As Object, e As EventArgs)
+    Private Sub BtnOperation_Click(sender As Object, e As EventArgs) Handles BtnOperation.Click
 
         Timer1.Start()
 
@@ -628,7 +628,7 @@ Partial Public Class FC1DevoirTICN2
 
     End Sub
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
 
@@ -668,7 +668,7 @@ Partial Public Class FC1DevoirTICN2
                 'Chiffrement
                 'La réponse de la réponse 1
                 Dim bufferMessage1() As Byte = UTF8Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim bufferkey1() As Byte = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+                Dim bufferkey1() As Byte = UTF8Encoding.UTF8.GetBytes("abcde123")
 
                 'Déclare le paramètre du cryptage DES
                 Dim DESObjet1 As New DESCryptoServiceProvider()
@@ -687,7 +687,7 @@ Partial Public Class FC1DevoirTICN2
 
                 'La réponse ok de la réponse 1
                 Dim bufferMessage2() As Byte = UTF8Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim bufferkey2() As Byte = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+                Dim bufferkey2() As Byte = UTF8Encoding.UTF8.GetBytes("abcde123")
 
                 'Déclare le paramètre du cryptage DES
                 Dim DESObjet2 As New DESCryptoServiceProvider()
@@ -729,7 +729,7 @@ Partial Public Class FC1DevoirTICN2
                 'Chiffrement
                 'La réponse de la réponse 1
                 Dim bufferMessage1() As Byte = UTF8Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim bufferkey1() As Byte = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+                Dim bufferkey1() As Byte = UTF8Encoding.UTF8.GetBytes("abcde123")
 
                 'Déclare le paramètre du cryptage DES
                 Dim DESObjet1 As New DESCryptoServiceProvider()
@@ -748,7 +748,7 @@ Partial Public Class FC1DevoirTICN2
 
                 'La réponse ok de la réponse 1
                 Dim bufferMessage2() As Byte = UTF8Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim bufferkey2() As Byte = UTF8Encoding.UTF8.GetBytes("CHANGEME")
+                Dim bufferkey2() As Byte = UTF8Encoding.UTF8.GetBytes("abcde123")
 
                 'Déclare le paramètre du cryptage DES
                 Dim DESObjet2 As New DESCryptoServiceProvider()
@@ -810,7 +810,7 @@ Partial Public Class FC1DevoirTICN2
 
     End Sub
 
-    Private Sub Reponse_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Reponse_TextChanged(sender As Object, e As EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 
