@@ -193,7 +193,7 @@ Partial Public Class FC1DevoirAngle
 
         End If
     End Sub
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnglesC.TextChanged, AnglesB.TextChanged, AnglesA.TextChanged, AnglesB2.TextChanged, AnglesA2.TextChanged, AnglesC2.TextChanged, Indice1.TextChanged, Indice2.TextChanged, Indice3.TextChanged, Indice4.TextChanged
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnglesC.TextChanged, AnglesB.TextChanged, AnglesA.TextChanged, AnglesB2.TextChanged, AnglesA2.TextChanged, AnglesC2.TextChanged, Indice1.TextChanged, Indice2.TextChanged, Indice3.TextChanged, Indice4.TextChanged, Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

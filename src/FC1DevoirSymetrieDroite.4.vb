@@ -160,7 +160,7 @@ Partial Public Class FC1DevoirSymetrieDroite
 
     End Sub
 
-    Private Sub Reponse_TextChanged(sender As Object, e As EventArgs) Handles AnglesA.TextChanged, AnglesB.TextChanged, AnglesC.TextChanged
+    Private Sub Reponse_TextChanged(sender As Object, e As EventArgs) Handles AnglesA.TextChanged, AnglesB.TextChanged, AnglesC.TextChanged, Reponse.TextChanged
         BtnReponse.Enabled = True
 
     End Sub
