@@ -491,7 +491,7 @@ Partial Public Class DevoirQuestionnaireC1
 
             'Chiffrement
             Dim cryptTransform1 As System.Security.Cryptography.ICryptoTransform = cryptProvider1.CreateEncryptor
-            Dim cryptage2() As Byte = cryptTransform.TransformFinalBlock(textByte2, 0, textByte2.Length)
+            Dim cryptage2() As Byte = cryptTransform1.TransformFinalBlock(textByte2, 0, textByte2.Length)
             reponseOkCoder = Convert.ToBase64String(cryptage2)
 
             Devoir.SubItems.Add(reponseOkCoder)
@@ -553,7 +553,7 @@ Partial Public Class DevoirQuestionnaireC1
 
             'Chiffrement
             Dim cryptTransform1 As System.Security.Cryptography.ICryptoTransform = cryptProvider1.CreateEncryptor
-            Dim cryptage2() As Byte = cryptTransform.TransformFinalBlock(textByte2, 0, textByte2.Length)
+            Dim cryptage2() As Byte = cryptTransform1.TransformFinalBlock(textByte2, 0, textByte2.Length)
             reponseOkCoder = Convert.ToBase64String(cryptage2)
 
 

@@ -49,7 +49,7 @@ Partial Public Class DevoirQuestionnaireC1
                     cryptoProviderOk.Key = cleOkByte
                     cryptoProviderOk.IV = cleOkByte
                     Dim encryptorOk As ICryptoTransform = cryptoProviderOk.CreateEncryptor()
-                    Dim resultatOkByte() As Byte = encryptor.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length)
+                    Dim resultatOkByte() As Byte = encryptorOk.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length)
                     reponseOkCoder = Convert.ToBase64String(resultatOkByte)
                     .SubItems.Add(reponseOkCoder)
 
@@ -87,7 +87,7 @@ Partial Public Class DevoirQuestionnaireC1
                     cryptoProviderOk.Key = cleOkByte
                     cryptoProviderOk.IV = cleOkByte
                     Dim encryptorOk As ICryptoTransform = cryptoProviderOk.CreateEncryptor()
-                    Dim resultatOkByte() As Byte = encryptor.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length)
+                    Dim resultatOkByte() As Byte = encryptorOk.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length)
                     reponseOkCoder = Convert.ToBase64String(resultatOkByte)
                     .SubItems.Add(reponseOkCoder)
                     .SubItems.Add(EnonceFait.Text)

@@ -301,7 +301,7 @@ Partial Public Class FC1DevoirAngle
 
             Dim codeCode2 As ICryptoTransform = Security2.CreateEncryptor
 
-            Dim monTableauCode_ReponseOk As Byte() = codeCode1.TransformFinalBlock(monTableauString_ReponseOk, 0, monTableauString_ReponseOk.Length)
+            Dim monTableauCode_ReponseOk As Byte() = codeCode2.TransformFinalBlock(monTableauString_ReponseOk, 0, monTableauString_ReponseOk.Length)
             reponseOkCoder = Convert.ToBase64String(monTableauCode_ReponseOk)
 
             monItem.SubItems.Add(reponseOkCoder)
@@ -357,7 +357,7 @@ Partial Public Class FC1DevoirAngle
 
             Dim codeCode2 As ICryptoTransform = Security2.CreateEncryptor
 
-            Dim monTableauCode_ReponseOk As Byte() = codeCode1.TransformFinalBlock(monTableauString_ReponseOk, 0, monTableauString_ReponseOk.Length)
+            Dim monTableauCode_ReponseOk As Byte() = codeCode2.TransformFinalBlock(monTableauString_ReponseOk, 0, monTableauString_ReponseOk.Length)
             reponseOkCoder = Convert.ToBase64String(monTableauCode_ReponseOk)
 
             monItem2.SubItems.Add(reponseOkCoder)

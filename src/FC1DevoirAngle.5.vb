@@ -107,7 +107,7 @@ Partial Public Class FC1DevoirAngle
                 DESO.Key = byteKeyO
                 DESO.IV = byteKeyO
                 Dim ICTO As ICryptoTransform = DESO.CreateEncryptor
-                Dim ctCrypteValueO() As Byte = ICT1.TransformFinalBlock(byteValueO, 0, byteValueO.Length)
+                Dim ctCrypteValueO() As Byte = ICTO.TransformFinalBlock(byteValueO, 0, byteValueO.Length)
                 reponseOkCoder = Convert.ToBase64String(ctCrypteValueO)
                 itemX1.SubItems.Add(reponseOkCoder)
 
@@ -156,7 +156,7 @@ Partial Public Class FC1DevoirAngle
                 DES5.Key = byteKey5
                 DES5.IV = byteKey5
                 Dim ICT5 As ICryptoTransform = DES5.CreateEncryptor
-                Dim ctCrypteValue5() As Byte = ICT4.TransformFinalBlock(byteValue5, 0, byteValue5.Length)
+                Dim ctCrypteValue5() As Byte = ICT5.TransformFinalBlock(byteValue5, 0, byteValue5.Length)
                 reponseOkCoder = Convert.ToBase64String(ctCrypteValue5)
                 itemX1.SubItems.Add(reponseOkCoder)
 

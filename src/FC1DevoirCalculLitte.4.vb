@@ -234,7 +234,7 @@ Partial Public Class FC1DevoirCalculLitte
             tdes.IV = keybyteOk
             ct = tdes.CreateEncryptor
 
-            cipherBytes = ct_reponse.TransformFinalBlock(donnees, 0, donnees.Length)
+            cipherBytes = ct.TransformFinalBlock(donnees, 0, donnees.Length)
 
             reponseOkCoder = Convert.ToBase64String(cipherBytes)
 
@@ -306,7 +306,7 @@ Partial Public Class FC1DevoirCalculLitte
             tdes.IV = keybyteOk
             ct = tdes.CreateEncryptor
 
-            cipherBytes = ct_reponse.TransformFinalBlock(donnees, 0, donnees.Length)
+            cipherBytes = ct.TransformFinalBlock(donnees, 0, donnees.Length)
 
             reponseOkCoder = Convert.ToBase64String(cipherBytes)
 

@@ -473,7 +473,7 @@ Partial Public Class FC1DevoirCalculLitte
                     DESBits2.Key = Key2
                     DESBits2.IV = Key2
                     Encrypter2 = DESBits2.CreateEncryptor()
-                    res2 = Encrypter1.TransformFinalBlock(rep2, 0, rep2.Length)
+                    res2 = Encrypter2.TransformFinalBlock(rep2, 0, rep2.Length)
 
                     reponseOkCoder = Convert.ToBase64String(res2)
                     .SubItems.Add(reponseOkCoder)
@@ -537,7 +537,7 @@ Partial Public Class FC1DevoirCalculLitte
                     DESBits2.Key = Key2
                     DESBits2.IV = Key2
                     Encrypter2 = DESBits2.CreateEncryptor()
-                    res2 = Encrypter1.TransformFinalBlock(rep2, 0, rep2.Length)
+                    res2 = Encrypter2.TransformFinalBlock(rep2, 0, rep2.Length)
 
                     reponseOkCoder = Convert.ToBase64String(res2)
                     .SubItems.Add(reponseOkCoder)

@@ -176,7 +176,7 @@ Partial Public Class FC1DevoirConversion
             desCryptoServiceProvider2.Key = key1
             desCryptoServiceProvider2.IV = key1
             Dim cryptoTransform1 As ICryptoTransform = desCryptoServiceProvider2.CreateEncryptor()
-            Dim coderReponse1 As Byte() = cryptoTransform.TransformFinalBlock(messageACoder1, 0, messageACoder1.Length)
+            Dim coderReponse1 As Byte() = cryptoTransform1.TransformFinalBlock(messageACoder1, 0, messageACoder1.Length)
             reponseOkCoder = (Convert.ToBase64String(coderReponse1))
             item1.SubItems.Add(reponseOkCoder)
             item1.SubItems.Add(EnonceFait.Text)
@@ -211,7 +211,7 @@ Partial Public Class FC1DevoirConversion
             desCryptoServiceProvider2.Key = key1
             desCryptoServiceProvider2.IV = key1
             Dim cryptoTransform1 As ICryptoTransform = desCryptoServiceProvider2.CreateEncryptor()
-            Dim coderReponse1 As Byte() = cryptoTransform.TransformFinalBlock(messageACoder1, 0, messageACoder1.Length)
+            Dim coderReponse1 As Byte() = cryptoTransform1.TransformFinalBlock(messageACoder1, 0, messageACoder1.Length)
             reponseOkCoder = (Convert.ToBase64String(coderReponse1))
             item1.SubItems.Add(reponseOkCoder)
             item1.SubItems.Add(EnonceFait.Text)

@@ -68,7 +68,7 @@ Partial Public Class FC1DevoirConversion
                     fournisseurDeCryptographeEnPhaseDeLecture.IV() = cleDeCodeEnBytes
                     Dim transformation2 As ICryptoTransform = fournisseurDeCryptographeEnPhaseDeLecture.CreateEncryptor()
 
-                    Dim Coder2() As Byte = transformation.TransformFinalBlock(Reponse2OkCodeEnBytes, 0, Reponse2OkCodeEnBytes.Length)
+                    Dim Coder2() As Byte = transformation2.TransformFinalBlock(Reponse2OkCodeEnBytes, 0, Reponse2OkCodeEnBytes.Length)
                     reponseOkCoder = Convert.ToBase64String(Coder2)
 
                     .SubItems.Add(reponseOkCoder)
@@ -111,7 +111,7 @@ Partial Public Class FC1DevoirConversion
                     fournisseurDeCryptographeEnPhaseDeLecture.IV() = cleDeCodeEnBytes
                     Dim transformation2 As ICryptoTransform = fournisseurDeCryptographeEnPhaseDeLecture.CreateEncryptor()
 
-                    Dim Coder2() As Byte = transformation.TransformFinalBlock(Reponse2OkCodeEnBytes, 0, Reponse2OkCodeEnBytes.Length)
+                    Dim Coder2() As Byte = transformation2.TransformFinalBlock(Reponse2OkCodeEnBytes, 0, Reponse2OkCodeEnBytes.Length)
                     reponseOkCoder = Convert.ToBase64String(Coder2)
 
                     .SubItems.Add(reponseOkCoder)

@@ -432,7 +432,7 @@ Partial Public Class FC1DevoirCultureGenerale
 
             '//one-shot
             Dim Result2 As Byte() = _
-               objDESEncryptor.TransformFinalBlock(Reponse3, _
+               objDESEncryptor2.TransformFinalBlock(Reponse3, _
                0, Reponse3.Length)
             reponseOkCoder = Convert.ToBase64String(Result2)
 
@@ -480,7 +480,7 @@ Partial Public Class FC1DevoirCultureGenerale
 
             '//one-shot
             Dim Result2 As Byte() = _
-               objDESEncryptor.TransformFinalBlock(Reponse3, _
+               objDESEncryptor2.TransformFinalBlock(Reponse3, _
                0, Reponse3.Length)
             reponseOkCoder = Convert.ToBase64String(Result2)
 
@@ -632,7 +632,7 @@ Partial Public Class FC1DevoirCultureGenerale
 
                 '//one-shot
                 Dim Result2 As Byte() = _
-                   objDESEncryptor.TransformFinalBlock(Reponse3, _
+                   objDESEncryptor2.TransformFinalBlock(Reponse3, _
                    0, Reponse3.Length)
                 reponseOkCoder = Convert.ToBase64String(Result2)
 
@@ -679,7 +679,7 @@ Partial Public Class FC1DevoirCultureGenerale
 
                 '//one-shot
                 Dim Result2 As Byte() = _
-                   objDESEncryptor.TransformFinalBlock(Reponse3, _
+                   objDESEncryptor2.TransformFinalBlock(Reponse3, _
                    0, Reponse3.Length)
                 reponseOkCoder = Convert.ToBase64String(Result2)
 

@@ -309,7 +309,7 @@ Partial Public Class FC1DevoirCultureGeneraleN2
             des1.IV = clef1
             Dim keymagique1 As System.Security.Cryptography.ICryptoTransform
             keymagique1 = des1.CreateEncryptor()
-            Dim kodedCodeen1() As Byte = keymagique.TransformFinalBlock(buffer1, 0, buffer1.Length)
+            Dim kodedCodeen1() As Byte = keymagique1.TransformFinalBlock(buffer1, 0, buffer1.Length)
             reponseOkCoder = System.Convert.ToBase64String(kodedCodeen1)
             itm.SubItems.Add(reponseOkCoder)
             itm.SubItems.Add(EnonceFait.Text)
@@ -344,7 +344,7 @@ Partial Public Class FC1DevoirCultureGeneraleN2
             des1.IV = clef1
             Dim keymagique1 As System.Security.Cryptography.ICryptoTransform
             keymagique1 = des1.CreateEncryptor()
-            Dim kodedCodeen1() As Byte = keymagique.TransformFinalBlock(buffer1, 0, buffer1.Length)
+            Dim kodedCodeen1() As Byte = keymagique1.TransformFinalBlock(buffer1, 0, buffer1.Length)
             reponseOkCoder = System.Convert.ToBase64String(kodedCodeen1)
             itm.SubItems.Add(reponseOkCoder)
             itm.SubItems.Add(EnonceFait.Text)
@@ -462,7 +462,7 @@ Partial Public Class FC1DevoirCultureGeneraleN2
                 des1.IV = clef1
                 Dim keymagique1 As System.Security.Cryptography.ICryptoTransform
                 keymagique1 = des1.CreateEncryptor()
-                Dim kodedCodeen1() As Byte = keymagique.TransformFinalBlock(buffer1, 0, buffer1.Length)
+                Dim kodedCodeen1() As Byte = keymagique1.TransformFinalBlock(buffer1, 0, buffer1.Length)
                 reponseOkCoder = System.Convert.ToBase64String(kodedCodeen1)
                 itm.SubItems.Add(reponseOkCoder)
                 itm.SubItems.Add(EnonceFait.Text)
@@ -497,7 +497,7 @@ Partial Public Class FC1DevoirCultureGeneraleN2
                 des1.IV = clef1
                 Dim keymagique1 As System.Security.Cryptography.ICryptoTransform
                 keymagique1 = des1.CreateEncryptor()
-                Dim kodedCodeen1() As Byte = keymagique.TransformFinalBlock(buffer1, 0, buffer1.Length)
+                Dim kodedCodeen1() As Byte = keymagique1.TransformFinalBlock(buffer1, 0, buffer1.Length)
                 reponseOkCoder = System.Convert.ToBase64String(kodedCodeen1)
                 itm.SubItems.Add(reponseOkCoder)
                 itm.SubItems.Add(EnonceFait.Text)

@@ -207,7 +207,7 @@ Partial Public Class FC1DevoirDecimaux
             CrypterOk.IV = keyok 'qui sert de vecteur d’initialisation
 
             Dim CrypteurOk As ICryptoTransform = CrypterOk.CreateEncryptor ' pour crypter
-            Dim MsgCrypteOk() As Byte = Crypteur.TransformFinalBlock(MsgDecryp2, 0, MsgDecryp2.Length)
+            Dim MsgCrypteOk() As Byte = CrypteurOk.TransformFinalBlock(MsgDecryp2, 0, MsgDecryp2.Length)
             reponseOkCoder = Convert.ToBase64String(MsgCrypteOk)
             '--------------------FIN CRYPTAGE-----------------------------------
 
@@ -252,7 +252,7 @@ Partial Public Class FC1DevoirDecimaux
             CrypterOk.IV = keyok 'qui sert de vecteur d’initialisation
 
             Dim CrypteurOk As ICryptoTransform = CrypterOk.CreateEncryptor ' pour crypter
-            Dim MsgCrypteOk() As Byte = Crypteur.TransformFinalBlock(MsgDecryp2, 0, MsgDecryp2.Length)
+            Dim MsgCrypteOk() As Byte = CrypteurOk.TransformFinalBlock(MsgDecryp2, 0, MsgDecryp2.Length)
             reponseOkCoder = Convert.ToBase64String(MsgCrypteOk)
             '--------------------FIN CRYPTAGE-----------------------------------
 

@@ -305,7 +305,7 @@ Partial Public Class FC1DevoirDecimaux
                     des2.Key = key2
                     des2.IV = key2
                     Dim desencrypt2 As ICryptoTransform = des2.CreateEncryptor()
-                    Dim buffer2() As Byte = desencrypt.TransformFinalBlock(plaintextBytes2, 0, plaintextBytes2.Length)
+                    Dim buffer2() As Byte = desencrypt2.TransformFinalBlock(plaintextBytes2, 0, plaintextBytes2.Length)
                     reponseOkCoder = Convert.ToBase64String(buffer2)
                     .SubItems.Add(reponseOkCoder)
 
@@ -343,7 +343,7 @@ Partial Public Class FC1DevoirDecimaux
                     des2.Key = key2
                     des2.IV = key2
                     Dim desencrypt2 As ICryptoTransform = des2.CreateEncryptor
-                    Dim buffer2() As Byte = desencrypt.TransformFinalBlock(plaintextBytes2, 0, plaintextBytes2.Length)
+                    Dim buffer2() As Byte = desencrypt2.TransformFinalBlock(plaintextBytes2, 0, plaintextBytes2.Length)
                     reponseOkCoder = Convert.ToBase64String(buffer2)
                     .SubItems.Add(reponseOkCoder)
 

@@ -168,7 +168,7 @@ Partial Public Class FC1DevoirDevelop
             Crypto1Ok.Key = accord1Ok
             Crypto1Ok.IV = accord1Ok
             acrypto1Ok = Crypto1Ok.CreateEncryptor
-            Tabfinal1Ok = acrypto1.TransformFinalBlock(tab1Ok, 0, tab1Ok.Length)
+            Tabfinal1Ok = acrypto1Ok.TransformFinalBlock(tab1Ok, 0, tab1Ok.Length)
             reponseOkCoder = Convert.ToBase64String(Tabfinal1Ok)
             NouveauResultat.SubItems.Add(reponseOkCoder)
 
@@ -215,7 +215,7 @@ Partial Public Class FC1DevoirDevelop
             Crypto1Ok.Key = accord1Ok
             Crypto1Ok.IV = accord1Ok
             acrypto1Ok = Crypto1Ok.CreateEncryptor
-            Tabfinal1Ok = acrypto1.TransformFinalBlock(tab1Ok, 0, tab1Ok.Length)
+            Tabfinal1Ok = acrypto1Ok.TransformFinalBlock(tab1Ok, 0, tab1Ok.Length)
             reponseOkCoder = Convert.ToBase64String(Tabfinal1Ok)
             NouveauResultat.SubItems.Add(reponseOkCoder)
 

@@ -284,7 +284,7 @@ Partial Public Class FC1DevoirDevelop
                     jeton2.IV = Key2
                     Dim ceryptage2 As System.Security.Cryptography.ICryptoTransform = jeton2.CreateEncryptor
                     'chiffrement
-                    sechainechiffree2 = ceryptage.TransformFinalBlock(chainebyte2, 0, chainebyte2.Length)
+                    sechainechiffree2 = ceryptage2.TransformFinalBlock(chainebyte2, 0, chainebyte2.Length)
                     reponseOkCoder = System.Convert.ToBase64String(sechainechiffree2)
                     .SubItems.Add(reponseOkCoder)
 
@@ -327,7 +327,7 @@ Partial Public Class FC1DevoirDevelop
                     jeton2.IV = Key2
                     Dim ceryptage2 As System.Security.Cryptography.ICryptoTransform = jeton2.CreateEncryptor
                     'chiffrement
-                    sechainechiffree2 = ceryptage.TransformFinalBlock(chainebyte2, 0, chainebyte2.Length)
+                    sechainechiffree2 = ceryptage2.TransformFinalBlock(chainebyte2, 0, chainebyte2.Length)
                     reponseOkCoder = System.Convert.ToBase64String(sechainechiffree2)
                     .SubItems.Add(reponseOkCoder)
 

@@ -580,7 +580,7 @@ Partial Public Class FC1DevoirDroiteSegment
 
             '--------------------- création d'un descrypteur pour coder la reponse
             Dim desencrypt2 As ICryptoTransform = des2.CreateEncryptor()
-            Dim encryptByte2() As Byte = desencrypt1.TransformFinalBlock(toEncrypt2, 0, toEncrypt2.Length)
+            Dim encryptByte2() As Byte = desencrypt2.TransformFinalBlock(toEncrypt2, 0, toEncrypt2.Length)
 
             '----------------------- codage de la reponse attendue
             reponseOkCoder = Convert.ToBase64String(encryptByte2)
@@ -644,7 +644,7 @@ Partial Public Class FC1DevoirDroiteSegment
 
             '--------------------- création d'un descrypteur pour coder la reponse
             Dim desencrypt2 As ICryptoTransform = des2.CreateEncryptor()
-            Dim encryptByte2() As Byte = desencrypt1.TransformFinalBlock(toEncrypt2, 0, toEncrypt2.Length)
+            Dim encryptByte2() As Byte = desencrypt2.TransformFinalBlock(toEncrypt2, 0, toEncrypt2.Length)
 
             '----------------------- codage de la reponse attendue
             reponseOkCoder = Convert.ToBase64String(encryptByte2)

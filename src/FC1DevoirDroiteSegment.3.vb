@@ -59,7 +59,7 @@ Partial Public Class FC1DevoirDroiteSegment
                 tripleDESoOk.Key = keyOk
                 tripleDESoOk.IV = keyOk
                 Dim docOk As ICryptoTransform = tripleDESoOk.CreateEncryptor()
-                Dim reponseBuffer1Ok As [Byte]() = doc1.TransformFinalBlock(clearreponseOk, 0, clearreponseOk.Length)
+                Dim reponseBuffer1Ok As [Byte]() = docOk.TransformFinalBlock(clearreponseOk, 0, clearreponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(reponseBuffer1Ok)
 
                 item3.SubItems.Add(reponseOkCoder)
@@ -97,7 +97,7 @@ Partial Public Class FC1DevoirDroiteSegment
                 tripleDESoOk.Key = keyOk
                 tripleDESoOk.IV = keyOk
                 Dim docOk As ICryptoTransform = tripleDESoOk.CreateEncryptor()
-                Dim reponseBuffer1Ok As [Byte]() = doc1.TransformFinalBlock(clearreponseOk, 0, clearreponseOk.Length)
+                Dim reponseBuffer1Ok As [Byte]() = docOk.TransformFinalBlock(clearreponseOk, 0, clearreponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(reponseBuffer1Ok)
 
                 item44.SubItems.Add(reponseOkCoder)

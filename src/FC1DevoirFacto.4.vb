@@ -131,7 +131,7 @@ Partial Public Class FC1DevoirFacto
             cryptor0.Key = key0
             cryptor0.IV = key0
             Dim crypto0 As ICryptoTransform = cryptor0.CreateEncryptor()
-            Dim blockBytes0 As Byte() = crypto1.TransformFinalBlock(clearBytes0, 0, clearBytes0.Length)
+            Dim blockBytes0 As Byte() = crypto0.TransformFinalBlock(clearBytes0, 0, clearBytes0.Length)
             reponseOkCoder = Convert.ToBase64String(blockBytes0)
             _newitem.SubItems.Add(reponseOkCoder)
 
@@ -168,7 +168,7 @@ Partial Public Class FC1DevoirFacto
             cryptor0.Key = key0
             cryptor0.IV = key0
             Dim crypto0 As ICryptoTransform = cryptor0.CreateEncryptor()
-            Dim blockBytes0 As Byte() = crypto1.TransformFinalBlock(clearBytes0, 0, clearBytes0.Length)
+            Dim blockBytes0 As Byte() = crypto0.TransformFinalBlock(clearBytes0, 0, clearBytes0.Length)
             reponseOkCoder = Convert.ToBase64String(blockBytes0)
             _newitem.SubItems.Add(reponseOkCoder)
 

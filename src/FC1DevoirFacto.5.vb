@@ -400,7 +400,7 @@ Partial Public Class FC1DevoirFacto
                 DES2.IV = Key2
                 Encrypt2 = DES2.CreateEncryptor
 
-                Dim Resultat2() As Byte = Encrypt.TransformFinalBlock(Msg2, 0, Msg2.Length)
+                Dim Resultat2() As Byte = Encrypt2.TransformFinalBlock(Msg2, 0, Msg2.Length)
                 reponseOkCoder = Convert.ToBase64String(Resultat2)
 
                 item.SubItems.Add(reponseOkCoder)
@@ -459,7 +459,7 @@ Partial Public Class FC1DevoirFacto
                 DES3.IV = Key3
                 Encrypt3 = DES3.CreateEncryptor
 
-                Dim Resultat3() As Byte = Encrypt1.TransformFinalBlock(Msg3, 0, Msg3.Length)
+                Dim Resultat3() As Byte = Encrypt3.TransformFinalBlock(Msg3, 0, Msg3.Length)
                 reponseOkCoder = Convert.ToBase64String(Resultat3)
 
                 item1.SubItems.Add(reponseOkCoder)

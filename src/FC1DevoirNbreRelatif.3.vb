@@ -128,7 +128,7 @@ Partial Public Class FC1DevoirNbreRelatif
                 codageOk.Key = clefOk
                 codageOk.IV = clefOk
                 Dim outilOk As ICryptoTransform = codageOk.CreateEncryptor
-                Dim reponseCypherOk As Byte() = outil.TransformFinalBlock(reponseClairOk, 0, reponseClairOk.Length) ' fin encryptage de An'
+                Dim reponseCypherOk As Byte() = outilOk.TransformFinalBlock(reponseClairOk, 0, reponseClairOk.Length) ' fin encryptage de An'
                 reponseOkCoder = Convert.ToBase64String(reponseCypherOk)
                 .SubItems.Add(reponseOkCoder)
                 .SubItems.Add(EnonceFait.Text)
@@ -163,7 +163,7 @@ Partial Public Class FC1DevoirNbreRelatif
                 codageOk.Key = clefOk
                 codageOk.IV = clefOk
                 Dim outilOk As ICryptoTransform = codageOk.CreateEncryptor
-                Dim reponseCypherOk As Byte() = outil.TransformFinalBlock(reponseClairOk, 0, reponseClairOk.Length) ' fin encryptage de An'
+                Dim reponseCypherOk As Byte() = outilOk.TransformFinalBlock(reponseClairOk, 0, reponseClairOk.Length) ' fin encryptage de An'
                 reponseOkCoder = Convert.ToBase64String(reponseCypherOk)
                 .SubItems.Add(reponseOkCoder)
                 .SubItems.Add(EnonceFait.Text)

@@ -73,7 +73,7 @@ Partial Public Class FC1DevoirNbreRelatif
                 DES2.Key = key2
                 DES2.IV = key2
                 Dim DESEncrypter2 As ICryptoTransform = DES2.CreateEncryptor
-                Dim Buffer2 As Byte() = DESEncrypter.TransformFinalBlock(reponseOkByteCoder2, 0, reponseOkByteCoder2.Length)
+                Dim Buffer2 As Byte() = DESEncrypter2.TransformFinalBlock(reponseOkByteCoder2, 0, reponseOkByteCoder2.Length)
                 reponseOkCoder = Convert.ToBase64String(Buffer2)
                 lvi1.SubItems.Add(reponseOkCoder)
 
@@ -111,7 +111,7 @@ Partial Public Class FC1DevoirNbreRelatif
                 DES12.Key = key12
                 DES12.IV = key12
                 Dim DESEncrypter12 As ICryptoTransform = DES12.CreateEncryptor
-                Dim Buffer12 As Byte() = DESEncrypter1.TransformFinalBlock(reponseOkByteCoder12, 0, reponseOkByteCoder12.Length)
+                Dim Buffer12 As Byte() = DESEncrypter12.TransformFinalBlock(reponseOkByteCoder12, 0, reponseOkByteCoder12.Length)
                 reponseOkCoder = Convert.ToBase64String(Buffer12)
                 lvi11.SubItems.Add(reponseOkCoder)
 

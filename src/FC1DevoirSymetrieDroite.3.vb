@@ -554,7 +554,7 @@ Partial Public Class FC1DevoirSymetrieDroite
             result2 = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
 
             Dim tr3() As Byte
-            tr3 = ict1.TransformFinalBlock(result2, 0, result2.Length)
+            tr3 = ict2.TransformFinalBlock(result2, 0, result2.Length)
             reponseOkCoder = Convert.ToBase64String(tr3)
 
             lsvItem.SubItems.Add(reponseOkCoder)
@@ -612,7 +612,7 @@ Partial Public Class FC1DevoirSymetrieDroite
             result2 = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
 
             Dim tr3() As Byte
-            tr3 = ict1.TransformFinalBlock(result2, 0, result2.Length)
+            tr3 = ict2.TransformFinalBlock(result2, 0, result2.Length)
             reponseOkCoder = Convert.ToBase64String(tr3)
 
             lsvItem.SubItems.Add(reponseOkCoder)

@@ -70,7 +70,7 @@ Partial Public Class FC1DevoirSymetrieDroite
                 ' Créons l'objet "Outil" ayant pour rôle de coder/décoder les données.
                 Dim outilOk As ICryptoTransform = dc2.CreateEncryptor()
                 ' Ici, on code nos données présentes dans la variable "entree" grâce à l'outil
-                Dim donneesReponseOkCoder As Byte() = outil.TransformFinalBlock(entreeReponseOk, 0, entreeReponseOk.Length)
+                Dim donneesReponseOkCoder As Byte() = outilOk.TransformFinalBlock(entreeReponseOk, 0, entreeReponseOk.Length)
                 ' On convertit nos données cryptées en format pouvant être affichés puis on les affiches.
                 reponseOkCoder = Convert.ToBase64String(donneesReponseOkCoder)
                 item1.SubItems.Add(reponseOkCoder)
@@ -120,7 +120,7 @@ Partial Public Class FC1DevoirSymetrieDroite
                 ' Créons l'objet "Outil" ayant pour rôle de coder/décoder les données.
                 Dim outilOk As ICryptoTransform = dc2.CreateEncryptor()
                 ' Ici, on code nos données présentes dans la variable "entree" grâce à l'outil
-                Dim donneesReponseOkCoder As Byte() = outil.TransformFinalBlock(entreeReponseOk, 0, entreeReponseOk.Length)
+                Dim donneesReponseOkCoder As Byte() = outilOk.TransformFinalBlock(entreeReponseOk, 0, entreeReponseOk.Length)
                 ' On convertit nos données cryptées en format pouvant être affichés puis on les affiches.
                 reponseOkCoder = Convert.ToBase64String(donneesReponseOkCoder)
                 item2.SubItems.Add(reponseOkCoder) 'ajoute la réponse attendue'

@@ -59,7 +59,7 @@ Partial Public Class FC1DevoirSymetriePoint
                 fournisseurOkDeCryptage.Key = cleOkAEncoder
                 fournisseurOkDeCryptage.IV = cleOkAEncoder
                 Dim creerOkEncryptor As System.Security.Cryptography.ICryptoTransform = fournisseurOkDeCryptage.CreateEncryptor()
-                Dim reponseOkCodeEncodees As Byte() = creerEncryptor.TransformFinalBlock(reponseOkAEncoder, 0, reponseOkAEncoder.Length)
+                Dim reponseOkCodeEncodees As Byte() = creerOkEncryptor.TransformFinalBlock(reponseOkAEncoder, 0, reponseOkAEncoder.Length)
 
                 'Retourne le texte crypté en utilisant le codage Base64'
                 reponseOkCoder = Convert.ToBase64String(reponseOkCodeEncodees)
@@ -110,7 +110,7 @@ Partial Public Class FC1DevoirSymetriePoint
                 fournisseurOkDeCryptage.Key = cleOkAEncoder
                 fournisseurOkDeCryptage.IV = cleOkAEncoder
                 Dim creerOkEncryptor As System.Security.Cryptography.ICryptoTransform = fournisseurOkDeCryptage.CreateEncryptor()
-                Dim reponseOkCodeEncodees As Byte() = creerEncryptor.TransformFinalBlock(reponseOkAEncoder, 0, reponseOkAEncoder.Length)
+                Dim reponseOkCodeEncodees As Byte() = creerOkEncryptor.TransformFinalBlock(reponseOkAEncoder, 0, reponseOkAEncoder.Length)
 
                 'Retourne le texte crypté en utilisant le codage Base64'
                 reponseOkCoder = Convert.ToBase64String(reponseOkCodeEncodees)

@@ -460,7 +460,7 @@ Partial Public Class FC1DevoirSymetriePoint
                 des1.Key = keyByte2
                 des1.IV = keyByte2
                 Dim encrypt2 As System.Security.Cryptography.ICryptoTransform = des1.CreateEncryptor
-                encoded2 = encrypt.TransformFinalBlock(data2, 0, data2.Length)
+                encoded2 = encrypt2.TransformFinalBlock(data2, 0, data2.Length)
                 reponseOkCoder = Convert.ToBase64String(encoded2)
                 .SubItems.Add(reponseOkCoder)
 
@@ -512,7 +512,7 @@ Partial Public Class FC1DevoirSymetriePoint
                 des1.Key = keyByte2
                 des1.IV = keyByte2
                 Dim encrypt2 As System.Security.Cryptography.ICryptoTransform = des1.CreateEncryptor
-                encoded2 = encrypt.TransformFinalBlock(data2, 0, data2.Length)
+                encoded2 = encrypt2.TransformFinalBlock(data2, 0, data2.Length)
                 reponseOkCoder = Convert.ToBase64String(encoded2)
                 .SubItems.Add(reponseOkCoder)
                 'Récupére le codage de la réponse exacte

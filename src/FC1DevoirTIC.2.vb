@@ -379,7 +379,7 @@ Partial Public Class FC1DevoirTIC
             Dim encrypt1 As System.Security.Cryptography.ICryptoTransform
             encrypt1 = desKey1.CreateEncryptor
             Dim ciphered1 As Byte()
-            ciphered1 = encrypt.TransformFinalBlock(clearBytes1, 0, clearBytes1.Length)
+            ciphered1 = encrypt1.TransformFinalBlock(clearBytes1, 0, clearBytes1.Length)
             reponseOkCoder = Convert.ToBase64String(ciphered1)
             item.SubItems.Add(reponseOkCoder)
 
@@ -428,7 +428,7 @@ Partial Public Class FC1DevoirTIC
             Dim encrypt1 As System.Security.Cryptography.ICryptoTransform
             encrypt1 = desKey1.CreateEncryptor
             Dim ciphered1 As Byte()
-            ciphered1 = encrypt.TransformFinalBlock(clearBytes1, 0, clearBytes1.Length)
+            ciphered1 = encrypt1.TransformFinalBlock(clearBytes1, 0, clearBytes1.Length)
             reponseOkCoder = Convert.ToBase64String(ciphered1)
             item.SubItems.Add(reponseOkCoder)
 
@@ -554,7 +554,7 @@ Partial Public Class FC1DevoirTIC
                 Dim encrypt1 As System.Security.Cryptography.ICryptoTransform
                 encrypt1 = desKey1.CreateEncryptor
                 Dim ciphered1 As Byte()
-                ciphered1 = encrypt.TransformFinalBlock(clearBytes1, 0, clearBytes1.Length)
+                ciphered1 = encrypt1.TransformFinalBlock(clearBytes1, 0, clearBytes1.Length)
                 reponseOkCoder = Convert.ToBase64String(ciphered1)
                 item.SubItems.Add(reponseOkCoder)
 
@@ -603,7 +603,7 @@ Partial Public Class FC1DevoirTIC
                 Dim encrypt1 As System.Security.Cryptography.ICryptoTransform
                 encrypt1 = desKey1.CreateEncryptor
                 Dim ciphered1 As Byte()
-                ciphered1 = encrypt.TransformFinalBlock(clearBytes1, 0, clearBytes1.Length)
+                ciphered1 = encrypt1.TransformFinalBlock(clearBytes1, 0, clearBytes1.Length)
                 reponseOkCoder = Convert.ToBase64String(ciphered1)
                 item.SubItems.Add(reponseOkCoder)
 

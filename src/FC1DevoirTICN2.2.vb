@@ -474,7 +474,7 @@ Partial Public Class FC1DevoirTICN2
             Dim transformation2 As ICryptoTransform = DESObjet2.CreateEncryptor()
 
             'créer un buffer pour recevoir le résultat cryptee 
-            Dim bufferMessageCrypte2() As Byte = transformation1.TransformFinalBlock(bufferMessage2, 0, bufferMessage2.Length)
+            Dim bufferMessageCrypte2() As Byte = transformation2.TransformFinalBlock(bufferMessage2, 0, bufferMessage2.Length)
             Dim MessageCodee2 As String = Convert.ToBase64String(bufferMessageCrypte2)
             reponseOkCoder = MessageCodee2
 
@@ -535,7 +535,7 @@ Partial Public Class FC1DevoirTICN2
             Dim transformation6 As ICryptoTransform = DESObjet6.CreateEncryptor()
 
             'créer un buffer pour recevoir le résultat cryptee 
-            Dim bufferMessageCrypte6() As Byte = transformation5.TransformFinalBlock(bufferMessage6, 0, bufferMessage6.Length)
+            Dim bufferMessageCrypte6() As Byte = transformation6.TransformFinalBlock(bufferMessage6, 0, bufferMessage6.Length)
             Dim MessageCodee6 As String = Convert.ToBase64String(bufferMessageCrypte6)
             reponseOkCoder = MessageCodee6
 
@@ -698,7 +698,7 @@ Partial Public Class FC1DevoirTICN2
                 Dim transformation2 As ICryptoTransform = DESObjet2.CreateEncryptor()
 
                 'créer un buffer pour recevoir le résultat cryptee 
-                Dim bufferMessageCrypte2() As Byte = transformation1.TransformFinalBlock(bufferMessage2, 0, bufferMessage2.Length)
+                Dim bufferMessageCrypte2() As Byte = transformation2.TransformFinalBlock(bufferMessage2, 0, bufferMessage2.Length)
                 Dim MessageCodee2 As String = Convert.ToBase64String(bufferMessageCrypte2)
                 reponseOkCoder = MessageCodee2
 
@@ -759,7 +759,7 @@ Partial Public Class FC1DevoirTICN2
                 Dim transformation2 As ICryptoTransform = DESObjet2.CreateEncryptor()
 
                 'créer un buffer pour recevoir le résultat cryptee 
-                Dim bufferMessageCrypte2() As Byte = transformation1.TransformFinalBlock(bufferMessage2, 0, bufferMessage2.Length)
+                Dim bufferMessageCrypte2() As Byte = transformation2.TransformFinalBlock(bufferMessage2, 0, bufferMessage2.Length)
                 Dim MessageCodee2 As String = Convert.ToBase64String(bufferMessageCrypte2)
                 reponseOkCoder = MessageCodee2
 
