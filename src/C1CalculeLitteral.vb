@@ -198,11 +198,13 @@ Public Class C1CalculeLitteral
             If (Int(Rs6) + Int(Rs8)) < 0 Then
                 ' The x coefficient is Rs5 + Rs7 and the y coefficient is Rs6 + Rs8. The y sign is
                 ' written out, followed by its absolute value. Example: -7 and +3 give -4, and +12
-                ' and -20 give -8, so the text is "P = -4x - 8y". When the y sum is 0, neither
-                ' branch assigns, and Tampon1Ok keeps the text it held before.
+                ' and -20 give -8, so the text is "P = -4x - 8y". When the y sum is 0, only the x
+                ' term is left.
                 Tampon1Ok.Text = Variable(l1).ToString + " = " + (Int(Rs5) + Int(Rs7)).ToString() + "x - " + Math.Abs(Int(Int(Rs6) + Int(Rs8))).ToString() + "y"
             ElseIf (Int(Rs6) + Int(Rs8)) > 0 Then
                 Tampon1Ok.Text = Variable(l1).ToString + " = " + (Int(Rs5) + Int(Rs7)).ToString() + "x + " + Int(Int(Rs6) + Int(Rs8)).ToString() + "y"
+            Else
+                Tampon1Ok.Text = Variable(l1).ToString + " = " + (Int(Rs5) + Int(Rs7)).ToString() + "x"
             End If
         End If
 

@@ -203,6 +203,7 @@ Public Class C2Barycentre
         a = Int(20 * (Rnd() + 0))
         b = Int(20 * (Rnd() + 0))
         c = Int(20 * (Rnd() + 0)) + 2
+        d = Int(20 * (Rnd() + 0)) + 2
 
         i = Me.ListView1.Items.Count
         i = Int(i * (Rnd() + 0))
@@ -314,13 +315,13 @@ Public Class C2Barycentre
         If k = 1 Then
 
             ReponseLigneNiveau1.Text = "Soit I le milieu du segment AB"
-            ' For a=5, b=2: Sqrt(24)/8 ≈ 0.61. With the ranges drawn in BtnSuivantLN, 4a+b² is at
+            ' For a=5, b=2: Sqrt(24)/2 ≈ 2.45. With the ranges drawn in BtnSuivantLN, 4a+b² is at
             ' least 21, so only the circle branch is reached.
-            ReponseLigneNiveau2.Text = "MI = " & Math.Round(((Math.Sqrt((4 * a) + (b * b))) / 8), 2) & "cm"
-            If Math.Round(((Math.Sqrt((4 * a) + (b * b))) / 8), 2) > 0 Then
+            ReponseLigneNiveau2.Text = "MI = " & Math.Round(((Math.Sqrt((4 * a) + (b * b))) / 2), 2) & "cm"
+            If Math.Round(((Math.Sqrt((4 * a) + (b * b))) / 2), 2) > 0 Then
 
-                ReponseLigneNiveau3.Text = "L'ensemble des points est un cercle de centre I et de rayon " & Math.Round(((Math.Sqrt((4 * a) + (b * b))) / 8), 2) & "cm"
-            ElseIf Math.Round(((Math.Sqrt((4 * a) + (b * b))) / 8), 2) = 0 Then
+                ReponseLigneNiveau3.Text = "L'ensemble des points est un cercle de centre I et de rayon " & Math.Round(((Math.Sqrt((4 * a) + (b * b))) / 2), 2) & "cm"
+            ElseIf Math.Round(((Math.Sqrt((4 * a) + (b * b))) / 2), 2) = 0 Then
                 ReponseLigneNiveau3.Text = "L'ensemble des points est le singleton I."
             Else
                 ReponseLigneNiveau3.Text = "L'ensemble des points est l'ensemble vide."

@@ -148,7 +148,7 @@ Public Class C2Langue1
             TempsFini.Visible = True
             ImageTrouver.Visible = False
             TexteTrouver.Visible = False
-            Reponse.Enabled = False
+            Solution.Enabled = False
 
         End If
     End Sub

@@ -32,7 +32,7 @@ Public Class C2Lentille
     End Sub
     
     Private g As System.Drawing.Graphics
-    Private Sub OA_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OA.TextChanged, OF1.TextChanged, AB.TextChanged, OA2.TextChanged, AB2.TextChanged, Vergence.TextChanged, Grandissement.TextChanged, ObserveGrandi.TextChanged, ObserveGenerale.TextChanged, NatureImage.TextChanged, SensImage.TextChanged, NatureObjet.TextChanged
+    Private Sub OA_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OA.TextChanged, OF1.TextChanged, AB.TextChanged
         LongueurOA = Val(OA.Text)
         LongueurAB = Val(AB.Text)
         LongueurOF1 = Val(OF1.Text)

@@ -201,7 +201,7 @@ Public Class C2Philo1
 
             ImageTrouver.Visible = False
             TexteTrouver.Visible = False
-            Reponse.Enabled = False
+            Solution.Enabled = False
 
         End If
 

@@ -181,7 +181,7 @@ Public Class FC1F1Physics
 
         ' This check and the next one are complementary, so exactly one runs. Both stop the timer
         ' and lock the inputs.
-        If Reponse.Text = Tampon1Ok.Text Then
+        If Reponse.Text = ReponseOk.Text Then
             Timer1.Stop()
             ImageTrouver.Visible = True
             TexteTrouver.Visible = True
@@ -197,7 +197,7 @@ Public Class FC1F1Physics
             Masquer3.Visible() = False
 
         End If
-        If Reponse.Text <> Tampon1Ok.Text Then
+        If Reponse.Text <> ReponseOk.Text Then
 
             Timer1.Stop()
             ImageRater.Visible = True

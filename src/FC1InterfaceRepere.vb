@@ -1,4 +1,15 @@
-' SKELETON (issue 7): not written yet; issue 7 replaces this file with the real form.
 Public Class FC1InterfaceRepere
-    Inherits System.Windows.Forms.Form
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        FC1CalculCoordonnee.Visible = True
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        FC1CalculDistanceVecteur.Visible = True
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        FC1EquationDroite.Visible = True
+    End Sub
+
 End Class

@@ -36,7 +36,7 @@ Public Class FC2Lentille
 
     End Sub
 
-    Private Sub OA_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OA.TextChanged, AB.TextChanged, OF1.TextChanged, NatureObjet.TextChanged, OA2.TextChanged, AB2.TextChanged, Grandissement.TextChanged, Vergence.TextChanged, ObserveGrandi.TextChanged, ObserveGenerale.TextChanged, NatureImage.TextChanged, SensImage.TextChanged
+    Private Sub OA_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OA.TextChanged, AB.TextChanged, OF1.TextChanged
         LongueurOA = Val(OA.Text) ' Conversion TEXTBOX-nombre
         LongueurAB = Val(AB.Text)
         LongueurOF1 = Val(OF1.Text)
