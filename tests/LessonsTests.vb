@@ -1,0 +1,342 @@
+Imports WindowsApplication1.My
+
+''' <summary>Helpers of the lesson tests. Each form opens as its menu opens it: through the default instance.</summary>
+Public Module Lessons
+
+    ''' <summary>
+    ''' Mono's File.Exists does not map "C:\SYVEBEX\..." (backslashes after a drive) to the C: link the
+    ''' way FileStream does, so every reader that tests File.Exists on such a path finds nothing. Until
+    ''' the start-up folder provides it, a link named as each such path stands in the working folder.
+    ''' </summary>
+    Public Sub MapDrivePaths()
+        For Each f In Directory.GetFiles("/SYVEBEX/Questionnaire", "*.txt", SearchOption.AllDirectories)
+            Dim name = "C:" & f.Replace("/", "\")
+            If Not File.Exists(name) Then CreateLink(name, f)
+        Next
+    End Sub
+
+    Private Sub CreateLink(ByVal name As String, ByVal target As String)
+        Process.Start(New ProcessStartInfo("ln", "-sfn """ & target & """ """ & name & """") With {.UseShellExecute = False}).WaitForExit()
+    End Sub
+
+    ''' <summary>The shipped lines of a data file, split on "|".</summary>
+    Public Function Rows(ByVal relative As String) As List(Of String())
+        Return File.ReadAllLines(Data & relative).Select(Function(l) l.Split("|"c)).ToList()
+    End Function
+
+    Public Function Shows(ByVal f As Form, ByVal name As String) As Boolean
+        Return Ctl(f, name).Visible
+    End Function
+
+End Module
+
+Public Class FlashcardTests
+    Implements IDisposable
+
+    Public Sub New()
+        MapDrivePaths()
+        AnswerMessageBoxes()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub APromptIsDrawnAndReponseShowsItsAnswer()
+        Dim cards = Rows("Questionnaire\BEPC\BepcDefInfo.txt")
+        MyProject.Forms.BepcDefInfo.Visible = True
+        Dim f = OpenForm(Of WindowsApplication1.BepcDefInfo)()
+        Dim row = cards.Single(Function(r) r(0) = Ctl(f, "Enonce").Text)
+        Click(f, "BtnReponse")
+        Assert.Equal(row(1), Ctl(f, "Reponse").Text)
+        Click(f, "BtnSuivant")
+        Assert.Contains(Ctl(f, "Enonce").Text, cards.Select(Function(r) r(0)))
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub TheEnglishDefinitionCardsReadTheirOwnFiles()
+        MyProject.Forms.FC1DefPhysics.Visible = True
+        MyProject.Forms.FC1DefChemistry.Visible = True
+        Assert.Contains(Ctl(OpenForm(Of WindowsApplication1.FC1DefPhysics)(), "Enonce").Text, Rows("Questionnaire\F1F5\C1DefPhysics.txt").Select(Function(r) r(0)))
+        Assert.Contains(Ctl(OpenForm(Of WindowsApplication1.FC1DefChemistry)(), "Enonce").Text, Rows("Questionnaire\F1F5\C1DefChemistry.txt").Select(Function(r) r(0)))
+    End Sub
+
+End Class
+
+Public Class DrillAndQuizTests
+    Implements IDisposable
+
+    Public Sub New()
+        MapDrivePaths()
+        AnswerMessageBoxes()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub ATypedDrillMarksRightAndWrongAndTimeUpLocksTheAnswer()
+        MyProject.Forms.C2Langue1.Visible = True
+        Dim f = OpenForm(Of WindowsApplication1.C2Langue1)()
+        Dim row = Rows("Questionnaire\CYCLE2\C2Langue.txt").Single(Function(r) r(0) = Ctl(f, "Enonce").Text)
+        Type(f, "Solution", row(1))
+        Click(f, "BtnReponse")
+        Assert.True(Shows(f, "ImageTrouver"))
+        Click(f, "BtnSuivant")
+        Type(f, "Solution", "métaphore")
+        Click(f, "BtnReponse")
+        Assert.True(Shows(f, "ImageRater"))
+        Click(f, "BtnSuivant")
+        Tick(f, "Timer1", 180)
+        Assert.True(Shows(f, "TempsFini"))
+        Assert.False(Ctl(f, "Solution").Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub AnEnglishQuizTurnsTheButtonGoodOrNotWithTheExplanation()
+        MyProject.Forms.FCPhysics.Visible = True
+        Dim f = OpenForm(Of WindowsApplication1.FCPhysics)()
+        Dim row = Rows("Questionnaire\F1F5\Physics1.txt")(0)
+        Type(f, "Solution", row(2))
+        Click(f, "BtnReponse")
+        Assert.Equal("Good", Ctl(f, "BtnReponse").Text)
+        Assert.Equal(row(3), Ctl(f, "Explication").Text)
+        Click(f, "BtnSuivant")
+        Type(f, "Solution", "watt")
+        Click(f, "BtnReponse")
+        Assert.Equal("Not", Ctl(f, "BtnReponse").Text)
+    End Sub
+
+    <Fact>
+    Public Sub ThePhysicsExerciseMarksTheStoredAnswerRight()
+        MyProject.Forms.FC1F1Physics.Visible = True
+        Dim f = OpenForm(Of WindowsApplication1.FC1F1Physics)()
+        Pick(f, "TypeTriangle", "Exercise 1")
+        Dim row = Rows("Questionnaire\F1F5\PhysicsF1.txt").Single(Function(r) r(0) = Ctl(f, "Enoncer").Text)
+        Type(f, "Reponse", row(1))
+        Click(f, "BtnReponse")
+        Assert.True(Shows(f, "ImageTrouver"))
+        Assert.False(Shows(f, "ImageRater"))
+    End Sub
+
+    <Fact>
+    Public Sub APictureQuizShowsTheAnswerPicture()
+        MyProject.Forms.FCLogic.Visible = True
+        Dim f = OpenForm(Of WindowsApplication1.FCLogic)()
+        Dim row = Rows("Questionnaire\F1F5\Logic1.txt")(0)
+        Assert.NotNull(DirectCast(Ctl(f, "Photo1"), PictureBox).Image)
+        Type(f, "Solution", row(4))
+        Click(f, "BtnReponse")
+        Assert.Equal("Good", Ctl(f, "BtnReponse").Text)
+        Assert.Equal(row(5), Ctl(f, "ReponseEnonce").Text)
+        Assert.NotNull(DirectCast(Ctl(f, "Photo2"), PictureBox).Image)
+    End Sub
+
+End Class
+
+Public Class PictureCardTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub QuestionThenReponseShowTheCardPictures()
+        MyProject.Forms.C2Fonction.Visible = True
+        Dim f = OpenForm(Of WindowsApplication1.C2Fonction)()
+        Click(f, "BtnOperation1")
+        Assert.NotNull(DirectCast(Ctl(f, "Question2"), PictureBox).Image)
+        Click(f, "BtnReponse1")
+        Assert.True(Shows(f, "Reponse2"))
+        Assert.NotNull(DirectCast(Ctl(f, "Reponse2"), PictureBox).Image)
+    End Sub
+
+    <Fact>
+    Public Sub ABepcExerciseUncoversItsAnswer()
+        Dim f = Open(New WindowsApplication1.BepcMathematique1())
+        Click(f, "BtnSuivant")
+        Assert.False(Shows(f, "Masquer"))
+        Click(f, "BtnReponse")
+        Assert.False(Shows(f, "Masquer4"))
+        Assert.Contains(f.Controls.Cast(Of Control)(), Function(c) c.Name.StartsWith("Reponse") AndAlso c.Visible)
+    End Sub
+
+End Class
+
+Public Class GeneratedMathsTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub ComplexNumbersAreMarkedAndSolved()
+        MyProject.Forms.C2Complexe.Visible = True
+        Dim f = OpenForm(Of WindowsApplication1.C2Complexe)()
+        Click(f, "BtnOperation1")
+        Dim z = Ctl(f, "Enonce").Text.Replace("i", "").Split({"z1 = ", " et z2 = ", ". Calculer z1 "}, StringSplitOptions.None)
+        Dim a = Val(z(1).Replace(" ", "")), b = Val(z(1).Substring(z(1).IndexOf(" ")).Replace(" ", ""))
+        Dim c = Val(z(2).Replace(" ", "")), d = Val(z(2).Substring(z(2).IndexOf(" ")).Replace(" ", ""))
+        Dim re = If(z(3).StartsWith("+"), a + c, If(z(3).StartsWith("-"), a - c, a * c - b * d))
+        Dim im = If(z(3).StartsWith("+"), b + d, If(z(3).StartsWith("-"), b - d, a * d + b * c))
+        Type(f, "reponse", re & If(im < 0, " - " & -im, " + " & im) & "i")
+        Click(f, "BtnReponse1")
+        Assert.Equal("√", Ctl(f, "appreciation").Text)
+        Assert.True(Shows(f, "Solution"))
+        Click(f, "BtnOperation1")
+        Type(f, "reponse", "0")
+        Click(f, "BtnReponse1")
+        Assert.Equal("x", Ctl(f, "appreciation").Text)
+    End Sub
+
+    <Fact>
+    Public Sub AMatrixProductIsMarked()
+        MyProject.Forms.FC2Matrice.Visible = True
+        Dim f = OpenForm(Of WindowsApplication1.FC2Matrice)()
+        Click(f, "BtnOperation1")
+        Dim m = Function(n As String) Ctl(f, n).Text.Replace("|", " ").Split({" "c, vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(s) CInt(s)).ToArray()
+        Dim a = m("MatriceA"), b = m("MatriceB")
+        Type(f, "R11", a(0) * b(0) + a(1) * b(2))
+        Type(f, "R12", a(0) * b(1) + a(1) * b(3))
+        Type(f, "R21", a(2) * b(0) + a(3) * b(2))
+        Type(f, "R22", a(2) * b(1) + a(3) * b(3))
+        Click(f, "BtnReponse1")
+        Assert.Equal("√", Ctl(f, "appreciation").Text)
+        Type(f, "R22", "x")
+        Click(f, "BtnReponse1")
+        Assert.Equal("x", Ctl(f, "appreciation").Text)
+    End Sub
+
+    <Fact>
+    Public Sub APointIsPlacedByClickAndReadByItsCoordinates()
+        MyProject.Forms.C1InterfaceRepere.Visible = True
+        Dim menu = OpenForm(Of WindowsApplication1.C1InterfaceRepere)()
+        Click(menu, "Button2")
+        Dim f = OpenForm(Of WindowsApplication1.C1ReperePlacerPoint)()
+        Dim x = CInt(Ctl(f, "xA").Text), y = CInt(Ctl(f, "yA").Text)
+        Raise(Ctl(f, "Repere"), "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 210 + 20 * x + 3, 210 - 20 * y - 4, 0))
+        Click(f, "BtnReponse")
+        Assert.Equal("Juste", Ctl(f, "BtnReponse").Text)
+        Click(menu, "Button6")
+        Dim g = OpenForm(Of WindowsApplication1.C1ReperePlacerPoint2)()
+        Type(g, "ReponseX", "10")
+        Click(g, "BtnReponse")
+        Assert.Equal("Faux", Ctl(g, "BtnReponse").Text)
+        Assert.Contains("A(" & Ctl(g, "ReponseXOK").Text & " ; " & Ctl(g, "ReponseYOK").Text & ")", Ctl(g, "Solution").Text)
+    End Sub
+
+    <Fact>
+    Public Sub TheLevelLineMAMBIsACircleOfRadiusHalfTheRoot()
+        MyProject.Forms.C2Barycentre.Visible = True
+        Dim f = OpenForm(Of WindowsApplication1.C2Barycentre)()
+        DirectCast(Ctl(f, "TabControl1"), TabControl).SelectedIndex = 2
+        Do
+            Click(f, "BtnSuivantLN")
+        Loop Until Ctl(f, "EnoncerLigneNiveau1").Text.Contains("MA.MB")
+        Dim a = Val(Ctl(f, "EnoncerLigneNiveau1").Text.Split("="c).Last())
+        Dim b = Val(Ctl(f, "EnoncerLigneNiveau2").Text.Split("="c).Last())
+        Click(f, "BtnReponseLN")
+        Assert.Equal("MI = " & Math.Round(Math.Sqrt(4 * a + b * b) / 2, 2) & "cm", Ctl(f, "ReponseLigneNiveau2").Text)
+    End Sub
+
+    <Fact>
+    Public Sub TheEnglishCoordinatesMenuOpensItsLessons()
+        MyProject.Forms.FC1InterfaceRepere.Visible = True
+        Dim menu = OpenForm(Of WindowsApplication1.FC1InterfaceRepere)()
+        Click(menu, "Button3")
+        Click(menu, "Button4")
+        Click(menu, "Button5")
+        Assert.NotNull(OpenForm(Of WindowsApplication1.FC1CalculCoordonnee)())
+        Assert.NotNull(OpenForm(Of WindowsApplication1.FC1CalculDistanceVecteur)())
+        Assert.NotNull(OpenForm(Of WindowsApplication1.FC1EquationDroite)())
+    End Sub
+
+End Class
+
+Public Class SimulationTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub TheLensGivesTheImageAndKeepsTheRays()
+        MyProject.Forms.C2Lentille.Visible = True
+        Dim f = OpenForm(Of WindowsApplication1.C2Lentille)()
+        f.WindowState = FormWindowState.Maximized
+        f.Activate()
+        Type(f, "OF1", "100")
+        Type(f, "AB", "50")
+        Type(f, "OA", "-200")
+        Click(f, "BtnConstruction")
+        Assert.Equal("200", Ctl(f, "OA2").Text)
+        Assert.Equal("-50", Ctl(f, "AB2").Text)
+        Assert.Equal("-1", Ctl(f, "Grandissement").Text)
+        ' the ray parallel to the axis, from B (x = 205, y = 350) to the lens (x = 400), is still on screen
+        Dim shot As New Bitmap(10, 1)
+        Using g = Graphics.FromImage(shot)
+            g.CopyFromScreen(f.PointToScreen(New Point(300, 350)), Point.Empty, shot.Size)
+        End Using
+        Assert.Contains(Enumerable.Range(0, 10).Select(Function(i) shot.GetPixel(i, 0).ToArgb()), Function(c) c = Color.Red.ToArgb())
+    End Sub
+
+    <Fact>
+    Public Sub TheWeightIsMassTimesGravity()
+        MyProject.Forms.C1PoidsCorps.Visible = True
+        Dim f = OpenForm(Of WindowsApplication1.C1PoidsCorps)()
+        While Ctl(f, "Grandeur").Text <> "m = "
+            Click(f, "BtnSuivant")
+        End While
+        Type(f, "Reponse", Math.Round(Val(Ctl(f, "MasseOuPoids").Text) * 9.81, 2) & "N")
+        Click(f, "BtnConstruction")
+        Assert.Equal(Color.LightGreen, Ctl(f, "Observation").BackColor)
+    End Sub
+
+End Class
+
+Public Class SearchAndPuzzleTests
+    Implements IDisposable
+
+    Public Sub New()
+        MapDrivePaths()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub ATopicListsItsTermsAndATermShowsItsDefinition()
+        MyProject.Forms.C1RechercheDefinition.Visible = True
+        Dim f = OpenForm(Of WindowsApplication1.C1RechercheDefinition)()
+        Pick(f, "Colonne1", "SVT")
+        Dim list = DirectCast(Ctl(f, "ListView1"), ListView)
+        Assert.Equal({"Photosynthèse"}, list.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
+        list.Items(0).Selected = True
+        Application.DoEvents()
+        Assert.StartsWith("Fabrication de matière organique", Ctl(f, "Definition").Text)
+    End Sub
+
+    <Fact>
+    Public Sub ASolvedGridIsRecognisedAndTimeOutShowsTheSolution()
+        Dim tiles = Rows("Questionnaire\Primaire\PuzzelConjugaison.txt")(0)
+        Dim f = Open(New WindowsApplication1.PuzzelConjugaison())
+        Click(f, "BtnCommencer")
+        For n = 1 To 8
+            Type(f, "Button" & n, tiles(n - 1))
+        Next
+        Tick(f, "Timer1")
+        Assert.True(Shows(f, "ImageTrouver"))
+        Click(f, "BtnCommencer")
+        Tick(f, "Timer1", 300)
+        Assert.True(Shows(f, "TempsFini"))
+        Assert.Equal(tiles, Enumerable.Range(1, 8).Select(Function(n) Ctl(f, "Button" & n).Text))
+    End Sub
+
+End Class
