@@ -10,6 +10,7 @@ Public Class FCulture
         BtnRegionCameroun.Visible = True
         BtnDepartementCameroun.Visible = True
         BtnBilinguisme.Visible = True
+        BtnProverbs.Visible = True
     End Sub
 
     Private Sub CrisDesAnimaux_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CrisDesAnimaux.Click

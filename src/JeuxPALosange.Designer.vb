@@ -242,7 +242,7 @@ Partial Class JeuxPALosange
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(150, 28)
         Me.Label8.TabIndex = 8
-        Me.Label8.Text = "A = Gd x Pd : "
+        Me.Label8.Text = "A = (Gd x Pd) / 2 : "
         '
         'Pd
         '

@@ -58,12 +58,12 @@ Public Class JeuxPALosange
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ' deux tampons pour la réponse calculée par l'ordi
-        Dim Reponse2A As Integer
+        Dim Reponse2A As Double
         Dim ReponseA As Integer
 
         ReponseA = cote2.Text * 4
 
-        Reponse2A = Int(Gd2.Text) * Int(Pd2.Text)
+        Reponse2A = Int(Gd2.Text) * Int(Pd2.Text) / 2
 
         ' affectation des textesboxes
         Tampon1Ok.Text = CStr(ReponseA & "m")
@@ -72,7 +72,7 @@ Public Class JeuxPALosange
 
         ReponseOk.Text = "P = (" & Int(cote2.Text) & "m) x 4 = " & ReponseA & "m"
 
-        Reponse2Ok.Text = "A = " & Int(Gd2.Text) & "m x " & Int(Pd2.Text) & "m = " & Reponse2A & "m²"
+        Reponse2Ok.Text = "A = (" & Int(Gd2.Text) & "m x " & Int(Pd2.Text) & "m) / 2 = " & Reponse2A & "m²"
 
         ' Answers are compared as text against the stored results with their units, so the pupil
         ' must type e.g. "120m" and "2400m²" exactly; "120" alone counts as wrong. The four checks

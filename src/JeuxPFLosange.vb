@@ -40,20 +40,20 @@ Public Class JeuxPFLosange
     End Sub
 
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
-        Dim x As Integer
+        Dim x As Double
         Dim y As Integer
         ' Relies on Visual Basic converting the text to a number; these boxes only ever hold the
         ' digits written by the round setup.
         y = (cote2.Text * 4)
-        x = (Int(Gd2.Text) * Int(Pd2.Text))
+        x = (Int(Gd2.Text) * Int(Pd2.Text)) / 2
         Tampon1Ok.Text = y.ToString + "m"
         Tampon2Ok.Text = x.ToString + "m²"
         ReponseOk.Text = "P = (" + (Int(cote2.Text)).ToString + "m) x 4 = " + y.ToString + "m"
-        Reponse2Ok.Text = "A = " + (Int(Gd2.Text)).ToString + "m x " + (Int(Pd2.Text)).ToString + "m = " + x.ToString + "m²"
+        Reponse2Ok.Text = "A = (" + (Int(Gd2.Text)).ToString + "m x " + (Int(Pd2.Text)).ToString + "m) / 2 = " + x.ToString + "m²"
 
 
         ' Answers are compared as exact text, unit included, so with C 35, Gd 50, Pd 30 the child
-        ' must type "140m" and "1500m²"; "140" alone counts as wrong.
+        ' must type "140m" and "750m²"; "140" alone counts as wrong.
         If Reponse.Text = Tampon1Ok.Text And Reponse2.Text = Tampon2Ok.Text Then
 
             Timer1.Stop()

@@ -159,9 +159,9 @@ Public Class MFSyllabeWX
         bu.Visible = False
         bu1.Visible = False
         bu2.Visible = False
-        by.Visible = False
-        by1.Visible = False
-        by2.Visible = False
+        by.Visible = True
+        by1.Visible = True
+        by2.Visible = True
     End Sub
 
     ''' <summary>
