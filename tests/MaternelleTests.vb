@@ -1,0 +1,255 @@
+Imports System.Reflection
+Imports WindowsApplication1
+
+' The Nursery activities, opened from MAMaternelle (the Nursery menu) as the program opens it, and
+' the French twins through their default instances until their menu is in.
+Public MustInherit Class MaternelleTest
+    Implements IDisposable
+
+    Public Sub New()
+        AnswerMessageBoxes()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    ''' <summary>Opens the Nursery menu and clicks one of its buttons; returns the form it opened.</summary>
+    Protected Function FromMenu(Of T As Form)(ByVal button As String) As T
+        Dim menu = Open(WindowsApplication1.My.MyProject.Forms.MAMaternelle)
+        Click(menu, button)
+        Dim f = OpenForm(Of T)()
+        Assert.NotNull(f)
+        Return f
+    End Function
+
+    Protected Shared Function Shown(ByVal f As Form, ByVal name As String) As Boolean
+        Return Ctl(f, name).Visible
+    End Function
+
+End Class
+
+Public Class MaternelleSumsTests
+    Inherits MaternelleTest
+
+    Private Sub Play(ByVal f As Form, ByVal level As String, ByVal op As Func(Of Integer, Integer, Integer))
+        Pick(f, "Niveau", level)
+        Dim right = op(CInt(Ctl(f, "TextBox1").Text), CInt(Ctl(f, "TextBox2").Text))
+        Type(f, "Reponse", right.ToString())
+        Click(f, "BtnReponse")
+        Assert.True(Shown(f, "ImageTrouver") And Shown(f, "TexteTrouver"), f.Name & " level " & level)
+        Click(f, "BtnOperation")
+        Type(f, "Reponse", (op(CInt(Ctl(f, "TextBox1").Text), CInt(Ctl(f, "TextBox2").Text)) + 1).ToString())
+        Click(f, "BtnReponse")
+        Assert.True(Shown(f, "ImageRater") And Shown(f, "TexteRater") And Not Shown(f, "ImageTrouver"), f.Name & " wrong")
+    End Sub
+
+    <Fact>
+    Public Sub ARightSumIsPraisedAndAWrongOneFails()
+        Play(FromMenu(Of MAAddition)("BtnAddition"), "3", Function(a, b) a + b)
+        Play(FromMenu(Of MASoustraction)("BtnSoustraction"), "2", Function(a, b) a - b)
+        Play(Open(WindowsApplication1.My.MyProject.Forms.MFAddition), "2", Function(a, b) a + b)
+        Play(Open(WindowsApplication1.My.MyProject.Forms.MFSoustraction), "1", Function(a, b) a - b)
+    End Sub
+
+End Class
+
+Public Class MaternelleCountingTests
+    Inherits MaternelleTest
+
+    ' Counts the squares on screen the way the question asks (all, green or orange).
+    Private Shared Function Count(ByVal f As Form) As Integer
+        Dim q = Ctl(f, "Enonce").Text.ToLower()
+        Dim squares = f.Controls.Cast(Of Control)().Where(Function(c) c.Name.StartsWith("Fruit") AndAlso c.Visible)
+        If q.Contains("green") Or q.Contains("vert") Then squares = squares.Where(Function(c) c.BackColor = Color.LimeGreen)
+        If q.Contains("orange") Then squares = squares.Where(Function(c) c.BackColor = Color.Orange)
+        Return squares.Count()
+    End Function
+
+    <Fact>
+    Public Sub TheCountShownIsRightAndAWrongCountShowsTheRightOne()
+        For Each f In New Form() {FromMenu(Of MACompterCarre)("BtnCompterFruit"), Open(WindowsApplication1.My.MyProject.Forms.MFCompterCarre)}
+            Type(f, "Reponse", Count(f).ToString())
+            Click(f, "BtnReponse")
+            Assert.True(Shown(f, "ImageTrouver"), f.Name & ": " & Ctl(f, "Enonce").Text)
+            Click(f, "BtnSuivant")
+            Dim n = Count(f)
+            Type(f, "Reponse", (n + 1).ToString())
+            Click(f, "BtnReponse")
+            Assert.True(Shown(f, "ImageRater"), f.Name)
+            Assert.Equal(n.ToString(), Ctl(f, "ReponseOk1").Text)
+        Next
+    End Sub
+
+End Class
+
+Public Class MaternelleAlphabetTests
+    Inherits MaternelleTest
+
+    <Fact>
+    Public Sub TheLetterAskedIsPraisedWhenTouchedAndAnotherFails()
+        For Each f In New Form() {FromMenu(Of MAAlphabetLettre3)("BtnAlphabetLettre3"), FromMenu(Of MAAlphabetSon3)("BtnAlphabetSon3"),
+                                  Open(WindowsApplication1.My.MyProject.Forms.MFAlphabetLettre3), Open(WindowsApplication1.My.MyProject.Forms.MFAlphabetSon3)}
+            Dim letter = Ctl(f, "Lettre").Text.Trim().Last().ToString().ToUpper()
+            Raise(Ctl(f, "Lettre" & letter), "OnEnter", EventArgs.Empty)
+            Assert.True(Shown(f, "ImageTrouver") And Shown(f, "TexteTrouver"), f.Name & ": " & Ctl(f, "Lettre").Text)
+            Click(f, "BtnLecture2")
+            letter = Ctl(f, "Lettre").Text.Trim().Last().ToString().ToUpper()
+            Raise(Ctl(f, "Lettre" & If(letter = "A", "B", "A")), "OnEnter", EventArgs.Empty)
+            Assert.True(Shown(f, "ImageRater") And Not Shown(f, "ImageTrouver"), f.Name)
+        Next
+    End Sub
+
+End Class
+
+Public Class MaternelleColouringTests
+    Inherits MaternelleTest
+
+    <Fact>
+    Public Sub AnItemClickedTakesThePickedColour()
+        Dim f = FromMenu(Of MAColoriageLettre)("BtnColoriageLettre")
+        DirectCast(Ctl(f, "CouleurRouge"), RadioButton).Checked = True
+        Click(f, "LettreA")
+        Assert.Equal(Color.Red, Ctl(f, "LettreA").ForeColor)
+        DirectCast(Ctl(f, "CouleurVerte"), RadioButton).Checked = True
+        Click(f, "LettreA")
+        Assert.Equal(Color.LimeGreen, Ctl(f, "LettreA").ForeColor)
+    End Sub
+
+End Class
+
+Public Class MaternelleNumbersTests
+    Inherits MaternelleTest
+
+    Private Shared ReadOnly Pictures As String() = "un deux trois quatre cinq six sept huit neuf dix onze douze treize quatorze quinze seize DixSept DixHuit DixNeuf Vingt VingtUn VingtDeux VingtTrois VingtQuatre VingtCinq VingtSix VingtSept VingtHuit VingtNeuf Trente".Split(" "c)
+
+    <Fact>
+    Public Sub ANumberTypedShowsThatManyPicturesItsDigitAndItsWord()
+        For Each c In {Tuple.Create(Of Form, String, String)(FromMenu(Of MANombres)("BtnEcritureNombre"), "7", "seven"),
+                       Tuple.Create(Of Form, String, String)(Open(WindowsApplication1.My.MyProject.Forms.MFNombres), "12", "douze")}
+            Dim f = c.Item1
+            Type(f, "NbreFruit", c.Item2)
+            Assert.Equal(CInt(c.Item2), Pictures.Count(Function(p) Ctl(f, p).Visible))
+            Assert.Equal(c.Item2, Ctl(f, "Chiffre").Text)
+            Assert.Equal(c.Item3, Ctl(f, "Lettre").Text.Trim().ToLower())
+        Next
+    End Sub
+
+End Class
+
+Public Class MaternelleReadingTests
+    Inherits MaternelleTest
+
+    Private Shared ReadOnly Order As String() = ("Ane aigle ananas abeille baffle Ballon banane barrage bateau beignet buffle cacao cafe cameroun camion canard chameau champ chat chefferie cheval chevre chien chute cleUSB coq daim daine dindon drapeau ecureuil elephant " &
+        "fleur foret fourmi fruit gateau girafe huile ile insecte lait lapin lievre lion manege mangue montagne mouton musee oeuf oiseau").Split(" "c)
+
+    ' The picture in front of the others.
+    Private Shared Function Front(ByVal f As Form) As String
+        Return Order.OrderBy(Function(n) f.Controls.GetChildIndex(Ctl(f, n))).First()
+    End Function
+
+    <Fact>
+    Public Sub NextShowsAPictureWithItsWord()
+        Dim f = FromMenu(Of MALecturePartie1)("BtnLecturePartie1")
+        Dim words = File.ReadAllLines(Data & "Questionnaire\Primaire\ListOfAnimals.txt").Select(Function(l) l.Split("|"c)(0)).ToList()
+        For i = 1 To 3
+            Click(f, "BtnSuivant")
+            Assert.Equal(words(Array.IndexOf(Order, Front(f))), Ctl(f, "NomImage").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TheFrenchReadingUnmasksTheWordAndTheReaderSpeaksATextOfItsFile()
+        Dim f = Open(WindowsApplication1.My.MyProject.Forms.MFLecturePartie1)
+        Click(f, "BtnSuivant")
+        Assert.True(Shown(f, "masquer"))
+        Click(f, "BtnLecture")
+        Assert.False(Shown(f, "masquer"))
+
+        Dim l = Open(WindowsApplication1.My.MyProject.Forms.MFLecture)
+        Click(l, "BtnSuivant")
+        Click(l, "btn_lire")
+        Assert.Equal("Le chat boit du lait.", SpVoice.LastSpoken)
+    End Sub
+
+End Class
+
+Public Class MaternelleSyllablesTests
+    Inherits MaternelleTest
+
+    <Fact>
+    Public Sub ARowClickedIsShownAloneWithItsExampleAndShowAllBringsThemBack()
+        Dim forms = GetType(MFSyllabeB).Assembly.GetTypes().Where(Function(t) t.Name.StartsWith("MFSyllabe")).ToList()
+        Assert.Equal(18, forms.Count)
+        For Each t In forms
+            Dim f = Open(DirectCast(Activator.CreateInstance(t), Form))
+            Dim rows = {"ba", "be", "bi", "bo", "bu", "by"}.Where(Function(r) t.GetMethod(r & "_Click", BindingFlags.Instance Or BindingFlags.NonPublic) IsNot Nothing).ToList()
+            For Each r In rows
+                Click(f, r)
+                Assert.True(Shown(f, r) And Shown(f, r & "1") And Shown(f, r & "2"), t.Name & " " & r)
+                Assert.False(rows.Any(Function(o) o <> r AndAlso Shown(f, o)), t.Name & " " & r)
+            Next
+            Click(f, "BtnAfficher")
+            Assert.True(Shown(f, "ba") And Shown(f, "bo1"), t.Name)
+        Next
+    End Sub
+
+End Class
+
+Public Class MaternelleColoursAndPicturesTests
+    Inherits MaternelleTest
+
+    <Fact>
+    Public Sub AColourPickedShowsItsPicturesAndBothNames()
+        Dim f = Open(WindowsApplication1.My.MyProject.Forms.MFCouleurs)
+        Pick(f, "Colonne1", "bleu")
+        Assert.Equal("Bleu", Ctl(f, "NomObjet").Text)
+        Assert.Equal("Blue", Ctl(f, "NameObject").Text)
+        Assert.NotNull(DirectCast(Ctl(f, "Image3"), PictureBox).Image)
+    End Sub
+
+    <Fact>
+    Public Sub APictureDraggedMovesToTheBoxAndRejouerDealsARowAgain()
+        Dim f = Open(WindowsApplication1.My.MyProject.Forms.MFElementIdentique)
+        Dim source = DirectCast(Ctl(f, "PictureBox1"), PictureBox)
+        Dim target = DirectCast(Ctl(f, "PictureBox3"), PictureBox)
+        Dim picture = source.Image
+        ' The drag starts as Mouse_Move hands the picture to DoDragDrop; the drop then lands on the target.
+        f.GetType().GetField("senderBis", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, source)
+        Raise(target, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.Bitmap, picture), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move))
+        Assert.Same(picture, target.Image)
+        Assert.Null(source.Image)
+        Click(f, "BtnRejouer")
+        Assert.NotNull(source.Image)
+    End Sub
+
+End Class
+
+Public Class MaternelleFallingDigitsTests
+    Inherits MaternelleTest
+
+    <Fact>
+    Public Sub ATargetClickedScoresADecoyCostsAPointAndAnEscapedTargetEndsTheGame()
+        Dim menu = Open(WindowsApplication1.My.MyProject.Forms.MAMaternelle)
+        Pick(menu, "JeuxMathsMF", "Figure 1")
+        Dim f = OpenForm(Of JeuxMA1)()
+        Click(f, "un1")
+        Click(f, "un2")
+        Assert.Equal("2", Ctl(f, "gains").Text)
+        Click(f, "Label1")
+        Assert.Equal("1", Ctl(f, "gains").Text)
+        Do While Ctl(f, "un3").Top >= -60
+            Tick(f, "Timer1")
+        Loop
+        Tick(f, "Timer2")
+        Assert.True(f.IsDisposed)
+        Assert.StartsWith("You have 1 point(s)", Messages.Last())
+
+        For Each g In New Form() {Open(WindowsApplication1.My.MyProject.Forms.JeuxMF0), Open(WindowsApplication1.My.MyProject.Forms.JeuxMF1)}
+            Dim target = If(TypeOf g Is JeuxMF0, "zero1", "un1")
+            Click(g, target)
+            Assert.Equal("1", Ctl(g, "gains").Text)
+        Next
+    End Sub
+
+End Class
