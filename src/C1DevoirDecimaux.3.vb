@@ -15,6 +15,8 @@ Partial Public Class C1DevoirDecimaux
     Dim x As Int32 'pour parcourir le dataset en cyclique
     Dim r As Int32 'pour parcourir le dataset en cyclique
     Dim u As Int32 'pour parcourir le dataset en cyclique
+    Dim m As Int32
+    Dim n As Int32
 
     Friend WithEvents Nombre1 As System.Windows.Forms.TextBox
     Friend WithEvents Nombre2 As System.Windows.Forms.TextBox
@@ -57,7 +59,7 @@ Partial Public Class C1DevoirDecimaux
     ''' Only one block runs, for SelectedIndex 0, 1 or 2; any other index, such as -1 when cleared,
     ''' changes nothing.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             ' The countdown start comes from the third column of ListView4's first row, so that

@@ -5,7 +5,7 @@ Imports System.Text
 Partial Public Class FC1DevoirConversion
     Inherits System.Windows.Forms.Form
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
 
         If Chrono.Text = 0 Then
@@ -68,7 +68,7 @@ Partial Public Class FC1DevoirConversion
                     fournisseurDeCryptographeEnPhaseDeLecture.IV() = cleDeCodeEnBytes
                     Dim transformation2 As ICryptoTransform = fournisseurDeCryptographeEnPhaseDeLecture.CreateEncryptor()
 
-                    Dim Coder2() As Byte = transformation.TransformFinalBlock(Reponse2OkCodeEnBytes, 0, Reponse2OkCodeEnBytes.Length)
+                    Dim Coder2() As Byte = transformation2.TransformFinalBlock(Reponse2OkCodeEnBytes, 0, Reponse2OkCodeEnBytes.Length)
                     reponseOkCoder = Convert.ToBase64String(Coder2)
 
                     .SubItems.Add(reponseOkCoder)
@@ -111,7 +111,7 @@ Partial Public Class FC1DevoirConversion
                     fournisseurDeCryptographeEnPhaseDeLecture.IV() = cleDeCodeEnBytes
                     Dim transformation2 As ICryptoTransform = fournisseurDeCryptographeEnPhaseDeLecture.CreateEncryptor()
 
-                    Dim Coder2() As Byte = transformation.TransformFinalBlock(Reponse2OkCodeEnBytes, 0, Reponse2OkCodeEnBytes.Length)
+                    Dim Coder2() As Byte = transformation2.TransformFinalBlock(Reponse2OkCodeEnBytes, 0, Reponse2OkCodeEnBytes.Length)
                     reponseOkCoder = Convert.ToBase64String(Coder2)
 
                     .SubItems.Add(reponseOkCoder)
@@ -150,7 +150,7 @@ Partial Public Class FC1DevoirConversion
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

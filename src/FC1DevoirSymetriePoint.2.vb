@@ -4,7 +4,7 @@ Partial Public Class FC1DevoirSymetriePoint
     Dim d As Integer
     Dim item4 As ListViewItem
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text = Chrono.Text - 1
         If Chrono.Text = 0 Then
@@ -59,7 +59,7 @@ Partial Public Class FC1DevoirSymetriePoint
                 fournisseurOkDeCryptage.Key = cleOkAEncoder
                 fournisseurOkDeCryptage.IV = cleOkAEncoder
                 Dim creerOkEncryptor As System.Security.Cryptography.ICryptoTransform = fournisseurOkDeCryptage.CreateEncryptor()
-                Dim reponseOkCodeEncodees As Byte() = creerEncryptor.TransformFinalBlock(reponseOkAEncoder, 0, reponseOkAEncoder.Length)
+                Dim reponseOkCodeEncodees As Byte() = creerOkEncryptor.TransformFinalBlock(reponseOkAEncoder, 0, reponseOkAEncoder.Length)
 
                 'Retourne le texte crypté en utilisant le codage Base64'
                 reponseOkCoder = Convert.ToBase64String(reponseOkCodeEncodees)
@@ -110,7 +110,7 @@ Partial Public Class FC1DevoirSymetriePoint
                 fournisseurOkDeCryptage.Key = cleOkAEncoder
                 fournisseurOkDeCryptage.IV = cleOkAEncoder
                 Dim creerOkEncryptor As System.Security.Cryptography.ICryptoTransform = fournisseurOkDeCryptage.CreateEncryptor()
-                Dim reponseOkCodeEncodees As Byte() = creerEncryptor.TransformFinalBlock(reponseOkAEncoder, 0, reponseOkAEncoder.Length)
+                Dim reponseOkCodeEncodees As Byte() = creerOkEncryptor.TransformFinalBlock(reponseOkAEncoder, 0, reponseOkAEncoder.Length)
 
                 'Retourne le texte crypté en utilisant le codage Base64'
                 reponseOkCoder = Convert.ToBase64String(reponseOkCodeEncodees)
@@ -159,7 +159,7 @@ Partial Public Class FC1DevoirSymetriePoint
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnglesC.TextChanged, AnglesB.TextChanged, AnglesA.TextChanged
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnglesC.TextChanged, AnglesB.TextChanged, AnglesA.TextChanged, Reponse.TextChanged
         BtnReponse.Enabled = True
 
     End Sub
