@@ -187,6 +187,13 @@ Public Class LevelMenuTests
     End Function
 
     <Fact>
+    Public Sub MaternelleOpensEachOfItsForms()
+        Dim opened = Walk(Open(Instance("InterfaceMaternelle")))
+        Assert.Equal(40, opened.Distinct().Count())
+    End Sub
+
+
+    <Fact>
     Public Sub PrimaireOpensEachOfItsForms()
         Dim opened = Walk(Open(Instance("InterfacePrimaire")))
         Assert.Equal(22, opened.Distinct().Count())
