@@ -79,7 +79,7 @@ Partial Class AproposDeClearning
         Me.TextBox5.Multiline = True
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.ReadOnly = True
-        Me.TextBox5.Size = New System.Drawing.Size(560, 48)
+        Me.TextBox5.Size = New System.Drawing.Size(560, 72)
         Me.TextBox5.TabIndex = 3
         Me.TextBox5.Text = "Pour le bien-être de toute la communauté éducative, une solide équipe d'enseignants, d'informaticiens et d'animateurs pédagogiques travaille en permanence."
         '
@@ -88,10 +88,10 @@ Partial Class AproposDeClearning
         Me.TextBox6.BackColor = System.Drawing.Color.White
         Me.TextBox6.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.TextBox6.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TextBox6.Location = New System.Drawing.Point(12, 264)
+        Me.TextBox6.Location = New System.Drawing.Point(12, 288)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.ReadOnly = True
-        Me.TextBox6.Size = New System.Drawing.Size(130, 24)
+        Me.TextBox6.Size = New System.Drawing.Size(270, 24)
         Me.TextBox6.TabIndex = 4
         Me.TextBox6.Text = "Promoteur"
         '
@@ -100,10 +100,10 @@ Partial Class AproposDeClearning
         Me.TextBox3.BackColor = System.Drawing.Color.White
         Me.TextBox3.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.TextBox3.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TextBox3.Location = New System.Drawing.Point(156, 264)
+        Me.TextBox3.Location = New System.Drawing.Point(300, 288)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.ReadOnly = True
-        Me.TextBox3.Size = New System.Drawing.Size(130, 24)
+        Me.TextBox3.Size = New System.Drawing.Size(270, 24)
         Me.TextBox3.TabIndex = 5
         Me.TextBox3.Text = "Directeur"
         '
@@ -112,10 +112,10 @@ Partial Class AproposDeClearning
         Me.TextBox7.BackColor = System.Drawing.Color.White
         Me.TextBox7.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.TextBox7.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TextBox7.Location = New System.Drawing.Point(300, 264)
+        Me.TextBox7.Location = New System.Drawing.Point(12, 320)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.ReadOnly = True
-        Me.TextBox7.Size = New System.Drawing.Size(130, 24)
+        Me.TextBox7.Size = New System.Drawing.Size(270, 24)
         Me.TextBox7.TabIndex = 6
         Me.TextBox7.Text = "Animation pédagogique"
         '
@@ -124,10 +124,10 @@ Partial Class AproposDeClearning
         Me.TextBox12.BackColor = System.Drawing.Color.White
         Me.TextBox12.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.TextBox12.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TextBox12.Location = New System.Drawing.Point(444, 264)
+        Me.TextBox12.Location = New System.Drawing.Point(300, 320)
         Me.TextBox12.Name = "TextBox12"
         Me.TextBox12.ReadOnly = True
-        Me.TextBox12.Size = New System.Drawing.Size(130, 24)
+        Me.TextBox12.Size = New System.Drawing.Size(270, 24)
         Me.TextBox12.TabIndex = 7
         Me.TextBox12.Text = "Secrétaire général"
         '
@@ -136,7 +136,7 @@ Partial Class AproposDeClearning
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(584, 300)
+        Me.ClientSize = New System.Drawing.Size(584, 356)
         Me.Controls.Add(Me.TextBox1)
         Me.Controls.Add(Me.TextBox2)
         Me.Controls.Add(Me.TextBox4)

@@ -282,7 +282,7 @@ Partial Class InterfaceMaternelle
         Me.BtnLecturePartie1.Name = "BtnLecturePartie1"
         Me.BtnLecturePartie1.Size = New System.Drawing.Size(182, 32)
         Me.BtnLecturePartie1.TabIndex = 15
-        Me.BtnLecturePartie1.Text = "Lecture avec les images"
+        Me.BtnLecturePartie1.Text = "Lecture en images"
         Me.BtnLecturePartie1.UseVisualStyleBackColor = False
         '
         'BtnLecture
@@ -318,7 +318,7 @@ Partial Class InterfaceMaternelle
         Me.BtnElementIdentique.Name = "BtnElementIdentique"
         Me.BtnElementIdentique.Size = New System.Drawing.Size(182, 32)
         Me.BtnElementIdentique.TabIndex = 18
-        Me.BtnElementIdentique.Text = "Les éléments identiques"
+        Me.BtnElementIdentique.Text = "Eléments identiques"
         Me.BtnElementIdentique.UseVisualStyleBackColor = False
         '
         'JeuxMathsMF
