@@ -26,6 +26,7 @@ Partial Class GestionEmploiTemps
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button3 = New System.Windows.Forms.Button()
         Me.Button4 = New System.Windows.Forms.Button()
+        Me.BtnEnregistrerEnfant = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'Button1
@@ -76,17 +77,30 @@ Partial Class GestionEmploiTemps
         Me.Button4.Text = "Création des classes"
         Me.Button4.UseVisualStyleBackColor = False
         '
+        'BtnEnregistrerEnfant
+        '
+        Me.BtnEnregistrerEnfant.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.BtnEnregistrerEnfant.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnEnregistrerEnfant.ForeColor = System.Drawing.Color.White
+        Me.BtnEnregistrerEnfant.Location = New System.Drawing.Point(16, 140)
+        Me.BtnEnregistrerEnfant.Name = "BtnEnregistrerEnfant"
+        Me.BtnEnregistrerEnfant.Size = New System.Drawing.Size(399, 40)
+        Me.BtnEnregistrerEnfant.TabIndex = 4
+        Me.BtnEnregistrerEnfant.Text = "Enregistrement des utilisateurs"
+        Me.BtnEnregistrerEnfant.UseVisualStyleBackColor = False
+        '
         'GestionEmploiTemps
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(427, 141)
+        Me.ClientSize = New System.Drawing.Size(427, 186)
+        Me.Controls.Add(Me.BtnEnregistrerEnfant)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button4)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button1)
-        Me.MaximumSize = New System.Drawing.Size(443, 180)
-        Me.MinimumSize = New System.Drawing.Size(443, 180)
+        Me.MaximumSize = New System.Drawing.Size(443, 225)
+        Me.MinimumSize = New System.Drawing.Size(443, 225)
         Me.Name = "GestionEmploiTemps"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Gestion des emplois de temps"
@@ -97,5 +111,6 @@ Partial Class GestionEmploiTemps
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents BtnEnregistrerEnfant As System.Windows.Forms.Button
 
 End Class

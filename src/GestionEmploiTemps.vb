@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class GestionEmploiTemps
 
-    Private Sub BtnEnregistrerEnfant_Click(sender As Object, e As EventArgs)
+    Private Sub BtnEnregistrerEnfant_Click(sender As Object, e As EventArgs) Handles BtnEnregistrerEnfant.Click
         My.Forms.EnregistrementEnfant.Visible = True
     End Sub
 

@@ -24,6 +24,7 @@ Partial Class InterfaceAdministration
     Private Sub InitializeComponent()
         Me.BtnEnregistrerEnfant = New System.Windows.Forms.Button()
         Me.Button1 = New System.Windows.Forms.Button()
+        Me.BtnBDRecherche = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'BtnEnregistrerEnfant
@@ -50,15 +51,28 @@ Partial Class InterfaceAdministration
         Me.Button1.Text = "Gestion compte utilisateur"
         Me.Button1.UseVisualStyleBackColor = False
         '
+        'BtnBDRecherche
+        '
+        Me.BtnBDRecherche.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.BtnBDRecherche.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnBDRecherche.ForeColor = System.Drawing.Color.White
+        Me.BtnBDRecherche.Location = New System.Drawing.Point(11, 95)
+        Me.BtnBDRecherche.Name = "BtnBDRecherche"
+        Me.BtnBDRecherche.Size = New System.Drawing.Size(400, 40)
+        Me.BtnBDRecherche.TabIndex = 26
+        Me.BtnBDRecherche.Text = "Enrichir base recherche"
+        Me.BtnBDRecherche.UseVisualStyleBackColor = False
+        '
         'InterfaceAdministration
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(434, 111)
+        Me.ClientSize = New System.Drawing.Size(434, 151)
+        Me.Controls.Add(Me.BtnBDRecherche)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.BtnEnregistrerEnfant)
-        Me.MaximumSize = New System.Drawing.Size(450, 150)
-        Me.MinimumSize = New System.Drawing.Size(450, 150)
+        Me.MaximumSize = New System.Drawing.Size(450, 190)
+        Me.MinimumSize = New System.Drawing.Size(450, 190)
         Me.Name = "InterfaceAdministration"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Interface Administration"
@@ -67,4 +81,5 @@ Partial Class InterfaceAdministration
     End Sub
     Friend WithEvents BtnEnregistrerEnfant As System.Windows.Forms.Button
     Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents BtnBDRecherche As System.Windows.Forms.Button
 End Class

@@ -10,4 +10,9 @@ Public Class InterfaceAdministration
         EnregistrerUsers.Visible = True
         Me.Visible = False
     End Sub
+
+    Private Sub BtnBDRecherche_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBDRecherche.Click
+        BDRecherche.Visible = True
+        Me.Visible = False
+    End Sub
 End Class

@@ -56,6 +56,8 @@ Partial Class InterfaceConnexionstsh
         Me.BtnF1F5 = New System.Windows.Forms.Button()
         Me.BtnQuestionnaire = New System.Windows.Forms.Button()
         Me.BtnCalculatriceSYVEBEX = New System.Windows.Forms.Button()
+        Me.BtnTapTouchSYVEBEX = New System.Windows.Forms.Button()
+        Me.BtnCaptureEcranSYVEBEX = New System.Windows.Forms.Button()
         Me.BtnJeuxEducatif = New System.Windows.Forms.Button()
         Me.BtnRechercheBilinguisme = New System.Windows.Forms.Button()
         Me.BtnGestion = New System.Windows.Forms.Button()
@@ -446,6 +448,32 @@ Partial Class InterfaceConnexionstsh
         Me.BtnQuestionnaire.Text = "Questionnaire"
         Me.BtnQuestionnaire.UseVisualStyleBackColor = False
         '
+        'BtnTapTouchSYVEBEX
+        '
+        Me.BtnTapTouchSYVEBEX.BackColor = System.Drawing.Color.Blue
+        Me.BtnTapTouchSYVEBEX.Enabled = False
+        Me.BtnTapTouchSYVEBEX.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnTapTouchSYVEBEX.ForeColor = System.Drawing.Color.White
+        Me.BtnTapTouchSYVEBEX.Location = New System.Drawing.Point(445, 409)
+        Me.BtnTapTouchSYVEBEX.Name = "BtnTapTouchSYVEBEX"
+        Me.BtnTapTouchSYVEBEX.Size = New System.Drawing.Size(177, 37)
+        Me.BtnTapTouchSYVEBEX.TabIndex = 64
+        Me.BtnTapTouchSYVEBEX.Text = "TapTouch SYVEBEX"
+        Me.BtnTapTouchSYVEBEX.UseVisualStyleBackColor = False
+        '
+        'BtnCaptureEcranSYVEBEX
+        '
+        Me.BtnCaptureEcranSYVEBEX.BackColor = System.Drawing.Color.Blue
+        Me.BtnCaptureEcranSYVEBEX.Enabled = False
+        Me.BtnCaptureEcranSYVEBEX.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnCaptureEcranSYVEBEX.ForeColor = System.Drawing.Color.White
+        Me.BtnCaptureEcranSYVEBEX.Location = New System.Drawing.Point(445, 452)
+        Me.BtnCaptureEcranSYVEBEX.Name = "BtnCaptureEcranSYVEBEX"
+        Me.BtnCaptureEcranSYVEBEX.Size = New System.Drawing.Size(177, 37)
+        Me.BtnCaptureEcranSYVEBEX.TabIndex = 65
+        Me.BtnCaptureEcranSYVEBEX.Text = "Capture d'écran"
+        Me.BtnCaptureEcranSYVEBEX.UseVisualStyleBackColor = False
+        '
         'BtnCalculatriceSYVEBEX
         '
         Me.BtnCalculatriceSYVEBEX.BackColor = System.Drawing.Color.Blue
@@ -676,6 +704,8 @@ Partial Class InterfaceConnexionstsh
         Me.Controls.Add(Me.BtnJeuxEducatif)
         Me.Controls.Add(Me.BtnGestion)
         Me.Controls.Add(Me.BtnCalculatriceSYVEBEX)
+        Me.Controls.Add(Me.BtnTapTouchSYVEBEX)
+        Me.Controls.Add(Me.BtnCaptureEcranSYVEBEX)
         Me.Controls.Add(Me.BtnQuestionnaire)
         Me.Controls.Add(Me.BtnControleDevoir)
         Me.Controls.Add(Me.BtnNursery)
@@ -747,6 +777,8 @@ Partial Class InterfaceConnexionstsh
     Friend WithEvents BtnF1F5 As System.Windows.Forms.Button
     Friend WithEvents BtnQuestionnaire As System.Windows.Forms.Button
     Friend WithEvents BtnCalculatriceSYVEBEX As System.Windows.Forms.Button
+    Friend WithEvents BtnTapTouchSYVEBEX As System.Windows.Forms.Button
+    Friend WithEvents BtnCaptureEcranSYVEBEX As System.Windows.Forms.Button
     Friend WithEvents BtnJeuxEducatif As System.Windows.Forms.Button
     Friend WithEvents BtnRechercheBilinguisme As System.Windows.Forms.Button
     Friend WithEvents BtnGestion As System.Windows.Forms.Button

@@ -114,6 +114,8 @@ Public Class InterfaceConnexionstsh
 
         If Val(code.Text) = Me.Mdp And TextBox3.Text = "C:\SYVEBEX\ZALLAZA" And (Annee.Text.ToString) >= 2023 And (Annee.Text.ToString) <= 2024 Then
             BtnCalculatriceSYVEBEX.Enabled = True
+            BtnTapTouchSYVEBEX.Enabled = True
+            BtnCaptureEcranSYVEBEX.Enabled = True
             Btnculture.Enabled = True
             BtnMoteurRecherche.Enabled = True
             BtnInterfaceFormation.Enabled = True
@@ -126,6 +128,8 @@ Public Class InterfaceConnexionstsh
             BtnGestion.Enabled = True
         Else
             BtnCalculatriceSYVEBEX.Enabled = False
+            BtnTapTouchSYVEBEX.Enabled = False
+            BtnCaptureEcranSYVEBEX.Enabled = False
             Btnculture.Enabled = False
             BtnMoteurRecherche.Enabled = False
             BtnInterfaceFormation.Enabled = False
@@ -323,6 +327,8 @@ Public Class InterfaceConnexionstsh
 
 
             BtnCalculatriceSYVEBEX.Enabled = True
+            BtnTapTouchSYVEBEX.Enabled = True
+            BtnCaptureEcranSYVEBEX.Enabled = True
             Btnculture.Enabled = True
             BtnMoteurRecherche.Enabled = True
             BtnInterfaceFormation.Enabled = True
@@ -337,7 +343,7 @@ Public Class InterfaceConnexionstsh
     End Sub
 
     Private Sub BtnMoteurRecherche_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMoteurRecherche.Click
-        Recherche.Visible = True
+        MoteurRecherche.Visible = True
     End Sub
 
     Private Sub code_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles code.KeyPress, TamponTemps.KeyPress
@@ -367,6 +373,14 @@ Public Class InterfaceConnexionstsh
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCalculatriceSYVEBEX.Click
         CalculatriceSYVEBEX.Visible = True
+    End Sub
+
+    Private Sub BtnTapTouchSYVEBEX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnTapTouchSYVEBEX.Click
+        TapTouchSYVEBEX.Visible = True
+    End Sub
+
+    Private Sub BtnCaptureEcranSYVEBEX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCaptureEcranSYVEBEX.Click
+        CaptureEcranSYVEBEX.Visible = True
     End Sub
 
     Private Sub BtnJeuxEducatif_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnJeuxEducatif.Click

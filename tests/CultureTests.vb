@@ -82,7 +82,8 @@ Public Class CultureTests
 
     <Fact>
     Public Sub AWordAddedToTheSearchBaseIsFoundWithBothDefinitions()
-        Dim editor = Open(New BDRecherche())
+        Click(Open(WindowsApplication1.My.MyProject.Forms.InterfaceAdministration), "BtnBDRecherche")
+        Dim editor = OpenForm(Of BDRecherche)()
         Dim values = {"soleil", "soleil", "Étoile du système solaire.", "sun", "The star of the solar system.", "/SYVEBEX/Questionnaire/Devoir/ImagesRecherche/ordinateur.png"}
         For k = 0 To 5
             Type(editor, "Colonne" & (k + 1), values(k))

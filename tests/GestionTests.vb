@@ -283,6 +283,7 @@ Public Class TimetableTests
         Dim suivi = FromMenu("Button3", "SuiviEmploiTemps")
         Pick(suivi, "Classe", "CM2")
         Assert.Equal({"Mardi", "10:00", "Histoire"}, Rows(suivi).Single())
+        Assert.NotNull(FromMenu("BtnEnregistrerEnfant", "EnregistrementEnfant"))
     End Sub
 
 End Class
