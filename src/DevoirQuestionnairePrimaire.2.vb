@@ -311,7 +311,7 @@ Partial Public Class DevoirQuestionnairePrimaire
         End Try
     End Function
 
-    Private Sub NiveauFait_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NiveauFait_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         NiveauFait.Enabled = False
         BtnReponse.Enabled = False
@@ -353,7 +353,7 @@ Partial Public Class DevoirQuestionnairePrimaire
         Next
     End Sub
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = Reponse.Text
         ReponseEnonce.Text = ReponseOk.Text
@@ -509,7 +509,7 @@ Partial Public Class DevoirQuestionnairePrimaire
     End Sub
 
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
 

@@ -7,7 +7,7 @@ Partial Public Class DevoirQuestionnairePrimaire
     ''''''''''''''''''Cryptage de la reponse et reponseOk '''''''''''''
     Dim d As Integer
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text = Chrono.Text - 1
 
         If Chrono.Text = 0 Then
@@ -165,7 +165,7 @@ Partial Public Class DevoirQuestionnairePrimaire
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

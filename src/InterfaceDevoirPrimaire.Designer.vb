@@ -59,6 +59,9 @@ Partial Class InterfaceDevoirPrimaire
         Me.BtnTicN1 = New System.Windows.Forms.Button()
         Me.BtnTicN2 = New System.Windows.Forms.Button()
         Me.BtnQuestionnaire = New System.Windows.Forms.Button()
+        Me.BtnAdjectifsPrimaire = New System.Windows.Forms.Button()
+        Me.BtnAnalyseGrammaticalePrimaire = New System.Windows.Forms.Button()
+        Me.BtnOrthographeAdverbePrimaire = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'BtnEnglishPresentTensePrimaire
@@ -493,12 +496,51 @@ Partial Class InterfaceDevoirPrimaire
         Me.BtnQuestionnaire.Text = "Questionnaires"
         Me.BtnQuestionnaire.UseVisualStyleBackColor = False
         '
+        'BtnAdjectifsPrimaire
+        '
+        Me.BtnAdjectifsPrimaire.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.BtnAdjectifsPrimaire.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnAdjectifsPrimaire.ForeColor = System.Drawing.Color.White
+        Me.BtnAdjectifsPrimaire.Location = New System.Drawing.Point(487, 322)
+        Me.BtnAdjectifsPrimaire.Name = "BtnAdjectifsPrimaire"
+        Me.BtnAdjectifsPrimaire.Size = New System.Drawing.Size(291, 33)
+        Me.BtnAdjectifsPrimaire.TabIndex = 37
+        Me.BtnAdjectifsPrimaire.Text = "Les Adjectifs"
+        Me.BtnAdjectifsPrimaire.UseVisualStyleBackColor = False
+        '
+        'BtnAnalyseGrammaticalePrimaire
+        '
+        Me.BtnAnalyseGrammaticalePrimaire.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.BtnAnalyseGrammaticalePrimaire.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnAnalyseGrammaticalePrimaire.ForeColor = System.Drawing.Color.White
+        Me.BtnAnalyseGrammaticalePrimaire.Location = New System.Drawing.Point(487, 361)
+        Me.BtnAnalyseGrammaticalePrimaire.Name = "BtnAnalyseGrammaticalePrimaire"
+        Me.BtnAnalyseGrammaticalePrimaire.Size = New System.Drawing.Size(291, 33)
+        Me.BtnAnalyseGrammaticalePrimaire.TabIndex = 38
+        Me.BtnAnalyseGrammaticalePrimaire.Text = "L'Analyse grammaticale"
+        Me.BtnAnalyseGrammaticalePrimaire.UseVisualStyleBackColor = False
+        '
+        'BtnOrthographeAdverbePrimaire
+        '
+        Me.BtnOrthographeAdverbePrimaire.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.BtnOrthographeAdverbePrimaire.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnOrthographeAdverbePrimaire.ForeColor = System.Drawing.Color.White
+        Me.BtnOrthographeAdverbePrimaire.Location = New System.Drawing.Point(487, 400)
+        Me.BtnOrthographeAdverbePrimaire.Name = "BtnOrthographeAdverbePrimaire"
+        Me.BtnOrthographeAdverbePrimaire.Size = New System.Drawing.Size(291, 33)
+        Me.BtnOrthographeAdverbePrimaire.TabIndex = 39
+        Me.BtnOrthographeAdverbePrimaire.Text = "L'Orthographe des adverbes"
+        Me.BtnOrthographeAdverbePrimaire.UseVisualStyleBackColor = False
+        '
         'InterfaceDevoirPrimaire
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(884, 511)
+        Me.Controls.Add(Me.BtnAdjectifsPrimaire)
+        Me.Controls.Add(Me.BtnAnalyseGrammaticalePrimaire)
+        Me.Controls.Add(Me.BtnOrthographeAdverbePrimaire)
         Me.Controls.Add(Me.BtnLesAccords)
         Me.Controls.Add(Me.BtnLesVerbes)
         Me.Controls.Add(Me.BtnPasseComposeIndicaPrimaire)
@@ -581,4 +623,7 @@ Partial Class InterfaceDevoirPrimaire
     Friend WithEvents BtnTicN1 As System.Windows.Forms.Button
     Friend WithEvents BtnTicN2 As System.Windows.Forms.Button
     Friend WithEvents BtnQuestionnaire As System.Windows.Forms.Button
+    Friend WithEvents BtnAdjectifsPrimaire As System.Windows.Forms.Button
+    Friend WithEvents BtnAnalyseGrammaticalePrimaire As System.Windows.Forms.Button
+    Friend WithEvents BtnOrthographeAdverbePrimaire As System.Windows.Forms.Button
 End Class

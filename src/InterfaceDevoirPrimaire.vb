@@ -143,6 +143,18 @@ Public Class InterfaceDevoirPrimaire
         PrimaireDevoirAccords.Visible = True
     End Sub
 
+    Private Sub BtnAdjectifsPrimaire_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdjectifsPrimaire.Click
+        PrimaireDevoirAdjectifs.Visible = True
+    End Sub
+
+    Private Sub BtnAnalyseGrammaticalePrimaire_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAnalyseGrammaticalePrimaire.Click
+        PrimaireDevoirAnalyseGrammaticale.Visible = True
+    End Sub
+
+    Private Sub BtnOrthographeAdverbePrimaire_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOrthographeAdverbePrimaire.Click
+        PrimaireDevoirOrthographeAdverbe.Visible = True
+    End Sub
+
     Private Sub BtnFrancaisAnglais_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnFrancaisAnglais.Click
         PrimaireDevoirFrancaisAnglais.Visible = True
     End Sub

@@ -4,13 +4,13 @@ Imports System.IO
 Public Class MatiereQuestionnairePrimaire
 
     Dim chemin As String
-    Dim textfile1 As String = chemin + "\SYVEBEX\Questionnaire\Devoir\MatiereQuestionnaire.txt"   'Emplacement du fichier texte
+    Dim textfile1 As String = chemin + "\SYVEBEX\Questionnaire\Devoir\MatiereQuestionnairePrimaire.txt"   'Emplacement du fichier texte
     Dim i As Integer
     Dim y As Integer
 
     Private Sub EnregistrerArticle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName ' AFFICHER LE NOM DU FORM
-        Fill_TreeView1(chemin + "\SYVEBEX\Questionnaire\Devoir\MatiereQuestionnaire.txt") ' AFFICHER LISTE
+        Fill_TreeView1(chemin + "\SYVEBEX\Questionnaire\Devoir\MatiereQuestionnairePrimaire.txt") ' AFFICHER LISTE
     End Sub
     Private Sub MatriculeArticle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 

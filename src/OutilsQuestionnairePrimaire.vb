@@ -6,7 +6,7 @@ Public Class OutilsQuestionnairePrimaire
     ''' Built when the form is created, from chemin as it stands then. chemin is not assigned
     ''' anywhere in this class, so the path starts at \SYVEBEX.
     ''' </summary>
-    Dim textfile1 As String = chemin + "\SYVEBEX\Questionnaire\Devoir\OutilsQuestionnaire.txt"
+    Dim textfile1 As String = chemin + "\SYVEBEX\Questionnaire\Devoir\OutilsQuestionnairePrimaire.txt"
     Dim i As Integer
     Dim y As Integer
     '------------------------------------------------------------------------------------------------------------------------------------
@@ -16,7 +16,7 @@ Public Class OutilsQuestionnairePrimaire
     Private Sub EnregistrerArticle_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         'chargement des fichiers dans les listview
-        Me.Fill_TreeView1(chemin + "\SYVEBEX\Questionnaire\Devoir\OutilsQuestionnaire.txt", "|")
+        Me.Fill_TreeView1(chemin + "\SYVEBEX\Questionnaire\Devoir\OutilsQuestionnairePrimaire.txt", "|")
         ' Colonne3 holds the date stamp given to the next added entry, as text in the current
         ' culture.
         Me.Colonne3.Text = Date.Now
@@ -157,8 +157,8 @@ Public Class OutilsQuestionnairePrimaire
     Private Sub BtnModifier_Click2(sender As Object, e As EventArgs) Handles BtnModifier2.Click
         If (ListView1.SelectedItems.Count > 0) Then
             Dim item As ListViewItem = ListView1.SelectedItems(0)
-            item.Text = ""
-            item.Text = Date.Now
+            item.Text = Colonne1.Text
+            item.SubItems(1).Text = Colonne2.Text
         End If
 
     End Sub

@@ -37,7 +37,7 @@ Partial Public Class PrimaireDevoirAccords
     Friend WithEvents ResteOk As System.Windows.Forms.TextBox
     Friend WithEvents Reste As System.Windows.Forms.TextBox
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -164,7 +164,7 @@ Partial Public Class PrimaireDevoirAccords
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Reponse_TextChanged(sender As Object, e As EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -311,7 +311,7 @@ Partial Public Class PrimaireDevoirAccords
         End Try
         Return fOk
     End Function
-    Private Sub BtnReponse_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = QuestionAccord.SubItems(1).Text & Reponse.Text & QuestionAccord.SubItems(4).Text
@@ -472,7 +472,7 @@ Partial Public Class PrimaireDevoirAccords
         BtnReponse.Enabled = False
 
     End Sub
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
 

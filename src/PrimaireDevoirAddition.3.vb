@@ -477,7 +477,7 @@ Partial Public Class PrimaireDevoirAddition
         Return bReturn
     End Function
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         ' Every level repeats the same reset and draw, and only the number range and the prompt
         ' template differ. An index outside 0 to 2, including -1 when the selection is cleared,
         ' changes nothing.

@@ -46,7 +46,7 @@ Partial Public Class PrimaireDevoirAdjectifs
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
 
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             Chrono.Text = ListView4.Items(0).SubItems(2).Text
@@ -241,7 +241,7 @@ Partial Public Class PrimaireDevoirAdjectifs
     End Sub
 
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         If NiveauFait.SelectedIndex = 0 Then
 

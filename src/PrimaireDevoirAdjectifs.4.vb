@@ -3,7 +3,7 @@ Imports System.IO
 Partial Public Class PrimaireDevoirAdjectifs
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         If NiveauFait.SelectedIndex = 0 Then
 
@@ -191,7 +191,7 @@ Partial Public Class PrimaireDevoirAdjectifs
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
 
@@ -404,7 +404,7 @@ Partial Public Class PrimaireDevoirAdjectifs
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
 
         BtnReponse.Enabled = True
 

@@ -63,7 +63,7 @@ Partial Public Class PrimaireDevoirAnalyseGrammaticale
     Dim reponseCoder As String
     Dim reponseOkCoder As String
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         'Chargement Niveau
         If NiveauFait.SelectedIndex() = 0 Then
@@ -278,7 +278,7 @@ Partial Public Class PrimaireDevoirAnalyseGrammaticale
 
     End Sub
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         If NiveauFait.SelectedIndex() = 0 Then
 

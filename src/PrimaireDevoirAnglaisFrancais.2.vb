@@ -246,7 +246,7 @@ Partial Public Class PrimaireDevoirAnglaisFrancais
         End Try
         Return bResult
     End Function
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         '
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = QuestionAnglaisFrancais.SubItems(1).Text & " = " & Reponse.Text
@@ -410,7 +410,7 @@ Partial Public Class PrimaireDevoirAnglaisFrancais
 
         BtnReponse.Enabled = False
     End Sub
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = ListView4.Items.Item(0).SubItems(2).Text
         '
@@ -447,7 +447,7 @@ Partial Public Class PrimaireDevoirAnglaisFrancais
         Reponse.Text = ""
         Reste.Text = ""
     End Sub
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text = Chrono.Text - 1
         '
         If Chrono.Text = 0 Then
@@ -574,7 +574,7 @@ Partial Public Class PrimaireDevoirAnglaisFrancais
             BtnOperation.Enabled = True
         End If
     End Sub
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

@@ -35,7 +35,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
 
     Dim i, d As Integer
     Dim reponseCoder, reponseOkCoder As String
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         If NiveauFait.SelectedIndex = 0 Then
             ' Choix du calcul au premier niveau
             Timer1.Start()
@@ -139,7 +139,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Dim writer As StreamWriter
@@ -283,7 +283,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
         Return
     End Sub

@@ -44,7 +44,7 @@ Partial Public Class PrimaireDevoirArticleGenre
     Friend WithEvents ListView6 As System.Windows.Forms.ListView
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
 
-     Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+     Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
 
             Timer1.Start()
@@ -278,7 +278,7 @@ Partial Public Class PrimaireDevoirArticleGenre
     Dim reponseOkCoder As String
 
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         If NiveauFait.SelectedIndex = 0 Then
 
 
@@ -472,7 +472,7 @@ Partial Public Class PrimaireDevoirArticleGenre
 
             'Reponse
             Dim eReponse As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim Ekey As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim Ekey As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim salg As New System.Security.Cryptography.DESCryptoServiceProvider
             salg.Key = Ekey
             salg.IV = Ekey
@@ -486,7 +486,7 @@ Partial Public Class PrimaireDevoirArticleGenre
 
             ' ReponseOk
             Dim eReponseOk As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim EkeyReponseOk As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim EkeyReponseOk As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim salg2 As New System.Security.Cryptography.DESCryptoServiceProvider
             salg2.Key = EkeyReponseOk
             salg2.IV = EkeyReponseOk
@@ -524,7 +524,7 @@ Partial Public Class PrimaireDevoirArticleGenre
 
             'Reponse
             Dim eReponse As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim Ekey As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim Ekey As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim salg As New System.Security.Cryptography.DESCryptoServiceProvider
             salg.Key = Ekey
             salg.IV = Ekey
@@ -538,7 +538,7 @@ Partial Public Class PrimaireDevoirArticleGenre
 
             ' ReponseOk
             Dim eReponseOk As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim EkeyReponseOk As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim EkeyReponseOk As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim salg2 As New System.Security.Cryptography.DESCryptoServiceProvider
             salg2.Key = EkeyReponseOk
             salg2.IV = EkeyReponseOk

@@ -7,7 +7,7 @@ Partial Public Class PrimaireDevoirArticleGenre
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Dim ReglesNiveau1 As Integer
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
@@ -169,7 +169,7 @@ Partial Public Class PrimaireDevoirArticleGenre
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -299,7 +299,7 @@ Partial Public Class PrimaireDevoirArticleGenre
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

@@ -34,7 +34,7 @@ Partial Public Class PrimaireDevoirCarre
     Friend WithEvents TamponGrand As System.Windows.Forms.TextBox
     Friend WithEvents Reponse2Ok As System.Windows.Forms.TextBox
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
 
             Timer1.Start()
@@ -196,7 +196,7 @@ Partial Public Class PrimaireDevoirCarre
             Reponse2Ok.Text = ""
         End If
     End Sub
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
             EnonceFait.Text = QuestionChamp.SubItems(4).Text & c & "m x 4 = " & Reponse.Text

@@ -8,7 +8,7 @@ Partial Public Class PrimaireDevoirCarre
 #Region "Declarations generales"
 #End Region
 
-    Private Sub BtnOperation_Click(sender As Object, e As EventArgs)
+    Private Sub BtnOperation_Click(sender As Object, e As EventArgs) Handles BtnOperation.Click
         Dim indice As Integer
         If (NiveauFait.SelectedIndex = 0) Then
             Timer1.Start()
@@ -189,7 +189,7 @@ Partial Public Class PrimaireDevoirCarre
             Reponse2Ok.Text = ""
         End If
     End Sub
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
 
         If (Chrono.Text = 0) Then
@@ -329,7 +329,7 @@ Partial Public Class PrimaireDevoirCarre
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Reponse_TextChanged(sender As Object, e As EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

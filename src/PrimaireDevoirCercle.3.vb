@@ -4,7 +4,7 @@ Imports System.IO
 Partial Public Class PrimaireDevoirCercle
     Inherits System.Windows.Forms.Form
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         'Comparaison de l'indice de NiveauFait
         'Si l'indice = 0, alors l'operation de cet indice est effectue
         'Si l'indice = 1, alors l'operation de cet indice est effectue
@@ -210,7 +210,7 @@ Partial Public Class PrimaireDevoirCercle
     End Sub
 
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         '/////////////////////////////////////////NIVEAU 1///////////////////////////////////////////////
         If NiveauFait.SelectedIndex = 0 Then

@@ -45,7 +45,7 @@ Partial Public Class PrimaireDevoirCercle
     Dim diametre As Double
     Dim pi As Double
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         'niveau 1
         If NiveauFait.SelectedIndex = 0 Then
 
@@ -296,7 +296,7 @@ Partial Public Class PrimaireDevoirCercle
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text = Chrono.Text - 1
         If Chrono.Text = 0 Then
             If NiveauFait.SelectedIndex = 0 Then
@@ -366,7 +366,7 @@ Partial Public Class PrimaireDevoirCercle
                 Dim outputb As Byte()
 
                 encode = Encoding.UTF8
-                keyb = encode.GetBytes("CHANGEME")
+                keyb = encode.GetBytes("abcde123")
                 inputb = Encoding.UTF8.GetBytes(Reponse.Text)
 
                 '' ON FAIT LE CRYPTAGE
@@ -391,7 +391,7 @@ Partial Public Class PrimaireDevoirCercle
                 Dim outputbok As Byte()
 
                 encodeok = Encoding.UTF8
-                keybok = encodeok.GetBytes("CHANGEME")
+                keybok = encodeok.GetBytes("abcde123")
                 inputbok = Encoding.UTF8.GetBytes(ReponseOk.Text)
 
                 '' ON FAIT LE CRYPTAGE
@@ -437,7 +437,7 @@ Partial Public Class PrimaireDevoirCercle
                 Dim outputb1 As Byte()
 
                 encode1 = Encoding.UTF8
-                keyb1 = encode1.GetBytes("CHANGEME")
+                keyb1 = encode1.GetBytes("abcde123")
                 inputb1 = Encoding.UTF8.GetBytes(Reponse.Text)
 
                 '' ON FAIT LE CRYPTAGE
@@ -462,7 +462,7 @@ Partial Public Class PrimaireDevoirCercle
                 Dim outputb1ok As Byte()
 
                 encode1ok = Encoding.UTF8
-                keyb1ok = encode1ok.GetBytes("CHANGEME")
+                keyb1ok = encode1ok.GetBytes("abcde123")
                 inputb1ok = Encoding.UTF8.GetBytes(ReponseOk.Text)
 
                 '' ON FAIT LE CRYPTAGE1Ok
@@ -530,7 +530,7 @@ Partial Public Class PrimaireDevoirCercle
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
 
     End Sub

@@ -8,7 +8,7 @@ Partial Public Class PrimaireDevoirCommerce
     ''' the answer put into Tampon1Ok, the question column taken from ListView14, and a few control
     ''' states.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             ' The starting time is read from row 1, column 2 of ListView4, so that list needs at

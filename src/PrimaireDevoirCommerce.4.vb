@@ -24,7 +24,7 @@ Partial Public Class PrimaireDevoirCommerce
     Dim FD1, FD2, QuantiteGate, QuantiteRestant As Integer
     Dim reponseCoder, reponseOkCoder As String
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
             EnonceFait.Text = QuestionCommerce.SubItems(7).Text & quantite & " x " & PA & "F = " & Reponse.Text

@@ -42,7 +42,7 @@ Partial Public Class PrimaireDevoirConversion
     ''' mass and 2 of capacity. The three branches repeat the same steps, each with its own set of
     ''' units.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         If NiveauFait.SelectedIndex = 0 Then
 

@@ -19,7 +19,7 @@ Partial Public Class PrimaireDevoirConversion
     Friend WithEvents Point As System.Windows.Forms.TextBox
     Friend WithEvents Temps As System.Windows.Forms.TextBox
 
-    Private Sub BtnReponse_Click(sender As Object, e As EventArgs)
+    Private Sub BtnReponse_Click(sender As Object, e As EventArgs) Handles BtnReponse.Click
         'activé le bouton recommencer et convertir quand la réponse est bonne ou fausse 
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text + Nombre2.Text

@@ -6,7 +6,7 @@ Partial Public Class PrimaireDevoirConversion
     ''' (mg to kg), 2 is volumes (ml to hl). Any other SelectedIndex, including -1 when nothing is
     ''' chosen, leaves the form untouched and does not start the timer.
     ''' </summary>
-    Private Sub BtnOperation_Click(sender As Object, e As EventArgs)
+    Private Sub BtnOperation_Click(sender As Object, e As EventArgs) Handles BtnOperation.Click
         Dim uniteCible1, uniteDepart1, valeur1 As Integer
         Dim sMillimetre, sCentimetre, sDecimetre, sMetre, sDecametre, sHectometre, sKilometre As String
         Dim uniteCible2, uniteDepart2, valeur2 As Integer

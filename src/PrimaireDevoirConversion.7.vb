@@ -9,7 +9,7 @@ Imports System.Runtime.InteropServices
 Partial Public Class PrimaireDevoirConversion
     Inherits System.Windows.Forms.Form
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text = Chrono.Text - 1
 
@@ -166,7 +166,7 @@ Partial Public Class PrimaireDevoirConversion
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
 
         BtnReponse.Enabled = True
 

@@ -317,7 +317,7 @@ Partial Public Class PrimaireDevoirCultureGenerale
         Return bResult
     End Function
     'Méthode du bouton Bouton Réponse
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = Reponse.Text
         ReponseEnonce.Text = ReponseOk.Text
@@ -470,7 +470,7 @@ Partial Public Class PrimaireDevoirCultureGenerale
 
     End Sub
     'Méthode pour le bouton opération
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
@@ -511,7 +511,7 @@ Partial Public Class PrimaireDevoirCultureGenerale
 
     End Sub
     'Méthode pour le Timer
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
 
@@ -639,7 +639,7 @@ Partial Public Class PrimaireDevoirCultureGenerale
 
         End If
     End Sub
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

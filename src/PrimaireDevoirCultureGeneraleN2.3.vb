@@ -336,7 +336,7 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
     'Cryptage revient dans BtnreponseClick
 
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = Reponse.Text
@@ -417,7 +417,7 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
                 Dim tampon3Ok As Byte()
                 tampon3Ok = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
                 Dim key3Ok As Byte()
-                key3Ok = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                key3Ok = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim CryptageDES3Ok As New System.Security.Cryptography.DESCryptoServiceProvider
                 CryptageDES3Ok.Key = key3Ok
                 CryptageDES3Ok.IV = key3Ok
@@ -433,7 +433,7 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
                 Dim tampon33Ok As Byte()
                 tampon33Ok = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
                 Dim key33Ok As Byte()
-                key33Ok = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                key33Ok = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim CryptageDES33Ok As New System.Security.Cryptography.DESCryptoServiceProvider
                 CryptageDES33Ok.Key = key33Ok
                 CryptageDES33Ok.IV = key33Ok
@@ -469,7 +469,7 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
                 Dim tampon3Ok As Byte()
                 tampon3Ok = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
                 Dim key3Ok As Byte()
-                key3Ok = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                key3Ok = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim CryptageDES3Ok As New System.Security.Cryptography.DESCryptoServiceProvider
                 CryptageDES3Ok.Key = key3Ok
                 CryptageDES3Ok.IV = key3Ok
@@ -485,7 +485,7 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
                 Dim tampon33Ok As Byte()
                 tampon33Ok = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
                 Dim key33Ok As Byte()
-                key33Ok = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                key33Ok = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim CryptageDES33Ok As New System.Security.Cryptography.DESCryptoServiceProvider
                 CryptageDES33Ok.Key = key33Ok
                 CryptageDES33Ok.IV = key33Ok
@@ -535,7 +535,7 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
     End Sub
 
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
@@ -575,7 +575,7 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
 
@@ -614,7 +614,7 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
                     Dim tampon3Ok As Byte()
                     tampon3Ok = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
                     Dim key3Ok As Byte()
-                    key3Ok = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                    key3Ok = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     Dim CryptageDES3Ok As New System.Security.Cryptography.DESCryptoServiceProvider
                     CryptageDES3Ok.Key = key3Ok
                     CryptageDES3Ok.IV = key3Ok
@@ -630,7 +630,7 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
                     Dim tampon33Ok As Byte()
                     tampon33Ok = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
                     Dim key33Ok As Byte()
-                    key33Ok = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                    key33Ok = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     Dim CryptageDES33Ok As New System.Security.Cryptography.DESCryptoServiceProvider
                     CryptageDES33Ok.Key = key33Ok
                     CryptageDES33Ok.IV = key33Ok
@@ -665,7 +665,7 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
                     Dim tampon3Ok As Byte()
                     tampon3Ok = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
                     Dim key3Ok As Byte()
-                    key3Ok = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                    key3Ok = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     Dim CryptageDES3Ok As New System.Security.Cryptography.DESCryptoServiceProvider
                     CryptageDES3Ok.Key = key3Ok
                     CryptageDES3Ok.IV = key3Ok
@@ -681,7 +681,7 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
                     Dim tampon33Ok As Byte()
                     tampon33Ok = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
                     Dim key33Ok As Byte()
-                    key33Ok = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                    key33Ok = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     Dim CryptageDES33Ok As New System.Security.Cryptography.DESCryptoServiceProvider
                     CryptageDES33Ok.Key = key33Ok
                     CryptageDES33Ok.IV = key33Ok
@@ -736,7 +736,7 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
 
         BtnReponse.Enabled = True
 

@@ -56,7 +56,7 @@ Partial Public Class PrimaireDevoirDecimaux
     ''' nothing. Level 0 splits one decimal into its whole and decimal parts, level 1 asks for a sum
     ''' or a difference, and level 2 asks for the larger of two decimals.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             ' The countdown starts from the text in the third column of the first ListView4 item.

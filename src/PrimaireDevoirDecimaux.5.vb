@@ -20,7 +20,7 @@ Partial Public Class PrimaireDevoirDecimaux
     Friend WithEvents Temps As System.Windows.Forms.TextBox
 
 
-    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
 
 
 

@@ -11,7 +11,7 @@ Partial Public Class PrimaireDevoirDecimaux
 
     'génération d'un nombre Aleatoire 
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             Chrono.Text = ListView4.Items(0).SubItems(2).Text 'écrit le temps de la fiche d'evaluation
@@ -275,7 +275,7 @@ Partial Public Class PrimaireDevoirDecimaux
             Reponse2Ok.Text = "" 'vide la zone "Reponse"
         End If
     End Sub
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1 'dérémente de 1 chiffre à chaque seconde
         If Chrono.Text = 0 Then
             '------------------------------------
@@ -416,7 +416,7 @@ Partial Public Class PrimaireDevoirDecimaux
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -247,7 +247,7 @@ Partial Public Class PrimaireDevoirFrancaisAnglais
         Return bDoneOK
     End Function
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = QuestionFrancaisAnglais.SubItems(2).Text + " = " + Reponse.Text
         ReponseEnonce.Text = QuestionFrancaisAnglais.SubItems(2).Text + " = " + ReponseOk.Text
@@ -379,7 +379,7 @@ Partial Public Class PrimaireDevoirFrancaisAnglais
         BtnReponse.Enabled = False
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
         Randomize()
@@ -409,7 +409,7 @@ Partial Public Class PrimaireDevoirFrancaisAnglais
         Reste.Text = ""
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -514,7 +514,7 @@ Partial Public Class PrimaireDevoirFrancaisAnglais
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

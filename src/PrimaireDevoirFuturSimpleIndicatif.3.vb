@@ -287,7 +287,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
     ''' all groups. Group n (0 to 4) shows fields 4n+1 to 4n+3 and expects field 4n+4. For example,
     ''' group 2 shows fields 9, 10 and 11 and expects field 12.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             ' The countdown always restarts from the value in OptionResultat.txt, so a previous

@@ -14,7 +14,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
     Dim reponseCoder As String
     Dim reponseOkCoder As String
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
             EnonceFait.Text = QuestionFuturSimpleIndicatif.SubItems(1).Text & Reponse.Text & QuestionFuturSimpleIndicatif.SubItems(3).Text
@@ -339,7 +339,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
         w1.Close()
         BtnReponse.Enabled = False
     End Sub
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Dim valeur_a As Integer
         If NiveauFait.SelectedIndex = 0 Then
             'Niveau

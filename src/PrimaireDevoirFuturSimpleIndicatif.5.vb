@@ -7,7 +7,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
 
     Dim d As Integer
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
 
@@ -204,7 +204,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)     'Lors de l'entré de la reponse eleve
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged     'Lors de l'entré de la reponse eleve
         BtnReponse.Enabled = True
     End Sub
 

@@ -328,7 +328,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
     ''' columns of the question line are read. Index n matches the nth item added in Load.
     ''' </summary>
     Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object,
-                                            ByVal e As System.EventArgs)
+                                            ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         Dim Multiple As Integer
 

@@ -5,7 +5,7 @@ Imports System.Security.Cryptography
 Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
@@ -373,7 +373,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
         BtnReponse.Enabled = False
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()

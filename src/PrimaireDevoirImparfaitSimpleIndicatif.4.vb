@@ -16,7 +16,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
     Dim reponseCoder As String
     Dim reponseOkCoder As String
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
 
         If Chrono.Text = 0 Then
@@ -69,7 +69,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
 
                     'reponse coder
                     Dim resteASV1 As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                    Dim resteASV2 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                    Dim resteASV2 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     Dim ProV1 As New System.Security.Cryptography.DESCryptoServiceProvider()
                     ProV1.Key = resteASV2
                     ProV1.IV = resteASV2
@@ -81,7 +81,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
 
                     'reponseOK coder
                     Dim resteASV3 As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                    Dim resteASV4 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                    Dim resteASV4 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     Dim ProV2 As New System.Security.Cryptography.DESCryptoServiceProvider()
                     ProV2.Key = resteASV4
                     ProV2.IV = resteASV4
@@ -110,7 +110,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
 
                     'reponse coder
                     Dim resteASV1 As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                    Dim resteASV2 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                    Dim resteASV2 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     Dim ProV1 As New System.Security.Cryptography.DESCryptoServiceProvider()
                     ProV1.Key = resteASV2
                     ProV1.IV = resteASV2
@@ -122,7 +122,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
 
                     'reponseOK coder
                     Dim resteASV3 As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                    Dim resteASV4 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                    Dim resteASV4 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                     Dim ProV2 As New System.Security.Cryptography.DESCryptoServiceProvider()
                     ProV2.Key = resteASV4
                     ProV2.IV = resteASV4
@@ -178,7 +178,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
 
         BtnReponse.Enabled = True
     End Sub

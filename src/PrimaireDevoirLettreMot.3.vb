@@ -50,7 +50,7 @@ Partial Public Class PrimaireDevoirLettreMot
     Friend WithEvents ListView6 As System.Windows.Forms.ListView
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
 
-    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             Chrono.Text = ListView4.Items(0).SubItems(2).Text
@@ -240,7 +240,7 @@ Partial Public Class PrimaireDevoirLettreMot
     End Sub
 
     Dim reponseCoder, reponseOkCoder As String
-    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
             EnonceFait.Text = QuestionLettreMot.SubItems(2).Text + Reponse.Text

@@ -6,7 +6,7 @@ Partial Public Class PrimaireDevoirLettreMot
 
     Dim item4 As ListViewItem
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             Chrono.Text = ListView4.Items(0).SubItems(2).Text
@@ -174,7 +174,7 @@ Partial Public Class PrimaireDevoirLettreMot
     End Sub
 
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -222,7 +222,7 @@ Partial Public Class PrimaireDevoirLettreMot
                 item2.SubItems.Add(OperationFait.Text)
 
                 donnee = Encoding.UTF8.GetBytes(Reponse.Text)
-                codageCle = Encoding.UTF8.GetBytes("CHANGEME")
+                codageCle = Encoding.UTF8.GetBytes("abcde123")
                 provider = New DESCryptoServiceProvider
                 provider.Key = codageCle
                 provider.IV = codageCle
@@ -240,7 +240,7 @@ Partial Public Class PrimaireDevoirLettreMot
                 Dim codageOk() As Byte
 
                 donneeOk = Encoding.UTF8.GetBytes(ReponseOk.Text)
-                codageCleOk = Encoding.UTF8.GetBytes("CHANGEME")
+                codageCleOk = Encoding.UTF8.GetBytes("abcde123")
                 providerOk = New DESCryptoServiceProvider
                 providerOk.Key = codageCleOk
                 providerOk.IV = codageCleOk
@@ -275,7 +275,7 @@ Partial Public Class PrimaireDevoirLettreMot
                 item2.SubItems.Add(OperationFait.Text)
 
                 donnee = Encoding.UTF8.GetBytes(Reponse.Text)
-                codageCle = Encoding.UTF8.GetBytes("CHANGEME")
+                codageCle = Encoding.UTF8.GetBytes("abcde123")
                 provider = New DESCryptoServiceProvider
                 provider.Key = codageCle
                 provider.IV = codageCle
@@ -293,7 +293,7 @@ Partial Public Class PrimaireDevoirLettreMot
                 Dim codageOk() As Byte
 
                 donneeOk = Encoding.UTF8.GetBytes(ReponseOk.Text)
-                codageCleOk = Encoding.UTF8.GetBytes("CHANGEME")
+                codageCleOk = Encoding.UTF8.GetBytes("abcde123")
                 providerOk = New DESCryptoServiceProvider
                 providerOk.Key = codageCleOk
                 providerOk.IV = codageCleOk
@@ -339,7 +339,7 @@ Partial Public Class PrimaireDevoirLettreMot
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

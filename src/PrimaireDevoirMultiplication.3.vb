@@ -362,7 +362,7 @@ Partial Public Class PrimaireDevoirMultiplication
     ''' template row and a name, builds the question text and resets the result display. The levels
     ''' differ only in their number ranges and in which template list builds the text.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) ' EVENEMENT DU NIVEAU SELECTIONNE
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged ' EVENEMENT DU NIVEAU SELECTIONNE
         ' The three levels are separate If blocks on SelectedIndex. When nothing is selected the
         ' index is -1, none of them runs and nothing changes.
         If NiveauFait.SelectedIndex = 0 Then

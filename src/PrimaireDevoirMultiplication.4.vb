@@ -18,7 +18,7 @@ Partial Public Class PrimaireDevoirMultiplication
     Dim reponseCoder As String
     Dim reponseOkCoder As String
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Int(Nombre1.Text) * Int(Nombre2.Text)
 
@@ -77,7 +77,7 @@ Partial Public Class PrimaireDevoirMultiplication
             LVITITem.SubItems.Add(OperationFait.Text)
 
             Dim KeyBytes As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim InputByteArray As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim InputByteArray As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim key As New DESCryptoServiceProvider
             key.Key = InputByteArray
             key.IV = InputByteArray
@@ -87,7 +87,7 @@ Partial Public Class PrimaireDevoirMultiplication
             LVITITem.SubItems.Add(reponseCoder)
 
             Dim KeyBytesOk As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim InputByteArrayOk As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim InputByteArrayOk As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim keyOk As New DESCryptoServiceProvider
             keyOk.Key = InputByteArrayOk
             keyOk.IV = InputByteArrayOk
@@ -116,7 +116,7 @@ Partial Public Class PrimaireDevoirMultiplication
             LVITITem.SubItems.Add(OperationFait.Text)
 
             Dim KeyBytes As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim InputByteArray As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim InputByteArray As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim key As New DESCryptoServiceProvider
             key.Key = InputByteArray
             key.IV = InputByteArray
@@ -126,7 +126,7 @@ Partial Public Class PrimaireDevoirMultiplication
             LVITITem.SubItems.Add(reponseCoder)
 
             Dim KeyBytesOk As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim InputByteArrayOk As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim InputByteArrayOk As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim keyOk As New DESCryptoServiceProvider
             keyOk.Key = InputByteArrayOk
             keyOk.IV = InputByteArrayOk
@@ -167,7 +167,7 @@ Partial Public Class PrimaireDevoirMultiplication
         BtnReponse.Enabled = False
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
 
         If NiveauFait.SelectedIndex = 0 Then

@@ -64,7 +64,7 @@ Partial Public Class PrimaireDevoirOrthographeAdverbe
     Friend WithEvents ListView6 As System.Windows.Forms.ListView
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
 
-    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         If NiveauFait.SelectedIndex = 0 Then
             Dim multiplicateur As Integer
@@ -243,7 +243,7 @@ Partial Public Class PrimaireDevoirOrthographeAdverbe
     End Sub
 
 
-    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
         If NiveauFait.SelectedIndex = 0 Then
 
             ReponseOk.Text = Tampon1Ok.Text

@@ -355,7 +355,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
     ''' the three verb groups). The blocks are independent Ifs, so SelectedIndex -1 (no selection)
     ''' runs none of them.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         Dim Intensive As Integer
 
         'Condition par rapport au niveau choisi

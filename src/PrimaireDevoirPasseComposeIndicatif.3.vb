@@ -266,7 +266,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
 
             ' - le codage de réponse - '
             Dim clear As [Byte]() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim cipherg As Byte()
             Dim tdes As New DESCryptoServiceProvider()
             tdes.Key = key
@@ -279,7 +279,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
 
             ' - le codage de réponseOk - '
             Dim clear5 As [Byte]() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim key5 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key5 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim cipherg5 As Byte()
             Dim tdes5 As New DESCryptoServiceProvider()
             tdes5.Key = key5
@@ -311,7 +311,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
 
             ' - le codage de réponse - '
             Dim clear As [Byte]() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim cipherg As Byte()
             Dim tdes As New DESCryptoServiceProvider()
             tdes.Key = key
@@ -324,7 +324,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
 
             ' - le codage de réponseOk - '
             Dim clear5 As [Byte]() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim key5 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key5 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim cipherg5 As Byte()
             Dim tdes5 As New DESCryptoServiceProvider()
             tdes5.Key = key5

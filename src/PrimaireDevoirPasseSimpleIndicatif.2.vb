@@ -347,7 +347,7 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
     ''' is column 0 followed by columns 4k+1 to 4k+3, and column 4k+4 goes to Tampon1Ok. For
     ''' example, group 2 uses columns 0, 9, 10 and 11, and column 12 is the answer.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         ' This local Lecon hides the Lecon() array field inside this method.
         Dim Lecon As Integer

@@ -15,7 +15,7 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
     Friend WithEvents Temps As System.Windows.Forms.TextBox
     Friend WithEvents ResteOk As System.Windows.Forms.TextBox
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
@@ -355,7 +355,7 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
 
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         If NiveauFait.SelectedIndex() = 0 Then
             Timer1.Start()
             Chrono.Text = ListView4.Items(0).SubItems(2).Text

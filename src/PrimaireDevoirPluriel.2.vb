@@ -241,7 +241,7 @@ Partial Public Class PrimaireDevoirPluriel
 
     End Function
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = QuestionPluriel.SubItems(2).Text + QuestionPluriel.SubItems(1).Text + QuestionPluriel.SubItems(3).Text + Reponse.Text
         ReponseEnonce.Text = QuestionPluriel.SubItems(2).Text + QuestionPluriel.SubItems(1).Text + QuestionPluriel.SubItems(3).Text + ReponseOk.Text
@@ -302,7 +302,7 @@ Partial Public Class PrimaireDevoirPluriel
 
 
                 Buffer = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                Buffer2 = System.Text.Encoding.UTF8.GetBytes("XXXXXXXX")
+                Buffer2 = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                 Dim DES As New System.Security.Cryptography.DESCryptoServiceProvider()
 
@@ -318,7 +318,7 @@ Partial Public Class PrimaireDevoirPluriel
                 .SubItems.Add(reponseCoder)
                 ''Pour ReponseOk
                 Buffer = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Buffer2 = System.Text.Encoding.UTF8.GetBytes("XXXXXXXX")
+                Buffer2 = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                 Dim DES2 As New System.Security.Cryptography.DESCryptoServiceProvider()
 
@@ -353,7 +353,7 @@ Partial Public Class PrimaireDevoirPluriel
 
 
                 Buffer = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                Buffer2 = System.Text.Encoding.UTF8.GetBytes("XXXXXXXX")
+                Buffer2 = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                 Dim DES As New System.Security.Cryptography.DESCryptoServiceProvider()
 
@@ -369,7 +369,7 @@ Partial Public Class PrimaireDevoirPluriel
                 .SubItems.Add(reponseCoder)
                 ''Pour ReponseOk
                 Buffer = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Buffer2 = System.Text.Encoding.UTF8.GetBytes("XXXXXXXX")
+                Buffer2 = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                 Dim DES2 As New System.Security.Cryptography.DESCryptoServiceProvider()
 
@@ -423,7 +423,7 @@ Partial Public Class PrimaireDevoirPluriel
         BtnReponse.Enabled = False
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
         Randomize()
@@ -460,7 +460,7 @@ Partial Public Class PrimaireDevoirPluriel
         Reste.Text = ""
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -491,7 +491,7 @@ Partial Public Class PrimaireDevoirPluriel
 
 
                     Buffer = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                    Buffer2 = System.Text.Encoding.UTF8.GetBytes("XXXXXXXX")
+                    Buffer2 = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                     Dim DES As New System.Security.Cryptography.DESCryptoServiceProvider()
 
@@ -507,7 +507,7 @@ Partial Public Class PrimaireDevoirPluriel
                     .SubItems.Add(reponseCoder)
                     ''Pour ReponseOk
                     Buffer = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                    Buffer2 = System.Text.Encoding.UTF8.GetBytes("XXXXXXXX")
+                    Buffer2 = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                     Dim DES2 As New System.Security.Cryptography.DESCryptoServiceProvider()
 
@@ -542,7 +542,7 @@ Partial Public Class PrimaireDevoirPluriel
 
 
                     Buffer = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                    Buffer2 = System.Text.Encoding.UTF8.GetBytes("XXXXXXXX")
+                    Buffer2 = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                     Dim DES As New System.Security.Cryptography.DESCryptoServiceProvider()
 
@@ -558,7 +558,7 @@ Partial Public Class PrimaireDevoirPluriel
                     .SubItems.Add(reponseCoder)
                     ''Pour ReponseOk
                     Buffer = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                    Buffer2 = System.Text.Encoding.UTF8.GetBytes("XXXXXXXX")
+                    Buffer2 = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                     Dim DES2 As New System.Security.Cryptography.DESCryptoServiceProvider()
 
@@ -615,7 +615,7 @@ Partial Public Class PrimaireDevoirPluriel
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

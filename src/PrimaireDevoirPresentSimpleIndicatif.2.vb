@@ -270,7 +270,7 @@ Partial Public Class PrimaireDevoirPresentSimpleIndicatif
     ''' Each group branch starts the timer, draws a random row, builds the question text from that
     ''' group's columns and resets the result controls.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         If NiveauFait.SelectedIndex = 0 Then
 

@@ -15,7 +15,7 @@ Partial Public Class PrimaireDevoirPresentSimpleIndicatif
     Friend WithEvents Temps As System.Windows.Forms.TextBox
     Friend WithEvents ResteOk As System.Windows.Forms.TextBox
 
-    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs) Handles BtnOperation.Click
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             Chrono.Text = ListView4.Items.Item(0).SubItems(2).Text
@@ -169,7 +169,7 @@ Partial Public Class PrimaireDevoirPresentSimpleIndicatif
         End If
 
     End Sub
-    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
         Dim recup As ListViewItem
 
         If NiveauFait.SelectedIndex = 0 Then

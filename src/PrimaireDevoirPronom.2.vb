@@ -265,7 +265,7 @@ Partial Public Class PrimaireDevoirPronom
     End Function
 
 
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
             Chrono.Text = ListView4.Items.Item(0).SubItems.Item(2).Text
@@ -354,7 +354,7 @@ Partial Public Class PrimaireDevoirPronom
     End Sub
     
 
-    Private Sub BtnReponse_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnReponse.Click
         If NiveauFait.SelectedIndex = 0 Then
             ReponseOk.Text = Tampon1Ok.Text
             EnonceFait.Text = Reponse.Text + QuestionPronom.SubItems(1).Text
@@ -507,7 +507,7 @@ Partial Public Class PrimaireDevoirPronom
             item.SubItems.Add(OperationFait.Text)
 
             Dim messageReponseCoder As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des As New DESCryptoServiceProvider()
             des.Key = key
             des.IV = key
@@ -517,7 +517,7 @@ Partial Public Class PrimaireDevoirPronom
             item.SubItems.Add(reponseCoder)
 
             Dim messageReponseCoderOk As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des2 As New DESCryptoServiceProvider()
             des2.Key = key2
             des2.IV = key2
@@ -544,7 +544,7 @@ Partial Public Class PrimaireDevoirPronom
             item.SubItems.Add(OperationFait.Text)
 
             Dim messageReponseCoder As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des As New DESCryptoServiceProvider()
             des.Key = key
             des.IV = key
@@ -554,7 +554,7 @@ Partial Public Class PrimaireDevoirPronom
             item.SubItems.Add(reponseCoder)
 
             Dim messageReponseCoderOk As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim des2 As New DESCryptoServiceProvider()
             des2.Key = key2
             des2.IV = key2

@@ -30,7 +30,7 @@ Partial Public Class PrimaireDevoirRectangle
     ''' Builds a new rectangle problem for the chosen level. Only indices 0, 1 and 2 do anything;
     ''' any other index, including -1 for no selection, leaves the form unchanged.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         ' Level 0 asks for the perimeter.
         If NiveauFait.SelectedIndex = 0 Then

@@ -1,7 +1,7 @@
 Partial Public Class PrimaireDevoirRectangle
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Dim nb1 As Integer
 
         If NiveauFait.SelectedIndex = 0 Then
@@ -189,7 +189,7 @@ Partial Public Class PrimaireDevoirRectangle
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
 
@@ -233,7 +233,7 @@ Partial Public Class PrimaireDevoirRectangle
                 'encryptage de la réponse élève 
                 Dim myReponseTranspose As String = Reponse.Text
                 Dim myReponseText As Byte() = System.Text.Encoding.UTF8.GetBytes(myReponseTranspose)
-                Dim myReponseKey As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim myReponseKey As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim myReponseAlgoritme As New System.Security.Cryptography.DESCryptoServiceProvider
                 myReponseAlgoritme.Key = myReponseKey
                 myReponseAlgoritme.IV = myReponseKey
@@ -250,7 +250,7 @@ Partial Public Class PrimaireDevoirRectangle
                 'encryptage de la reponseOk
                 Dim myReponseOkTranspose As String = ReponseOk.Text
                 Dim myReponseOkText As Byte() = System.Text.Encoding.UTF8.GetBytes(myReponseOkTranspose)
-                Dim myReponseOkKey As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim myReponseOkKey As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim myReponseOkAlgoritme As New System.Security.Cryptography.DESCryptoServiceProvider
 
                 myReponseOkAlgoritme.Key = myReponseOkKey
@@ -281,7 +281,7 @@ Partial Public Class PrimaireDevoirRectangle
 
                 Dim myReponseTranspose As String = Reponse.Text
                 Dim myReponseText As Byte() = System.Text.Encoding.UTF8.GetBytes(myReponseTranspose)
-                Dim myReponseKey As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim myReponseKey As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim myReponseAlgoritme As New System.Security.Cryptography.DESCryptoServiceProvider
                 myReponseAlgoritme.Key = myReponseKey
                 myReponseAlgoritme.IV = myReponseKey
@@ -299,7 +299,7 @@ Partial Public Class PrimaireDevoirRectangle
 
                 Dim myReponseOkTranspose As String = ReponseOk.Text
                 Dim myReponseOkText As Byte() = System.Text.Encoding.UTF8.GetBytes(myReponseOkTranspose)
-                Dim myReponseOkKey As Byte() = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                Dim myReponseOkKey As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim myReponseOkAlgoritme As New System.Security.Cryptography.DESCryptoServiceProvider
 
                 myReponseOkAlgoritme.Key = myReponseOkKey
@@ -347,7 +347,7 @@ Partial Public Class PrimaireDevoirRectangle
 
         End If
     End Sub
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

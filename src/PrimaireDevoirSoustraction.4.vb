@@ -52,7 +52,7 @@ Partial Public Class PrimaireDevoirSoustraction
         Return bOK
 
     End Function
-    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         If NiveauFait.SelectedIndex = 0 Then
             Timer1.Start()
@@ -239,7 +239,7 @@ Partial Public Class PrimaireDevoirSoustraction
             Reponse2Ok.Text = ""
         End If
     End Sub
-    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Int(Nombre1.Text) - Int(Nombre2.Text)
         If NiveauFait.SelectedIndex = 0 Then
             EnonceFait.Text = Nombre1.Text & " - " & Nombre2.Text & " = " & Reponse.Text
@@ -298,7 +298,7 @@ Partial Public Class PrimaireDevoirSoustraction
             item6.SubItems.Add(NiveauFait.Text)
             item6.SubItems.Add(OperationFait.Text)
             Dim texteReponse As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim clefTexteReponse As Byte() = System.Text.Encoding.UTF8.GetBytes("<DESKEY>")
+            Dim clefTexteReponse As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim desTexteReponse As New System.Security.Cryptography.DESCryptoServiceProvider
             desTexteReponse.Key = clefTexteReponse
             desTexteReponse.IV = clefTexteReponse
@@ -307,7 +307,7 @@ Partial Public Class PrimaireDevoirSoustraction
             reponseCoder = System.Convert.ToBase64String(textecrypteReponse)
             item6.SubItems.Add(reponseCoder)
             Dim texteReponseOk As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim clefTexteReponseOk As Byte() = System.Text.Encoding.UTF8.GetBytes("<DESKEY>")
+            Dim clefTexteReponseOk As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim desTexteReponseOk As New System.Security.Cryptography.DESCryptoServiceProvider
             desTexteReponseOk.Key = clefTexteReponseOk
             desTexteReponseOk.IV = clefTexteReponseOk
@@ -331,7 +331,7 @@ Partial Public Class PrimaireDevoirSoustraction
             item7.SubItems.Add(NiveauFait.Text)
             item7.SubItems.Add(OperationFait.Text)
             Dim texteReponse As Byte() = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim clefTexteReponse As Byte() = System.Text.Encoding.UTF8.GetBytes("<DESKEY>")
+            Dim clefTexteReponse As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim desTexteReponse As New System.Security.Cryptography.DESCryptoServiceProvider
             desTexteReponse.Key = clefTexteReponse
             desTexteReponse.IV = clefTexteReponse
@@ -340,7 +340,7 @@ Partial Public Class PrimaireDevoirSoustraction
             reponseCoder = System.Convert.ToBase64String(textecrypteReponse)
             item7.SubItems.Add(reponseCoder)
             Dim texteReponseOk As Byte() = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim clefTexteReponseOk As Byte() = System.Text.Encoding.UTF8.GetBytes("<DESKEY>")
+            Dim clefTexteReponseOk As Byte() = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim desTexteReponseOk As New System.Security.Cryptography.DESCryptoServiceProvider
             desTexteReponseOk.Key = clefTexteReponseOk
             desTexteReponseOk.IV = clefTexteReponseOk

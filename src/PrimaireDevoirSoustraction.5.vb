@@ -1,7 +1,7 @@
 Partial Public Class PrimaireDevoirSoustraction
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         If NiveauFait.SelectedIndex = 0 Then ' niveau ' assez facile soustraction 
             Timer1.Start()
             Chrono.Text = ListView4.Items(0).SubItems.Item(2).Text
@@ -186,7 +186,7 @@ Partial Public Class PrimaireDevoirSoustraction
             Reponse2Ok.Text = ""
         End If
     End Sub
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -323,7 +323,7 @@ Partial Public Class PrimaireDevoirSoustraction
             BtnOperation.Enabled = True
         End If
     End Sub
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

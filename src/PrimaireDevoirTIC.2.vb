@@ -412,7 +412,7 @@ Partial Public Class PrimaireDevoirTIC
 
     #Region "Click Btn Reponse"
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = Reponse.Text
@@ -595,7 +595,7 @@ Partial Public Class PrimaireDevoirTIC
 
     #Region "Btn Operation"
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         ' Démarre le Timer
         Timer1.Start()
@@ -645,7 +645,7 @@ Partial Public Class PrimaireDevoirTIC
 
     #Region "Timer 1 Tick"
 
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
         ' Diminue la propriété "Text" de Chrono de 1 à chaque Tick
         Chrono.Text -= 1
 
@@ -796,7 +796,7 @@ Partial Public Class PrimaireDevoirTIC
 
     #End Region
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
 
         BtnReponse.Enabled = True
 

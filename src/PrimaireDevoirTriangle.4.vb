@@ -37,7 +37,7 @@ Partial Public Class PrimaireDevoirTriangle
     ''' 2 for the missing side. Any other index, including -1 when nothing is selected, leaves the
     ''' form untouched.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
 
         If NiveauFait.SelectedIndex = 0 Then
             ' Windows Forms timer ticks run on the UI thread, so no tick can fire before this

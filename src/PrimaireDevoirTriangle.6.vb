@@ -6,7 +6,7 @@ Partial Public Class PrimaireDevoirTriangle
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Dim Long1, Long2, Long3, Larg, j As Integer
 
         If NiveauFait.SelectedIndex = 0 Then
@@ -229,7 +229,7 @@ Partial Public Class PrimaireDevoirTriangle
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
 
@@ -368,7 +368,7 @@ Partial Public Class PrimaireDevoirTriangle
     End Sub
 
 
-    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -337,7 +337,7 @@ Partial Public Class PrimaireDevoirVerbe
 
     End Function
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
 
         Dim oSW As StreamWriter
@@ -415,7 +415,7 @@ Partial Public Class PrimaireDevoirVerbe
             Dim key As Byte()
 
 
-            key = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            key = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESprovider As New System.Security.Cryptography.DESCryptoServiceProvider()
 
@@ -440,7 +440,7 @@ Partial Public Class PrimaireDevoirVerbe
             ' NOTE : VOUS DEVEZ RECUPERER VOTRE CLEF SECRETE ! 
 
             Dim key2 As Byte()
-            key2 = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            key2 = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim objDESprovider2 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESprovider2.Key = key2
             objDESprovider2.IV = key2
@@ -480,7 +480,7 @@ Partial Public Class PrimaireDevoirVerbe
             Dim key As Byte()
 
 
-            key = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            key = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
             Dim objDESprovider As New System.Security.Cryptography.DESCryptoServiceProvider()
 
@@ -505,7 +505,7 @@ Partial Public Class PrimaireDevoirVerbe
             ' NOTE : VOUS DEVEZ RECUPERER VOTRE CLEF SECRETE ! 
 
             Dim key2 As Byte()
-            key2 = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+            key2 = System.Text.Encoding.UTF8.GetBytes("abcde123")
             Dim objDESprovider2 As New System.Security.Cryptography.DESCryptoServiceProvider
             objDESprovider2.Key = key2
             objDESprovider2.IV = key2
@@ -556,7 +556,7 @@ Partial Public Class PrimaireDevoirVerbe
     End Sub
 
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
@@ -599,7 +599,7 @@ Partial Public Class PrimaireDevoirVerbe
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
 
         Dim oSW As StreamWriter
@@ -644,7 +644,7 @@ Partial Public Class PrimaireDevoirVerbe
                 Dim key As Byte()
 
 
-                key = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                key = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                 Dim objDESprovider As New System.Security.Cryptography.DESCryptoServiceProvider()
 
@@ -669,7 +669,7 @@ Partial Public Class PrimaireDevoirVerbe
                 ' NOTE : VOUS DEVEZ RECUPERER VOTRE CLEF SECRETE ! 
 
                 Dim key2 As Byte()
-                key2 = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                key2 = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim objDESprovider2 As New System.Security.Cryptography.DESCryptoServiceProvider
                 objDESprovider2.Key = key2
                 objDESprovider2.IV = key2
@@ -709,7 +709,7 @@ Partial Public Class PrimaireDevoirVerbe
                 Dim key As Byte()
 
 
-                key = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                key = System.Text.Encoding.UTF8.GetBytes("abcde123")
 
                 Dim objDESprovider As New System.Security.Cryptography.DESCryptoServiceProvider()
 
@@ -734,7 +734,7 @@ Partial Public Class PrimaireDevoirVerbe
                 ' NOTE : VOUS DEVEZ RECUPERER VOTRE CLEF SECRETE ! 
 
                 Dim key2 As Byte()
-                key2 = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
+                key2 = System.Text.Encoding.UTF8.GetBytes("abcde123")
                 Dim objDESprovider2 As New System.Security.Cryptography.DESCryptoServiceProvider
                 objDESprovider2.Key = key2
                 objDESprovider2.IV = key2
@@ -786,7 +786,7 @@ Partial Public Class PrimaireDevoirVerbe
     End Sub
 
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

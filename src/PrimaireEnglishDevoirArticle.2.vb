@@ -295,7 +295,7 @@ Partial Public Class PrimaireEnglishDevoirArticle
     End Function
 
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Tampon1Ok.Text
 
         EnonceFait.Text = EnglishQuestionDevoirArticle.SubItems(1).Text & Reponse.Text & EnglishQuestionDevoirArticle.SubItems(4).Text
@@ -460,7 +460,7 @@ Partial Public Class PrimaireEnglishDevoirArticle
 
     'Operation---------------------------------------------------------
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         'Chrono----------------------------------------------------------
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
@@ -503,7 +503,7 @@ Partial Public Class PrimaireEnglishDevoirArticle
         Reste.Text = ""
     End Sub
     'Chrono
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         'chrono
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
@@ -624,7 +624,7 @@ Partial Public Class PrimaireEnglishDevoirArticle
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -265,7 +265,7 @@ Partial Public Class PrimaireEnglishDevoirHomonym
         Return bReturn
     End Function
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = EnglishQuestionDevoirHomonym.SubItems(1).Text & EnglishQuestionDevoirHomonym.SubItems(2).Text & Reponse.Text
         ReponseEnonce.Text = EnglishQuestionDevoirHomonym.SubItems(1).Text & EnglishQuestionDevoirHomonym.SubItems(2).Text & ReponseOk.Text
@@ -400,7 +400,7 @@ Partial Public Class PrimaireEnglishDevoirHomonym
         BtnReponse.Enabled = False
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
         Randomize()
@@ -431,7 +431,7 @@ Partial Public Class PrimaireEnglishDevoirHomonym
         Reste.Text = ""
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim sw As System.IO.StreamWriter
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
@@ -539,7 +539,7 @@ Partial Public Class PrimaireEnglishDevoirHomonym
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

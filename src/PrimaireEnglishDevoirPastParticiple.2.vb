@@ -397,7 +397,7 @@ Partial Public Class PrimaireEnglishDevoirPastParticiple
         Return blnRet
     End Function
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
 
         ReponseOk.Text = Tampon1Ok.Text
@@ -469,7 +469,7 @@ Partial Public Class PrimaireEnglishDevoirPastParticiple
             Item1.SubItems.Add(OperationFait.Text)
 
             Dim reponse1 = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim test3 As String = "CHANGEME"
+            Dim test3 As String = "abcde123"
             Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes(test3)
 
             Dim Des As New System.Security.Cryptography.DESCryptoServiceProvider
@@ -483,7 +483,7 @@ Partial Public Class PrimaireEnglishDevoirPastParticiple
             Item1.SubItems.Add(reponseCoder)
 
             Dim reponse2 = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim test2 As String = "CHANGEME"
+            Dim test2 As String = "abcde123"
             Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes(test2)
 
             Dim Des2 As New System.Security.Cryptography.DESCryptoServiceProvider
@@ -520,7 +520,7 @@ Partial Public Class PrimaireEnglishDevoirPastParticiple
 
 
             Dim reponse1 = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-            Dim test0 As String = "CHANGEME"
+            Dim test0 As String = "abcde123"
             Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes(test0)
 
             Dim Des As New System.Security.Cryptography.DESCryptoServiceProvider
@@ -534,7 +534,7 @@ Partial Public Class PrimaireEnglishDevoirPastParticiple
             Item1.SubItems.Add(reponseCoder)
 
             Dim reponse2 = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            Dim test2 As String = "CHANGEME"
+            Dim test2 As String = "abcde123"
             Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes(test2)
 
             Dim Des2 As New System.Security.Cryptography.DESCryptoServiceProvider
@@ -597,7 +597,7 @@ Partial Public Class PrimaireEnglishDevoirPastParticiple
 
     End Sub
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         '============================================================================================================================
         '==================='ACTIVER LE CHRONO====================
@@ -666,7 +666,7 @@ Partial Public Class PrimaireEnglishDevoirPastParticiple
     End Sub
 
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
 
         Chrono.Text -= 1
@@ -703,7 +703,7 @@ Partial Public Class PrimaireEnglishDevoirPastParticiple
                 Item1.SubItems.Add(OperationFait.Text)
 
                 Dim reponse1 = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim test0 As String = "CHANGEME"
+                Dim test0 As String = "abcde123"
                 Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes(test0)
 
                 Dim Des As New System.Security.Cryptography.DESCryptoServiceProvider
@@ -717,7 +717,7 @@ Partial Public Class PrimaireEnglishDevoirPastParticiple
                 Item1.SubItems.Add(reponseCoder)
 
                 Dim reponse2 = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim test2 As String = "CHANGEME"
+                Dim test2 As String = "abcde123"
                 Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes(test2)
 
                 Dim Des2 As New System.Security.Cryptography.DESCryptoServiceProvider
@@ -752,7 +752,7 @@ Partial Public Class PrimaireEnglishDevoirPastParticiple
 
 
                 Dim reponse1 = System.Text.Encoding.UTF8.GetBytes(Reponse.Text)
-                Dim test0 As String = "CHANGEME"
+                Dim test0 As String = "abcde123"
                 Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes(test0)
 
                 Dim Des As New System.Security.Cryptography.DESCryptoServiceProvider
@@ -766,7 +766,7 @@ Partial Public Class PrimaireEnglishDevoirPastParticiple
                 Item1.SubItems.Add(reponseCoder)
 
                 Dim reponse2 = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-                Dim test2 As String = "CHANGEME"
+                Dim test2 As String = "abcde123"
                 Dim key2 As Byte() = System.Text.Encoding.UTF8.GetBytes(test2)
 
                 Dim Des2 As New System.Security.Cryptography.DESCryptoServiceProvider
@@ -834,7 +834,7 @@ Partial Public Class PrimaireEnglishDevoirPastParticiple
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -235,7 +235,7 @@ Partial Public Class PrimaireEnglishDevoirPresent
         Catch ex As Exception
         End Try
     End Function
-    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Tampon1Ok.Text
         EnonceFait.Text = EnglishQuestionDevoirArticle.SubItems(1).Text & Reponse.Text & EnglishQuestionDevoirArticle.SubItems(4).Text
         ReponseEnonce.Text = EnglishQuestionDevoirArticle.SubItems(1).Text & ReponseOk.Text & EnglishQuestionDevoirArticle.SubItems(4).Text
@@ -394,7 +394,7 @@ Partial Public Class PrimaireEnglishDevoirPresent
         tw1.Close()
         BtnReponse.Enabled = False
     End Sub
-    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnOperation_Click(sender As System.Object, e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text
         Randomize()
@@ -429,7 +429,7 @@ Partial Public Class PrimaireEnglishDevoirPresent
         Reponse.Text = ""
         Reste.Text = ""
     End Sub
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -556,7 +556,7 @@ Partial Public Class PrimaireEnglishDevoirPresent
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(sender As Object, e As System.EventArgs)
+    Private Sub Reponse_TextChanged(sender As Object, e As System.EventArgs) Handles Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class
