@@ -1,0 +1,3220 @@
+Partial Class PrimaireDevoirDivision
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(PrimaireDevoirDivision))
+        Me.Nombre1 = New System.Windows.Forms.TextBox()
+        Me.Nombre2 = New System.Windows.Forms.TextBox()
+        Me.Signe = New System.Windows.Forms.Label()
+        Me.Egal = New System.Windows.Forms.Label()
+        Me.ReponseOk = New System.Windows.Forms.TextBox()
+        Me.BtnReponse = New System.Windows.Forms.Button()
+        Me.BtnOperation = New System.Windows.Forms.Button()
+        Me.Reponse = New System.Windows.Forms.TextBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.NiveauFait = New System.Windows.Forms.ComboBox()
+        Me.TexteRater = New System.Windows.Forms.Label()
+        Me.TexteTrouver = New System.Windows.Forms.Label()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Chrono = New System.Windows.Forms.TextBox()
+        Me.TempsFini = New System.Windows.Forms.Label()
+        Me.masquer = New System.Windows.Forms.TextBox()
+        Me.NomUtilisateur = New System.Windows.Forms.Label()
+        Me.MatiereFait = New System.Windows.Forms.ComboBox()
+        Me.LessonFait = New System.Windows.Forms.ComboBox()
+        Me.DateDuJour = New System.Windows.Forms.Label()
+        Me.EnonceFait = New System.Windows.Forms.RichTextBox()
+        Me.ReponseEnonce = New System.Windows.Forms.TextBox()
+        Me.ListView1 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader1 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader2 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader3 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader4 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader5 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader6 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader7 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader8 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader9 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader10 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader11 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader12 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader14 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader53 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader54 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.Observation = New System.Windows.Forms.TextBox()
+        Me.Point = New System.Windows.Forms.TextBox()
+        Me.OperationFait = New System.Windows.Forms.TextBox()
+        Me.ListView2 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader13 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader15 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader16 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader17 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader18 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader19 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader20 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader21 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader22 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader23 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader24 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader25 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader26 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView3 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader27 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader28 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader29 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader30 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader31 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader32 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader33 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader34 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader35 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader36 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader37 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader38 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader39 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView4 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader40 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader41 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader42 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader43 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader44 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader45 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader46 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader47 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader48 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader49 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader50 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader51 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader52 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.Temps = New System.Windows.Forms.TextBox()
+        Me.ImageRater = New System.Windows.Forms.PictureBox()
+        Me.ImageTrouver = New System.Windows.Forms.PictureBox()
+        Me.ResteOk = New System.Windows.Forms.TextBox()
+        Me.Reponse2 = New System.Windows.Forms.TextBox()
+        Me.Tampon1Ok = New System.Windows.Forms.TextBox()
+        Me.Tampon2Ok = New System.Windows.Forms.TextBox()
+        Me.TamponSolution = New System.Windows.Forms.TextBox()
+        Me.TamponGrand = New System.Windows.Forms.TextBox()
+        Me.Reponse2Ok = New System.Windows.Forms.TextBox()
+        Me.Probleme = New System.Windows.Forms.TextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.ListView23 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader287 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader288 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader289 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader290 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader291 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader292 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader293 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader294 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader295 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader296 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader297 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader298 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader299 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView22 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader274 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader275 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader276 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader277 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader278 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader279 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader280 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader281 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader282 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader283 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader284 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader285 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader286 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView21 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader261 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader262 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader263 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader264 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader265 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader266 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader267 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader268 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader269 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader270 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader271 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader272 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader273 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView20 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader248 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader249 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader250 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader251 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader252 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader253 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader254 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader255 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader256 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader257 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader258 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader259 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader260 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView19 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader235 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader236 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader237 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader238 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader239 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader240 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader241 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader242 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader243 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader244 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader245 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader246 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader247 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView18 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader222 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader223 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader224 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader225 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader226 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader227 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader228 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader229 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader230 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader231 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader232 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader233 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader234 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView17 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader209 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader210 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader211 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader212 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader213 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader214 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader215 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader216 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader217 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader218 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader219 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader220 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader221 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView16 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader196 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader197 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader198 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader199 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader200 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader201 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader202 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader203 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader204 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader205 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader206 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader207 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader208 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView15 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader183 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader184 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader185 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader186 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader187 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader188 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader189 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader190 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader191 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader192 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader193 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader194 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader195 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView14 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader170 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader171 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader172 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader173 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader174 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader175 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader176 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader177 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader178 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader179 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader180 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader181 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader182 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView13 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader157 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader158 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader159 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader160 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader161 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader162 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader163 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader164 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader165 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader166 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader167 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader168 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader169 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView12 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader144 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader145 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader146 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader147 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader148 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader149 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader150 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader151 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader152 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader153 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader154 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader155 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader156 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView11 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader131 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader132 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader133 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader134 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader135 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader136 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader137 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader138 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader139 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader140 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader141 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader142 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader143 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView10 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader118 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader119 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader120 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader121 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader122 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader123 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader124 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader125 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader126 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader127 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader128 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader129 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader130 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView9 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader105 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader106 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader107 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader108 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader109 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader110 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader111 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader112 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader113 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader114 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader115 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader116 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader117 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView8 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader92 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader93 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader94 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader95 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader96 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader97 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader98 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader99 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader100 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader101 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader102 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader103 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader104 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView7 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader79 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader80 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader81 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader82 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader83 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader84 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader85 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader86 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader87 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader88 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader89 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader90 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader91 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView6 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader66 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader67 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader68 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader69 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader70 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader71 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader72 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader73 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader74 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader75 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader76 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader77 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader78 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView5 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader55 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader56 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader57 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader58 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader59 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader60 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader61 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader62 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader63 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader64 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader65 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader300 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader301 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView24 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader302 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader303 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader304 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader305 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader306 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader307 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader308 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader309 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader310 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader311 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader312 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader313 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader314 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView25 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader315 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader316 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader317 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader318 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader319 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader320 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader321 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader322 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader323 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader324 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader325 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader326 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader327 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView26 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader328 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader329 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader330 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader331 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader332 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader333 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader334 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader335 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader336 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader337 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader338 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader339 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader340 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView27 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader341 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader342 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader343 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader344 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader345 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader346 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader347 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader348 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader349 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader350 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader351 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader352 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader353 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView28 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader354 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader355 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader356 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader357 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader358 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader359 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader360 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader361 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader362 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader363 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader364 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader365 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader366 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ListView29 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader367 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader368 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader369 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader370 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader371 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader372 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader373 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader374 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader375 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader376 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader377 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader378 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader379 = DirectCast(New System.Windows.Forms.ColumnHeader(),System.Windows.Forms.ColumnHeader)
+        CType(Me.ImageRater, System.ComponentModel.ISupportInitialize).BeginInit
+        CType(Me.ImageTrouver, System.ComponentModel.ISupportInitialize).BeginInit
+        Me.SuspendLayout
+        '
+        'Nombre1
+        '
+        Me.Nombre1.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Nombre1.Enabled = false
+        Me.Nombre1.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.Nombre1.ForeColor = System.Drawing.Color.Teal
+        Me.Nombre1.Location = New System.Drawing.Point(45, 175)
+        Me.Nombre1.Name = "Nombre1"
+        Me.Nombre1.ReadOnly = true
+        Me.Nombre1.Size = New System.Drawing.Size(122, 22)
+        Me.Nombre1.TabIndex = 0
+        Me.Nombre1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Nombre2
+        '
+        Me.Nombre2.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Nombre2.Enabled = false
+        Me.Nombre2.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.Nombre2.ForeColor = System.Drawing.Color.Teal
+        Me.Nombre2.Location = New System.Drawing.Point(224, 174)
+        Me.Nombre2.Name = "Nombre2"
+        Me.Nombre2.ReadOnly = true
+        Me.Nombre2.Size = New System.Drawing.Size(122, 22)
+        Me.Nombre2.TabIndex = 1
+        Me.Nombre2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Signe
+        '
+        Me.Signe.AutoSize = true
+        Me.Signe.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.Signe.Location = New System.Drawing.Point(190, 173)
+        Me.Signe.Name = "Signe"
+        Me.Signe.Size = New System.Drawing.Size(16, 24)
+        Me.Signe.TabIndex = 2
+        Me.Signe.Text = ":"
+        '
+        'Egal
+        '
+        Me.Egal.AutoSize = true
+        Me.Egal.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.Egal.Location = New System.Drawing.Point(357, 173)
+        Me.Egal.Name = "Egal"
+        Me.Egal.Size = New System.Drawing.Size(22, 24)
+        Me.Egal.TabIndex = 3
+        Me.Egal.Text = "="
+        '
+        'ReponseOk
+        '
+        Me.ReponseOk.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.ReponseOk.Enabled = false
+        Me.ReponseOk.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.ReponseOk.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.ReponseOk.Location = New System.Drawing.Point(34, 217)
+        Me.ReponseOk.Name = "ReponseOk"
+        Me.ReponseOk.ReadOnly = true
+        Me.ReponseOk.Size = New System.Drawing.Size(122, 22)
+        Me.ReponseOk.TabIndex = 4
+        Me.ReponseOk.Text = "ReponseOk"
+        Me.ReponseOk.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ReponseOk.Visible = false
+        '
+        'BtnReponse
+        '
+        Me.BtnReponse.BackColor = System.Drawing.Color.Teal
+        Me.BtnReponse.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.BtnReponse.ForeColor = System.Drawing.Color.White
+        Me.BtnReponse.Location = New System.Drawing.Point(377, 11)
+        Me.BtnReponse.Name = "BtnReponse"
+        Me.BtnReponse.Size = New System.Drawing.Size(113, 33)
+        Me.BtnReponse.TabIndex = 5
+        Me.BtnReponse.Text = "Réponse"
+        Me.BtnReponse.UseVisualStyleBackColor = false
+        '
+        'BtnOperation
+        '
+        Me.BtnOperation.BackColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.BtnOperation.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.BtnOperation.ForeColor = System.Drawing.Color.White
+        Me.BtnOperation.Location = New System.Drawing.Point(535, 12)
+        Me.BtnOperation.Name = "BtnOperation"
+        Me.BtnOperation.Size = New System.Drawing.Size(134, 33)
+        Me.BtnOperation.TabIndex = 6
+        Me.BtnOperation.Text = "Suivant"
+        Me.BtnOperation.UseVisualStyleBackColor = false
+        '
+        'Reponse
+        '
+        Me.Reponse.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Reponse.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.Reponse.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.Reponse.Location = New System.Drawing.Point(153, 113)
+        Me.Reponse.Multiline = true
+        Me.Reponse.Name = "Reponse"
+        Me.Reponse.Size = New System.Drawing.Size(337, 31)
+        Me.Reponse.TabIndex = 7
+        Me.Reponse.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = true
+        Me.Label3.Font = New System.Drawing.Font("Script MT Bold", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.Label3.ForeColor = System.Drawing.Color.Olive
+        Me.Label3.Location = New System.Drawing.Point(522, 462)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(252, 33)
+        Me.Label3.TabIndex = 8
+        Me.Label3.Text = "Quelle est ta réponse :"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = true
+        Me.Label4.Font = New System.Drawing.Font("Script MT Bold", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.Label4.ForeColor = System.Drawing.Color.Blue
+        Me.Label4.Location = New System.Drawing.Point(154, 462)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(333, 33)
+        Me.Label4.TabIndex = 8
+        Me.Label4.Text = "Addition des nombres niveau :"
+        '
+        'NiveauFait
+        '
+        Me.NiveauFait.Font = New System.Drawing.Font("Microsoft Sans Serif", 12!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.NiveauFait.ForeColor = System.Drawing.Color.Fuchsia
+        Me.NiveauFait.FormattingEnabled = true
+        Me.NiveauFait.Location = New System.Drawing.Point(11, 12)
+        Me.NiveauFait.Name = "NiveauFait"
+        Me.NiveauFait.Size = New System.Drawing.Size(213, 28)
+        Me.NiveauFait.TabIndex = 9
+        Me.NiveauFait.Text = "Leçon"
+        '
+        'TexteRater
+        '
+        Me.TexteRater.AutoSize = true
+        Me.TexteRater.BackColor = System.Drawing.Color.Red
+        Me.TexteRater.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.TexteRater.ForeColor = System.Drawing.Color.White
+        Me.TexteRater.Location = New System.Drawing.Point(536, 462)
+        Me.TexteRater.Name = "TexteRater"
+        Me.TexteRater.Size = New System.Drawing.Size(191, 24)
+        Me.TexteRater.TabIndex = 8
+        Me.TexteRater.Text = "Zoé, tu as fait fort !!!"
+        '
+        'TexteTrouver
+        '
+        Me.TexteTrouver.AutoSize = true
+        Me.TexteTrouver.BackColor = System.Drawing.Color.FromArgb(CType(CType(0,Byte),Integer), CType(CType(192,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.TexteTrouver.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.TexteTrouver.ForeColor = System.Drawing.Color.White
+        Me.TexteTrouver.Location = New System.Drawing.Point(536, 462)
+        Me.TexteTrouver.Name = "TexteTrouver"
+        Me.TexteTrouver.Size = New System.Drawing.Size(195, 24)
+        Me.TexteTrouver.TabIndex = 8
+        Me.TexteTrouver.Text = "Bravoo, tu as trouvé !!!"
+        '
+        'Timer1
+        '
+        Me.Timer1.Interval = 1000
+        '
+        'Chrono
+        '
+        Me.Chrono.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Chrono.Enabled = false
+        Me.Chrono.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.Chrono.ForeColor = System.Drawing.Color.Teal
+        Me.Chrono.Location = New System.Drawing.Point(267, 16)
+        Me.Chrono.Name = "Chrono"
+        Me.Chrono.ReadOnly = true
+        Me.Chrono.Size = New System.Drawing.Size(56, 22)
+        Me.Chrono.TabIndex = 1
+        Me.Chrono.Text = "Chrono"
+        Me.Chrono.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'TempsFini
+        '
+        Me.TempsFini.AutoSize = true
+        Me.TempsFini.BackColor = System.Drawing.Color.Magenta
+        Me.TempsFini.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.TempsFini.ForeColor = System.Drawing.Color.White
+        Me.TempsFini.Location = New System.Drawing.Point(511, 113)
+        Me.TempsFini.Name = "TempsFini"
+        Me.TempsFini.Size = New System.Drawing.Size(161, 16)
+        Me.TempsFini.TabIndex = 8
+        Me.TempsFini.Text = "Désolé, le temps est fini !!!"
+        '
+        'masquer
+        '
+        Me.masquer.BackColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(224,Byte),Integer), CType(CType(192,Byte),Integer))
+        Me.masquer.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.masquer.Location = New System.Drawing.Point(620, 322)
+        Me.masquer.Multiline = true
+        Me.masquer.Name = "masquer"
+        Me.masquer.Size = New System.Drawing.Size(65, 31)
+        Me.masquer.TabIndex = 11
+        '
+        'NomUtilisateur
+        '
+        Me.NomUtilisateur.AutoSize = true
+        Me.NomUtilisateur.Font = New System.Drawing.Font("Microsoft Sans Serif", 12!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.NomUtilisateur.ForeColor = System.Drawing.Color.Blue
+        Me.NomUtilisateur.Location = New System.Drawing.Point(98, 194)
+        Me.NomUtilisateur.Name = "NomUtilisateur"
+        Me.NomUtilisateur.Size = New System.Drawing.Size(45, 20)
+        Me.NomUtilisateur.TabIndex = 8
+        Me.NomUtilisateur.Text = "Nom"
+        Me.NomUtilisateur.Visible = false
+        '
+        'MatiereFait
+        '
+        Me.MatiereFait.Enabled = false
+        Me.MatiereFait.Font = New System.Drawing.Font("Microsoft Sans Serif", 12!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.MatiereFait.ForeColor = System.Drawing.Color.Fuchsia
+        Me.MatiereFait.FormattingEnabled = true
+        Me.MatiereFait.Location = New System.Drawing.Point(303, 198)
+        Me.MatiereFait.Name = "MatiereFait"
+        Me.MatiereFait.Size = New System.Drawing.Size(162, 28)
+        Me.MatiereFait.TabIndex = 9
+        Me.MatiereFait.Text = "Matière"
+        '
+        'LessonFait
+        '
+        Me.LessonFait.Enabled = false
+        Me.LessonFait.Font = New System.Drawing.Font("Microsoft Sans Serif", 12!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.LessonFait.ForeColor = System.Drawing.Color.Fuchsia
+        Me.LessonFait.FormattingEnabled = true
+        Me.LessonFait.Location = New System.Drawing.Point(34, 217)
+        Me.LessonFait.Name = "LessonFait"
+        Me.LessonFait.Size = New System.Drawing.Size(209, 28)
+        Me.LessonFait.TabIndex = 9
+        Me.LessonFait.Text = "Leçon"
+        '
+        'DateDuJour
+        '
+        Me.DateDuJour.AutoSize = true
+        Me.DateDuJour.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.DateDuJour.ForeColor = System.Drawing.Color.Blue
+        Me.DateDuJour.Location = New System.Drawing.Point(31, 198)
+        Me.DateDuJour.Name = "DateDuJour"
+        Me.DateDuJour.Size = New System.Drawing.Size(41, 16)
+        Me.DateDuJour.TabIndex = 8
+        Me.DateDuJour.Text = "Date"
+        Me.DateDuJour.Visible = false
+        '
+        'EnonceFait
+        '
+        Me.EnonceFait.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.EnonceFait.Location = New System.Drawing.Point(26, 377)
+        Me.EnonceFait.Name = "EnonceFait"
+        Me.EnonceFait.Size = New System.Drawing.Size(858, 68)
+        Me.EnonceFait.TabIndex = 12
+        Me.EnonceFait.Text = "Enoncé"
+        '
+        'ReponseEnonce
+        '
+        Me.ReponseEnonce.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.ReponseEnonce.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.ReponseEnonce.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.ReponseEnonce.Location = New System.Drawing.Point(16, 400)
+        Me.ReponseEnonce.Name = "ReponseEnonce"
+        Me.ReponseEnonce.Size = New System.Drawing.Size(854, 24)
+        Me.ReponseEnonce.TabIndex = 7
+        Me.ReponseEnonce.Text = "Réponse énoncé"
+        Me.ReponseEnonce.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'ListView1
+        '
+        Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader7, Me.ColumnHeader8, Me.ColumnHeader9, Me.ColumnHeader10, Me.ColumnHeader11, Me.ColumnHeader12, Me.ColumnHeader14, Me.ColumnHeader53, Me.ColumnHeader54})
+        Me.ListView1.Location = New System.Drawing.Point(12, 245)
+        Me.ListView1.Name = "ListView1"
+        Me.ListView1.Size = New System.Drawing.Size(560, 60)
+        Me.ListView1.TabIndex = 13
+        Me.ListView1.UseCompatibleStateImageBehavior = false
+        Me.ListView1.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = "Date"
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = "Nom"
+        '
+        'ColumnHeader3
+        '
+        Me.ColumnHeader3.Text = "Matière"
+        '
+        'ColumnHeader4
+        '
+        Me.ColumnHeader4.Text = "Leçon"
+        '
+        'ColumnHeader5
+        '
+        Me.ColumnHeader5.Text = "Niveau"
+        '
+        'ColumnHeader6
+        '
+        Me.ColumnHeader6.Text = "Opération"
+        '
+        'ColumnHeader7
+        '
+        Me.ColumnHeader7.Text = "Réponse"
+        '
+        'ColumnHeader8
+        '
+        Me.ColumnHeader8.Text = "Bonne réponse"
+        Me.ColumnHeader8.Width = 85
+        '
+        'ColumnHeader9
+        '
+        Me.ColumnHeader9.Text = "Enoncé"
+        '
+        'ColumnHeader10
+        '
+        Me.ColumnHeader10.Text = "Reponse Enonce"
+        '
+        'ColumnHeader11
+        '
+        Me.ColumnHeader11.Text = "Observation"
+        '
+        'ColumnHeader12
+        '
+        Me.ColumnHeader12.Text = "Temps Exercice"
+        '
+        'ColumnHeader14
+        '
+        Me.ColumnHeader14.Text = "Points"
+        '
+        'ColumnHeader53
+        '
+        Me.ColumnHeader53.Text = "Reste"
+        '
+        'ColumnHeader54
+        '
+        Me.ColumnHeader54.Text = "ResteOk"
+        '
+        'Observation
+        '
+        Me.Observation.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Observation.Enabled = false
+        Me.Observation.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.Observation.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.Observation.Location = New System.Drawing.Point(190, 217)
+        Me.Observation.Name = "Observation"
+        Me.Observation.ReadOnly = true
+        Me.Observation.Size = New System.Drawing.Size(122, 22)
+        Me.Observation.TabIndex = 4
+        Me.Observation.Text = "Observation"
+        Me.Observation.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.Observation.Visible = false
+        '
+        'Point
+        '
+        Me.Point.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Point.Enabled = false
+        Me.Point.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.Point.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.Point.Location = New System.Drawing.Point(78, 191)
+        Me.Point.Name = "Point"
+        Me.Point.ReadOnly = true
+        Me.Point.Size = New System.Drawing.Size(122, 22)
+        Me.Point.TabIndex = 4
+        Me.Point.Text = "Point"
+        Me.Point.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.Point.Visible = false
+        '
+        'OperationFait
+        '
+        Me.OperationFait.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.OperationFait.Enabled = false
+        Me.OperationFait.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.OperationFait.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.OperationFait.Location = New System.Drawing.Point(11, 51)
+        Me.OperationFait.Multiline = true
+        Me.OperationFait.Name = "OperationFait"
+        Me.OperationFait.Size = New System.Drawing.Size(661, 53)
+        Me.OperationFait.TabIndex = 7
+        Me.OperationFait.Text = "Opération"
+        Me.OperationFait.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'ListView2
+        '
+        Me.ListView2.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader13, Me.ColumnHeader15, Me.ColumnHeader16, Me.ColumnHeader17, Me.ColumnHeader18, Me.ColumnHeader19, Me.ColumnHeader20, Me.ColumnHeader21, Me.ColumnHeader22, Me.ColumnHeader23, Me.ColumnHeader24, Me.ColumnHeader25, Me.ColumnHeader26})
+        Me.ListView2.Location = New System.Drawing.Point(238, 245)
+        Me.ListView2.Name = "ListView2"
+        Me.ListView2.Size = New System.Drawing.Size(54, 24)
+        Me.ListView2.TabIndex = 13
+        Me.ListView2.UseCompatibleStateImageBehavior = false
+        Me.ListView2.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader13
+        '
+        Me.ColumnHeader13.Text = "Date"
+        '
+        'ColumnHeader15
+        '
+        Me.ColumnHeader15.Text = "Nom"
+        '
+        'ColumnHeader16
+        '
+        Me.ColumnHeader16.Text = "Matière"
+        '
+        'ColumnHeader17
+        '
+        Me.ColumnHeader17.Text = "Leçon"
+        '
+        'ColumnHeader18
+        '
+        Me.ColumnHeader18.Text = "Niveau"
+        '
+        'ColumnHeader19
+        '
+        Me.ColumnHeader19.Text = "Opération"
+        '
+        'ColumnHeader20
+        '
+        Me.ColumnHeader20.Text = "Réponse"
+        '
+        'ColumnHeader21
+        '
+        Me.ColumnHeader21.Text = "Bonne réponse"
+        Me.ColumnHeader21.Width = 85
+        '
+        'ColumnHeader22
+        '
+        Me.ColumnHeader22.Text = "Enoncé"
+        '
+        'ColumnHeader23
+        '
+        Me.ColumnHeader23.Text = "Reponse Enonce"
+        '
+        'ColumnHeader24
+        '
+        Me.ColumnHeader24.Text = "Observation"
+        '
+        'ColumnHeader25
+        '
+        Me.ColumnHeader25.Text = "Temps Exercice"
+        '
+        'ColumnHeader26
+        '
+        Me.ColumnHeader26.Text = "Points"
+        '
+        'ListView3
+        '
+        Me.ListView3.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader27, Me.ColumnHeader28, Me.ColumnHeader29, Me.ColumnHeader30, Me.ColumnHeader31, Me.ColumnHeader32, Me.ColumnHeader33, Me.ColumnHeader34, Me.ColumnHeader35, Me.ColumnHeader36, Me.ColumnHeader37, Me.ColumnHeader38, Me.ColumnHeader39})
+        Me.ListView3.Location = New System.Drawing.Point(298, 245)
+        Me.ListView3.Name = "ListView3"
+        Me.ListView3.Size = New System.Drawing.Size(54, 24)
+        Me.ListView3.TabIndex = 13
+        Me.ListView3.UseCompatibleStateImageBehavior = false
+        Me.ListView3.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader27
+        '
+        Me.ColumnHeader27.Text = "Date"
+        '
+        'ColumnHeader28
+        '
+        Me.ColumnHeader28.Text = "Nom"
+        '
+        'ColumnHeader29
+        '
+        Me.ColumnHeader29.Text = "Matière"
+        '
+        'ColumnHeader30
+        '
+        Me.ColumnHeader30.Text = "Leçon"
+        '
+        'ColumnHeader31
+        '
+        Me.ColumnHeader31.Text = "Niveau"
+        '
+        'ColumnHeader32
+        '
+        Me.ColumnHeader32.Text = "Opération"
+        '
+        'ColumnHeader33
+        '
+        Me.ColumnHeader33.Text = "Réponse"
+        '
+        'ColumnHeader34
+        '
+        Me.ColumnHeader34.Text = "Bonne réponse"
+        Me.ColumnHeader34.Width = 85
+        '
+        'ColumnHeader35
+        '
+        Me.ColumnHeader35.Text = "Enoncé"
+        '
+        'ColumnHeader36
+        '
+        Me.ColumnHeader36.Text = "Reponse Enonce"
+        '
+        'ColumnHeader37
+        '
+        Me.ColumnHeader37.Text = "Observation"
+        '
+        'ColumnHeader38
+        '
+        Me.ColumnHeader38.Text = "Temps Exercice"
+        '
+        'ColumnHeader39
+        '
+        Me.ColumnHeader39.Text = "Points"
+        '
+        'ListView4
+        '
+        Me.ListView4.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader40, Me.ColumnHeader41, Me.ColumnHeader42, Me.ColumnHeader43, Me.ColumnHeader44, Me.ColumnHeader45, Me.ColumnHeader46, Me.ColumnHeader47, Me.ColumnHeader48, Me.ColumnHeader49, Me.ColumnHeader50, Me.ColumnHeader51, Me.ColumnHeader52})
+        Me.ListView4.Location = New System.Drawing.Point(358, 245)
+        Me.ListView4.Name = "ListView4"
+        Me.ListView4.Size = New System.Drawing.Size(54, 24)
+        Me.ListView4.TabIndex = 13
+        Me.ListView4.UseCompatibleStateImageBehavior = false
+        Me.ListView4.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader40
+        '
+        Me.ColumnHeader40.Text = "Date"
+        '
+        'ColumnHeader41
+        '
+        Me.ColumnHeader41.Text = "Nom"
+        '
+        'ColumnHeader42
+        '
+        Me.ColumnHeader42.Text = "Matière"
+        '
+        'ColumnHeader43
+        '
+        Me.ColumnHeader43.Text = "Leçon"
+        '
+        'ColumnHeader44
+        '
+        Me.ColumnHeader44.Text = "Niveau"
+        '
+        'ColumnHeader45
+        '
+        Me.ColumnHeader45.Text = "Opération"
+        '
+        'ColumnHeader46
+        '
+        Me.ColumnHeader46.Text = "Réponse"
+        '
+        'ColumnHeader47
+        '
+        Me.ColumnHeader47.Text = "Bonne réponse"
+        Me.ColumnHeader47.Width = 85
+        '
+        'ColumnHeader48
+        '
+        Me.ColumnHeader48.Text = "Enoncé"
+        '
+        'ColumnHeader49
+        '
+        Me.ColumnHeader49.Text = "Reponse Enonce"
+        '
+        'ColumnHeader50
+        '
+        Me.ColumnHeader50.Text = "Observation"
+        '
+        'ColumnHeader51
+        '
+        Me.ColumnHeader51.Text = "Temps Exercice"
+        '
+        'ColumnHeader52
+        '
+        Me.ColumnHeader52.Text = "Points"
+        '
+        'Temps
+        '
+        Me.Temps.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Temps.Enabled = false
+        Me.Temps.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.Temps.ForeColor = System.Drawing.Color.Teal
+        Me.Temps.Location = New System.Drawing.Point(347, 217)
+        Me.Temps.Name = "Temps"
+        Me.Temps.ReadOnly = true
+        Me.Temps.Size = New System.Drawing.Size(56, 22)
+        Me.Temps.TabIndex = 1
+        Me.Temps.Text = "Temps"
+        Me.Temps.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.Temps.Visible = false
+        '
+        'ImageRater
+        '
+        Me.ImageRater.Image = CType(resources.GetObject("ImageRater.Image"),System.Drawing.Image)
+        Me.ImageRater.Location = New System.Drawing.Point(528, 420)
+        Me.ImageRater.Name = "ImageRater"
+        Me.ImageRater.Size = New System.Drawing.Size(135, 116)
+        Me.ImageRater.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.ImageRater.TabIndex = 10
+        Me.ImageRater.TabStop = false
+        '
+        'ImageTrouver
+        '
+        Me.ImageTrouver.Image = CType(resources.GetObject("ImageTrouver.Image"),System.Drawing.Image)
+        Me.ImageTrouver.Location = New System.Drawing.Point(528, 420)
+        Me.ImageTrouver.Name = "ImageTrouver"
+        Me.ImageTrouver.Size = New System.Drawing.Size(135, 116)
+        Me.ImageTrouver.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.ImageTrouver.TabIndex = 10
+        Me.ImageTrouver.TabStop = false
+        '
+        'ResteOk
+        '
+        Me.ResteOk.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.ResteOk.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.ResteOk.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.ResteOk.Location = New System.Drawing.Point(450, 180)
+        Me.ResteOk.Name = "ResteOk"
+        Me.ResteOk.Size = New System.Drawing.Size(99, 22)
+        Me.ResteOk.TabIndex = 7
+        Me.ResteOk.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Reponse2
+        '
+        Me.Reponse2.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Reponse2.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.Reponse2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.Reponse2.Location = New System.Drawing.Point(470, 175)
+        Me.Reponse2.Name = "Reponse2"
+        Me.Reponse2.Size = New System.Drawing.Size(99, 22)
+        Me.Reponse2.TabIndex = 7
+        Me.Reponse2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.Reponse2.Visible = false
+        '
+        'Tampon1Ok
+        '
+        Me.Tampon1Ok.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Tampon1Ok.Enabled = false
+        Me.Tampon1Ok.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.Tampon1Ok.ForeColor = System.Drawing.Color.Teal
+        Me.Tampon1Ok.Location = New System.Drawing.Point(409, 208)
+        Me.Tampon1Ok.Name = "Tampon1Ok"
+        Me.Tampon1Ok.ReadOnly = true
+        Me.Tampon1Ok.Size = New System.Drawing.Size(56, 22)
+        Me.Tampon1Ok.TabIndex = 1
+        Me.Tampon1Ok.Text = "Temps"
+        Me.Tampon1Ok.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.Tampon1Ok.Visible = false
+        '
+        'Tampon2Ok
+        '
+        Me.Tampon2Ok.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Tampon2Ok.Enabled = false
+        Me.Tampon2Ok.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.Tampon2Ok.ForeColor = System.Drawing.Color.Teal
+        Me.Tampon2Ok.Location = New System.Drawing.Point(450, 208)
+        Me.Tampon2Ok.Name = "Tampon2Ok"
+        Me.Tampon2Ok.ReadOnly = true
+        Me.Tampon2Ok.Size = New System.Drawing.Size(56, 22)
+        Me.Tampon2Ok.TabIndex = 1
+        Me.Tampon2Ok.Text = "Temps"
+        Me.Tampon2Ok.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.Tampon2Ok.Visible = false
+        '
+        'TamponSolution
+        '
+        Me.TamponSolution.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TamponSolution.Enabled = false
+        Me.TamponSolution.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.TamponSolution.ForeColor = System.Drawing.Color.Teal
+        Me.TamponSolution.Location = New System.Drawing.Point(256, 208)
+        Me.TamponSolution.Name = "TamponSolution"
+        Me.TamponSolution.ReadOnly = true
+        Me.TamponSolution.Size = New System.Drawing.Size(56, 22)
+        Me.TamponSolution.TabIndex = 1
+        Me.TamponSolution.Text = "Temps"
+        Me.TamponSolution.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TamponSolution.Visible = false
+        '
+        'TamponGrand
+        '
+        Me.TamponGrand.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TamponGrand.Enabled = false
+        Me.TamponGrand.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.TamponGrand.ForeColor = System.Drawing.Color.Teal
+        Me.TamponGrand.Location = New System.Drawing.Point(256, 208)
+        Me.TamponGrand.Name = "TamponGrand"
+        Me.TamponGrand.ReadOnly = true
+        Me.TamponGrand.Size = New System.Drawing.Size(56, 22)
+        Me.TamponGrand.TabIndex = 1
+        Me.TamponGrand.Text = "Temps"
+        Me.TamponGrand.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TamponGrand.Visible = false
+        '
+        'Reponse2Ok
+        '
+        Me.Reponse2Ok.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Reponse2Ok.Enabled = false
+        Me.Reponse2Ok.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.Reponse2Ok.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.Reponse2Ok.Location = New System.Drawing.Point(190, 208)
+        Me.Reponse2Ok.Name = "Reponse2Ok"
+        Me.Reponse2Ok.ReadOnly = true
+        Me.Reponse2Ok.Size = New System.Drawing.Size(122, 22)
+        Me.Reponse2Ok.TabIndex = 4
+        Me.Reponse2Ok.Text = "Reponse2Ok"
+        Me.Reponse2Ok.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.Reponse2Ok.Visible = false
+        '
+        'Probleme
+        '
+        Me.Probleme.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Probleme.Enabled = false
+        Me.Probleme.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.Probleme.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.Probleme.Location = New System.Drawing.Point(558, 221)
+        Me.Probleme.Multiline = true
+        Me.Probleme.Name = "Probleme"
+        Me.Probleme.Size = New System.Drawing.Size(72, 18)
+        Me.Probleme.TabIndex = 7
+        Me.Probleme.Text = "Opération"
+        Me.Probleme.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = true
+        Me.Label1.BackColor = System.Drawing.Color.Olive
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.White
+        Me.Label1.Location = New System.Drawing.Point(14, 118)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(117, 24)
+        Me.Label1.TabIndex = 65
+        Me.Label1.Text = "Ta réponse"
+        '
+        'ListView23
+        '
+        Me.ListView23.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader287, Me.ColumnHeader288, Me.ColumnHeader289, Me.ColumnHeader290, Me.ColumnHeader291, Me.ColumnHeader292, Me.ColumnHeader293, Me.ColumnHeader294, Me.ColumnHeader295, Me.ColumnHeader296, Me.ColumnHeader297, Me.ColumnHeader298, Me.ColumnHeader299})
+        Me.ListView23.Location = New System.Drawing.Point(619, 204)
+        Me.ListView23.Name = "ListView23"
+        Me.ListView23.Size = New System.Drawing.Size(54, 24)
+        Me.ListView23.TabIndex = 83
+        Me.ListView23.UseCompatibleStateImageBehavior = false
+        Me.ListView23.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader287
+        '
+        Me.ColumnHeader287.Text = "Date"
+        '
+        'ColumnHeader288
+        '
+        Me.ColumnHeader288.Text = "Nom"
+        '
+        'ColumnHeader289
+        '
+        Me.ColumnHeader289.Text = "Matière"
+        '
+        'ColumnHeader290
+        '
+        Me.ColumnHeader290.Text = "Leçon"
+        '
+        'ColumnHeader291
+        '
+        Me.ColumnHeader291.Text = "Niveau"
+        '
+        'ColumnHeader292
+        '
+        Me.ColumnHeader292.Text = "Opération"
+        '
+        'ColumnHeader293
+        '
+        Me.ColumnHeader293.Text = "Réponse"
+        '
+        'ColumnHeader294
+        '
+        Me.ColumnHeader294.Text = "Bonne réponse"
+        Me.ColumnHeader294.Width = 85
+        '
+        'ColumnHeader295
+        '
+        Me.ColumnHeader295.Text = "Enoncé"
+        '
+        'ColumnHeader296
+        '
+        Me.ColumnHeader296.Text = "Reponse Enonce"
+        '
+        'ColumnHeader297
+        '
+        Me.ColumnHeader297.Text = "Observation"
+        '
+        'ColumnHeader298
+        '
+        Me.ColumnHeader298.Text = "Temps Exercice"
+        '
+        'ColumnHeader299
+        '
+        Me.ColumnHeader299.Text = "Points"
+        '
+        'ListView22
+        '
+        Me.ListView22.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader274, Me.ColumnHeader275, Me.ColumnHeader276, Me.ColumnHeader277, Me.ColumnHeader278, Me.ColumnHeader279, Me.ColumnHeader280, Me.ColumnHeader281, Me.ColumnHeader282, Me.ColumnHeader283, Me.ColumnHeader284, Me.ColumnHeader285, Me.ColumnHeader286})
+        Me.ListView22.Location = New System.Drawing.Point(560, 204)
+        Me.ListView22.Name = "ListView22"
+        Me.ListView22.Size = New System.Drawing.Size(54, 24)
+        Me.ListView22.TabIndex = 84
+        Me.ListView22.UseCompatibleStateImageBehavior = false
+        Me.ListView22.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader274
+        '
+        Me.ColumnHeader274.Text = "Date"
+        '
+        'ColumnHeader275
+        '
+        Me.ColumnHeader275.Text = "Nom"
+        '
+        'ColumnHeader276
+        '
+        Me.ColumnHeader276.Text = "Matière"
+        '
+        'ColumnHeader277
+        '
+        Me.ColumnHeader277.Text = "Leçon"
+        '
+        'ColumnHeader278
+        '
+        Me.ColumnHeader278.Text = "Niveau"
+        '
+        'ColumnHeader279
+        '
+        Me.ColumnHeader279.Text = "Opération"
+        '
+        'ColumnHeader280
+        '
+        Me.ColumnHeader280.Text = "Réponse"
+        '
+        'ColumnHeader281
+        '
+        Me.ColumnHeader281.Text = "Bonne réponse"
+        Me.ColumnHeader281.Width = 85
+        '
+        'ColumnHeader282
+        '
+        Me.ColumnHeader282.Text = "Enoncé"
+        '
+        'ColumnHeader283
+        '
+        Me.ColumnHeader283.Text = "Reponse Enonce"
+        '
+        'ColumnHeader284
+        '
+        Me.ColumnHeader284.Text = "Observation"
+        '
+        'ColumnHeader285
+        '
+        Me.ColumnHeader285.Text = "Temps Exercice"
+        '
+        'ColumnHeader286
+        '
+        Me.ColumnHeader286.Text = "Points"
+        '
+        'ListView21
+        '
+        Me.ListView21.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader261, Me.ColumnHeader262, Me.ColumnHeader263, Me.ColumnHeader264, Me.ColumnHeader265, Me.ColumnHeader266, Me.ColumnHeader267, Me.ColumnHeader268, Me.ColumnHeader269, Me.ColumnHeader270, Me.ColumnHeader271, Me.ColumnHeader272, Me.ColumnHeader273})
+        Me.ListView21.Location = New System.Drawing.Point(500, 205)
+        Me.ListView21.Name = "ListView21"
+        Me.ListView21.Size = New System.Drawing.Size(54, 24)
+        Me.ListView21.TabIndex = 82
+        Me.ListView21.UseCompatibleStateImageBehavior = false
+        Me.ListView21.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader261
+        '
+        Me.ColumnHeader261.Text = "Date"
+        '
+        'ColumnHeader262
+        '
+        Me.ColumnHeader262.Text = "Nom"
+        '
+        'ColumnHeader263
+        '
+        Me.ColumnHeader263.Text = "Matière"
+        '
+        'ColumnHeader264
+        '
+        Me.ColumnHeader264.Text = "Leçon"
+        '
+        'ColumnHeader265
+        '
+        Me.ColumnHeader265.Text = "Niveau"
+        '
+        'ColumnHeader266
+        '
+        Me.ColumnHeader266.Text = "Opération"
+        '
+        'ColumnHeader267
+        '
+        Me.ColumnHeader267.Text = "Réponse"
+        '
+        'ColumnHeader268
+        '
+        Me.ColumnHeader268.Text = "Bonne réponse"
+        Me.ColumnHeader268.Width = 85
+        '
+        'ColumnHeader269
+        '
+        Me.ColumnHeader269.Text = "Enoncé"
+        '
+        'ColumnHeader270
+        '
+        Me.ColumnHeader270.Text = "Reponse Enonce"
+        '
+        'ColumnHeader271
+        '
+        Me.ColumnHeader271.Text = "Observation"
+        '
+        'ColumnHeader272
+        '
+        Me.ColumnHeader272.Text = "Temps Exercice"
+        '
+        'ColumnHeader273
+        '
+        Me.ColumnHeader273.Text = "Points"
+        '
+        'ListView20
+        '
+        Me.ListView20.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader248, Me.ColumnHeader249, Me.ColumnHeader250, Me.ColumnHeader251, Me.ColumnHeader252, Me.ColumnHeader253, Me.ColumnHeader254, Me.ColumnHeader255, Me.ColumnHeader256, Me.ColumnHeader257, Me.ColumnHeader258, Me.ColumnHeader259, Me.ColumnHeader260})
+        Me.ListView20.Location = New System.Drawing.Point(430, 191)
+        Me.ListView20.Name = "ListView20"
+        Me.ListView20.Size = New System.Drawing.Size(54, 24)
+        Me.ListView20.TabIndex = 80
+        Me.ListView20.UseCompatibleStateImageBehavior = false
+        Me.ListView20.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader248
+        '
+        Me.ColumnHeader248.Text = "Date"
+        '
+        'ColumnHeader249
+        '
+        Me.ColumnHeader249.Text = "Nom"
+        '
+        'ColumnHeader250
+        '
+        Me.ColumnHeader250.Text = "Matière"
+        '
+        'ColumnHeader251
+        '
+        Me.ColumnHeader251.Text = "Leçon"
+        '
+        'ColumnHeader252
+        '
+        Me.ColumnHeader252.Text = "Niveau"
+        '
+        'ColumnHeader253
+        '
+        Me.ColumnHeader253.Text = "Opération"
+        '
+        'ColumnHeader254
+        '
+        Me.ColumnHeader254.Text = "Réponse"
+        '
+        'ColumnHeader255
+        '
+        Me.ColumnHeader255.Text = "Bonne réponse"
+        Me.ColumnHeader255.Width = 85
+        '
+        'ColumnHeader256
+        '
+        Me.ColumnHeader256.Text = "Enoncé"
+        '
+        'ColumnHeader257
+        '
+        Me.ColumnHeader257.Text = "Reponse Enonce"
+        '
+        'ColumnHeader258
+        '
+        Me.ColumnHeader258.Text = "Observation"
+        '
+        'ColumnHeader259
+        '
+        Me.ColumnHeader259.Text = "Temps Exercice"
+        '
+        'ColumnHeader260
+        '
+        Me.ColumnHeader260.Text = "Points"
+        '
+        'ListView19
+        '
+        Me.ListView19.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader235, Me.ColumnHeader236, Me.ColumnHeader237, Me.ColumnHeader238, Me.ColumnHeader239, Me.ColumnHeader240, Me.ColumnHeader241, Me.ColumnHeader242, Me.ColumnHeader243, Me.ColumnHeader244, Me.ColumnHeader245, Me.ColumnHeader246, Me.ColumnHeader247})
+        Me.ListView19.Location = New System.Drawing.Point(455, 199)
+        Me.ListView19.Name = "ListView19"
+        Me.ListView19.Size = New System.Drawing.Size(54, 24)
+        Me.ListView19.TabIndex = 81
+        Me.ListView19.UseCompatibleStateImageBehavior = false
+        Me.ListView19.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader235
+        '
+        Me.ColumnHeader235.Text = "Date"
+        '
+        'ColumnHeader236
+        '
+        Me.ColumnHeader236.Text = "Nom"
+        '
+        'ColumnHeader237
+        '
+        Me.ColumnHeader237.Text = "Matière"
+        '
+        'ColumnHeader238
+        '
+        Me.ColumnHeader238.Text = "Leçon"
+        '
+        'ColumnHeader239
+        '
+        Me.ColumnHeader239.Text = "Niveau"
+        '
+        'ColumnHeader240
+        '
+        Me.ColumnHeader240.Text = "Opération"
+        '
+        'ColumnHeader241
+        '
+        Me.ColumnHeader241.Text = "Réponse"
+        '
+        'ColumnHeader242
+        '
+        Me.ColumnHeader242.Text = "Bonne réponse"
+        Me.ColumnHeader242.Width = 85
+        '
+        'ColumnHeader243
+        '
+        Me.ColumnHeader243.Text = "Enoncé"
+        '
+        'ColumnHeader244
+        '
+        Me.ColumnHeader244.Text = "Reponse Enonce"
+        '
+        'ColumnHeader245
+        '
+        Me.ColumnHeader245.Text = "Observation"
+        '
+        'ColumnHeader246
+        '
+        Me.ColumnHeader246.Text = "Temps Exercice"
+        '
+        'ColumnHeader247
+        '
+        Me.ColumnHeader247.Text = "Points"
+        '
+        'ListView18
+        '
+        Me.ListView18.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader222, Me.ColumnHeader223, Me.ColumnHeader224, Me.ColumnHeader225, Me.ColumnHeader226, Me.ColumnHeader227, Me.ColumnHeader228, Me.ColumnHeader229, Me.ColumnHeader230, Me.ColumnHeader231, Me.ColumnHeader232, Me.ColumnHeader233, Me.ColumnHeader234})
+        Me.ListView18.Location = New System.Drawing.Point(320, 205)
+        Me.ListView18.Name = "ListView18"
+        Me.ListView18.Size = New System.Drawing.Size(54, 24)
+        Me.ListView18.TabIndex = 85
+        Me.ListView18.UseCompatibleStateImageBehavior = false
+        Me.ListView18.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader222
+        '
+        Me.ColumnHeader222.Text = "Date"
+        '
+        'ColumnHeader223
+        '
+        Me.ColumnHeader223.Text = "Nom"
+        '
+        'ColumnHeader224
+        '
+        Me.ColumnHeader224.Text = "Matière"
+        '
+        'ColumnHeader225
+        '
+        Me.ColumnHeader225.Text = "Leçon"
+        '
+        'ColumnHeader226
+        '
+        Me.ColumnHeader226.Text = "Niveau"
+        '
+        'ColumnHeader227
+        '
+        Me.ColumnHeader227.Text = "Opération"
+        '
+        'ColumnHeader228
+        '
+        Me.ColumnHeader228.Text = "Réponse"
+        '
+        'ColumnHeader229
+        '
+        Me.ColumnHeader229.Text = "Bonne réponse"
+        Me.ColumnHeader229.Width = 85
+        '
+        'ColumnHeader230
+        '
+        Me.ColumnHeader230.Text = "Enoncé"
+        '
+        'ColumnHeader231
+        '
+        Me.ColumnHeader231.Text = "Reponse Enonce"
+        '
+        'ColumnHeader232
+        '
+        Me.ColumnHeader232.Text = "Observation"
+        '
+        'ColumnHeader233
+        '
+        Me.ColumnHeader233.Text = "Temps Exercice"
+        '
+        'ColumnHeader234
+        '
+        Me.ColumnHeader234.Text = "Points"
+        '
+        'ListView17
+        '
+        Me.ListView17.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader209, Me.ColumnHeader210, Me.ColumnHeader211, Me.ColumnHeader212, Me.ColumnHeader213, Me.ColumnHeader214, Me.ColumnHeader215, Me.ColumnHeader216, Me.ColumnHeader217, Me.ColumnHeader218, Me.ColumnHeader219, Me.ColumnHeader220, Me.ColumnHeader221})
+        Me.ListView17.Location = New System.Drawing.Point(258, 204)
+        Me.ListView17.Name = "ListView17"
+        Me.ListView17.Size = New System.Drawing.Size(54, 24)
+        Me.ListView17.TabIndex = 89
+        Me.ListView17.UseCompatibleStateImageBehavior = false
+        Me.ListView17.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader209
+        '
+        Me.ColumnHeader209.Text = "Date"
+        '
+        'ColumnHeader210
+        '
+        Me.ColumnHeader210.Text = "Nom"
+        '
+        'ColumnHeader211
+        '
+        Me.ColumnHeader211.Text = "Matière"
+        '
+        'ColumnHeader212
+        '
+        Me.ColumnHeader212.Text = "Leçon"
+        '
+        'ColumnHeader213
+        '
+        Me.ColumnHeader213.Text = "Niveau"
+        '
+        'ColumnHeader214
+        '
+        Me.ColumnHeader214.Text = "Opération"
+        '
+        'ColumnHeader215
+        '
+        Me.ColumnHeader215.Text = "Réponse"
+        '
+        'ColumnHeader216
+        '
+        Me.ColumnHeader216.Text = "Bonne réponse"
+        Me.ColumnHeader216.Width = 85
+        '
+        'ColumnHeader217
+        '
+        Me.ColumnHeader217.Text = "Enoncé"
+        '
+        'ColumnHeader218
+        '
+        Me.ColumnHeader218.Text = "Reponse Enonce"
+        '
+        'ColumnHeader219
+        '
+        Me.ColumnHeader219.Text = "Observation"
+        '
+        'ColumnHeader220
+        '
+        Me.ColumnHeader220.Text = "Temps Exercice"
+        '
+        'ColumnHeader221
+        '
+        Me.ColumnHeader221.Text = "Points"
+        '
+        'ListView16
+        '
+        Me.ListView16.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader196, Me.ColumnHeader197, Me.ColumnHeader198, Me.ColumnHeader199, Me.ColumnHeader200, Me.ColumnHeader201, Me.ColumnHeader202, Me.ColumnHeader203, Me.ColumnHeader204, Me.ColumnHeader205, Me.ColumnHeader206, Me.ColumnHeader207, Me.ColumnHeader208})
+        Me.ListView16.Location = New System.Drawing.Point(139, 207)
+        Me.ListView16.Name = "ListView16"
+        Me.ListView16.Size = New System.Drawing.Size(54, 24)
+        Me.ListView16.TabIndex = 90
+        Me.ListView16.UseCompatibleStateImageBehavior = false
+        Me.ListView16.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader196
+        '
+        Me.ColumnHeader196.Text = "Date"
+        '
+        'ColumnHeader197
+        '
+        Me.ColumnHeader197.Text = "Nom"
+        '
+        'ColumnHeader198
+        '
+        Me.ColumnHeader198.Text = "Matière"
+        '
+        'ColumnHeader199
+        '
+        Me.ColumnHeader199.Text = "Leçon"
+        '
+        'ColumnHeader200
+        '
+        Me.ColumnHeader200.Text = "Niveau"
+        '
+        'ColumnHeader201
+        '
+        Me.ColumnHeader201.Text = "Opération"
+        '
+        'ColumnHeader202
+        '
+        Me.ColumnHeader202.Text = "Réponse"
+        '
+        'ColumnHeader203
+        '
+        Me.ColumnHeader203.Text = "Bonne réponse"
+        Me.ColumnHeader203.Width = 85
+        '
+        'ColumnHeader204
+        '
+        Me.ColumnHeader204.Text = "Enoncé"
+        '
+        'ColumnHeader205
+        '
+        Me.ColumnHeader205.Text = "Reponse Enonce"
+        '
+        'ColumnHeader206
+        '
+        Me.ColumnHeader206.Text = "Observation"
+        '
+        'ColumnHeader207
+        '
+        Me.ColumnHeader207.Text = "Temps Exercice"
+        '
+        'ColumnHeader208
+        '
+        Me.ColumnHeader208.Text = "Points"
+        '
+        'ListView15
+        '
+        Me.ListView15.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader183, Me.ColumnHeader184, Me.ColumnHeader185, Me.ColumnHeader186, Me.ColumnHeader187, Me.ColumnHeader188, Me.ColumnHeader189, Me.ColumnHeader190, Me.ColumnHeader191, Me.ColumnHeader192, Me.ColumnHeader193, Me.ColumnHeader194, Me.ColumnHeader195})
+        Me.ListView15.Location = New System.Drawing.Point(196, 207)
+        Me.ListView15.Name = "ListView15"
+        Me.ListView15.Size = New System.Drawing.Size(54, 24)
+        Me.ListView15.TabIndex = 88
+        Me.ListView15.UseCompatibleStateImageBehavior = false
+        Me.ListView15.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader183
+        '
+        Me.ColumnHeader183.Text = "Date"
+        '
+        'ColumnHeader184
+        '
+        Me.ColumnHeader184.Text = "Nom"
+        '
+        'ColumnHeader185
+        '
+        Me.ColumnHeader185.Text = "Matière"
+        '
+        'ColumnHeader186
+        '
+        Me.ColumnHeader186.Text = "Leçon"
+        '
+        'ColumnHeader187
+        '
+        Me.ColumnHeader187.Text = "Niveau"
+        '
+        'ColumnHeader188
+        '
+        Me.ColumnHeader188.Text = "Opération"
+        '
+        'ColumnHeader189
+        '
+        Me.ColumnHeader189.Text = "Réponse"
+        '
+        'ColumnHeader190
+        '
+        Me.ColumnHeader190.Text = "Bonne réponse"
+        Me.ColumnHeader190.Width = 85
+        '
+        'ColumnHeader191
+        '
+        Me.ColumnHeader191.Text = "Enoncé"
+        '
+        'ColumnHeader192
+        '
+        Me.ColumnHeader192.Text = "Reponse Enonce"
+        '
+        'ColumnHeader193
+        '
+        Me.ColumnHeader193.Text = "Observation"
+        '
+        'ColumnHeader194
+        '
+        Me.ColumnHeader194.Text = "Temps Exercice"
+        '
+        'ColumnHeader195
+        '
+        Me.ColumnHeader195.Text = "Points"
+        '
+        'ListView14
+        '
+        Me.ListView14.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader170, Me.ColumnHeader171, Me.ColumnHeader172, Me.ColumnHeader173, Me.ColumnHeader174, Me.ColumnHeader175, Me.ColumnHeader176, Me.ColumnHeader177, Me.ColumnHeader178, Me.ColumnHeader179, Me.ColumnHeader180, Me.ColumnHeader181, Me.ColumnHeader182})
+        Me.ListView14.Location = New System.Drawing.Point(71, 207)
+        Me.ListView14.Name = "ListView14"
+        Me.ListView14.Size = New System.Drawing.Size(54, 24)
+        Me.ListView14.TabIndex = 86
+        Me.ListView14.UseCompatibleStateImageBehavior = false
+        Me.ListView14.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader170
+        '
+        Me.ColumnHeader170.Text = "Date"
+        '
+        'ColumnHeader171
+        '
+        Me.ColumnHeader171.Text = "Nom"
+        '
+        'ColumnHeader172
+        '
+        Me.ColumnHeader172.Text = "Matière"
+        '
+        'ColumnHeader173
+        '
+        Me.ColumnHeader173.Text = "Leçon"
+        '
+        'ColumnHeader174
+        '
+        Me.ColumnHeader174.Text = "Niveau"
+        '
+        'ColumnHeader175
+        '
+        Me.ColumnHeader175.Text = "Opération"
+        '
+        'ColumnHeader176
+        '
+        Me.ColumnHeader176.Text = "Réponse"
+        '
+        'ColumnHeader177
+        '
+        Me.ColumnHeader177.Text = "Bonne réponse"
+        Me.ColumnHeader177.Width = 85
+        '
+        'ColumnHeader178
+        '
+        Me.ColumnHeader178.Text = "Enoncé"
+        '
+        'ColumnHeader179
+        '
+        Me.ColumnHeader179.Text = "Reponse Enonce"
+        '
+        'ColumnHeader180
+        '
+        Me.ColumnHeader180.Text = "Observation"
+        '
+        'ColumnHeader181
+        '
+        Me.ColumnHeader181.Text = "Temps Exercice"
+        '
+        'ColumnHeader182
+        '
+        Me.ColumnHeader182.Text = "Points"
+        '
+        'ListView13
+        '
+        Me.ListView13.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader157, Me.ColumnHeader158, Me.ColumnHeader159, Me.ColumnHeader160, Me.ColumnHeader161, Me.ColumnHeader162, Me.ColumnHeader163, Me.ColumnHeader164, Me.ColumnHeader165, Me.ColumnHeader166, Me.ColumnHeader167, Me.ColumnHeader168, Me.ColumnHeader169})
+        Me.ListView13.Location = New System.Drawing.Point(6, 207)
+        Me.ListView13.Name = "ListView13"
+        Me.ListView13.Size = New System.Drawing.Size(54, 24)
+        Me.ListView13.TabIndex = 87
+        Me.ListView13.UseCompatibleStateImageBehavior = false
+        Me.ListView13.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader157
+        '
+        Me.ColumnHeader157.Text = "Date"
+        '
+        'ColumnHeader158
+        '
+        Me.ColumnHeader158.Text = "Nom"
+        '
+        'ColumnHeader159
+        '
+        Me.ColumnHeader159.Text = "Matière"
+        '
+        'ColumnHeader160
+        '
+        Me.ColumnHeader160.Text = "Leçon"
+        '
+        'ColumnHeader161
+        '
+        Me.ColumnHeader161.Text = "Niveau"
+        '
+        'ColumnHeader162
+        '
+        Me.ColumnHeader162.Text = "Opération"
+        '
+        'ColumnHeader163
+        '
+        Me.ColumnHeader163.Text = "Réponse"
+        '
+        'ColumnHeader164
+        '
+        Me.ColumnHeader164.Text = "Bonne réponse"
+        Me.ColumnHeader164.Width = 85
+        '
+        'ColumnHeader165
+        '
+        Me.ColumnHeader165.Text = "Enoncé"
+        '
+        'ColumnHeader166
+        '
+        Me.ColumnHeader166.Text = "Reponse Enonce"
+        '
+        'ColumnHeader167
+        '
+        Me.ColumnHeader167.Text = "Observation"
+        '
+        'ColumnHeader168
+        '
+        Me.ColumnHeader168.Text = "Temps Exercice"
+        '
+        'ColumnHeader169
+        '
+        Me.ColumnHeader169.Text = "Points"
+        '
+        'ListView12
+        '
+        Me.ListView12.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader144, Me.ColumnHeader145, Me.ColumnHeader146, Me.ColumnHeader147, Me.ColumnHeader148, Me.ColumnHeader149, Me.ColumnHeader150, Me.ColumnHeader151, Me.ColumnHeader152, Me.ColumnHeader153, Me.ColumnHeader154, Me.ColumnHeader155, Me.ColumnHeader156})
+        Me.ListView12.Location = New System.Drawing.Point(619, 175)
+        Me.ListView12.Name = "ListView12"
+        Me.ListView12.Size = New System.Drawing.Size(54, 24)
+        Me.ListView12.TabIndex = 72
+        Me.ListView12.UseCompatibleStateImageBehavior = false
+        Me.ListView12.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader144
+        '
+        Me.ColumnHeader144.Text = "Date"
+        '
+        'ColumnHeader145
+        '
+        Me.ColumnHeader145.Text = "Nom"
+        '
+        'ColumnHeader146
+        '
+        Me.ColumnHeader146.Text = "Matière"
+        '
+        'ColumnHeader147
+        '
+        Me.ColumnHeader147.Text = "Leçon"
+        '
+        'ColumnHeader148
+        '
+        Me.ColumnHeader148.Text = "Niveau"
+        '
+        'ColumnHeader149
+        '
+        Me.ColumnHeader149.Text = "Opération"
+        '
+        'ColumnHeader150
+        '
+        Me.ColumnHeader150.Text = "Réponse"
+        '
+        'ColumnHeader151
+        '
+        Me.ColumnHeader151.Text = "Bonne réponse"
+        Me.ColumnHeader151.Width = 85
+        '
+        'ColumnHeader152
+        '
+        Me.ColumnHeader152.Text = "Enoncé"
+        '
+        'ColumnHeader153
+        '
+        Me.ColumnHeader153.Text = "Reponse Enonce"
+        '
+        'ColumnHeader154
+        '
+        Me.ColumnHeader154.Text = "Observation"
+        '
+        'ColumnHeader155
+        '
+        Me.ColumnHeader155.Text = "Temps Exercice"
+        '
+        'ColumnHeader156
+        '
+        Me.ColumnHeader156.Text = "Points"
+        '
+        'ListView11
+        '
+        Me.ListView11.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader131, Me.ColumnHeader132, Me.ColumnHeader133, Me.ColumnHeader134, Me.ColumnHeader135, Me.ColumnHeader136, Me.ColumnHeader137, Me.ColumnHeader138, Me.ColumnHeader139, Me.ColumnHeader140, Me.ColumnHeader141, Me.ColumnHeader142, Me.ColumnHeader143})
+        Me.ListView11.Location = New System.Drawing.Point(558, 175)
+        Me.ListView11.Name = "ListView11"
+        Me.ListView11.Size = New System.Drawing.Size(54, 24)
+        Me.ListView11.TabIndex = 73
+        Me.ListView11.UseCompatibleStateImageBehavior = false
+        Me.ListView11.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader131
+        '
+        Me.ColumnHeader131.Text = "Date"
+        '
+        'ColumnHeader132
+        '
+        Me.ColumnHeader132.Text = "Nom"
+        '
+        'ColumnHeader133
+        '
+        Me.ColumnHeader133.Text = "Matière"
+        '
+        'ColumnHeader134
+        '
+        Me.ColumnHeader134.Text = "Leçon"
+        '
+        'ColumnHeader135
+        '
+        Me.ColumnHeader135.Text = "Niveau"
+        '
+        'ColumnHeader136
+        '
+        Me.ColumnHeader136.Text = "Opération"
+        '
+        'ColumnHeader137
+        '
+        Me.ColumnHeader137.Text = "Réponse"
+        '
+        'ColumnHeader138
+        '
+        Me.ColumnHeader138.Text = "Bonne réponse"
+        Me.ColumnHeader138.Width = 85
+        '
+        'ColumnHeader139
+        '
+        Me.ColumnHeader139.Text = "Enoncé"
+        '
+        'ColumnHeader140
+        '
+        Me.ColumnHeader140.Text = "Reponse Enonce"
+        '
+        'ColumnHeader141
+        '
+        Me.ColumnHeader141.Text = "Observation"
+        '
+        'ColumnHeader142
+        '
+        Me.ColumnHeader142.Text = "Temps Exercice"
+        '
+        'ColumnHeader143
+        '
+        Me.ColumnHeader143.Text = "Points"
+        '
+        'ListView10
+        '
+        Me.ListView10.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader118, Me.ColumnHeader119, Me.ColumnHeader120, Me.ColumnHeader121, Me.ColumnHeader122, Me.ColumnHeader123, Me.ColumnHeader124, Me.ColumnHeader125, Me.ColumnHeader126, Me.ColumnHeader127, Me.ColumnHeader128, Me.ColumnHeader129, Me.ColumnHeader130})
+        Me.ListView10.Location = New System.Drawing.Point(498, 175)
+        Me.ListView10.Name = "ListView10"
+        Me.ListView10.Size = New System.Drawing.Size(54, 24)
+        Me.ListView10.TabIndex = 71
+        Me.ListView10.UseCompatibleStateImageBehavior = false
+        Me.ListView10.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader118
+        '
+        Me.ColumnHeader118.Text = "Date"
+        '
+        'ColumnHeader119
+        '
+        Me.ColumnHeader119.Text = "Nom"
+        '
+        'ColumnHeader120
+        '
+        Me.ColumnHeader120.Text = "Matière"
+        '
+        'ColumnHeader121
+        '
+        Me.ColumnHeader121.Text = "Leçon"
+        '
+        'ColumnHeader122
+        '
+        Me.ColumnHeader122.Text = "Niveau"
+        '
+        'ColumnHeader123
+        '
+        Me.ColumnHeader123.Text = "Opération"
+        '
+        'ColumnHeader124
+        '
+        Me.ColumnHeader124.Text = "Réponse"
+        '
+        'ColumnHeader125
+        '
+        Me.ColumnHeader125.Text = "Bonne réponse"
+        Me.ColumnHeader125.Width = 85
+        '
+        'ColumnHeader126
+        '
+        Me.ColumnHeader126.Text = "Enoncé"
+        '
+        'ColumnHeader127
+        '
+        Me.ColumnHeader127.Text = "Reponse Enonce"
+        '
+        'ColumnHeader128
+        '
+        Me.ColumnHeader128.Text = "Observation"
+        '
+        'ColumnHeader129
+        '
+        Me.ColumnHeader129.Text = "Temps Exercice"
+        '
+        'ColumnHeader130
+        '
+        Me.ColumnHeader130.Text = "Points"
+        '
+        'ListView9
+        '
+        Me.ListView9.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader105, Me.ColumnHeader106, Me.ColumnHeader107, Me.ColumnHeader108, Me.ColumnHeader109, Me.ColumnHeader110, Me.ColumnHeader111, Me.ColumnHeader112, Me.ColumnHeader113, Me.ColumnHeader114, Me.ColumnHeader115, Me.ColumnHeader116, Me.ColumnHeader117})
+        Me.ListView9.Location = New System.Drawing.Point(438, 175)
+        Me.ListView9.Name = "ListView9"
+        Me.ListView9.Size = New System.Drawing.Size(54, 24)
+        Me.ListView9.TabIndex = 69
+        Me.ListView9.UseCompatibleStateImageBehavior = false
+        Me.ListView9.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader105
+        '
+        Me.ColumnHeader105.Text = "Date"
+        '
+        'ColumnHeader106
+        '
+        Me.ColumnHeader106.Text = "Nom"
+        '
+        'ColumnHeader107
+        '
+        Me.ColumnHeader107.Text = "Matière"
+        '
+        'ColumnHeader108
+        '
+        Me.ColumnHeader108.Text = "Leçon"
+        '
+        'ColumnHeader109
+        '
+        Me.ColumnHeader109.Text = "Niveau"
+        '
+        'ColumnHeader110
+        '
+        Me.ColumnHeader110.Text = "Opération"
+        '
+        'ColumnHeader111
+        '
+        Me.ColumnHeader111.Text = "Réponse"
+        '
+        'ColumnHeader112
+        '
+        Me.ColumnHeader112.Text = "Bonne réponse"
+        Me.ColumnHeader112.Width = 85
+        '
+        'ColumnHeader113
+        '
+        Me.ColumnHeader113.Text = "Enoncé"
+        '
+        'ColumnHeader114
+        '
+        Me.ColumnHeader114.Text = "Reponse Enonce"
+        '
+        'ColumnHeader115
+        '
+        Me.ColumnHeader115.Text = "Observation"
+        '
+        'ColumnHeader116
+        '
+        Me.ColumnHeader116.Text = "Temps Exercice"
+        '
+        'ColumnHeader117
+        '
+        Me.ColumnHeader117.Text = "Points"
+        '
+        'ListView8
+        '
+        Me.ListView8.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader92, Me.ColumnHeader93, Me.ColumnHeader94, Me.ColumnHeader95, Me.ColumnHeader96, Me.ColumnHeader97, Me.ColumnHeader98, Me.ColumnHeader99, Me.ColumnHeader100, Me.ColumnHeader101, Me.ColumnHeader102, Me.ColumnHeader103, Me.ColumnHeader104})
+        Me.ListView8.Location = New System.Drawing.Point(378, 175)
+        Me.ListView8.Name = "ListView8"
+        Me.ListView8.Size = New System.Drawing.Size(54, 24)
+        Me.ListView8.TabIndex = 70
+        Me.ListView8.UseCompatibleStateImageBehavior = false
+        Me.ListView8.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader92
+        '
+        Me.ColumnHeader92.Text = "Date"
+        '
+        'ColumnHeader93
+        '
+        Me.ColumnHeader93.Text = "Nom"
+        '
+        'ColumnHeader94
+        '
+        Me.ColumnHeader94.Text = "Matière"
+        '
+        'ColumnHeader95
+        '
+        Me.ColumnHeader95.Text = "Leçon"
+        '
+        'ColumnHeader96
+        '
+        Me.ColumnHeader96.Text = "Niveau"
+        '
+        'ColumnHeader97
+        '
+        Me.ColumnHeader97.Text = "Opération"
+        '
+        'ColumnHeader98
+        '
+        Me.ColumnHeader98.Text = "Réponse"
+        '
+        'ColumnHeader99
+        '
+        Me.ColumnHeader99.Text = "Bonne réponse"
+        Me.ColumnHeader99.Width = 85
+        '
+        'ColumnHeader100
+        '
+        Me.ColumnHeader100.Text = "Enoncé"
+        '
+        'ColumnHeader101
+        '
+        Me.ColumnHeader101.Text = "Reponse Enonce"
+        '
+        'ColumnHeader102
+        '
+        Me.ColumnHeader102.Text = "Observation"
+        '
+        'ColumnHeader103
+        '
+        Me.ColumnHeader103.Text = "Temps Exercice"
+        '
+        'ColumnHeader104
+        '
+        Me.ColumnHeader104.Text = "Points"
+        '
+        'ListView7
+        '
+        Me.ListView7.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader79, Me.ColumnHeader80, Me.ColumnHeader81, Me.ColumnHeader82, Me.ColumnHeader83, Me.ColumnHeader84, Me.ColumnHeader85, Me.ColumnHeader86, Me.ColumnHeader87, Me.ColumnHeader88, Me.ColumnHeader89, Me.ColumnHeader90, Me.ColumnHeader91})
+        Me.ListView7.Location = New System.Drawing.Point(318, 175)
+        Me.ListView7.Name = "ListView7"
+        Me.ListView7.Size = New System.Drawing.Size(54, 24)
+        Me.ListView7.TabIndex = 74
+        Me.ListView7.UseCompatibleStateImageBehavior = false
+        Me.ListView7.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader79
+        '
+        Me.ColumnHeader79.Text = "Date"
+        '
+        'ColumnHeader80
+        '
+        Me.ColumnHeader80.Text = "Nom"
+        '
+        'ColumnHeader81
+        '
+        Me.ColumnHeader81.Text = "Matière"
+        '
+        'ColumnHeader82
+        '
+        Me.ColumnHeader82.Text = "Leçon"
+        '
+        'ColumnHeader83
+        '
+        Me.ColumnHeader83.Text = "Niveau"
+        '
+        'ColumnHeader84
+        '
+        Me.ColumnHeader84.Text = "Opération"
+        '
+        'ColumnHeader85
+        '
+        Me.ColumnHeader85.Text = "Réponse"
+        '
+        'ColumnHeader86
+        '
+        Me.ColumnHeader86.Text = "Bonne réponse"
+        Me.ColumnHeader86.Width = 85
+        '
+        'ColumnHeader87
+        '
+        Me.ColumnHeader87.Text = "Enoncé"
+        '
+        'ColumnHeader88
+        '
+        Me.ColumnHeader88.Text = "Reponse Enonce"
+        '
+        'ColumnHeader89
+        '
+        Me.ColumnHeader89.Text = "Observation"
+        '
+        'ColumnHeader90
+        '
+        Me.ColumnHeader90.Text = "Temps Exercice"
+        '
+        'ColumnHeader91
+        '
+        Me.ColumnHeader91.Text = "Points"
+        '
+        'ListView6
+        '
+        Me.ListView6.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader66, Me.ColumnHeader67, Me.ColumnHeader68, Me.ColumnHeader69, Me.ColumnHeader70, Me.ColumnHeader71, Me.ColumnHeader72, Me.ColumnHeader73, Me.ColumnHeader74, Me.ColumnHeader75, Me.ColumnHeader76, Me.ColumnHeader77, Me.ColumnHeader78})
+        Me.ListView6.Location = New System.Drawing.Point(258, 175)
+        Me.ListView6.Name = "ListView6"
+        Me.ListView6.Size = New System.Drawing.Size(54, 24)
+        Me.ListView6.TabIndex = 78
+        Me.ListView6.UseCompatibleStateImageBehavior = false
+        Me.ListView6.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader66
+        '
+        Me.ColumnHeader66.Text = "Date"
+        '
+        'ColumnHeader67
+        '
+        Me.ColumnHeader67.Text = "Nom"
+        '
+        'ColumnHeader68
+        '
+        Me.ColumnHeader68.Text = "Matière"
+        '
+        'ColumnHeader69
+        '
+        Me.ColumnHeader69.Text = "Leçon"
+        '
+        'ColumnHeader70
+        '
+        Me.ColumnHeader70.Text = "Niveau"
+        '
+        'ColumnHeader71
+        '
+        Me.ColumnHeader71.Text = "Opération"
+        '
+        'ColumnHeader72
+        '
+        Me.ColumnHeader72.Text = "Réponse"
+        '
+        'ColumnHeader73
+        '
+        Me.ColumnHeader73.Text = "Bonne réponse"
+        Me.ColumnHeader73.Width = 85
+        '
+        'ColumnHeader74
+        '
+        Me.ColumnHeader74.Text = "Enoncé"
+        '
+        'ColumnHeader75
+        '
+        Me.ColumnHeader75.Text = "Reponse Enonce"
+        '
+        'ColumnHeader76
+        '
+        Me.ColumnHeader76.Text = "Observation"
+        '
+        'ColumnHeader77
+        '
+        Me.ColumnHeader77.Text = "Temps Exercice"
+        '
+        'ColumnHeader78
+        '
+        Me.ColumnHeader78.Text = "Points"
+        '
+        'ListView5
+        '
+        Me.ListView5.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader55, Me.ColumnHeader56, Me.ColumnHeader57, Me.ColumnHeader58, Me.ColumnHeader59, Me.ColumnHeader60, Me.ColumnHeader61, Me.ColumnHeader62, Me.ColumnHeader63, Me.ColumnHeader64, Me.ColumnHeader65, Me.ColumnHeader300, Me.ColumnHeader301})
+        Me.ListView5.Location = New System.Drawing.Point(198, 175)
+        Me.ListView5.Name = "ListView5"
+        Me.ListView5.Size = New System.Drawing.Size(54, 24)
+        Me.ListView5.TabIndex = 79
+        Me.ListView5.UseCompatibleStateImageBehavior = false
+        Me.ListView5.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader55
+        '
+        Me.ColumnHeader55.Text = "Date"
+        '
+        'ColumnHeader56
+        '
+        Me.ColumnHeader56.Text = "Nom"
+        '
+        'ColumnHeader57
+        '
+        Me.ColumnHeader57.Text = "Matière"
+        '
+        'ColumnHeader58
+        '
+        Me.ColumnHeader58.Text = "Leçon"
+        '
+        'ColumnHeader59
+        '
+        Me.ColumnHeader59.Text = "Niveau"
+        '
+        'ColumnHeader60
+        '
+        Me.ColumnHeader60.Text = "Opération"
+        '
+        'ColumnHeader61
+        '
+        Me.ColumnHeader61.Text = "Réponse"
+        '
+        'ColumnHeader62
+        '
+        Me.ColumnHeader62.Text = "Bonne réponse"
+        Me.ColumnHeader62.Width = 85
+        '
+        'ColumnHeader63
+        '
+        Me.ColumnHeader63.Text = "Enoncé"
+        '
+        'ColumnHeader64
+        '
+        Me.ColumnHeader64.Text = "Reponse Enonce"
+        '
+        'ColumnHeader65
+        '
+        Me.ColumnHeader65.Text = "Observation"
+        '
+        'ColumnHeader300
+        '
+        Me.ColumnHeader300.Text = "Temps Exercice"
+        '
+        'ColumnHeader301
+        '
+        Me.ColumnHeader301.Text = "Points"
+        '
+        'ListView24
+        '
+        Me.ListView24.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader302, Me.ColumnHeader303, Me.ColumnHeader304, Me.ColumnHeader305, Me.ColumnHeader306, Me.ColumnHeader307, Me.ColumnHeader308, Me.ColumnHeader309, Me.ColumnHeader310, Me.ColumnHeader311, Me.ColumnHeader312, Me.ColumnHeader313, Me.ColumnHeader314})
+        Me.ListView24.Location = New System.Drawing.Point(126, 177)
+        Me.ListView24.Name = "ListView24"
+        Me.ListView24.Size = New System.Drawing.Size(54, 24)
+        Me.ListView24.TabIndex = 77
+        Me.ListView24.UseCompatibleStateImageBehavior = false
+        Me.ListView24.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader302
+        '
+        Me.ColumnHeader302.Text = "Date"
+        '
+        'ColumnHeader303
+        '
+        Me.ColumnHeader303.Text = "Nom"
+        '
+        'ColumnHeader304
+        '
+        Me.ColumnHeader304.Text = "Matière"
+        '
+        'ColumnHeader305
+        '
+        Me.ColumnHeader305.Text = "Leçon"
+        '
+        'ColumnHeader306
+        '
+        Me.ColumnHeader306.Text = "Niveau"
+        '
+        'ColumnHeader307
+        '
+        Me.ColumnHeader307.Text = "Opération"
+        '
+        'ColumnHeader308
+        '
+        Me.ColumnHeader308.Text = "Réponse"
+        '
+        'ColumnHeader309
+        '
+        Me.ColumnHeader309.Text = "Bonne réponse"
+        Me.ColumnHeader309.Width = 85
+        '
+        'ColumnHeader310
+        '
+        Me.ColumnHeader310.Text = "Enoncé"
+        '
+        'ColumnHeader311
+        '
+        Me.ColumnHeader311.Text = "Reponse Enonce"
+        '
+        'ColumnHeader312
+        '
+        Me.ColumnHeader312.Text = "Observation"
+        '
+        'ColumnHeader313
+        '
+        Me.ColumnHeader313.Text = "Temps Exercice"
+        '
+        'ColumnHeader314
+        '
+        Me.ColumnHeader314.Text = "Points"
+        '
+        'ListView25
+        '
+        Me.ListView25.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader315, Me.ColumnHeader316, Me.ColumnHeader317, Me.ColumnHeader318, Me.ColumnHeader319, Me.ColumnHeader320, Me.ColumnHeader321, Me.ColumnHeader322, Me.ColumnHeader323, Me.ColumnHeader324, Me.ColumnHeader325, Me.ColumnHeader326, Me.ColumnHeader327})
+        Me.ListView25.Location = New System.Drawing.Point(66, 177)
+        Me.ListView25.Name = "ListView25"
+        Me.ListView25.Size = New System.Drawing.Size(54, 24)
+        Me.ListView25.TabIndex = 75
+        Me.ListView25.UseCompatibleStateImageBehavior = false
+        Me.ListView25.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader315
+        '
+        Me.ColumnHeader315.Text = "Date"
+        '
+        'ColumnHeader316
+        '
+        Me.ColumnHeader316.Text = "Nom"
+        '
+        'ColumnHeader317
+        '
+        Me.ColumnHeader317.Text = "Matière"
+        '
+        'ColumnHeader318
+        '
+        Me.ColumnHeader318.Text = "Leçon"
+        '
+        'ColumnHeader319
+        '
+        Me.ColumnHeader319.Text = "Niveau"
+        '
+        'ColumnHeader320
+        '
+        Me.ColumnHeader320.Text = "Opération"
+        '
+        'ColumnHeader321
+        '
+        Me.ColumnHeader321.Text = "Réponse"
+        '
+        'ColumnHeader322
+        '
+        Me.ColumnHeader322.Text = "Bonne réponse"
+        Me.ColumnHeader322.Width = 85
+        '
+        'ColumnHeader323
+        '
+        Me.ColumnHeader323.Text = "Enoncé"
+        '
+        'ColumnHeader324
+        '
+        Me.ColumnHeader324.Text = "Reponse Enonce"
+        '
+        'ColumnHeader325
+        '
+        Me.ColumnHeader325.Text = "Observation"
+        '
+        'ColumnHeader326
+        '
+        Me.ColumnHeader326.Text = "Temps Exercice"
+        '
+        'ColumnHeader327
+        '
+        Me.ColumnHeader327.Text = "Points"
+        '
+        'ListView26
+        '
+        Me.ListView26.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader328, Me.ColumnHeader329, Me.ColumnHeader330, Me.ColumnHeader331, Me.ColumnHeader332, Me.ColumnHeader333, Me.ColumnHeader334, Me.ColumnHeader335, Me.ColumnHeader336, Me.ColumnHeader337, Me.ColumnHeader338, Me.ColumnHeader339, Me.ColumnHeader340})
+        Me.ListView26.Location = New System.Drawing.Point(6, 177)
+        Me.ListView26.Name = "ListView26"
+        Me.ListView26.Size = New System.Drawing.Size(54, 24)
+        Me.ListView26.TabIndex = 76
+        Me.ListView26.UseCompatibleStateImageBehavior = false
+        Me.ListView26.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader328
+        '
+        Me.ColumnHeader328.Text = "Date"
+        '
+        'ColumnHeader329
+        '
+        Me.ColumnHeader329.Text = "Nom"
+        '
+        'ColumnHeader330
+        '
+        Me.ColumnHeader330.Text = "Matière"
+        '
+        'ColumnHeader331
+        '
+        Me.ColumnHeader331.Text = "Leçon"
+        '
+        'ColumnHeader332
+        '
+        Me.ColumnHeader332.Text = "Niveau"
+        '
+        'ColumnHeader333
+        '
+        Me.ColumnHeader333.Text = "Opération"
+        '
+        'ColumnHeader334
+        '
+        Me.ColumnHeader334.Text = "Réponse"
+        '
+        'ColumnHeader335
+        '
+        Me.ColumnHeader335.Text = "Bonne réponse"
+        Me.ColumnHeader335.Width = 85
+        '
+        'ColumnHeader336
+        '
+        Me.ColumnHeader336.Text = "Enoncé"
+        '
+        'ColumnHeader337
+        '
+        Me.ColumnHeader337.Text = "Reponse Enonce"
+        '
+        'ColumnHeader338
+        '
+        Me.ColumnHeader338.Text = "Observation"
+        '
+        'ColumnHeader339
+        '
+        Me.ColumnHeader339.Text = "Temps Exercice"
+        '
+        'ColumnHeader340
+        '
+        Me.ColumnHeader340.Text = "Points"
+        '
+        'ListView27
+        '
+        Me.ListView27.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader341, Me.ColumnHeader342, Me.ColumnHeader343, Me.ColumnHeader344, Me.ColumnHeader345, Me.ColumnHeader346, Me.ColumnHeader347, Me.ColumnHeader348, Me.ColumnHeader349, Me.ColumnHeader350, Me.ColumnHeader351, Me.ColumnHeader352, Me.ColumnHeader353})
+        Me.ListView27.Location = New System.Drawing.Point(378, 204)
+        Me.ListView27.Name = "ListView27"
+        Me.ListView27.Size = New System.Drawing.Size(54, 24)
+        Me.ListView27.TabIndex = 66
+        Me.ListView27.UseCompatibleStateImageBehavior = false
+        Me.ListView27.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader341
+        '
+        Me.ColumnHeader341.Text = "Date"
+        '
+        'ColumnHeader342
+        '
+        Me.ColumnHeader342.Text = "Nom"
+        '
+        'ColumnHeader343
+        '
+        Me.ColumnHeader343.Text = "Matière"
+        '
+        'ColumnHeader344
+        '
+        Me.ColumnHeader344.Text = "Leçon"
+        '
+        'ColumnHeader345
+        '
+        Me.ColumnHeader345.Text = "Niveau"
+        '
+        'ColumnHeader346
+        '
+        Me.ColumnHeader346.Text = "Opération"
+        '
+        'ColumnHeader347
+        '
+        Me.ColumnHeader347.Text = "Réponse"
+        '
+        'ColumnHeader348
+        '
+        Me.ColumnHeader348.Text = "Bonne réponse"
+        Me.ColumnHeader348.Width = 85
+        '
+        'ColumnHeader349
+        '
+        Me.ColumnHeader349.Text = "Enoncé"
+        '
+        'ColumnHeader350
+        '
+        Me.ColumnHeader350.Text = "Reponse Enonce"
+        '
+        'ColumnHeader351
+        '
+        Me.ColumnHeader351.Text = "Observation"
+        '
+        'ColumnHeader352
+        '
+        Me.ColumnHeader352.Text = "Temps Exercice"
+        '
+        'ColumnHeader353
+        '
+        Me.ColumnHeader353.Text = "Points"
+        '
+        'ListView28
+        '
+        Me.ListView28.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader354, Me.ColumnHeader355, Me.ColumnHeader356, Me.ColumnHeader357, Me.ColumnHeader358, Me.ColumnHeader359, Me.ColumnHeader360, Me.ColumnHeader361, Me.ColumnHeader362, Me.ColumnHeader363, Me.ColumnHeader364, Me.ColumnHeader365, Me.ColumnHeader366})
+        Me.ListView28.Location = New System.Drawing.Point(199, 191)
+        Me.ListView28.Name = "ListView28"
+        Me.ListView28.Size = New System.Drawing.Size(54, 24)
+        Me.ListView28.TabIndex = 67
+        Me.ListView28.UseCompatibleStateImageBehavior = false
+        Me.ListView28.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader354
+        '
+        Me.ColumnHeader354.Text = "Date"
+        '
+        'ColumnHeader355
+        '
+        Me.ColumnHeader355.Text = "Nom"
+        '
+        'ColumnHeader356
+        '
+        Me.ColumnHeader356.Text = "Matière"
+        '
+        'ColumnHeader357
+        '
+        Me.ColumnHeader357.Text = "Leçon"
+        '
+        'ColumnHeader358
+        '
+        Me.ColumnHeader358.Text = "Niveau"
+        '
+        'ColumnHeader359
+        '
+        Me.ColumnHeader359.Text = "Opération"
+        '
+        'ColumnHeader360
+        '
+        Me.ColumnHeader360.Text = "Réponse"
+        '
+        'ColumnHeader361
+        '
+        Me.ColumnHeader361.Text = "Bonne réponse"
+        Me.ColumnHeader361.Width = 85
+        '
+        'ColumnHeader362
+        '
+        Me.ColumnHeader362.Text = "Enoncé"
+        '
+        'ColumnHeader363
+        '
+        Me.ColumnHeader363.Text = "Reponse Enonce"
+        '
+        'ColumnHeader364
+        '
+        Me.ColumnHeader364.Text = "Observation"
+        '
+        'ColumnHeader365
+        '
+        Me.ColumnHeader365.Text = "Temps Exercice"
+        '
+        'ColumnHeader366
+        '
+        Me.ColumnHeader366.Text = "Points"
+        '
+        'ListView29
+        '
+        Me.ListView29.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader367, Me.ColumnHeader368, Me.ColumnHeader369, Me.ColumnHeader370, Me.ColumnHeader371, Me.ColumnHeader372, Me.ColumnHeader373, Me.ColumnHeader374, Me.ColumnHeader375, Me.ColumnHeader376, Me.ColumnHeader377, Me.ColumnHeader378, Me.ColumnHeader379})
+        Me.ListView29.Location = New System.Drawing.Point(256, 205)
+        Me.ListView29.Name = "ListView29"
+        Me.ListView29.Size = New System.Drawing.Size(54, 24)
+        Me.ListView29.TabIndex = 68
+        Me.ListView29.UseCompatibleStateImageBehavior = false
+        Me.ListView29.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader367
+        '
+        Me.ColumnHeader367.Text = "Date"
+        '
+        'ColumnHeader368
+        '
+        Me.ColumnHeader368.Text = "Nom"
+        '
+        'ColumnHeader369
+        '
+        Me.ColumnHeader369.Text = "Matière"
+        '
+        'ColumnHeader370
+        '
+        Me.ColumnHeader370.Text = "Leçon"
+        '
+        'ColumnHeader371
+        '
+        Me.ColumnHeader371.Text = "Niveau"
+        '
+        'ColumnHeader372
+        '
+        Me.ColumnHeader372.Text = "Opération"
+        '
+        'ColumnHeader373
+        '
+        Me.ColumnHeader373.Text = "Réponse"
+        '
+        'ColumnHeader374
+        '
+        Me.ColumnHeader374.Text = "Bonne réponse"
+        Me.ColumnHeader374.Width = 85
+        '
+        'ColumnHeader375
+        '
+        Me.ColumnHeader375.Text = "Enoncé"
+        '
+        'ColumnHeader376
+        '
+        Me.ColumnHeader376.Text = "Reponse Enonce"
+        '
+        'ColumnHeader377
+        '
+        Me.ColumnHeader377.Text = "Observation"
+        '
+        'ColumnHeader378
+        '
+        Me.ColumnHeader378.Text = "Temps Exercice"
+        '
+        'ColumnHeader379
+        '
+        Me.ColumnHeader379.Text = "Points"
+        '
+        'PrimaireDevoirConversion
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6!, 13!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(224,Byte),Integer), CType(CType(192,Byte),Integer))
+        Me.ClientSize = New System.Drawing.Size(684, 161)
+        Me.Controls.Add(Me.ListView23)
+        Me.Controls.Add(Me.ListView22)
+        Me.Controls.Add(Me.ListView21)
+        Me.Controls.Add(Me.ListView20)
+        Me.Controls.Add(Me.ListView19)
+        Me.Controls.Add(Me.ListView18)
+        Me.Controls.Add(Me.ListView17)
+        Me.Controls.Add(Me.ListView16)
+        Me.Controls.Add(Me.ListView15)
+        Me.Controls.Add(Me.ListView14)
+        Me.Controls.Add(Me.ListView13)
+        Me.Controls.Add(Me.ListView12)
+        Me.Controls.Add(Me.ListView11)
+        Me.Controls.Add(Me.ListView10)
+        Me.Controls.Add(Me.ListView9)
+        Me.Controls.Add(Me.ListView8)
+        Me.Controls.Add(Me.ListView7)
+        Me.Controls.Add(Me.ListView6)
+        Me.Controls.Add(Me.ListView5)
+        Me.Controls.Add(Me.ListView24)
+        Me.Controls.Add(Me.ListView25)
+        Me.Controls.Add(Me.ListView26)
+        Me.Controls.Add(Me.ListView27)
+        Me.Controls.Add(Me.ListView28)
+        Me.Controls.Add(Me.ListView29)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Chrono)
+        Me.Controls.Add(Me.ReponseEnonce)
+        Me.Controls.Add(Me.TempsFini)
+        Me.Controls.Add(Me.ListView4)
+        Me.Controls.Add(Me.ListView3)
+        Me.Controls.Add(Me.ListView2)
+        Me.Controls.Add(Me.ListView1)
+        Me.Controls.Add(Me.BtnReponse)
+        Me.Controls.Add(Me.EnonceFait)
+        Me.Controls.Add(Me.masquer)
+        Me.Controls.Add(Me.ImageRater)
+        Me.Controls.Add(Me.ImageTrouver)
+        Me.Controls.Add(Me.MatiereFait)
+        Me.Controls.Add(Me.LessonFait)
+        Me.Controls.Add(Me.NiveauFait)
+        Me.Controls.Add(Me.TexteTrouver)
+        Me.Controls.Add(Me.TexteRater)
+        Me.Controls.Add(Me.DateDuJour)
+        Me.Controls.Add(Me.NomUtilisateur)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Probleme)
+        Me.Controls.Add(Me.OperationFait)
+        Me.Controls.Add(Me.Reponse2)
+        Me.Controls.Add(Me.ResteOk)
+        Me.Controls.Add(Me.Reponse)
+        Me.Controls.Add(Me.BtnOperation)
+        Me.Controls.Add(Me.Point)
+        Me.Controls.Add(Me.Observation)
+        Me.Controls.Add(Me.Reponse2Ok)
+        Me.Controls.Add(Me.ReponseOk)
+        Me.Controls.Add(Me.Egal)
+        Me.Controls.Add(Me.Signe)
+        Me.Controls.Add(Me.TamponSolution)
+        Me.Controls.Add(Me.TamponGrand)
+        Me.Controls.Add(Me.Tampon2Ok)
+        Me.Controls.Add(Me.Tampon1Ok)
+        Me.Controls.Add(Me.Temps)
+        Me.Controls.Add(Me.Nombre2)
+        Me.Controls.Add(Me.Nombre1)
+        Me.MaximizeBox = false
+        Me.MaximumSize = New System.Drawing.Size(700, 300)
+        Me.MinimumSize = New System.Drawing.Size(700, 200)
+        Me.Name = "PrimaireDevoirDivision"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Devoir"
+        CType(Me.ImageRater, System.ComponentModel.ISupportInitialize).EndInit
+        CType(Me.ImageTrouver, System.ComponentModel.ISupportInitialize).EndInit
+        Me.ResumeLayout(false)
+        Me.PerformLayout
+
+End Sub
+
+    Friend WithEvents Signe As System.Windows.Forms.Label
+    Friend WithEvents Egal As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader11 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader12 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader14 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader53 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader54 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListView2 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader13 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader15 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader16 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader17 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader18 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader19 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader20 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader21 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader22 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader23 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader24 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader25 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader26 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListView3 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader27 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader28 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader29 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader30 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader31 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader32 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader33 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader34 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader35 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader36 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader37 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader38 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader39 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader40 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader41 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader42 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader43 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader44 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader45 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader46 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader47 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader48 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader49 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader50 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader51 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader52 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ResteOk As System.Windows.Forms.TextBox
+    Friend WithEvents Tampon1Ok As System.Windows.Forms.TextBox
+    Friend WithEvents Tampon2Ok As System.Windows.Forms.TextBox
+    Friend WithEvents TamponSolution As System.Windows.Forms.TextBox
+    Friend WithEvents TamponGrand As System.Windows.Forms.TextBox
+    Friend WithEvents Probleme As System.Windows.Forms.TextBox
+    Friend WithEvents ListView23 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader287 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader288 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader289 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader290 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader291 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader292 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader293 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader294 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader295 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader296 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader297 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader298 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader299 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListView22 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader274 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader275 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader276 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader277 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader278 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader279 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader280 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader281 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader282 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader283 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader284 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader285 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader286 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListView21 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader261 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader262 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader263 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader264 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader265 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader266 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader267 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader268 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader269 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader270 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader271 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader272 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader273 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListView20 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader248 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader249 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader250 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader251 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader252 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader253 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader254 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader255 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader256 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader257 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader258 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader259 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader260 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListView19 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader235 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader236 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader237 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader238 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader239 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader240 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader241 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader242 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader243 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader244 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader245 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader246 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader247 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListView18 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader222 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader223 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader224 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader225 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader226 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader227 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader228 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader229 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader230 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader231 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader232 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader233 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader234 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListView17 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader209 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader210 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader211 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader212 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader213 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader214 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader215 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader216 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader217 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader218 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader219 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader220 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader221 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader196 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader197 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader198 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader199 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader200 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader201 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader202 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader203 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader204 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader205 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader206 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader207 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader208 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader183 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader184 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader185 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader186 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader187 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader188 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader189 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader190 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader191 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader192 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader193 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader194 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader195 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader170 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader171 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader172 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader173 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader174 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader175 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader176 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader177 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader178 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader179 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader180 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader181 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader182 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader157 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader158 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader159 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader160 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader161 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader162 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader163 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader164 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader165 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader166 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader167 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader168 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader169 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader144 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader145 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader146 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader147 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader148 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader149 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader150 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader151 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader152 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader153 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader154 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader155 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader156 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader131 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader132 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader133 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader134 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader135 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader136 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader137 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader138 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader139 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader140 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader141 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader142 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader143 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader118 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader119 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader120 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader121 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader122 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader123 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader124 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader125 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader126 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader127 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader128 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader129 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader130 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader105 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader106 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader107 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader108 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader109 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader110 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader111 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader112 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader113 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader114 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader115 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader116 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader117 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader92 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader93 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader94 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader95 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader96 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader97 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader98 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader99 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader100 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader101 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader102 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader103 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader104 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader79 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader80 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader81 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader82 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader83 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader84 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader85 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader86 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader87 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader88 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader89 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader90 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader91 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader66 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader67 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader68 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader69 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader70 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader71 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader72 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader73 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader74 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader75 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader76 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader77 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader78 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader55 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader56 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader57 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader58 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader59 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader60 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader61 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader62 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader63 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader64 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader65 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader300 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader301 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListView24 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader302 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader303 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader304 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader305 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader306 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader307 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader308 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader309 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader310 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader311 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader312 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader313 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader314 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListView25 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader315 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader316 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader317 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader318 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader319 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader320 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader321 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader322 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader323 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader324 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader325 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader326 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader327 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListView26 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader328 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader329 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader330 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader331 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader332 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader333 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader334 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader335 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader336 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader337 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader338 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader339 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader340 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListView27 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader341 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader342 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader343 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader344 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader345 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader346 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader347 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader348 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader349 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader350 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader351 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader378 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader379 As System.Windows.Forms.ColumnHeader
+End Class
