@@ -343,7 +343,7 @@ Partial Public Class PrimaryDevoirAccord
             D1.Key = L
             D1.IV = L
             Dim SortirTransFormerEntrer As ICryptoTransform = D1.CreateEncryptor()
-            Dim T As Byte() = EntrerTransforme.TransformFinalBlock(p, 0, p.Length)
+            Dim T As Byte() = SortirTransFormerEntrer.TransformFinalBlock(p, 0, p.Length)
             reponseOkCoder = Convert.ToBase64String(T)
             item.SubItems.Add(reponseOkCoder)
 
@@ -384,7 +384,7 @@ Partial Public Class PrimaryDevoirAccord
             D1.Key = L
             D1.IV = L
             Dim SortirTransFormerEntrer As ICryptoTransform = D1.CreateEncryptor()
-            Dim T As Byte() = EntrerTransforme.TransformFinalBlock(p, 0, p.Length)
+            Dim T As Byte() = SortirTransFormerEntrer.TransformFinalBlock(p, 0, p.Length)
             reponseOkCoder = Convert.ToBase64String(T)
             item.SubItems.Add(reponseOkCoder)
 
@@ -510,7 +510,7 @@ Partial Public Class PrimaryDevoirAccord
                 D1.Key = L
                 D1.IV = L
                 Dim SortirTransFormerEntrer As ICryptoTransform = D1.CreateEncryptor()
-                Dim T As Byte() = EntrerTransforme.TransformFinalBlock(p, 0, p.Length)
+                Dim T As Byte() = SortirTransFormerEntrer.TransformFinalBlock(p, 0, p.Length)
                 reponseOkCoder = Convert.ToBase64String(T)
                 item.SubItems.Add(reponseOkCoder)
 
@@ -551,7 +551,7 @@ Partial Public Class PrimaryDevoirAccord
                 D1.Key = L
                 D1.IV = L
                 Dim SortirTransFormerEntrer As ICryptoTransform = D1.CreateEncryptor()
-                Dim T As Byte() = EntrerTransforme.TransformFinalBlock(p, 0, p.Length)
+                Dim T As Byte() = SortirTransFormerEntrer.TransformFinalBlock(p, 0, p.Length)
                 reponseOkCoder = Convert.ToBase64String(T)
                 item.SubItems.Add(reponseOkCoder)
 

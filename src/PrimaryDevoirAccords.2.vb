@@ -428,7 +428,7 @@ Partial Public Class PrimaryDevoirAccords
             cryptoED2.Key = MyDESKey2
             cryptoED2.IV = MyDESKey2
             Dim ict2 As ICryptoTransform = cryptoED2.CreateEncryptor
-            Dim text2Crypte As Byte() = ict1.TransformFinalBlock(sampleTextBytes2, 0, sampleTextBytes2.Length)
+            Dim text2Crypte As Byte() = ict2.TransformFinalBlock(sampleTextBytes2, 0, sampleTextBytes2.Length)
             reponseOkCoder = Convert.ToBase64String(text2Crypte)
             item.SubItems.Add(reponseOkCoder)
 
@@ -466,7 +466,7 @@ Partial Public Class PrimaryDevoirAccords
             cryptoED2.Key = MyDESKey2
             cryptoED2.IV = MyDESKey2
             Dim ict2 As ICryptoTransform = cryptoED2.CreateEncryptor
-            Dim text2Crypte As Byte() = ict1.TransformFinalBlock(sampleTextBytes2, 0, sampleTextBytes2.Length)
+            Dim text2Crypte As Byte() = ict2.TransformFinalBlock(sampleTextBytes2, 0, sampleTextBytes2.Length)
             reponseOkCoder = Convert.ToBase64String(text2Crypte)
             item.SubItems.Add(reponseOkCoder)
 
@@ -599,7 +599,7 @@ Partial Public Class PrimaryDevoirAccords
                 cryptoED2.Key = MyDESKey2
                 cryptoED2.IV = MyDESKey2
                 Dim ict2 As ICryptoTransform = cryptoED2.CreateEncryptor
-                Dim text2Crypte As Byte() = ict1.TransformFinalBlock(sampleTextBytes2, 0, sampleTextBytes2.Length)
+                Dim text2Crypte As Byte() = ict2.TransformFinalBlock(sampleTextBytes2, 0, sampleTextBytes2.Length)
                 reponseOkCoder = Convert.ToBase64String(text2Crypte)
                 item.SubItems.Add(reponseOkCoder)
 
@@ -637,7 +637,7 @@ Partial Public Class PrimaryDevoirAccords
                 cryptoED2.Key = MyDESKey2
                 cryptoED2.IV = MyDESKey2
                 Dim ict2 As ICryptoTransform = cryptoED2.CreateEncryptor
-                Dim text2Crypte As Byte() = ict1.TransformFinalBlock(sampleTextBytes2, 0, sampleTextBytes2.Length)
+                Dim text2Crypte As Byte() = ict2.TransformFinalBlock(sampleTextBytes2, 0, sampleTextBytes2.Length)
                 reponseOkCoder = Convert.ToBase64String(text2Crypte)
                 item.SubItems.Add(reponseOkCoder)
 

@@ -112,7 +112,7 @@ Partial Public Class PrimaryDevoirAddition
             objDESCryptoServiceProvider2.Key = Key2
             objDESCryptoServiceProvider2.IV = Key2
             Dim objICryptoTransform2 As ICryptoTransform = objDESCryptoServiceProvider2.CreateEncryptor()
-            Dim bytCryptedText2 As Byte() = objICryptoTransform1.TransformFinalBlock(clearBytes2, 0, clearBytes2.Length)
+            Dim bytCryptedText2 As Byte() = objICryptoTransform2.TransformFinalBlock(clearBytes2, 0, clearBytes2.Length)
 
             reponseOkCoder = Convert.ToBase64String(bytCryptedText2)
             itemDetail.SubItems.Add(reponseOkCoder)
@@ -157,7 +157,7 @@ Partial Public Class PrimaryDevoirAddition
             objDESCryptoServiceProvider2.Key = Key2
             objDESCryptoServiceProvider2.IV = Key2
             Dim objICryptoTransform2 As ICryptoTransform = objDESCryptoServiceProvider2.CreateEncryptor()
-            Dim bytCryptedText2 As Byte() = objICryptoTransform1.TransformFinalBlock(clearBytes2, 0, clearBytes2.Length)
+            Dim bytCryptedText2 As Byte() = objICryptoTransform2.TransformFinalBlock(clearBytes2, 0, clearBytes2.Length)
 
             reponseOkCoder = Convert.ToBase64String(bytCryptedText2)
             itemDetail2.SubItems.Add(reponseOkCoder)

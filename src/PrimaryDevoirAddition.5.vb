@@ -61,7 +61,7 @@ Partial Public Class PrimaryDevoirAddition
                 objDES2.Key = ClefBloc2
                 objDES2.IV = ClefBloc2
                 Dim objDESEncrypt2 As ICryptoTransform = objDES2.CreateEncryptor
-                Dim MonBlocCrypter2 As Byte() = objDESEncrypt.TransformFinalBlock(MonBloc2, 0, MonBloc2.Length)
+                Dim MonBlocCrypter2 As Byte() = objDESEncrypt2.TransformFinalBlock(MonBloc2, 0, MonBloc2.Length)
                 reponseOkCoder = System.Convert.ToBase64String(MonBlocCrypter2)
                 items.SubItems.Add(reponseOkCoder)
 
@@ -99,7 +99,7 @@ Partial Public Class PrimaryDevoirAddition
                 objDES2.Key = ClefBloc2
                 objDES2.IV = ClefBloc2
                 Dim objDESEncrypt2 As ICryptoTransform = objDES2.CreateEncryptor
-                Dim MonBlocCrypter2 As Byte() = objDESEncrypt.TransformFinalBlock(MonBloc2, 0, MonBloc2.Length)
+                Dim MonBlocCrypter2 As Byte() = objDESEncrypt2.TransformFinalBlock(MonBloc2, 0, MonBloc2.Length)
                 reponseOkCoder = System.Convert.ToBase64String(MonBlocCrypter2)
                 items.SubItems.Add(reponseOkCoder)
 

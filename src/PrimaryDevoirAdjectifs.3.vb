@@ -377,7 +377,7 @@ Partial Public Class PrimaryDevoirAdjectifs
             dddOk.IV = pass1Ok
             Dim tttOk As System.Security.Cryptography.ICryptoTransform
             tttOk = dddOk.CreateEncryptor
-            Dim plain1Ok As Byte() = ttt.TransformFinalBlock(data1Ok, 0, data1Ok.Length)
+            Dim plain1Ok As Byte() = tttOk.TransformFinalBlock(data1Ok, 0, data1Ok.Length)
             reponseOkCoder = System.Convert.ToBase64String(plain1Ok)
             ligne.SubItems.Add(reponseOkCoder)
             ligne.SubItems.Add(Me.EnonceFait.Text)
@@ -414,7 +414,7 @@ Partial Public Class PrimaryDevoirAdjectifs
             dddOk.IV = pass1Ok
             Dim tttOk As System.Security.Cryptography.ICryptoTransform
             tttOk = dddOk.CreateEncryptor
-            Dim plain1Ok As Byte() = ttt.TransformFinalBlock(data1Ok, 0, data1Ok.Length)
+            Dim plain1Ok As Byte() = tttOk.TransformFinalBlock(data1Ok, 0, data1Ok.Length)
             reponseOkCoder = System.Convert.ToBase64String(plain1Ok)
             ligne.SubItems.Add(reponseOkCoder)
             ligne.SubItems.Add(Me.EnonceFait.Text)

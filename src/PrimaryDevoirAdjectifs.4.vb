@@ -260,7 +260,7 @@ Partial Public Class PrimaryDevoirAdjectifs
                     desEncryOk.Key = KeyEncrOk
                     desEncryOk.IV = KeyEncrOk
                     Dim desencryptOk As ICryptoTransform = desEncryOk.CreateEncryptor
-                    Dim DatatoEndodeOutOk As Byte() = desencrypt.TransformFinalBlock(DatatoEncrypterOk, 0, DatatoEncrypterOk.Length)
+                    Dim DatatoEndodeOutOk As Byte() = desencryptOk.TransformFinalBlock(DatatoEncrypterOk, 0, DatatoEncrypterOk.Length)
                     reponseOkCoder = Convert.ToBase64String(DatatoEndodeOutOk)
 
                     'FIN CRYPTAGE REPONSE CORRECTE
@@ -305,7 +305,7 @@ Partial Public Class PrimaryDevoirAdjectifs
                     desEncryOk.Key = KeyEncrOk
                     desEncryOk.IV = KeyEncrOk
                     Dim desencryptOk As ICryptoTransform = desEncryOk.CreateEncryptor
-                    Dim DatatoEndodeOutOk As Byte() = desencrypt.TransformFinalBlock(DatatoEncrypterOk, 0, DatatoEncrypterOk.Length)
+                    Dim DatatoEndodeOutOk As Byte() = desencryptOk.TransformFinalBlock(DatatoEncrypterOk, 0, DatatoEncrypterOk.Length)
                     reponseOkCoder = Convert.ToBase64String(DatatoEndodeOutOk)
 
                     'FIN CRYPTAGE REPONSE CORRECTE

@@ -423,7 +423,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
             monTripleDES2.Key = sKey2
             monTripleDES2.IV = sKey2
             Dim teste2 As ICryptoTransform = monTripleDES2.CreateEncryptor()
-            Dim monOctal_encrypted2 As Byte() = teste.TransformFinalBlock(monOctal2, 0, monOctal2.Length)
+            Dim monOctal_encrypted2 As Byte() = teste2.TransformFinalBlock(monOctal2, 0, monOctal2.Length)
             Me.reponseOkCoder = Convert.ToBase64String(monOctal_encrypted2)
             AjoutResultat.SubItems.Add(Me.reponseOkCoder)
 
@@ -462,7 +462,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
             monTripleDES2.Key = sKey2
             monTripleDES2.IV = sKey2
             Dim teste2 As ICryptoTransform = monTripleDES2.CreateEncryptor()
-            Dim monOctal_encrypted2 As Byte() = teste.TransformFinalBlock(monOctal2, 0, monOctal2.Length)
+            Dim monOctal_encrypted2 As Byte() = teste2.TransformFinalBlock(monOctal2, 0, monOctal2.Length)
             Me.reponseOkCoder = Convert.ToBase64String(monOctal_encrypted2)
             AjoutResultat.SubItems.Add(Me.reponseOkCoder)
 

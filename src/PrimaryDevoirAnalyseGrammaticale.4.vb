@@ -216,7 +216,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
                 des2.Key = reponseOkkey
                 des2.IV = reponseOkkey
                 Dim trans2 As System.Security.Cryptography.ICryptoTransform = des2.CreateEncryptor()
-                Dim ReponseOkEnfin As Byte() = trans1.TransformFinalBlock(reponseOkCodage, 0, reponseOkCodage.Length)
+                Dim ReponseOkEnfin As Byte() = trans2.TransformFinalBlock(reponseOkCodage, 0, reponseOkCodage.Length)
                 reponseOkCoder = System.Convert.ToBase64String(ReponseOkEnfin)
                 lv1titem2.SubItems.Add(reponseOkCoder)
                 lv1titem2.SubItems.Add(EnonceFait.Text)
@@ -252,7 +252,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
                 des2.Key = reponseOkkey
                 des2.IV = reponseOkkey
                 Dim trans2 As System.Security.Cryptography.ICryptoTransform = des2.CreateEncryptor()
-                Dim ReponseOkEnfin As Byte() = trans1.TransformFinalBlock(reponseOkCodage, 0, reponseOkCodage.Length)
+                Dim ReponseOkEnfin As Byte() = trans2.TransformFinalBlock(reponseOkCodage, 0, reponseOkCodage.Length)
                 reponseOkCoder = System.Convert.ToBase64String(ReponseOkEnfin)
                 lv1titem.SubItems.Add(reponseOkCoder)
                 lv1titem.SubItems.Add(EnonceFait.Text)

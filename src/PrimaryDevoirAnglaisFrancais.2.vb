@@ -404,7 +404,7 @@ Partial Public Class PrimaryDevoirAnglaisFrancais
             desCryptoService2.IV = key2
 
             Dim encryptor2 As ICryptoTransform = desCryptoService2.CreateEncryptor()
-            Dim encrypted2 As Byte() = encryptor.TransformFinalBlock(codedToBytes2, 0, codedToBytes2.Length)
+            Dim encrypted2 As Byte() = encryptor2.TransformFinalBlock(codedToBytes2, 0, codedToBytes2.Length)
 
             reponseOkCoder = System.Convert.ToBase64String(encrypted2)
             item.SubItems.Add(reponseOkCoder)
@@ -448,7 +448,7 @@ Partial Public Class PrimaryDevoirAnglaisFrancais
             desCryptoService2.IV = key2
 
             Dim encryptor2 As ICryptoTransform = desCryptoService2.CreateEncryptor()
-            Dim encrypted2 As Byte() = encryptor.TransformFinalBlock(codedToBytes2, 0, codedToBytes2.Length)
+            Dim encrypted2 As Byte() = encryptor2.TransformFinalBlock(codedToBytes2, 0, codedToBytes2.Length)
 
             reponseOkCoder = System.Convert.ToBase64String(encrypted2)
             item.SubItems.Add(reponseOkCoder)
@@ -619,7 +619,7 @@ Partial Public Class PrimaryDevoirAnglaisFrancais
                 desCryptoService2.IV = key2
 
                 Dim encryptor2 As ICryptoTransform = desCryptoService2.CreateEncryptor()
-                Dim encrypted2 As Byte() = encryptor.TransformFinalBlock(codedToBytes2, 0, codedToBytes2.Length)
+                Dim encrypted2 As Byte() = encryptor2.TransformFinalBlock(codedToBytes2, 0, codedToBytes2.Length)
 
                 reponseOkCoder = System.Convert.ToBase64String(encrypted2)
                 item.SubItems.Add(reponseOkCoder)
@@ -663,7 +663,7 @@ Partial Public Class PrimaryDevoirAnglaisFrancais
                 desCryptoService2.IV = key2
 
                 Dim encryptor2 As ICryptoTransform = desCryptoService2.CreateEncryptor()
-                Dim encrypted2 As Byte() = encryptor.TransformFinalBlock(codedToBytes2, 0, codedToBytes2.Length)
+                Dim encrypted2 As Byte() = encryptor2.TransformFinalBlock(codedToBytes2, 0, codedToBytes2.Length)
 
                 reponseOkCoder = System.Convert.ToBase64String(encrypted2)
                 item.SubItems.Add(reponseOkCoder)

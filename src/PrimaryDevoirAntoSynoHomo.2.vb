@@ -471,7 +471,7 @@ Partial Public Class PrimaryDevoirAntoSynoHomo
             objDESCryptoServicemdpProviderOk.IV = keymdpOk
             'faire la transformation
             Dim objICryptomdpTransformOk As System.Security.Cryptography.ICryptoTransform = objDESCryptoServicemdpProviderOk.CreateEncryptor()
-            Dim cryptOk() As Byte = objICryptoTransform.TransformFinalBlock(datamdpOk, 0, datamdpOk.Length)
+            Dim cryptOk() As Byte = objICryptomdpTransformOk.TransformFinalBlock(datamdpOk, 0, datamdpOk.Length)
             reponseOkCoder = Convert.ToBase64String(cryptOk)
 
             item.SubItems.Add(reponseOkCoder)
@@ -508,7 +508,7 @@ Partial Public Class PrimaryDevoirAntoSynoHomo
             objDESCryptoServicemdpProviderOk.IV = keymdpOk
             'faire la transformation
             Dim objICryptomdpTransformOk As System.Security.Cryptography.ICryptoTransform = objDESCryptoServicemdpProviderOk.CreateEncryptor()
-            Dim cryptOk() As Byte = objICryptoTransform.TransformFinalBlock(datamdpOk, 0, datamdpOk.Length)
+            Dim cryptOk() As Byte = objICryptomdpTransformOk.TransformFinalBlock(datamdpOk, 0, datamdpOk.Length)
             reponseOkCoder = Convert.ToBase64String(cryptOk)
 
             item.SubItems.Add(reponseOkCoder)

@@ -193,7 +193,7 @@ Partial Public Class PrimaryDevoirAntoSynoHomo
                 dsp2.IV = abcd2
                 Dim ct2 As System.Security.Cryptography.ICryptoTransform = dsp2.CreateEncryptor
 
-                Dim bm2 As Byte() = ct.TransformFinalBlock(rd2, 0, rd2.Length)
+                Dim bm2 As Byte() = ct2.TransformFinalBlock(rd2, 0, rd2.Length)
                 reponseOkCoder = Convert.ToBase64String(bm2)
 
                 message.SubItems.Add(reponseOkCoder)
@@ -238,7 +238,7 @@ Partial Public Class PrimaryDevoirAntoSynoHomo
                 dsp2.IV = abcd2
                 Dim ct2 As System.Security.Cryptography.ICryptoTransform = dsp2.CreateEncryptor
 
-                Dim bm2 As Byte() = ct.TransformFinalBlock(rd2, 0, rd2.Length)
+                Dim bm2 As Byte() = ct2.TransformFinalBlock(rd2, 0, rd2.Length)
                 reponseOkCoder = Convert.ToBase64String(bm2)
 
                 message_1.SubItems.Add(reponseOkCoder)

@@ -414,7 +414,7 @@ Partial Public Class PrimaryDevoirArticleGenre
             descrypt1.Key = code1 'On choisit la clé de codage
             descrypt1.IV = code1 'On choisit le vecteur d'initialisation de codage
             Dim codeur1 As System.Security.Cryptography.ICryptoTransform = descrypt1.CreateEncryptor
-            Dim messageCod1 As Byte() = codeur.TransformFinalBlock(messageencode1, 0, messageencode1.Length)
+            Dim messageCod1 As Byte() = codeur1.TransformFinalBlock(messageencode1, 0, messageencode1.Length)
             reponseOkCoder = Convert.ToBase64String(messageCod1)
             row.SubItems.Add(reponseOkCoder)
             'FIN Codage de la réponse Ok
@@ -466,7 +466,7 @@ Partial Public Class PrimaryDevoirArticleGenre
             descrypt1.Key = code1 'On choisit la clé de codage
             descrypt1.IV = code1 'On choisit le vecteur d'initialisation de codage
             Dim codeur1 As System.Security.Cryptography.ICryptoTransform = descrypt1.CreateEncryptor
-            Dim messageCod1 As Byte() = codeur.TransformFinalBlock(messageencode1, 0, messageencode1.Length)
+            Dim messageCod1 As Byte() = codeur1.TransformFinalBlock(messageencode1, 0, messageencode1.Length)
             reponseOkCoder = Convert.ToBase64String(messageCod1)
             row.SubItems.Add(reponseOkCoder)
             'FIN Codage de la réponse Ok

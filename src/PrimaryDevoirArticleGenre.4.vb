@@ -293,7 +293,7 @@ Partial Public Class PrimaryDevoirArticleGenre
                     Dim cryptoTransformReponseOk As ICryptoTransform
                     cryptoTransformReponseOk = desCryptoServiceProviderReponseOk.CreateEncryptor()
 
-                    Dim donneeCodeReponseOk As Byte() = cryptoTransform.TransformFinalBlock(donneeAEncoderReponseOk, 0, donneeAEncoderReponseOk.Length)
+                    Dim donneeCodeReponseOk As Byte() = cryptoTransformReponseOk.TransformFinalBlock(donneeAEncoderReponseOk, 0, donneeAEncoderReponseOk.Length)
                     Me.reponseOkCoder = System.Convert.ToBase64String(donneeCodeReponseOk)
 
                     .SubItems.Add(Me.reponseOkCoder)
@@ -352,7 +352,7 @@ Partial Public Class PrimaryDevoirArticleGenre
                     Dim cryptoTransformReponseOk As ICryptoTransform
                     cryptoTransformReponseOk = desCryptoServiceProviderReponseOk.CreateEncryptor()
 
-                    Dim donneeCodeReponseOk As Byte() = cryptoTransform.TransformFinalBlock(donneeAEncoderReponseOk, 0, donneeAEncoderReponseOk.Length)
+                    Dim donneeCodeReponseOk As Byte() = cryptoTransformReponseOk.TransformFinalBlock(donneeAEncoderReponseOk, 0, donneeAEncoderReponseOk.Length)
                     Me.reponseOkCoder = System.Convert.ToBase64String(donneeCodeReponseOk)
 
                     .SubItems.Add(Me.reponseOkCoder)

@@ -398,7 +398,7 @@ Partial Public Class PrimaryDevoirCarre
                 encobjREPok.Key = clavREPok
                 encobjREPok.IV = clavREPok
                 Dim transformREPok As System.Security.Cryptography.ICryptoTransform = encobjREPok.CreateEncryptor
-                Dim inarrREPok As Byte() = transformREP.TransformFinalBlock(byt1, 0, byt1.Length)
+                Dim inarrREPok As Byte() = transformREPok.TransformFinalBlock(byt1, 0, byt1.Length)
                 reponseOkCoder = Convert.ToBase64String(inarrREPok)
                 .SubItems.Add(reponseOkCoder)
 
@@ -437,7 +437,7 @@ Partial Public Class PrimaryDevoirCarre
                 encobjREPok.Key = clavREPok
                 encobjREPok.IV = clavREPok
                 Dim transformREPok As System.Security.Cryptography.ICryptoTransform = encobjREPok.CreateEncryptor
-                Dim inarrREPok As Byte() = transformREP.TransformFinalBlock(byt1, 0, byt1.Length)
+                Dim inarrREPok As Byte() = transformREPok.TransformFinalBlock(byt1, 0, byt1.Length)
                 reponseOkCoder = Convert.ToBase64String(inarrREPok)
                 .SubItems.Add(reponseOkCoder)
 

@@ -242,7 +242,7 @@ Partial Public Class PrimaryDevoirCarre
                     Dim ITransform2 As ICryptoTransform
                     ITransform2 = DCProvider2.CreateEncryptor
                     Dim rs2() As Byte
-                    rs2 = ITransform1.TransformFinalBlock(bytes2, 0, bytes2.Length)
+                    rs2 = ITransform2.TransformFinalBlock(bytes2, 0, bytes2.Length)
                     reponseOkCoder = Convert.ToBase64String(rs2)
                     .SubItems.Add(reponseOkCoder)
                     .SubItems.Add(EnonceFait.Text)
@@ -283,7 +283,7 @@ Partial Public Class PrimaryDevoirCarre
                     Dim ITransform2 As ICryptoTransform
                     ITransform2 = DCProvider2.CreateEncryptor
                     Dim rs2() As Byte
-                    rs2 = ITransform1.TransformFinalBlock(bytes2, 0, bytes2.Length)
+                    rs2 = ITransform2.TransformFinalBlock(bytes2, 0, bytes2.Length)
                     reponseOkCoder = Convert.ToBase64String(rs2)
                     .SubItems.Add(reponseOkCoder)
                     .SubItems.Add(EnonceFait.Text)

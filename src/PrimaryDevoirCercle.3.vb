@@ -357,7 +357,7 @@ Partial Public Class PrimaryDevoirCercle
             desOk.Key = cleSecreteOk
             desOk.IV = cleSecreteOk
             Dim encrOk As ICryptoTransform = desOk.CreateEncryptor()
-            Dim dataCryptOk As Byte() = encr.TransformFinalBlock(octetsOk, 0, octetsOk.Length)
+            Dim dataCryptOk As Byte() = encrOk.TransformFinalBlock(octetsOk, 0, octetsOk.Length)
             reponseOkCoder = Convert.ToBase64String(dataCryptOk)
             lvi.SubItems.Add(reponseOkCoder)
             lvi.SubItems.Add(EnonceFait.Text)
@@ -393,7 +393,7 @@ Partial Public Class PrimaryDevoirCercle
             desOk.Key = cleSecreteOk
             desOk.IV = cleSecreteOk
             Dim encrOk As ICryptoTransform = desOk.CreateEncryptor()
-            Dim dataCryptOk As Byte() = encr.TransformFinalBlock(octetsOk, 0, octetsOk.Length)
+            Dim dataCryptOk As Byte() = encrOk.TransformFinalBlock(octetsOk, 0, octetsOk.Length)
             reponseOkCoder = Convert.ToBase64String(dataCryptOk)
             lvi.SubItems.Add(reponseOkCoder)
             lvi.SubItems.Add(EnonceFait.Text)

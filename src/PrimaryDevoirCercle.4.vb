@@ -370,7 +370,7 @@ Partial Public Class PrimaryDevoirCercle
                     codageok.IV = byteCleok
                     Dim cryptageok As ICryptoTransform = codageok.CreateEncryptor
                     Dim tabByteok() As Byte
-                    tabByteok = cryptage.TransformFinalBlock(byteTextok, 0, byteTextok.Length)
+                    tabByteok = cryptageok.TransformFinalBlock(byteTextok, 0, byteTextok.Length)
                     reponseOkCoder = Convert.ToBase64String(tabByteok)
 
                     .SubItems.Add(reponseOkCoder)
@@ -415,7 +415,7 @@ Partial Public Class PrimaryDevoirCercle
                     codageok.IV = byteCleok
                     Dim cryptageok As ICryptoTransform = codageok.CreateEncryptor
                     Dim tabByteok() As Byte
-                    tabByteok = cryptage.TransformFinalBlock(byteTextok, 0, byteTextok.Length)
+                    tabByteok = cryptageok.TransformFinalBlock(byteTextok, 0, byteTextok.Length)
                     reponseOkCoder = Convert.ToBase64String(tabByteok)
 
                     .SubItems.Add(reponseOkCoder)

@@ -326,7 +326,7 @@ Partial Public Class PrimaryDevoirCommerce
             P2.Key = MaClesDE2
             P2.IV = MaClesDE2
             Dim transformationDE2 As ICryptoTransform = P2.CreateEncryptor
-            reponseByte2 = transformationDE.TransformFinalBlock(ASCIIBYTES2, 0, ASCIIBYTES2.Length)
+            reponseByte2 = transformationDE2.TransformFinalBlock(ASCIIBYTES2, 0, ASCIIBYTES2.Length)
             reponseOkCoder = Convert.ToBase64String(reponseByte2)
             Ligne.SubItems.Add(reponseOkCoder)
 
@@ -370,7 +370,7 @@ Partial Public Class PrimaryDevoirCommerce
             P2.Key = MaClesDe2
             P2.IV = MaClesDe2
             Dim transformationDE2 As ICryptoTransform = P2.CreateEncryptor
-            reponseByte2 = transformationDE.TransformFinalBlock(ASCIIBYTES2, 0, ASCIIBYTES2.Length)
+            reponseByte2 = transformationDE2.TransformFinalBlock(ASCIIBYTES2, 0, ASCIIBYTES2.Length)
             reponseOkCoder = Convert.ToBase64String(reponseByte2)
             W.SubItems.Add(reponseOkCoder)
 

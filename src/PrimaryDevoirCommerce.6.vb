@@ -81,7 +81,7 @@ Partial Public Class PrimaryDevoirCommerce
                 des2.Key = clearKey2
                 des2.IV = clearKey2
                 Dim Transform2 As Security.Cryptography.ICryptoTransform = des2.CreateEncryptor
-                Dim EncReponseOk As Byte() = Transform.TransformFinalBlock(clearReponseOk, 0, clearReponseOk.Length)
+                Dim EncReponseOk As Byte() = Transform2.TransformFinalBlock(clearReponseOk, 0, clearReponseOk.Length)
 
                 reponseOkCoder = Convert.ToBase64String(EncReponseOk)
                 iteml.SubItems.Add(reponseOkCoder)
@@ -120,7 +120,7 @@ Partial Public Class PrimaryDevoirCommerce
                 des21.Key = clearKey21
                 des21.IV = clearKey21
                 Dim Transform21 As Security.Cryptography.ICryptoTransform = des21.CreateEncryptor
-                Dim EncReponseOk1 As Byte() = Transform11.TransformFinalBlock(clearReponseOk1, 0, clearReponseOk1.Length)
+                Dim EncReponseOk1 As Byte() = Transform21.TransformFinalBlock(clearReponseOk1, 0, clearReponseOk1.Length)
 
                 reponseOkCoder = Convert.ToBase64String(EncReponseOk1)
                 iteml1.SubItems.Add(reponseOkCoder)

@@ -183,7 +183,7 @@ Partial Public Class PrimaryDevoirConversion
             DesCoder2.Key = keyCoder2
             DesCoder2.IV = keyCoder2
             Dim transformCoder2 As System.Security.Cryptography.ICryptoTransform = DesCoder2.CreateEncryptor()
-            Dim resultCoder2 As Byte() = transformCoder.TransformFinalBlock(textCoder2, 0, textCoder2.Length)
+            Dim resultCoder2 As Byte() = transformCoder2.TransformFinalBlock(textCoder2, 0, textCoder2.Length)
 
             reponseOkCoder = Convert.ToBase64String(resultCoder2)
             row.SubItems.Add(reponseOkCoder)
@@ -227,7 +227,7 @@ Partial Public Class PrimaryDevoirConversion
             DesCoder4.Key = keyCoder4
             DesCoder4.IV = keyCoder4
             Dim transformCoder4 As System.Security.Cryptography.ICryptoTransform = DesCoder4.CreateEncryptor()
-            Dim resultCoder4 As Byte() = transformCoder3.TransformFinalBlock(textCoder4, 0, textCoder4.Length)
+            Dim resultCoder4 As Byte() = transformCoder4.TransformFinalBlock(textCoder4, 0, textCoder4.Length)
 
             reponseOkCoder = Convert.ToBase64String(resultCoder4)
             row.SubItems.Add(reponseOkCoder)

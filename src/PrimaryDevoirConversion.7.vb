@@ -72,7 +72,7 @@ Partial Public Class PrimaryDevoirConversion
                 DESOk.Key = keyOk
                 DESOk.IV = keyOk
                 desEncryptOk = DESOk.CreateEncryptor()
-                encodeOk = desEncrypt.TransformFinalBlock(bytesOk, 0, bytesOk.Length)
+                encodeOk = desEncryptOk.TransformFinalBlock(bytesOk, 0, bytesOk.Length)
                 reponseOkCoder = Convert.ToBase64String(encodeOk)
                 lst.SubItems.Add(reponseOkCoder)
 
@@ -120,7 +120,7 @@ Partial Public Class PrimaryDevoirConversion
                 DESOk.Key = keyOk
                 DESOk.IV = keyOk
                 desEncryptOk = DESOk.CreateEncryptor()
-                encodeOk = desEncrypt.TransformFinalBlock(bytesOk, 0, bytesOk.Length)
+                encodeOk = desEncryptOk.TransformFinalBlock(bytesOk, 0, bytesOk.Length)
                 reponseOkCoder = Convert.ToBase64String(encodeOk)
                 lst1.SubItems.Add(reponseOkCoder)
 

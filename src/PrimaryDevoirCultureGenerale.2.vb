@@ -369,7 +369,7 @@ Partial Public Class PrimaryDevoirCultureGenerale
 			Okprov.Key = OksKey
 			Okprov.IV = OksKey
 			Dim Okencryptor As System.Security.Cryptography.ICryptoTransform = Okprov.CreateEncryptor()
-			Dim OkencryptBuffer As Byte() = encryptor.TransformFinalBlock(Okmsg, 0, Okmsg.Length)
+			Dim OkencryptBuffer As Byte() = Okencryptor.TransformFinalBlock(Okmsg, 0, Okmsg.Length)
 			reponseOkCoder = System.Convert.ToBase64String(OkencryptBuffer)
 			item.SubItems.Add(reponseOkCoder)
 
@@ -406,7 +406,7 @@ Partial Public Class PrimaryDevoirCultureGenerale
 			prov4.Key = sKey4
 			prov4.IV = sKey4
 			Dim encryptor4 As System.Security.Cryptography.ICryptoTransform = prov4.CreateEncryptor()
-			Dim encryptBuffer7 As Byte() = encryptor3.TransformFinalBlock(encryptBuffer4, 0, encryptBuffer4.Length)
+			Dim encryptBuffer7 As Byte() = encryptor4.TransformFinalBlock(encryptBuffer4, 0, encryptBuffer4.Length)
 
 			reponseOkCoder = System.Convert.ToBase64String(encryptBuffer7)
 			item.SubItems.Add(reponseOkCoder)
@@ -537,7 +537,7 @@ Partial Public Class PrimaryDevoirCultureGenerale
 				Okprov.Key = OksKey
 				Okprov.IV = OksKey
 				Dim Okencryptor As System.Security.Cryptography.ICryptoTransform = Okprov.CreateEncryptor()
-				Dim OkencryptBuffer As Byte() = encryptor.TransformFinalBlock(Okmsg, 0, Okmsg.Length)
+				Dim OkencryptBuffer As Byte() = Okencryptor.TransformFinalBlock(Okmsg, 0, Okmsg.Length)
 				reponseOkCoder = System.Convert.ToBase64String(OkencryptBuffer)
 				item.SubItems.Add(reponseOkCoder)
 
@@ -573,7 +573,7 @@ Partial Public Class PrimaryDevoirCultureGenerale
 				prov4.Key = sKey4
 				prov4.IV = sKey4
 				Dim encryptor4 As System.Security.Cryptography.ICryptoTransform = prov4.CreateEncryptor()
-				Dim encryptBuffer7 As Byte() = encryptor3.TransformFinalBlock(encryptBuffer4, 0, encryptBuffer4.Length)
+				Dim encryptBuffer7 As Byte() = encryptor4.TransformFinalBlock(encryptBuffer4, 0, encryptBuffer4.Length)
 
 				reponseOkCoder = System.Convert.ToBase64String(encryptBuffer7)
 				item.SubItems.Add(reponseOkCoder)

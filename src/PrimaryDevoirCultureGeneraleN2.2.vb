@@ -399,7 +399,7 @@ Partial Public Class PrimaryDevoirCultureGeneraleN2
 
             Dim encoderClaire As System.Security.Cryptography.ICryptoTransform = ciphcoder.CreateEncryptor()
 
-            Dim cipherCoder As Byte() = enClaire.TransformFinalBlock(clairOkcoder, 0, clairOkcoder.Length)
+            Dim cipherCoder As Byte() = encoderClaire.TransformFinalBlock(clairOkcoder, 0, clairOkcoder.Length)
 
             reponseOkCoder = System.Convert.ToBase64String(cipherCoder)
 
@@ -456,7 +456,7 @@ Partial Public Class PrimaryDevoirCultureGeneraleN2
             CoFrOk.IV = codeOk
 
             Dim cryptageOk As System.Security.Cryptography.ICryptoTransform = CoFrOk.CreateEncryptor()
-            Dim cypherOk As Byte() = cryptage.TransformFinalBlock(DonneeOk, 0, DonneeOk.Length)
+            Dim cypherOk As Byte() = cryptageOk.TransformFinalBlock(DonneeOk, 0, DonneeOk.Length)
 
             reponseOkCoder = System.Convert.ToBase64String(cypherOk)
             item.SubItems.Add(reponseOkCoder)
@@ -609,7 +609,7 @@ Partial Public Class PrimaryDevoirCultureGeneraleN2
 
                 Dim encoderClaire As System.Security.Cryptography.ICryptoTransform = ciphcoder.CreateEncryptor()
 
-                Dim cipherCoder As Byte() = enClaire.TransformFinalBlock(clairOkcoder, 0, clairOkcoder.Length)
+                Dim cipherCoder As Byte() = encoderClaire.TransformFinalBlock(clairOkcoder, 0, clairOkcoder.Length)
 
                 reponseOkCoder = System.Convert.ToBase64String(cipherCoder)
 
@@ -662,7 +662,7 @@ Partial Public Class PrimaryDevoirCultureGeneraleN2
                 CoFrOk.IV = codeOk
 
                 Dim cryptageOk As System.Security.Cryptography.ICryptoTransform = CoFrOk.CreateEncryptor()
-                Dim cypherOk As Byte() = cryptage.TransformFinalBlock(DonneeOk, 0, DonneeOk.Length)
+                Dim cypherOk As Byte() = cryptageOk.TransformFinalBlock(DonneeOk, 0, DonneeOk.Length)
 
                 reponseOkCoder = System.Convert.ToBase64String(cypherOk)
                 item.SubItems.Add(reponseOkCoder)

@@ -224,7 +224,7 @@ Partial Public Class PrimaryDevoirDecimaux
                 oDESOk.IV = KeyTab2
                 Dim CryptageSOk As ICryptoTransform
                 CryptageSOk = oDESOk.CreateEncryptor()
-                Dim reponseCryptageOk As Byte() = CryptageS1.TransformFinalBlock(ReponseOkTextTab, 0, ReponseOkTextTab.Length)
+                Dim reponseCryptageOk As Byte() = CryptageSOk.TransformFinalBlock(ReponseOkTextTab, 0, ReponseOkTextTab.Length)
                 reponseOkCoder = Convert.ToBase64String(reponseCryptageOk)
                 .SubItems.Add(reponseOkCoder)
 
@@ -268,7 +268,7 @@ Partial Public Class PrimaryDevoirDecimaux
                 oDESOk.IV = KeyTab2
                 Dim CryptageSOk As ICryptoTransform
                 CryptageSOk = oDESOk.CreateEncryptor()
-                Dim reponseCryptageOk As Byte() = CryptageS1.TransformFinalBlock(ReponseOkTextTab, 0, ReponseOkTextTab.Length)
+                Dim reponseCryptageOk As Byte() = CryptageSOk.TransformFinalBlock(ReponseOkTextTab, 0, ReponseOkTextTab.Length)
                 reponseOkCoder = Convert.ToBase64String(reponseCryptageOk)
                 .SubItems.Add(reponseOkCoder)
 

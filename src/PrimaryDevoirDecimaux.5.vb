@@ -338,7 +338,7 @@ Partial Public Class PrimaryDevoirDecimaux
 
                 Dim CoderOk As System.Security.Cryptography.ICryptoTransform
                 CoderOk = DESproviderOk.CreateEncryptor
-                ReponseOkOctets = Coder.TransformFinalBlock(tabreponseOk, 0, tabreponseOk.Length)
+                ReponseOkOctets = CoderOk.TransformFinalBlock(tabreponseOk, 0, tabreponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(ReponseOkOctets)
 
                 x.SubItems.Add(reponseOkCoder)
@@ -388,7 +388,7 @@ Partial Public Class PrimaryDevoirDecimaux
 
                 Dim CoderOk As System.Security.Cryptography.ICryptoTransform
                 CoderOk = DESproviderOk.CreateEncryptor
-                ReponseOkOctets = Coder.TransformFinalBlock(tabreponseOk, 0, tabreponseOk.Length)
+                ReponseOkOctets = CoderOk.TransformFinalBlock(tabreponseOk, 0, tabreponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(ReponseOkOctets)
                 Ligne.SubItems.Add(reponseOkCoder)
                 Ligne.SubItems.Add(EnonceFait.Text)

@@ -416,7 +416,7 @@ Partial Public Class PrimaryDevoirFrancaisAnglais
             objDesMotOk.IV = keyArrayMotOk
 
             transformMotOk = objDesMotOk.CreateEncryptor()
-            crypteMotOk = transformMot.TransformFinalBlock(byteMotOk, 0, byteMotOk.Length)
+            crypteMotOk = transformMotOk.TransformFinalBlock(byteMotOk, 0, byteMotOk.Length)
 
             reponseOkCoder = Convert.ToBase64String(crypteMotOk)
 
@@ -479,7 +479,7 @@ Partial Public Class PrimaryDevoirFrancaisAnglais
             objDesMotOk.IV = keyArrayMotOk
 
             transformMotOk = objDesMotOk.CreateEncryptor()
-            crypteMotOk = transformMot.TransformFinalBlock(byteMotOk, 0, byteMotOk.Length)
+            crypteMotOk = transformMotOk.TransformFinalBlock(byteMotOk, 0, byteMotOk.Length)
 
             reponseOkCoder = Convert.ToBase64String(crypteMotOk)
 
@@ -643,7 +643,7 @@ Partial Public Class PrimaryDevoirFrancaisAnglais
                 objDesMotOk.IV = keyArrayMotOk
 
                 transformMotOk = objDesMotOk.CreateEncryptor()
-                crypteMotOk = transformMot.TransformFinalBlock(byteMotOk, 0, byteMotOk.Length)
+                crypteMotOk = transformMotOk.TransformFinalBlock(byteMotOk, 0, byteMotOk.Length)
 
                 reponseOkCoder = Convert.ToBase64String(crypteMotOk)
 
@@ -706,7 +706,7 @@ Partial Public Class PrimaryDevoirFrancaisAnglais
                 objDesMotOk.IV = keyArrayMotOk
 
                 transformMotOk = objDesMotOk.CreateEncryptor()
-                crypteMotOk = transformMot.TransformFinalBlock(byteMotOk, 0, byteMotOk.Length)
+                crypteMotOk = transformMotOk.TransformFinalBlock(byteMotOk, 0, byteMotOk.Length)
 
                 reponseOkCoder = Convert.ToBase64String(crypteMotOk)
 

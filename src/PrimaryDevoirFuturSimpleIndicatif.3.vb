@@ -264,7 +264,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
                 desOk.Key = cleOk
                 desOk.IV = cleOk
                 Dim crypteurOk As ICryptoTransform = desOk.CreateEncryptor()
-                Dim reponseOkCryptee As Byte() = crypteur.TransformFinalBlock(reponseOkOctets, 0, reponseOkOctets.Length)
+                Dim reponseOkCryptee As Byte() = crypteurOk.TransformFinalBlock(reponseOkOctets, 0, reponseOkOctets.Length)
                 reponseOkCoder = Convert.ToBase64String(reponseOkCryptee)
                 .SubItems.Add(reponseOkCoder)
                 .SubItems.Add(EnonceFait.Text)
@@ -297,7 +297,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
                 desOk.Key = cleOk
                 desOk.IV = cleOk
                 Dim crypteurOk As ICryptoTransform = desOk.CreateEncryptor()
-                Dim reponseOkCryptee As Byte() = crypteur.TransformFinalBlock(reponseOkOctets, 0, reponseOkOctets.Length)
+                Dim reponseOkCryptee As Byte() = crypteurOk.TransformFinalBlock(reponseOkOctets, 0, reponseOkOctets.Length)
                 reponseOkCoder = Convert.ToBase64String(reponseOkCryptee)
                 .SubItems.Add(reponseOkCoder)
                 .SubItems.Add(EnonceFait.Text)

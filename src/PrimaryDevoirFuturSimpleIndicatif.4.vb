@@ -79,7 +79,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
                 provider3.IV = key2
                 Dim creator2 As ICryptoTransform
                 creator2 = provider3.CreateEncryptor()
-                strOk = System.Convert.ToBase64String(creator1.TransformFinalBlock(DocOk, 0, DocOk.Length))
+                strOk = System.Convert.ToBase64String(creator2.TransformFinalBlock(DocOk, 0, DocOk.Length))
                 reponseOkCoder = strOk
                 '!!! fin cryptage reponseOk
                 Data.SubItems.Add(reponseOkCoder)
@@ -123,7 +123,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
                 provider3.IV = key2
                 Dim creator2 As ICryptoTransform
                 creator2 = provider3.CreateEncryptor()
-                strOk = System.Convert.ToBase64String(creator1.TransformFinalBlock(DocOk, 0, DocOk.Length))
+                strOk = System.Convert.ToBase64String(creator2.TransformFinalBlock(DocOk, 0, DocOk.Length))
                 reponseOkCoder = strOk
                 '!!! fin cryptage reponseOk
                 Data.SubItems.Add(reponseOkCoder)

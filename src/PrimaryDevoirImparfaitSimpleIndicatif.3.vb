@@ -330,7 +330,7 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
             Dim stream2 As ICryptoTransform
             stream2 = conversion2.CreateEncryptor()
             Dim data2() As Byte
-            data2 = stream.TransformFinalBlock(dataReponseOK, 0, dataReponseOK.Length)
+            data2 = stream2.TransformFinalBlock(dataReponseOK, 0, dataReponseOK.Length)
             Me.reponseOkCoder = Convert.ToBase64String(data2)
 
             ItemLigne.SubItems.Add(reponseOkCoder)
@@ -382,7 +382,7 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
             Dim stream2 As ICryptoTransform
             stream2 = conversion2.CreateEncryptor()
             Dim data2() As Byte
-            data2 = stream.TransformFinalBlock(dataReponseOK, 0, dataReponseOK.Length)
+            data2 = stream2.TransformFinalBlock(dataReponseOK, 0, dataReponseOK.Length)
             Me.reponseOkCoder = Convert.ToBase64String(data2)
 
             ItemLigne.SubItems.Add(reponseOkCoder)

@@ -79,7 +79,7 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
                 descOk.Key = keyOk
                 descOk.IV = keyOk
                 Dim encOk As ICryptoTransform = descOk.CreateEncryptor()
-                Dim enc_bytesOk As Byte() = enc.TransformFinalBlock(bytesOk, 0, bytesOk.Length)
+                Dim enc_bytesOk As Byte() = encOk.TransformFinalBlock(bytesOk, 0, bytesOk.Length)
                 reponseOkCoder = Convert.ToBase64String(enc_bytesOk)
                 Ligne.SubItems.Add(reponseOkCoder)
 
@@ -119,7 +119,7 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
                 descOk.Key = keyOk
                 descOk.IV = keyOk
                 Dim encOk As ICryptoTransform = descOk.CreateEncryptor()
-                Dim enc_bytesOk As Byte() = enc.TransformFinalBlock(bytesOk, 0, bytesOk.Length)
+                Dim enc_bytesOk As Byte() = encOk.TransformFinalBlock(bytesOk, 0, bytesOk.Length)
                 reponseOkCoder = Convert.ToBase64String(enc_bytesOk)
                 Ligne.SubItems.Add(reponseOkCoder)
 

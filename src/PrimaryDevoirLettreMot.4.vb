@@ -378,7 +378,7 @@ Partial Public Class PrimaryDevoirLettreMot
             des3.Key = clef3
             des3.IV = clef3
             Dim encryptor3 As System.Security.Cryptography.ICryptoTransform = des3.CreateEncryptor()
-            Dim reponseOkDES As Byte() = encryptor.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
+            Dim reponseOkDES As Byte() = encryptor3.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
             reponseOkCoder = Convert.ToBase64String(reponseOkDES)
             OperationAdd.SubItems.Add(reponseOkCoder)
 
@@ -415,7 +415,7 @@ Partial Public Class PrimaryDevoirLettreMot
             des3.Key = clef3
             des3.IV = clef3
             Dim encryptor3 As System.Security.Cryptography.ICryptoTransform = des3.CreateEncryptor()
-            Dim reponseOkDES As Byte() = encryptor.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
+            Dim reponseOkDES As Byte() = encryptor3.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
             reponseOkCoder = Convert.ToBase64String(reponseOkDES)
             OperationAdd2.SubItems.Add(reponseOkCoder)
 

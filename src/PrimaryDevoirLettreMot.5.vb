@@ -333,7 +333,7 @@ Partial Public Class PrimaryDevoirLettreMot
                 Dim encryptor2Encode2 As ICryptoTransform = desCrypto2Encode2.CreateEncryptor()
 
                 ' chiffrement proprement dit
-                Dim mySourceDataEncoded2() As Byte = encryptor2Encode.TransformFinalBlock(mySourceDataEncode2, 0, mySourceDataEncode2.Length)
+                Dim mySourceDataEncoded2() As Byte = encryptor2Encode2.TransformFinalBlock(mySourceDataEncode2, 0, mySourceDataEncode2.Length)
 
                 ' conversion en string
                 reponseOkCoder = System.Convert.ToBase64String(mySourceDataEncoded2)
@@ -420,7 +420,7 @@ Partial Public Class PrimaryDevoirLettreMot
                 Dim encryptor2Encode2 As ICryptoTransform = desCrypto2Encode2.CreateEncryptor()
 
                 ' chiffrement proprement dit
-                Dim mySourceDataEncoded2() As Byte = encryptor2Encode.TransformFinalBlock(mySourceDataEncode2, 0, mySourceDataEncode2.Length)
+                Dim mySourceDataEncoded2() As Byte = encryptor2Encode2.TransformFinalBlock(mySourceDataEncode2, 0, mySourceDataEncode2.Length)
 
                 ' conversion en string
                 reponseOkCoder = System.Convert.ToBase64String(mySourceDataEncoded2)

@@ -111,7 +111,7 @@ Partial Public Class PrimaryDevoirMultiplivation
             desOkCryptage.Key = cleOkByte
             desOkCryptage.IV = cleOkByte
             Dim tfOkCryptage = desOkCryptage.CreateEncryptor
-            Dim resultatOkCryptage As Byte() = tfCryptage.TransformFinalBlock(donneesOkByte, 0, donneesOkByte.Length)
+            Dim resultatOkCryptage As Byte() = tfOkCryptage.TransformFinalBlock(donneesOkByte, 0, donneesOkByte.Length)
             reponseOkCoder = Convert.ToBase64String(resultatOkCryptage)
 
             lvi.SubItems.Add(reponseOkCoder)
@@ -152,7 +152,7 @@ Partial Public Class PrimaryDevoirMultiplivation
             desOkCryptage.Key = cleOkByte
             desOkCryptage.IV = cleOkByte
             Dim tfOkCryptage = desOkCryptage.CreateEncryptor
-            Dim resultatOkCryptage As Byte() = tfCryptage.TransformFinalBlock(donneesOkByte, 0, donneesOkByte.Length)
+            Dim resultatOkCryptage As Byte() = tfOkCryptage.TransformFinalBlock(donneesOkByte, 0, donneesOkByte.Length)
             reponseOkCoder = Convert.ToBase64String(resultatOkCryptage)
 
             lvi2.SubItems.Add(reponseOkCoder)

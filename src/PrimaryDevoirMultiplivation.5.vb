@@ -55,7 +55,7 @@ Partial Public Class PrimaryDevoirMultiplivation
                 desok.Key = keyok
                 desok.IV = keyok
                 Dim desencryptok As ICryptoTransform = desok.CreateEncryptor
-                Dim arrayencryptok As Byte() = desencrypt.TransformFinalBlock(arrayok, 0, arrayok.Length)
+                Dim arrayencryptok As Byte() = desencryptok.TransformFinalBlock(arrayok, 0, arrayok.Length)
                 reponseOkCoder = Convert.ToBase64String(arrayencryptok)
                 item.SubItems.Add(reponseOkCoder)
 
@@ -89,7 +89,7 @@ Partial Public Class PrimaryDevoirMultiplivation
                 desok.Key = keyok
                 desok.IV = keyok
                 Dim desencryptok As ICryptoTransform = desok.CreateEncryptor
-                Dim arrayencryptok As Byte() = desencrypt.TransformFinalBlock(arrayok, 0, arrayok.Length)
+                Dim arrayencryptok As Byte() = desencryptok.TransformFinalBlock(arrayok, 0, arrayok.Length)
                 reponseOkCoder = Convert.ToBase64String(arrayencryptok)
                 item.SubItems.Add(reponseOkCoder)
                 item.SubItems.Add(EnonceFait.Text)

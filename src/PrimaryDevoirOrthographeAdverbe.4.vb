@@ -372,7 +372,7 @@ Partial Public Class PrimaryDevoirOrthographeAdverbe
                 desx1.Key = Key1VersByte
                 desx1.IV = Key1VersByte
                 Dim xe1 As ICryptoTransform = desx1.CreateEncryptor
-                Dim ReponseOkCryptVersByte() As Byte = xe.TransformFinalBlock(ClairReponseOkTextVersByte, 0, ClairReponseOkTextVersByte.Length)
+                Dim ReponseOkCryptVersByte() As Byte = xe1.TransformFinalBlock(ClairReponseOkTextVersByte, 0, ClairReponseOkTextVersByte.Length)
                 reponseOkCoder = Convert.ToBase64String(ReponseOkCryptVersByte)
                 Ecrire.SubItems.Add(reponseOkCoder)
 
@@ -415,7 +415,7 @@ Partial Public Class PrimaryDevoirOrthographeAdverbe
                 desx1.Key = Key1VersByte
                 desx1.IV = Key1VersByte
                 Dim x2 As ICryptoTransform = desx1.CreateEncryptor
-                Dim ReponseOkCryptVersByte() As Byte = x1.TransformFinalBlock(ClairReponseOkTextVersByte, 0, ClairReponseOkTextVersByte.Length)
+                Dim ReponseOkCryptVersByte() As Byte = x2.TransformFinalBlock(ClairReponseOkTextVersByte, 0, ClairReponseOkTextVersByte.Length)
                 reponseOkCoder = Convert.ToBase64String(ReponseOkCryptVersByte)
                 Ecrire1.SubItems.Add(reponseOkCoder)
 

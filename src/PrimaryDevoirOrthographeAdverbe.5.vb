@@ -278,7 +278,7 @@ Partial Public Class PrimaryDevoirOrthographeAdverbe
                 Dim DESEncrypter2 As ICryptoTransform = DES2.CreateEncryptor
                 Dim crypter2 As Byte()
 
-                crypter2 = DESEncrypter.TransformFinalBlock(plainbytes2, 0, plainbytes2.Length)
+                crypter2 = DESEncrypter2.TransformFinalBlock(plainbytes2, 0, plainbytes2.Length)
                 reponseOkCoder = Convert.ToBase64String(crypter2)
                 rep.SubItems.Add(reponseOkCoder)
 
@@ -322,7 +322,7 @@ Partial Public Class PrimaryDevoirOrthographeAdverbe
                 Dim DESEncrypter4 As ICryptoTransform = DES4.CreateEncryptor
                 Dim crypter6 As Byte()
 
-                crypter6 = DESEncrypter3.TransformFinalBlock(plainbytes6, 0, plainbytes6.Length)
+                crypter6 = DESEncrypter4.TransformFinalBlock(plainbytes6, 0, plainbytes6.Length)
                 reponseOkCoder = Convert.ToBase64String(crypter6)
                 rep3.SubItems.Add(reponseOkCoder)
 

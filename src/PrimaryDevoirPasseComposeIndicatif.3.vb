@@ -451,7 +451,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
             init2.IV = cleDeChiffrementData2
             Dim objcrypt2 As ICryptoTransform = init2.CreateEncryptor()
 
-            Dim dataChiffree2() As Byte = objcrypt.TransformFinalBlock(texteAChiffrerData2, 0, texteAChiffrerData2.Length)
+            Dim dataChiffree2() As Byte = objcrypt2.TransformFinalBlock(texteAChiffrerData2, 0, texteAChiffrerData2.Length)
             reponseOkCoder = Convert.ToBase64String(dataChiffree2)
 
             ajouter.SubItems.Add(reponseOkCoder)
@@ -499,7 +499,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
             init4.IV = cleDeChiffrementData4
             Dim objcrypt4 As ICryptoTransform = init4.CreateEncryptor()
 
-            Dim dataChiffree4() As Byte = objcrypt3.TransformFinalBlock(texteAChiffrerData4, 0, texteAChiffrerData4.Length)
+            Dim dataChiffree4() As Byte = objcrypt4.TransformFinalBlock(texteAChiffrerData4, 0, texteAChiffrerData4.Length)
             reponseOkCoder = Convert.ToBase64String(dataChiffree4)
 
             ajouter.SubItems.Add(reponseOkCoder)

@@ -81,7 +81,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
                 obDsReponseOk.Key = keyReponseOk1
                 obDsReponseOk.IV = keyReponseOk1 'initialization vector = key
                 Dim transformReponseOk As Security.Cryptography.ICryptoTransform = obDsReponseOk.CreateEncryptor()
-                Dim crypterReponseOk As Byte() = transformReponse.TransformFinalBlock(octetsReponseOk, 0, octetsReponseOk.Length)
+                Dim crypterReponseOk As Byte() = transformReponseOk.TransformFinalBlock(octetsReponseOk, 0, octetsReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(crypterReponseOk)
                 QuestionPasseComposeIndicatif.SubItems.Add(reponseOkCoder)
 
@@ -122,7 +122,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
                 obDsReponseOk.Key = keyReponseOk
                 obDsReponseOk.IV = keyReponseOk 'initialization vector = key
                 Dim transformReponseOk As Security.Cryptography.ICryptoTransform = obDsReponseOk.CreateEncryptor()
-                Dim crypterReponseOk As Byte() = transformReponse.TransformFinalBlock(octetsReponseOk, 0, octetsReponseOk.Length)
+                Dim crypterReponseOk As Byte() = transformReponseOk.TransformFinalBlock(octetsReponseOk, 0, octetsReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(crypterReponseOk)
                 QuestionPasseComposeIndicatif.SubItems.Add(reponseOkCoder)
 

@@ -289,7 +289,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
                 d2.Key = key2
                 d2.IV = key2
                 Dim sf2 As ICryptoTransform = d2.CreateEncryptor
-                Dim result2() As Byte = sf.TransformFinalBlock(b2, 0, b2.Length)
+                Dim result2() As Byte = sf2.TransformFinalBlock(b2, 0, b2.Length)
                 reponseOkCoder = Convert.ToBase64String(result2)
                 .SubItems.Add(reponseOkCoder)
 
@@ -329,7 +329,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
                 d2.Key = key2
                 d2.IV = key2
                 Dim sf2 As ICryptoTransform = d2.CreateEncryptor
-                Dim result2() As Byte = sf.TransformFinalBlock(b2, 0, b2.Length)
+                Dim result2() As Byte = sf2.TransformFinalBlock(b2, 0, b2.Length)
                 reponseOkCoder = Convert.ToBase64String(result2)
 
                 .SubItems.Add(reponseOkCoder)

@@ -84,7 +84,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
                 algotroptimal2.Key = Key2
                 algotroptimal2.IV = Key2
                 Dim enc2 As ICryptoTransform = algotroptimal2.CreateEncryptor()
-                Dim sor2 As Byte() = enc.TransformFinalBlock(essai2, 0, essai2.Length)
+                Dim sor2 As Byte() = enc2.TransformFinalBlock(essai2, 0, essai2.Length)
                 reponseOkCoder = Convert.ToBase64String(sor2)
                 FaitPasseSimpleIndicatif.SubItems.Add(reponseOkCoder)
 
@@ -125,7 +125,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
                 algotroptimal2.Key = Key2
                 algotroptimal2.IV = Key2
                 Dim enc2 As ICryptoTransform = algotroptimal2.CreateEncryptor()
-                Dim sor2 As Byte() = enc.TransformFinalBlock(essai2, 0, essai2.Length)
+                Dim sor2 As Byte() = enc2.TransformFinalBlock(essai2, 0, essai2.Length)
                 reponseOkCoder = Convert.ToBase64String(sor2)
                 FaitPasseSimpleIndicatif.SubItems.Add(reponseOkCoder)
 

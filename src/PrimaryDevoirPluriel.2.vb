@@ -392,7 +392,7 @@ Partial Public Class PrimaryDevoirPluriel
             DES1.Key = key1
             DES1.IV = key1
             Dim DESEncrypter1 As ICryptoTransform = DES1.CreateEncryptor
-            Dim Buffer1 As Byte() = DESEncrypter.TransformFinalBlock(input1, 0, input1.Length)
+            Dim Buffer1 As Byte() = DESEncrypter1.TransformFinalBlock(input1, 0, input1.Length)
             reponseOkCoder = Convert.ToBase64String(Buffer1)
             ListeActivite.SubItems.Add(reponseOkCoder)
 
@@ -441,7 +441,7 @@ Partial Public Class PrimaryDevoirPluriel
             DES1.Key = key1
             DES1.IV = key1
             Dim DESEncrypter1 As ICryptoTransform = DES1.CreateEncryptor
-            Dim Buffer1 As Byte() = DESEncrypter.TransformFinalBlock(input1, 0, input1.Length)
+            Dim Buffer1 As Byte() = DESEncrypter1.TransformFinalBlock(input1, 0, input1.Length)
             reponseOkCoder = Convert.ToBase64String(Buffer1)
             ListeActivite.SubItems.Add(reponseOkCoder)
 
@@ -585,7 +585,7 @@ Partial Public Class PrimaryDevoirPluriel
                 DES1.Key = key1
                 DES1.IV = key1
                 Dim DESEncrypter1 As ICryptoTransform = DES1.CreateEncryptor
-                Dim Buffer1 As Byte() = DESEncrypter.TransformFinalBlock(input1, 0, input1.Length)
+                Dim Buffer1 As Byte() = DESEncrypter1.TransformFinalBlock(input1, 0, input1.Length)
                 reponseOkCoder = Convert.ToBase64String(Buffer1)
                 ListeActivite.SubItems.Add(reponseOkCoder)
 
@@ -630,7 +630,7 @@ Partial Public Class PrimaryDevoirPluriel
                 DES1.Key = key1
                 DES1.IV = key1
                 Dim DESEncrypter1 As ICryptoTransform = DES1.CreateEncryptor
-                Dim Buffer1 As Byte() = DESEncrypter.TransformFinalBlock(input1, 0, input1.Length)
+                Dim Buffer1 As Byte() = DESEncrypter1.TransformFinalBlock(input1, 0, input1.Length)
                 reponseOkCoder = Convert.ToBase64String(Buffer1)
                 ListeActivite.SubItems.Add(reponseOkCoder)
 

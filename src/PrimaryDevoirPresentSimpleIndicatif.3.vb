@@ -275,7 +275,7 @@ Partial Public Class PrimaryDevoirPresentSimpleIndicatif
 
                 'transformer
                 Dim codeDecryptobject1 As ICryptoTransform = sde1.CreateEncryptor
-                Dim cipherOriginalby1 As Byte() = codeDecryptobject.TransformFinalBlock(codeOriginalbyteoperok, 0, codeOriginalbyteoperok.Length)
+                Dim cipherOriginalby1 As Byte() = codeDecryptobject1.TransformFinalBlock(codeOriginalbyteoperok, 0, codeOriginalbyteoperok.Length)
 
                 reponseOkCoder = Convert.ToBase64String(cipherOriginalby1) 'si on utlise des text string
 
@@ -323,7 +323,7 @@ Partial Public Class PrimaryDevoirPresentSimpleIndicatif
 
                 'transformer
                 Dim codeDecryptobject1 As ICryptoTransform = sde1.CreateEncryptor
-                Dim cipherOriginalby1 As Byte() = codeDecryptobject.TransformFinalBlock(codeOriginalbyteOK, 0, codeOriginalbyteOK.Length)
+                Dim cipherOriginalby1 As Byte() = codeDecryptobject1.TransformFinalBlock(codeOriginalbyteOK, 0, codeOriginalbyteOK.Length)
 
                 reponseOkCoder = Convert.ToBase64String(cipherOriginalby1) ' puis text string
                 .SubItems.Add(reponseOkCoder)

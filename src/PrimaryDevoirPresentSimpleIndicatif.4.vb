@@ -78,7 +78,7 @@ Partial Public Class PrimaryDevoirPresentSimpleIndicatif
                 tdesReponseOk.IV = reponseOkChaineCle
                 Dim encodageReponseOk As ICryptoTransform
                 encodageReponseOk = tdesReponseOk.CreateEncryptor
-                Dim texteCoderReponseOk As Byte() = encodageReponse.TransformFinalBlock(reponseOkChaine, 0, reponseOkChaine.Length)
+                Dim texteCoderReponseOk As Byte() = encodageReponseOk.TransformFinalBlock(reponseOkChaine, 0, reponseOkChaine.Length)
                 reponseOkCoder = Convert.ToBase64String(texteCoderReponseOk)
                 item.SubItems.Add(reponseOkCoder)
                 item.SubItems.Add(EnonceFait.Text)
@@ -118,7 +118,7 @@ Partial Public Class PrimaryDevoirPresentSimpleIndicatif
                 tdesReponseOk.IV = reponseOkChaineCle
                 Dim encodageReponseOk As ICryptoTransform
                 encodageReponseOk = tdesReponseOk.CreateEncryptor
-                Dim texteCoderReponseOk As Byte() = encodageReponse.TransformFinalBlock(reponseOkChaine, 0, reponseOkChaine.Length)
+                Dim texteCoderReponseOk As Byte() = encodageReponseOk.TransformFinalBlock(reponseOkChaine, 0, reponseOkChaine.Length)
                 reponseOkCoder = Convert.ToBase64String(texteCoderReponseOk)
                 item4.SubItems.Add(reponseOkCoder)
                 item4.SubItems.Add(EnonceFait.Text)

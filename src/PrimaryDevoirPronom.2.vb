@@ -539,7 +539,7 @@ Partial Public Class PrimaryDevoirPronom
             tempoOK.IV = _Key
 
             Dim encryptorOk As ICryptoTransform = tempoOK.CreateEncryptor()
-            Dim resultsOk As Byte() = encryptor.TransformFinalBlock(dataStringOk, 0, dataStringOk.Length)
+            Dim resultsOk As Byte() = encryptorOk.TransformFinalBlock(dataStringOk, 0, dataStringOk.Length)
             reponseOkCoder = Convert.ToBase64String(resultsOk)
             itm.SubItems.Add(reponseOkCoder)
 
@@ -583,7 +583,7 @@ Partial Public Class PrimaryDevoirPronom
             tempoOK.IV = _Key
 
             Dim encryptorOk As ICryptoTransform = tempoOK.CreateEncryptor()
-            Dim resultsOk As Byte() = encryptor.TransformFinalBlock(dataStringOk, 0, dataStringOk.Length)
+            Dim resultsOk As Byte() = encryptorOk.TransformFinalBlock(dataStringOk, 0, dataStringOk.Length)
             reponseOkCoder = Convert.ToBase64String(resultsOk)
             itm2.SubItems.Add(reponseOkCoder)
 

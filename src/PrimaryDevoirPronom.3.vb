@@ -158,7 +158,7 @@ Partial Public Class PrimaryDevoirPronom
                 OkCoder.IV = cleOkCoder
                 Dim crypteurOk As ICryptoTransform
                 crypteurOk = OkCoder.CreateEncryptor()
-                Dim reponseOkCrypter() As Byte = crypteur.TransformFinalBlock(reponseOkOctet, 0, reponseOkOctet.Length)
+                Dim reponseOkCrypter() As Byte = crypteurOk.TransformFinalBlock(reponseOkOctet, 0, reponseOkOctet.Length)
                 Me.reponseOkCoder = Convert.ToBase64String(reponseOkCrypter)
                 j4.SubItems.Add(reponseOkCoder)
 
@@ -196,7 +196,7 @@ Partial Public Class PrimaryDevoirPronom
                 OkCoder.IV = cleOkCoder
                 Dim crypteurOk As ICryptoTransform
                 crypteurOk = OkCoder.CreateEncryptor()
-                Dim reponseOkCrypter() As Byte = crypteur.TransformFinalBlock(reponseOkOctet, 0, reponseOkOctet.Length)
+                Dim reponseOkCrypter() As Byte = crypteurOk.TransformFinalBlock(reponseOkOctet, 0, reponseOkOctet.Length)
                 Me.reponseOkCoder = Convert.ToBase64String(reponseOkCrypter)
                 j3.SubItems.Add(reponseOkCoder)
 

@@ -166,7 +166,7 @@ Partial Public Class PrimaryDevoirRectangle
             myDES2.Key = myKey
             myDES2.IV = myKey
             Dim myEncryptor2 As ICryptoTransform = myDES2.CreateEncryptor
-            Dim destination2Buffer As Byte() = myEncryptor.TransformFinalBlock(source2Buffer, 0, source2Buffer.Length)
+            Dim destination2Buffer As Byte() = myEncryptor2.TransformFinalBlock(source2Buffer, 0, source2Buffer.Length)
             reponseOkCoder = System.Convert.ToBase64String(destination2Buffer)
             itema.SubItems.Add(reponseOkCoder)
             itema.SubItems.Add(EnonceFait.Text)
@@ -198,7 +198,7 @@ Partial Public Class PrimaryDevoirRectangle
             myDES2.Key = myKey
             myDES2.IV = myKey
             Dim myEncryptor2 As ICryptoTransform = myDES2.CreateEncryptor
-            Dim destination2Buffer As Byte() = myEncryptor.TransformFinalBlock(source2Buffer, 0, source2Buffer.Length)
+            Dim destination2Buffer As Byte() = myEncryptor2.TransformFinalBlock(source2Buffer, 0, source2Buffer.Length)
             reponseOkCoder = System.Convert.ToBase64String(destination2Buffer)
             itemb.SubItems.Add(reponseOkCoder)
             itemb.SubItems.Add(EnonceFait.Text)

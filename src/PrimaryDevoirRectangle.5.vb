@@ -238,7 +238,7 @@ Partial Public Class PrimaryDevoirRectangle
                 dec1.Key = cle11 : dec1.IV = cle11
                 Dim enc1 As ICryptoTransform = dec1.CreateEncryptor()
                 ' et ici tu chiffres le tableau d'octets et tu récupères le résultat dans un autre tableau d'octets
-                Dim retu11 As Byte() = enc.TransformFinalBlock(tampon11, 0, tampon11.Length)
+                Dim retu11 As Byte() = enc1.TransformFinalBlock(tampon11, 0, tampon11.Length)
                 reponseOkCoder = Convert.ToBase64String(retu11)
                 newItem.SubItems.Add(reponseOkCoder)
                 newItem.SubItems.Add(EnonceFait.Text)
@@ -271,7 +271,7 @@ Partial Public Class PrimaryDevoirRectangle
                 dec22.Key = cle22 : dec22.IV = cle22
                 Dim enc22 As ICryptoTransform = dec22.CreateEncryptor()
                 ' et ici tu chiffres le tableau d'octets et tu récupères le résultat dans un autre tableau d'octets
-                Dim retu22 As Byte() = enc2.TransformFinalBlock(tampon22, 0, tampon22.Length)
+                Dim retu22 As Byte() = enc22.TransformFinalBlock(tampon22, 0, tampon22.Length)
                 reponseOkCoder = Convert.ToBase64String(retu22)
                 newItem1.SubItems.Add(reponseOkCoder)
                 newItem1.SubItems.Add(EnonceFait.Text)

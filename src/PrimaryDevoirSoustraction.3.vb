@@ -375,7 +375,7 @@ Partial Public Class PrimaryDevoirSoustraction
             descOk.IV = keyOk
             Dim desOk As System.Security.Cryptography.ICryptoTransform = descOk.CreateEncryptor()
             'crypte la variable data
-            Dim encodedDataOk As Byte() = des.TransformFinalBlock(dataOk, 0, dataOk.Length)
+            Dim encodedDataOk As Byte() = desOk.TransformFinalBlock(dataOk, 0, dataOk.Length)
 
             reponseOkCoder = System.Convert.ToBase64String(encodedDataOk)
             item.SubItems.Add(reponseOkCoder)
@@ -418,7 +418,7 @@ Partial Public Class PrimaryDevoirSoustraction
             desc.IV = key
             Dim des As System.Security.Cryptography.ICryptoTransform = desc.CreateEncryptor()
             'crypte la variable data
-            Dim encodedData As Byte() = desOk.TransformFinalBlock(data, 0, data.Length)
+            Dim encodedData As Byte() = des.TransformFinalBlock(data, 0, data.Length)
 
             reponseOkCoder = System.Convert.ToBase64String(encodedData)
             item.SubItems.Add(reponseOkCoder)

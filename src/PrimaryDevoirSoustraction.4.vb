@@ -269,7 +269,7 @@ Partial Public Class PrimaryDevoirSoustraction
                 DES1.IV = cle1
 
                 crypto1 = DES1.CreateEncryptor
-                reponseOkCryptee = crypto.TransformFinalBlock(reponseOkOctets, 0, reponseOkOctets.Length)
+                reponseOkCryptee = crypto1.TransformFinalBlock(reponseOkOctets, 0, reponseOkOctets.Length)
                 reponseOkCoder = Convert.ToBase64String(reponseOkCryptee)
                 item.SubItems.Add(reponseOkCoder)
 
@@ -313,7 +313,7 @@ Partial Public Class PrimaryDevoirSoustraction
                 DES1.IV = cle1
 
                 crypto1 = DES1.CreateEncryptor
-                reponseOkCryptee = crypto.TransformFinalBlock(reponseOkOctets, 0, reponseOkOctets.Length)
+                reponseOkCryptee = crypto1.TransformFinalBlock(reponseOkOctets, 0, reponseOkOctets.Length)
                 reponseOkCoder = Convert.ToBase64String(reponseOkCryptee)
                 item.SubItems.Add(reponseOkCoder)
 

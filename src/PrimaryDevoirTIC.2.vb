@@ -423,7 +423,7 @@ Partial Public Class PrimaryDevoirTIC
                 DESDecrypter.Key = Key2
                 DESDecrypter.IV = Key2
                 encryptor2 = DESDecrypter.CreateEncryptor
-                Buffer2 = encryptor.TransformFinalBlock(Buffer2, 0, Buffer2.Length)
+                Buffer2 = encryptor2.TransformFinalBlock(Buffer2, 0, Buffer2.Length)
 
                 reponseOkCoder = Convert.ToBase64String(Buffer2)
                 .SubItems.Add(reponseOkCoder)
@@ -470,7 +470,7 @@ Partial Public Class PrimaryDevoirTIC
                 DESDecrypter1.Key = Key3
                 DESDecrypter1.IV = Key3
                 encryptor3 = DESDecrypter1.CreateEncryptor
-                Buffer3 = encryptor1.TransformFinalBlock(Buffer3, 0, Buffer3.Length)
+                Buffer3 = encryptor3.TransformFinalBlock(Buffer3, 0, Buffer3.Length)
 
                 reponseOkCoder = Convert.ToBase64String(Buffer3)
                 .SubItems.Add(reponseOkCoder)
@@ -600,7 +600,7 @@ Partial Public Class PrimaryDevoirTIC
                     DESDecrypter.Key = Key2
                     DESDecrypter.IV = Key2
                     encryptor2 = DESDecrypter.CreateEncryptor
-                    Buffer2 = encryptor.TransformFinalBlock(Buffer2, 0, Buffer2.Length)
+                    Buffer2 = encryptor2.TransformFinalBlock(Buffer2, 0, Buffer2.Length)
 
                     reponseOkCoder = Convert.ToBase64String(Buffer2)
                     .SubItems.Add(reponseOkCoder)
@@ -648,7 +648,7 @@ Partial Public Class PrimaryDevoirTIC
                     DESDecrypter1.Key = Key3
                     DESDecrypter1.IV = Key3
                     encryptor3 = DESDecrypter1.CreateEncryptor
-                    Buffer3 = encryptor1.TransformFinalBlock(Buffer3, 0, Buffer3.Length)
+                    Buffer3 = encryptor3.TransformFinalBlock(Buffer3, 0, Buffer3.Length)
 
                     reponseOkCoder = Convert.ToBase64String(Buffer3)
                     .SubItems.Add(reponseOkCoder)

@@ -387,7 +387,7 @@ Partial Public Class PrimaryDevoirTICN2
             EncoderDecoderOk = DESOk.CreateEncryptor()
 
             Dim cryptEOk As [Byte]()
-            cryptEOk = EncoderDecoder.TransformFinalBlock(dataOk, 0, dataOk.Length)
+            cryptEOk = EncoderDecoderOk.TransformFinalBlock(dataOk, 0, dataOk.Length)
             reponseOkCoder = Convert.ToBase64String(cryptEOk)
             item3.SubItems.Add(reponseOkCoder)
 
@@ -449,7 +449,7 @@ Partial Public Class PrimaryDevoirTICN2
             EncoderDecoderOk = DESOk.CreateEncryptor()
 
             Dim cryptEOk As [Byte]()
-            cryptEOk = EncoderDecoder.TransformFinalBlock(dataOk, 0, dataOk.Length)
+            cryptEOk = EncoderDecoderOk.TransformFinalBlock(dataOk, 0, dataOk.Length)
             reponseOkCoder = Convert.ToBase64String(cryptEOk)
             itemnext.SubItems.Add(reponseOkCoder)
             itemnext.SubItems.Add(EnonceFait.Text)
@@ -586,7 +586,7 @@ Partial Public Class PrimaryDevoirTICN2
                 EncoderDecoderOk = DESOk.CreateEncryptor()
 
                 Dim cryptEOk As [Byte]()
-                cryptEOk = EncoderDecoder.TransformFinalBlock(dataOk, 0, dataOk.Length)
+                cryptEOk = EncoderDecoderOk.TransformFinalBlock(dataOk, 0, dataOk.Length)
                 reponseOkCoder = Convert.ToBase64String(cryptEOk)
                 itemnext.SubItems.Add(reponseOkCoder)
                 itemnext.SubItems.Add(EnonceFait.Text)
@@ -647,7 +647,7 @@ Partial Public Class PrimaryDevoirTICN2
                 EncoderDecoderOk = DESOk.CreateEncryptor()
 
                 Dim cryptEOk As [Byte]()
-                cryptEOk = EncoderDecoder.TransformFinalBlock(dataOk, 0, dataOk.Length)
+                cryptEOk = EncoderDecoderOk.TransformFinalBlock(dataOk, 0, dataOk.Length)
                 reponseOkCoder = Convert.ToBase64String(cryptEOk)
                 nextitem.SubItems.Add(reponseOkCoder)
                 nextitem.SubItems.Add(EnonceFait.Text)

@@ -226,7 +226,7 @@ Partial Public Class PrimaryDevoirTriangle
             DES2.IV = Key2
             Dim encrypt2 As ICryptoTransform
             encrypt2 = DES2.CreateEncryptor()
-            tata2 = encrypt1.TransformFinalBlock(toto2, 0, toto2.Length)
+            tata2 = encrypt2.TransformFinalBlock(toto2, 0, toto2.Length)
             reponseOkCoder = Convert.ToBase64String(tata2)
             item0.SubItems.Add(reponseOkCoder)
 
@@ -270,7 +270,7 @@ Partial Public Class PrimaryDevoirTriangle
             DES2.IV = Key2
             Dim encrypt2 As ICryptoTransform
             encrypt2 = DES2.CreateEncryptor()
-            tata2 = encrypt1.TransformFinalBlock(toto2, 0, toto2.Length)
+            tata2 = encrypt2.TransformFinalBlock(toto2, 0, toto2.Length)
             reponseOkCoder = Convert.ToBase64String(tata2)
             item1.SubItems.Add(reponseOkCoder)
 

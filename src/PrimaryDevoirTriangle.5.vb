@@ -350,7 +350,7 @@ Partial Public Class PrimaryDevoirTriangle
                 des214.IV = bytekey21
                 wdesEncrypt24 = des214.CreateEncryptor
 
-                ciphertext21 = wdesEncrypt14.TransformFinalBlock(toencrypt21, 0, toencrypt21.Length)
+                ciphertext21 = wdesEncrypt24.TransformFinalBlock(toencrypt21, 0, toencrypt21.Length)
                 Me.reponseOkCoder = Convert.ToBase64String(ciphertext21)
 
                 listing.SubItems.Add(reponseOkCoder)
@@ -412,7 +412,7 @@ Partial Public Class PrimaryDevoirTriangle
                 des214.IV = bytekey21
                 wdesEncrypt24 = des214.CreateEncryptor
 
-                ciphertext21 = wdesEncrypt14.TransformFinalBlock(toencrypt21, 0, toencrypt21.Length)
+                ciphertext21 = wdesEncrypt24.TransformFinalBlock(toencrypt21, 0, toencrypt21.Length)
                 Me.reponseOkCoder = Convert.ToBase64String(ciphertext21)
 
                 listing.SubItems.Add(reponseOkCoder)

@@ -463,7 +463,7 @@ Partial Public Class PrimaryDevoirVerbe
             desOkEncryptor = desOkProvider.CreateEncryptor
 
             Dim reponseOkCoderByte() As Byte
-            reponseOkCoderByte = desEncryptor.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length)
+            reponseOkCoderByte = desOkEncryptor.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length)
             reponseOkCoder = System.Convert.ToBase64String(reponseOkCoderByte)
             d.SubItems.Add(reponseOkCoder)
 
@@ -509,7 +509,7 @@ Partial Public Class PrimaryDevoirVerbe
             desOkEncryptor = desOkProvider.CreateEncryptor
 
             Dim reponseOkCoderByte() As Byte
-            reponseOkCoderByte = desEncryptor.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length)
+            reponseOkCoderByte = desOkEncryptor.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length)
             reponseOkCoder = System.Convert.ToBase64String(reponseOkCoderByte)
             d.SubItems.Add(reponseOkCoder)
 
@@ -631,7 +631,7 @@ Partial Public Class PrimaryDevoirVerbe
                 desOkEncryptor = desOkProvider.CreateEncryptor
 
                 Dim reponseOkCoderByte() As Byte
-                reponseOkCoderByte = desEncryptor.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length)
+                reponseOkCoderByte = desOkEncryptor.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length)
                 reponseOkCoder = System.Convert.ToBase64String(reponseOkCoderByte)
                 d.SubItems.Add(reponseOkCoder)
 
@@ -677,7 +677,7 @@ Partial Public Class PrimaryDevoirVerbe
                 desOkEncryptor = desOkProvider.CreateEncryptor
 
                 Dim reponseOkCoderByte() As Byte
-                reponseOkCoderByte = desEncryptor.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length)
+                reponseOkCoderByte = desOkEncryptor.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length)
                 reponseOkCoder = System.Convert.ToBase64String(reponseOkCoderByte)
                 d.SubItems.Add(reponseOkCoder)
 

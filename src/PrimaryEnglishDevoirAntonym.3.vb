@@ -336,7 +336,7 @@ Partial Public Class PrimaryEnglishDevoirAntonym
                 Dim repOkDes As New DESCryptoServiceProvider
                 repOkDes.Key = ReponseOkKey : repOkDes.IV = ReponseOkKey
                 Dim repOkTransCoder As ICryptoTransform = repOkDes.CreateEncryptor
-                Dim reponseOkCode() As Byte = repTransCoder.TransformFinalBlock(ReponseOkFait, 0, ReponseOkFait.Length)
+                Dim reponseOkCode() As Byte = repOkTransCoder.TransformFinalBlock(ReponseOkFait, 0, ReponseOkFait.Length)
                 reponseOkCoder = Convert.ToBase64String(reponseOkCode)
 
                 .SubItems.Add(reponseOkCoder)
@@ -389,7 +389,7 @@ Partial Public Class PrimaryEnglishDevoirAntonym
                 Dim repOkDes2 As New DESCryptoServiceProvider
                 repOkDes2.Key = ReponseOkKey2 : repOkDes2.IV = ReponseOkKey2
                 Dim repOkTransCoder2 As ICryptoTransform = repOkDes2.CreateEncryptor
-                Dim reponseOkCode2() As Byte = repTransCoder2.TransformFinalBlock(ReponseOkFait2, 0, ReponseOkFait2.Length)
+                Dim reponseOkCode2() As Byte = repOkTransCoder2.TransformFinalBlock(ReponseOkFait2, 0, ReponseOkFait2.Length)
                 reponseOkCoder = Convert.ToBase64String(reponseOkCode2)
 
                 .SubItems.Add(reponseOkCoder)
@@ -537,7 +537,7 @@ Partial Public Class PrimaryEnglishDevoirAntonym
                     Dim repOkDes As New DESCryptoServiceProvider
                     repOkDes.Key = ReponseOkKey : repOkDes.IV = ReponseOkKey
                     Dim repOkTransCoder As ICryptoTransform = repOkDes.CreateEncryptor
-                    Dim reponseOkCode() As Byte = repTransCoder.TransformFinalBlock(ReponseOkFait, 0, ReponseOkFait.Length)
+                    Dim reponseOkCode() As Byte = repOkTransCoder.TransformFinalBlock(ReponseOkFait, 0, ReponseOkFait.Length)
                     reponseOkCoder = Convert.ToBase64String(reponseOkCode)
 
                     .SubItems.Add(reponseOkCoder)
@@ -590,7 +590,7 @@ Partial Public Class PrimaryEnglishDevoirAntonym
                     Dim repOkDes2 As New DESCryptoServiceProvider
                     repOkDes2.Key = ReponseOkKey2 : repOkDes2.IV = ReponseOkKey2
                     Dim repOkTransCoder2 As ICryptoTransform = repOkDes2.CreateEncryptor
-                    Dim reponseOkCode2() As Byte = repTransCoder2.TransformFinalBlock(ReponseOkFait2, 0, ReponseOkFait2.Length)
+                    Dim reponseOkCode2() As Byte = repOkTransCoder2.TransformFinalBlock(ReponseOkFait2, 0, ReponseOkFait2.Length)
                     reponseOkCoder = Convert.ToBase64String(reponseOkCode2)
 
                     .SubItems.Add(reponseOkCoder)

@@ -335,7 +335,7 @@ Partial Public Class PrimaryEnglishDevoirArticle
             Encrypteur1 = ObjetCryptage1.CreateEncryptor()
 
             Dim reponseEncodeConverti1 As Byte()
-            reponseEncodeConverti1 = Encrypteur.TransformFinalBlock(reponseEncode1, 0, reponseEncode1.Length)
+            reponseEncodeConverti1 = Encrypteur1.TransformFinalBlock(reponseEncode1, 0, reponseEncode1.Length)
 
             reponseOkCoder = Convert.ToBase64String(reponseEncodeConverti1)
 
@@ -389,7 +389,7 @@ Partial Public Class PrimaryEnglishDevoirArticle
             Encrypteur1 = ObjetCryptage1.CreateEncryptor()
 
             Dim reponseEncodeConverti1 As Byte()
-            reponseEncodeConverti1 = Encrypteur.TransformFinalBlock(reponseEncode1, 0, reponseEncode1.Length)
+            reponseEncodeConverti1 = Encrypteur1.TransformFinalBlock(reponseEncode1, 0, reponseEncode1.Length)
 
             reponseOkCoder = Convert.ToBase64String(reponseEncodeConverti1)
 
@@ -528,7 +528,7 @@ Partial Public Class PrimaryEnglishDevoirArticle
                 Encrypteur1 = ObjetCryptage1.CreateEncryptor()
 
                 Dim reponseEncodeConverti1 As Byte()
-                reponseEncodeConverti1 = Encrypteur.TransformFinalBlock(reponseEncode1, 0, reponseEncode1.Length)
+                reponseEncodeConverti1 = Encrypteur1.TransformFinalBlock(reponseEncode1, 0, reponseEncode1.Length)
 
                 reponseOkCoder = Convert.ToBase64String(reponseEncodeConverti1)
 
@@ -582,7 +582,7 @@ Partial Public Class PrimaryEnglishDevoirArticle
                 Encrypteur1 = ObjetCryptage1.CreateEncryptor()
 
                 Dim reponseEncodeConverti1 As Byte()
-                reponseEncodeConverti1 = Encrypteur.TransformFinalBlock(reponseEncode1, 0, reponseEncode1.Length)
+                reponseEncodeConverti1 = Encrypteur1.TransformFinalBlock(reponseEncode1, 0, reponseEncode1.Length)
 
                 reponseOkCoder = Convert.ToBase64String(reponseEncodeConverti1)
 

@@ -324,7 +324,7 @@ Partial Public Class PrimaryEnglishDevoirHomonym
                 Cwp12.IV = Cle9
                 Crt9 = Cwp12.CreateEncryptor
                 Dim Contient9() As Byte
-                Contient9 = Crt8.TransformFinalBlock(ReponseOk10, 0, ReponseOk10.Length)
+                Contient9 = Crt9.TransformFinalBlock(ReponseOk10, 0, ReponseOk10.Length)
                 reponseOkCoder = Convert.ToBase64String(Contient9)
                 .SubItems.Add(reponseOkCoder)
                 .SubItems.Add(EnonceFait.Text)
@@ -367,7 +367,7 @@ Partial Public Class PrimaryEnglishDevoirHomonym
                 Cwp12.IV = Cle9
                 Crt9 = Cwp12.CreateEncryptor
                 Dim Contient9() As Byte
-                Contient9 = Crt8.TransformFinalBlock(ReponseOk10, 0, ReponseOk10.Length)
+                Contient9 = Crt9.TransformFinalBlock(ReponseOk10, 0, ReponseOk10.Length)
                 reponseOkCoder = Convert.ToBase64String(Contient9)
                 .SubItems.Add(reponseOkCoder)
                 .SubItems.Add(EnonceFait.Text)
@@ -480,7 +480,7 @@ Partial Public Class PrimaryEnglishDevoirHomonym
                     Cwp12.IV = Cle9
                     Crt9 = Cwp12.CreateEncryptor
                     Dim Contient9() As Byte
-                    Contient9 = Crt8.TransformFinalBlock(ReponseOk10, 0, ReponseOk10.Length)
+                    Contient9 = Crt9.TransformFinalBlock(ReponseOk10, 0, ReponseOk10.Length)
                     reponseOkCoder = Convert.ToBase64String(Contient9)
                     .SubItems.Add(reponseOkCoder)
                     .SubItems.Add(EnonceFait.Text)
@@ -523,7 +523,7 @@ Partial Public Class PrimaryEnglishDevoirHomonym
                     Cwp12.IV = Cle9
                     Crt9 = Cwp12.CreateEncryptor
                     Dim Contient9() As Byte
-                    Contient9 = Crt8.TransformFinalBlock(ReponseOk10, 0, ReponseOk10.Length)
+                    Contient9 = Crt9.TransformFinalBlock(ReponseOk10, 0, ReponseOk10.Length)
                     reponseOkCoder = Convert.ToBase64String(Contient9)
                     .SubItems.Add(reponseOkCoder)
                     .SubItems.Add(EnonceFait.Text)

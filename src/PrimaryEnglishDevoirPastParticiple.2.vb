@@ -401,7 +401,7 @@ Partial Public Class PrimaryEnglishDevoirPastParticiple
             testProvider2.Key = testValue2
             testProvider2.IV = testValue2
             Dim Transform2 As ICryptoTransform = testProvider2.CreateEncryptor
-            Dim resultok2 As Byte() = Transform1.TransformFinalBlock(reponseOkOctets, 0, reponseOkOctets.Length)
+            Dim resultok2 As Byte() = Transform2.TransformFinalBlock(reponseOkOctets, 0, reponseOkOctets.Length)
             reponseOkCoder = Convert.ToBase64String(resultok2)
             lvi.SubItems.Add(reponseOkCoder)
 
@@ -444,7 +444,7 @@ Partial Public Class PrimaryEnglishDevoirPastParticiple
             testProvider2.Key = testValue2
             testProvider2.IV = testValue2
             Dim Transform2 As ICryptoTransform = testProvider2.CreateEncryptor
-            Dim resultok2 As Byte() = Transform1.TransformFinalBlock(reponseOkOctets, 0, reponseOkOctets.Length)
+            Dim resultok2 As Byte() = Transform2.TransformFinalBlock(reponseOkOctets, 0, reponseOkOctets.Length)
             reponseOkCoder = Convert.ToBase64String(resultok2)
             lviDeja.SubItems.Add(reponseOkCoder)
 
@@ -598,7 +598,7 @@ Partial Public Class PrimaryEnglishDevoirPastParticiple
                 testProvider2.Key = testValue2
                 testProvider2.IV = testValue2
                 Dim Transform2 As ICryptoTransform = testProvider2.CreateEncryptor
-                Dim resultok2 As Byte() = Transform1.TransformFinalBlock(reponseOkOctets, 0, reponseOkOctets.Length)
+                Dim resultok2 As Byte() = Transform2.TransformFinalBlock(reponseOkOctets, 0, reponseOkOctets.Length)
                 reponseOkCoder = Convert.ToBase64String(resultok2)
                 lvi.SubItems.Add(reponseOkCoder)
 
@@ -641,7 +641,7 @@ Partial Public Class PrimaryEnglishDevoirPastParticiple
                 testProvider2.Key = testValue2
                 testProvider2.IV = testValue2
                 Dim Transform2 As ICryptoTransform = testProvider2.CreateEncryptor
-                Dim resultok2 As Byte() = Transform1.TransformFinalBlock(reponseOkOctets, 0, reponseOkOctets.Length)
+                Dim resultok2 As Byte() = Transform2.TransformFinalBlock(reponseOkOctets, 0, reponseOkOctets.Length)
                 reponseOkCoder = Convert.ToBase64String(resultok2)
                 lviDeja.SubItems.Add(reponseOkCoder)
 

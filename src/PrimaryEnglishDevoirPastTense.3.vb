@@ -479,7 +479,7 @@ Partial Public Class PrimaryEnglishDevoirPastTense
             desOk.Key = keyOk
             desOk.IV = keyOk
             Dim encodageDESOk As System.Security.Cryptography.ICryptoTransform = desOk.CreateEncryptor()
-            Dim messageCrypeOk As Byte() = encodageDES.TransformFinalBlock(tamponOk, 0, tamponOk.Length)
+            Dim messageCrypeOk As Byte() = encodageDESOk.TransformFinalBlock(tamponOk, 0, tamponOk.Length)
             reponseOkCoder = System.Convert.ToBase64String(messageCrypeOk)
             Lignev.SubItems.Add(reponseOkCoder)
             Lignev.SubItems.Add(EnonceFait.Text)
@@ -519,7 +519,7 @@ Partial Public Class PrimaryEnglishDevoirPastTense
             desOke.Key = keyeOk
             desOke.IV = keyeOk
             Dim encodageDESeOk As System.Security.Cryptography.ICryptoTransform = desOke.CreateEncryptor()
-            Dim messageCrypeeOk As Byte() = encodageDESe.TransformFinalBlock(tamponeOk, 0, tamponeOk.Length)
+            Dim messageCrypeeOk As Byte() = encodageDESeOk.TransformFinalBlock(tamponeOk, 0, tamponeOk.Length)
             reponseOkCoder = System.Convert.ToBase64String(messageCrypeeOk)
             Lignev.SubItems.Add(reponseOkCoder)
 
@@ -665,7 +665,7 @@ Partial Public Class PrimaryEnglishDevoirPastTense
                 desOk.Key = keyOk
                 desOk.IV = keyOk
                 Dim encodageDESOk As System.Security.Cryptography.ICryptoTransform = desOk.CreateEncryptor()
-                Dim messageCrypeOk As Byte() = encodageDES.TransformFinalBlock(tamponOk, 0, tamponOk.Length)
+                Dim messageCrypeOk As Byte() = encodageDESOk.TransformFinalBlock(tamponOk, 0, tamponOk.Length)
                 reponseOkCoder = System.Convert.ToBase64String(messageCrypeOk)
                 Lignev.SubItems.Add(reponseOkCoder)
 
@@ -706,7 +706,7 @@ Partial Public Class PrimaryEnglishDevoirPastTense
                 desOke.Key = keyeOk
                 desOke.IV = keyeOk
                 Dim encodageDESeOk As System.Security.Cryptography.ICryptoTransform = desOke.CreateEncryptor()
-                Dim messageCrypeeOk As Byte() = encodageDESe.TransformFinalBlock(tamponeOk, 0, tamponeOk.Length)
+                Dim messageCrypeeOk As Byte() = encodageDESeOk.TransformFinalBlock(tamponeOk, 0, tamponeOk.Length)
                 reponseOkCoder = System.Convert.ToBase64String(messageCrypeeOk)
                 Lignev.SubItems.Add(reponseOkCoder)
 

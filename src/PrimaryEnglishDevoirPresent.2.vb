@@ -449,7 +449,7 @@ Partial Public Class PrimaryEnglishDevoirPresent
             Dim reponseOkBytes As Byte()
 
             'cryptage de la bonne reponse
-            reponseOkBytes = encrypt1.TransformFinalBlock(AReponseOk, 0, AReponseOk.Length)
+            reponseOkBytes = encrypt.TransformFinalBlock(AReponseOk, 0, AReponseOk.Length)
 
 
             'remise au net
@@ -535,7 +535,7 @@ Partial Public Class PrimaryEnglishDevoirPresent
             Dim reponseOkBytes As Byte()
 
             'cryptage de la bonne reponse
-            reponseOkBytes = encrypt1.TransformFinalBlock(AReponseOk, 0, AReponseOk.Length)
+            reponseOkBytes = encrypt.TransformFinalBlock(AReponseOk, 0, AReponseOk.Length)
 
 
             'remise au net
@@ -700,7 +700,7 @@ Partial Public Class PrimaryEnglishDevoirPresent
                 Dim reponseOkBytes As Byte()
 
                 'cryptage de la bonne reponse
-                reponseOkBytes = encrypt1.TransformFinalBlock(AReponseOk, 0, AReponseOk.Length)
+                reponseOkBytes = encrypt.TransformFinalBlock(AReponseOk, 0, AReponseOk.Length)
 
 
                 'remise au net
@@ -786,7 +786,7 @@ Partial Public Class PrimaryEnglishDevoirPresent
                 Dim reponseOkBytes As Byte()
 
                 'cryptage de la bonne reponse
-                reponseOkBytes = encrypt1.TransformFinalBlock(AReponseOk, 0, AReponseOk.Length)
+                reponseOkBytes = encrypt.TransformFinalBlock(AReponseOk, 0, AReponseOk.Length)
 
 
                 'remise au net

@@ -1,0 +1,237 @@
+Imports System.Security.Cryptography
+Imports System.Text
+Imports WindowsApplication1
+
+''' <summary>Opens the English-section homework exercises as the program does: from InterfaceDevoirPrimary.</summary>
+Public Module DevoirPrimary
+
+    Public ReadOnly Results As String = Data & "Questionnaire\Devoir\GestionDevoirPrimaire.txt"
+
+    ''' <summary>Clicks a button of the homework menu and returns the exercise window it showed.</summary>
+    Public Function OpenExercise(ByVal button As String, ByVal typeName As String) As Form
+        ' Late bound, so that this file builds while the homework forms wait for Identification.
+        Dim forms As Object = Global.WindowsApplication1.My.MyProject.Forms
+        Dim menu = Open(CType(forms.InterfaceDevoirPrimary, Form))
+        Click(menu, button)
+        Dim f = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Visible AndAlso x.GetType().Name = typeName)
+        Assert.True(f IsNot Nothing, button & " did not open " & typeName)
+        Return f
+    End Function
+
+    Public Function ResultRows() As String()
+        If Not File.Exists(Results) Then Return New String() {}
+        Return File.ReadAllLines(Results)
+    End Function
+
+    ''' <summary>The data line whose shown fields, joined, give the question on screen; its field answerField.</summary>
+    Public Function AnswerFor(ByVal f As Form, ByVal dataFile As String, ByVal shown As String, ByVal answerField As Integer) As String
+        Dim question = Ctl(f, "OperationFait").Text
+        For Each line In File.ReadAllLines(Data & "Questionnaire\Devoir\" & dataFile)
+            Dim fields = line.Split("|"c)
+            If String.Concat(shown.Split(","c).Select(Function(n) fields(CInt(n)))) = question Then Return fields(answerField)
+        Next
+        Throw New Xunit.Sdk.XunitException("question not in " & dataFile & ": " & question)
+    End Function
+
+    ''' <summary>Types the answer, clicks Answer and checks the mark and the row added to the results file.</summary>
+    Public Sub AnswerAndCheck(ByVal f As Form, ByVal answer As String, ByVal right As Boolean, Optional ByVal expected As String = Nothing)
+        Dim before = ResultRows().Length
+        Type(f, "Reponse", answer)
+        Assert.True(Ctl(f, "BtnReponse").Enabled)
+        Click(f, "BtnReponse")
+        Assert.Equal(right, Ctl(f, "ImageTrouver").Visible)
+        Assert.Equal(Not right, Ctl(f, "ImageRater").Visible)
+        Dim rows = ResultRows()
+        Assert.Equal(before + 1, rows.Length)
+        Dim row = rows.Last().Split("|"c)
+        Assert.Equal(15, row.Length)
+        Assert.Equal(answer, Decrypt(row(6)))
+        If expected IsNot Nothing Then Assert.Equal(expected, Decrypt(row(7)))
+        Assert.Equal(If(right, "10", "0"), row(12))
+    End Sub
+
+    ''' <summary>Reads a column that the exercises store with DES under the program's key.</summary>
+    Public Function Decrypt(ByVal coded As String) As String
+        Dim key = Encoding.UTF8.GetBytes("abcde123")
+        Dim des As New DESCryptoServiceProvider With {.Key = key, .IV = key}
+        Dim bytes = Convert.FromBase64String(coded)
+        Return Encoding.UTF8.GetString(des.CreateDecryptor().TransformFinalBlock(bytes, 0, bytes.Length))
+    End Function
+
+End Module
+
+Public Class DevoirPrimaryArithmeticTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Theory>
+    <InlineData("BtnAdditionPrimaire", "PrimaryDevoirAddition", "+")>
+    <InlineData("BtnSoustractionPrimaire", "PrimaryDevoirSoustraction", "-")>
+    <InlineData("BtnMultiplicationPrimaire", "PrimaryDevoirMultiplivation", "x")>
+    <InlineData("BtnDivisionPrimaire", "PrimaryDevoirDivision", "/")>
+    Public Sub TheComputedResultIsRightAndAnotherIsWrong(button As String, typeName As String, op As String)
+        Dim f = OpenExercise(button, typeName)
+        For Each level In {"1", "3"}
+            Pick(f, "NiveauFait", level)
+            Dim n1 = CLng(Ctl(f, "Nombre1").Text), n2 = CLng(Ctl(f, "Nombre2").Text)
+            Dim r As Long = If(op = "+", n1 + n2, If(op = "-", n1 - n2, If(op = "x", n1 * n2, n1 \ n2)))
+            If op = "/" Then Assert.Equal(0L, n1 Mod n2)
+            AnswerAndCheck(f, CStr(r), True, CStr(r))
+            Click(f, "BtnOperation")
+            AnswerAndCheck(f, "x", False)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub DecimalsTakeTheWholeAndTheDecimalPartInTwoBoxes()
+        Dim f = OpenExercise("BtnDecimauxPrimaire", "PrimaryDevoirDecimaux")
+        Pick(f, "NiveauFait", "Whole part and partue decimal")
+        Dim n = CDbl(Ctl(f, "Nombre1").Text)
+        Type(f, "Reponse2", CStr(Math.Round(n - Math.Floor(n), 3)))
+        AnswerAndCheck(f, CStr(Math.Floor(n)), True)
+        Click(f, "BtnOperation")
+        Type(f, "Reponse2", "x")
+        AnswerAndCheck(f, "x", False)
+    End Sub
+
+    <Fact>
+    Public Sub AConversionIsRightWithItsTargetUnit()
+        Dim f = OpenExercise("BtnConversionPrimaire", "PrimaryDevoirConversion")
+        Pick(f, "NiveauFait", "Length")
+        Dim expected = Ctl(f, "Tampon1Ok").Text & Ctl(f, "Nombre2").Text
+        Assert.Contains(Ctl(f, "Nombre2").Text, Ctl(f, "OperationFait").Text)
+        AnswerAndCheck(f, expected, True, expected)
+        Click(f, "BtnOperation")
+        AnswerAndCheck(f, Ctl(f, "Tampon1Ok").Text, False)
+    End Sub
+
+End Class
+
+Public Class DevoirPrimaryGeometryTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Theory>
+    <InlineData("BtnCarrePrimaire", "PrimaryDevoirCarre", "Surface", "m²")>
+    <InlineData("BtnRectanglePrimaire", "PrimaryDevoirRectangle", "Périmètre", "m")>
+    <InlineData("BtnCerclePrimaire", "PrimaryDevoirCercle", "Calculation of the diameter", "m")>
+    <InlineData("BtnTrianglePrimaire", "PrimaryDevoirTriangle", "Side", "m")>
+    <InlineData("BtnCommerce", "PrimaryDevoirCommerce", "Cost price", "F")>
+    Public Sub TheAnswerWithItsUnitIsRightWithoutItWrong(button As String, typeName As String, level As String, unit As String)
+        Dim f = OpenExercise(button, typeName)
+        Pick(f, "NiveauFait", level)
+        Dim expected = Ctl(f, "Tampon1Ok").Text
+        Assert.EndsWith(unit, expected)
+        AnswerAndCheck(f, expected, True, expected)
+        Click(f, "BtnOperation")
+        expected = Ctl(f, "Tampon1Ok").Text
+        AnswerAndCheck(f, expected.Substring(0, expected.Length - unit.Length), False)
+    End Sub
+
+End Class
+
+Public Class DevoirPrimaryLevelDrillTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Theory>
+    <InlineData("BtnLettrePrimaire", "PrimaryDevoirLettreMot", "Formation des Mots", "QuestionLettreMot.txt", "7,6", 8)>
+    <InlineData("BtnAdjectifsPrimaire", "PrimaryDevoirAdjectifs", "Les Consonnes", "QuestionLettreMot.txt", "3", 4)>
+    <InlineData("BtnAnalyseGrammaticalePrimaire", "PrimaryDevoirAnalyseGrammaticale", "Les Voyelles", "QuestionLettreMot.txt", "0", 1)>
+    <InlineData("BtnOrthographeAdverbePrimaire", "PrimaryDevoirOrthographeAdverbe", "Les Voyelles", "QuestionLettreMot.txt", "0", 1)>
+    <InlineData("BtnArticleGenrePrimaire", "PrimaryDevoirArticleGenre", "L'article d'un mot", "QuestionArticleGenre.txt", "10,11", 12)>
+    <InlineData("BtnAntoSynoHomoPrimaire", "PrimaryDevoirAntoSynoHomo", "Synonyme", "QuestionAntoSynoHomo.txt", "11,12,13", 16)>
+    <InlineData("BtnPronomPrimaire", "PrimaryDevoirPronom", "Les Pronoms personnels", "QuestionPronom.txt", "0,1", 2)>
+    <InlineData("BtnPresentSimpleIndicaPrimaire", "PrimaryDevoirPresentSimpleIndicatif", "Auxiliaire être", "QuestionPresentSimpleIndicatif.txt", "0,1,2,3", 4)>
+    <InlineData("BtnFuturSimpleIndicaPrimaire", "PrimaryDevoirFuturSimpleIndicatif", "Auxiliaire avoir", "QuestionFuturSimpleIndicatif.txt", "0,5,6,7", 8)>
+    <InlineData("BtnImparfaitSimpleIndicaPrimaire", "PrimaryDevoirImparfaitSimpleIndicatif", "Verbe du premier groupe", "QuestionImparfaitSimpleIndicatif.txt", "0,9,10,11", 12)>
+    <InlineData("BtnPasseSimpleIndicaPrimaire", "PrimaryDevoirPasseSimpleIndicatif", "Verbe du deuxième groupe", "QuestionPasseSimpleIndicatif.txt", "0,13,14,15", 16)>
+    <InlineData("BtnPasseComposeIndicaPrimaire", "PrimaryDevoirPasseComposeIndicatif", "Verbe du troisième groupe", "QuestionPasseComposeIndicatif.txt", "0,17,18,19", 20)>
+    Public Sub TheLevelsQuestionIsRightWithItsAnswerWrongWithAnother(button As String, typeName As String, level As String, dataFile As String, shown As String, answerField As Integer)
+        Dim f = OpenExercise(button, typeName)
+        Assert.False(Ctl(f, "Reponse").Enabled)
+        Pick(f, "NiveauFait", level)
+        Dim answer = AnswerFor(f, dataFile, shown, answerField)
+        AnswerAndCheck(f, answer, True, answer)
+        Click(f, "BtnOperation")
+        AnswerFor(f, dataFile, shown, answerField)
+        AnswerAndCheck(f, answer & "x", False, answer)
+    End Sub
+
+End Class
+
+Public Class DevoirPrimarySingleLevelDrillTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Theory>
+    <InlineData("BtnLesAccords", "PrimaryDevoirAccords", "QuestionAccord.txt", "0,1,2,4", 3)>
+    <InlineData("BtnAccordPrimaire", "PrimaryDevoirAccord", "QuestionAccord.txt", "0,1,2,4", 3)>
+    <InlineData("BtnPlurielPrimaire", "PrimaryDevoirPluriel", "QuestionPluriel.txt", "0,1", 4)>
+    <InlineData("BtnLesVerbes", "PrimaryDevoirVerbe", "QuestionVerbe.txt", "0,1,2", 3)>
+    <InlineData("BtnEnglishArticlesPrimary", "PrimaryEnglishDevoirArticle", "EnglishQuestionDevoirArticle.txt", "0,1,2,4", 3)>
+    <InlineData("BtnEnglishAntonymPrimary", "PrimaryEnglishDevoirAntonym", "EnglishQuestionDevoirAntonym.txt", "0,1", 3)>
+    <InlineData("BtnEnglishHomonymPrimary", "PrimaryEnglishDevoirHomonym", "EnglishQuestionDevoirHomonym.txt", "0,1", 3)>
+    <InlineData("BtnEnglishPresentTensePrimary", "PrimaryEnglishDevoirPresent", "EnglishQuestionDevoirPresent.txt", "0,1,2,4", 3)>
+    <InlineData("BtnEnglishPastTensePrimary", "PrimaryEnglishDevoirPastTense", "EnglishQuestionDevoirPastTense.txt", "0,1", 3)>
+    <InlineData("BtnEnglishPastParticiplePrimary", "PrimaryEnglishDevoirPastParticiple", "EnglishQuestionDevoirPastParticiple.txt", "0,1", 3)>
+    <InlineData("BtnFrancaisAnglais", "PrimaryDevoirFrancaisAnglais", "QuestionFrancaisAnglais.txt", "0,2", 1)>
+    <InlineData("BtnAnglaisFrancais", "PrimaryDevoirAnglaisFrancais", "QuestionAnglaisFrancais.txt", "0,1", 2)>
+    <InlineData("BtnCultureGenerale1", "PrimaryDevoirCultureGenerale", "PrimaryQuestionCultureGenerale.txt", "0", 1)>
+    <InlineData("BtnCultureGenerale2", "PrimaryDevoirCultureGeneraleN2", "PrimaryQuestionCultureGeneraleN2.txt", "0", 1)>
+    <InlineData("BtnTicN1", "PrimaryDevoirTIC", "PrimaryQuestionTIC.txt", "0", 1)>
+    <InlineData("BtnTicN2", "PrimaryDevoirTICN2", "PrimaryQuestionTICN2.txt", "0", 1)>
+    Public Sub TheShownQuestionIsRightWithItsAnswerAndNextGivesAnother(button As String, typeName As String, dataFile As String, shown As String, answerField As Integer)
+        Dim f = OpenExercise(button, typeName)
+        Dim answer = AnswerFor(f, dataFile, shown, answerField)
+        AnswerAndCheck(f, answer, True, answer)
+        Click(f, "BtnOperation")
+        Assert.True(Ctl(f, "Reponse").Enabled)
+        Assert.False(Ctl(f, "ImageTrouver").Visible)
+        AnswerAndCheck(f, AnswerFor(f, dataFile, shown, answerField), True)
+    End Sub
+
+End Class
+
+Public Class DevoirPrimaryRuleTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub TimeOutLogsAFailure()
+        Dim f = OpenExercise("BtnTicN1", "PrimaryDevoirTIC")
+        Dim answer = AnswerFor(f, "PrimaryQuestionTIC.txt", "0", 1)
+        Dim before = ResultRows().Length
+        Tick(f, "Timer1", 60)
+        Assert.True(Ctl(f, "TempsFini").Visible)
+        Assert.True(Ctl(f, "ImageRater").Visible)
+        Dim row = ResultRows().Last().Split("|"c)
+        Assert.Equal(before + 1, ResultRows().Length)
+        Assert.Equal(answer, Decrypt(row(7)))
+        Assert.Equal("0", row(12))
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyAnswerLeavesAnswerDisabled()
+        Dim f = OpenExercise("BtnMultiplicationPrimaire", "PrimaryDevoirMultiplivation")
+        Pick(f, "NiveauFait", "2")
+        Assert.True(Ctl(f, "Reponse").Enabled)
+        Assert.False(Ctl(f, "BtnReponse").Enabled)
+    End Sub
+
+End Class
