@@ -19,7 +19,7 @@ Partial Public Class FC1DevoirNbreRelatif
 
 #Region "bouton reponse"
 
-    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
 
         ReponseOk.Text = Tampon1Ok.Text
@@ -128,7 +128,7 @@ Partial Public Class FC1DevoirNbreRelatif
                 codageOk.Key = clefOk
                 codageOk.IV = clefOk
                 Dim outilOk As ICryptoTransform = codageOk.CreateEncryptor
-                Dim reponseCypherOk As Byte() = outil.TransformFinalBlock(reponseClairOk, 0, reponseClairOk.Length) ' fin encryptage de An'
+                Dim reponseCypherOk As Byte() = outilOk.TransformFinalBlock(reponseClairOk, 0, reponseClairOk.Length) ' fin encryptage de An'
                 reponseOkCoder = Convert.ToBase64String(reponseCypherOk)
                 .SubItems.Add(reponseOkCoder)
                 .SubItems.Add(EnonceFait.Text)
@@ -163,7 +163,7 @@ Partial Public Class FC1DevoirNbreRelatif
                 codageOk.Key = clefOk
                 codageOk.IV = clefOk
                 Dim outilOk As ICryptoTransform = codageOk.CreateEncryptor
-                Dim reponseCypherOk As Byte() = outil.TransformFinalBlock(reponseClairOk, 0, reponseClairOk.Length) ' fin encryptage de An'
+                Dim reponseCypherOk As Byte() = outilOk.TransformFinalBlock(reponseClairOk, 0, reponseClairOk.Length) ' fin encryptage de An'
                 reponseOkCoder = Convert.ToBase64String(reponseCypherOk)
                 .SubItems.Add(reponseOkCoder)
                 .SubItems.Add(EnonceFait.Text)
@@ -214,7 +214,7 @@ Partial Public Class FC1DevoirNbreRelatif
 #End Region
 
 #Region "Bouton operation"
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
         Timer1.Start()
         Chrono.Text = (ListView4.Items.Item(0).SubItems(2).Text)
 

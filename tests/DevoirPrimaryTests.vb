@@ -47,8 +47,13 @@ Public Module DevoirPrimary
         Assert.Equal(15, row.Length)
         Assert.Equal(answer, Decrypt(row(6)))
         If expected IsNot Nothing Then Assert.Equal(expected, Decrypt(row(7)))
-        Assert.Equal(If(right, "10", "0"), row(12))
+        Assert.Equal(Points(If(right, 0, 1)), row(12))
     End Sub
+
+    ''' <summary>The points that OptionResultat.txt gives on its line 0 (right) or 1 (wrong or time-out).</summary>
+    Public Function Points(ByVal line As Integer) As String
+        Return File.ReadAllLines(Data & "Questionnaire\Devoir\OptionResultat.txt")(line).Split("|"c)(1)
+    End Function
 
     ''' <summary>Reads a column that the exercises store with DES under the program's key.</summary>
     Public Function Decrypt(ByVal coded As String) As String
@@ -223,7 +228,7 @@ Public Class DevoirPrimaryRuleTests
         Dim row = ResultRows().Last().Split("|"c)
         Assert.Equal(before + 1, ResultRows().Length)
         Assert.Equal(answer, Decrypt(row(7)))
-        Assert.Equal("0", row(12))
+        Assert.Equal(Points(1), row(12))
     End Sub
 
     <Fact>
