@@ -128,6 +128,7 @@ Public Class DevoirPrimaryGeometryTests
     <InlineData("BtnCerclePrimaire", "PrimaryDevoirCercle", "Calculation of the diameter", "m")>
     <InlineData("BtnTrianglePrimaire", "PrimaryDevoirTriangle", "Side", "m")>
     <InlineData("BtnCommerce", "PrimaryDevoirCommerce", "Cost price", "F")>
+    <InlineData("BtnCommerce", "PrimaryDevoirCommerce", "Benefit or loss ", "F")>
     Public Sub TheAnswerWithItsUnitIsRightWithoutItWrong(button As String, typeName As String, level As String, unit As String)
         Dim f = OpenExercise(button, typeName)
         Pick(f, "NiveauFait", level)
