@@ -68,7 +68,7 @@ Partial Public Class C1DevoirAngle
             Reponse.Enabled = False
             NiveauFait.Enabled = True
 
-            item4 = ListView4.Items(i)
+            item4 = ListView4.Items(1)
             Observation.Text = ListView4.Items(1).SubItems(0).Text
             Point.Text = ListView4.Items(1).SubItems(1).Text
             Temps.Text = (ListView4.Items(0).SubItems(2).Text - Chrono.Text)
@@ -220,7 +220,7 @@ Partial Public Class C1DevoirAngle
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnglesC.TextChanged, AnglesB.TextChanged, AnglesA.TextChanged, AnglesB2.TextChanged, AnglesA2.TextChanged, AnglesC2.TextChanged, Indice1.TextChanged, Indice2.TextChanged, Indice3.TextChanged, Indice4.TextChanged
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnglesC.TextChanged, AnglesB.TextChanged, AnglesA.TextChanged, AnglesB2.TextChanged, AnglesA2.TextChanged, AnglesC2.TextChanged, Indice1.TextChanged, Indice2.TextChanged, Indice3.TextChanged, Indice4.TextChanged, Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

@@ -544,7 +544,7 @@ Partial Public Class C1DevoirCalculLitte
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged, Reponse.TextChanged
 
         BtnReponse.Enabled = True
     End Sub

@@ -34,7 +34,7 @@ Partial Public Class C1DevoirConversion
                 Reponse.Enabled = False
                 Reponse2.Enabled = False
                 Nombre2.Visible = True
-                item4 = ListView4.Items(i)
+                item4 = ListView4.Items(1)
                 Observation.Text = ListView4.Items(0).SubItems.Item(0).Text
                 Point.Text = ListView4.Items(0).SubItems.Item(1).Text
                 Temps.Text = ListView4.Items(0).SubItems.Item(2).Text - Chrono.Text
@@ -59,7 +59,7 @@ Partial Public Class C1DevoirConversion
                 ImageTrouver.Visible = True : TexteTrouver.Visible = True : ImageRater.Visible = False : TexteRater.Visible = False : TempsFini.Visible = False
                 Reponse.Enabled = False
                 Reponse2.Enabled = False
-                item4 = ListView4.Items(i)
+                item4 = ListView4.Items(1)
                 Observation.Text = ListView4.Items(0).SubItems.Item(0).Text
                 Point.Text = ListView4.Items(0).SubItems.Item(1).Text
                 Temps.Text = ListView4.Items(0).SubItems.Item(2).Text - Chrono.Text
@@ -83,7 +83,7 @@ Partial Public Class C1DevoirConversion
                 ImageTrouver.Visible = True : TexteTrouver.Visible = True : ImageRater.Visible = False : TexteRater.Visible = False : TempsFini.Visible = False
                 Reponse.Enabled = False
                 Reponse2.Enabled = False
-                item4 = ListView4.Items(i)
+                item4 = ListView4.Items(1)
                 Observation.Text = ListView4.Items(0).SubItems.Item(0).Text
                 Point.Text = ListView4.Items(0).SubItems.Item(1).Text
                 Temps.Text = ListView4.Items(0).SubItems.Item(2).Text - Chrono.Text

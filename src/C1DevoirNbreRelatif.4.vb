@@ -219,7 +219,7 @@ Partial Public Class C1DevoirNbreRelatif
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TamponOk.TextChanged, Nombre3.TextChanged, Ordre.TextChanged
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TamponOk.TextChanged, Nombre3.TextChanged, Ordre.TextChanged, Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

@@ -27,7 +27,7 @@ Partial Public Class C1DevoirSymetrieDroite
             Reponse.Enabled = False
             NiveauFait.Enabled = True
 
-            item4 = ListView4.Items(i)
+            item4 = ListView4.Items(1)
             Observation.Text = ListView4.Items(1).SubItems(0).Text
             Point.Text = ListView4.Items(1).SubItems(1).Text
             Temps.Text = ListView4.Items(0).SubItems(2).Text - Chrono.Text
@@ -134,7 +134,7 @@ Partial Public Class C1DevoirSymetrieDroite
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnglesC.TextChanged, AnglesB.TextChanged, AnglesA.TextChanged
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnglesC.TextChanged, AnglesB.TextChanged, AnglesA.TextChanged, Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 

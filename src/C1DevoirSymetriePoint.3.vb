@@ -23,7 +23,7 @@ Partial Public Class C1DevoirSymetriePoint
             Reponse.Enabled = False
             NiveauFait.Enabled = True
 
-            item4 = ListView4.Items.Item(i)
+            item4 = ListView4.Items.Item(1)
             Observation.Text = ListView4.Items.Item(1).SubItems.Item(0).Text
             Point.Text = ListView4.Items.Item(1).SubItems.Item(1).Text
             Temps.Text = ListView4.Items.Item(0).SubItems.Item(2).Text - Chrono.Text
@@ -118,7 +118,7 @@ Partial Public Class C1DevoirSymetriePoint
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles AnglesC.TextChanged, AnglesB.TextChanged, AnglesA.TextChanged
+    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles AnglesC.TextChanged, AnglesB.TextChanged, AnglesA.TextChanged, Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class

@@ -679,7 +679,7 @@ Partial Public Class C1DevoirTIC
             Reponse.Enabled = False
             NiveauFait.Enabled = True
 
-            item4 = ListView4.Items(i)
+            item4 = ListView4.Items(1)
 
             Observation.Text = ListView4.Items(1).SubItems(0).Text
             Point.Text = ListView4.Items(1).SubItems(1).Text
