@@ -346,7 +346,7 @@ Partial Public Class C1DevoirAccord
             desOk.IV = Cle
             Dim ctOk As ICryptoTransform
             ctOk = desOk.CreateEncryptor()
-            Dim CipherReponseOk As Byte() = ct.TransformFinalBlock(ReponseOk1, 0, ReponseOk1.Length)
+            Dim CipherReponseOk As Byte() = ctOk.TransformFinalBlock(ReponseOk1, 0, ReponseOk1.Length)
             reponseOkCoder = Convert.ToBase64String(CipherReponseOk)
             sLvItem.SubItems.Add(reponseOkCoder)
 
@@ -394,7 +394,7 @@ Partial Public Class C1DevoirAccord
             desOk.IV = Cle
             Dim ctOk As ICryptoTransform
             ctOk = desOk.CreateEncryptor()
-            Dim CipherReponseOk As Byte() = ct.TransformFinalBlock(ReponseOk1, 0, ReponseOk1.Length)
+            Dim CipherReponseOk As Byte() = ctOk.TransformFinalBlock(ReponseOk1, 0, ReponseOk1.Length)
             reponseOkCoder = Convert.ToBase64String(CipherReponseOk)
             aLvItem.SubItems.Add(reponseOkCoder)
 
@@ -522,7 +522,7 @@ Partial Public Class C1DevoirAccord
                 desOk.IV = Cle
                 Dim ctOk As ICryptoTransform
                 ctOk = desOk.CreateEncryptor()
-                Dim CipherReponseOk As Byte() = ct.TransformFinalBlock(ReponseOk1, 0, ReponseOk1.Length)
+                Dim CipherReponseOk As Byte() = ctOk.TransformFinalBlock(ReponseOk1, 0, ReponseOk1.Length)
                 reponseOkCoder = Convert.ToBase64String(CipherReponseOk)
                 sLvItem.SubItems.Add(reponseOkCoder)
 
@@ -569,7 +569,7 @@ Partial Public Class C1DevoirAccord
                 desOk.IV = Cle
                 Dim ctOk As ICryptoTransform
                 ctOk = desOk.CreateEncryptor()
-                Dim CipherReponseOk As Byte() = ct.TransformFinalBlock(ReponseOk1, 0, ReponseOk1.Length)
+                Dim CipherReponseOk As Byte() = ctOk.TransformFinalBlock(ReponseOk1, 0, ReponseOk1.Length)
                 reponseOkCoder = Convert.ToBase64String(CipherReponseOk)
                 aLvItem.SubItems.Add(reponseOkCoder)
 

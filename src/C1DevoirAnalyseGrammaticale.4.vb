@@ -378,7 +378,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
 
             'Cryptage
             Dim Msg1() As Byte = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text) 'déclaration du tableau d'octets contenant le message en clair récupéré par le UTF8.GetBytes
-            Dim Result1() As Byte = enc.TransformFinalBlock(Msg1, 0, Msg1.Length) 'on fait un Transform de tout le bloc d'un coup
+            Dim Result1() As Byte = enc1.TransformFinalBlock(Msg1, 0, Msg1.Length) 'on fait un Transform de tout le bloc d'un coup
             reponseOkCoder = Convert.ToBase64String(Result1) 'on code le resultat en 64 (MIME) : il ne reste plus qu'a le stocker
 
 
@@ -430,7 +430,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
 
             'Cryptage
             Dim Msg1() As Byte = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text) 'déclaration du tableau d'octets contenant le message en clair récupéré par le UTF8.GetBytes
-            Dim Result1() As Byte = enc.TransformFinalBlock(Msg1, 0, Msg1.Length) 'on fait un Transform de tout le bloc d'un coup
+            Dim Result1() As Byte = enc1.TransformFinalBlock(Msg1, 0, Msg1.Length) 'on fait un Transform de tout le bloc d'un coup
             reponseOkCoder = Convert.ToBase64String(Result1) 'on code le resultat en 64 (MIME) : il ne reste plus qu'a le stocker
 
 

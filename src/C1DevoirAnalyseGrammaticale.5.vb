@@ -292,7 +292,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
                     TamponDes.Key = key1
                     TamponDes.IV = key1
                     Dim cryptageOkObjet As ICryptoTransform = TamponDes.CreateEncryptor
-                    Dim CrypteTamponOkByte As Byte() = (cryptageObjet.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length))
+                    Dim CrypteTamponOkByte As Byte() = (cryptageOkObjet.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length))
                     reponseOkCoder = Convert.ToBase64String(CrypteTamponOkByte)
                     .SubItems.Add(reponseOkCoder)
 
@@ -330,7 +330,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
                     TamponDes.Key = key1
                     TamponDes.IV = key1
                     Dim cryptageOkObjet As ICryptoTransform = TamponDes.CreateEncryptor
-                    Dim CrypteTamponOkByte As Byte() = (cryptageObjet.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length))
+                    Dim CrypteTamponOkByte As Byte() = (cryptageOkObjet.TransformFinalBlock(reponseOkByte, 0, reponseOkByte.Length))
                     reponseOkCoder = Convert.ToBase64String(CrypteTamponOkByte)
                     .SubItems.Add(reponseOkCoder)
 

@@ -399,7 +399,7 @@ Partial Public Class C1DevoirAnglaisFrancais
                 Dim objTransform2 As ICryptoTransform = _
                                     objDESprovider2.CreateEncryptor()
                 Dim fncCodeData2 As Byte() = _
-                            objTransform.TransformFinalBlock(sValue3, _
+                            objTransform2.TransformFinalBlock(sValue3, _
                                     0, sValue3.Length)
                 reponseOkCoder = Convert.ToBase64String(fncCodeData2)
                 .SubItems.Add(reponseOkCoder)
@@ -461,7 +461,7 @@ Partial Public Class C1DevoirAnglaisFrancais
                 Dim objTransform4 As ICryptoTransform = _
                                     objDESprovider4.CreateEncryptor()
                 Dim fncCodeData4 As Byte() = _
-                            objTransform3.TransformFinalBlock(sValue6, _
+                            objTransform4.TransformFinalBlock(sValue6, _
                                     0, sValue6.Length)
                 reponseOkCoder = Convert.ToBase64String(fncCodeData4)
                 .SubItems.Add(reponseOkCoder)
@@ -603,7 +603,7 @@ Partial Public Class C1DevoirAnglaisFrancais
                     Dim objTransform2 As ICryptoTransform = _
                                         objDESprovider2.CreateEncryptor()
                     Dim fncCodeData2 As Byte() = _
-                                objTransform.TransformFinalBlock(sValue3, _
+                                objTransform2.TransformFinalBlock(sValue3, _
                                         0, sValue3.Length)
                     reponseOkCoder = Convert.ToBase64String(fncCodeData2)
                     .SubItems.Add(reponseOkCoder)
@@ -665,7 +665,7 @@ Partial Public Class C1DevoirAnglaisFrancais
                     Dim objTransform4 As ICryptoTransform = _
                                             objDESprovider4.CreateEncryptor()
                     Dim fncCodeData4 As Byte() = _
-                            objTransform3.TransformFinalBlock(sValue6, _
+                            objTransform4.TransformFinalBlock(sValue6, _
                                     0, sValue6.Length)
                     reponseOkCoder = Convert.ToBase64String(fncCodeData4)
                     .SubItems.Add(reponseOkCoder)

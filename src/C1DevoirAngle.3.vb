@@ -212,7 +212,7 @@ Partial Public Class C1DevoirAngle
             cryptOK.Key = selOK
             cryptOK.IV = selOK
             Dim crypticOK As ICryptoTransform = cryptOK.CreateEncryptor()
-            reponseOkC = cryptic.TransformFinalBlock(barOK, 0, barOK.Length)
+            reponseOkC = crypticOK.TransformFinalBlock(barOK, 0, barOK.Length)
             reponseOkCoder = Convert.ToBase64String(reponseOkC)
             lvi.SubItems.Add(reponseOkCoder)
 
@@ -251,7 +251,7 @@ Partial Public Class C1DevoirAngle
             cryptOK.Key = selOK
             cryptOK.IV = selOK
             Dim crypticOK As ICryptoTransform = cryptOK.CreateEncryptor()
-            reponseOkC = cryptic.TransformFinalBlock(barOK, 0, barOK.Length)
+            reponseOkC = crypticOK.TransformFinalBlock(barOK, 0, barOK.Length)
             reponseOkCoder = Convert.ToBase64String(reponseOkC)
             lvi.SubItems.Add(reponseOkCoder)
 

@@ -118,7 +118,7 @@ Partial Public Class C1DevoirAngle
                 Dim crypto2 As ICryptoTransform
                 crypto2 = tdes1.CreateEncryptor()
                 Dim reponseOkCoderOctets1 As Byte()
-                reponseOkCoderOctets1 = crypto.TransformFinalBlock(reponseOkCoderOctets, 0, reponseOkCoderOctets.Length)
+                reponseOkCoderOctets1 = crypto2.TransformFinalBlock(reponseOkCoderOctets, 0, reponseOkCoderOctets.Length)
                 reponseOkCoder = System.Convert.ToBase64String(reponseOkCoderOctets1)
                 Item.SubItems.Add(reponseOkCoder)
                 Item.SubItems.Add(EnonceFait.Text)
@@ -177,7 +177,7 @@ Partial Public Class C1DevoirAngle
                 Dim crypto5 As ICryptoTransform
                 crypto5 = tdes3.CreateEncryptor()
                 Dim reponseOkCoderOctets3 As Byte()
-                reponseOkCoderOctets3 = crypto4.TransformFinalBlock(reponseOkCoderOctets2, 0, reponseOkCoderOctets2.Length)
+                reponseOkCoderOctets3 = crypto5.TransformFinalBlock(reponseOkCoderOctets2, 0, reponseOkCoderOctets2.Length)
                 reponseOkCoder = System.Convert.ToBase64String(reponseOkCoderOctets3)
                 Item.SubItems.Add(reponseOkCoder)
 

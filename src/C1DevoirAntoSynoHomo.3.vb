@@ -506,7 +506,7 @@ Partial Public Class C1DevoirAntoSynoHomo
 
             Dim chiffreurTampon2 As ICryptoTransform = DES2.CreateEncryptor()
 
-            Dim resultat2 As Byte() = chiffreurTampon.TransformFinalBlock(clef2, 0, clef2.Length)
+            Dim resultat2 As Byte() = chiffreurTampon2.TransformFinalBlock(clef2, 0, clef2.Length)
 
             reponseOkCoder = System.Convert.ToBase64String(resultat2)
 
@@ -544,7 +544,7 @@ Partial Public Class C1DevoirAntoSynoHomo
             DES2.Key = Key2
             DES2.IV = Key2
             Dim chiffreurTampon2 As ICryptoTransform = DES2.CreateEncryptor()
-            Dim resultat2 As Byte() = chiffreurTampon.TransformFinalBlock(clef2, 0, clef2.Length)
+            Dim resultat2 As Byte() = chiffreurTampon2.TransformFinalBlock(clef2, 0, clef2.Length)
             reponseOkCoder = System.Convert.ToBase64String(resultat2)
             lvItems.SubItems.Add(reponseOkCoder)
             lvItems.SubItems.Add(EnonceFait.Text)

@@ -155,7 +155,7 @@ Partial Public Class C1DevoirAntoSynoHomo
                 Despasse.IV = MotDePasseok
                 Dim Chiffreok As System.Security.Cryptography.ICryptoTransform = Despasse.CreateEncryptor()
 
-                Dim Cmpok As Byte() = Chiffre.TransformFinalBlock(DateTxtok, 0, DateTxtok.Length)
+                Dim Cmpok As Byte() = Chiffreok.TransformFinalBlock(DateTxtok, 0, DateTxtok.Length)
                 reponseOkCoder = Convert.ToBase64String(Cmpok)
                 lvi.SubItems.Add(reponseOkCoder)
                 lvi.SubItems.Add(EnonceFait.Text)
@@ -195,7 +195,7 @@ Partial Public Class C1DevoirAntoSynoHomo
                 Despasse.IV = MotDePasseok
                 Dim Chiffreok As System.Security.Cryptography.ICryptoTransform = Despasse.CreateEncryptor()
 
-                Dim Cmpok As Byte() = Chiffre.TransformFinalBlock(DateTxtok, 0, DateTxtok.Length)
+                Dim Cmpok As Byte() = Chiffreok.TransformFinalBlock(DateTxtok, 0, DateTxtok.Length)
                 reponseOkCoder = Convert.ToBase64String(Cmpok)
                 lvi.SubItems.Add(reponseOkCoder)
                 lvi.SubItems.Add(EnonceFait.Text)

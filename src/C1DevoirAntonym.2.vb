@@ -429,7 +429,7 @@ Partial Public Class C1DevoirAntonym
 
             Dim Coder2 As ICryptoTransform = DESReponse2.CreateEncryptor()
 
-            Dim ConversionBinaire2 As Byte() = Coder.TransformFinalBlock(Quasanex2, 0, Quasanex2.Length)
+            Dim ConversionBinaire2 As Byte() = Coder2.TransformFinalBlock(Quasanex2, 0, Quasanex2.Length)
 
             reponseOkCoder = Convert.ToBase64String(ConversionBinaire2)
 
@@ -481,7 +481,7 @@ Partial Public Class C1DevoirAntonym
 
             Dim Coder2 As ICryptoTransform = DESReponse2.CreateEncryptor()
 
-            Dim ConversionBinaire2 As Byte() = Coder.TransformFinalBlock(Quasanex2, 0, Quasanex2.Length)
+            Dim ConversionBinaire2 As Byte() = Coder2.TransformFinalBlock(Quasanex2, 0, Quasanex2.Length)
 
             reponseOkCoder = Convert.ToBase64String(ConversionBinaire2)
 
@@ -621,7 +621,7 @@ Partial Public Class C1DevoirAntonym
 
                 Dim Coder2 As ICryptoTransform = DESReponse2.CreateEncryptor()
 
-                Dim ConversionBinaire2 As Byte() = Coder.TransformFinalBlock(Quasanex2, 0, Quasanex2.Length)
+                Dim ConversionBinaire2 As Byte() = Coder2.TransformFinalBlock(Quasanex2, 0, Quasanex2.Length)
 
                 reponseOkCoder = Convert.ToBase64String(ConversionBinaire2)
 
@@ -671,7 +671,7 @@ Partial Public Class C1DevoirAntonym
 
                 Dim Coder2 As ICryptoTransform = DESReponse2.CreateEncryptor()
 
-                Dim ConversionBinaire2 As Byte() = Coder.TransformFinalBlock(Quasanex2, 0, Quasanex2.Length)
+                Dim ConversionBinaire2 As Byte() = Coder2.TransformFinalBlock(Quasanex2, 0, Quasanex2.Length)
 
                 reponseOkCoder = Convert.ToBase64String(ConversionBinaire2)
 

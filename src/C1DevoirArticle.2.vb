@@ -347,7 +347,7 @@ Partial Public Class C1DevoirArticle
             desprovider1.Key = mykey1
             desprovider1.IV = mykey1
             Mycryptotransform1 = desprovider1.CreateEncryptor()
-            encryptedtext1 = Mycryptotransform.TransformFinalBlock(mytext1, 0, mytext1.Length)
+            encryptedtext1 = Mycryptotransform1.TransformFinalBlock(mytext1, 0, mytext1.Length)
             reponseOkCoder = Convert.ToBase64String(encryptedtext1)
             a.SubItems.Add(reponseOkCoder)
 
@@ -397,7 +397,7 @@ Partial Public Class C1DevoirArticle
             desprovider1.Key = mykey1
             desprovider1.IV = mykey1
             Mycryptotransform1 = desprovider1.CreateEncryptor()
-            encryptedtext1 = Mycryptotransform.TransformFinalBlock(mytext1, 0, mytext1.Length)
+            encryptedtext1 = Mycryptotransform1.TransformFinalBlock(mytext1, 0, mytext1.Length)
             reponseOkCoder = Convert.ToBase64String(encryptedtext1)
             a.SubItems.Add(reponseOkCoder)
 
@@ -526,7 +526,7 @@ Partial Public Class C1DevoirArticle
                 desprovider1.Key = mykey1
                 desprovider1.IV = mykey1
                 Mycryptotransform1 = desprovider1.CreateEncryptor()
-                encryptedtext1 = Mycryptotransform.TransformFinalBlock(mytext1, 0, mytext1.Length)
+                encryptedtext1 = Mycryptotransform1.TransformFinalBlock(mytext1, 0, mytext1.Length)
                 reponseOkCoder = Convert.ToBase64String(encryptedtext1)
                 a.SubItems.Add(reponseOkCoder)
 
@@ -575,7 +575,7 @@ Partial Public Class C1DevoirArticle
                 desprovider1.Key = mykey1
                 desprovider1.IV = mykey1
                 Mycryptotransform1 = desprovider1.CreateEncryptor()
-                encryptedtext1 = Mycryptotransform.TransformFinalBlock(mytext1, 0, mytext1.Length)
+                encryptedtext1 = Mycryptotransform1.TransformFinalBlock(mytext1, 0, mytext1.Length)
                 reponseOkCoder = Convert.ToBase64String(encryptedtext1)
                 a.SubItems.Add(reponseOkCoder)
 

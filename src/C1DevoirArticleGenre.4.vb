@@ -381,7 +381,7 @@ Partial Public Class C1DevoirArticleGenre
             MonSystemeDeCryptage2.IV = pwd1 'On défini le ecteur d’initialisatio a utlisee pour crypter
             Dim transformateur2 As ICryptoTransform = MonSystemeDeCryptage2.CreateEncryptor ' Recuperé le systeme de transformation pour crypter
             Dim CibleTableau2() As Byte 'Déclaration du tableau de type Byt
-            CibleTableau2 = transformateur1.TransformFinalBlock(SourceTableau2, 0, SourceTableau2.Length)
+            CibleTableau2 = transformateur2.TransformFinalBlock(SourceTableau2, 0, SourceTableau2.Length)
             'Transformer le  tableau «SourceTableau2» à  pd  0 jusqu'à la ongueu  du tableau «self.Length» et mettre le resultat dans le Tableau
 
             reponseOkCoder = Convert.ToBase64String(CibleTableau2)
@@ -429,7 +429,7 @@ Partial Public Class C1DevoirArticleGenre
             MonSystemeDeCryptage4.IV = pwd4 'On défini le ecteur d’initialisatio a utlisee pour crypter
             Dim transformateur4 As ICryptoTransform = MonSystemeDeCryptage4.CreateEncryptor ' Recuperé le systeme de transformation pour crypter
             Dim CibleTableau4() As Byte 'Déclaration du tableau de type Byt
-            CibleTableau4 = transformateur3.TransformFinalBlock(SourceTableau4, 0, SourceTableau4.Length)
+            CibleTableau4 = transformateur4.TransformFinalBlock(SourceTableau4, 0, SourceTableau4.Length)
             'Transformer le  tableau «SourceTableau4» àpd  0 jusqu'à la ongueu  du tableau «self.Length» et mettre le resultat dans le Tableau
 
             reponseOkCoder = Convert.ToBase64String(CibleTableau4)

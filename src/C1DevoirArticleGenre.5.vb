@@ -257,7 +257,7 @@ Partial Public Class C1DevoirArticleGenre
 
                     'Encodage du texte clair  à l'aide de l'encodeur
 
-                    Dim texte_crypte2 As [Byte]() = cryptor.TransformFinalBlock(reponseOkAlacon, 0, reponseOkAlacon.Length)
+                    Dim texte_crypte2 As [Byte]() = cryptor2.TransformFinalBlock(reponseOkAlacon, 0, reponseOkAlacon.Length)
                     'Conversion du texte crypté en base64 
 
                     reponseOkCoder = Convert.ToBase64String(texte_crypte2)
@@ -331,7 +331,7 @@ Partial Public Class C1DevoirArticleGenre
 
                     'Encodage du texte clair  à l'aide de l'encodeur
 
-                    Dim texte_crypte2 As [Byte]() = cryptor.TransformFinalBlock(reponseOkAlacon, 0, reponseOkAlacon.Length)
+                    Dim texte_crypte2 As [Byte]() = cryptor2.TransformFinalBlock(reponseOkAlacon, 0, reponseOkAlacon.Length)
                     'Conversion du texte crypté en base64 
 
                     reponseOkCoder = Convert.ToBase64String(texte_crypte2)

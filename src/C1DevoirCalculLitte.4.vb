@@ -258,7 +258,7 @@ Partial Public Class C1DevoirCalculLitte
             des2.IV = key2
 
             Dim DESEncrypt2 As ICryptoTransform = des2.CreateEncryptor
-            Dim Source2 As Byte() = DESEncrypt.TransformFinalBlock(data2, 0, data2.Length)
+            Dim Source2 As Byte() = DESEncrypt2.TransformFinalBlock(data2, 0, data2.Length)
             reponseOkCoder = Convert.ToBase64String(Source2)
             ligneDeResultat.SubItems.Add(reponseOkCoder)
 
@@ -309,7 +309,7 @@ Partial Public Class C1DevoirCalculLitte
             des4.IV = key4
 
             Dim DESEncrypt4 As ICryptoTransform = des4.CreateEncryptor
-            Dim Source4 As Byte() = DESEncrypt.TransformFinalBlock(data4, 0, data4.Length)
+            Dim Source4 As Byte() = DESEncrypt4.TransformFinalBlock(data4, 0, data4.Length)
             reponseOkCoder = Convert.ToBase64String(Source4)
             ligneDeResultat.SubItems.Add(reponseOkCoder)
 

@@ -442,7 +442,7 @@ Partial Public Class C1DevoirCalculLitte
                 des1.Key = key1
                 des1.IV = key1
                 Dim encrypt1 As ICryptoTransform = des1.CreateEncryptor()
-                Dim result1 As Byte() = encrypt.TransformFinalBlock(data1, 0, data1.Length)
+                Dim result1 As Byte() = encrypt1.TransformFinalBlock(data1, 0, data1.Length)
                 reponseOkCoder = Convert.ToBase64String(result1)
                 objListe.SubItems.Add(reponseOkCoder)
 
@@ -492,7 +492,7 @@ Partial Public Class C1DevoirCalculLitte
                 des1.Key = key1
                 des1.IV = key1
                 Dim encrypt1 As ICryptoTransform = des1.CreateEncryptor()
-                Dim result1 As Byte() = encrypt.TransformFinalBlock(data1, 0, data1.Length)
+                Dim result1 As Byte() = encrypt1.TransformFinalBlock(data1, 0, data1.Length)
                 reponseOkCoder = Convert.ToBase64String(result1)
 
                 objListe.SubItems.Add(reponseOkCoder)

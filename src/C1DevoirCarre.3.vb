@@ -465,7 +465,7 @@ Partial Public Class C1DevoirCarre
 
             ICryptoT2 = DES2.CreateEncryptor()
 
-            reponseOkChiffre = ICryptoT1.TransformFinalBlock(reponseOkClair, 0, reponseOkClair.Length)
+            reponseOkChiffre = ICryptoT2.TransformFinalBlock(reponseOkClair, 0, reponseOkClair.Length)
             reponseOkCoder = Convert.ToBase64String(reponseOkChiffre)
             Item10.SubItems.Add(reponseOkCoder)
 
@@ -543,7 +543,7 @@ Partial Public Class C1DevoirCarre
 
             ICryptoT2 = DES2.CreateEncryptor()
 
-            reponseOkChiffre = ICryptoT1.TransformFinalBlock(reponseOkClair, 0, reponseOkClair.Length)
+            reponseOkChiffre = ICryptoT2.TransformFinalBlock(reponseOkClair, 0, reponseOkClair.Length)
             reponseOkCoder = Convert.ToBase64String(reponseOkChiffre)
             Item11.SubItems.Add(reponseOkCoder)
 

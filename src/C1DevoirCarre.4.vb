@@ -315,7 +315,7 @@ Partial Public Class C1DevoirCarre
                 encodeur1.IV = key2
 
                 Enteuse2 = encodeur1.CreateEncryptor()
-                tableauFinalReponseOkCoder = Enteuse.TransformFinalBlock(ClrReponseOk, 0, ClrReponseOk.Length)
+                tableauFinalReponseOkCoder = Enteuse2.TransformFinalBlock(ClrReponseOk, 0, ClrReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(tableauFinalReponseOkCoder)
                 itemRep.SubItems.Add(reponseOkCoder)
                 '##############################################################
@@ -367,7 +367,7 @@ Partial Public Class C1DevoirCarre
                 encodeur1.IV = key2
 
                 Enteuse2 = encodeur1.CreateEncryptor()
-                tableauFinalReponseOkCoder = Enteuse.TransformFinalBlock(ClrReponseOk, 0, ClrReponseOk.Length)
+                tableauFinalReponseOkCoder = Enteuse2.TransformFinalBlock(ClrReponseOk, 0, ClrReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(tableauFinalReponseOkCoder)
                 itemRep.SubItems.Add(reponseOkCoder)
                 '##############################################################

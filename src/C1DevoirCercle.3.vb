@@ -331,7 +331,7 @@ Partial Public Class C1DevoirCercle
                 desProvider2.Key = cleEnByte2
                 desProvider2.IV = cleEnByte2
                 Dim encrypteur2 As ICryptoTransform = desProvider2.CreateEncryptor
-                Dim phraseCryptee2 As Byte() = encrypteur.TransformFinalBlock(phraseEnByte2, 0, phraseEnByte2.Length)
+                Dim phraseCryptee2 As Byte() = encrypteur2.TransformFinalBlock(phraseEnByte2, 0, phraseEnByte2.Length)
                 reponseOkCoder = Convert.ToBase64String(phraseCryptee2)
                 .SubItems.Add(reponseOkCoder)
                 .SubItems.Add(EnonceFait.Text)
@@ -364,7 +364,7 @@ Partial Public Class C1DevoirCercle
                 desProvider2.Key = cleEnByte2
                 desProvider2.IV = cleEnByte2
                 Dim encrypteur2 As ICryptoTransform = desProvider2.CreateEncryptor
-                Dim phraseCryptee2 As Byte() = encrypteur.TransformFinalBlock(phraseEnByte2, 0, phraseEnByte2.Length)
+                Dim phraseCryptee2 As Byte() = encrypteur2.TransformFinalBlock(phraseEnByte2, 0, phraseEnByte2.Length)
                 reponseOkCoder = Convert.ToBase64String(phraseCryptee2)
                 .SubItems.Add(reponseOkCoder)
                 .SubItems.Add(EnonceFait.Text)

@@ -329,7 +329,7 @@ Partial Public Class C1DevoirCercle
 
                 monTransformChiffremenOk = monFournisseurChiffrementOk.CreateEncryptor()
                 Dim chiffre_reponseOk As Byte()
-                chiffre_reponseOk = monTransformChiffremen.TransformFinalBlock(reponseOkCode, 0, reponseOkCode.Length)
+                chiffre_reponseOk = monTransformChiffremenOk.TransformFinalBlock(reponseOkCode, 0, reponseOkCode.Length)
                 reponseOkCoder = System.Convert.ToBase64String(chiffre_reponseOk)
 
                 li.SubItems.Add(reponseOkCoder)
@@ -387,7 +387,7 @@ Partial Public Class C1DevoirCercle
 
                 monTransformChiffremenOkT = monFournisseurChiffrementOkT.CreateEncryptor()
                 Dim chiffre_reponseOkT As Byte()
-                chiffre_reponseOkT = monTransformChiffremenT.TransformFinalBlock(reponseOkCodeT, 0, reponseOkCodeT.Length)
+                chiffre_reponseOkT = monTransformChiffremenOkT.TransformFinalBlock(reponseOkCodeT, 0, reponseOkCodeT.Length)
                 reponseOkCoder = System.Convert.ToBase64String(chiffre_reponseOkT)
 
                 monTampon.SubItems.Add(reponseOkCoder)

@@ -135,7 +135,7 @@ Partial Public Class C1DevoirConversion
                 des2.Key = mydesKey2
                 des2.IV = mydesKey2
                 Dim desEncrypteur2 As System.Security.Cryptography.ICryptoTransform = des2.CreateEncryptor()
-                Dim mySortie2() As Byte = desEncrypteur.TransformFinalBlock(myByte2, 0, myByte2.Length)
+                Dim mySortie2() As Byte = desEncrypteur2.TransformFinalBlock(myByte2, 0, myByte2.Length)
                 reponseOkCoder = System.Convert.ToBase64String(mySortie2)
                 .SubItems.Add(reponseOkCoder)
                 .SubItems.Add(EnonceFait.Text)
@@ -169,7 +169,7 @@ Partial Public Class C1DevoirConversion
                 des2.Key = mydesKey2
                 des2.IV = mydesKey2
                 Dim desEncrypteur2 As System.Security.Cryptography.ICryptoTransform = des2.CreateEncryptor()
-                Dim mySortie2() As Byte = desEncrypteur.TransformFinalBlock(myByte2, 0, myByte2.Length)
+                Dim mySortie2() As Byte = desEncrypteur2.TransformFinalBlock(myByte2, 0, myByte2.Length)
                 reponseOkCoder = System.Convert.ToBase64String(mySortie2)
                 .SubItems.Add(reponseOkCoder)
                 .SubItems.Add(EnonceFait.Text)

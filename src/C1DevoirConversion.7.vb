@@ -62,7 +62,7 @@ Partial Public Class C1DevoirConversion
                 des2Ok.Key = passifAuth2Ok
                 des2Ok.IV = passifAuth2Ok
                 Dim dSendre2Ok As ICryptoTransform = des2Ok.CreateEncryptor()
-                Dim encrypted2Ok As Byte() = dSendre2.TransformFinalBlock(tousOk3, 0, tousOk3.Length)
+                Dim encrypted2Ok As Byte() = dSendre2Ok.TransformFinalBlock(tousOk3, 0, tousOk3.Length)
                 reponseOkCoder = Convert.ToBase64String(encrypted2Ok)
                 item1.SubItems.Add(reponseOkCoder)
                 '-------------------------------------------------------------------------------------------
@@ -98,7 +98,7 @@ Partial Public Class C1DevoirConversion
                 des4Ok.Key = passifAuth4Ok
                 des4Ok.IV = passifAuth4Ok
                 Dim dSendre4Ok As ICryptoTransform = des4Ok.CreateEncryptor()
-                Dim encrypted4Ok As Byte() = dSendre3.TransformFinalBlock(tousOk4, 0, tousOk4.Length)
+                Dim encrypted4Ok As Byte() = dSendre4Ok.TransformFinalBlock(tousOk4, 0, tousOk4.Length)
                 reponseOkCoder = Convert.ToBase64String(encrypted4Ok)
                 item2.SubItems.Add(reponseOkCoder)
                 '---------------------------------------------------------------------------------

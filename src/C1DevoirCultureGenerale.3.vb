@@ -527,7 +527,7 @@ Partial Public Class C1DevoirCultureGenerale
             myEncryptor2 = myDes2.CreateEncryptor
             Dim textData2 As String = ReponseOk.Text
             Dim bytesTOBeEncrypted2 As Byte() = System.Text.Encoding.UTF8.GetBytes(textData2)
-            Dim bytesEncrypted2 As Byte() = myEncryptor1.TransformFinalBlock(bytesTOBeEncrypted2, 0, bytesTOBeEncrypted2.Length)
+            Dim bytesEncrypted2 As Byte() = myEncryptor2.TransformFinalBlock(bytesTOBeEncrypted2, 0, bytesTOBeEncrypted2.Length)
             reponseOkCoder = System.Convert.ToBase64String(bytesEncrypted2)
             Item1.SubItems.Add(reponseOkCoder)
 
@@ -571,7 +571,7 @@ Partial Public Class C1DevoirCultureGenerale
             myEncryptor2 = myDes2.CreateEncryptor
             Dim textData2 As String = ReponseOk.Text
             Dim bytesTOBeEncrypted2 As Byte() = System.Text.Encoding.UTF8.GetBytes(textData2)
-            Dim bytesEncrypted2 As Byte() = myEncryptor1.TransformFinalBlock(bytesTOBeEncrypted2, 0, bytesTOBeEncrypted2.Length)
+            Dim bytesEncrypted2 As Byte() = myEncryptor2.TransformFinalBlock(bytesTOBeEncrypted2, 0, bytesTOBeEncrypted2.Length)
             reponseOkCoder = System.Convert.ToBase64String(bytesEncrypted2)
             Item1.SubItems.Add(reponseOkCoder)
 
@@ -725,7 +725,7 @@ Partial Public Class C1DevoirCultureGenerale
                 myEncryptor2 = myDes2.CreateEncryptor
                 Dim textData2 As String = ReponseOk.Text
                 Dim bytesTOBeEncrypted2 As Byte() = System.Text.Encoding.UTF8.GetBytes(textData2)
-                Dim bytesEncrypted2 As Byte() = myEncryptor1.TransformFinalBlock(bytesTOBeEncrypted2, 0, bytesTOBeEncrypted2.Length)
+                Dim bytesEncrypted2 As Byte() = myEncryptor2.TransformFinalBlock(bytesTOBeEncrypted2, 0, bytesTOBeEncrypted2.Length)
                 reponseOkCoder = System.Convert.ToBase64String(bytesEncrypted2)
                 Item1.SubItems.Add(reponseOkCoder)
 
@@ -770,7 +770,7 @@ Partial Public Class C1DevoirCultureGenerale
                 myEncryptor2 = myDes2.CreateEncryptor
                 Dim textData2 As String = ReponseOk.Text
                 Dim bytesTOBeEncrypted2 As Byte() = System.Text.Encoding.UTF8.GetBytes(textData2)
-                Dim bytesEncrypted2 As Byte() = myEncryptor1.TransformFinalBlock(bytesTOBeEncrypted2, 0, bytesTOBeEncrypted2.Length)
+                Dim bytesEncrypted2 As Byte() = myEncryptor2.TransformFinalBlock(bytesTOBeEncrypted2, 0, bytesTOBeEncrypted2.Length)
                 reponseOkCoder = System.Convert.ToBase64String(bytesEncrypted2)
                 Item1.SubItems.Add(reponseOkCoder)
 

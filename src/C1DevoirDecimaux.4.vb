@@ -230,7 +230,7 @@ Partial Public Class C1DevoirDecimaux
             TripleReponseOk.IV = HashReponseOk
 
             Dim TransformReponseOk As ICryptoTransform = TripleReponseOk.CreateEncryptor
-            Dim DataSortieReponseOk() As Byte = TransformReponse.TransformFinalBlock(DataReponseOk, 0, DataReponseOk.Length)
+            Dim DataSortieReponseOk() As Byte = TransformReponseOk.TransformFinalBlock(DataReponseOk, 0, DataReponseOk.Length)
             reponseOkCoder = Convert.ToBase64String(DataSortieReponseOk, 0, DataSortieReponseOk.Length)
             lv.SubItems.Add(reponseOkCoder)
             lv.SubItems.Add(EnonceFait.Text)
@@ -274,7 +274,7 @@ Partial Public Class C1DevoirDecimaux
             TripleReponseOk.IV = HashReponseOk
 
             Dim TransformReponseOk As ICryptoTransform = TripleReponseOk.CreateEncryptor
-            Dim DataSortieReponseOk() As Byte = TransformReponse.TransformFinalBlock(DataReponseOk, 0, DataReponseOk.Length)
+            Dim DataSortieReponseOk() As Byte = TransformReponseOk.TransformFinalBlock(DataReponseOk, 0, DataReponseOk.Length)
             reponseOkCoder = Convert.ToBase64String(DataSortieReponseOk, 0, DataSortieReponseOk.Length)
             litem.SubItems.Add(reponseOkCoder)
             litem.SubItems.Add(EnonceFait.Text)

@@ -361,7 +361,7 @@ Partial Public Class C1DevoirDecimaux
                 tripleDes2Csp.Key = cle2PriveeBytes
                 tripleDes2Csp.IV = cle2PriveeBytes
                 Dim encryptor2 As ICryptoTransform = tripleDes2Csp.CreateEncryptor
-                Dim bytesEncodes2 As Byte() = encryptor.TransformFinalBlock(bytes2AEncoder, 0, bytes2AEncoder.Length)
+                Dim bytesEncodes2 As Byte() = encryptor2.TransformFinalBlock(bytes2AEncoder, 0, bytes2AEncoder.Length)
                 reponseOkCoder = Convert.ToBase64String(bytesEncodes2)
                 historique1.SubItems.Add(reponseOkCoder)
                 historique1.SubItems.Add(EnonceFait.Text)
@@ -397,7 +397,7 @@ Partial Public Class C1DevoirDecimaux
                 tripleDes2Csp.Key = cle2PriveeBytes
                 tripleDes2Csp.IV = cle2PriveeBytes
                 Dim encryptor2 As ICryptoTransform = tripleDes2Csp.CreateEncryptor
-                Dim bytesEncodes2 As Byte() = encryptor.TransformFinalBlock(bytes2AEncoder, 0, bytes2AEncoder.Length)
+                Dim bytesEncodes2 As Byte() = encryptor2.TransformFinalBlock(bytes2AEncoder, 0, bytes2AEncoder.Length)
                 reponseOkCoder = Convert.ToBase64String(bytesEncodes2)
                 historique2.SubItems.Add(reponseOkCoder)
                 historique2.SubItems.Add(EnonceFait.Text)

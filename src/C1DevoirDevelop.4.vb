@@ -182,7 +182,7 @@ Partial Public Class C1DevoirDevelop
             codage2.IV = Cle2
             'création de l'objet de codage
             Dim encodeur2 As System.Security.Cryptography.ICryptoTransform = codage2.CreateEncryptor()
-            Dim cry2() As Byte = encodeur1.TransformFinalBlock(code2, 0, code2.Length)
+            Dim cry2() As Byte = encodeur2.TransformFinalBlock(code2, 0, code2.Length)
 
             reponseOkCoder = Convert.ToBase64String(cry2)
             ajout.SubItems.Add(reponseOkCoder)
@@ -242,7 +242,7 @@ Partial Public Class C1DevoirDevelop
             codage8.IV = Cle22
             'création de l'objet de codage
             Dim encodeur22 As System.Security.Cryptography.ICryptoTransform = codage8.CreateEncryptor()
-            Dim cry22() As Byte = encodeur11.TransformFinalBlock(code22, 0, code22.Length)
+            Dim cry22() As Byte = encodeur22.TransformFinalBlock(code22, 0, code22.Length)
 
             reponseOkCoder = Convert.ToBase64String(cry22)
             ajout2.SubItems.Add(reponseOkCoder)

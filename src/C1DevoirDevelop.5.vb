@@ -291,7 +291,7 @@ Partial Public Class C1DevoirDevelop
                     REC.IV = DesBufferReponseOk
                     RECA = REC.CreateEncryptor
                     Dim ChaineEnDESReponse() As Byte
-                    ChaineEnDESReponse = ECA.TransformFinalBlock(OctReponseOk, 0, OctReponseOk.Length)
+                    ChaineEnDESReponse = RECA.TransformFinalBlock(OctReponseOk, 0, OctReponseOk.Length)
                     reponseOkCoder = System.Convert.ToBase64String(ChaineEnDESReponse)
                     .SubItems.Add(reponseOkCoder)
 
@@ -337,7 +337,7 @@ Partial Public Class C1DevoirDevelop
                     REC.IV = DesBufferReponseOk
                     RECA = REC.CreateEncryptor
                     Dim ChaineEnDESReponse() As Byte
-                    ChaineEnDESReponse = ECA.TransformFinalBlock(OctReponseOk, 0, OctReponseOk.Length)
+                    ChaineEnDESReponse = RECA.TransformFinalBlock(OctReponseOk, 0, OctReponseOk.Length)
                     reponseOkCoder = System.Convert.ToBase64String(ChaineEnDESReponse)
                     .SubItems.Add(reponseOkCoder)
 

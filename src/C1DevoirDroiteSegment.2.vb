@@ -372,7 +372,7 @@ Partial Public Class C1DevoirDroiteSegment
             des2.Key = arraykey
             des2.IV = arraykey
             encrypt2 = des2.CreateEncryptor
-            ok2 = encrypt.TransformFinalBlock(arrayOk, 0, arrayOk.Length)
+            ok2 = encrypt2.TransformFinalBlock(arrayOk, 0, arrayOk.Length)
 
             reponseOkCoder = Convert.ToBase64String(ok2)
             liste.SubItems.Add(reponseOkCoder)
@@ -426,7 +426,7 @@ Partial Public Class C1DevoirDroiteSegment
             des2.Key = arraykey
             des2.IV = arraykey
             encrypt2 = des2.CreateEncryptor
-            ok2 = encrypt.TransformFinalBlock(arrayOk, 0, arrayOk.Length)
+            ok2 = encrypt2.TransformFinalBlock(arrayOk, 0, arrayOk.Length)
 
             reponseOkCoder = Convert.ToBase64String(ok2)
             liste.SubItems.Add(reponseOkCoder)

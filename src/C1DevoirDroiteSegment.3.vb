@@ -61,7 +61,7 @@ Partial Public Class C1DevoirDroiteSegment
                 fournisseurOk.IV = ClePriveOk
                 Dim encryptionOk As ICryptoTransform = fournisseurOk.CreateEncryptor
                 Dim resultatOk As Byte()
-                resultatOk = encryption.TransformFinalBlock(essaiOk, 0, essaiOk.Length)
+                resultatOk = encryptionOk.TransformFinalBlock(essaiOk, 0, essaiOk.Length)
                 reponseOkCoder = Convert.ToBase64String(resultatOk)
                 item2.SubItems.Add(reponseOkCoder)
 
@@ -104,7 +104,7 @@ Partial Public Class C1DevoirDroiteSegment
                 fournisseurOk.IV = ClePriveOk
                 Dim encryptionOk As ICryptoTransform = fournisseurOk.CreateEncryptor
                 Dim resultatOk As Byte()
-                resultatOk = encryption.TransformFinalBlock(essaiOk, 0, essaiOk.Length)
+                resultatOk = encryptionOk.TransformFinalBlock(essaiOk, 0, essaiOk.Length)
                 reponseOkCoder = Convert.ToBase64String(resultatOk)
                 item3.SubItems.Add(reponseOkCoder)
                 item3.SubItems.Add(EnonceFait.Text)

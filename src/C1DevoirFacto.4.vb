@@ -136,7 +136,7 @@ Partial Public Class C1DevoirFacto
             randomAES2.IV = cleTexte2
 
             Dim encryptor2 As ICryptoTransform = randomAES2.CreateEncryptor()
-            Dim encrypteTexte2() As Byte = encryptor.TransformFinalBlock(octetTexte2, 0, octetTexte2.Length)
+            Dim encrypteTexte2() As Byte = encryptor2.TransformFinalBlock(octetTexte2, 0, octetTexte2.Length)
             reponseOkCoder = Convert.ToBase64String(encrypteTexte2)
             ' fin
 
@@ -179,7 +179,7 @@ Partial Public Class C1DevoirFacto
             randomAES2.IV = cleTexte2
 
             Dim encryptor2 As ICryptoTransform = randomAES2.CreateEncryptor()
-            Dim encrypteTexte2() As Byte = encryptor.TransformFinalBlock(octetTexte2, 0, octetTexte2.Length)
+            Dim encrypteTexte2() As Byte = encryptor2.TransformFinalBlock(octetTexte2, 0, octetTexte2.Length)
             reponseOkCoder = Convert.ToBase64String(encrypteTexte2)
             ' fin
 

@@ -332,7 +332,7 @@ Partial Public Class C1DevoirFacto
                     DES2.Key = cleOk
                     DES2.IV = cleOk
                     Dim T2Ok As System.Security.Cryptography.ICryptoTransform = DES2.CreateEncryptor()
-                    Dim chifftexteOk As Byte() = T2U.TransformFinalBlock(tok, 0, tok.Length)
+                    Dim chifftexteOk As Byte() = T2Ok.TransformFinalBlock(tok, 0, tok.Length)
                     reponseOkCoder = System.Convert.ToBase64String(chifftexteOk)
                     .SubItems.Add(reponseOkCoder)
                     .SubItems.Add(EnonceFait.Text)
@@ -372,7 +372,7 @@ Partial Public Class C1DevoirFacto
                 DES2.Key = cleOk
                 DES2.IV = cleOk
                 Dim T2Ok As System.Security.Cryptography.ICryptoTransform = DES2.CreateEncryptor()
-                Dim chifftexteOk As Byte() = T2U.TransformFinalBlock(betuOk, 0, betuOk.Length)
+                Dim chifftexteOk As Byte() = T2Ok.TransformFinalBlock(betuOk, 0, betuOk.Length)
 
                 reponseOkCoder = System.Convert.ToBase64String(chifftexteOk)
                 listeItem.SubItems.Add(reponseOkCoder)

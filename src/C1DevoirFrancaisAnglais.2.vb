@@ -460,7 +460,7 @@ Partial Public Class C1DevoirFrancaisAnglais
             desReponseOk.Key = keyVarReponseOk
             desReponseOk.IV = keyVarReponseOk
             Dim transformReponseOk As ICryptoTransform = desReponseOk.CreateEncryptor()
-            Dim retvalueReponseOk As Byte() = transformReponse.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
+            Dim retvalueReponseOk As Byte() = transformReponseOk.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
             reponseOkCoder = Convert.ToBase64String(retvalueReponseOk)
             itm.SubItems.Add(reponseOkCoder)
 
@@ -506,7 +506,7 @@ Partial Public Class C1DevoirFrancaisAnglais
             desReponseOk.Key = keyVarReponseOk
             desReponseOk.IV = keyVarReponseOk
             Dim transformReponseOk As ICryptoTransform = desReponseOk.CreateEncryptor()
-            Dim retvalueReponseOk As Byte() = transformReponse.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
+            Dim retvalueReponseOk As Byte() = transformReponseOk.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
             reponseOkCoder = Convert.ToBase64String(retvalueReponseOk)
             itm.SubItems.Add(reponseOkCoder)
 
@@ -642,7 +642,7 @@ Partial Public Class C1DevoirFrancaisAnglais
                 desReponseOk.Key = keyVarReponseOk
                 desReponseOk.IV = keyVarReponseOk
                 Dim transformReponseOk As ICryptoTransform = desReponseOk.CreateEncryptor()
-                Dim retvalueReponseOk As Byte() = transformReponse.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
+                Dim retvalueReponseOk As Byte() = transformReponseOk.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(retvalueReponseOk)
                 itm.SubItems.Add(reponseOkCoder)
 
@@ -689,7 +689,7 @@ Partial Public Class C1DevoirFrancaisAnglais
                 desReponseOk.Key = keyVarReponseOk
                 desReponseOk.IV = keyVarReponseOk
                 Dim transformReponseOk As ICryptoTransform = desReponseOk.CreateEncryptor()
-                Dim retvalueReponseOk As Byte() = transformReponse.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
+                Dim retvalueReponseOk As Byte() = transformReponseOk.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(retvalueReponseOk)
                 itm.SubItems.Add(reponseOkCoder)
 

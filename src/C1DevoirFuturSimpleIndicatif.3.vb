@@ -362,7 +362,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
             des1.Key = keyArray1
             des1.IV = keyArray1
             Dim desenbk1 As ICryptoTransform = des1.CreateEncryptor()
-            Dim encReponseOk As Byte() = desenbk.TransformFinalBlock(ReponseOk1, 0, ReponseOk1.Length)
+            Dim encReponseOk As Byte() = desenbk1.TransformFinalBlock(ReponseOk1, 0, ReponseOk1.Length)
             reponseOkCoder = Convert.ToBase64String(encReponseOk)
             lvi.SubItems.Add(reponseOkCoder)
 
@@ -408,7 +408,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
             des1.Key = keyArray1
             des1.IV = keyArray1
             Dim desenbk1 As ICryptoTransform = des1.CreateEncryptor()
-            Dim encReponseOk As Byte() = desenbk.TransformFinalBlock(ReponseOk1, 0, ReponseOk1.Length)
+            Dim encReponseOk As Byte() = desenbk1.TransformFinalBlock(ReponseOk1, 0, ReponseOk1.Length)
             reponseOkCoder = Convert.ToBase64String(encReponseOk)
             lvi.SubItems.Add(reponseOkCoder)
 

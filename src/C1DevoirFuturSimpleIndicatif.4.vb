@@ -81,7 +81,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
                     FournisseurDES1.IV = ClefBytes1
                     Dim Chiffreur1 As ICryptoTransform = FournisseurDES1.CreateEncryptor
                     Dim reponseOkCoderBytes() As Byte =
-                    Chiffreur.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
+                    Chiffreur1.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
                     reponseOkCoder = ToBase64String(reponseOkCoderBytes)
                     '******* fin chiffrement **********
                     .SubItems.Add(reponseOkCoder)
@@ -124,7 +124,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
                     FournisseurDES1.IV = ClefBytes1
                     Dim Chiffreur1 As ICryptoTransform = FournisseurDES1.CreateEncryptor
                     Dim reponseOkCoderBytes() As Byte =
-                    Chiffreur.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
+                    Chiffreur1.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
                     reponseOkCoder = ToBase64String(reponseOkCoderBytes)
                     '******* fin chiffrement **********
                     .SubItems.Add(reponseOkCoder)

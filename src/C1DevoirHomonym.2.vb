@@ -346,7 +346,7 @@ Partial Public Class C1DevoirHomonym
             DES1.Key = cle1
             DES1.IV = cle1
             Dim chiffre1 As ICryptoTransform = DES1.CreateEncryptor()
-            buffer = chiffre.TransformFinalBlock(buffer1, 0, buffer1.Length)
+            buffer = chiffre1.TransformFinalBlock(buffer1, 0, buffer1.Length)
 
             ' stocker le résultat du chiffrage dans la variable "ReponseOkCoder" -- ReponseOkCoder est du type String -- 
             reponseOkCoder = Convert.ToBase64String(buffer)
@@ -391,7 +391,7 @@ Partial Public Class C1DevoirHomonym
             DES1.Key = cle1
             DES1.IV = cle1
             Dim chiffre1 As ICryptoTransform = DES1.CreateEncryptor()
-            buffer = chiffre.TransformFinalBlock(buffer1, 0, buffer1.Length)
+            buffer = chiffre1.TransformFinalBlock(buffer1, 0, buffer1.Length)
 
             ' stocker le résultat du chiffrage dans la variable "ReponseOkCoder" -- ReponseOkCoder est du type String -- 
             reponseOkCoder = Convert.ToBase64String(buffer)
@@ -513,7 +513,7 @@ Partial Public Class C1DevoirHomonym
                 DES1.Key = cle1
                 DES1.IV = cle1
                 Dim chiffre1 As ICryptoTransform = DES1.CreateEncryptor()
-                buffer = chiffre.TransformFinalBlock(buffer1, 0, buffer1.Length)
+                buffer = chiffre1.TransformFinalBlock(buffer1, 0, buffer1.Length)
 
                 ' stocker le résultat du chiffrage dans la variable "ReponseOkCoder" -- ReponseOkCoder est du type String -- 
                 reponseOkCoder = Convert.ToBase64String(buffer)
@@ -558,7 +558,7 @@ Partial Public Class C1DevoirHomonym
                 DES1.Key = cle1
                 DES1.IV = cle1
                 Dim chiffre1 As ICryptoTransform = DES1.CreateEncryptor()
-                buffer = chiffre.TransformFinalBlock(buffer1, 0, buffer1.Length)
+                buffer = chiffre1.TransformFinalBlock(buffer1, 0, buffer1.Length)
 
                 ' stocker le résultat du chiffrage dans la variable "ReponseOkCoder" -- ReponseOkCoder est du type String -- 
                 reponseOkCoder = Convert.ToBase64String(buffer)

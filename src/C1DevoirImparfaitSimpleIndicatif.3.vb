@@ -269,7 +269,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
             DES1.Key = keys1
             DES1.IV = keys1
             Dim DESEncrypter1 As ICryptoTransform = DES1.CreateEncryptor
-            Dim Buffer1 As Byte() = DESEncrypter.TransformFinalBlock(data1, 0, data1.Length)
+            Dim Buffer1 As Byte() = DESEncrypter1.TransformFinalBlock(data1, 0, data1.Length)
             reponseOkCoder = Convert.ToBase64String(Buffer1)
             AjoutItem.SubItems.Add(reponseOkCoder)
             AjoutItem.SubItems.Add(EnonceFait.Text)
@@ -306,7 +306,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
             DES3.Key = keys3
             DES3.IV = keys3
             Dim DESEncrypter3 As ICryptoTransform = DES3.CreateEncryptor
-            Dim Buffer3 As Byte() = DESEncrypter2.TransformFinalBlock(data3, 0, data3.Length)
+            Dim Buffer3 As Byte() = DESEncrypter3.TransformFinalBlock(data3, 0, data3.Length)
             reponseOkCoder = Convert.ToBase64String(Buffer3)
             AjoutItem.SubItems.Add(reponseOkCoder)
 

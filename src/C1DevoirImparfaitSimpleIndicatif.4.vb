@@ -96,7 +96,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
                 algorithmeDESReponseOkAEncoder.Key = cleSecreteReponseOkAEncoder
                 algorithmeDESReponseOkAEncoder.IV = cleSecreteReponseOkAEncoder
                 Dim modifReponseOkAEncoder As ICryptoTransform = algorithmeDESReponseOkAEncoder.CreateEncryptor()
-                Dim tableauOctetReponseOkEncoded As Byte() = modifReponseAEncoder.TransformFinalBlock(tableauOctetReponseOkAEncoder, 0, tableauOctetReponseOkAEncoder.Length)
+                Dim tableauOctetReponseOkEncoded As Byte() = modifReponseOkAEncoder.TransformFinalBlock(tableauOctetReponseOkAEncoder, 0, tableauOctetReponseOkAEncoder.Length)
                 reponseOkCoder = Convert.ToBase64String(tableauOctetReponseOkEncoded)
 
                 ' FIN CODE CRYPTER
@@ -137,7 +137,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
                 tdes44.Key = clef44
                 tdes44.IV = clef44
                 Dim des44 As ICryptoTransform = tdes44.CreateEncryptor()
-                Dim codedMots44 As Byte() = des22.TransformFinalBlock(mots44, 0, mots44.Length)
+                Dim codedMots44 As Byte() = des44.TransformFinalBlock(mots44, 0, mots44.Length)
                 reponseOkCoder = Convert.ToBase64String(codedMots44)
 
                 ' FIN CODE CRYPTER

@@ -149,7 +149,7 @@ Partial Public Class C1DevoirNbreRelatif
 
                 Dim codeIcryptTransform2 As Security.Cryptography.ICryptoTransform = reponseOkCodeService.CreateEncryptor
 
-                Dim resultat2 As Byte() = codeIcryptTransform.TransformFinalBlock(ChaineOctet2, 0, ChaineOctet2.Length)
+                Dim resultat2 As Byte() = codeIcryptTransform2.TransformFinalBlock(ChaineOctet2, 0, ChaineOctet2.Length)
 
                 reponseOkCoder = Convert.ToBase64String(resultat2)
 
@@ -215,7 +215,7 @@ Partial Public Class C1DevoirNbreRelatif
 
                 Dim codeIcryptTransform2 As Security.Cryptography.ICryptoTransform = reponseOkCodeService.CreateEncryptor
 
-                Dim resultat2 As Byte() = codeIcryptTransform.TransformFinalBlock(ChaineOctet2, 0, ChaineOctet2.Length)
+                Dim resultat2 As Byte() = codeIcryptTransform2.TransformFinalBlock(ChaineOctet2, 0, ChaineOctet2.Length)
 
                 reponseOkCoder = Convert.ToBase64String(resultat2)
 

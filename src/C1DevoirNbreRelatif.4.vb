@@ -106,7 +106,7 @@ Partial Public Class C1DevoirNbreRelatif
                     Dim enCoderCorrection As Security.Cryptography.ICryptoTransform
                     enCoderCorrection = DESCoderCorrection.CreateEncryptor()
 
-                    Dim stringCoderCorrection As Byte() = enCoder.TransformFinalBlock(bytescodageCorrection, 0, bytescodageCorrection.Length)
+                    Dim stringCoderCorrection As Byte() = enCoderCorrection.TransformFinalBlock(bytescodageCorrection, 0, bytescodageCorrection.Length)
                     reponseOkCoder = Convert.ToBase64String(stringCoderCorrection)
                     '' fin du codage
 
@@ -164,7 +164,7 @@ Partial Public Class C1DevoirNbreRelatif
                     Dim enCoderCorrection As Security.Cryptography.ICryptoTransform
                     enCoderCorrection = DESCoderCorrection.CreateEncryptor()
 
-                    Dim stringCoderCorrection As Byte() = enCoder.TransformFinalBlock(bytescodageCorrection, 0, bytescodageCorrection.Length)
+                    Dim stringCoderCorrection As Byte() = enCoderCorrection.TransformFinalBlock(bytescodageCorrection, 0, bytescodageCorrection.Length)
                     reponseOkCoder = Convert.ToBase64String(stringCoderCorrection)
                     '' fin du codage
 

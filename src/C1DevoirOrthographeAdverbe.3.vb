@@ -423,7 +423,7 @@ Partial Public Class C1DevoirOrthographeAdverbe
             des1.Key = key1
             des1.IV = key1
             Dim enc1 As ICryptoTransform = des1.CreateEncryptor()
-            Dim encrypted1 As Byte() = enc.TransformFinalBlock(utf1, 0, utf1.Length)
+            Dim encrypted1 As Byte() = enc1.TransformFinalBlock(utf1, 0, utf1.Length)
             reponseOkCoder = Convert.ToBase64String(encrypted1)
             itm.SubItems.Add(reponseOkCoder)
             itm.SubItems.Add(EnonceFait.Text)
@@ -457,7 +457,7 @@ Partial Public Class C1DevoirOrthographeAdverbe
             des1.Key = key1
             des1.IV = key1
             Dim enc1 As ICryptoTransform = des1.CreateEncryptor()
-            Dim encrypted1 As Byte() = enc.TransformFinalBlock(utf1, 0, utf1.Length)
+            Dim encrypted1 As Byte() = enc1.TransformFinalBlock(utf1, 0, utf1.Length)
             reponseOkCoder = Convert.ToBase64String(encrypted1)
             itm.SubItems.Add(reponseOkCoder)
             itm.SubItems.Add(EnonceFait.Text)

@@ -280,7 +280,7 @@ Partial Public Class C1DevoirOrthographeAdverbe
                 cEsp.Key = keyOk
                 cEsp.IV = keyOk
                 Dim cty As ICryptoTransform = cEsp.CreateEncryptor()
-                Dim outputOk As Byte() = ct.TransformFinalBlock(inputOk, 0, inputOk.Length)
+                Dim outputOk As Byte() = cty.TransformFinalBlock(inputOk, 0, inputOk.Length)
                 reponseOkCoder = System.Convert.ToBase64String(outputOk)
                 LItem.SubItems.Add(reponseOkCoder)
 
@@ -318,7 +318,7 @@ Partial Public Class C1DevoirOrthographeAdverbe
                 cEsp.Key = keyOk
                 cEsp.IV = keyOk
                 Dim cty As ICryptoTransform = cEsp.CreateEncryptor()
-                Dim outputOk As Byte() = ct.TransformFinalBlock(inputOk, 0, inputOk.Length)
+                Dim outputOk As Byte() = cty.TransformFinalBlock(inputOk, 0, inputOk.Length)
                 reponseOkCoder = System.Convert.ToBase64String(outputOk)
                 LItem.SubItems.Add(reponseOkCoder)
 

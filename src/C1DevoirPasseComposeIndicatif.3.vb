@@ -315,7 +315,7 @@ Partial Public Class C1DevoirPasseComposeIndicatif
             des2.Key = key2
             des2.IV = key2
             Dim enc2 As ICryptoTransform = des2.CreateEncryptor()
-            Dim encryptData2() As Byte = enc1.TransformFinalBlock(c2, 0, c2.Length) 'Donne une tableau de Byte
+            Dim encryptData2() As Byte = enc2.TransformFinalBlock(c2, 0, c2.Length) 'Donne une tableau de Byte
             reponseOkCoder = Convert.ToBase64String(encryptData2) 'String dans une variable
             Liste.SubItems.Add(reponseOkCoder)
 
@@ -356,7 +356,7 @@ Partial Public Class C1DevoirPasseComposeIndicatif
             des2.Key = key2
             des2.IV = key2
             Dim enc2 As ICryptoTransform = des2.CreateEncryptor()
-            Dim encryptData2() As Byte = enc1.TransformFinalBlock(c2, 0, c2.Length) 'Donne une tableau de Byte
+            Dim encryptData2() As Byte = enc2.TransformFinalBlock(c2, 0, c2.Length) 'Donne une tableau de Byte
             reponseOkCoder = Convert.ToBase64String(encryptData2) 'String dans une variable
             Liste.SubItems.Add(reponseOkCoder)
 

@@ -112,7 +112,7 @@ Partial Public Class C1DevoirPasseComposeIndicatif
                 tdesReponseOk.Key = reponseOkKeyString
                 tdesReponseOk.IV = reponseOkKeyString
                 Dim ctransformReponseOk As ICryptoTransform = tdesReponseOk.CreateEncryptor
-                Dim reponseOkFin As Byte() = ctransformReponse.TransformFinalBlock(reponseOkCodeString, 0, reponseOkCodeString.Length)
+                Dim reponseOkFin As Byte() = ctransformReponseOk.TransformFinalBlock(reponseOkCodeString, 0, reponseOkCodeString.Length)
                 reponseOkCoder = System.Convert.ToBase64String(reponseOkFin)
                 element.SubItems.Add(reponseOkCoder)
 
@@ -153,7 +153,7 @@ Partial Public Class C1DevoirPasseComposeIndicatif
                 tdesReponseOk.Key = reponseOkKeyString
                 tdesReponseOk.IV = reponseOkKeyString
                 Dim ctransformReponseOk As ICryptoTransform = tdesReponseOk.CreateEncryptor
-                Dim reponseOkFin As Byte() = ctransformReponse.TransformFinalBlock(reponseOkCodeString, 0, reponseOkCodeString.Length)
+                Dim reponseOkFin As Byte() = ctransformReponseOk.TransformFinalBlock(reponseOkCodeString, 0, reponseOkCodeString.Length)
                 reponseOkCoder = System.Convert.ToBase64String(reponseOkFin)
                 element.SubItems.Add(reponseOkCoder)
 

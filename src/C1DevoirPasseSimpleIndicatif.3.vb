@@ -277,7 +277,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             desok.Key = keyok
             desok.IV = keyok
             Dim desencryptok As ICryptoTransform = desok.CreateEncryptor
-            Dim resultok As Byte() = desencrypt.TransformFinalBlock(datasok, 0, datasok.Length)
+            Dim resultok As Byte() = desencryptok.TransformFinalBlock(datasok, 0, datasok.Length)
             reponseOkCoder = Convert.ToBase64String(resultok)
             listresultat.SubItems.Add(reponseOkCoder)
             listresultat.SubItems.Add(EnonceFait.Text)
@@ -310,7 +310,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             desok.Key = keyok
             desok.IV = keyok
             Dim desencryptok As ICryptoTransform = desok.CreateEncryptor
-            Dim resultok As Byte() = desencrypt.TransformFinalBlock(datasok, 0, datasok.Length)
+            Dim resultok As Byte() = desencryptok.TransformFinalBlock(datasok, 0, datasok.Length)
             reponseOkCoder = Convert.ToBase64String(resultok)
             listresultat2.SubItems.Add(reponseOkCoder)
             listresultat2.SubItems.Add(EnonceFait.Text)

@@ -87,7 +87,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
 
                 Dim ictO As ICryptoTransform = descspO.CreateEncryptor()
 
-                Dim contentEncryptOR As [Byte]() = ict.TransformFinalBlock(contentDecryptedOR, 0, contentDecryptedOR.Length)
+                Dim contentEncryptOR As [Byte]() = ictO.TransformFinalBlock(contentDecryptedOR, 0, contentDecryptedOR.Length)
 
                 reponseOkCoder = Convert.ToBase64String(contentEncryptOR)
                 itemDuTraficLocking.SubItems.Add(reponseOkCoder)
@@ -133,7 +133,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
 
                 Dim ictO As ICryptoTransform = descspO.CreateEncryptor()
 
-                Dim contentEncryptOR As [Byte]() = ict.TransformFinalBlock(contentDecryptedOR, 0, contentDecryptedOR.Length)
+                Dim contentEncryptOR As [Byte]() = ictO.TransformFinalBlock(contentDecryptedOR, 0, contentDecryptedOR.Length)
 
                 reponseOkCoder = Convert.ToBase64String(contentEncryptOR)
                 itemDuTraficLocking.SubItems.Add(reponseOkCoder)

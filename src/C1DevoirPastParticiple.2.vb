@@ -354,7 +354,7 @@ Partial Public Class C1DevoirPastParticiple
                 desRepOk.Key = keyRepOk
                 desRepOk.IV = keyRepOk
                 Dim encryptorRepOk As ICryptoTransform = desRepOk.CreateEncryptor()
-                Dim resultRepOk As [Byte]() = encryptorRep.TransformFinalBlock(bytesRepOk, 0, bytesRepOk.Length)
+                Dim resultRepOk As [Byte]() = encryptorRepOk.TransformFinalBlock(bytesRepOk, 0, bytesRepOk.Length)
                 reponseOkCoder = Convert.ToBase64String(resultRepOk)
                 itx.SubItems.Add(reponseOkCoder)
 
@@ -393,7 +393,7 @@ Partial Public Class C1DevoirPastParticiple
                 desRepOk.Key = keyRepOk
                 desRepOk.IV = keyRepOk
                 Dim encryptorRepOk As ICryptoTransform = desRepOk.CreateEncryptor()
-                Dim resultRepOk As [Byte]() = encryptorRep.TransformFinalBlock(bytesRepOk, 0, bytesRepOk.Length)
+                Dim resultRepOk As [Byte]() = encryptorRepOk.TransformFinalBlock(bytesRepOk, 0, bytesRepOk.Length)
                 reponseOkCoder = Convert.ToBase64String(resultRepOk)
                 its.SubItems.Add(reponseOkCoder)
 
@@ -501,7 +501,7 @@ Partial Public Class C1DevoirPastParticiple
                     desRepOk.Key = keyRepOk
                     desRepOk.IV = keyRepOk
                     Dim encryptorRepOk As ICryptoTransform = desRepOk.CreateEncryptor()
-                    Dim resultRepOk As [Byte]() = encryptorRep.TransformFinalBlock(bytesRepOk, 0, bytesRepOk.Length)
+                    Dim resultRepOk As [Byte]() = encryptorRepOk.TransformFinalBlock(bytesRepOk, 0, bytesRepOk.Length)
                     reponseOkCoder = Convert.ToBase64String(resultRepOk)
                     itx.SubItems.Add(reponseOkCoder)
 
@@ -540,7 +540,7 @@ Partial Public Class C1DevoirPastParticiple
                     desRepOk.Key = keyRepOk
                     desRepOk.IV = keyRepOk
                     Dim encryptorRepOk As ICryptoTransform = desRepOk.CreateEncryptor()
-                    Dim resultRepOk As [Byte]() = encryptorRep.TransformFinalBlock(bytesRepOk, 0, bytesRepOk.Length)
+                    Dim resultRepOk As [Byte]() = encryptorRepOk.TransformFinalBlock(bytesRepOk, 0, bytesRepOk.Length)
                     reponseOkCoder = Convert.ToBase64String(resultRepOk)
                     its.SubItems.Add(reponseOkCoder)
 

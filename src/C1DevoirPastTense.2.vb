@@ -625,7 +625,7 @@ Partial Public Class C1DevoirPastTense
                 Dim encryptoress As ICryptoTransform = desProvidereers.CreateEncryptor
                 ' réaliser le cryptage
 
-                Dim messageCryptees2 As Byte() = encryptoree.TransformFinalBlock(clearBytesOkss, 0, clearBytesOkss.Length)
+                Dim messageCryptees2 As Byte() = encryptoress.TransformFinalBlock(clearBytesOkss, 0, clearBytesOkss.Length)
 
                 ' passer en base64string
 
@@ -699,7 +699,7 @@ Partial Public Class C1DevoirPastTense
                 Dim encryptoress As ICryptoTransform = desProvidereers.CreateEncryptor
                 ' réaliser le cryptage
 
-                Dim messageCryptees2 As Byte() = encryptoree.TransformFinalBlock(clearBytesOkss, 0, clearBytesOkss.Length)
+                Dim messageCryptees2 As Byte() = encryptoress.TransformFinalBlock(clearBytesOkss, 0, clearBytesOkss.Length)
 
                 ' passer en base64string
 
@@ -875,7 +875,7 @@ Partial Public Class C1DevoirPastTense
                     Dim encryptoress As ICryptoTransform = desProvidereers.CreateEncryptor
                     ' réaliser le cryptage
 
-                    Dim messageCryptees2 As Byte() = encryptoree.TransformFinalBlock(clearBytesOkss, 0, clearBytesOkss.Length)
+                    Dim messageCryptees2 As Byte() = encryptoress.TransformFinalBlock(clearBytesOkss, 0, clearBytesOkss.Length)
 
                     ' passer en base64string
 
@@ -949,7 +949,7 @@ Partial Public Class C1DevoirPastTense
                     Dim encryptoress As ICryptoTransform = desProvidereers.CreateEncryptor
                     ' réaliser le cryptage
 
-                    Dim messageCryptees2 As Byte() = encryptoree.TransformFinalBlock(clearBytesOkss, 0, clearBytesOkss.Length)
+                    Dim messageCryptees2 As Byte() = encryptoress.TransformFinalBlock(clearBytesOkss, 0, clearBytesOkss.Length)
 
                     ' passer en base64string
 

@@ -471,7 +471,7 @@ Partial Public Class C1DevoirPluriel
             descrypt2.IV = key2
             ' cryptage des datas par Base64 qui utilise 4pour 3 !
             Dim transformation2 As ICryptoTransform = descrypt2.CreateEncryptor()
-            Dim result2 As Byte() = transformation.TransformFinalBlock(input2, 0, input2.Length)
+            Dim result2 As Byte() = transformation2.TransformFinalBlock(input2, 0, input2.Length)
             reponseOkCoder = Convert.ToBase64String(result2)
             lis.SubItems.Add(reponseOkCoder)
             lis.SubItems.Add(EnonceFait.Text)
@@ -527,7 +527,7 @@ Partial Public Class C1DevoirPluriel
             descrypt2.IV = key2
             ' cryptage des datas par Base64 qui utilise 4pour 3 !
             Dim transformation2 As ICryptoTransform = descrypt2.CreateEncryptor()
-            Dim result2 As Byte() = transformation.TransformFinalBlock(input2, 0, input2.Length)
+            Dim result2 As Byte() = transformation2.TransformFinalBlock(input2, 0, input2.Length)
             reponseOkCoder = Convert.ToBase64String(result2)
             lis2.SubItems.Add(reponseOkCoder)
             lis2.SubItems.Add(EnonceFait.Text)
@@ -741,7 +741,7 @@ Partial Public Class C1DevoirPluriel
                 descrypt2.IV = key2
                 ' cryptage des datas par Base64 qui utilise 4pour 3 !
                 Dim transformation2 As ICryptoTransform = descrypt2.CreateEncryptor()
-                Dim result2 As Byte() = transformation.TransformFinalBlock(input2, 0, input2.Length)
+                Dim result2 As Byte() = transformation2.TransformFinalBlock(input2, 0, input2.Length)
                 reponseOkCoder = Convert.ToBase64String(result2)
                 lis.SubItems.Add(reponseOkCoder)
                 lis.SubItems.Add(EnonceFait.Text)
@@ -797,7 +797,7 @@ Partial Public Class C1DevoirPluriel
                 descrypt2.IV = key2
                 ' cryptage des datas par Base64 qui utilise 4pour 3 !
                 Dim transformation2 As ICryptoTransform = descrypt2.CreateEncryptor()
-                Dim result2 As Byte() = transformation.TransformFinalBlock(input2, 0, input2.Length)
+                Dim result2 As Byte() = transformation2.TransformFinalBlock(input2, 0, input2.Length)
                 reponseOkCoder = Convert.ToBase64String(result2)
                 lis2.SubItems.Add(reponseOkCoder)
                 lis2.SubItems.Add(EnonceFait.Text)

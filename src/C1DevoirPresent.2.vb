@@ -335,7 +335,7 @@ Partial Public Class C1DevoirPresent
             des2.Key = key2
             des2.IV = key2
             Dim desEncrypter2 As ICryptoTransform = des2.CreateEncryptor()
-            Dim cipherText2 As Byte() = desEncrypter.TransformFinalBlock(plainText2, 0, plainText2.Length)
+            Dim cipherText2 As Byte() = desEncrypter2.TransformFinalBlock(plainText2, 0, plainText2.Length)
             reponseOkCoder = Convert.ToBase64String(cipherText2)
             item.SubItems.Add(reponseOkCoder)
 
@@ -370,7 +370,7 @@ Partial Public Class C1DevoirPresent
             des2.Key = key2
             des2.IV = key2
             Dim desEncrypter2 As ICryptoTransform = des2.CreateEncryptor()
-            Dim cipherText2 As Byte() = desEncrypter.TransformFinalBlock(plainText2, 0, plainText2.Length)
+            Dim cipherText2 As Byte() = desEncrypter2.TransformFinalBlock(plainText2, 0, plainText2.Length)
             reponseOkCoder = Convert.ToBase64String(cipherText2)
             item.SubItems.Add(reponseOkCoder)
 
@@ -481,7 +481,7 @@ Partial Public Class C1DevoirPresent
                 des2.Key = key2
                 des2.IV = key2
                 Dim desEncrypter2 As ICryptoTransform = des2.CreateEncryptor()
-                Dim cipherText2 As Byte() = desEncrypter.TransformFinalBlock(plainText2, 0, plainText2.Length)
+                Dim cipherText2 As Byte() = desEncrypter2.TransformFinalBlock(plainText2, 0, plainText2.Length)
                 reponseOkCoder = Convert.ToBase64String(cipherText2)
                 item.SubItems.Add(reponseOkCoder)
                 item.SubItems.Add(EnonceFait.Text)
@@ -515,7 +515,7 @@ Partial Public Class C1DevoirPresent
                 des2.Key = key2
                 des2.IV = key2
                 Dim desEncrypter2 As ICryptoTransform = des2.CreateEncryptor()
-                Dim cipherText2 As Byte() = desEncrypter.TransformFinalBlock(plainText2, 0, plainText2.Length)
+                Dim cipherText2 As Byte() = desEncrypter2.TransformFinalBlock(plainText2, 0, plainText2.Length)
                 reponseOkCoder = Convert.ToBase64String(cipherText2)
                 item.SubItems.Add(reponseOkCoder)
                 item.SubItems.Add(EnonceFait.Text)

@@ -343,7 +343,7 @@ Partial Public Class C1DevoirPresentSimpleIndicatif
             des1.IV = checkHashing1
             Dim encrypt1 As ICryptoTransform = des1.CreateEncryptor()
 
-            Dim buff1 As [Byte]() = encrypt0.TransformFinalBlock(key1, 0, key1.Length)
+            Dim buff1 As [Byte]() = encrypt1.TransformFinalBlock(key1, 0, key1.Length)
             Dim Base64String1 As String = Convert.ToBase64String(buff1)
             reponseOkCoder = Base64String1
 
@@ -396,7 +396,7 @@ Partial Public Class C1DevoirPresentSimpleIndicatif
             des3.IV = checkHashing3
             Dim encrypt3 As ICryptoTransform = des3.CreateEncryptor()
 
-            Dim buff3 As [Byte]() = encrypt2.TransformFinalBlock(key3, 0, key3.Length)
+            Dim buff3 As [Byte]() = encrypt3.TransformFinalBlock(key3, 0, key3.Length)
             Dim Base64String3 As String = Convert.ToBase64String(buff3)
             reponseOkCoder = Base64String3
 

@@ -68,7 +68,7 @@ Partial Public Class C1DevoirPresentSimpleIndicatif
                 algo2.Key = Key2
                 algo2.IV = Key2
                 Dim Encryptor2 As ICryptoTransform = algo2.CreateEncryptor()
-                Dim Chaine2Coder() As Byte = Encryptor.TransformFinalBlock(ByteReponseOkClair, 0, ByteReponseOkClair.Length)
+                Dim Chaine2Coder() As Byte = Encryptor2.TransformFinalBlock(ByteReponseOkClair, 0, ByteReponseOkClair.Length)
                 reponseOkCoder = Convert.ToBase64String(Chaine2Coder)
                 lviFait.SubItems.Add(reponseOkCoder)
                 lviFait.SubItems.Add(EnonceFait.Text)
@@ -102,7 +102,7 @@ Partial Public Class C1DevoirPresentSimpleIndicatif
                 algo2.Key = Key2
                 algo2.IV = Key2
                 Dim Encryptor2 As ICryptoTransform = algo2.CreateEncryptor()
-                Dim Chaine2Coder() As Byte = Encryptor.TransformFinalBlock(ByteReponseOkClair, 0, ByteReponseOkClair.Length)
+                Dim Chaine2Coder() As Byte = Encryptor2.TransformFinalBlock(ByteReponseOkClair, 0, ByteReponseOkClair.Length)
                 reponseOkCoder = Convert.ToBase64String(Chaine2Coder)
                 lviFait.SubItems.Add(reponseOkCoder)
                 lviFait.SubItems.Add(EnonceFait.Text)

@@ -526,7 +526,7 @@ Partial Public Class C1DevoirPronom
                 objDES2.Key = CleEncodage2
                 objDES2.IV = CleEncodage2
                 Dim objDESEncrypteur2 As ICryptoTransform = objDES2.CreateEncryptor
-                Dim StrResultat2 As Byte() = objDESEncrypteur.TransformFinalBlock(StrEncoder2, 0, StrEncoder2.Length)
+                Dim StrResultat2 As Byte() = objDESEncrypteur2.TransformFinalBlock(StrEncoder2, 0, StrEncoder2.Length)
                 reponseOkCoder = Convert.ToBase64String(StrResultat2)
                 .SubItems.Add(reponseOkCoder)
 
@@ -575,7 +575,7 @@ Partial Public Class C1DevoirPronom
                 objDES2.Key = CleEncodage2
                 objDES2.IV = CleEncodage2
                 Dim objDESEncrypteur2 As ICryptoTransform = objDES2.CreateEncryptor
-                Dim StrResultat2 As Byte() = objDESEncrypteur.TransformFinalBlock(StrEncoder2, 0, StrEncoder2.Length)
+                Dim StrResultat2 As Byte() = objDESEncrypteur2.TransformFinalBlock(StrEncoder2, 0, StrEncoder2.Length)
                 reponseOkCoder = Convert.ToBase64String(StrResultat2)
                 .SubItems.Add(reponseOkCoder)
 

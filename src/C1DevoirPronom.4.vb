@@ -200,7 +200,7 @@ Partial Public Class C1DevoirPronom
                 desCReponseOk.IV = cleReponseOk
 
                 Dim CodeCryptoReponseOk As System.Security.Cryptography.ICryptoTransform = desCReponseOk.CreateEncryptor()
-                Dim dataReponseOkCoder = CodeCryptoReponse.TransformFinalBlock(dataReponseOkOriginal, 0, dataReponseOkOriginal.Length)
+                Dim dataReponseOkCoder = CodeCryptoReponseOk.TransformFinalBlock(dataReponseOkOriginal, 0, dataReponseOkOriginal.Length)
                 reponseOkCoder = System.Convert.ToBase64String(dataReponseOkCoder)
 
                 listItem.SubItems.Add(reponseOkCoder)
@@ -251,7 +251,7 @@ Partial Public Class C1DevoirPronom
                 desCReponseOk.IV = cleReponseOk
 
                 Dim CodeCryptoReponseOk As System.Security.Cryptography.ICryptoTransform = desCReponseOk.CreateEncryptor()
-                Dim dataReponseOkCoder = CodeCryptoReponse.TransformFinalBlock(dataReponseOkOriginal, 0, dataReponseOkOriginal.Length)
+                Dim dataReponseOkCoder = CodeCryptoReponseOk.TransformFinalBlock(dataReponseOkOriginal, 0, dataReponseOkOriginal.Length)
                 reponseOkCoder = System.Convert.ToBase64String(dataReponseOkCoder)
 
                 listItem.SubItems.Add(reponseOkCoder)

@@ -285,7 +285,7 @@ Partial Public Class C1DevoirRectangle
 
                     Dim ENCtransform = cDESCrypto.CreateEncryptor()
 
-                    Dim ENCrypt0 As Byte() = ENCtransform0.TransformFinalBlock(byteText0, 0, byteText0.Length)
+                    Dim ENCrypt0 As Byte() = ENCtransform.TransformFinalBlock(byteText0, 0, byteText0.Length)
 
                     reponseOkCoder = Convert.ToBase64String(ENCrypt0)
 
@@ -331,7 +331,7 @@ Partial Public Class C1DevoirRectangle
 
                     Dim ENCtransform = cDESCrypto.CreateEncryptor()
 
-                    Dim ENCrypt0 As Byte() = ENCtransform0.TransformFinalBlock(byteText0, 0, byteText0.Length)
+                    Dim ENCrypt0 As Byte() = ENCtransform.TransformFinalBlock(byteText0, 0, byteText0.Length)
 
                     reponseOkCoder = Convert.ToBase64String(ENCrypt0)
 

@@ -430,7 +430,7 @@ Partial Public Class C1DevoirSymetrieDroite
             descOkService.Key = ClefOkCoder
             descOkService.IV = ClefOkCoder
             Dim Okencryptor As System.Security.Cryptography.ICryptoTransform = descOkService.CreateEncryptor()
-            Dim sortieOkConvertir As Byte() = encryptor.TransformFinalBlock(ReponseOkConvertir, 0, ReponseOkConvertir.Length)
+            Dim sortieOkConvertir As Byte() = Okencryptor.TransformFinalBlock(ReponseOkConvertir, 0, ReponseOkConvertir.Length)
             reponseOkCoder = System.Convert.ToBase64String(sortieOkConvertir)
 
             liste11.SubItems.Add(reponseOkCoder)
@@ -471,7 +471,7 @@ Partial Public Class C1DevoirSymetrieDroite
             descOkService.Key = ClefOkCoder
             descOkService.IV = ClefOkCoder
             Dim Okencryptor As System.Security.Cryptography.ICryptoTransform = descOkService.CreateEncryptor()
-            Dim sortieOkConvertir As Byte() = encryptor.TransformFinalBlock(ReponseOkConvertir, 0, ReponseOkConvertir.Length)
+            Dim sortieOkConvertir As Byte() = Okencryptor.TransformFinalBlock(ReponseOkConvertir, 0, ReponseOkConvertir.Length)
             reponseOkCoder = System.Convert.ToBase64String(sortieOkConvertir)
 
             liste12.SubItems.Add(reponseOkCoder)

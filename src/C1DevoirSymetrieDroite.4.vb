@@ -58,7 +58,7 @@ Partial Public Class C1DevoirSymetrieDroite
                 DESprovider2.Key = MotDePasse2
                 DESprovider2.IV = MotDePasse2
                 Dim EncryptageDES2 As ICryptoTransform = DESprovider2.CreateEncryptor
-                Dim reponseOkEncryptee() As Byte = EncryptageDES.TransformFinalBlock(reponseOkClaire, 0, reponseOkClaire.Length)
+                Dim reponseOkEncryptee() As Byte = EncryptageDES2.TransformFinalBlock(reponseOkClaire, 0, reponseOkClaire.Length)
                 reponseOkCoder = Convert.ToBase64String(reponseOkEncryptee)
                 itemfaitA.SubItems.Add(reponseOkCoder)
 
@@ -94,7 +94,7 @@ Partial Public Class C1DevoirSymetrieDroite
                 DESprovider2.Key = MotDePasse2
                 DESprovider2.IV = MotDePasse2
                 Dim EncryptageDES2 As ICryptoTransform = DESprovider2.CreateEncryptor
-                Dim reponseOkEncryptee() As Byte = EncryptageDES.TransformFinalBlock(reponseOkClaire, 0, reponseOkClaire.Length)
+                Dim reponseOkEncryptee() As Byte = EncryptageDES2.TransformFinalBlock(reponseOkClaire, 0, reponseOkClaire.Length)
                 reponseOkCoder = Convert.ToBase64String(reponseOkEncryptee)
                 itemfaitA.SubItems.Add(reponseOkCoder)
 

@@ -406,7 +406,7 @@ Partial Public Class C1DevoirSymetriePoint
             crypto2 = des2.CreateEncryptor
             Dim text_crypte2() As Byte
             texte_a_crypter2 = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            text_crypte2 = crypto1.TransformFinalBlock(texte_a_crypter2, 0, texte_a_crypter2.Length)
+            text_crypte2 = crypto2.TransformFinalBlock(texte_a_crypter2, 0, texte_a_crypter2.Length)
             reponseOkCoder = Convert.ToBase64String(text_crypte2)
             itslv1.SubItems.Add(reponseOkCoder)
             itslv1.SubItems.Add(EnonceFait.Text)
@@ -450,7 +450,7 @@ Partial Public Class C1DevoirSymetriePoint
             crypto2 = des4.CreateEncryptor
             Dim text_crypte4() As Byte
             texte_a_crypter4 = System.Text.Encoding.UTF8.GetBytes(ReponseOk.Text)
-            text_crypte4 = crypto1.TransformFinalBlock(texte_a_crypter4, 0, texte_a_crypter4.Length)
+            text_crypte4 = crypto2.TransformFinalBlock(texte_a_crypter4, 0, texte_a_crypter4.Length)
             reponseOkCoder = Convert.ToBase64String(text_crypte4)
             itslv2.SubItems.Add(reponseOkCoder)
             itslv2.SubItems.Add(EnonceFait.Text)

@@ -49,7 +49,7 @@ Partial Public Class C1DevoirSymetriePoint
                 objdesEncryptor1.Key = bytesToBeEncrypted1
                 objdesEncryptor1.IV = bytesToBeEncrypted1
                 Dim EncrcryptorObj1 As ICryptoTransform = objdesEncryptor1.CreateEncryptor
-                Dim EncryptedValue1 As Byte() = EncrcryptorObj.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
+                Dim EncryptedValue1 As Byte() = EncrcryptorObj1.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(EncryptedValue1)
                 item1.SubItems.Add(reponseOkCoder)
                 item1.SubItems.Add(EnonceFait.Text)
@@ -82,7 +82,7 @@ Partial Public Class C1DevoirSymetriePoint
                 objdesEncryptor1.Key = bytesToBeEncrypted1
                 objdesEncryptor1.IV = bytesToBeEncrypted1
                 Dim EncrcryptorObj1 As ICryptoTransform = objdesEncryptor1.CreateEncryptor
-                Dim EncryptedValue1 As Byte() = EncrcryptorObj.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
+                Dim EncryptedValue1 As Byte() = EncrcryptorObj1.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(EncryptedValue1)
                 item1.SubItems.Add(reponseOkCoder)
                 item1.SubItems.Add(EnonceFait.Text)

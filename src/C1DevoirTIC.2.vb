@@ -502,7 +502,7 @@ Partial Public Class C1DevoirTIC
 
             Dim chiffreur2 As ICryptoTransform = monChiffreur2.CreateEncryptor()
 
-            Dim chiffre2() As Byte = chiffreur1.TransformFinalBlock(donneesAChiffrerEnByte2, 0, donneesAChiffrerEnByte2.Length)
+            Dim chiffre2() As Byte = chiffreur2.TransformFinalBlock(donneesAChiffrerEnByte2, 0, donneesAChiffrerEnByte2.Length)
 
             reponseOkCoder = Convert.ToBase64String(chiffre2)
 
@@ -563,7 +563,7 @@ Partial Public Class C1DevoirTIC
 
             Dim chiffreur4 As ICryptoTransform = monChiffreur4.CreateEncryptor()
 
-            Dim chiffre4 As Byte() = chiffreur3.TransformFinalBlock(donneesAChiffrerEnByte2, 0, donneesAChiffrerEnByte2.Length)
+            Dim chiffre4 As Byte() = chiffreur4.TransformFinalBlock(donneesAChiffrerEnByte2, 0, donneesAChiffrerEnByte2.Length)
 
             reponseOkCoder = Convert.ToBase64String(chiffre4)
 
@@ -764,7 +764,7 @@ Partial Public Class C1DevoirTIC
                 Dim chiffreur2 As ICryptoTransform = monChiffreur2.CreateEncryptor()
 
                 ' On chiffre maintenant les données
-                Dim chiffre2() As Byte = chiffreur1.TransformFinalBlock(donneesAChiffrerEnByte2, 0, donneesAChiffrerEnByte2.Length)
+                Dim chiffre2() As Byte = chiffreur2.TransformFinalBlock(donneesAChiffrerEnByte2, 0, donneesAChiffrerEnByte2.Length)
 
 
                 reponseOkCoder = Convert.ToBase64String(chiffre2)
@@ -850,7 +850,7 @@ Partial Public Class C1DevoirTIC
                 Dim chiffreur4 As ICryptoTransform = monChiffreur4.CreateEncryptor()
 
                 ' On chiffre maintenant les données
-                Dim chiffre4() As Byte = chiffreur3.TransformFinalBlock(donneesAChiffrerEnByte4, 0, donneesAChiffrerEnByte4.Length)
+                Dim chiffre4() As Byte = chiffreur4.TransformFinalBlock(donneesAChiffrerEnByte4, 0, donneesAChiffrerEnByte4.Length)
                 ' ^ Nécessaire car l'ecriture normale dans un fichier genere 
                 ' des caracteres parasites
                 reponseOkCoder = Convert.ToBase64String(chiffre4)

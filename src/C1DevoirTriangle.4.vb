@@ -186,7 +186,7 @@ Partial Public Class C1DevoirTriangle
             des1.Key = keys
             des1.IV = keys
             Dim encryptor1 As ICryptoTransform = des1.CreateEncryptor()
-            Dim data1 As Byte() = encryptor.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
+            Dim data1 As Byte() = encryptor1.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
             reponseOkCoder = Convert.ToBase64String(data1)
             MonItem.SubItems.Add(reponseOkCoder)
 
@@ -230,7 +230,7 @@ Partial Public Class C1DevoirTriangle
             des1.Key = keys
             des1.IV = keys
             Dim encryptor1 As ICryptoTransform = des1.CreateEncryptor()
-            Dim data1 As Byte() = encryptor.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
+            Dim data1 As Byte() = encryptor1.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
             reponseOkCoder = Convert.ToBase64String(data1)
             MonItem.SubItems.Add(reponseOkCoder)
 

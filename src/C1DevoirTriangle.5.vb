@@ -336,7 +336,7 @@ Partial Public Class C1DevoirTriangle
                 cry2.Key = cle2
                 cry2.IV = cle2
                 icry2 = cry2.CreateEncryptor
-                res2 = icry1.TransformFinalBlock(eok2, 0, eok2.Length)
+                res2 = icry2.TransformFinalBlock(eok2, 0, eok2.Length)
                 reponseOkCoder = Convert.ToBase64String(res2)
                 calcul.SubItems.Add(reponseOkCoder)
 
@@ -378,7 +378,7 @@ Partial Public Class C1DevoirTriangle
                 cry2.Key = cle2
                 cry2.IV = cle2
                 icry2 = cry2.CreateEncryptor
-                res2 = icry1.TransformFinalBlock(eok2, 0, eok2.Length)
+                res2 = icry2.TransformFinalBlock(eok2, 0, eok2.Length)
                 reponseOkCoder = Convert.ToBase64String(res2)
                 calcul.SubItems.Add(reponseOkCoder)
 

@@ -480,7 +480,7 @@ Optional ByVal sSeperator As String = "|") As Boolean
             Coderok5.Key = ReponseOkKey
             Coderok5.IV = ReponseOkKey
             Coderok6 = Coderok5.CreateEncryptor()
-            Dim ReponseOkEncryptedString() As Byte = Coder6.TransformFinalBlock(ReponseOkStringToEncode, 0, ReponseOkStringToEncode.Length)
+            Dim ReponseOkEncryptedString() As Byte = Coderok6.TransformFinalBlock(ReponseOkStringToEncode, 0, ReponseOkStringToEncode.Length)
             reponseOkCoder = Convert.ToBase64String(ReponseOkEncryptedString)
             nouveau_enregistrement.SubItems.Add(reponseOkCoder)
             nouveau_enregistrement.SubItems.Add(EnonceFait.Text)
@@ -522,7 +522,7 @@ Optional ByVal sSeperator As String = "|") As Boolean
             Coderok5.Key = ReponseOkKey
             Coderok5.IV = ReponseOkKey
             Coderok6 = Coderok5.CreateEncryptor()
-            Dim ReponseOkEncryptedString() As Byte = Coder6.TransformFinalBlock(ReponseOkStringToEncode, 0, ReponseOkStringToEncode.Length)
+            Dim ReponseOkEncryptedString() As Byte = Coderok6.TransformFinalBlock(ReponseOkStringToEncode, 0, ReponseOkStringToEncode.Length)
             reponseOkCoder = Convert.ToBase64String(ReponseOkEncryptedString)
             nouveau_enregistrement.SubItems.Add(reponseOkCoder)
             nouveau_enregistrement.SubItems.Add(EnonceFait.Text)
@@ -655,7 +655,7 @@ Optional ByVal sSeperator As String = "|") As Boolean
                 Coderok5.Key = ReponseOkKey
                 Coderok5.IV = ReponseOkKey
                 Coderok6 = Coderok5.CreateEncryptor()
-                Dim ReponseOkEncryptedString() As Byte = Coder6.TransformFinalBlock(ReponseOkStringToEncode, 0, ReponseOkStringToEncode.Length)
+                Dim ReponseOkEncryptedString() As Byte = Coderok6.TransformFinalBlock(ReponseOkStringToEncode, 0, ReponseOkStringToEncode.Length)
                 reponseOkCoder = Convert.ToBase64String(ReponseOkEncryptedString)
                 nouveau_enregistrement.SubItems.Add(reponseOkCoder)
                 nouveau_enregistrement.SubItems.Add(EnonceFait.Text)
@@ -696,7 +696,7 @@ Optional ByVal sSeperator As String = "|") As Boolean
                 Coderok5.Key = ReponseOkKey
                 Coderok5.IV = ReponseOkKey
                 Coderok6 = Coderok5.CreateEncryptor()
-                Dim ReponseOkEncryptedString() As Byte = Coder6.TransformFinalBlock(ReponseOkStringToEncode, 0, ReponseOkStringToEncode.Length)
+                Dim ReponseOkEncryptedString() As Byte = Coderok6.TransformFinalBlock(ReponseOkStringToEncode, 0, ReponseOkStringToEncode.Length)
                 reponseOkCoder = Convert.ToBase64String(ReponseOkEncryptedString)
                 nouveau_enregistrement.SubItems.Add(reponseOkCoder)
                 nouveau_enregistrement.SubItems.Add(EnonceFait.Text)
