@@ -10,7 +10,7 @@ Partial Public Class FC1DevoirSymetrieDroite
     'Variable code réponses utilisateur'
     'Variable code réponse attendu'
     '____________________________________________________________
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Chrono.Text -= 1
         'Si le temps est écoulé
         If Chrono.Text = 0 Then
@@ -70,7 +70,7 @@ Partial Public Class FC1DevoirSymetrieDroite
                 ' Créons l'objet "Outil" ayant pour rôle de coder/décoder les données.
                 Dim outilOk As ICryptoTransform = dc2.CreateEncryptor()
                 ' Ici, on code nos données présentes dans la variable "entree" grâce à l'outil
-                Dim donneesReponseOkCoder As Byte() = outil.TransformFinalBlock(entreeReponseOk, 0, entreeReponseOk.Length)
+                Dim donneesReponseOkCoder As Byte() = outilOk.TransformFinalBlock(entreeReponseOk, 0, entreeReponseOk.Length)
                 ' On convertit nos données cryptées en format pouvant être affichés puis on les affiches.
                 reponseOkCoder = Convert.ToBase64String(donneesReponseOkCoder)
                 item1.SubItems.Add(reponseOkCoder)
@@ -120,7 +120,7 @@ Partial Public Class FC1DevoirSymetrieDroite
                 ' Créons l'objet "Outil" ayant pour rôle de coder/décoder les données.
                 Dim outilOk As ICryptoTransform = dc2.CreateEncryptor()
                 ' Ici, on code nos données présentes dans la variable "entree" grâce à l'outil
-                Dim donneesReponseOkCoder As Byte() = outil.TransformFinalBlock(entreeReponseOk, 0, entreeReponseOk.Length)
+                Dim donneesReponseOkCoder As Byte() = outilOk.TransformFinalBlock(entreeReponseOk, 0, entreeReponseOk.Length)
                 ' On convertit nos données cryptées en format pouvant être affichés puis on les affiches.
                 reponseOkCoder = Convert.ToBase64String(donneesReponseOkCoder)
                 item2.SubItems.Add(reponseOkCoder) 'ajoute la réponse attendue'
@@ -160,7 +160,7 @@ Partial Public Class FC1DevoirSymetrieDroite
 
     End Sub
 
-    Private Sub Reponse_TextChanged(sender As Object, e As EventArgs) Handles AnglesA.TextChanged, AnglesB.TextChanged, AnglesC.TextChanged
+    Private Sub Reponse_TextChanged(sender As Object, e As EventArgs) Handles AnglesA.TextChanged, AnglesB.TextChanged, AnglesC.TextChanged, Reponse.TextChanged
         BtnReponse.Enabled = True
 
     End Sub
