@@ -124,9 +124,7 @@ End Function
         If Me.ListView1.SelectedItems.Count > 0 Then
             Dim IT As ListViewItem = Me.ListView1.SelectedItems(0)
             IT.Text = ""
-            ' Replaces the visible first column with the current time. The hidden date column
-            ' stays unchanged.
-            IT.Text = DateTime.Now
+            IT.Text = Colonne1.Text
         End If
     End Sub
 
