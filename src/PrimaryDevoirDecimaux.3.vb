@@ -1,7 +1,7 @@
 Partial Public Class PrimaryDevoirDecimaux
     Inherits System.Windows.Forms.Form
 
-    Dim i, y, z, p, q, k, r, o, x, u As Integer
+    Dim i, y, z, p, q, k, m, n, r, o, x, u As Integer
 
     Friend WithEvents Nombre1 As System.Windows.Forms.TextBox
     Friend WithEvents Nombre2 As System.Windows.Forms.TextBox
@@ -45,7 +45,7 @@ Partial Public Class PrimaryDevoirDecimaux
     ''' decimal parts, level 1 adds or subtracts two decimals, and level 2 asks for the larger of
     ''' two. Any other index changes nothing.
     ''' </summary>
-    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
         If NiveauFait.SelectedIndex = 0 Then
 
             Timer1.Start()
