@@ -1,0 +1,234 @@
+Imports System.Security.Cryptography
+Imports System.Text
+Imports WindowsApplication1
+
+''' <summary>Helpers of the homework tests: the shared results file and its encrypted answers.</summary>
+Public MustInherit Class DevoirF1F5Base
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    Protected Shared ReadOnly Results As String = Data & "Questionnaire\Devoir\GestionDevoirCycle1.txt"
+
+    Protected Shared Function Rows() As String()()
+        If Not File.Exists(Results) Then Return {}
+        Return File.ReadAllLines(Results).Select(Function(l) l.Split("|"c)).ToArray()
+    End Function
+
+    Protected Shared Function Decrypt(ByVal s As String) As String
+        Dim key = Encoding.UTF8.GetBytes("abcde123")
+        Dim des As New DESCryptoServiceProvider With {.Key = key, .IV = key}
+        Dim b = Convert.FromBase64String(s)
+        Return Encoding.UTF8.GetString(des.CreateDecryptor().TransformFinalBlock(b, 0, b.Length))
+    End Function
+
+    ''' <summary>Opens the English secondary homework menu (the Secondary page's HomeWork), then one of its exercises.</summary>
+    Protected Shared Function FromMenu(Of T As Form)(ByVal button As String, Optional ByVal mathsItem As Integer = -1) As T
+        AnswerMessageBoxes()
+        Dim menu = Open(WindowsApplication1.My.MyProject.Forms.InterfaceDevoirF1F5)
+        If mathsItem >= 0 Then
+            DirectCast(Ctl(menu, "MathsHomeWorks"), ComboBox).SelectedIndex = mathsItem
+            Application.DoEvents()
+        Else
+            Click(menu, button)
+        End If
+        Dim f = OpenForm(Of T)()
+        Assert.NotNull(f)
+        Return f
+    End Function
+
+    ''' <summary>Types the answer and validates it; returns the row it logged.</summary>
+    Protected Shared Function Answer(ByVal f As Form, ByVal text As String, Optional ByVal text2 As String = Nothing) As String()
+        Dim before = Rows().Length
+        Type(f, "Reponse", text)
+        If text2 IsNot Nothing Then Type(f, "Reponse2", text2)
+        Click(f, "BtnReponse")
+        Dim r = Rows()
+        Assert.Equal(before + 1, r.Length)
+        Dim row = r.Last()
+        Assert.Equal(15, row.Length)
+        Return row
+    End Function
+
+    Protected Shared Sub AssertRight(ByVal f As Form, ByVal row As String(), ByVal typed As String)
+        Assert.True(Ctl(f, "ImageTrouver").Visible And Ctl(f, "TexteTrouver").Visible, "not marked right")
+        Assert.False(Ctl(f, "ImageRater").Visible)
+        Assert.Equal(typed, Decrypt(row(6)))
+        Assert.Equal("2", row(12))
+    End Sub
+
+    Protected Shared Sub AssertWrong(ByVal f As Form, ByVal row As String(), ByVal typed As String)
+        Assert.True(Ctl(f, "ImageRater").Visible, "not marked wrong")
+        Assert.False(Ctl(f, "ImageTrouver").Visible)
+        Assert.Equal(typed, Decrypt(row(6)))
+        Assert.True("0" = row(12), String.Join("|", row))
+    End Sub
+End Class
+
+''' <summary>Every maths, culture and ICT homework of the English secondary menu opens, asks, and marks and logs a wrong answer.</summary>
+Public Class DevoirF1F5Menu
+    Inherits DevoirF1F5Base
+
+    <Theory>
+    <InlineData(1, True)> <InlineData(2, True)> <InlineData(3)> <InlineData(4)> <InlineData(5)>
+    <InlineData(6)> <InlineData(7)> <InlineData(8, True)> <InlineData(9, True)> <InlineData(10, True)>
+    <InlineData(-1, False, "BtnCultureGenerale1")> <InlineData(-1, False, "BtnCultureGenerale2")> <InlineData(-1, False, "BtnTicN1")> <InlineData(-1, False, "BtnTicN2")>
+    Public Sub EachHomeworkMarksAWrongAnswer(ByVal item As Integer, Optional ByVal levelFirst As Boolean = False, Optional ByVal button As String = Nothing)
+        Dim f = FromMenu(Of Form)(button, item)
+        f = Application.OpenForms.Cast(Of Form)().Last(Function(x) x.Visible AndAlso Not TypeOf x Is InterfaceDevoirF1F5)
+        Dim level = DirectCast(Ctl(f, "NiveauFait"), ComboBox)
+        If levelFirst Then
+            Assert.False(Ctl(f, "Reponse").Enabled)
+            level.SelectedIndex = 0
+            Application.DoEvents()
+        End If
+        Dim question = Ctl(f, "OperationFait").Text
+        Assert.NotEqual("", question)
+        Dim row = Answer(f, "zzz", If(Ctl(f, "Reponse2").Visible, "zzz", Nothing))
+        Assert.Equal(String.Join(";", Messages), "")
+        AssertWrong(f, row, "zzz")
+        Assert.Equal(question, row(5))
+    End Sub
+End Class
+
+''' <summary>(b) and (f): the question drawn from its file, answered as the file says, is marked right and logged.</summary>
+Public Class DevoirF1F5QuestionFiles
+    Inherits DevoirF1F5Base
+
+    <Theory>
+    <InlineData(-1, "BtnCultureGenerale1", "FQuestionCultureGenerale.txt")>
+    <InlineData(-1, "BtnCultureGenerale2", "FQuestionCultureGeneraleN2.txt")>
+    <InlineData(-1, "BtnTicN1", "FQuestionTIC.txt")>
+    <InlineData(-1, "BtnTicN2", "FQuestionTICN2.txt")>
+    <InlineData(4, Nothing, "FQuestionSymetriePoint.txt")>
+    <InlineData(5, Nothing, "FQuestionDroiteSegment.txt")>
+    <InlineData(6, Nothing, "FQuestionSymetrieDroite.txt")>
+    Public Sub TheRightAnswerIsMarkedRight(ByVal item As Integer, ByVal button As String, ByVal questions As String)
+        FromMenu(Of Form)(button, item)
+        Dim f = Application.OpenForms.Cast(Of Form)().Last(Function(x) x.Visible AndAlso Not TypeOf x Is InterfaceDevoirF1F5)
+        Dim question = Ctl(f, "OperationFait").Text
+        Dim expected = File.ReadAllLines(Data & "Questionnaire\Devoir\" & questions).Select(Function(l) l.Split("|"c)).Single(Function(c) c(0) = question)(1)
+        Assert.False(Ctl(f, "BtnReponse").Enabled)
+        Dim row = Answer(f, expected)
+        AssertRight(f, row, expected)
+        Assert.Equal(expected, Decrypt(row(7)))
+    End Sub
+End Class
+
+''' <summary>(d) and (e): generated numbers; the computed value is marked right.</summary>
+Public Class DevoirF1F5Computed
+    Inherits DevoirF1F5Base
+
+    <Fact>
+    Public Sub ConversionOfLengthsWithTheUnit()
+        Dim f = FromMenu(Of FC1DevoirConversion)(Nothing, 1)
+        Pick(f, "NiveauFait", DirectCast(Ctl(f, "NiveauFait"), ComboBox).Items(0).ToString())
+        Dim units = {"mm", "cm", "dm", "m", "dam", "hm", "km"}
+        Dim given = Ctl(f, "Nombre1").Text, target = Ctl(f, "Nombre2").Text
+        Dim unit = units.Where(Function(u) given.EndsWith(u)).OrderByDescending(Function(u) u.Length).First()
+        Dim value = CInt(given.Substring(0, given.Length - unit.Length))
+        Dim steps = Array.IndexOf(units, unit) - Array.IndexOf(units, target)
+        Dim expected = If(steps >= 0, CStr(value * CInt(10 ^ steps)), CStr(value / 10 ^ -steps)) & target
+        Assert.Contains(given, Ctl(f, "OperationFait").Text)
+        AssertRight(f, Answer(f, expected), expected)
+    End Sub
+
+    <Fact>
+    Public Sub RelativeNumbersOperation()
+        Dim f = FromMenu(Of FC1DevoirNbreRelatif)(Nothing, 7)
+        Dim q = Ctl(f, "OperationFait").Text
+        Dim a = CInt(Ctl(f, "Nombre1").Text), b = CInt(Ctl(f, "Nombre2").Text)
+        Dim expected As String
+        If q.Contains(")  +  (") Then
+            expected = CStr(a + b)
+        ElseIf q.Contains(")  -  (") Then
+            expected = CStr(a - b)
+        ElseIf q.Contains(")  x  (") Then
+            expected = CStr(a * b)
+        Else
+            expected = CStr(Math.Round(a / b, 2))
+        End If
+        AssertRight(f, Answer(f, expected), expected)
+    End Sub
+End Class
+
+''' <summary>The countdown: unanswered, the question is logged as failed once when the time is up.</summary>
+Public Class DevoirF1F5TimeOut
+    Inherits DevoirF1F5Base
+
+    <Fact>
+    Public Sub TimeUpLogsOneFailure()
+        Dim f = FromMenu(Of FC1DevoirCultureGenerale)("BtnCultureGenerale1")
+        Dim question = Ctl(f, "OperationFait").Text
+        Assert.False(Ctl(f, "BtnReponse").Enabled)
+        Dim before = Rows().Length
+        Tick(f, "Timer1", 59)
+        Assert.Equal(before, Rows().Length)
+        Tick(f, "Timer1", 3)
+        Assert.Equal(before + 1, Rows().Length)
+        Dim row = Rows().Last()
+        Assert.Equal(question, row(5))
+        Assert.Equal("0", row(12))
+        Assert.Equal("60", row(11))
+        Assert.True(Ctl(f, "TempsFini").Visible And Ctl(f, "ImageRater").Visible)
+        Assert.True(Ctl(f, "BtnOperation").Enabled)
+    End Sub
+End Class
+
+''' <summary>(g) The teacher's question bank: a subject, a tool and a question entered in the bank; the homework asks it and marks it.</summary>
+Public Class QuestionnaireC1Bank
+    Inherits DevoirF1F5Base
+
+    Private ReadOnly Folder As String = Data & "Questionnaire\Devoir\"
+
+    <Fact>
+    Public Sub TheTeachersQuestionIsAskedAndMarked()
+        AnswerMessageBoxes()
+        Click(Open(WindowsApplication1.My.MyProject.Forms.InterfaceQuestionnaire), "BtnOutilQuestionnaire")
+        Dim menu = OpenForm(Of InterfaceQuestionnaireC1)()
+        Click(menu, "BtnMatiereQuestionnaire")
+        Dim subjects = OpenForm(Of MatiereQuestionnaireC1)()
+        Type(subjects, "Colonne1", "Biologie")
+        Click(subjects, "BtnAdd2")
+        Click(subjects, "BtnSave2")
+        Assert.Contains("Biologie", File.ReadAllLines(Folder & "MatiereQuestionnaireC1.txt"))
+
+        Click(menu, "BtnQuestionnaire")
+        Dim bank = OpenForm(Of QuestionnaireC1)()
+        Type(bank, "Colonne1", "Quel organe pompe le sang ?")
+        Type(bank, "Colonne2", "le coeur")
+        For Each c In {"Colonne3", "Colonne4", "Colonne5"}
+            Type(bank, c, "/SYVEBEX/Images/Devoir/Question1.png")
+        Next
+        Pick(bank, "Colonne6", "Biologie")
+        Click(bank, "BtnAdd")
+        Click(bank, "BtnSave")
+        Assert.Contains(File.ReadAllLines(Folder & "QuestionnaireC1.txt"), Function(l) l.StartsWith("Quel organe pompe le sang ?|le coeur|") AndAlso l.Split("|"c)(5) = "Biologie")
+
+        Click(menu, "BtnDevoirQuestionnaire")
+        Dim f = OpenForm(Of DevoirQuestionnaireC1)()
+        Pick(f, "NiveauFait", "Biologie")
+        Assert.Equal("Quel organe pompe le sang ?", Ctl(f, "OperationFait").Text)
+        Dim row = Answer(f, "le coeur")
+        AssertRight(f, row, "le coeur")
+        Assert.Equal("Biologie", row(2))
+        Assert.Equal(String.Join(";", Messages), "")
+    End Sub
+
+    <Fact>
+    Public Sub ChangingAToolKeepsTheNameTyped()
+        AnswerMessageBoxes()
+        Click(Open(WindowsApplication1.My.MyProject.Forms.InterfaceQuestionnaire), "BtnOutilQuestionnaire")
+        Dim menu = OpenForm(Of InterfaceQuestionnaireC1)()
+        Click(menu, "BtnOutilQuestionnaire")
+        Dim tools = OpenForm(Of OutilsQuestionnaireC1)()
+        Dim list = DirectCast(Ctl(tools, "ListView1"), ListView)
+        list.Items(0).Selected = True
+        Type(tools, "Colonne1", "Loupe")
+        Click(tools, "BtnModifier2")
+        Click(tools, "BtnSave2")
+        Assert.StartsWith("Loupe|", File.ReadAllLines(Folder & "OutilsQuestionnaireC1.txt")(0))
+    End Sub
+End Class
