@@ -320,8 +320,7 @@ Public Class C1Puissance
             Puissance6.Text = E2
             Tampon1.Text = A.ToString
             ' E2 is a signed string such as "-5" or "+7" and is compared numerically with 0. When
-            ' D1 is 0, E2 is "-0" or "+0", neither branch runs, and Tampon2, Tampon1Ok and
-            ' Tampon2Ok keep whatever the previous exercise left in them.
+            ' D1 is 0, E2 is "-0" or "+0" and the second branch runs.
             If E2 < 0 Then
                 ' For example, F2 = "+12" and E2 = "-5" show "+12 + (-5)". The negative exponent
                 ' is bracketed so the two signs stay readable.
@@ -332,7 +331,7 @@ Public Class C1Puissance
                 ' the exponents of a product of equal bases add up.
                 Tampon2Ok.Text = Val(F2) + Val(E2)
             End If
-            If E2 > 0 Then
+            If E2 >= 0 Then
                 Tampon2.Text = F2.ToString & " + " & "(" & E2.ToString & ")"
                 Tampon1Ok.Text = A.ToString
                 Tampon2Ok.Text = Val(F2) + Val(E2)
@@ -438,8 +437,6 @@ Public Class C1Puissance
             Puissance3.Text = E2
             Puissance4.Text = E2
             Tampon1.Text = A.ToString
-            ' When D1 is 0, E2 is "+0" or "-0", this test and the next one are both false, and the
-            ' Tampon boxes keep the values from the previous exercise.
             If E2 < 0 Then
                 ' The sign of E2 is folded into the operator shown. For example, F2 = "+12" and E2
                 ' = "-5" display "+12 + 5", while E2 = "+5" displays "+12 - 5".
@@ -450,7 +447,7 @@ Public Class C1Puissance
                 ' bottom exponents.
                 Tampon2Ok.Text = F2 - E2
             End If
-            If E2 > 0 Then
+            If E2 >= 0 Then
                 Tampon2.Text = F2.ToString & " - " & D1.ToString & ""
                 Tampon1Ok.Text = A.ToString
                 Tampon2Ok.Text = F2 - E2
@@ -779,7 +776,7 @@ Public Class C1Puissance
                 Tampon1Ok.Text = A.ToString
                 Tampon2Ok.Text = Val(F2) + Val(E2)
             End If
-            If E2 > 0 Then
+            If E2 >= 0 Then
                 Tampon2.Text = F2.ToString & " + " & "(" & E2.ToString & ")"
                 Tampon1Ok.Text = A.ToString
                 Tampon2Ok.Text = Val(F2) + Val(E2)
@@ -880,7 +877,7 @@ Public Class C1Puissance
                 ' numbers. For example, "+30" - "+8" gives "22".
                 Tampon2Ok.Text = F2 - E2
             End If
-            If E2 > 0 Then
+            If E2 >= 0 Then
                 Tampon2.Text = F2.ToString & " - " & D1.ToString & ""
                 Tampon1Ok.Text = A.ToString
                 Tampon2Ok.Text = F2 - E2

@@ -253,9 +253,9 @@ Public Class C2Derive
             Denominateur.Text = a1 & "x² + " & b1 & "x + " & c1
 
             ' By the quotient rule the numerator is (a·b1 − a1·b)x² + 2(a·c1 − a1·c)x + (b·c1 −
-            ' b1·c). For a,b,c = 1,2,3 and a1,b1,c1 = 2,1,1 this gives -3x² - 10x - 1. If either
-            ' of the last two coefficients is 0, no branch matches and Tampon1Ok stays empty.
-            If (((2 * a * c1) - (2 * a1 * c)) > 0) And (((b * c1) - (b1 * c)) > 0) Then
+            ' b1·c). For a,b,c = 1,2,3 and a1,b1,c1 = 2,1,1 this gives -3x² - 10x - 1. A last
+            ' coefficient of 0 is written "+ 0".
+            If (((2 * a * c1) - (2 * a1 * c)) >= 0) And (((b * c1) - (b1 * c)) >= 0) Then
                 Tampon1Ok.Text = ((a * b1) - (a1 * b)) & "x² + " & ((2 * a * c1) - (2 * a1 * c)) & "x + " & ((b * c1) - (b1 * c))
 
             End If
@@ -265,12 +265,12 @@ Public Class C2Derive
 
             End If
 
-            If (((2 * a * c1) - (2 * a1 * c)) < 0) And (((b * c1) - (b1 * c)) > 0) Then
+            If (((2 * a * c1) - (2 * a1 * c)) < 0) And (((b * c1) - (b1 * c)) >= 0) Then
                 Tampon1Ok.Text = ((a * b1) - (a1 * b)) & "x² - " & (-((2 * a * c1) - (2 * a1 * c))) & "x + " & (((b * c1) - (b1 * c)))
 
             End If
 
-            If (((2 * a * c1) - (2 * a1 * c)) > 0) And (((b * c1) - (b1 * c)) < 0) Then
+            If (((2 * a * c1) - (2 * a1 * c)) >= 0) And (((b * c1) - (b1 * c)) < 0) Then
                 Tampon1Ok.Text = ((a * b1) - (a1 * b)) & "x² + " & (((2 * a * c1) - (2 * a1 * c))) & "x - " & (-((b * c1) - (b1 * c)))
 
             End If
