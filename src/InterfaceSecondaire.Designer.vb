@@ -43,6 +43,7 @@ Partial Class InterfaceSecondaire
         Me.ListView1 = New System.Windows.Forms.ListView()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
         Me.Button11 = New System.Windows.Forms.Button()
+        Me.BtnExercice3eme = New System.Windows.Forms.Button()
         Me.PCT43 = New System.Windows.Forms.ComboBox()
         Me.PictureBox6 = New System.Windows.Forms.PictureBox()
         Me.PictureBox31 = New System.Windows.Forms.PictureBox()
@@ -361,6 +362,7 @@ Partial Class InterfaceSecondaire
         '
         Me.TabPage2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.TabPage2.Controls.Add(Me.Button11)
+        Me.TabPage2.Controls.Add(Me.BtnExercice3eme)
         Me.TabPage2.Controls.Add(Me.PCT43)
         Me.TabPage2.Controls.Add(Me.PictureBox6)
         Me.TabPage2.Controls.Add(Me.PictureBox31)
@@ -394,6 +396,18 @@ Partial Class InterfaceSecondaire
         Me.Button11.TabIndex = 76
         Me.Button11.Text = "Informatique"
         Me.Button11.UseVisualStyleBackColor = False
+        '
+        'BtnExercice3eme
+        '
+        Me.BtnExercice3eme.BackColor = System.Drawing.Color.Teal
+        Me.BtnExercice3eme.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnExercice3eme.ForeColor = System.Drawing.Color.White
+        Me.BtnExercice3eme.Location = New System.Drawing.Point(18, 490)
+        Me.BtnExercice3eme.Name = "BtnExercice3eme"
+        Me.BtnExercice3eme.Size = New System.Drawing.Size(212, 33)
+        Me.BtnExercice3eme.TabIndex = 77
+        Me.BtnExercice3eme.Text = "Exercices types Examens"
+        Me.BtnExercice3eme.UseVisualStyleBackColor = False
         '
         'PCT43
         '
@@ -1148,5 +1162,6 @@ Partial Class InterfaceSecondaire
     Friend WithEvents Button6 As System.Windows.Forms.Button
     Friend WithEvents Button5 As System.Windows.Forms.Button
     Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents BtnExercice3eme As System.Windows.Forms.Button
     Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
 End Class

@@ -69,6 +69,7 @@ Public Class InterfaceSecondaire
         Maths43.Items.Add("Triangle rectangle-Trigonométrie")
         Maths43.Items.Add("Système d'équations")
         Maths43.Items.Add("Coordonnées et équations de droites")
+        Maths43.Items.Add("Les fractions")
 
 
         PCT43.Items.Add("PCT")
@@ -347,6 +348,9 @@ Public Class InterfaceSecondaire
 
         If Maths43.SelectedIndex = 11 Then
             C1InterfaceRepere.Visible = True
+        End If
+        If Maths43.SelectedIndex = 12 Then
+            C1Fraction.Visible = True
         End If
     End Sub
 
@@ -688,6 +692,10 @@ Public Class InterfaceSecondaire
     ''' <summary>
     ''' Same hide-instead-of-close rule as the exam-prep buttons.
     ''' </summary>
+    Private Sub BtnExercice3eme_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExercice3eme.Click
+        Exercice3eme.Visible = True
+    End Sub
+
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         CoursInfo3eme.Visible = True
         Me.Visible = False

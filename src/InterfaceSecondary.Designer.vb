@@ -56,6 +56,7 @@ Partial Class InterfaceSecondary
         Me.BtnBiology1 = New System.Windows.Forms.Button()
         Me.DefChemistry = New System.Windows.Forms.Button()
         Me.DefPhysics = New System.Windows.Forms.Button()
+        Me.BtnLenses = New System.Windows.Forms.Button()
         Me.DefBiology = New System.Windows.Forms.Button()
         Me.Button31 = New System.Windows.Forms.Button()
         Me.Button10 = New System.Windows.Forms.Button()
@@ -461,6 +462,7 @@ Partial Class InterfaceSecondary
         Me.TabPage3.Controls.Add(Me.Button10)
         Me.TabPage3.Controls.Add(Me.Button8)
         Me.TabPage3.Controls.Add(Me.Button9)
+        Me.TabPage3.Controls.Add(Me.BtnLenses)
         Me.TabPage3.Location = New System.Drawing.Point(4, 27)
         Me.TabPage3.Name = "TabPage3"
         Me.TabPage3.Padding = New System.Windows.Forms.Padding(3)
@@ -577,6 +579,18 @@ Partial Class InterfaceSecondary
         Me.Button9.TabIndex = 27
         Me.Button9.Text = "Chemistry"
         Me.Button9.UseVisualStyleBackColor = False
+        '
+        'BtnLenses
+        '
+        Me.BtnLenses.BackColor = System.Drawing.Color.Teal
+        Me.BtnLenses.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnLenses.ForeColor = System.Drawing.Color.White
+        Me.BtnLenses.Location = New System.Drawing.Point(626, 64)
+        Me.BtnLenses.Name = "BtnLenses"
+        Me.BtnLenses.Size = New System.Drawing.Size(189, 33)
+        Me.BtnLenses.TabIndex = 28
+        Me.BtnLenses.Text = "Lenses"
+        Me.BtnLenses.UseVisualStyleBackColor = False
         '
         'TabPage4
         '
@@ -927,6 +941,7 @@ Partial Class InterfaceSecondary
     Friend WithEvents Button29 As System.Windows.Forms.Button
     Friend WithEvents Button25 As System.Windows.Forms.Button
     Friend WithEvents DefPhysics As System.Windows.Forms.Button
+    Friend WithEvents BtnLenses As System.Windows.Forms.Button
     Friend WithEvents DefBiology As System.Windows.Forms.Button
     Friend WithEvents BtnEconomics As System.Windows.Forms.Button
     Friend WithEvents Button4 As System.Windows.Forms.Button

@@ -230,6 +230,10 @@ Public Class InterfaceSecondary
         FC1Economics.Visible = True
     End Sub
 
+    Private Sub BtnLenses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnLenses.Click
+        FC2Lentille.Visible = True
+    End Sub
+
     Private Sub DefPhysics_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefPhysics.Click
         FC1DefPhysics.Visible = True
     End Sub
