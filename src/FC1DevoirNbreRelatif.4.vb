@@ -9,7 +9,7 @@ Partial Public Class FC1DevoirNbreRelatif
     Dim item4 As ListViewItem
 
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Chrono.Text -= 1
 
@@ -73,7 +73,7 @@ Partial Public Class FC1DevoirNbreRelatif
                 DES2.Key = key2
                 DES2.IV = key2
                 Dim DESEncrypter2 As ICryptoTransform = DES2.CreateEncryptor
-                Dim Buffer2 As Byte() = DESEncrypter.TransformFinalBlock(reponseOkByteCoder2, 0, reponseOkByteCoder2.Length)
+                Dim Buffer2 As Byte() = DESEncrypter2.TransformFinalBlock(reponseOkByteCoder2, 0, reponseOkByteCoder2.Length)
                 reponseOkCoder = Convert.ToBase64String(Buffer2)
                 lvi1.SubItems.Add(reponseOkCoder)
 
@@ -111,7 +111,7 @@ Partial Public Class FC1DevoirNbreRelatif
                 DES12.Key = key12
                 DES12.IV = key12
                 Dim DESEncrypter12 As ICryptoTransform = DES12.CreateEncryptor
-                Dim Buffer12 As Byte() = DESEncrypter1.TransformFinalBlock(reponseOkByteCoder12, 0, reponseOkByteCoder12.Length)
+                Dim Buffer12 As Byte() = DESEncrypter12.TransformFinalBlock(reponseOkByteCoder12, 0, reponseOkByteCoder12.Length)
                 reponseOkCoder = Convert.ToBase64String(Buffer12)
                 lvi11.SubItems.Add(reponseOkCoder)
 
@@ -156,7 +156,7 @@ Partial Public Class FC1DevoirNbreRelatif
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TamponOk.TextChanged, Nombre3.TextChanged, Ordre.TextChanged
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TamponOk.TextChanged, Nombre3.TextChanged, Ordre.TextChanged, Reponse.TextChanged
         BtnReponse.Enabled = True
 
     End Sub

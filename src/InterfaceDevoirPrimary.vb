@@ -158,13 +158,27 @@ Public Class InterfaceDevoirPrimary
     End Sub
 
     Private Sub BtnCultureGenerale2_Click(sender As System.Object, e As System.EventArgs) Handles BtnCultureGenerale2.Click
-        ' This target's name starts with Primaire rather than Primary. It must match the class
-        ' name exactly as it stands.
-        PrimaireDevoirCultureGeneraleN2.Visible = True
+        PrimaryDevoirCultureGeneraleN2.Visible = True
     End Sub
 
     Private Sub BtnTicN2_Click(sender As System.Object, e As System.EventArgs) Handles BtnTicN2.Click
         PrimaryDevoirTICN2.Visible = True
+    End Sub
+
+    Private Sub BtnAccordPrimaire_Click(sender As System.Object, e As System.EventArgs) Handles BtnAccordPrimaire.Click
+        PrimaryDevoirAccord.Visible = True
+    End Sub
+
+    Private Sub BtnAdjectifsPrimaire_Click(sender As System.Object, e As System.EventArgs) Handles BtnAdjectifsPrimaire.Click
+        PrimaryDevoirAdjectifs.Visible = True
+    End Sub
+
+    Private Sub BtnAnalyseGrammaticalePrimaire_Click(sender As System.Object, e As System.EventArgs) Handles BtnAnalyseGrammaticalePrimaire.Click
+        PrimaryDevoirAnalyseGrammaticale.Visible = True
+    End Sub
+
+    Private Sub BtnOrthographeAdverbePrimaire_Click(sender As System.Object, e As System.EventArgs) Handles BtnOrthographeAdverbePrimaire.Click
+        PrimaryDevoirOrthographeAdverbe.Visible = True
     End Sub
 
 End Class
