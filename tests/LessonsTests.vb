@@ -3,22 +3,6 @@ Imports WindowsApplication1.My
 ''' <summary>Helpers of the lesson tests. Each form opens as its menu opens it: through the default instance.</summary>
 Public Module Lessons
 
-    ''' <summary>
-    ''' Mono's File.Exists does not map "C:\SYVEBEX\..." (backslashes after a drive) to the C: link the
-    ''' way FileStream does, so every reader that tests File.Exists on such a path finds nothing. Until
-    ''' the start-up folder provides it, a link named as each such path stands in the working folder.
-    ''' </summary>
-    Public Sub MapDrivePaths()
-        For Each f In Directory.GetFiles("/SYVEBEX/Questionnaire", "*.txt", SearchOption.AllDirectories)
-            Dim name = "C:" & f.Replace("/", "\")
-            If Not File.Exists(name) Then CreateLink(name, f)
-        Next
-    End Sub
-
-    Private Sub CreateLink(ByVal name As String, ByVal target As String)
-        Process.Start(New ProcessStartInfo("ln", "-sfn """ & target & """ """ & name & """") With {.UseShellExecute = False}).WaitForExit()
-    End Sub
-
     ''' <summary>The shipped lines of a data file, split on "|".</summary>
     Public Function Rows(ByVal relative As String) As List(Of String())
         Return File.ReadAllLines(Data & relative).Select(Function(l) l.Split("|"c)).ToList()
@@ -34,7 +18,6 @@ Public Class FlashcardTests
     Implements IDisposable
 
     Public Sub New()
-        MapDrivePaths()
         AnswerMessageBoxes()
     End Sub
 
@@ -69,7 +52,6 @@ Public Class DrillAndQuizTests
     Implements IDisposable
 
     Public Sub New()
-        MapDrivePaths()
         AnswerMessageBoxes()
     End Sub
 
@@ -302,10 +284,6 @@ End Class
 
 Public Class SearchAndPuzzleTests
     Implements IDisposable
-
-    Public Sub New()
-        MapDrivePaths()
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
