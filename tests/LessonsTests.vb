@@ -39,6 +39,16 @@ Public Class FlashcardTests
     End Sub
 
     <Fact>
+    Public Sub ATopicDrawsFromItsOwnFile()
+        MyProject.Forms.CepCultureGenerale.Visible = True
+        Dim f = OpenForm(Of WindowsApplication1.CepCultureGenerale)()
+        Pick(f, "Lecons", "Géograpgie")
+        Dim row = Rows("Questionnaire\CEP\CepGeographie.txt").Single(Function(r) r(0) = Ctl(f, "Enonce").Text)
+        Click(f, "BtnReponse")
+        Assert.Equal(row(1), Ctl(f, "Reponse").Text)
+    End Sub
+
+    <Fact>
     Public Sub TheEnglishDefinitionCardsReadTheirOwnFiles()
         MyProject.Forms.FC1DefPhysics.Visible = True
         MyProject.Forms.FC1DefChemistry.Visible = True
