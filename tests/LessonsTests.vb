@@ -205,7 +205,7 @@ Public Class GeneratedMathsTests
     End Sub
 
     <Fact>
-    Public Sub APointIsPlacedByClickAndReadByItsCoordinates()
+    Public Sub TheRepereMenuLessonsPlaceReadAndLocateAPoint()
         MyProject.Forms.C1InterfaceRepere.Visible = True
         Dim menu = OpenForm(Of WindowsApplication1.C1InterfaceRepere)()
         Click(menu, "Button2")
@@ -220,6 +220,12 @@ Public Class GeneratedMathsTests
         Click(g, "BtnReponse")
         Assert.Equal("Faux", Ctl(g, "BtnReponse").Text)
         Assert.Contains("A(" & Ctl(g, "ReponseXOK").Text & " ; " & Ctl(g, "ReponseYOK").Text & ")", Ctl(g, "Solution").Text)
+        Click(menu, "Button1")
+        Dim h = OpenForm(Of WindowsApplication1.C1RepereGeneralite)()
+        Dim m = Ctl(h, "Enonce").Text.Split({"M(", " ; ", ")"}, StringSplitOptions.None)
+        Type(h, "Reponse", If(CInt(m(1)) > 0, If(CInt(m(2)) > 0, "1", "4"), If(CInt(m(2)) > 0, "2", "3")))
+        Click(h, "BtnReponse")
+        Assert.Equal("Juste", Ctl(h, "BtnReponse").Text)
     End Sub
 
     <Fact>
