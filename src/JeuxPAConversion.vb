@@ -159,9 +159,9 @@ Public Class JeuxPAConversion
             ElseIf q - k = -4 Then
                 TamponOk.Text = j / 10000
             ElseIf q - k = -5 Then
-                TamponOk.Text = j / 100000
+                TamponOk.Text = Format(j / 100000, "0.#######")
             ElseIf q - k = -6 Then
-                TamponOk.Text = j / 1000000
+                TamponOk.Text = Format(j / 1000000, "0.#######")
             ElseIf q - k = 0 Then
                 TamponOk.Text = j / 1
             End If
@@ -278,9 +278,9 @@ Public Class JeuxPAConversion
             ElseIf q - k = -4 Then
                 TamponOk.Text = j / 10000
             ElseIf q - k = -5 Then
-                TamponOk.Text = j / 100000
+                TamponOk.Text = Format(j / 100000, "0.#######")
             ElseIf q - k = -6 Then
-                TamponOk.Text = j / 1000000
+                TamponOk.Text = Format(j / 1000000, "0.#######")
             ElseIf q - k = 0 Then
                 TamponOk.Text = j / 1
             End If
@@ -391,7 +391,7 @@ Public Class JeuxPAConversion
             ElseIf q - k = -4 Then
                 TamponOk.Text = j / 10000
             ElseIf q - k = -5 Then
-                TamponOk.Text = j / 100000
+                TamponOk.Text = Format(j / 100000, "0.#######")
             ElseIf q - k = 0 Then
                 TamponOk.Text = j / 1
             End If
@@ -619,9 +619,9 @@ Public Class JeuxPAConversion
             ElseIf q - k = -4 Then
                 TamponOk.Text = j / 10000
             ElseIf q - k = -5 Then
-                TamponOk.Text = j / 100000
+                TamponOk.Text = Format(j / 100000, "0.#######")
             ElseIf q - k = -6 Then
-                TamponOk.Text = j / 1000000
+                TamponOk.Text = Format(j / 1000000, "0.#######")
             ElseIf q - k = 0 Then
                 TamponOk.Text = j / 1
             End If
@@ -736,9 +736,9 @@ Public Class JeuxPAConversion
             ElseIf q - k = -4 Then
                 TamponOk.Text = j / 10000
             ElseIf q - k = -5 Then
-                TamponOk.Text = j / 100000
+                TamponOk.Text = Format(j / 100000, "0.#######")
             ElseIf q - k = -6 Then
-                TamponOk.Text = j / 1000000
+                TamponOk.Text = Format(j / 1000000, "0.#######")
             ElseIf q - k = 0 Then
                 TamponOk.Text = j / 1
             End If
@@ -849,7 +849,7 @@ Public Class JeuxPAConversion
             ElseIf q - k = -4 Then
                 TamponOk.Text = j / 10000
             ElseIf q - k = -5 Then
-                TamponOk.Text = j / 100000
+                TamponOk.Text = Format(j / 100000, "0.#######")
             ElseIf q - k = 0 Then
                 TamponOk.Text = j / 1
             End If

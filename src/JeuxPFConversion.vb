@@ -162,9 +162,9 @@ Public Class JeuxPFConversion
             ElseIf V1A - cible = -4 Then
                 TamponOk.Text = W1A / 10000
             ElseIf V1A - cible = -5 Then
-                TamponOk.Text = W1A / 100000
+                TamponOk.Text = Format(W1A / 100000, "0.#######")
             ElseIf V1A - cible = -6 Then
-                TamponOk.Text = W1A / 1000000
+                TamponOk.Text = Format(W1A / 1000000, "0.#######")
             ElseIf V1A - cible = 0 Then
                 TamponOk.Text = W1A / 1
             End If
@@ -280,9 +280,9 @@ Public Class JeuxPFConversion
             ElseIf V1A - cible = -4 Then
                 TamponOk.Text = W1A / 10000
             ElseIf V1A - cible = -5 Then
-                TamponOk.Text = W1A / 100000
+                TamponOk.Text = Format(W1A / 100000, "0.#######")
             ElseIf V1A - cible = -6 Then
-                TamponOk.Text = W1A / 1000000
+                TamponOk.Text = Format(W1A / 1000000, "0.#######")
             ElseIf V1A - cible = 0 Then
                 TamponOk.Text = W1A / 1
             End If
@@ -395,7 +395,7 @@ Public Class JeuxPFConversion
             ElseIf V1A - cible = -4 Then
                 TamponOk.Text = W1A / 10000
             ElseIf V1A - cible = -5 Then
-                TamponOk.Text = W1A / 100000
+                TamponOk.Text = Format(W1A / 100000, "0.#######")
             ElseIf V1A - cible = 0 Then
                 TamponOk.Text = W1A / 1
             End If
@@ -621,9 +621,9 @@ Public Class JeuxPFConversion
             ElseIf V1A - cible = -4 Then
                 TamponOk.Text = W1A / 10000
             ElseIf V1A - cible = -5 Then
-                TamponOk.Text = W1A / 100000
+                TamponOk.Text = Format(W1A / 100000, "0.#######")
             ElseIf V1A - cible = -6 Then
-                TamponOk.Text = W1A / 1000000
+                TamponOk.Text = Format(W1A / 1000000, "0.#######")
             ElseIf V1A - cible = 0 Then
                 TamponOk.Text = W1A / 1
             End If
@@ -739,9 +739,9 @@ Public Class JeuxPFConversion
             ElseIf V1A - cible = -4 Then
                 TamponOk.Text = W1A / 10000
             ElseIf V1A - cible = -5 Then
-                TamponOk.Text = W1A / 100000
+                TamponOk.Text = Format(W1A / 100000, "0.#######")
             ElseIf V1A - cible = -6 Then
-                TamponOk.Text = W1A / 1000000
+                TamponOk.Text = Format(W1A / 1000000, "0.#######")
             ElseIf V1A - cible = 0 Then
                 TamponOk.Text = W1A / 1
             End If
@@ -851,7 +851,7 @@ Public Class JeuxPFConversion
             ElseIf V1A - cible = -4 Then
                 TamponOk.Text = W1A / 10000
             ElseIf V1A - cible = -5 Then
-                TamponOk.Text = W1A / 100000
+                TamponOk.Text = Format(W1A / 100000, "0.#######")
             ElseIf V1A - cible = 0 Then
                 TamponOk.Text = W1A / 1
             End If

@@ -238,10 +238,10 @@ Public Class MaternelleFallingDigitsTests
         Assert.Equal("2", Ctl(f, "gains").Text)
         Click(f, "Label1")
         Assert.Equal("1", Ctl(f, "gains").Text)
-        Do While Ctl(f, "un3").Top >= -60
+        Do While Not f.IsDisposed AndAlso Ctl(f, "un3").Top >= -60
             Tick(f, "Timer1")
         Loop
-        Tick(f, "Timer2")
+        If Not f.IsDisposed Then Tick(f, "Timer2")
         Assert.True(f.IsDisposed)
         Assert.StartsWith("You have 1 point(s)", Messages.Last())
 

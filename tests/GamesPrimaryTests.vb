@@ -1,0 +1,415 @@
+Imports System.Text.RegularExpressions
+Imports WindowsApplication1
+
+' The primary activities and the educational games, opened through their default instances (the
+' Primaire, Primary and games menus come with the start-up issue), FCulture's through FCulture.
+Public MustInherit Class GamesTest
+    Implements IDisposable
+
+    Public Sub New()
+        AnswerMessageBoxes()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    Protected Shared Function Shown(ByVal f As Form, ByVal name As String) As Boolean
+        Return Ctl(f, name).Visible
+    End Function
+
+    Protected Shared Function Num(ByVal f As Form, ByVal name As String) As Integer
+        Return CInt(Regex.Match(Ctl(f, name).Text, "\d+").Value)
+    End Function
+
+    Protected Shared Sub Choose(ByVal f As Form, ByVal combo As String, ByVal index As Integer)
+        DirectCast(Ctl(f, combo), ComboBox).SelectedIndex = index
+        Application.DoEvents()
+    End Sub
+
+    Protected Shared Sub Check(ByVal f As Form, ByVal name As String)
+        CObj(Ctl(f, name)).Checked = True
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Types the answers (box, text pairs), presses Answer and asserts the verdict.</summary>
+    Protected Shared Sub Answer(ByVal f As Form, ByVal right As Boolean, ByVal ParamArray boxes As String())
+        For i = 0 To boxes.Length - 1 Step 2
+            Type(f, boxes(i), boxes(i + 1))
+        Next
+        Click(f, "BtnReponse")
+        Verdict(f, right)
+    End Sub
+
+    Protected Shared Sub Verdict(ByVal f As Form, ByVal right As Boolean)
+        If right Then
+            Assert.True(Shown(f, "ImageTrouver") And Not Shown(f, "ImageRater"), f.Name & " should be right")
+        Else
+            Assert.True(Shown(f, "ImageRater") And Not Shown(f, "ImageTrouver"), f.Name & " should be wrong")
+        End If
+    End Sub
+
+End Class
+
+Public Class GamesArithmeticTests
+    Inherits GamesTest
+
+    Private Shared Sub Play(ByVal f As Form, ByVal level As Integer, ByVal op As Func(Of Integer, Integer, Integer))
+        Choose(f, "Niveau", level)
+        Answer(f, True, "Reponse", op(Num(f, "TextBox1"), Num(f, "TextBox2")).ToString())
+        Click(f, "BtnOperation")
+        Answer(f, False, "Reponse", (op(Num(f, "TextBox1"), Num(f, "TextBox2")) + 1).ToString())
+    End Sub
+
+    <Fact>
+    Public Sub TheResultOfTheDrawnOperationIsRightAndAnotherIsWrong()
+        Dim forms = WindowsApplication1.My.MyProject.Forms
+        Play(Open(forms.JeuxPFAddition), 3, Function(a, b) a + b)
+        Play(Open(forms.JeuxPAAddition), 2, Function(a, b) a + b)
+        Play(Open(forms.JeuxPFSoustraction), 1, Function(a, b) a - b)
+        Play(Open(forms.JeuxPASoustraction), 3, Function(a, b) a - b)
+        Play(Open(forms.JeuxPFMultiplication), 2, Function(a, b) a * b)
+        Play(Open(forms.JeuxPAMultiplication), 1, Function(a, b) a * b)
+        Play(Open(forms.JeuxPFDivision), 1, Function(a, b) a \ b)
+        For Each f In New Form() {Open(forms.JeuxPADivision), Open(forms.JeuxPFDivision)}
+            Choose(f, "Niveau", 2)
+            Dim a = Num(f, "TextBox1"), b = Num(f, "TextBox2")
+            Answer(f, True, "Reponse", (a \ b).ToString(), "Reste", (a Mod b).ToString())
+            Click(f, "BtnOperation")
+            a = Num(f, "TextBox1") : b = Num(f, "TextBox2")
+            Answer(f, False, "Reponse", (a \ b).ToString(), "Reste", (a Mod b + b).ToString())
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TheDecimalsGameMarksTheResultOfItsOperation()
+        ' InterfaceSecondaire's "Les nombres décimaux" opens it.
+        Dim f = Open(WindowsApplication1.My.MyProject.Forms.JeuxPFDecimaux)
+        Dim ops As Func(Of Double, Double, Double)() = {Function(a, b) a + b, Function(a, b) a - b, Function(a, b) a * b}
+        For level = 1 To 3
+            Choose(f, "Niveau", level)
+            Dim a = CDbl(Ctl(f, "TextBox1").Text), b = CDbl(Ctl(f, "TextBox2").Text)
+            Assert.True(a >= b Or level <> 2)
+            Answer(f, True, "Reponse", Math.Round(ops(level - 1)(a, b), 2).ToString())
+            Click(f, "BtnOperation")
+            a = CDbl(Ctl(f, "TextBox1").Text) : b = CDbl(Ctl(f, "TextBox2").Text)
+            Answer(f, False, "Reponse", Math.Round(ops(level - 1)(a, b) + 1, 2).ToString())
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub FractionsConversionAndNumbersInWordsAreMarked()
+        Dim forms = WindowsApplication1.My.MyProject.Forms
+        For Each f In New Form() {Open(forms.JeuxPFFraction), Open(forms.JeuxPAFraction)}
+            Choose(f, "Niveau", 4) ' addition with the same denominator
+            Answer(f, True, "Reponse1N", (Num(f, "Nbre5") + Num(f, "Nbre7")).ToString(), "Reponse1D", Num(f, "Nbre8").ToString())
+            Click(f, "BtnOperation")
+            Answer(f, False, "Reponse1N", (Num(f, "Nbre5") + Num(f, "Nbre7") + 1).ToString(), "Reponse1D", Num(f, "Nbre8").ToString())
+        Next
+
+        Dim units = {"mm", "cm", "dm", "m", "dam", "hm", "km"}
+        For Each f In New Form() {Open(forms.JeuxPFConversion), Open(forms.JeuxPAConversion)}
+            For round = 1 To 5
+                If round = 1 Then Choose(f, "Conversion", 1) Else Click(f, "BtnOperation")
+                Dim given = Regex.Match(Ctl(f, "Conver1").Text, "^(\d+)([a-z]+)$")
+                Dim target = Ctl(f, "VConver1").Text
+                Dim value = CInt(given.Groups(1).Value) * 10 ^ (Array.IndexOf(units, given.Groups(2).Value) - Array.IndexOf(units, target))
+                Answer(f, round < 5, "Reponse", If(round < 5, Format(value, "0.#######"), "1" & Format(value, "0.#######")) & target)
+            Next
+        Next
+
+        Dim french = "zéro un deux trois quatre cinq six sept huit neuf dix onze douze treize quatorze quinze seize dix-sept dix-huit dix-neuf vingt".Split(" "c)
+        Dim english = "Zero one two three four five six seven eight nine ten eleven twelve thirteen fourteen fifteen sixteen seventeen eighteen nineteen twenty".Split(" "c)
+        For Each c In {Tuple.Create(DirectCast(Open(forms.JeuxPFNombre), Form), french), Tuple.Create(DirectCast(Open(forms.JeuxPANombre), Form), english)}
+            Dim f = c.Item1
+            Choose(f, "Nombre", 1)
+            Answer(f, True, "Reponse1", c.Item2(Num(f, "Nbre1")), "Reponse2", c.Item2(Num(f, "Nbre2")), "Reponse3", c.Item2(Num(f, "Nbre3")))
+            Click(f, "BtnOperation")
+            Answer(f, False, "Reponse1", c.Item2(Num(f, "Nbre1")), "Reponse2", c.Item2(Num(f, "Nbre2")), "Reponse3", "")
+        Next
+    End Sub
+
+End Class
+
+Public Class GamesGeometryTests
+    Inherits GamesTest
+
+    ' A right perimeter with a wrong area tells that the area is missed.
+    Private Shared Sub AreaWrong(ByVal f As Form, ByVal perimeter As String, ByVal area As String)
+        Type(f, "Reponse", perimeter)
+        Type(f, "Reponse2", area)
+        Click(f, "BtnReponse")
+        Assert.True(Shown(f, "RaterSurface") And Not Shown(f, "ImageTrouver"), f.Name)
+    End Sub
+
+    <Fact>
+    Public Sub ThePerimeterAndAreaWithTheirUnitsAreMarkedRight()
+        Dim forms = WindowsApplication1.My.MyProject.Forms
+        For Each f In New Form() {Open(forms.JeuxPFCarre), Open(forms.JeuxPACarre)}
+            Dim c = Num(f, "Longueur")
+            Answer(f, True, "Reponse", 4 * c & "m", "Reponse2", c * c & "m²")
+            Click(f, "BtnOperation")
+            AreaWrong(f, 4 * Num(f, "Longueur") & "m", Num(f, "Longueur") & "m²")
+        Next
+        For Each f In New Form() {Open(forms.JeuxPFRectangle), Open(forms.JeuxPARectangle)}
+            Dim l = Num(f, "Longueur"), w = Num(f, "Largeur")
+            Answer(f, True, "Reponse", 2 * (l + w) & "m", "Reponse2", l * w & "m²")
+        Next
+        For Each f In New Form() {Open(forms.JeuxPFCercle), Open(forms.JeuxPACercle)}
+            Dim r = Num(f, "Rayon")
+            Answer(f, True, "Reponse", Math.Round(2 * r * 3.14, 3) & "m", "Reponse2", Math.Round(r * r * 3.14, 3) & "m²")
+        Next
+        ' A rhombus has half the product of its diagonals for area: 50m and 30m give 750m².
+        For Each f In New Form() {Open(forms.JeuxPFLosange), Open(forms.JeuxPALosange)}
+            Dim big = Num(f, "Gd"), small = Num(f, "Pd")
+            Answer(f, True, "Reponse", 4 * Num(f, "Cote") & "m", "Reponse2", big * small / 2 & "m²")
+            Click(f, "BtnOperation")
+            AreaWrong(f, 4 * Num(f, "Cote") & "m", Num(f, "Gd") * Num(f, "Pd") & "m²")
+        Next
+        For Each f In New Form() {Open(forms.JeuxPFTriangle), Open(forms.JeuxPATriangle)}
+            Choose(f, "TypeTriangle", 1)
+            Answer(f, True, "Reponse", Num(f, "Lon1") + Num(f, "Lon2") + Num(f, "Lon3") & "m", "Reponse2", Math.Round(Num(f, "Lon3") * Num(f, "Haut") / 2, 3) & "m²")
+        Next
+    End Sub
+
+End Class
+
+Public Class GamesProblemsTests
+    Inherits GamesTest
+
+    <Fact>
+    Public Sub LinesMarketProblemsAndEtreAreMarked()
+        Dim forms = WindowsApplication1.My.MyProject.Forms
+        ' Figures named ...H are perpendicular lines (first choice), ...P parallel (second), ...S oblique (third).
+        For Each f In New Form() {Open(forms.JeuxPFDroite), Open(forms.JeuxPADroite)}
+            Choose(f, "TypeDroite", 1)
+            Dim figure = f.Controls.Find("Droite" & Ctl(f, "Tampon2Ok").Text & "H", True).Concat(f.Controls.Find("Droite" & Ctl(f, "Tampon2Ok").Text & "P", True)).Concat(f.Controls.Find("Droite" & Ctl(f, "Tampon2Ok").Text & "S", True)).Single()
+            Assert.True(figure.Visible)
+            Dim kind = "HPS".IndexOf(figure.Name.Last()) + 1
+            Check(f, "RadioButton" & kind)
+            Click(f, "BtnReponse")
+            Verdict(f, True)
+        Next
+
+        ' Cost price: the quantities bought times their prices, plus transport and taxes.
+        For Each f In New Form() {Open(forms.JeuxPFCommerce), Open(forms.JeuxPACommerce)}
+            Choose(f, "OptionCommerce", 1)
+            Dim n = Regex.Matches(Ctl(f, "Enonce").Text, "\d+").Cast(Of Match)().Select(Function(m) CInt(m.Value)).ToArray()
+            Dim cost = n(0) * n(1) + n(2) * n(3) + n.Last()
+            Answer(f, True, "Reponse", cost & "f")
+            Click(f, "BtnOperation")
+            Answer(f, False, "Reponse", "0f")
+        Next
+
+        Dim present As New Dictionary(Of String, String) From {{"Je", "suis"}, {"Tu", "es"}, {"Il", "est"}, {"Nous", "sommes"}, {"Vous", "êtes"}, {"Ils", "sont"}}
+        For Each f In New Form() {Open(forms.JeuxPFEtre), Open(forms.JeuxPAEtre)}
+            Choose(f, "TypeEtre", 1)
+            Dim sentence = Ctl(f, "Enonce").Text
+            Answer(f, True, "Solution", sentence.Replace("(être)", present(sentence.Split(" "c)(0))))
+            Click(f, "BtnOperation")
+            Answer(f, False, "Solution", Ctl(f, "Enonce").Text)
+        Next
+    End Sub
+
+End Class
+
+Public Class GamesArcadeTests
+    Inherits GamesTest
+
+    <Fact>
+    Public Sub ARightNumberScoresAndAnEscapedTargetEndsTheGameWithTheScore()
+        Dim forms = WindowsApplication1.My.MyProject.Forms
+        For Each c In {Tuple.Create(DirectCast(forms.JeuxPFNbrePair, Form), 0, "Tu as 1 point"), Tuple.Create(DirectCast(forms.JeuxPANbrePair, Form), 0, ""),
+                       Tuple.Create(DirectCast(forms.JeuxPFNbreImpair, Form), 1, "Tu as 1 point"), Tuple.Create(DirectCast(forms.JeuxPANbreImpair, Form), 1, "")}
+            Dim f = Open(c.Item1)
+            Click(f, "Nombre1")
+            Assert.Equal("1", Ctl(f, "gains").Text)
+            Assert.Equal(c.Item2, CInt(Ctl(f, "Nombre1").Text) Mod 2)
+            Do While Not f.IsDisposed AndAlso Ctl(f, "Nombre2").Top >= -60
+                Tick(f, "Timer1")
+            Loop
+            If Not f.IsDisposed Then Tick(f, "Timer2")
+            Assert.True(f.IsDisposed)
+            Assert.Contains(" 1 point", Messages.Last())
+            Assert.StartsWith(c.Item3, Messages.Last())
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub UpAndDownMoveTheCarAndTheRoundEndsWithTheScore()
+        Dim forms = WindowsApplication1.My.MyProject.Forms
+        For Each f In New Form() {Open(forms.JeuxVoitureN1), Open(forms.JeuxVoitureN2), Open(forms.JeuxVoitureN3)}
+            Dim car = Ctl(f, "VoiturePrincipale1")
+            Raise(f, "OnKeyDown", New KeyEventArgs(Keys.Up))
+            Assert.Equal(230, car.Top)
+            Raise(f, "OnKeyDown", New KeyEventArgs(Keys.Down))
+            Assert.Equal(340, car.Top)
+            ' Stay in the lane of the car that comes: it hits.
+            Raise(f, "OnKeyDown", New KeyEventArgs(If(Ctl(f, "Voiture1").Visible, Keys.Up, Keys.Down)))
+            For i = 1 To 300
+                Tick(f, "Timer2")
+                If Ctl(f, "Points").Text <> "0" Then Exit For
+            Next
+            Assert.Equal("-1", Ctl(f, "Points").Text)
+            Ctl(f, "Chrono").Text = "1"
+            Tick(f, "Timer1")
+            Assert.Equal("Game Over, you have -1 points", Ctl(f, "Enoncer").Text)
+            Assert.True(Shown(f, "ImageRater"))
+        Next
+    End Sub
+
+End Class
+
+Public Class GamesWordTests
+    Inherits GamesTest
+
+    <Fact>
+    Public Sub TheOddOneOutTheHiddenWordAndTheMissingItemAreRecognised()
+        Dim forms = WindowsApplication1.My.MyProject.Forms
+        Dim f = Open(forms.JeuxCliqueIntrus1)
+        Click(f, {"Enonce1", "Enonce2", "Enonce3", "Enonce4"}.First(Function(e) Ctl(f, e).Text = "table"))
+        Verdict(f, True)
+        Answer(Open(forms.JeuxEcrisIntrus1), True, "Reponse", "table")
+        Answer(Open(forms.JeuxChercherMot1), True, "Reponse", "house")
+        Answer(Open(forms.JeuxChercherMot2), True, "Reponse", "banane")
+        Answer(Open(forms.JeuxChercherMot3), True, "Reponse", "elephant")
+        Answer(Open(forms.JeuxQuiManque1), True, "Reponse", "6")
+        Answer(Open(forms.JeuxQuiManque2), False, "Reponse", "5")
+
+        ' The odd number out breaks the divisibility rule that the three others follow.
+        Dim g = Open(forms.JeuxEcrisIntrus22)
+        Dim n = {"Enonce1", "Enonce2", "Enonce3", "Enonce4"}.Select(Function(x) CInt(Ctl(g, x).Text)).ToArray()
+        Dim odd = {2, 3, 5, 9}.Select(Function(d) n.Where(Function(x) x Mod d <> 0).ToArray()).Where(Function(o) o.Length = 1).Select(Function(o) o(0)).ToList()
+        Assert.Contains(CInt(Ctl(g, "Tampon").Text), odd)
+        Answer(g, True, "Reponse", Ctl(g, "Tampon").Text)
+    End Sub
+
+    <Fact>
+    Public Sub TheRightPictureOrChoiceScores()
+        Dim forms = WindowsApplication1.My.MyProject.Forms
+        For Each f In New Form() {Open(forms.JeuxClickOnMe1), Open(forms.JeuxCliqueImage1), Open(forms.JeuxCliqueImage2), Open(forms.JeuxMorale1)}
+            Click(f, "Photo2")
+            Verdict(f, True)
+            Assert.Equal("1", Ctl(f, "Points").Text)
+            Click(f, "Photo1")
+            Verdict(f, False)
+            Assert.Equal("0", Ctl(f, "Points").Text)
+        Next
+        Dim m = Open(forms.JeuxMorale2)
+        Click(m, {"Enonce1", "Enonce2", "Enonce3", "Enonce4"}.First(Function(e) Ctl(m, e).Text = "Je l'aide à se relever"))
+        Verdict(m, True)
+    End Sub
+
+End Class
+
+Public Class GamesQuizTests
+    Inherits GamesTest
+
+    <Fact>
+    Public Sub TheQuizAnswerOfItsFileIsMarkedRight()
+        Dim files As New Dictionary(Of Type, String) From {
+            {GetType(PFAntonyme), "Primaire\Antonyme"}, {GetType(PFSynonyme), "Primaire\Synonyme"}, {GetType(PFHomonyme), "Primaire\Homonyme"},
+            {GetType(PFMasculinFeminin), "Primaire\MasculinFeminin"}, {GetType(PFOnNeDitPas), "Primaire\OnNeDitPas"},
+            {GetType(PFCultureGenerale), "Primaire\CultureGenerale"}, {GetType(PFTic), "Primaire\Tic"},
+            {GetType(PAAntonyme), "Primary\Antonyme"}, {GetType(PAHomonyme), "Primary\Homonyme"}, {GetType(PACulture), "Primaire\PACulture"},
+            {GetType(PATic), "Primaire\PATic"}, {GetType(PASynonyme), "Primaire\Synonyme"}, {GetType(PAMasculinFeminin), "Primaire\MasculinFeminin"},
+            {GetType(PAOnNeDitPas), "Primaire\OnNeDitPas"}}
+        For Each q In files
+            Dim f = Open(DirectCast(Activator.CreateInstance(q.Key), Form))
+            Dim row = File.ReadAllLines(Data & "Questionnaire\" & q.Value & ".txt").Select(Function(l) l.Split("|"c)).First(Function(r) r(0) = Ctl(f, "Enonce").Text)
+            Answer(f, True, "Solution", row(1))
+            Click(f, "BtnSuivant")
+            Answer(f, False, "Solution", row(1) & "x")
+        Next
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub TheFlashcardsShowTheirSolution()
+        For Each c In {Tuple.Create(Of Form, String)(New PAPresent(), "Present"), Tuple.Create(Of Form, String)(New PAPastTense(), "PastTense"),
+                       Tuple.Create(Of Form, String)(New PAFutureTense(), "FutureTense"), Tuple.Create(Of Form, String)(New PAGrammar(), "Grammar")}
+            Dim f = Open(c.Item1)
+            Dim row = File.ReadAllLines(Data & "Questionnaire\Primary\" & c.Item2 & ".txt")(0).Split("|"c)
+            Assert.Equal(row(1), Ctl(f, "Enonce").Text)
+            Click(f, "BtnReponse")
+            Assert.Equal(row(2), Ctl(f, "Reponse").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub FCultureShowsAProverbAndTheRegionsFacts()
+        Dim culture = Open(WindowsApplication1.My.MyProject.Forms.FCulture)
+        Assert.True(Shown(culture, "BtnProverbs"))
+        Click(culture, "BtnProverbs")
+        Dim p = OpenForm(Of PAProverbes)()
+        Click(p, "BtnSuivant")
+        Assert.Equal("Where there is a will, there is a way.", Ctl(p, "Enonce").Text)
+
+        Click(culture, "BtnRegionCameroun")
+        Dim r = OpenForm(Of PARegionCameroun)()
+        Click(r, "BtnSuivant")
+        Dim boxes As New Dictionary(Of String, String) From {{"Far North", "ChkExtremeNord"}, {"North West", "ChkNordOuest"}, {"South West", "ChkSudOuest"},
+            {"North", "ChkNord"}, {"Adamawa", "ChkAdamaoua"}, {"East", "ChkEst"}, {"South", "ChkSud"}, {"Littoral", "ChkLittoral"}, {"Central", "ChkCentre"}, {"West", "ChkOuest"}}
+        Check(r, boxes.First(Function(b) Ctl(r, "enonce").Text.TrimEnd().EndsWith("of " & b.Key)).Value)
+        Verdict(r, True)
+        Assert.StartsWith("Regional capital : ", Ctl(r, "Info1").Text)
+    End Sub
+
+    <Fact>
+    Public Sub ThePicturedAnimalIsNamed()
+        For Each f In New Form() {Open(WindowsApplication1.My.MyProject.Forms.PFAnimaux), Open(WindowsApplication1.My.MyProject.Forms.PAAnimaux)}
+            Choose(f, "ChoixAnimaux", 2)
+            Dim front = {"Image1", "Image2"}.OrderBy(Function(n) f.Controls.GetChildIndex(Ctl(f, n))).First()
+            Answer(f, True, "Reponse", If(front = "Image1", "le coq", "la poule"))
+        Next
+    End Sub
+
+    ' The button clicks of the 3x3 puzzles: each swaps the text of the tile with its neighbours in turn (Module1.cblev1).
+    Private Shared ReadOnly Swaps As String() = {"12 14", "21 23 25", "32 36", "41 45 47", "52 54 56 58", "63 65 69", "74 78", "85 87 89", "96 98"}
+
+    ''' <summary>The shortest run of clicks that brings the tiles from their places to the goal order.</summary>
+    Private Shared Function Solve(ByVal tiles As String(), ByVal goal As String()) As List(Of Integer)
+        ' Number the tiles by their place in the goal (the ninth is the blank).
+        Dim free = Enumerable.Range(0, 9).ToList()
+        Dim start = New String(tiles.Select(Function(t)
+                                                Dim k = free.First(Function(j) goal(j) = t)
+                                                free.Remove(k)
+                                                Return ChrW(48 + k)
+                                            End Function).ToArray())
+        Dim seen As New Dictionary(Of String, Tuple(Of String, Integer)) From {{start, Nothing}}
+        Dim queue As New Queue(Of String)({start})
+        Do While Not seen.ContainsKey("012345678")
+            Dim s = queue.Dequeue()
+            For b = 0 To 8
+                Dim c = s.ToCharArray()
+                For Each sw In Swaps(b).Split(" "c)
+                    Dim p = AscW(sw(0)) - 49, q = AscW(sw(1)) - 49
+                    Dim t = c(p) : c(p) = c(q) : c(q) = t
+                Next
+                Dim n = New String(c)
+                If Not seen.ContainsKey(n) Then seen(n) = Tuple.Create(s, b + 1) : queue.Enqueue(n)
+            Next
+        Loop
+        Dim path As New List(Of Integer)
+        Dim x = "012345678"
+        Do While seen(x) IsNot Nothing
+            path.Insert(0, seen(x).Item2)
+            x = seen(x).Item1
+        Loop
+        Return path
+    End Function
+
+    <Fact>
+    Public Sub TheWordPuzzleRecognisesItsSolvedGrid()
+        Dim f = Open(WindowsApplication1.My.MyProject.Forms.PAPuzzelConjugaison)
+        Click(f, "BtnCommencer")
+        Dim goal = File.ReadAllLines(Data & "Questionnaire\Primary\PuzzelConjugaison.txt")(0).Split("|"c).Concat({""}).ToArray()
+        Dim tiles = Enumerable.Range(1, 9).Select(Function(i) Ctl(f, "Button" & i).Text).ToArray()
+        For Each b In Solve(tiles, goal)
+            Click(f, "Button" & b)
+        Next
+        Tick(f, "Timer1")
+        Verdict(f, True)
+    End Sub
+
+End Class
