@@ -7,6 +7,7 @@ Public MustInherit Class GamesTest
     Implements IDisposable
 
     Public Sub New()
+        CDrive.Map()
         AnswerMessageBoxes()
     End Sub
 
