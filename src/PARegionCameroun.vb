@@ -41,6 +41,7 @@ Public Class PARegionCameroun
     ''' and draws a region at random.
     ''' </summary>
     Private Sub BtnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
+        For Each r In Controls.OfType(Of RadioButton)() : r.Checked = False : Next
         BtnSuivant.Text = "Next"
         ' Timer ticks run on the UI thread, so no tick can land before Chrono is reset below; the
         ' first tick comes about 1000 ms later, and 180 ticks make about three minutes.

@@ -351,9 +351,14 @@ Public Class GamesQuizTests
         Click(r, "BtnSuivant")
         Dim boxes As New Dictionary(Of String, String) From {{"Far North", "ChkExtremeNord"}, {"North West", "ChkNordOuest"}, {"South West", "ChkSudOuest"},
             {"North", "ChkNord"}, {"Adamawa", "ChkAdamaoua"}, {"East", "ChkEst"}, {"South", "ChkSud"}, {"Littoral", "ChkLittoral"}, {"Central", "ChkCentre"}, {"West", "ChkOuest"}}
-        Check(r, boxes.First(Function(b) Ctl(r, "enonce").Text.TrimEnd().EndsWith("of " & b.Key)).Value)
-        Verdict(r, True)
-        Assert.StartsWith("Regional capital : ", Ctl(r, "Info1").Text)
+        For round = 1 To 2
+            ' The next question starts with no region picked, so the same region can be picked again.
+            Assert.False(r.Controls.OfType(Of RadioButton)().Any(Function(b) b.Checked))
+            Check(r, boxes.First(Function(b) Ctl(r, "enonce").Text.TrimEnd().EndsWith("of " & b.Key)).Value)
+            Verdict(r, True)
+            Assert.StartsWith("Regional capital : ", Ctl(r, "Info1").Text)
+            Click(r, "BtnSuivant")
+        Next
     End Sub
 
     <Fact>
