@@ -4,7 +4,7 @@ Imports System.Security.Cryptography
 Partial Public Class FC1DevoirCalculLitte
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation.Click
 
         Dim NombreX1 As String
         Dim NombreY1 As String
@@ -376,7 +376,7 @@ Partial Public Class FC1DevoirCalculLitte
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Dim i As ListViewItem
 
@@ -473,7 +473,7 @@ Partial Public Class FC1DevoirCalculLitte
                     DESBits2.Key = Key2
                     DESBits2.IV = Key2
                     Encrypter2 = DESBits2.CreateEncryptor()
-                    res2 = Encrypter1.TransformFinalBlock(rep2, 0, rep2.Length)
+                    res2 = Encrypter2.TransformFinalBlock(rep2, 0, rep2.Length)
 
                     reponseOkCoder = Convert.ToBase64String(res2)
                     .SubItems.Add(reponseOkCoder)
@@ -537,7 +537,7 @@ Partial Public Class FC1DevoirCalculLitte
                     DESBits2.Key = Key2
                     DESBits2.IV = Key2
                     Encrypter2 = DESBits2.CreateEncryptor()
-                    res2 = Encrypter1.TransformFinalBlock(rep2, 0, rep2.Length)
+                    res2 = Encrypter2.TransformFinalBlock(rep2, 0, rep2.Length)
 
                     reponseOkCoder = Convert.ToBase64String(res2)
                     .SubItems.Add(reponseOkCoder)
@@ -583,7 +583,7 @@ Partial Public Class FC1DevoirCalculLitte
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged, Reponse.TextChanged
 
         BtnReponse.Enabled = True
 
