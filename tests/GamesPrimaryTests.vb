@@ -7,7 +7,6 @@ Public MustInherit Class GamesTest
     Implements IDisposable
 
     Public Sub New()
-        CDrive.Map()
         AnswerMessageBoxes()
     End Sub
 

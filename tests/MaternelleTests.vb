@@ -7,7 +7,6 @@ Public MustInherit Class MaternelleTest
     Implements IDisposable
 
     Public Sub New()
-        CDrive.Map()
         AnswerMessageBoxes()
     End Sub
 
@@ -29,24 +28,6 @@ Public MustInherit Class MaternelleTest
     End Function
 
 End Class
-
-' Mono 6.8 maps "\SYVEBEX\x" to /SYVEBEX/x under MONO_IOMAP=all, but not "C:\SYVEBEX\x": that stays a
-' relative name with backslashes in it. Until the run maps it, a link of that very name in the
-' working directory stands for each data file, so the forms that read C:\SYVEBEX\... find it.
-Public Module CDrive
-    Private mapped As Boolean
-
-    Public Sub Map()
-        If mapped OrElse File.Exists("C:\SYVEBEX\Questionnaire\Primaire\ListOfAnimals.txt") Then Return
-        mapped = True
-        Dim script = Path.GetTempFileName()
-        File.WriteAllText(script, "cd /SYVEBEX && find . -type f | while read -r f; do r=""${f#./}""; ln -sfn ""/SYVEBEX/$r"" ""$1/C:\\SYVEBEX\\${r//\//\\}""; done" & vbLf)
-        Using p = Process.Start(New ProcessStartInfo("bash", script & " " & Environment.CurrentDirectory) With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
-        File.Delete(script)
-    End Sub
-End Module
 
 Public Class MaternelleSumsTests
     Inherits MaternelleTest
