@@ -98,6 +98,13 @@ Public Class MaternelleAlphabetTests
             Raise(Ctl(f, "Lettre" & If(letter = "A", "B", "A")), "OnEnter", EventArgs.Empty)
             Assert.True(Shown(f, "ImageRater") And Not Shown(f, "ImageTrouver"), f.Name)
         Next
+        ' Part 2: the letter drawn is shown and its box takes the focus.
+        For Each f In New Form() {FromMenu(Of MAAlphabetLettre2)("BtnAlphabetLettre2"), FromMenu(Of MAAlphabetSon2)("BtnAlphabetSon2"),
+                                  Open(WindowsApplication1.My.MyProject.Forms.MFAlphabetLettre2), Open(WindowsApplication1.My.MyProject.Forms.MFAlphabetSon2)}
+            f.Activate()
+            Click(f, "BtnLecture1")
+            Assert.Equal("Lettre" & Ctl(f, "Lettre").Text.Trim().Last().ToString().ToUpper(), f.ActiveControl.Name)
+        Next
     End Sub
 
 End Class
@@ -107,13 +114,20 @@ Public Class MaternelleColouringTests
 
     <Fact>
     Public Sub AnItemClickedTakesThePickedColour()
-        Dim f = FromMenu(Of MAColoriageLettre)("BtnColoriageLettre")
-        DirectCast(Ctl(f, "CouleurRouge"), RadioButton).Checked = True
-        Click(f, "LettreA")
-        Assert.Equal(Color.Red, Ctl(f, "LettreA").ForeColor)
-        DirectCast(Ctl(f, "CouleurVerte"), RadioButton).Checked = True
-        Click(f, "LettreA")
-        Assert.Equal(Color.LimeGreen, Ctl(f, "LettreA").ForeColor)
+        Dim forms = WindowsApplication1.My.MyProject.Forms
+        For Each c In {Tuple.Create(Of Form, String)(FromMenu(Of MAColoriageLettre)("BtnColoriageLettre"), "LettreA"),
+                       Tuple.Create(Of Form, String)(FromMenu(Of MAColoriageNombres)("BtnColoriageNombres"), "Nombre0"),
+                       Tuple.Create(Of Form, String)(FromMenu(Of MAColoriageFigure)("BtnColoriageTete"), "Figure1"),
+                       Tuple.Create(Of Form, String)(FromMenu(Of MAColoriageMaison)("BtnColoriageMaison"), "Toiture"),
+                       Tuple.Create(Of Form, String)(Open(forms.MFColoriageLettre), "LettreA"), Tuple.Create(Of Form, String)(Open(forms.MFColoriageNombres), "Nombre0"),
+                       Tuple.Create(Of Form, String)(Open(forms.MFColoriageFigure), "Figure1"), Tuple.Create(Of Form, String)(Open(forms.MFColoriageMaison), "Toiture")}
+            Dim f = c.Item1, item = Ctl(c.Item1, c.Item2)
+            For Each colour In {Tuple.Create("CouleurRouge", Color.Red), Tuple.Create("CouleurVerte", Color.LimeGreen)}
+                DirectCast(Ctl(f, colour.Item1), RadioButton).Checked = True
+                Click(f, c.Item2)
+                Assert.True(item.ForeColor = colour.Item2 Or item.BackColor = colour.Item2, f.Name & " " & colour.Item1)
+            Next
+        Next
     End Sub
 
 End Class
