@@ -1,8 +1,9 @@
 Imports System.Text.RegularExpressions
 Imports WindowsApplication1
 
-' The primary activities and the educational games, opened through their default instances (the
-' Primaire, Primary and games menus come with the start-up issue), FCulture's through FCulture.
+' The primary activities and the educational games, opened from the menus as the program opens them:
+' Primaire, Primary, the educational games menu and FCulture. The 6e/5e games that InterfaceSecondaire
+' opens (its Load needs FichierSon.txt, not shipped yet) open through their default instances.
 Public MustInherit Class GamesTest
     Implements IDisposable
 
@@ -13,6 +14,26 @@ Public MustInherit Class GamesTest
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
     End Sub
+
+    Protected Shared Function Primaire() As Form
+        Return Open(WindowsApplication1.My.MyProject.Forms.InterfacePrimaire)
+    End Function
+
+    Protected Shared Function Primary() As Form
+        Return Open(WindowsApplication1.My.MyProject.Forms.InterfacePrimary)
+    End Function
+
+    Protected Shared Function Jeux() As Form
+        Return Open(WindowsApplication1.My.MyProject.Forms.InterfaceJeuxEducatifs)
+    End Function
+
+    ''' <summary>Picks an entry of a menu's list and returns the form it opened.</summary>
+    Protected Shared Function Via(Of T As Form)(ByVal menu As Form, ByVal list As String, ByVal index As Integer) As T
+        Choose(menu, list, index)
+        Dim f = OpenForm(Of T)()
+        Assert.NotNull(f)
+        Return f
+    End Function
 
     Protected Shared Function Shown(ByVal f As Form, ByVal name As String) As Boolean
         Return Ctl(f, name).Visible
@@ -63,15 +84,15 @@ Public Class GamesArithmeticTests
 
     <Fact>
     Public Sub TheResultOfTheDrawnOperationIsRightAndAnotherIsWrong()
-        Dim forms = WindowsApplication1.My.MyProject.Forms
-        Play(Open(forms.JeuxPFAddition), 3, Function(a, b) a + b)
-        Play(Open(forms.JeuxPAAddition), 2, Function(a, b) a + b)
-        Play(Open(forms.JeuxPFSoustraction), 1, Function(a, b) a - b)
-        Play(Open(forms.JeuxPASoustraction), 3, Function(a, b) a - b)
-        Play(Open(forms.JeuxPFMultiplication), 2, Function(a, b) a * b)
-        Play(Open(forms.JeuxPAMultiplication), 1, Function(a, b) a * b)
-        Play(Open(forms.JeuxPFDivision), 1, Function(a, b) a \ b)
-        For Each f In New Form() {Open(forms.JeuxPADivision), Open(forms.JeuxPFDivision)}
+        Play(Via(Of JeuxPFAddition)(Primaire, "Maths_Primaire", 1), 3, Function(a, b) a + b)
+        Play(Via(Of JeuxPAAddition)(Primary, "MathsPrimary", 1), 2, Function(a, b) a + b)
+        Play(Via(Of JeuxPFSoustraction)(Primaire, "Maths_Primaire", 2), 1, Function(a, b) a - b)
+        Play(Via(Of JeuxPASoustraction)(Primary, "MathsPrimary", 2), 3, Function(a, b) a - b)
+        Play(Open(WindowsApplication1.My.MyProject.Forms.JeuxPFMultiplication), 2, Function(a, b) a * b)
+        Play(Via(Of JeuxPAMultiplication)(Primary, "MathsPrimary", 3), 1, Function(a, b) a * b)
+        Dim division = Open(WindowsApplication1.My.MyProject.Forms.JeuxPFDivision)
+        Play(division, 1, Function(a, b) a \ b)
+        For Each f In New Form() {Via(Of JeuxPADivision)(Primary, "MathsPrimary", 4), division}
             Choose(f, "Niveau", 2)
             Dim a = Num(f, "TextBox1"), b = Num(f, "TextBox2")
             Answer(f, True, "Reponse", (a \ b).ToString(), "Reste", (a Mod b).ToString())
@@ -99,8 +120,7 @@ Public Class GamesArithmeticTests
 
     <Fact>
     Public Sub FractionsConversionAndNumbersInWordsAreMarked()
-        Dim forms = WindowsApplication1.My.MyProject.Forms
-        For Each f In New Form() {Open(forms.JeuxPFFraction), Open(forms.JeuxPAFraction)}
+        For Each f In New Form() {Open(WindowsApplication1.My.MyProject.Forms.JeuxPFFraction), Via(Of JeuxPAFraction)(Primary, "MathsPrimary", 5)}
             Choose(f, "Niveau", 4) ' addition with the same denominator
             Answer(f, True, "Reponse1N", (Num(f, "Nbre5") + Num(f, "Nbre7")).ToString(), "Reponse1D", Num(f, "Nbre8").ToString())
             Click(f, "BtnOperation")
@@ -108,7 +128,7 @@ Public Class GamesArithmeticTests
         Next
 
         Dim units = {"mm", "cm", "dm", "m", "dam", "hm", "km"}
-        For Each f In New Form() {Open(forms.JeuxPFConversion), Open(forms.JeuxPAConversion)}
+        For Each f In New Form() {Open(WindowsApplication1.My.MyProject.Forms.JeuxPFConversion), Via(Of JeuxPAConversion)(Primary, "MathsPrimary", 7)}
             For round = 1 To 5
                 If round = 1 Then Choose(f, "Conversion", 1) Else Click(f, "BtnOperation")
                 Dim given = Regex.Match(Ctl(f, "Conver1").Text, "^(\d+)([a-z]+)$")
@@ -120,7 +140,7 @@ Public Class GamesArithmeticTests
 
         Dim french = "zéro un deux trois quatre cinq six sept huit neuf dix onze douze treize quatorze quinze seize dix-sept dix-huit dix-neuf vingt".Split(" "c)
         Dim english = "Zero one two three four five six seven eight nine ten eleven twelve thirteen fourteen fifteen sixteen seventeen eighteen nineteen twenty".Split(" "c)
-        For Each c In {Tuple.Create(DirectCast(Open(forms.JeuxPFNombre), Form), french), Tuple.Create(DirectCast(Open(forms.JeuxPANombre), Form), english)}
+        For Each c In {Tuple.Create(DirectCast(Open(WindowsApplication1.My.MyProject.Forms.JeuxPFNombre), Form), french), Tuple.Create(DirectCast(Via(Of JeuxPANombre)(Primary, "MathsPrimary", 6), Form), english)}
             Dim f = c.Item1
             Choose(f, "Nombre", 1)
             Answer(f, True, "Reponse1", c.Item2(Num(f, "Nbre1")), "Reponse2", c.Item2(Num(f, "Nbre2")), "Reponse3", c.Item2(Num(f, "Nbre3")))
@@ -144,29 +164,28 @@ Public Class GamesGeometryTests
 
     <Fact>
     Public Sub ThePerimeterAndAreaWithTheirUnitsAreMarkedRight()
-        Dim forms = WindowsApplication1.My.MyProject.Forms
-        For Each f In New Form() {Open(forms.JeuxPFCarre), Open(forms.JeuxPACarre)}
+        For Each f In New Form() {Open(WindowsApplication1.My.MyProject.Forms.JeuxPFCarre), Via(Of JeuxPACarre)(Primary, "MathsPrimary", 11)}
             Dim c = Num(f, "Longueur")
             Answer(f, True, "Reponse", 4 * c & "m", "Reponse2", c * c & "m²")
             Click(f, "BtnOperation")
             AreaWrong(f, 4 * Num(f, "Longueur") & "m", Num(f, "Longueur") & "m²")
         Next
-        For Each f In New Form() {Open(forms.JeuxPFRectangle), Open(forms.JeuxPARectangle)}
+        For Each f In New Form() {Open(WindowsApplication1.My.MyProject.Forms.JeuxPFRectangle), Via(Of JeuxPARectangle)(Primary, "MathsPrimary", 9)}
             Dim l = Num(f, "Longueur"), w = Num(f, "Largeur")
             Answer(f, True, "Reponse", 2 * (l + w) & "m", "Reponse2", l * w & "m²")
         Next
-        For Each f In New Form() {Open(forms.JeuxPFCercle), Open(forms.JeuxPACercle)}
+        For Each f In New Form() {Open(WindowsApplication1.My.MyProject.Forms.JeuxPFCercle), Via(Of JeuxPACercle)(Primary, "MathsPrimary", 10)}
             Dim r = Num(f, "Rayon")
             Answer(f, True, "Reponse", Math.Round(2 * r * 3.14, 3) & "m", "Reponse2", Math.Round(r * r * 3.14, 3) & "m²")
         Next
         ' A rhombus has half the product of its diagonals for area: 50m and 30m give 750m².
-        For Each f In New Form() {Open(forms.JeuxPFLosange), Open(forms.JeuxPALosange)}
+        For Each f In New Form() {Open(WindowsApplication1.My.MyProject.Forms.JeuxPFLosange), Via(Of JeuxPALosange)(Primary, "MathsPrimary", 12)}
             Dim big = Num(f, "Gd"), small = Num(f, "Pd")
             Answer(f, True, "Reponse", 4 * Num(f, "Cote") & "m", "Reponse2", big * small / 2 & "m²")
             Click(f, "BtnOperation")
             AreaWrong(f, 4 * Num(f, "Cote") & "m", Num(f, "Gd") * Num(f, "Pd") & "m²")
         Next
-        For Each f In New Form() {Open(forms.JeuxPFTriangle), Open(forms.JeuxPATriangle)}
+        For Each f In New Form() {Open(WindowsApplication1.My.MyProject.Forms.JeuxPFTriangle), Via(Of JeuxPATriangle)(Primary, "MathsPrimary", 8)}
             Choose(f, "TypeTriangle", 1)
             Answer(f, True, "Reponse", Num(f, "Lon1") + Num(f, "Lon2") + Num(f, "Lon3") & "m", "Reponse2", Math.Round(Num(f, "Lon3") * Num(f, "Haut") / 2, 3) & "m²")
         Next
@@ -179,9 +198,8 @@ Public Class GamesProblemsTests
 
     <Fact>
     Public Sub LinesMarketProblemsAndEtreAreMarked()
-        Dim forms = WindowsApplication1.My.MyProject.Forms
         ' Figures named ...H are perpendicular lines (first choice), ...P parallel (second), ...S oblique (third).
-        For Each f In New Form() {Open(forms.JeuxPFDroite), Open(forms.JeuxPADroite)}
+        For Each f In New Form() {Via(Of JeuxPFDroite)(Primaire, "Maths_Primaire", 4), Via(Of JeuxPADroite)(Primary, "MathsPrimary", 14)}
             Choose(f, "TypeDroite", 1)
             Dim figure = f.Controls.Find("Droite" & Ctl(f, "Tampon2Ok").Text & "H", True).Concat(f.Controls.Find("Droite" & Ctl(f, "Tampon2Ok").Text & "P", True)).Concat(f.Controls.Find("Droite" & Ctl(f, "Tampon2Ok").Text & "S", True)).Single()
             Assert.True(figure.Visible)
@@ -192,7 +210,7 @@ Public Class GamesProblemsTests
         Next
 
         ' Cost price: the quantities bought times their prices, plus transport and taxes.
-        For Each f In New Form() {Open(forms.JeuxPFCommerce), Open(forms.JeuxPACommerce)}
+        For Each f In New Form() {Via(Of JeuxPFCommerce)(Primaire, "Maths_Primaire", 3), Via(Of JeuxPACommerce)(Primary, "MathsPrimary", 13)}
             Choose(f, "OptionCommerce", 1)
             Dim n = Regex.Matches(Ctl(f, "Enonce").Text, "\d+").Cast(Of Match)().Select(Function(m) CInt(m.Value)).ToArray()
             Dim cost = n(0) * n(1) + n(2) * n(3) + n.Last()
@@ -202,7 +220,7 @@ Public Class GamesProblemsTests
         Next
 
         Dim present As New Dictionary(Of String, String) From {{"Je", "suis"}, {"Tu", "es"}, {"Il", "est"}, {"Nous", "sommes"}, {"Vous", "êtes"}, {"Ils", "sont"}}
-        For Each f In New Form() {Open(forms.JeuxPFEtre), Open(forms.JeuxPAEtre)}
+        For Each f In New Form() {Via(Of JeuxPFEtre)(Primaire, "FrancaisPF", 6), Via(Of JeuxPAEtre)(Primary, "EnglishPA", 10)}
             Choose(f, "TypeEtre", 1)
             Dim sentence = Ctl(f, "Enonce").Text
             Answer(f, True, "Solution", sentence.Replace("(être)", present(sentence.Split(" "c)(0))))
@@ -218,10 +236,11 @@ Public Class GamesArcadeTests
 
     <Fact>
     Public Sub ARightNumberScoresAndAnEscapedTargetEndsTheGameWithTheScore()
-        Dim forms = WindowsApplication1.My.MyProject.Forms
-        For Each c In {Tuple.Create(DirectCast(forms.JeuxPFNbrePair, Form), 0, "Tu as 1 point"), Tuple.Create(DirectCast(forms.JeuxPANbrePair, Form), 0, ""),
-                       Tuple.Create(DirectCast(forms.JeuxPFNbreImpair, Form), 1, "Tu as 1 point"), Tuple.Create(DirectCast(forms.JeuxPANbreImpair, Form), 1, "")}
-            Dim f = Open(c.Item1)
+        For Each c In {Tuple.Create(Of Form, Integer, String)(Via(Of JeuxPFNbrePair)(Primaire, "Maths_Primaire", 5), 0, "Tu as 1 point"),
+                       Tuple.Create(Of Form, Integer, String)(Via(Of JeuxPANbrePair)(Primary, "MathsPrimary", 15), 0, ""),
+                       Tuple.Create(Of Form, Integer, String)(Via(Of JeuxPFNbreImpair)(Primaire, "Maths_Primaire", 6), 1, "Tu as 1 point"),
+                       Tuple.Create(Of Form, Integer, String)(Via(Of JeuxPANbreImpair)(Primary, "MathsPrimary", 16), 1, "")}
+            Dim f = c.Item1
             Click(f, "Nombre1")
             Assert.Equal("1", Ctl(f, "gains").Text)
             Assert.Equal(c.Item2, CInt(Ctl(f, "Nombre1").Text) Mod 2)
@@ -237,8 +256,7 @@ Public Class GamesArcadeTests
 
     <Fact>
     Public Sub UpAndDownMoveTheCarAndTheRoundEndsWithTheScore()
-        Dim forms = WindowsApplication1.My.MyProject.Forms
-        For Each f In New Form() {Open(forms.JeuxVoitureN1), Open(forms.JeuxVoitureN2), Open(forms.JeuxVoitureN3)}
+        For Each f In New Form() {Via(Of JeuxVoitureN1)(Jeux, "JeuxVoiture", 1), Via(Of JeuxVoitureN2)(Jeux, "JeuxVoiture", 2), Via(Of JeuxVoitureN3)(Jeux, "JeuxVoiture", 3)}
             Dim car = Ctl(f, "VoiturePrincipale1")
             Raise(f, "OnKeyDown", New KeyEventArgs(Keys.Up))
             Assert.Equal(230, car.Top)
@@ -265,19 +283,18 @@ Public Class GamesWordTests
 
     <Fact>
     Public Sub TheOddOneOutTheHiddenWordAndTheMissingItemAreRecognised()
-        Dim forms = WindowsApplication1.My.MyProject.Forms
-        Dim f = Open(forms.JeuxCliqueIntrus1)
+        Dim f = Via(Of JeuxCliqueIntrus1)(Jeux, "Intrus", 1)
         Click(f, {"Enonce1", "Enonce2", "Enonce3", "Enonce4"}.First(Function(e) Ctl(f, e).Text = "table"))
         Verdict(f, True)
-        Answer(Open(forms.JeuxEcrisIntrus1), True, "Reponse", "table")
-        Answer(Open(forms.JeuxChercherMot1), True, "Reponse", "house")
-        Answer(Open(forms.JeuxChercherMot2), True, "Reponse", "banane")
-        Answer(Open(forms.JeuxChercherMot3), True, "Reponse", "elephant")
-        Answer(Open(forms.JeuxQuiManque1), True, "Reponse", "6")
-        Answer(Open(forms.JeuxQuiManque2), False, "Reponse", "5")
+        Answer(Via(Of JeuxEcrisIntrus1)(Jeux, "Intrus", 2), True, "Reponse", "table")
+        Answer(Via(Of JeuxChercherMot1)(Jeux, "ChercherMot", 1), True, "Reponse", "house")
+        Answer(Via(Of JeuxChercherMot2)(Jeux, "ChercherMot", 2), True, "Reponse", "banane")
+        Answer(Via(Of JeuxChercherMot3)(Jeux, "ChercherMot", 3), True, "Reponse", "elephant")
+        Answer(Via(Of JeuxQuiManque1)(Jeux, "QuiManque", 1), True, "Reponse", "6")
+        Answer(Via(Of JeuxQuiManque2)(Jeux, "QuiManque", 2), False, "Reponse", "5")
 
         ' The odd number out breaks the divisibility rule that the three others follow.
-        Dim g = Open(forms.JeuxEcrisIntrus22)
+        Dim g = Via(Of JeuxEcrisIntrus22)(Jeux, "Intrus", 3)
         Dim n = {"Enonce1", "Enonce2", "Enonce3", "Enonce4"}.Select(Function(x) CInt(Ctl(g, x).Text)).ToArray()
         Dim odd = {2, 3, 5, 9}.Select(Function(d) n.Where(Function(x) x Mod d <> 0).ToArray()).Where(Function(o) o.Length = 1).Select(Function(o) o(0)).ToList()
         Assert.Contains(CInt(Ctl(g, "Tampon").Text), odd)
@@ -286,8 +303,7 @@ Public Class GamesWordTests
 
     <Fact>
     Public Sub TheRightPictureOrChoiceScores()
-        Dim forms = WindowsApplication1.My.MyProject.Forms
-        For Each f In New Form() {Open(forms.JeuxClickOnMe1), Open(forms.JeuxCliqueImage1), Open(forms.JeuxCliqueImage2), Open(forms.JeuxMorale1)}
+        For Each f In New Form() {Via(Of JeuxClickOnMe1)(Jeux, "CliqueImage", 1), Via(Of JeuxCliqueImage1)(Jeux, "CliqueImage", 2), Via(Of JeuxCliqueImage2)(Jeux, "CliqueImage", 3), Via(Of JeuxMorale1)(Jeux, "Morale", 1)}
             Click(f, "Photo2")
             Verdict(f, True)
             Assert.Equal("1", Ctl(f, "Points").Text)
@@ -295,7 +311,7 @@ Public Class GamesWordTests
             Verdict(f, False)
             Assert.Equal("0", Ctl(f, "Points").Text)
         Next
-        Dim m = Open(forms.JeuxMorale2)
+        Dim m = Via(Of JeuxMorale2)(Jeux, "Morale", 2)
         Click(m, {"Enonce1", "Enonce2", "Enonce3", "Enonce4"}.First(Function(e) Ctl(m, e).Text = "Je l'aide à se relever"))
         Verdict(m, True)
     End Sub
@@ -307,15 +323,16 @@ Public Class GamesQuizTests
 
     <Fact>
     Public Sub TheQuizAnswerOfItsFileIsMarkedRight()
-        Dim files As New Dictionary(Of Type, String) From {
-            {GetType(PFAntonyme), "Primaire\Antonyme"}, {GetType(PFSynonyme), "Primaire\Synonyme"}, {GetType(PFHomonyme), "Primaire\Homonyme"},
-            {GetType(PFMasculinFeminin), "Primaire\MasculinFeminin"}, {GetType(PFOnNeDitPas), "Primaire\OnNeDitPas"},
-            {GetType(PFCultureGenerale), "Primaire\CultureGenerale"}, {GetType(PFTic), "Primaire\Tic"},
-            {GetType(PAAntonyme), "Primary\Antonyme"}, {GetType(PAHomonyme), "Primary\Homonyme"}, {GetType(PACulture), "Primaire\PACulture"},
-            {GetType(PATic), "Primaire\PATic"}, {GetType(PASynonyme), "Primaire\Synonyme"}, {GetType(PAMasculinFeminin), "Primaire\MasculinFeminin"},
-            {GetType(PAOnNeDitPas), "Primaire\OnNeDitPas"}}
+        Dim files As New Dictionary(Of Form, String) From {
+            {Via(Of PFAntonyme)(Primaire, "FrancaisPF", 1), "Primaire\Antonyme"}, {Via(Of PFSynonyme)(Primaire, "FrancaisPF", 2), "Primaire\Synonyme"},
+            {Via(Of PFHomonyme)(Primaire, "FrancaisPF", 3), "Primaire\Homonyme"}, {Via(Of PFMasculinFeminin)(Primaire, "FrancaisPF", 4), "Primaire\MasculinFeminin"},
+            {Via(Of PFOnNeDitPas)(Primaire, "FrancaisPF", 5), "Primaire\OnNeDitPas"}, {Via(Of PFCultureGenerale)(Primaire, "CulturePF", 1), "Primaire\CultureGenerale"},
+            {Via(Of PFTic)(Primaire, "CulturePF", 3), "Primaire\Tic"}, {Via(Of PAAntonyme)(Primary, "EnglishPA", 1), "Primary\Antonyme"},
+            {Via(Of PASynonyme)(Primary, "EnglishPA", 2), "Primaire\Synonyme"}, {Via(Of PAHomonyme)(Primary, "EnglishPA", 3), "Primary\Homonyme"},
+            {Via(Of PAMasculinFeminin)(Primary, "EnglishPA", 4), "Primaire\MasculinFeminin"}, {Via(Of PAOnNeDitPas)(Primary, "EnglishPA", 5), "Primaire\OnNeDitPas"},
+            {Via(Of PACulture)(Primary, "CulturePA", 1), "Primaire\PACulture"}, {Via(Of PATic)(Primary, "CulturePA", 3), "Primaire\PATic"}}
         For Each q In files
-            Dim f = Open(DirectCast(Activator.CreateInstance(q.Key), Form))
+            Dim f = q.Key
             Dim row = File.ReadAllLines(Data & "Questionnaire\" & q.Value & ".txt").Select(Function(l) l.Split("|"c)).First(Function(r) r(0) = Ctl(f, "Enonce").Text)
             Answer(f, True, "Solution", row(1))
             Click(f, "BtnSuivant")
@@ -326,9 +343,9 @@ Public Class GamesQuizTests
 
     <Fact>
     Public Sub TheFlashcardsShowTheirSolution()
-        For Each c In {Tuple.Create(Of Form, String)(New PAPresent(), "Present"), Tuple.Create(Of Form, String)(New PAPastTense(), "PastTense"),
-                       Tuple.Create(Of Form, String)(New PAFutureTense(), "FutureTense"), Tuple.Create(Of Form, String)(New PAGrammar(), "Grammar")}
-            Dim f = Open(c.Item1)
+        For Each c In {Tuple.Create(Of Form, String)(Via(Of PAPresent)(Primary, "EnglishPA", 6), "Present"), Tuple.Create(Of Form, String)(Via(Of PAPastTense)(Primary, "EnglishPA", 7), "PastTense"),
+                       Tuple.Create(Of Form, String)(Via(Of PAFutureTense)(Primary, "EnglishPA", 8), "FutureTense"), Tuple.Create(Of Form, String)(Via(Of PAGrammar)(Primary, "EnglishPA", 9), "Grammar")}
+            Dim f = c.Item1
             Dim row = File.ReadAllLines(Data & "Questionnaire\Primary\" & c.Item2 & ".txt")(0).Split("|"c)
             Assert.Equal(row(1), Ctl(f, "Enonce").Text)
             Click(f, "BtnReponse")
@@ -362,7 +379,7 @@ Public Class GamesQuizTests
 
     <Fact>
     Public Sub ThePicturedAnimalIsNamed()
-        For Each f In New Form() {Open(WindowsApplication1.My.MyProject.Forms.PFAnimaux), Open(WindowsApplication1.My.MyProject.Forms.PAAnimaux)}
+        For Each f In New Form() {Via(Of PFAnimaux)(Primaire, "CulturePF", 2), Via(Of PAAnimaux)(Primary, "CulturePA", 2)}
             Choose(f, "ChoixAnimaux", 2)
             Dim front = {"Image1", "Image2"}.OrderBy(Function(n) f.Controls.GetChildIndex(Ctl(f, n))).First()
             Answer(f, True, "Reponse", If(front = "Image1", "le coq", "la poule"))
@@ -406,7 +423,7 @@ Public Class GamesQuizTests
 
     <Fact>
     Public Sub TheWordPuzzleRecognisesItsSolvedGrid()
-        Dim f = Open(WindowsApplication1.My.MyProject.Forms.PAPuzzelConjugaison)
+        Dim f = Via(Of PAPuzzelConjugaison)(Primary, "EnglishPA", 11)
         Click(f, "BtnCommencer")
         Dim goal = File.ReadAllLines(Data & "Questionnaire\Primary\PuzzelConjugaison.txt")(0).Split("|"c).Concat({""}).ToArray()
         Dim tiles = Enumerable.Range(1, 9).Select(Function(i) Ctl(f, "Button" & i).Text).ToArray()

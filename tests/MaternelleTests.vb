@@ -23,6 +23,15 @@ Public MustInherit Class MaternelleTest
         Return f
     End Function
 
+    ''' <summary>The same through the French menu, InterfaceMaternelle.</summary>
+    Protected Function FromFrench(Of T As Form)(ByVal button As String) As T
+        Dim menu = Open(WindowsApplication1.My.MyProject.Forms.InterfaceMaternelle)
+        Click(menu, button)
+        Dim f = OpenForm(Of T)()
+        Assert.NotNull(f)
+        Return f
+    End Function
+
     Protected Shared Function Shown(ByVal f As Form, ByVal name As String) As Boolean
         Return Ctl(f, name).Visible
     End Function
@@ -48,8 +57,8 @@ Public Class MaternelleSumsTests
     Public Sub ARightSumIsPraisedAndAWrongOneFails()
         Play(FromMenu(Of MAAddition)("BtnAddition"), "3", Function(a, b) a + b)
         Play(FromMenu(Of MASoustraction)("BtnSoustraction"), "2", Function(a, b) a - b)
-        Play(Open(WindowsApplication1.My.MyProject.Forms.MFAddition), "2", Function(a, b) a + b)
-        Play(Open(WindowsApplication1.My.MyProject.Forms.MFSoustraction), "1", Function(a, b) a - b)
+        Play(FromFrench(Of MFAddition)("BtnAddition"), "2", Function(a, b) a + b)
+        Play(FromFrench(Of MFSoustraction)("BtnSoustraction"), "1", Function(a, b) a - b)
     End Sub
 
 End Class
@@ -68,7 +77,7 @@ Public Class MaternelleCountingTests
 
     <Fact>
     Public Sub TheCountShownIsRightAndAWrongCountShowsTheRightOne()
-        For Each f In New Form() {FromMenu(Of MACompterCarre)("BtnCompterFruit"), Open(WindowsApplication1.My.MyProject.Forms.MFCompterCarre)}
+        For Each f In New Form() {FromMenu(Of MACompterCarre)("BtnCompterFruit"), FromFrench(Of MFCompterCarre)("BtnCompterFruit")}
             Type(f, "Reponse", Count(f).ToString())
             Click(f, "BtnReponse")
             Assert.True(Shown(f, "ImageTrouver"), f.Name & ": " & Ctl(f, "Enonce").Text)
@@ -89,7 +98,7 @@ Public Class MaternelleAlphabetTests
     <Fact>
     Public Sub TheLetterAskedIsPraisedWhenTouchedAndAnotherFails()
         For Each f In New Form() {FromMenu(Of MAAlphabetLettre3)("BtnAlphabetLettre3"), FromMenu(Of MAAlphabetSon3)("BtnAlphabetSon3"),
-                                  Open(WindowsApplication1.My.MyProject.Forms.MFAlphabetLettre3), Open(WindowsApplication1.My.MyProject.Forms.MFAlphabetSon3)}
+                                  FromFrench(Of MFAlphabetLettre3)("BtnAlphabetLettre3"), FromFrench(Of MFAlphabetSon3)("BtnAlphabetSon3")}
             Dim letter = Ctl(f, "Lettre").Text.Trim().Last().ToString().ToUpper()
             Raise(Ctl(f, "Lettre" & letter), "OnEnter", EventArgs.Empty)
             Assert.True(Shown(f, "ImageTrouver") And Shown(f, "TexteTrouver"), f.Name & ": " & Ctl(f, "Lettre").Text)
@@ -100,7 +109,7 @@ Public Class MaternelleAlphabetTests
         Next
         ' Part 2: the letter drawn is shown and its box takes the focus.
         For Each f In New Form() {FromMenu(Of MAAlphabetLettre2)("BtnAlphabetLettre2"), FromMenu(Of MAAlphabetSon2)("BtnAlphabetSon2"),
-                                  Open(WindowsApplication1.My.MyProject.Forms.MFAlphabetLettre2), Open(WindowsApplication1.My.MyProject.Forms.MFAlphabetSon2)}
+                                  FromFrench(Of MFAlphabetLettre2)("BtnAlphabetLettre2"), FromFrench(Of MFAlphabetSon2)("BtnAlphabetSon2")}
             f.Activate()
             Click(f, "BtnLecture1")
             Assert.Equal("Lettre" & Ctl(f, "Lettre").Text.Trim().Last().ToString().ToUpper(), f.ActiveControl.Name)
@@ -114,13 +123,12 @@ Public Class MaternelleColouringTests
 
     <Fact>
     Public Sub AnItemClickedTakesThePickedColour()
-        Dim forms = WindowsApplication1.My.MyProject.Forms
         For Each c In {Tuple.Create(Of Form, String)(FromMenu(Of MAColoriageLettre)("BtnColoriageLettre"), "LettreA"),
                        Tuple.Create(Of Form, String)(FromMenu(Of MAColoriageNombres)("BtnColoriageNombres"), "Nombre0"),
                        Tuple.Create(Of Form, String)(FromMenu(Of MAColoriageFigure)("BtnColoriageTete"), "Figure1"),
                        Tuple.Create(Of Form, String)(FromMenu(Of MAColoriageMaison)("BtnColoriageMaison"), "Toiture"),
-                       Tuple.Create(Of Form, String)(Open(forms.MFColoriageLettre), "LettreA"), Tuple.Create(Of Form, String)(Open(forms.MFColoriageNombres), "Nombre0"),
-                       Tuple.Create(Of Form, String)(Open(forms.MFColoriageFigure), "Figure1"), Tuple.Create(Of Form, String)(Open(forms.MFColoriageMaison), "Toiture")}
+                       Tuple.Create(Of Form, String)(FromFrench(Of MFColoriageLettre)("BtnColoriageLettre"), "LettreA"), Tuple.Create(Of Form, String)(FromFrench(Of MFColoriageNombres)("BtnColoriageNombres"), "Nombre0"),
+                       Tuple.Create(Of Form, String)(FromFrench(Of MFColoriageFigure)("BtnColoriageTete"), "Figure1"), Tuple.Create(Of Form, String)(FromFrench(Of MFColoriageMaison)("BtnColoriageMaison"), "Toiture")}
             Dim f = c.Item1, item = Ctl(c.Item1, c.Item2)
             For Each colour In {Tuple.Create("CouleurRouge", Color.Red), Tuple.Create("CouleurVerte", Color.LimeGreen)}
                 DirectCast(Ctl(f, colour.Item1), RadioButton).Checked = True
@@ -140,7 +148,7 @@ Public Class MaternelleNumbersTests
     <Fact>
     Public Sub ANumberTypedShowsThatManyPicturesItsDigitAndItsWord()
         For Each c In {Tuple.Create(Of Form, String, String)(FromMenu(Of MANombres)("BtnEcritureNombre"), "7", "seven"),
-                       Tuple.Create(Of Form, String, String)(Open(WindowsApplication1.My.MyProject.Forms.MFNombres), "12", "douze")}
+                       Tuple.Create(Of Form, String, String)(FromFrench(Of MFNombres)("BtnEcritureNombre"), "12", "douze")}
             Dim f = c.Item1
             Type(f, "NbreFruit", c.Item2)
             Assert.Equal(CInt(c.Item2), Pictures.Count(Function(p) Ctl(f, p).Visible))
@@ -174,13 +182,13 @@ Public Class MaternelleReadingTests
 
     <Fact>
     Public Sub TheFrenchReadingUnmasksTheWordAndTheReaderSpeaksATextOfItsFile()
-        Dim f = Open(WindowsApplication1.My.MyProject.Forms.MFLecturePartie1)
+        Dim f = FromFrench(Of MFLecturePartie1)("BtnLecturePartie1")
         Click(f, "BtnSuivant")
         Assert.True(Shown(f, "masquer"))
         Click(f, "BtnLecture")
         Assert.False(Shown(f, "masquer"))
 
-        Dim l = Open(WindowsApplication1.My.MyProject.Forms.MFLecture)
+        Dim l = FromFrench(Of MFLecture)("BtnLecture")
         Click(l, "BtnSuivant")
         Click(l, "btn_lire")
         Assert.Equal("Le chat boit du lait.", SpVoice.LastSpoken)
@@ -193,10 +201,15 @@ Public Class MaternelleSyllablesTests
 
     <Fact>
     Public Sub ARowClickedIsShownAloneWithItsExampleAndShowAllBringsThemBack()
-        Dim forms = GetType(MFSyllabeB).Assembly.GetTypes().Where(Function(t) t.Name.StartsWith("MFSyllabe")).ToList()
-        Assert.Equal(18, forms.Count)
-        For Each t In forms
-            Dim f = Open(DirectCast(Activator.CreateInstance(t), Form))
+        Dim menu = Open(WindowsApplication1.My.MyProject.Forms.InterfaceMaternelle)
+        Dim list = DirectCast(Ctl(menu, "SyllabesMF"), ComboBox)
+        Assert.Equal(19, list.Items.Count)
+        For k = 1 To 18
+            list.SelectedIndex = k
+            Application.DoEvents()
+            Dim name = "MFSyllabe" & list.Text.Split(" "c).Last()
+            Dim f = Application.OpenForms.Cast(Of Form)().Single(Function(o) o.GetType().Name = name)
+            Dim t = f.GetType()
             Dim rows = {"ba", "be", "bi", "bo", "bu", "by"}.Where(Function(r) t.GetMethod(r & "_Click", BindingFlags.Instance Or BindingFlags.NonPublic) IsNot Nothing).ToList()
             For Each r In rows
                 Click(f, r)
@@ -215,7 +228,7 @@ Public Class MaternelleColoursAndPicturesTests
 
     <Fact>
     Public Sub AColourPickedShowsItsPicturesAndBothNames()
-        Dim f = Open(WindowsApplication1.My.MyProject.Forms.MFCouleurs)
+        Dim f = FromFrench(Of MFCouleurs)("BtnCouleurs")
         Pick(f, "Colonne1", "bleu")
         Assert.Equal("Bleu", Ctl(f, "NomObjet").Text)
         Assert.Equal("Blue", Ctl(f, "NameObject").Text)
@@ -224,7 +237,7 @@ Public Class MaternelleColoursAndPicturesTests
 
     <Fact>
     Public Sub APictureDraggedMovesToTheBoxAndRejouerDealsARowAgain()
-        Dim f = Open(WindowsApplication1.My.MyProject.Forms.MFElementIdentique)
+        Dim f = FromFrench(Of MFElementIdentique)("BtnElementIdentique")
         Dim source = DirectCast(Ctl(f, "PictureBox1"), PictureBox)
         Dim target = DirectCast(Ctl(f, "PictureBox3"), PictureBox)
         Dim picture = source.Image
@@ -259,10 +272,12 @@ Public Class MaternelleFallingDigitsTests
         Assert.True(f.IsDisposed)
         Assert.StartsWith("You have 1 point(s)", Messages.Last())
 
-        For Each g In New Form() {Open(WindowsApplication1.My.MyProject.Forms.JeuxMF0), Open(WindowsApplication1.My.MyProject.Forms.JeuxMF1)}
-            Dim target = If(TypeOf g Is JeuxMF0, "zero1", "un1")
-            Click(g, target)
-            Assert.Equal("1", Ctl(g, "gains").Text)
+        Dim french = Open(WindowsApplication1.My.MyProject.Forms.InterfaceMaternelle)
+        For Each g In {"Le chiffre 0", "Le chiffre 1"}
+            Pick(french, "JeuxMathsMF", g)
+            Dim game = If(g.EndsWith("0"), DirectCast(OpenForm(Of JeuxMF0)(), Form), OpenForm(Of JeuxMF1)())
+            Click(game, If(g.EndsWith("0"), "zero1", "un1"))
+            Assert.Equal("1", Ctl(game, "gains").Text)
         Next
     End Sub
 
