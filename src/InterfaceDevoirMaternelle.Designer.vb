@@ -35,6 +35,7 @@ Partial Class InterfaceDevoirMaternelle
         Me.Button5 = New System.Windows.Forms.Button()
         Me.Button6 = New System.Windows.Forms.Button()
         Me.Button7 = New System.Windows.Forms.Button()
+        Me.BtnControleDevoir = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'Button3
@@ -181,12 +182,25 @@ Partial Class InterfaceDevoirMaternelle
         Me.Button7.Text = "Les mots"
         Me.Button7.UseVisualStyleBackColor = False
         '
+        'BtnControleDevoir
+        '
+        Me.BtnControleDevoir.BackColor = System.Drawing.Color.Olive
+        Me.BtnControleDevoir.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnControleDevoir.ForeColor = System.Drawing.Color.White
+        Me.BtnControleDevoir.Location = New System.Drawing.Point(12, 168)
+        Me.BtnControleDevoir.Name = "BtnControleDevoir"
+        Me.BtnControleDevoir.Size = New System.Drawing.Size(530, 40)
+        Me.BtnControleDevoir.TabIndex = 64
+        Me.BtnControleDevoir.Text = "Contrôle des devoirs"
+        Me.BtnControleDevoir.UseVisualStyleBackColor = False
+        '
         'InterfaceDevoirMaternelle
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.ClientSize = New System.Drawing.Size(184, 91)
+        Me.ClientSize = New System.Drawing.Size(559, 211)
+        Me.Controls.Add(Me.BtnControleDevoir)
         Me.Controls.Add(Me.Button7)
         Me.Controls.Add(Me.Button6)
         Me.Controls.Add(Me.Button3)
@@ -201,8 +215,8 @@ Partial Class InterfaceDevoirMaternelle
         Me.Controls.Add(Me.BtnAdditionMaternelle)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
-        Me.MaximumSize = New System.Drawing.Size(200, 130)
-        Me.MinimumSize = New System.Drawing.Size(200, 130)
+        Me.MaximumSize = New System.Drawing.Size(575, 250)
+        Me.MinimumSize = New System.Drawing.Size(575, 250)
         Me.Name = "InterfaceDevoirMaternelle"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Interface devoir Maternelle"
@@ -221,4 +235,5 @@ Partial Class InterfaceDevoirMaternelle
     Friend WithEvents Button5 As System.Windows.Forms.Button
     Friend WithEvents Button6 As System.Windows.Forms.Button
     Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents BtnControleDevoir As System.Windows.Forms.Button
 End Class

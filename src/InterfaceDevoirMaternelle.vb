@@ -15,7 +15,7 @@ Public Class InterfaceDevoirMaternelle
         MaternelleDevoirSoustraction.Visible = True
     End Sub
 
-    Private Sub BtnControleDevoir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnControleDevoir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnControleDevoir.Click
         ControleDevoirMaternelle.Visible = True
 
     End Sub

@@ -12,6 +12,10 @@ Public MustInherit Class DevoirF1F5Base
 
     Protected Shared ReadOnly Results As String = Data & "Questionnaire\Devoir\GestionDevoirCycle1.txt"
 
+    Protected Shared Function Points(ByVal right As Boolean) As String
+        Return File.ReadAllLines(Data & "Questionnaire\Devoir\OptionResultat.txt")(If(right, 0, 1)).Split("|"c)(1)
+    End Function
+
     Protected Shared Function Rows() As String()()
         If Not File.Exists(Results) Then Return {}
         Return File.ReadAllLines(Results).Select(Function(l) l.Split("|"c)).ToArray()
@@ -56,14 +60,14 @@ Public MustInherit Class DevoirF1F5Base
         Assert.True(Ctl(f, "ImageTrouver").Visible And Ctl(f, "TexteTrouver").Visible, "not marked right")
         Assert.False(Ctl(f, "ImageRater").Visible)
         Assert.Equal(typed, Decrypt(row(6)))
-        Assert.Equal("2", row(12))
+        Assert.Equal(Points(True), row(12))
     End Sub
 
     Protected Shared Sub AssertWrong(ByVal f As Form, ByVal row As String(), ByVal typed As String)
         Assert.True(Ctl(f, "ImageRater").Visible, "not marked wrong")
         Assert.False(Ctl(f, "ImageTrouver").Visible)
         Assert.Equal(typed, Decrypt(row(6)))
-        Assert.True("0" = row(12), String.Join("|", row))
+        Assert.Equal(Points(False), row(12))
     End Sub
 End Class
 
@@ -170,7 +174,7 @@ Public Class DevoirF1F5TimeOut
         Assert.Equal(before + 1, Rows().Length)
         Dim row = Rows().Last()
         Assert.Equal(question, row(5))
-        Assert.Equal("0", row(12))
+        Assert.Equal(Points(False), row(12))
         Assert.Equal("60", row(11))
         Assert.True(Ctl(f, "TempsFini").Visible And Ctl(f, "ImageRater").Visible)
         Assert.True(Ctl(f, "BtnOperation").Enabled)
@@ -230,5 +234,87 @@ Public Class QuestionnaireC1Bank
         Click(tools, "BtnModifier2")
         Click(tools, "BtnSave2")
         Assert.StartsWith("Loupe|", File.ReadAllLines(Folder & "OutilsQuestionnaireC1.txt")(0))
+    End Sub
+End Class
+
+''' <summary>Nursery homework: a sum or a difference marked right and wrong, each logged with its answers encrypted; the teacher's review shows them.</summary>
+Public Class NurseryHomework
+    Inherits DevoirF1F5Base
+
+    Private Shared ReadOnly Nursery As String = Data & "Questionnaire\Devoir\DevoirMaternelle.txt"
+
+    Private Shared Function MenuFor(ByVal french As Boolean) As Form
+        AnswerMessageBoxes()
+        If Not french Then Return Open(WindowsApplication1.My.MyProject.Forms.InterfaceDevoirNursery)
+        Click(Open(WindowsApplication1.My.MyProject.Forms.InterfaceMaternelle), "BtnDevoirMaternelle")
+        Return OpenForm(Of InterfaceDevoirMaternelle)()
+    End Function
+
+    <Theory>
+    <InlineData(True, "BtnAdditionMaternelle", "+")>
+    <InlineData(True, "BtnSoustractionMaternelle", "-")>
+    <InlineData(False, "BtnAdditionMaternelle", "+")>
+    <InlineData(False, "BtnSoustractionMaternelle", "-")>
+    Public Sub ASumOrDifferenceIsMarkedAndLogged(ByVal french As Boolean, ByVal button As String, ByVal sign As String)
+        Dim menu = MenuFor(french)
+        Click(menu, button)
+        Dim f = Application.OpenForms.Cast(Of Form)().Last(Function(x) x.Visible AndAlso (x.Name.Contains("DevoirAddition") OrElse x.Name.Contains("DevoirSoustraction")))
+        Pick(f, "Niveau", "2")
+        Assert.False(Ctl(f, "BtnReponse").Enabled)
+        Dim a = CInt(Ctl(f, "TextBox1").Text), b = CInt(Ctl(f, "TextBox2").Text)
+        Dim right = CStr(If(sign = "+", a + b, a - b))
+        Dim before = If(File.Exists(Nursery), File.ReadAllLines(Nursery).Length, 0)
+        Type(f, "Reponse", right)
+        Click(f, "BtnReponse")
+        Assert.True(Ctl(f, "ImageTrouver").Visible)
+        Assert.Equal(Points(True), Ctl(f, "Point").Text)
+        Click(f, "BtnOperation")
+        Type(f, "Reponse", "99")
+        Click(f, "BtnReponse")
+        Assert.True(Ctl(f, "ImageRater").Visible And Ctl(f, "TexteRater").Visible)
+        Dim rows = File.ReadAllLines(Nursery).Skip(before).Select(Function(l) l.Split("|"c)).ToArray()
+        Assert.Equal(2, rows.Length)
+        Assert.Equal({a & " " & sign & " " & b, right, right, Points(True)}, {rows(0)(5), Decrypt(rows(0)(6)), Decrypt(rows(0)(7)), rows(0)(12)})
+        Assert.Equal({"2", "99", Points(False), "15"}, {rows(1)(4), Decrypt(rows(1)(6)), rows(1)(12), CStr(rows(1).Length)})
+        Assert.Equal(String.Join(";", Messages), "")
+    End Sub
+
+    <Fact>
+    Public Sub TimeUpLogsOneFailureAndTheReviewShowsIt()
+        Dim menu = MenuFor(True)
+        Click(menu, "BtnAdditionMaternelle")
+        Dim f = OpenForm(Of MaternelleDevoirAddition)()
+        Pick(f, "Niveau", "1")
+        Dim question = Ctl(f, "TextBox1").Text & " + " & Ctl(f, "TextBox2").Text
+        Tick(f, "Timer1", 62)
+        Assert.True(Ctl(f, "TempsFini").Visible)
+        Dim rows = File.ReadAllLines(Nursery).Where(Function(l) l.Split("|"c)(5) = question AndAlso l.Split("|"c)(11) = "60").ToArray()
+        Assert.Single(rows)
+        Click(menu, "BtnControleDevoir")
+        Dim review = DirectCast(Ctl(OpenForm(Of ControleDevoirMaternelle)(), "ListView1"), ListView)
+        Dim shown = review.Items.Cast(Of ListViewItem)().Last()
+        Assert.Equal(question, shown.SubItems(5).Text)
+        Assert.Equal(CStr(CInt(Ctl(f, "TextBox1").Text) + CInt(Ctl(f, "TextBox2").Text)), shown.SubItems(7).Text)
+    End Sub
+End Class
+
+''' <summary>The teacher's review of the secondary homework lists the rows the exercises wrote, answers decrypted.</summary>
+Public Class ControleDevoirCycle1Review
+    Inherits DevoirF1F5Base
+
+    <Fact>
+    Public Sub TheReviewShowsTheRowsWithTheAnswersDecrypted()
+        Dim f = FromMenu(Of FC1DevoirTICN2)("BtnTicN2")
+        Dim question = Ctl(f, "OperationFait").Text
+        Answer(f, "Read Only Memory")
+        Dim count = Rows().Length
+        Click(Open(WindowsApplication1.My.MyProject.Forms.InterfaceControleDevoir), "BtnDevoirF1F5")
+        Dim list = DirectCast(Ctl(OpenForm(Of ControleDevoirCycle1)(), "ListView1"), ListView)
+        Assert.Equal(count, list.Items.Count)
+        Dim shown = list.Items(count - 1)
+        Assert.Equal(question, shown.SubItems(5).Text)
+        Assert.Equal("Read Only Memory", shown.SubItems(6).Text)
+        Assert.Contains(shown.SubItems(7).Text, {"Central Processing Unit", "Random Access Memory"})
+        Assert.Equal(15, shown.SubItems.Count)
     End Sub
 End Class
