@@ -45,7 +45,6 @@ Partial Public Class FC1DevoirConversion
                 Reponse.Enabled = False
                 Reponse2.Enabled = False
                 Nombre2.Visible = True
-                item4 = ListView4.Items(i)
                 Observation.Text = (ListView4.Items(0).SubItems(0).Text)
                 Point.Text = (ListView4.Items(0).SubItems(1).Text)
                 Temps.Text = CDbl(ListView4.Items(0).SubItems(2).Text) - CDbl(Chrono.Text)
@@ -78,7 +77,6 @@ Partial Public Class FC1DevoirConversion
                 TempsFini.Visible = False
                 Reponse.Enabled = False
                 Reponse2.Enabled = False
-                item4 = ListView4.Items(i)
                 Observation.Text = (ListView4.Items(0).SubItems(0).Text)
                 Point.Text = (ListView4.Items(0).SubItems(1).Text)
                 Temps.Text = CDbl(ListView4.Items(0).SubItems(2).Text) - CDbl(Chrono.Text)
@@ -111,7 +109,6 @@ Partial Public Class FC1DevoirConversion
                 TempsFini.Visible = False
                 Reponse.Enabled = False
                 Reponse2.Enabled = False
-                item4 = ListView4.Items(i)
                 Observation.Text = (ListView4.Items(0).SubItems(0).Text)
                 Point.Text = (ListView4.Items(0).SubItems(1).Text)
                 Temps.Text = CDbl(ListView4.Items(0).SubItems(2).Text) - CDbl(Chrono.Text)

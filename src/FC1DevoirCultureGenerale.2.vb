@@ -593,7 +593,6 @@ Partial Public Class FC1DevoirCultureGenerale
             Reponse.Enabled = False
             NiveauFait.Enabled = True
             'point temps et observation
-            item4 = ListView4.Items(i)
             Observation.Text = ListView4.Items(1).SubItems(0).Text
             Point.Text = ListView4.Items(1).SubItems(1).Text
             Temps.Text = ListView4.Items(0).SubItems(2).Text - Chrono.Text

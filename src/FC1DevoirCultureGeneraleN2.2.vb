@@ -432,7 +432,6 @@ Partial Public Class FC1DevoirCultureGeneraleN2
             Reponse.Enabled = False
             NiveauFait.Enabled = True
 
-            item4 = ListView4.Items(i)
 
             Observation.Text = ListView4.Items(1).SubItems(0).Text
             Point.Text = ListView4.Items(1).SubItems(1).Text

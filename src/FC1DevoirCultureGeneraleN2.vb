@@ -35,7 +35,6 @@ Partial Public Class FC1DevoirCultureGeneraleN2
     'DECALARATION D'UNE LISTE
     Dim FQuestionCultureGeneraleN2 As ListViewItem
     Dim i As Integer
-    Dim item4 As ListViewItem
     Dim reponseCoder As String
     Dim reponseOkCoder As String
 

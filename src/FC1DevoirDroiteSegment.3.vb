@@ -29,7 +29,6 @@ Partial Public Class FC1DevoirDroiteSegment
             Reponse.Enabled = False
             NiveauFait.Enabled = True
 
-            item4 = ListView4.Items(i)
             Observation.Text = ListView4.Items(1).SubItems(0).Text
             Point.Text = ListView4.Items(1).SubItems(1).Text
             Temps.Text = ListView4.Items(0).SubItems(2).Text - Chrono.Text

@@ -26,7 +26,6 @@ Partial Public Class FC1DevoirSymetrieDroite
             TexteTrouver.Visible = False
             Reponse.Enabled = False
             NiveauFait.Enabled = True
-            item4 = ListView4.Items(i)
             Observation.Text = (ListView4.Items(1).SubItems(0).Text) 'ajoute l'observation 'Pas trouvé'
             Point.Text = (ListView4.Items(1).SubItems(1).Text) 'ajoute le point correspondant à l'observation'
 

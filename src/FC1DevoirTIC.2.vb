@@ -514,7 +514,6 @@ Partial Public Class FC1DevoirTIC
             TexteTrouver.Visible = False
             Reponse.Enabled = False
             NiveauFait.Enabled = True
-            item4 = ListView4.Items.Item(i)
             Observation.Text = ListView4.Items.Item(1).SubItems(0).Text
             Point.Text = ListView4.Items.Item(1).SubItems(1).Text
             Temps.Text = ListView4.Items.Item(0).SubItems(2).Text - Chrono.Text

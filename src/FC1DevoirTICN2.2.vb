@@ -645,7 +645,6 @@ Partial Public Class FC1DevoirTICN2
             Reponse.Enabled = False
             NiveauFait.Enabled = True
 
-            item4 = ListView4.Items.Item(i)
 
             Observation.Text = ListView4.Items.Item(1).SubItems(0).Text
 
