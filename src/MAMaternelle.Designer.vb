@@ -32,6 +32,7 @@ Partial Class MAMaternelle
         Me.BtnCompterLettre = New System.Windows.Forms.Button()
         Me.BtnCompterFruit = New System.Windows.Forms.Button()
         Me.BtnLecturePartie1 = New System.Windows.Forms.Button()
+        Me.BtnDevoirNursery = New System.Windows.Forms.Button()
         Me.BtnAlphabetLettre3 = New System.Windows.Forms.Button()
         Me.BtnAlphabetSon3 = New System.Windows.Forms.Button()
         Me.BtnAlphabetLettre2 = New System.Windows.Forms.Button()
@@ -70,6 +71,7 @@ Partial Class MAMaternelle
         Me.LeconsMF.Controls.Add(Me.BtnCompterLettre)
         Me.LeconsMF.Controls.Add(Me.BtnCompterFruit)
         Me.LeconsMF.Controls.Add(Me.BtnLecturePartie1)
+        Me.LeconsMF.Controls.Add(Me.BtnDevoirNursery)
         Me.LeconsMF.Controls.Add(Me.BtnAlphabetLettre3)
         Me.LeconsMF.Controls.Add(Me.BtnAlphabetSon3)
         Me.LeconsMF.Controls.Add(Me.BtnAlphabetLettre2)
@@ -174,6 +176,18 @@ Partial Class MAMaternelle
         Me.BtnLecturePartie1.TabIndex = 15
         Me.BtnLecturePartie1.Text = "Reading with the images"
         Me.BtnLecturePartie1.UseVisualStyleBackColor = False
+        '
+        'BtnDevoirNursery
+        '
+        Me.BtnDevoirNursery.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.BtnDevoirNursery.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnDevoirNursery.ForeColor = System.Drawing.Color.White
+        Me.BtnDevoirNursery.Location = New System.Drawing.Point(309, 253)
+        Me.BtnDevoirNursery.Name = "BtnDevoirNursery"
+        Me.BtnDevoirNursery.Size = New System.Drawing.Size(223, 32)
+        Me.BtnDevoirNursery.TabIndex = 40
+        Me.BtnDevoirNursery.Text = "Homework"
+        Me.BtnDevoirNursery.UseVisualStyleBackColor = False
         '
         'BtnAlphabetLettre3
         '
@@ -366,6 +380,7 @@ Partial Class MAMaternelle
     Friend WithEvents BtnAddition As System.Windows.Forms.Button
     Friend WithEvents BtnCompterFruit As System.Windows.Forms.Button
     Friend WithEvents BtnLecturePartie1 As System.Windows.Forms.Button
+    Friend WithEvents BtnDevoirNursery As System.Windows.Forms.Button
     Friend WithEvents BtnAlphabetSon1 As System.Windows.Forms.Button
     Friend WithEvents BtnColoriageLettre As System.Windows.Forms.Button
     Friend WithEvents JeuxMathsMF As System.Windows.Forms.ComboBox

@@ -115,4 +115,8 @@ Public Class MAMaternelle
     Private Sub BtnSyllabev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSyllabeV.Click
         MASyllabeVZ.Visible = True
     End Sub
+
+    Private Sub BtnDevoirNursery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDevoirNursery.Click
+        InterfaceDevoirNursery.Visible = True
+    End Sub
 End Class

@@ -245,7 +245,10 @@ Public Class NurseryHomework
 
     Private Shared Function MenuFor(ByVal french As Boolean) As Form
         AnswerMessageBoxes()
-        If Not french Then Return Open(WindowsApplication1.My.MyProject.Forms.InterfaceDevoirNursery)
+        If Not french Then
+            Click(Open(WindowsApplication1.My.MyProject.Forms.MAMaternelle), "BtnDevoirNursery")
+            Return OpenForm(Of InterfaceDevoirNursery)()
+        End If
         Click(Open(WindowsApplication1.My.MyProject.Forms.InterfaceMaternelle), "BtnDevoirMaternelle")
         Return OpenForm(Of InterfaceDevoirMaternelle)()
     End Function
