@@ -1,0 +1,351 @@
+Imports System.Security.Cryptography
+Imports System.Text
+Imports System.Text.RegularExpressions
+Imports WindowsApplication1
+
+''' <summary>
+''' The secondary homework (C1Devoir* forms), opened from the French secondary menu InterfaceSecondaire
+''' as a student does, marked and logged in \SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt.
+''' </summary>
+Public MustInherit Class DevoirCycle1Base
+    Implements IDisposable
+
+    Protected Const Results As String = Data & "Questionnaire\Devoir\GestionDevoirCycle1.txt"
+
+    Public Sub New()
+        If File.Exists(Results) Then File.Delete(Results)
+        WindowsApplication1.My.MyProject.Forms.Identification.Login.Text = "eleve1"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    ''' <summary>Picks the entry of a homework list of InterfaceSecondaire (or clicks its button) and returns the form it opens.</summary>
+    Protected Shared Function FromMenu(ByVal list As String, ByVal entry As String, ByVal formName As String) As Form
+        Dim menu = Open(WindowsApplication1.My.MyProject.Forms.InterfaceSecondaire)
+        If list = "" Then Click(menu, entry) Else Pick(menu, list, entry)
+        Return Application.OpenForms.Cast(Of Form)().Last(Function(f) f.GetType().Name = formName)
+    End Function
+
+    ''' <summary>Opens a form from its menu and picks its level (by position in NiveauFait).</summary>
+    Protected Shared Function AtLevel(ByVal list As String, ByVal entry As String, ByVal formName As String, ByVal level As Integer) As Form
+        Dim f = FromMenu(list, entry, formName)
+        CType(Ctl(f, "NiveauFait"), ComboBox).SelectedIndex = level
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Protected Shared Sub Answer(ByVal f As Form, ByVal text As String)
+        Type(f, "Reponse", text)
+        Click(f, "BtnReponse")
+    End Sub
+
+    Protected Shared Function Question(ByVal f As Form, ByVal pattern As String) As Match
+        Dim m = Regex.Match(Ctl(f, "OperationFait").Text, pattern)
+        Assert.True(m.Success, Ctl(f, "OperationFait").Text)
+        Return m
+    End Function
+
+    ''' <summary>The rows of the results file, split into their fields.</summary>
+    Protected Shared Function Rows() As List(Of String())
+        Return File.ReadAllLines(Results).Select(Function(l) l.Split("|"c)).ToList()
+    End Function
+
+    ''' <summary>Reads an answer column as the teacher's review does: Base64, DES with the program's key.</summary>
+    Protected Shared Function Decrypt(ByVal cipher As String) As String
+        Dim key = Encoding.UTF8.GetBytes("abcde123")
+        Dim des As New DESCryptoServiceProvider With {.Key = key, .IV = key}
+        Dim b = Convert.FromBase64String(cipher)
+        Return Encoding.UTF8.GetString(des.CreateDecryptor().TransformFinalBlock(b, 0, b.Length))
+    End Function
+
+    ''' <summary>Shown right, with the right-answer observation and points, and logged as a 15-field row whose two answers read back.</summary>
+    Protected Shared Sub AssertRight(ByVal f As Form, ByVal expected As String)
+        Assert.True(Ctl(f, "TexteTrouver").Visible, f.Name & ": " & expected & " was not marked right")
+        Assert.False(Ctl(f, "TexteRater").Visible)
+        Dim row = Rows().Last()
+        Assert.Equal(15, row.Length)
+        Assert.Equal("eleve1", row(1))
+        Assert.Equal(expected, Decrypt(row(6)))
+        Assert.Equal(expected, Decrypt(row(7)))
+        Assert.Equal("Très bien", row(10))
+        Assert.Equal("2", row(12))
+    End Sub
+
+End Class
+
+''' <summary>(a) Question-file quizzes: the question is drawn at open, the shipped answer is marked right.</summary>
+Public Class QuestionFileQuizTests
+    Inherits DevoirCycle1Base
+
+    <Theory>
+    <InlineData("DevoirsFrancais65", "Le pluriel des noms", "C1DevoirPluriel", "des chevaux")>
+    <InlineData("DevoirsFrancais65", "Les verbes", "C1DevoirVerbe", "finissons")>
+    <InlineData("DevoirsFrancais65", "Les accords", "C1DevoirAccord", "belles")>
+    <InlineData("DevoirsAnglais65", "Articles", "C1DevoirArticle", "an")>
+    <InlineData("DevoirsAnglais65", "Antonyms", "C1DevoirAntonym", "small")>
+    <InlineData("DevoirsAnglais65", "Homonyms", "C1DevoirHomonym", "see")>
+    <InlineData("DevoirsAnglais65", "Present tense", "C1DevoirPresent", "plays")>
+    <InlineData("DevoirsAnglais65", "Past tense", "C1DevoirPastTense", "went")>
+    <InlineData("DevoirsAnglais65", "Past participle", "C1DevoirPastParticiple", "written")>
+    <InlineData("", "BtnAnglaisFrancais", "C1DevoirAnglaisFrancais", "maison")>
+    <InlineData("", "BtnFrancaisAnglais", "C1DevoirFrancaisAnglais", "house")>
+    Public Sub TheRightAnswerIsMarkedAndLogged(ByVal list As String, ByVal entry As String, ByVal formName As String, ByVal expected As String)
+        Dim f = FromMenu(list, entry, formName)
+        Answer(f, expected)
+        AssertRight(f, expected)
+    End Sub
+
+    <Fact>
+    Public Sub AWrongAnswerIsMarkedWrongWithTheCorrection()
+        Dim f = FromMenu("DevoirsFrancais65", "Les accords", "C1DevoirAccord")
+        Answer(f, "beaux")
+        Assert.True(Ctl(f, "TexteRater").Visible)
+        Assert.False(Ctl(f, "TexteTrouver").Visible)
+        Dim row = Rows().Single()
+        Assert.Equal("beaux", Decrypt(row(6)))
+        Assert.Equal("belles", Decrypt(row(7)))
+        Assert.Equal("Les fleurs sont belles au printemps.", row(9))
+        Assert.Equal({"Mauvaise réponse", "0"}, {row(10), row(12)})
+    End Sub
+
+    <Fact>
+    Public Sub NextDrawsAnotherQuestionAndLogsBelowTheFirst()
+        Dim f = FromMenu("DevoirsAnglais65", "Antonyms", "C1DevoirAntonym")
+        Answer(f, "small")
+        Click(f, "BtnOperation")
+        Assert.Equal("Give the antonym of: big", Ctl(f, "OperationFait").Text)
+        Answer(f, "little")
+        Assert.True(Ctl(f, "TexteRater").Visible)
+        Assert.Equal({"Très bien", "Mauvaise réponse"}, Rows().Select(Function(r) r(10)).ToArray())
+    End Sub
+
+End Class
+
+''' <summary>(b) General-knowledge and ICT quizzes, from their buttons.</summary>
+Public Class CultureIctQuizTests
+    Inherits DevoirCycle1Base
+
+    <Theory>
+    <InlineData("BtnCultureGenerale1", "C1DevoirCultureGenerale", "Yaoundé")>
+    <InlineData("BtnTicN1", "C1DevoirTIC", "Random Access Memory")>
+    Public Sub TheRightAnswerIsMarkedAndLogged(ByVal button As String, ByVal formName As String, ByVal expected As String)
+        Dim f = FromMenu("", button, formName)
+        Answer(f, expected)
+        AssertRight(f, expected)
+    End Sub
+
+End Class
+
+''' <summary>(c) Level quizzes: the level picked draws the question from its columns.</summary>
+Public Class LevelQuizTests
+    Inherits DevoirCycle1Base
+
+    <Theory>
+    <InlineData("Les articles et le genre", "C1DevoirArticleGenre", "Le féminin des noms", "une lionne")>
+    <InlineData("Antonyme-Synonyme-Homonyme", "C1DevoirAntoSynoHomo", "Synonyme", "heureux")>
+    <InlineData("Les pronoms", "C1DevoirPronom", "Les Pronoms personnels", "Elle")>
+    <InlineData("Le présent simple de l'indicatif", "C1DevoirPresentSimpleIndicatif", "Verbe du premier groupe", "chantons")>
+    <InlineData("Le futur simple de l'indicatif", "C1DevoirFuturSimpleIndicatif", "Auxiliaire être", "serai")>
+    <InlineData("L'imparfait de l'indicatif", "C1DevoirImparfaitSimpleIndicatif", "Auxiliaire avoir", "avais")>
+    <InlineData("Le passé simple de l'indicatif", "C1DevoirPasseSimpleIndicatif", "Verbe du deuxième groupe", "finîtes")>
+    <InlineData("Le passé composé de l'indicatif", "C1DevoirPasseComposeIndicatif", "Verbe du troisième groupe", "ont pris")>
+    <InlineData("L'analyse grammaticale", "C1DevoirAnalyseGrammaticale", "Formation des Mots", "maman")>
+    <InlineData("L'orthographe des adverbes", "C1DevoirOrthographeAdverbe", "Les Consonnes", "l")>
+    Public Sub ThePickedLevelIsAskedAndMarked(ByVal entry As String, ByVal formName As String, ByVal level As String, ByVal expected As String)
+        Dim f = FromMenu("DevoirsFrancais65", entry, formName)
+        Pick(f, "NiveauFait", level)
+        Answer(f, expected)
+        AssertRight(f, expected)
+        Assert.Equal(level, Rows().Last()(4))
+    End Sub
+
+    <Fact>
+    Public Sub ArticleGenreKeepsTheRowsOfTheOtherHomework()
+        Answer(FromMenu("DevoirsFrancais65", "Les accords", "C1DevoirAccord"), "belles")
+        CloseAll()
+        Dim f = FromMenu("DevoirsFrancais65", "Les articles et le genre", "C1DevoirArticleGenre")
+        Pick(f, "NiveauFait", "L'article d'un mot")
+        Answer(f, "l'")
+        Assert.Equal({"belles", "l'"}, Rows().Select(Function(r) Decrypt(r(6))).ToArray())
+    End Sub
+
+End Class
+
+''' <summary>(d) Word problems with generated numbers: the answer is the value with its unit.</summary>
+Public Class WordProblemTests
+    Inherits DevoirCycle1Base
+
+    <Fact>
+    Public Sub SquarePerimeter()
+        Dim f = AtLevel("DevoirsMaths65", "Le Carré", "C1DevoirCarre", 0)
+        Dim c = CInt(Question(f, "côté (\d+)m").Groups(1).Value)
+        Answer(f, (4 * c) & "m")
+        AssertRight(f, (4 * c) & "m")
+    End Sub
+
+    <Fact>
+    Public Sub RectangleArea()
+        Dim f = AtLevel("DevoirsMaths65", "Le Rectangle", "C1DevoirRectangle", 1)
+        Dim m = Question(f, "longueur (\d+)m et de largeur (\d+)m")
+        Dim a = (CInt(m.Groups(1).Value) * CInt(m.Groups(2).Value)) & "m²"
+        Answer(f, a)
+        AssertRight(f, a)
+    End Sub
+
+    <Fact>
+    Public Sub CircleDiameter()
+        Dim f = AtLevel("DevoirsMaths65", "Le Cercle", "C1DevoirCercle", 0)
+        Dim d = (2 * CInt(Question(f, "rayon (\d+)m").Groups(1).Value)) & "m"
+        Answer(f, d)
+        AssertRight(f, d)
+    End Sub
+
+    <Fact>
+    Public Sub TriangleThirdSide()
+        Dim f = AtLevel("DevoirsMaths65", "Le Triangle", "C1DevoirTriangle", 2)
+        Dim m = Question(f, "(\d+)m; (\d+)m et de périmètre (\d+)m")
+        Dim s = (CInt(m.Groups(3).Value) - CInt(m.Groups(1).Value) - CInt(m.Groups(2).Value)) & "m"
+        Answer(f, s)
+        AssertRight(f, s)
+    End Sub
+
+    <Fact>
+    Public Sub LengthConversionWithItsUnit()
+        Dim f = AtLevel("DevoirsMaths65", "La Conversion", "C1DevoirConversion", 0)
+        Dim m = Question(f, "^Convertir (\d+)(\w+) en (\w+)$")
+        Dim units = {"km", "hm", "dam", "m", "dm", "cm", "mm"}
+        Dim v = CDec(m.Groups(1).Value) * CDec(10 ^ (Array.IndexOf(units, m.Groups(3).Value) - Array.IndexOf(units, m.Groups(2).Value)))
+        Dim a = CDbl(v).ToString() & m.Groups(3).Value
+        Answer(f, a)
+        AssertRight(f, a)
+    End Sub
+
+    <Fact>
+    Public Sub DecimalParts()
+        Dim f = AtLevel("DevoirsMaths65", "Les Nombres décimaux", "C1DevoirDecimaux", 0)
+        Dim n = CDec(Ctl(f, "Nombre1").Text), whole = Decimal.Floor(n)
+        Type(f, "Reponse2", (n - whole).ToString())
+        Answer(f, whole.ToString())
+        AssertRight(f, whole.ToString())
+    End Sub
+
+End Class
+
+''' <summary>(e) Algebra and relative numbers: the computed expression or value is marked right.</summary>
+Public Class AlgebraTests
+    Inherits DevoirCycle1Base
+
+    <Fact>
+    Public Sub RelativeNumbersAtOpen()
+        Dim f = FromMenu("DevoirsMaths43", "Les Nombres relatifs", "C1DevoirNbreRelatif")
+        Dim m = Question(f, "^\(([+-]?\d+)\)\s+(.)\s+\(([+-]?\d+)\)$")
+        Dim a = CInt(m.Groups(1).Value), b = CInt(m.Groups(3).Value)
+        Dim ops As New Dictionary(Of String, String) From {{"+", (a + b).ToString()}, {"-", (a - b).ToString()}, {"x", (a * b).ToString()}, {":", Math.Round(a / b, 2).ToString()}}
+        Answer(f, ops(m.Groups(2).Value))
+        AssertRight(f, ops(m.Groups(2).Value))
+    End Sub
+
+    <Fact>
+    Public Sub ReduceAnExpression()
+        Dim f = AtLevel("DevoirsMaths43", "Calcul littéral", "C1DevoirCalculLitte", 0)
+        Dim m = Question(f, "(\w) = ([+-]?\d+)x ([+-]) (\d+)y ([+-]) (\d+)x ([+-]) (\d+)y$")
+        Dim x = CInt(m.Groups(2).Value) + CInt(m.Groups(5).Value & m.Groups(6).Value)
+        Dim y = CInt(m.Groups(3).Value & m.Groups(4).Value) + CInt(m.Groups(7).Value & m.Groups(8).Value)
+        Dim a = m.Groups(1).Value & " = " & x & "x" & If(y < 0, "", "+") & y & "y"
+        Answer(f, a)
+        AssertRight(f, a)
+    End Sub
+
+    <Fact>
+    Public Sub ExpandAProduct()
+        Dim f As Form = Nothing, m As Match = Nothing
+        For i = 1 To 50
+            f = AtLevel("DevoirsMaths43", "Développer - réduire", "C1DevoirDevelop", 1)
+            m = Regex.Match(Ctl(f, "OperationFait").Text, "^([+-]?\d+)\(([+-]?\d+)a ([+-]?\d+)b\)$")
+            If m.Success Then Exit For
+            CloseAll()
+        Next
+        Assert.True(m.Success)
+        Dim k = CInt(m.Groups(1).Value), p = k * CInt(m.Groups(2).Value), q = k * CInt(m.Groups(3).Value)
+        Dim a = p & "a" & If(q < 0, "", "+") & q & "b"
+        Answer(f, a)
+        AssertRight(f, a)
+    End Sub
+
+    <Fact>
+    Public Sub FactoriseADifferenceOfSquares()
+        Dim f As Form = Nothing, m As Match = Nothing
+        For i = 1 To 50
+            f = AtLevel("DevoirsMaths43", "La factorisation", "C1DevoirFacto", 1)
+            m = Regex.Match(Ctl(f, "OperationFait").Text, "^(\d*)a² - (\d+)$")
+            If m.Success Then Exit For
+            CloseAll()
+        Next
+        Assert.True(m.Success)
+        Dim k = If(m.Groups(1).Value = "", "", CInt(Math.Sqrt(CInt(m.Groups(1).Value))).ToString()), r = CInt(Math.Sqrt(CInt(m.Groups(2).Value)))
+        Dim a = "(" & k & "a-" & r & ")(" & k & "a+" & r & ")"
+        Answer(f, a)
+        AssertRight(f, a)
+    End Sub
+
+End Class
+
+''' <summary>(f) Geometry on a figure: the figure is shown and the answer marked.</summary>
+Public Class GeometryTests
+    Inherits DevoirCycle1Base
+
+    <Theory>
+    <InlineData("La symétrie par rapport à un point", "C1DevoirSymetriePoint", "A'")>
+    <InlineData("La symétrie par rapport à une droite", "C1DevoirSymetrieDroite", "A'")>
+    <InlineData("Les droites et segments", "C1DevoirDroiteSegment", "(AB)")>
+    Public Sub TheQuestionOnTheFigureIsMarked(ByVal entry As String, ByVal formName As String, ByVal expected As String)
+        Dim f = FromMenu("DevoirsMaths65", entry, formName)
+        Assert.NotNull(CType(Ctl(f, "Figure"), PictureBox).Image)
+        Answer(f, expected)
+        AssertRight(f, expected)
+    End Sub
+
+    <Fact>
+    Public Sub TheMissingAngleOfATriangle()
+        Dim f As Form = Nothing
+        For i = 1 To 50
+            f = AtLevel("DevoirsMaths65", "Les angles", "C1DevoirAngle", 0)
+            If Ctl(f, "OperationFait").Text.StartsWith("Calcule la mesure") Then Exit For
+            CloseAll()
+        Next
+        Dim shown = {"AnglesB", "AnglesC", "AnglesA2", "AnglesB2", "AnglesC2"}.Select(Function(n) Ctl(f, n).Text).Where(Function(s) s <> "").Select(Function(s) CInt(s.TrimEnd("°"c))).ToList()
+        Dim a = (If(shown.Count = 1, 90, 180) - shown.Sum()) & "°"
+        Answer(f, a)
+        AssertRight(f, a)
+    End Sub
+
+End Class
+
+''' <summary>The countdown and the answer button, as every homework form runs them.</summary>
+Public Class HomeworkTimingTests
+    Inherits DevoirCycle1Base
+
+    <Fact>
+    Public Sub TimeOutLogsAFailure()
+        Dim f = FromMenu("DevoirsFrancais65", "Les accords", "C1DevoirAccord")
+        Tick(f, "Timer1", 59)
+        Assert.False(File.Exists(Results))
+        Tick(f, "Timer1")
+        Assert.True(Ctl(f, "TempsFini").Visible)
+        Assert.False(Ctl(f, "Reponse").Enabled)
+        Dim row = Rows().Single()
+        Assert.Equal({"Mauvaise réponse", "60", "0"}, {row(10), row(11), row(12)})
+        Assert.Equal("belles", Decrypt(row(7)))
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyAnswerLeavesTheAnswerButtonDisabled()
+        Dim f = FromMenu("DevoirsMaths65", "La symétrie par rapport à un point", "C1DevoirSymetriePoint")
+        Assert.False(Ctl(f, "BtnReponse").Enabled)
+        Type(f, "Reponse", "A'")
+        Assert.True(Ctl(f, "BtnReponse").Enabled)
+    End Sub
+
+End Class
