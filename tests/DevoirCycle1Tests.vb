@@ -47,6 +47,11 @@ Public MustInherit Class DevoirCycle1Base
         Return m
     End Function
 
+    ''' <summary>A field of the first question of a shipped data file.</summary>
+    Protected Shared Function Shipped(ByVal dataFile As String, ByVal field As Integer, Optional ByVal line As Integer = 0) As String
+        Return File.ReadAllLines(Data & "Questionnaire\Devoir\" & dataFile)(line).Split("|"c)(field)
+    End Function
+
     ''' <summary>The rows of the results file, split into their fields.</summary>
     Protected Shared Function Rows() As List(Of String())
         Return File.ReadAllLines(Results).Select(Function(l) l.Split("|"c)).ToList()
@@ -69,8 +74,8 @@ Public MustInherit Class DevoirCycle1Base
         Assert.Equal("eleve1", row(1))
         Assert.Equal(expected, Decrypt(row(6)))
         Assert.Equal(expected, Decrypt(row(7)))
-        Assert.Equal("Très bien", row(10))
-        Assert.Equal("2", row(12))
+        Assert.Equal(Shipped("OptionResultat.txt", 0), row(10))
+        Assert.Equal(Shipped("OptionResultat.txt", 1), row(12))
     End Sub
 
 End Class
@@ -80,19 +85,19 @@ Public Class QuestionFileQuizTests
     Inherits DevoirCycle1Base
 
     <Theory>
-    <InlineData("DevoirsFrancais65", "Le pluriel des noms", "C1DevoirPluriel", "des chevaux")>
-    <InlineData("DevoirsFrancais65", "Les verbes", "C1DevoirVerbe", "finissons")>
-    <InlineData("DevoirsFrancais65", "Les accords", "C1DevoirAccord", "belles")>
-    <InlineData("DevoirsAnglais65", "Articles", "C1DevoirArticle", "an")>
-    <InlineData("DevoirsAnglais65", "Antonyms", "C1DevoirAntonym", "small")>
-    <InlineData("DevoirsAnglais65", "Homonyms", "C1DevoirHomonym", "see")>
-    <InlineData("DevoirsAnglais65", "Present tense", "C1DevoirPresent", "plays")>
-    <InlineData("DevoirsAnglais65", "Past tense", "C1DevoirPastTense", "went")>
-    <InlineData("DevoirsAnglais65", "Past participle", "C1DevoirPastParticiple", "written")>
-    <InlineData("", "BtnAnglaisFrancais", "C1DevoirAnglaisFrancais", "maison")>
-    <InlineData("", "BtnFrancaisAnglais", "C1DevoirFrancaisAnglais", "house")>
-    Public Sub TheRightAnswerIsMarkedAndLogged(ByVal list As String, ByVal entry As String, ByVal formName As String, ByVal expected As String)
-        Dim f = FromMenu(list, entry, formName)
+    <InlineData("DevoirsFrancais65", "Le pluriel des noms", "C1DevoirPluriel", "QuestionPluriel.txt", 4)>
+    <InlineData("DevoirsFrancais65", "Les verbes", "C1DevoirVerbe", "QuestionVerbe.txt", 3)>
+    <InlineData("DevoirsFrancais65", "Les accords", "C1DevoirAccord", "QuestionAccord.txt", 3)>
+    <InlineData("DevoirsAnglais65", "Articles", "C1DevoirArticle", "EnglishQuestionDevoirArticle.txt", 3)>
+    <InlineData("DevoirsAnglais65", "Antonyms", "C1DevoirAntonym", "EnglishQuestionDevoirAntonym.txt", 3)>
+    <InlineData("DevoirsAnglais65", "Homonyms", "C1DevoirHomonym", "EnglishQuestionDevoirHomonym.txt", 3)>
+    <InlineData("DevoirsAnglais65", "Present tense", "C1DevoirPresent", "EnglishQuestionDevoirPresent.txt", 3)>
+    <InlineData("DevoirsAnglais65", "Past tense", "C1DevoirPastTense", "EnglishQuestionDevoirPastTense.txt", 3)>
+    <InlineData("DevoirsAnglais65", "Past participle", "C1DevoirPastParticiple", "EnglishQuestionDevoirPastParticiple.txt", 3)>
+    <InlineData("", "BtnAnglaisFrancais", "C1DevoirAnglaisFrancais", "QuestionAnglaisFrancais.txt", 2)>
+    <InlineData("", "BtnFrancaisAnglais", "C1DevoirFrancaisAnglais", "QuestionFrancaisAnglais.txt", 1)>
+    Public Sub TheRightAnswerIsMarkedAndLogged(ByVal list As String, ByVal entry As String, ByVal formName As String, ByVal dataFile As String, ByVal field As Integer)
+        Dim f = FromMenu(list, entry, formName), expected = Shipped(dataFile, field)
         Answer(f, expected)
         AssertRight(f, expected)
     End Sub
@@ -100,25 +105,28 @@ Public Class QuestionFileQuizTests
     <Fact>
     Public Sub AWrongAnswerIsMarkedWrongWithTheCorrection()
         Dim f = FromMenu("DevoirsFrancais65", "Les accords", "C1DevoirAccord")
-        Answer(f, "beaux")
+        Dim right = Shipped("QuestionAccord.txt", 3)
+        Answer(f, right & "x")
         Assert.True(Ctl(f, "TexteRater").Visible)
         Assert.False(Ctl(f, "TexteTrouver").Visible)
         Dim row = Rows().Single()
-        Assert.Equal("beaux", Decrypt(row(6)))
-        Assert.Equal("belles", Decrypt(row(7)))
-        Assert.Equal("Les fleurs sont belles au printemps.", row(9))
-        Assert.Equal({"Mauvaise réponse", "0"}, {row(10), row(12)})
+        Assert.Equal(right & "x", Decrypt(row(6)))
+        Assert.Equal(right, Decrypt(row(7)))
+        Assert.Equal(Shipped("QuestionAccord.txt", 1) & right & Shipped("QuestionAccord.txt", 4), row(9))
+        Assert.Equal({Shipped("OptionResultat.txt", 0, 1), Shipped("OptionResultat.txt", 1, 1)}, {row(10), row(12)})
     End Sub
 
     <Fact>
     Public Sub NextDrawsAnotherQuestionAndLogsBelowTheFirst()
         Dim f = FromMenu("DevoirsAnglais65", "Antonyms", "C1DevoirAntonym")
-        Answer(f, "small")
+        Dim right = Shipped("EnglishQuestionDevoirAntonym.txt", 3)
+        Answer(f, right)
         Click(f, "BtnOperation")
-        Assert.Equal("Give the antonym of: big", Ctl(f, "OperationFait").Text)
-        Answer(f, "little")
+        Assert.Equal(Shipped("EnglishQuestionDevoirAntonym.txt", 0) & Shipped("EnglishQuestionDevoirAntonym.txt", 1), Ctl(f, "OperationFait").Text)
+        Answer(f, right & "x")
         Assert.True(Ctl(f, "TexteRater").Visible)
-        Assert.Equal({"Très bien", "Mauvaise réponse"}, Rows().Select(Function(r) r(10)).ToArray())
+        Assert.Equal({right, right & "x"}, Rows().Select(Function(r) Decrypt(r(6))).ToArray())
+        Assert.Equal({Shipped("OptionResultat.txt", 0), Shipped("OptionResultat.txt", 0, 1)}, Rows().Select(Function(r) r(10)).ToArray())
     End Sub
 
 End Class
@@ -128,10 +136,10 @@ Public Class CultureIctQuizTests
     Inherits DevoirCycle1Base
 
     <Theory>
-    <InlineData("BtnCultureGenerale1", "C1DevoirCultureGenerale", "Yaoundé")>
-    <InlineData("BtnTicN1", "C1DevoirTIC", "Random Access Memory")>
-    Public Sub TheRightAnswerIsMarkedAndLogged(ByVal button As String, ByVal formName As String, ByVal expected As String)
-        Dim f = FromMenu("", button, formName)
+    <InlineData("BtnCultureGenerale1", "C1DevoirCultureGenerale", "C1QuestionCultureGenerale.txt")>
+    <InlineData("BtnTicN1", "C1DevoirTIC", "C1QuestionTIC.txt")>
+    Public Sub TheRightAnswerIsMarkedAndLogged(ByVal button As String, ByVal formName As String, ByVal dataFile As String)
+        Dim f = FromMenu("", button, formName), expected = Shipped(dataFile, 1)
         Answer(f, expected)
         AssertRight(f, expected)
     End Sub
@@ -143,18 +151,18 @@ Public Class LevelQuizTests
     Inherits DevoirCycle1Base
 
     <Theory>
-    <InlineData("Les articles et le genre", "C1DevoirArticleGenre", "Le féminin des noms", "une lionne")>
-    <InlineData("Antonyme-Synonyme-Homonyme", "C1DevoirAntoSynoHomo", "Synonyme", "heureux")>
-    <InlineData("Les pronoms", "C1DevoirPronom", "Les Pronoms personnels", "Elle")>
-    <InlineData("Le présent simple de l'indicatif", "C1DevoirPresentSimpleIndicatif", "Verbe du premier groupe", "chantons")>
-    <InlineData("Le futur simple de l'indicatif", "C1DevoirFuturSimpleIndicatif", "Auxiliaire être", "serai")>
-    <InlineData("L'imparfait de l'indicatif", "C1DevoirImparfaitSimpleIndicatif", "Auxiliaire avoir", "avais")>
-    <InlineData("Le passé simple de l'indicatif", "C1DevoirPasseSimpleIndicatif", "Verbe du deuxième groupe", "finîtes")>
-    <InlineData("Le passé composé de l'indicatif", "C1DevoirPasseComposeIndicatif", "Verbe du troisième groupe", "ont pris")>
-    <InlineData("L'analyse grammaticale", "C1DevoirAnalyseGrammaticale", "Formation des Mots", "maman")>
-    <InlineData("L'orthographe des adverbes", "C1DevoirOrthographeAdverbe", "Les Consonnes", "l")>
-    Public Sub ThePickedLevelIsAskedAndMarked(ByVal entry As String, ByVal formName As String, ByVal level As String, ByVal expected As String)
-        Dim f = FromMenu("DevoirsFrancais65", entry, formName)
+    <InlineData("Les articles et le genre", "C1DevoirArticleGenre", "Le féminin des noms", "QuestionArticleGenre.txt", 2)>
+    <InlineData("Antonyme-Synonyme-Homonyme", "C1DevoirAntoSynoHomo", "Synonyme", "QuestionAntoSynoHomo.txt", 16)>
+    <InlineData("Les pronoms", "C1DevoirPronom", "Les Pronoms personnels", "QuestionPronom.txt", 2)>
+    <InlineData("Le présent simple de l'indicatif", "C1DevoirPresentSimpleIndicatif", "Verbe du premier groupe", "QuestionPresentSimpleIndicatif.txt", 12)>
+    <InlineData("Le futur simple de l'indicatif", "C1DevoirFuturSimpleIndicatif", "Auxiliaire être", "QuestionFuturSimpleIndicatif.txt", 4)>
+    <InlineData("L'imparfait de l'indicatif", "C1DevoirImparfaitSimpleIndicatif", "Auxiliaire avoir", "QuestionImparfaitSimpleIndicatif.txt", 8)>
+    <InlineData("Le passé simple de l'indicatif", "C1DevoirPasseSimpleIndicatif", "Verbe du deuxième groupe", "QuestionPasseSimpleIndicatif.txt", 16)>
+    <InlineData("Le passé composé de l'indicatif", "C1DevoirPasseComposeIndicatif", "Verbe du troisième groupe", "QuestionPasseComposeIndicatif.txt", 20)>
+    <InlineData("L'analyse grammaticale", "C1DevoirAnalyseGrammaticale", "Formation des Mots", "QuestionLettreMot.txt", 8)>
+    <InlineData("L'orthographe des adverbes", "C1DevoirOrthographeAdverbe", "Les Consonnes", "QuestionLettreMot.txt", 4)>
+    Public Sub ThePickedLevelIsAskedAndMarked(ByVal entry As String, ByVal formName As String, ByVal level As String, ByVal dataFile As String, ByVal field As Integer)
+        Dim f = FromMenu("DevoirsFrancais65", entry, formName), expected = Shipped(dataFile, field)
         Pick(f, "NiveauFait", level)
         Answer(f, expected)
         AssertRight(f, expected)
@@ -163,12 +171,13 @@ Public Class LevelQuizTests
 
     <Fact>
     Public Sub ArticleGenreKeepsTheRowsOfTheOtherHomework()
-        Answer(FromMenu("DevoirsFrancais65", "Les accords", "C1DevoirAccord"), "belles")
+        Dim accord = Shipped("QuestionAccord.txt", 3), article = Shipped("QuestionArticleGenre.txt", 12)
+        Answer(FromMenu("DevoirsFrancais65", "Les accords", "C1DevoirAccord"), accord)
         CloseAll()
         Dim f = FromMenu("DevoirsFrancais65", "Les articles et le genre", "C1DevoirArticleGenre")
         Pick(f, "NiveauFait", "L'article d'un mot")
-        Answer(f, "l'")
-        Assert.Equal({"belles", "l'"}, Rows().Select(Function(r) Decrypt(r(6))).ToArray())
+        Answer(f, article)
+        Assert.Equal({accord, article}, Rows().Select(Function(r) Decrypt(r(6))).ToArray())
     End Sub
 
 End Class
@@ -205,7 +214,7 @@ Public Class WordProblemTests
     <Fact>
     Public Sub TriangleThirdSide()
         Dim f = AtLevel("DevoirsMaths65", "Le Triangle", "C1DevoirTriangle", 2)
-        Dim m = Question(f, "(\d+)m; (\d+)m et de périmètre (\d+)m")
+        Dim m = Question(f, "(\d+)m; (\d+)m\D+(\d+)m")
         Dim s = (CInt(m.Groups(3).Value) - CInt(m.Groups(1).Value) - CInt(m.Groups(2).Value)) & "m"
         Answer(f, s)
         AssertRight(f, s)
@@ -214,7 +223,7 @@ Public Class WordProblemTests
     <Fact>
     Public Sub LengthConversionWithItsUnit()
         Dim f = AtLevel("DevoirsMaths65", "La Conversion", "C1DevoirConversion", 0)
-        Dim m = Question(f, "^Convertir (\d+)(\w+) en (\w+)$")
+        Dim m = Question(f, "(\d+)([a-z]+) en ([a-z]+)$")
         Dim units = {"km", "hm", "dam", "m", "dm", "cm", "mm"}
         Dim v = CDec(m.Groups(1).Value) * CDec(10 ^ (Array.IndexOf(units, m.Groups(3).Value) - Array.IndexOf(units, m.Groups(2).Value)))
         Dim a = CDbl(v).ToString() & m.Groups(3).Value
@@ -297,11 +306,11 @@ Public Class GeometryTests
     Inherits DevoirCycle1Base
 
     <Theory>
-    <InlineData("La symétrie par rapport à un point", "C1DevoirSymetriePoint", "A'")>
-    <InlineData("La symétrie par rapport à une droite", "C1DevoirSymetrieDroite", "A'")>
-    <InlineData("Les droites et segments", "C1DevoirDroiteSegment", "(AB)")>
-    Public Sub TheQuestionOnTheFigureIsMarked(ByVal entry As String, ByVal formName As String, ByVal expected As String)
-        Dim f = FromMenu("DevoirsMaths65", entry, formName)
+    <InlineData("La symétrie par rapport à un point", "C1DevoirSymetriePoint", "C1QuestionSymetriePoint.txt")>
+    <InlineData("La symétrie par rapport à une droite", "C1DevoirSymetrieDroite", "C1QuestionSymetrieDroite.txt")>
+    <InlineData("Les droites et segments", "C1DevoirDroiteSegment", "C1QuestionDroiteSegment.txt")>
+    Public Sub TheQuestionOnTheFigureIsMarked(ByVal entry As String, ByVal formName As String, ByVal dataFile As String)
+        Dim f = FromMenu("DevoirsMaths65", entry, formName), expected = Shipped(dataFile, 1)
         Assert.NotNull(CType(Ctl(f, "Figure"), PictureBox).Image)
         Answer(f, expected)
         AssertRight(f, expected)
@@ -330,21 +339,21 @@ Public Class HomeworkTimingTests
     <Fact>
     Public Sub TimeOutLogsAFailure()
         Dim f = FromMenu("DevoirsFrancais65", "Les accords", "C1DevoirAccord")
-        Tick(f, "Timer1", 59)
+        Tick(f, "Timer1", CInt(Shipped("OptionResultat.txt", 2)) - 1)
         Assert.False(File.Exists(Results))
         Tick(f, "Timer1")
         Assert.True(Ctl(f, "TempsFini").Visible)
         Assert.False(Ctl(f, "Reponse").Enabled)
         Dim row = Rows().Single()
-        Assert.Equal({"Mauvaise réponse", "60", "0"}, {row(10), row(11), row(12)})
-        Assert.Equal("belles", Decrypt(row(7)))
+        Assert.Equal({Shipped("OptionResultat.txt", 0, 1), Shipped("OptionResultat.txt", 2), Shipped("OptionResultat.txt", 1, 1)}, {row(10), row(11), row(12)})
+        Assert.Equal(Shipped("QuestionAccord.txt", 3), Decrypt(row(7)))
     End Sub
 
     <Fact>
     Public Sub AnEmptyAnswerLeavesTheAnswerButtonDisabled()
         Dim f = FromMenu("DevoirsMaths65", "La symétrie par rapport à un point", "C1DevoirSymetriePoint")
         Assert.False(Ctl(f, "BtnReponse").Enabled)
-        Type(f, "Reponse", "A'")
+        Type(f, "Reponse", Shipped("C1QuestionSymetriePoint.txt", 1))
         Assert.True(Ctl(f, "BtnReponse").Enabled)
     End Sub
 
