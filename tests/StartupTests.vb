@@ -104,6 +104,16 @@ Public Class LoginTests
     End Sub
 
     <Fact>
+    Public Sub EachButtonTheLoginEnablesOpensItsMenu()
+        Dim menu = LogIn("Admin Ecole", "admin2024")
+        Dim menus = {"InterfaceMaternelle", "MAMaternelle", "InterfacePrimaire", "InterfacePrimary", "InterfaceSecondaire", "InterfaceSecondary", "InterfaceFormation", "InterfaceAdministration"}
+        For i = 0 To LevelButtons.Length - 1
+            Click(menu, LevelButtons(i))
+            Assert.True(Opened(menus(i)).Visible, menus(i))
+        Next
+    End Sub
+
+    <Fact>
     Public Sub AWrongPasswordEnablesNoButton()
         Dim menu = LogIn("Admin Ecole", "wrong")
         Assert.Empty(Enabled(menu))
