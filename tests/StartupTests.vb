@@ -1,24 +1,6 @@
 Imports System.Reflection
 Imports WindowsApplication1
 
-''' <summary>
-''' The start-up forms by name: the main menu, the login and some level menus come into the build
-''' only when all the parts they open do, and these tests must build before that.
-''' </summary>
-Friend Module StartupForms
-
-    ''' <summary>The program's default instance of the form of that name, as the program's code reaches it.</summary>
-    Public Function Instance(ByVal name As String) As Form
-        Return CallByName(WindowsApplication1.My.MyProject.Forms, name, CallType.Get)
-    End Function
-
-    ''' <summary>The open form of that class name.</summary>
-    Public Function Opened(ByVal name As String) As Form
-        Return Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.GetType().Name = name)
-    End Function
-
-End Module
-
 ''' <summary>The welcome screen and the way from it to the main menu and its pages.</summary>
 Public Class WelcomeTests
     Implements IDisposable
@@ -33,10 +15,10 @@ Public Class WelcomeTests
         Const Hidden = BindingFlags.Instance Or BindingFlags.NonPublic
         app.GetType().GetMethod("OnCreateMainForm", Hidden).Invoke(app, Nothing)
         Dim welcome = Open(app.GetType().GetProperty("MainForm", Hidden).GetValue(app))
-        Assert.Equal("InterfaceGenerale", welcome.GetType().Name)
+        Assert.IsType(Of InterfaceGenerale)(welcome)
 
         Click(welcome, "Button1")
-        Assert.True(Opened("InterfaceConnexionstsh").Visible)
+        Assert.True(OpenForm(Of InterfaceConnexionstsh)().Visible)
         Click(welcome, "AproposDeNous")
         Assert.True(OpenForm(Of NosPartenaire)().Visible)
         Click(welcome, "ProduitService")
@@ -55,7 +37,7 @@ Public Class MainMenuTests
 
     <Fact>
     Public Sub AWrongActivationCodeIsRefusedAndTheGuardedButtonsStayDisabled()
-        Dim menu = Open(Instance("InterfaceConnexionstsh"))
+        Dim menu = Open(WindowsApplication1.My.MyProject.Forms.InterfaceConnexionstsh)
         Type(menu, "code", "12345")
         Click(menu, "ValiderMdp")
 
@@ -80,11 +62,11 @@ Public Class LoginTests
 
     ''' <summary>Logs in as BtnIdentification's form does and returns the main menu it shows.</summary>
     Private Shared Function LogIn(ByVal user As String, ByVal password As String) As Form
-        Dim ident = Open(Instance("Identification"))
+        Dim ident = Open(WindowsApplication1.My.MyProject.Forms.Identification)
         Type(ident, "Login", user)
         Type(ident, "Mdp", password)
         Click(ident, "BtnValiderIdentification")
-        Return Instance("InterfaceConnexionstsh")
+        Return WindowsApplication1.My.MyProject.Forms.InterfaceConnexionstsh
     End Function
 
     Private Shared Function Enabled(ByVal menu As Form) As String()
@@ -106,10 +88,12 @@ Public Class LoginTests
     <Fact>
     Public Sub EachButtonTheLoginEnablesOpensItsMenu()
         Dim menu = LogIn("Admin Ecole", "admin2024")
-        Dim menus = {"InterfaceMaternelle", "MAMaternelle", "InterfacePrimaire", "InterfacePrimary", "InterfaceSecondaire", "InterfaceSecondary", "InterfaceFormation", "InterfaceAdministration"}
+        Dim menus = {GetType(InterfaceMaternelle), GetType(MAMaternelle), GetType(InterfacePrimaire), GetType(InterfacePrimary),
+                     GetType(InterfaceSecondaire), GetType(InterfaceSecondary), GetType(InterfaceFormation), GetType(InterfaceAdministration)}
         For i = 0 To LevelButtons.Length - 1
             Click(menu, LevelButtons(i))
-            Assert.True(Opened(menus(i)).Visible, menus(i))
+            Dim shown = menus(i)
+            Assert.True(Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType() Is shown AndAlso f.Visible), shown.Name)
         Next
     End Sub
 
@@ -198,26 +182,26 @@ Public Class LevelMenuTests
 
     <Fact>
     Public Sub MaternelleOpensEachOfItsForms()
-        Dim opened = Walk(Open(Instance("InterfaceMaternelle")))
+        Dim opened = Walk(Open(WindowsApplication1.My.MyProject.Forms.InterfaceMaternelle))
         Assert.Equal(40, opened.Distinct().Count())
     End Sub
 
 
     <Fact>
     Public Sub PrimaireOpensEachOfItsForms()
-        Dim opened = Walk(Open(Instance("InterfacePrimaire")))
+        Dim opened = Walk(Open(WindowsApplication1.My.MyProject.Forms.InterfacePrimaire))
         Assert.Equal(22, opened.Distinct().Count())
     End Sub
 
     <Fact>
     Public Sub PrimaryOpensEachOfItsForms()
-        Dim opened = Walk(Open(Instance("InterfacePrimary")))
+        Dim opened = Walk(Open(WindowsApplication1.My.MyProject.Forms.InterfacePrimary))
         Assert.Equal(33, opened.Distinct().Count())
     End Sub
 
     <Fact>
     Public Sub JeuxEducatifsOpensEachOfItsForms()
-        Dim opened = Walk(Open(Instance("InterfaceJeuxEducatifs")))
+        Dim opened = Walk(Open(WindowsApplication1.My.MyProject.Forms.InterfaceJeuxEducatifs))
         Assert.Equal(16, opened.Distinct().Count())
     End Sub
 
