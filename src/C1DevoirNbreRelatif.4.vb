@@ -106,7 +106,7 @@ Partial Public Class C1DevoirNbreRelatif
                     Dim enCoderCorrection As Security.Cryptography.ICryptoTransform
                     enCoderCorrection = DESCoderCorrection.CreateEncryptor()
 
-                    Dim stringCoderCorrection As Byte() = enCoder.TransformFinalBlock(bytescodageCorrection, 0, bytescodageCorrection.Length)
+                    Dim stringCoderCorrection As Byte() = enCoderCorrection.TransformFinalBlock(bytescodageCorrection, 0, bytescodageCorrection.Length)
                     reponseOkCoder = Convert.ToBase64String(stringCoderCorrection)
                     '' fin du codage
 
@@ -164,7 +164,7 @@ Partial Public Class C1DevoirNbreRelatif
                     Dim enCoderCorrection As Security.Cryptography.ICryptoTransform
                     enCoderCorrection = DESCoderCorrection.CreateEncryptor()
 
-                    Dim stringCoderCorrection As Byte() = enCoder.TransformFinalBlock(bytescodageCorrection, 0, bytescodageCorrection.Length)
+                    Dim stringCoderCorrection As Byte() = enCoderCorrection.TransformFinalBlock(bytescodageCorrection, 0, bytescodageCorrection.Length)
                     reponseOkCoder = Convert.ToBase64String(stringCoderCorrection)
                     '' fin du codage
 
@@ -219,7 +219,7 @@ Partial Public Class C1DevoirNbreRelatif
 
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TamponOk.TextChanged, Nombre3.TextChanged, Ordre.TextChanged
+    Private Sub Reponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TamponOk.TextChanged, Nombre3.TextChanged, Ordre.TextChanged, Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class
