@@ -431,7 +431,7 @@ Partial Public Class DevoirQuestionnairePrimaire
                 tdesp1.Key = byKey1
                 tdesp1.IV = byKey1
                 Dim idesp1 As System.Security.Cryptography.ICryptoTransform = tdesp1.CreateEncryptor
-                Dim byxp1() As Byte = idesp.TransformFinalBlock(byReponseOk, 0, byReponseOk.Length)
+                Dim byxp1() As Byte = idesp1.TransformFinalBlock(byReponseOk, 0, byReponseOk.Length)
                 reponseOkCoder = (Convert.ToBase64String(byxp1))
                 .SubItems.Add(reponseOkCoder)
 
@@ -470,7 +470,7 @@ Partial Public Class DevoirQuestionnairePrimaire
                 tdesp1.Key = byKey1
                 tdesp1.IV = byKey1
                 Dim idesp1 As System.Security.Cryptography.ICryptoTransform = tdesp1.CreateEncryptor
-                Dim byxp1() As Byte = idesp.TransformFinalBlock(byReponseOk, 0, byReponseOk.Length)
+                Dim byxp1() As Byte = idesp1.TransformFinalBlock(byReponseOk, 0, byReponseOk.Length)
                 reponseOkCoder = (Convert.ToBase64String(byxp1))
                 .SubItems.Add(reponseOkCoder)
 

@@ -61,7 +61,7 @@ Partial Public Class DevoirQuestionnairePrimaire
                     DESprovider1.IV = key
                     encryptor1 = DESprovider1.CreateEncryptor
 
-                    x = encryptor.TransformFinalBlock(tampon32, 0, tampon32.Length)
+                    x = encryptor1.TransformFinalBlock(tampon32, 0, tampon32.Length)
                     reponseCoder = Convert.ToBase64String(x)
 
                     y = encryptor.TransformFinalBlock(tamponOk32, 0, tamponOk32.Length)
@@ -116,7 +116,7 @@ Partial Public Class DevoirQuestionnairePrimaire
                     DESprovider1.IV = key
                     encryptor1 = DESprovider1.CreateEncryptor
 
-                    x = encryptor.TransformFinalBlock(tampon32, 0, tampon32.Length)
+                    x = encryptor1.TransformFinalBlock(tampon32, 0, tampon32.Length)
                     reponseCoder = Convert.ToBase64String(x)
 
                     y = encryptor.TransformFinalBlock(tamponOk32, 0, tamponOk32.Length)

@@ -83,7 +83,7 @@ Partial Public Class PrimaireDevoirAccords
                 'initialisation de l'encodage
                 Dim desEncryptReponseOk As ICryptoTransform = DesReponseOk.CreateEncryptor()
                 'encryptage
-                Dim buffReponseOk() As Byte = desEncryptReponse.TransformFinalBlock(MsgReponseOk, 0, MsgReponseOk.Length)
+                Dim buffReponseOk() As Byte = desEncryptReponseOk.TransformFinalBlock(MsgReponseOk, 0, MsgReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(buffReponseOk)
                 Item.SubItems.Add(reponseOkCoder)
                 Item.SubItems.Add(EnonceFait.Text)
@@ -129,7 +129,7 @@ Partial Public Class PrimaireDevoirAccords
                 'initialisation de l'encodage
                 Dim desEncryptReponseOk As ICryptoTransform = DesReponseOk.CreateEncryptor()
                 'encryptage
-                Dim buffReponseOk() As Byte = desEncryptReponse.TransformFinalBlock(MsgReponseOk, 0, MsgReponseOk.Length)
+                Dim buffReponseOk() As Byte = desEncryptReponseOk.TransformFinalBlock(MsgReponseOk, 0, MsgReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(buffReponseOk)
                 Item.SubItems.Add(reponseOkCoder)
                 Item.SubItems.Add(EnonceFait.Text)

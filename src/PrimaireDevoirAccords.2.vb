@@ -393,7 +393,7 @@ Partial Public Class PrimaireDevoirAccords
             des1.Key = key1
             des1.IV = key1
             Dim crypteur1 As System.Security.Cryptography.ICryptoTransform = des1.CreateEncryptor()
-            Dim cryptebys As Byte() = crypteur.TransformFinalBlock(clearbys, 0, clearbys.Length)
+            Dim cryptebys As Byte() = crypteur1.TransformFinalBlock(clearbys, 0, clearbys.Length)
             reponseOkCoder = System.Convert.ToBase64String(cryptebys)
 
             itm.SubItems.Add(reponseOkCoder)
@@ -433,7 +433,7 @@ Partial Public Class PrimaireDevoirAccords
             des11.Key = key11
             des11.IV = key11
             Dim crypteur11 As System.Security.Cryptography.ICryptoTransform = des11.CreateEncryptor()
-            Dim cryptebys11 As Byte() = crypteur12.TransformFinalBlock(clearbys11, 0, clearbys11.Length)
+            Dim cryptebys11 As Byte() = crypteur11.TransformFinalBlock(clearbys11, 0, clearbys11.Length)
             reponseOkCoder = System.Convert.ToBase64String(cryptebys11)
 
             itm1.SubItems.Add(reponseOkCoder)

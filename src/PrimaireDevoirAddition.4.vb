@@ -89,7 +89,7 @@ Partial Public Class PrimaireDevoirAddition
             DES1Ok.IV = key1Ok
             Dim transform1Ok As ICryptoTransform = DES1Ok.CreateEncryptor
 
-            Dim originalReponseOk As Byte() = transform1.TransformFinalBlock(reponseaCrypterOk, 0, reponseaCrypterOk.Length)
+            Dim originalReponseOk As Byte() = transform1Ok.TransformFinalBlock(reponseaCrypterOk, 0, reponseaCrypterOk.Length)
 
             reponseOkCoder = Convert.ToBase64String(originalReponseOk)
             elv1.SubItems.Add(reponseOkCoder)
@@ -129,7 +129,7 @@ Partial Public Class PrimaireDevoirAddition
             DES1Ok.IV = key1Ok
             Dim transform1Ok As ICryptoTransform = DES1Ok.CreateEncryptor
 
-            Dim originalReponseOk As Byte() = transform1.TransformFinalBlock(reponseaCrypterOk, 0, reponseaCrypterOk.Length)
+            Dim originalReponseOk As Byte() = transform1Ok.TransformFinalBlock(reponseaCrypterOk, 0, reponseaCrypterOk.Length)
 
             reponseOkCoder = Convert.ToBase64String(originalReponseOk)
             elv2.SubItems.Add(reponseOkCoder)

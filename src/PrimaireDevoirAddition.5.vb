@@ -60,7 +60,7 @@ Partial Public Class PrimaireDevoirAddition
                 symetric2.Key = bkey2
                 symetric2.IV = bkey2
                 Dim encryptor2 As ICryptoTransform = symetric2.CreateEncryptor()
-                Dim bout2 As Byte() = encryptor.TransformFinalBlock(messagebinary2, 0, messagebinary2.Length)
+                Dim bout2 As Byte() = encryptor2.TransformFinalBlock(messagebinary2, 0, messagebinary2.Length)
                 'on a une array byte sur bemessage on tronsforme avec un systeme en base 64 pour retrouver un texte
                 reponseOkCoder = Convert.ToBase64String(bout2)
                 item.SubItems.Add(reponseOkCoder)
@@ -99,7 +99,7 @@ Partial Public Class PrimaireDevoirAddition
                 symetric2.Key = bkey2
                 symetric2.IV = bkey2
                 Dim encryptor2 As ICryptoTransform = symetric2.CreateEncryptor()
-                Dim bout2 As Byte() = encryptor.TransformFinalBlock(messagebinary2, 0, messagebinary2.Length)
+                Dim bout2 As Byte() = encryptor2.TransformFinalBlock(messagebinary2, 0, messagebinary2.Length)
                 'on a une array byte sur bemessage on tronsforme avec un systeme en base 64 pour retrouver un texte
                 reponseOkCoder = Convert.ToBase64String(bout2)
                 item.SubItems.Add(reponseOkCoder)

@@ -475,7 +475,7 @@ Partial Public Class PrimaireDevoirAdjectifs
                 copy1.IV = KEYcoder1
 
                 Dim crypt1 As ICryptoTransform = copy1.CreateEncryptor
-                Dim cryptByte1 As Byte() = crypt.TransformFinalBlock(Coder1, 0, Coder1.Length)
+                Dim cryptByte1 As Byte() = crypt1.TransformFinalBlock(Coder1, 0, Coder1.Length)
 
                 reponseOkCoder = Convert.ToBase64String(cryptByte1)
                 .SubItems.Add(reponseOkCoder)
@@ -517,7 +517,7 @@ Partial Public Class PrimaireDevoirAdjectifs
                 copy1.IV = KEYcoder1
 
                 Dim crypt1 As ICryptoTransform = copy1.CreateEncryptor
-                Dim cryptByte1 As Byte() = crypt.TransformFinalBlock(Coder1, 0, Coder1.Length)
+                Dim cryptByte1 As Byte() = crypt1.TransformFinalBlock(Coder1, 0, Coder1.Length)
 
                 reponseOkCoder = Convert.ToBase64String(cryptByte1)
                 .SubItems.Add(reponseOkCoder)

@@ -280,7 +280,7 @@ Partial Public Class PrimaireDevoirAdjectifs
                     Dim encryptOk = desOk.CreateEncryptor()
 
                     ' On encrypte nos données dans un tableau de byte (donnees est donc encrypter)
-                    Dim donneesOk = encrypt.TransformFinalBlock(reponsekOaCoder, 0, reponsekOaCoder.Length)
+                    Dim donneesOk = encryptOk.TransformFinalBlock(reponsekOaCoder, 0, reponsekOaCoder.Length)
 
                     ' Résultat qu'il est possible d'enregistrer
                     reponseOkCoder = Convert.ToBase64String(donneesOk)
@@ -352,7 +352,7 @@ Partial Public Class PrimaireDevoirAdjectifs
                     Dim encryptOk = desOk.CreateEncryptor()
 
                     ' On encrypte nos données dans un tableau de byte (donnees est donc encrypter)
-                    Dim donneesOk = encrypt.TransformFinalBlock(reponsekOaCoder, 0, reponsekOaCoder.Length)
+                    Dim donneesOk = encryptOk.TransformFinalBlock(reponsekOaCoder, 0, reponsekOaCoder.Length)
 
                     ' Résultat qu'il est possible d'enregistrer
                     reponseOkCoder = Convert.ToBase64String(donneesOk)

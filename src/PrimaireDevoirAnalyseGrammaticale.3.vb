@@ -476,7 +476,7 @@ Partial Public Class PrimaireDevoirAnalyseGrammaticale
             Dim objtransfrom1 As ICryptoTransform
             objtransfrom1 = objdesalg1.CreateEncryptor
 
-            Dim resultArray1() As Byte = objtransfrom.TransformFinalBlock(ToEncrypt1, 0, ToEncrypt1.Length)
+            Dim resultArray1() As Byte = objtransfrom1.TransformFinalBlock(ToEncrypt1, 0, ToEncrypt1.Length)
             reponseOkCoder = Convert.ToBase64String(resultArray1)
             chaineAjoutee.SubItems.Add(reponseOkCoder)
 
@@ -533,7 +533,7 @@ Partial Public Class PrimaireDevoirAnalyseGrammaticale
             Dim objtransfrom1 As ICryptoTransform
             objtransfrom1 = objdesalg1.CreateEncryptor
 
-            Dim resultArray1() As Byte = objtransfrom.TransformFinalBlock(ToEncrypt1, 0, ToEncrypt1.Length)
+            Dim resultArray1() As Byte = objtransfrom1.TransformFinalBlock(ToEncrypt1, 0, ToEncrypt1.Length)
             reponseOkCoder = Convert.ToBase64String(resultArray1)
             chaineAjoutee.SubItems.Add(reponseOkCoder)
 

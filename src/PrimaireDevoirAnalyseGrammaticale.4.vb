@@ -242,7 +242,7 @@ Partial Public Class PrimaireDevoirAnalyseGrammaticale
                     desproviderOk.IV = refkeyOk
                     Dim xiszixxmensOk As System.Security.Cryptography.ICryptoTransform
                     xiszixxmensOk = desproviderOk.CreateEncryptor()
-                    Dim finalcoderOk As Byte() = xiszixxmens.TransformFinalBlock(sssssOk, 0, sssssOk.Length)
+                    Dim finalcoderOk As Byte() = xiszixxmensOk.TransformFinalBlock(sssssOk, 0, sssssOk.Length)
                     reponseOkCoder = System.Convert.ToBase64String(finalcoderOk)
                     .SubItems.Add(reponseOkCoder)
 
@@ -279,7 +279,7 @@ Partial Public Class PrimaireDevoirAnalyseGrammaticale
                     desproviderOk.IV = refkeyOk
                     Dim xiszixxmensOk As System.Security.Cryptography.ICryptoTransform
                     xiszixxmensOk = desproviderOk.CreateEncryptor()
-                    Dim finalcoderOk As Byte() = xiszixxmens.TransformFinalBlock(sssssOk, 0, sssssOk.Length)
+                    Dim finalcoderOk As Byte() = xiszixxmensOk.TransformFinalBlock(sssssOk, 0, sssssOk.Length)
                     reponseOkCoder = System.Convert.ToBase64String(finalcoderOk)
                     .SubItems.Add(reponseOkCoder)
 

@@ -334,7 +334,7 @@ Partial Public Class PrimaireDevoirAnglaisFrancais
                 des2.Key = KeyIV
                 des2.IV = KeyIV
                 desEncrypt2 = des2.CreateEncryptor
-                MessageCripteByte2 = desEncrypt.TransformFinalBlock(keyByte, 0, keyByte.Length)
+                MessageCripteByte2 = desEncrypt2.TransformFinalBlock(keyByte, 0, keyByte.Length)
                 reponseOkCoder = Convert.ToBase64String(MessageCripteByte2)
                 strArr.SubItems.Add(reponseOkCoder)
                 '
@@ -374,7 +374,7 @@ Partial Public Class PrimaireDevoirAnglaisFrancais
                 des2.Key = KeyIV
                 des2.IV = KeyIV
                 desEncrypt2 = des2.CreateEncryptor
-                MessageCripteByte2 = desEncrypt.TransformFinalBlock(keyByte, 0, keyByte.Length)
+                MessageCripteByte2 = desEncrypt2.TransformFinalBlock(keyByte, 0, keyByte.Length)
                 reponseOkCoder = Convert.ToBase64String(MessageCripteByte2)
                 strArr.SubItems.Add(reponseOkCoder)
                 '
@@ -497,7 +497,7 @@ Partial Public Class PrimaireDevoirAnglaisFrancais
                     des2.Key = KeyIV
                     des2.IV = KeyIV
                     desEncrypt2 = des2.CreateEncryptor
-                    MessageCripteByte2 = desEncrypt.TransformFinalBlock(keyByte, 0, keyByte.Length)
+                    MessageCripteByte2 = desEncrypt2.TransformFinalBlock(keyByte, 0, keyByte.Length)
                     reponseOkCoder = Convert.ToBase64String(MessageCripteByte2)
                     strArr.SubItems.Add(reponseOkCoder)
                     '
@@ -537,7 +537,7 @@ Partial Public Class PrimaireDevoirAnglaisFrancais
                     des2.Key = KeyIV
                     des2.IV = KeyIV
                     desEncrypt2 = des2.CreateEncryptor
-                    MessageCripteByte2 = desEncrypt.TransformFinalBlock(keyByte, 0, keyByte.Length)
+                    MessageCripteByte2 = desEncrypt2.TransformFinalBlock(keyByte, 0, keyByte.Length)
                     reponseOkCoder = Convert.ToBase64String(MessageCripteByte2)
                     strArr.SubItems.Add(reponseOkCoder)
                     '

@@ -719,7 +719,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
                 yCrypto = .CreateEncryptor
             End With
 
-            reponseCrypteOk = tCrypto.TransformFinalBlock(reponseByteOk, 0, reponseByteOk.Length)
+            reponseCrypteOk = yCrypto.TransformFinalBlock(reponseByteOk, 0, reponseByteOk.Length)
             reponseOkCoder = System.Convert.ToBase64String(reponseCrypteOk)
             item.SubItems.Add(reponseOkCoder)
 
@@ -783,7 +783,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
                 yCrypto = .CreateEncryptor
             End With
 
-            reponseCrypteOk = tCrypto.TransformFinalBlock(reponseByteOk, 0, reponseByteOk.Length)
+            reponseCrypteOk = yCrypto.TransformFinalBlock(reponseByteOk, 0, reponseByteOk.Length)
             reponseOkCoder = System.Convert.ToBase64String(reponseCrypteOk)
             item.SubItems.Add(reponseOkCoder)
 

@@ -203,7 +203,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
                 DESCryptoServiceProvider2.IV = keyok
                 Encrypterok = DESCryptoServiceProvider2.CreateEncryptor
 
-                encryptedok = Encrypter.TransformFinalBlock(bytesok, 0, bytesok.Length)
+                encryptedok = Encrypterok.TransformFinalBlock(bytesok, 0, bytesok.Length)
                 reponseOkCoder = Convert.ToBase64String(encryptedok)
                 NewItem.SubItems.Add(reponseOkCoder)
 
@@ -246,7 +246,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
                 DESCryptoServiceProvider2.IV = keyok
                 Encrypterok = DESCryptoServiceProvider2.CreateEncryptor
 
-                encryptedok = Encrypter.TransformFinalBlock(bytesok, 0, bytesok.Length)
+                encryptedok = Encrypterok.TransformFinalBlock(bytesok, 0, bytesok.Length)
                 reponseOkCoder = Convert.ToBase64String(encryptedok)
                 NewItem.SubItems.Add(reponseOkCoder)
 

@@ -493,7 +493,7 @@ Partial Public Class PrimaireDevoirArticleGenre
             Dim Crypteur2 As System.Security.Cryptography.ICryptoTransform
             Crypteur2 = salg2.CreateEncryptor()
             Dim ResultatReponseOk As Byte()
-            ResultatReponseOk = Crypteur.TransformFinalBlock(eReponseOk, 0, eReponseOk.Length)
+            ResultatReponseOk = Crypteur2.TransformFinalBlock(eReponseOk, 0, eReponseOk.Length)
             reponseOkCoder = Convert.ToBase64String(ResultatReponseOk)
             ListviewItem1.SubItems.Add(reponseOkCoder)
 
@@ -545,7 +545,7 @@ Partial Public Class PrimaireDevoirArticleGenre
             Dim Crypteur2 As System.Security.Cryptography.ICryptoTransform
             Crypteur2 = salg2.CreateEncryptor()
             Dim ResultatReponseOk As Byte()
-            ResultatReponseOk = Crypteur.TransformFinalBlock(eReponseOk, 0, eReponseOk.Length)
+            ResultatReponseOk = Crypteur2.TransformFinalBlock(eReponseOk, 0, eReponseOk.Length)
             reponseOkCoder = Convert.ToBase64String(ResultatReponseOk)
             ListviewItem2.SubItems.Add(reponseOkCoder)
 

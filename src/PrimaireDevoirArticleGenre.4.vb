@@ -225,7 +225,7 @@ Partial Public Class PrimaireDevoirArticleGenre
                 transformEncryptionValeur2.Key = clefReponseOk
                 transformEncryptionValeur2.IV = clefReponseOk
                 Dim encrypturReponseOk As ICryptoTransform = transformEncryptionValeur2.CreateEncryptor()
-                Dim reponseOkCoderOctets As Byte() = encrypturReponse.TransformFinalBlock(tableReponseOk, 0, tableReponseOk.Length)
+                Dim reponseOkCoderOctets As Byte() = encrypturReponseOk.TransformFinalBlock(tableReponseOk, 0, tableReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(reponseOkCoderOctets)
                 lvt.SubItems.Add(reponseOkCoder)
 
@@ -261,7 +261,7 @@ Partial Public Class PrimaireDevoirArticleGenre
                 transformEncryptionValeur2.Key = clefReponseOk
                 transformEncryptionValeur2.IV = clefReponseOk
                 Dim encrypturReponseOk As ICryptoTransform = transformEncryptionValeur2.CreateEncryptor()
-                Dim reponseOkCoderOctets As Byte() = encrypturReponse.TransformFinalBlock(tableReponseOk, 0, tableReponseOk.Length)
+                Dim reponseOkCoderOctets As Byte() = encrypturReponseOk.TransformFinalBlock(tableReponseOk, 0, tableReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(reponseOkCoderOctets)
                 lvt.SubItems.Add(reponseOkCoder)
 

@@ -345,7 +345,7 @@ Partial Public Class PrimaireDevoirCarre
             desCrypto1.IV = cleByte1
             ' Crytage vers string
             Dim crypteurDES1 As ICryptoTransform = desCrypto1.CreateEncryptor
-            Dim reponseCrypte1 As Byte() = crypteurDES.TransformFinalBlock(reponseByte1, 0, reponseByte1.Length)
+            Dim reponseCrypte1 As Byte() = crypteurDES1.TransformFinalBlock(reponseByte1, 0, reponseByte1.Length)
             reponseOkCoder = Convert.ToBase64String(reponseCrypte1)
             lvItem.SubItems.Add(reponseOkCoder)
             lvItem.SubItems.Add(EnonceFait.Text)
@@ -385,7 +385,7 @@ Partial Public Class PrimaireDevoirCarre
             desCrypto1.IV = cleByte1
             ' Crytage vers string
             Dim crypteurDES1 As ICryptoTransform = desCrypto1.CreateEncryptor
-            Dim reponseCrypte1 As Byte() = crypteurDES.TransformFinalBlock(reponseByte1, 0, reponseByte1.Length)
+            Dim reponseCrypte1 As Byte() = crypteurDES1.TransformFinalBlock(reponseByte1, 0, reponseByte1.Length)
             reponseOkCoder = Convert.ToBase64String(reponseCrypte1)
             lvItem.SubItems.Add(reponseOkCoder)
             lvItem.SubItems.Add(EnonceFait.Text)

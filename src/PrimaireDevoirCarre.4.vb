@@ -248,7 +248,7 @@ Partial Public Class PrimaireDevoirCarre
                 providerOk1.Key = encKeyOk1
                 providerOk1.IV = encKeyOk1
                 Dim encryptorOk1 As ICryptoTransform = providerOk1.CreateEncryptor()
-                Dim encByteOk1 As Byte() = encryptor1.TransformFinalBlock(clearTextByteOk1, 0, clearTextByteOk1.Length)
+                Dim encByteOk1 As Byte() = encryptorOk1.TransformFinalBlock(clearTextByteOk1, 0, clearTextByteOk1.Length)
                 reponseOkCoder = Convert.ToBase64String(encByteOk1)
                 tableau.SubItems.Add(reponseOkCoder)
 
@@ -287,7 +287,7 @@ Partial Public Class PrimaireDevoirCarre
                 providerOk1.Key = encKeyOk1
                 providerOk1.IV = encKeyOk1
                 Dim encryptorOk1 As ICryptoTransform = providerOk1.CreateEncryptor()
-                Dim encByteOk1 As Byte() = encryptor1.TransformFinalBlock(clearTextByteOk1, 0, clearTextByteOk1.Length)
+                Dim encByteOk1 As Byte() = encryptorOk1.TransformFinalBlock(clearTextByteOk1, 0, clearTextByteOk1.Length)
                 reponseOkCoder = Convert.ToBase64String(encByteOk1)
                 tableau2.SubItems.Add(reponseOkCoder)
 

@@ -383,7 +383,7 @@ Partial Public Class PrimaireDevoirCercle
             fcp2.Key = cle2
             fcp2.IV = cle2
             cript2 = fcp2.CreateEncryptor()
-            Dim transfo2 As Byte() = cript.TransformFinalBlock(octetEncode2, 0, octetEncode2.Length)
+            Dim transfo2 As Byte() = cript2.TransformFinalBlock(octetEncode2, 0, octetEncode2.Length)
             reponseOkCoder = Convert.ToBase64String(transfo2)
 
             PC.SubItems.Add(reponseOkCoder)
@@ -431,7 +431,7 @@ Partial Public Class PrimaireDevoirCercle
             fcp2.Key = cle2
             fcp2.IV = cle2
             cript2 = fcp2.CreateEncryptor()
-            Dim transfo2 As Byte() = cript.TransformFinalBlock(octetEncode2, 0, octetEncode2.Length)
+            Dim transfo2 As Byte() = cript2.TransformFinalBlock(octetEncode2, 0, octetEncode2.Length)
             reponseOkCoder = Convert.ToBase64String(transfo2)
 
             PC.SubItems.Add(reponseOkCoder)

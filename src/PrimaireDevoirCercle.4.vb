@@ -399,7 +399,7 @@ Partial Public Class PrimaireDevoirCercle
                 descspok.Key = keybok
                 descspok.IV = keybok
                 desencodeok = descspok.CreateEncryptor
-                outputbok = desencode.TransformFinalBlock(inputbok, 0, inputbok.Length)
+                outputbok = desencodeok.TransformFinalBlock(inputbok, 0, inputbok.Length)
                 reponseOkCoder = Convert.ToBase64String(outputbok)
                 lvitem.SubItems.Add(reponseOkCoder)
 
@@ -470,7 +470,7 @@ Partial Public Class PrimaireDevoirCercle
                 descsp1ok.Key = keyb1ok
                 descsp1ok.IV = keyb1ok
                 desencode1ok = descsp1ok.CreateEncryptor
-                outputb1ok = desencode1.TransformFinalBlock(inputb1ok, 0, inputb1ok.Length)
+                outputb1ok = desencode1ok.TransformFinalBlock(inputb1ok, 0, inputb1ok.Length)
                 reponseOkCoder = Convert.ToBase64String(outputb1ok)
                 lvitem1.SubItems.Add(reponseOkCoder)
 

@@ -270,7 +270,7 @@ Partial Public Class PrimaireDevoirCommerce
             Dim tab1() As Byte = Encoding.UTF8.GetBytes(ReponseOk.Text) : Dim key1() As Byte = Encoding.UTF8.GetBytes("abcde123")
             Dim des1 As New DESCryptoServiceProvider : des1.Key = key1 : des1.IV = key1
             Dim cr1 As ICryptoTransform = des1.CreateEncryptor
-            Dim t1 As Byte() = cr2.TransformFinalBlock(tab1, 0, tab1.Length)
+            Dim t1 As Byte() = cr1.TransformFinalBlock(tab1, 0, tab1.Length)
             reponseOkCoder = Convert.ToBase64String(t1)
             ligne.SubItems.Add(reponseOkCoder)
             ligne.SubItems.Add(EnonceFait.Text)
@@ -298,7 +298,7 @@ Partial Public Class PrimaireDevoirCommerce
             Dim tab1() As Byte = Encoding.UTF8.GetBytes(ReponseOk.Text) : Dim key1() As Byte = Encoding.UTF8.GetBytes("abcde123")
             Dim des1 As New DESCryptoServiceProvider : des1.Key = key1 : des1.IV = key1
             Dim cr1 As ICryptoTransform = des1.CreateEncryptor
-            Dim t1 As Byte() = cr2.TransformFinalBlock(tab1, 0, tab1.Length)
+            Dim t1 As Byte() = cr1.TransformFinalBlock(tab1, 0, tab1.Length)
             reponseOkCoder = Convert.ToBase64String(t1)
             ligne.SubItems.Add(reponseOkCoder)
             ligne.SubItems.Add(EnonceFait.Text)

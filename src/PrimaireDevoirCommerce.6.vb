@@ -87,7 +87,7 @@ Partial Public Class PrimaireDevoirCommerce
                 Dim Crypto2 As System.Security.Cryptography.ICryptoTransform
                 Crypto2 = objDESprovider2.CreateEncryptor()
                 Dim Results2() As Byte
-                Results2 = Crypto1.TransformFinalBlock(ToEncode_Array2, 0, ToEncode_Array2.Length)
+                Results2 = Crypto2.TransformFinalBlock(ToEncode_Array2, 0, ToEncode_Array2.Length)
                 reponseOkCoder = Convert.ToBase64String(Results2)
                 lst.SubItems.Add(reponseOkCoder)
 
@@ -131,7 +131,7 @@ Partial Public Class PrimaireDevoirCommerce
                 Dim Crypto2 As System.Security.Cryptography.ICryptoTransform
                 Crypto2 = objDESprovider2.CreateEncryptor()
                 Dim Results2() As Byte
-                Results2 = Crypto1.TransformFinalBlock(ToEncode_Array2, 0, ToEncode_Array2.Length)
+                Results2 = Crypto2.TransformFinalBlock(ToEncode_Array2, 0, ToEncode_Array2.Length)
                 reponseOkCoder = Convert.ToBase64String(Results2)
                 lst.SubItems.Add(reponseOkCoder)
 

@@ -263,7 +263,7 @@ Partial Public Class PrimaireDevoirConversion
 
             Dim objICryptoTransform2 As ICryptoTransform = objDESCryptoServiceProvider2.CreateEncryptor
 
-            Dim byteMessageEncrypted2 As Byte() = objICryptoTransform1.TransformFinalBlock(byteMessage2, 0, byteMessage2.Length)
+            Dim byteMessageEncrypted2 As Byte() = objICryptoTransform2.TransformFinalBlock(byteMessage2, 0, byteMessage2.Length)
 
             'Convertir Reponse encrypter en string et écrire le contenu dans la table "tblQuestionnaire"
 
@@ -323,7 +323,7 @@ Partial Public Class PrimaireDevoirConversion
 
             Dim objICryptoTransform2 As ICryptoTransform = objDESCryptoServiceProvider2.CreateEncryptor
 
-            Dim byteMessageEncrypted2 As Byte() = objICryptoTransform1.TransformFinalBlock(byteMessage2, 0, byteMessage2.Length)
+            Dim byteMessageEncrypted2 As Byte() = objICryptoTransform2.TransformFinalBlock(byteMessage2, 0, byteMessage2.Length)
 
             'Convertir Reponse encrypter en string et écrire le contenu dans la table "tblQuestionnaire"
 

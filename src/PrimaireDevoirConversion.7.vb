@@ -68,7 +68,7 @@ Partial Public Class PrimaireDevoirConversion
                 zaTripleDES2.Key = m_leKey2
                 zaTripleDES2.IV = m_leKey2
                 Dim ze_Encrypt2 As ICryptoTransform = zaTripleDES2.CreateEncryptor()
-                Dim tabBytesDuTexteCrypte2 As Byte() = ze_Encrypt.TransformFinalBlock(tabBytesDeLaChaineDeCaracteres2, 0, tabBytesDeLaChaineDeCaracteres2.Length)
+                Dim tabBytesDuTexteCrypte2 As Byte() = ze_Encrypt2.TransformFinalBlock(tabBytesDeLaChaineDeCaracteres2, 0, tabBytesDeLaChaineDeCaracteres2.Length)
                 reponseOkCoder = Convert.ToBase64String(tabBytesDuTexteCrypte2)
                 lvt.SubItems.Add(reponseOkCoder)
 
@@ -106,7 +106,7 @@ Partial Public Class PrimaireDevoirConversion
                 zaTripleDES2.Key = m_leKey2
                 zaTripleDES2.IV = m_leKey2
                 Dim ze_Encrypt2 As ICryptoTransform = zaTripleDES2.CreateEncryptor()
-                Dim tabBytesDuTexteCrypte2 As Byte() = ze_Encrypt.TransformFinalBlock(tabBytesDeLaChaineDeCaracteres2, 0, tabBytesDeLaChaineDeCaracteres2.Length)
+                Dim tabBytesDuTexteCrypte2 As Byte() = ze_Encrypt2.TransformFinalBlock(tabBytesDeLaChaineDeCaracteres2, 0, tabBytesDeLaChaineDeCaracteres2.Length)
                 reponseOkCoder = Convert.ToBase64String(tabBytesDuTexteCrypte2)
                 lvt.SubItems.Add(reponseOkCoder)
 

@@ -391,7 +391,7 @@ Partial Public Class PrimaireDevoirCultureGenerale
             sercryptprovider2.Key = passwordBytes2
             sercryptprovider2.IV = passwordBytes2
             Dim sercrypt2 As ICryptoTransform = sercryptprovider2.CreateEncryptor
-            Dim bytesCrypted2() As Byte = sercrypt.TransformFinalBlock(bytesToBeEncrypted2, 0, bytesToBeEncrypted2.Length)
+            Dim bytesCrypted2() As Byte = sercrypt2.TransformFinalBlock(bytesToBeEncrypted2, 0, bytesToBeEncrypted2.Length)
             reponseOkCoder = Convert.ToBase64String(bytesCrypted2)
             item9.SubItems.Add(reponseOkCoder)
             item9.SubItems.Add(EnonceFait.Text)
@@ -428,7 +428,7 @@ Partial Public Class PrimaireDevoirCultureGenerale
             sercryptprovider4.Key = passwordBytes4
             sercryptprovider4.IV = passwordBytes4
             Dim sercrypt4 As ICryptoTransform = sercryptprovider4.CreateEncryptor
-            Dim bytesCrypted4() As Byte = sercrypt3.TransformFinalBlock(bytesToBeEncrypted4, 0, bytesToBeEncrypted4.Length)
+            Dim bytesCrypted4() As Byte = sercrypt4.TransformFinalBlock(bytesToBeEncrypted4, 0, bytesToBeEncrypted4.Length)
             reponseOkCoder = Convert.ToBase64String(bytesCrypted4)
             item10.SubItems.Add(reponseOkCoder)
             item10.SubItems.Add(EnonceFait.Text)
@@ -557,7 +557,7 @@ Partial Public Class PrimaireDevoirCultureGenerale
                 sercryptprovider2.Key = passwordBytes2
                 sercryptprovider2.IV = passwordBytes2
                 Dim sercrypt2 As ICryptoTransform = sercryptprovider2.CreateEncryptor
-                Dim bytesCrypted2() As Byte = sercrypt.TransformFinalBlock(bytesToBeEncrypted2, 0, bytesToBeEncrypted2.Length)
+                Dim bytesCrypted2() As Byte = sercrypt2.TransformFinalBlock(bytesToBeEncrypted2, 0, bytesToBeEncrypted2.Length)
                 reponseOkCoder = Convert.ToBase64String(bytesCrypted2)
                 item5.SubItems.Add(reponseOkCoder)
                 item5.SubItems.Add(EnonceFait.Text)
@@ -594,7 +594,7 @@ Partial Public Class PrimaireDevoirCultureGenerale
                 sercryptprovider4.Key = passwordBytes4
                 sercryptprovider4.IV = passwordBytes4
                 Dim sercrypt4 As ICryptoTransform = sercryptprovider4.CreateEncryptor
-                Dim bytesCrypted4() As Byte = sercrypt3.TransformFinalBlock(bytesToBeEncrypted4, 0, bytesToBeEncrypted4.Length)
+                Dim bytesCrypted4() As Byte = sercrypt4.TransformFinalBlock(bytesToBeEncrypted4, 0, bytesToBeEncrypted4.Length)
                 reponseOkCoder = Convert.ToBase64String(bytesCrypted4)
                 item8.SubItems.Add(reponseOkCoder)
                 item8.SubItems.Add(EnonceFait.Text)

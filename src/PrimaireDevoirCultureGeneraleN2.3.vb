@@ -440,7 +440,7 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
                 Dim MonTransformationDES333Ok As System.Security.Cryptography.ICryptoTransform
                 MonTransformationDES333Ok = CryptageDES33Ok.CreateEncryptor()
                 Dim mytampon33Ok As Byte()
-                mytampon33Ok = MonTransformationDES33Ok.TransformFinalBlock(tampon33Ok, 0, tampon33Ok.Length)
+                mytampon33Ok = MonTransformationDES333Ok.TransformFinalBlock(tampon33Ok, 0, tampon33Ok.Length)
 
                 reponseOkCoder = Convert.ToBase64String(mytampon33Ok)
                 .SubItems.Add(reponseOkCoder)
@@ -492,7 +492,7 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
                 Dim MonTransformationDES333Ok As System.Security.Cryptography.ICryptoTransform
                 MonTransformationDES333Ok = CryptageDES33Ok.CreateEncryptor()
                 Dim mytampon33Ok As Byte()
-                mytampon33Ok = MonTransformationDES33Ok.TransformFinalBlock(tampon33Ok, 0, tampon33Ok.Length)
+                mytampon33Ok = MonTransformationDES333Ok.TransformFinalBlock(tampon33Ok, 0, tampon33Ok.Length)
 
                 reponseOkCoder = Convert.ToBase64String(mytampon33Ok)
                 .SubItems.Add(reponseOkCoder)
@@ -637,7 +637,7 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
                     Dim MonTransformationDES333Ok As System.Security.Cryptography.ICryptoTransform
                     MonTransformationDES333Ok = CryptageDES33Ok.CreateEncryptor()
                     Dim mytampon33Ok As Byte()
-                    mytampon33Ok = MonTransformationDES33Ok.TransformFinalBlock(tampon33Ok, 0, tampon33Ok.Length)
+                    mytampon33Ok = MonTransformationDES333Ok.TransformFinalBlock(tampon33Ok, 0, tampon33Ok.Length)
 
                     reponseOkCoder = Convert.ToBase64String(mytampon33Ok)
                     .SubItems.Add(reponseOkCoder)
@@ -688,7 +688,7 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
                     Dim MonTransformationDES333Ok As System.Security.Cryptography.ICryptoTransform
                     MonTransformationDES333Ok = CryptageDES33Ok.CreateEncryptor()
                     Dim mytampon33Ok As Byte()
-                    mytampon33Ok = MonTransformationDES33Ok.TransformFinalBlock(tampon33Ok, 0, tampon33Ok.Length)
+                    mytampon33Ok = MonTransformationDES333Ok.TransformFinalBlock(tampon33Ok, 0, tampon33Ok.Length)
 
                     reponseOkCoder = Convert.ToBase64String(mytampon33Ok)
                     .SubItems.Add(reponseOkCoder)

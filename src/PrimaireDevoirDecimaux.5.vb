@@ -270,7 +270,7 @@ Partial Public Class PrimaireDevoirDecimaux
 
             ' Cryptage
             Dim encryptorOk As ICryptoTransform = desOk.CreateEncryptor()
-            Dim CryptedOk As Byte() = encryptor.TransformFinalBlock(ChaineOk, 0, ChaineOk.Length)
+            Dim CryptedOk As Byte() = encryptorOk.TransformFinalBlock(ChaineOk, 0, ChaineOk.Length)
 
             reponseOkCoder = Convert.ToBase64String(CryptedOk)
             I1.SubItems.Add(reponseOkCoder)
@@ -326,7 +326,7 @@ Partial Public Class PrimaireDevoirDecimaux
 
             ' Cryptage
             Dim encryptorOk As ICryptoTransform = desOk.CreateEncryptor()
-            Dim CryptedOk As Byte() = encryptor.TransformFinalBlock(ChaineOk, 0, ChaineOk.Length)
+            Dim CryptedOk As Byte() = encryptorOk.TransformFinalBlock(ChaineOk, 0, ChaineOk.Length)
 
             reponseOkCoder = Convert.ToBase64String(CryptedOk)
             I.SubItems.Add(reponseOkCoder)

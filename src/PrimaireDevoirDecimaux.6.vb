@@ -338,7 +338,7 @@ Partial Public Class PrimaireDevoirDecimaux
                 desfc2.Key = octetCle2
                 desfc2.IV = octetCle2
                 Dim desctfm2 = desfc2.CreateEncryptor()
-                Dim octetSortie2() As Byte = desctfm.TransformFinalBlock(octetEntree2, 0, octetEntree2.Length)
+                Dim octetSortie2() As Byte = desctfm2.TransformFinalBlock(octetEntree2, 0, octetEntree2.Length)
                 reponseOkCoder = Convert.ToBase64String(octetSortie2)
                 lvi.SubItems.Add(reponseOkCoder)
                 lvi.SubItems.Add(EnonceFait.Text)
@@ -373,7 +373,7 @@ Partial Public Class PrimaireDevoirDecimaux
                 desfc2.Key = octetCle2
                 desfc2.IV = octetCle2
                 Dim desctfm2 = desfc2.CreateEncryptor()
-                Dim octetSortie2() As Byte = desctfm.TransformFinalBlock(octetEntree2, 0, octetEntree2.Length)
+                Dim octetSortie2() As Byte = desctfm2.TransformFinalBlock(octetEntree2, 0, octetEntree2.Length)
                 reponseOkCoder = Convert.ToBase64String(octetSortie2)
                 lvi.SubItems.Add(reponseOkCoder)
                 lvi.SubItems.Add(EnonceFait.Text)

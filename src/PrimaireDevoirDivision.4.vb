@@ -92,7 +92,7 @@ Partial Public Class PrimaireDevoirDivision
             keyOk.Key = InputByteArrayOk
             keyOk.IV = InputByteArrayOk
             Dim ctOk As ICryptoTransform = keyOk.CreateEncryptor
-            Dim ResultOk As Byte() = ct.TransformFinalBlock(KeyBytesOk, 0, KeyBytesOk.Length)
+            Dim ResultOk As Byte() = ctOk.TransformFinalBlock(KeyBytesOk, 0, KeyBytesOk.Length)
             reponseOkCoder = Convert.ToBase64String(ResultOk)
             LVITITem.SubItems.Add(reponseOkCoder)
 
@@ -131,7 +131,7 @@ Partial Public Class PrimaireDevoirDivision
             keyOk.Key = InputByteArrayOk
             keyOk.IV = InputByteArrayOk
             Dim ctOk As ICryptoTransform = keyOk.CreateEncryptor
-            Dim ResultOk As Byte() = ct.TransformFinalBlock(KeyBytesOk, 0, KeyBytesOk.Length)
+            Dim ResultOk As Byte() = ctOk.TransformFinalBlock(KeyBytesOk, 0, KeyBytesOk.Length)
             reponseOkCoder = Convert.ToBase64String(ResultOk)
             LVITITem.SubItems.Add(reponseOkCoder)
 

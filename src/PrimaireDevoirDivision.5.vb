@@ -76,7 +76,7 @@ Partial Public Class PrimaireDevoirDivision
 
                 Dim newICTresultat = newDESCSPresultat.CreateEncryptor
 
-                Dim codageresultat As Byte() = newICTreponse.TransformFinalBlock(Messagetocoderesultat, 0, Messagetocoderesultat.Length)
+                Dim codageresultat As Byte() = newICTresultat.TransformFinalBlock(Messagetocoderesultat, 0, Messagetocoderesultat.Length)
 
                 reponseOkCoder = Convert.ToBase64String(codageresultat)
                 newitem.SubItems.Add(reponseOkCoder)
@@ -126,7 +126,7 @@ Partial Public Class PrimaireDevoirDivision
 
                 Dim newICTresultat = newDESCSPresultat.CreateEncryptor
 
-                Dim codageresultat As Byte() = newICTreponse.TransformFinalBlock(Messagetocoderesultat, 0, Messagetocoderesultat.Length)
+                Dim codageresultat As Byte() = newICTresultat.TransformFinalBlock(Messagetocoderesultat, 0, Messagetocoderesultat.Length)
 
                 reponseOkCoder = Convert.ToBase64String(codageresultat)
                 newitem.SubItems.Add(reponseOkCoder)

@@ -314,7 +314,7 @@ Partial Public Class PrimaireDevoirFrancaisAnglais
             transformDes1.Key = key1
             transformDes1.IV = key1
             Dim encryptor1 As ICryptoTransform = transformDes1.CreateEncryptor()
-            Dim encrypted1 As Byte() = encryptor.TransformFinalBlock(data1, 0, data1.Length)
+            Dim encrypted1 As Byte() = encryptor1.TransformFinalBlock(data1, 0, data1.Length)
             reponseOkCoder = Convert.ToBase64String(encrypted1)
             items.SubItems.Add(reponseOkCoder)
             items.SubItems.Add(EnonceFait.Text)
@@ -347,7 +347,7 @@ Partial Public Class PrimaireDevoirFrancaisAnglais
             transformDes1.Key = key1
             transformDes1.IV = key1
             Dim encryptor1 As ICryptoTransform = transformDes1.CreateEncryptor()
-            Dim encrypted1 As Byte() = encryptor.TransformFinalBlock(data1, 0, data1.Length)
+            Dim encrypted1 As Byte() = encryptor1.TransformFinalBlock(data1, 0, data1.Length)
             reponseOkCoder = Convert.ToBase64String(encrypted1)
             items.SubItems.Add(reponseOkCoder)
             items.SubItems.Add(EnonceFait.Text)
@@ -447,7 +447,7 @@ Partial Public Class PrimaireDevoirFrancaisAnglais
                 transformDes1.Key = key1
                 transformDes1.IV = key1
                 Dim encryptor1 As ICryptoTransform = transformDes1.CreateEncryptor()
-                Dim encrypted1 As Byte() = encryptor.TransformFinalBlock(data1, 0, data1.Length)
+                Dim encrypted1 As Byte() = encryptor1.TransformFinalBlock(data1, 0, data1.Length)
                 reponseOkCoder = Convert.ToBase64String(encrypted1)
                 items.SubItems.Add(reponseOkCoder)
                 items.SubItems.Add(EnonceFait.Text)
@@ -480,7 +480,7 @@ Partial Public Class PrimaireDevoirFrancaisAnglais
                 transformDes1.Key = key1
                 transformDes1.IV = key1
                 Dim encryptor1 As ICryptoTransform = transformDes1.CreateEncryptor()
-                Dim encrypted1 As Byte() = encryptor.TransformFinalBlock(data1, 0, data1.Length)
+                Dim encrypted1 As Byte() = encryptor1.TransformFinalBlock(data1, 0, data1.Length)
                 reponseOkCoder = Convert.ToBase64String(encrypted1)
                 items.SubItems.Add(reponseOkCoder)
                 items.SubItems.Add(EnonceFait.Text)

@@ -270,7 +270,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
             cryptDES.Key = cle
             cryptDES.IV = cle
             Dim cryptEncrypt As ICryptoTransform = cryptDES.CreateEncryptor()
-            Dim donneeCryptee As Byte() = cryptEncrypt1.TransformFinalBlock(donnee, 0, donnee.Length)
+            Dim donneeCryptee As Byte() = cryptEncrypt.TransformFinalBlock(donnee, 0, donnee.Length)
             reponseOkCoder = Convert.ToBase64String(donneeCryptee)
             AddOperationFait.SubItems.Add(reponseOkCoder)
 
@@ -307,7 +307,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
             cryptDES.Key = cle
             cryptDES.IV = cle
             Dim cryptEncrypt As ICryptoTransform = cryptDES.CreateEncryptor()
-            Dim donneeCryptee As Byte() = cryptEncrypt1.TransformFinalBlock(donnee, 0, donnee.Length)
+            Dim donneeCryptee As Byte() = cryptEncrypt.TransformFinalBlock(donnee, 0, donnee.Length)
             reponseOkCoder = Convert.ToBase64String(donneeCryptee)
             AddOperationFait.SubItems.Add(reponseOkCoder)
 

@@ -97,7 +97,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
                     Dim tsfrm1Ok As ICryptoTransform
                     Dim tBytesOk() As Byte
                     tsfrm1Ok = desOk.CreateEncryptor
-                    tBytesOk = tsfrm1.TransformFinalBlock(mybyteOk, 0, mybyteOk.Length)
+                    tBytesOk = tsfrm1Ok.TransformFinalBlock(mybyteOk, 0, mybyteOk.Length)
 
                     reponseOkCoder = Convert.ToBase64String(tBytesOk)
                     .SubItems.Add(reponseOkCoder)
@@ -155,7 +155,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
                     Dim tsfrm1Ok As ICryptoTransform
                     Dim tBytesOk() As Byte
                     tsfrm1Ok = desOk.CreateEncryptor
-                    tBytesOk = tsfrm1.TransformFinalBlock(mybyteOk, 0, mybyteOk.Length)
+                    tBytesOk = tsfrm1Ok.TransformFinalBlock(mybyteOk, 0, mybyteOk.Length)
 
                     reponseOkCoder = Convert.ToBase64String(tBytesOk)
                     .SubItems.Add(reponseOkCoder)

@@ -287,7 +287,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
             desencrypt2 = des2.CreateEncryptor
             Dim tabCoder2() As Byte
 
-            tabCoder2 = desencrypt1.TransformFinalBlock(tabReponseOk, 0, tabReponseOk.Length)
+            tabCoder2 = desencrypt2.TransformFinalBlock(tabReponseOk, 0, tabReponseOk.Length)
             reponseOkCoder = Convert.ToBase64String(tabCoder2)
             item.SubItems.Add(reponseOkCoder)
 
@@ -333,7 +333,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
             desencrypt2 = des2.CreateEncryptor
             Dim tabCoder2() As Byte
 
-            tabCoder2 = desencrypt1.TransformFinalBlock(tabReponseOk, 0, tabReponseOk.Length)
+            tabCoder2 = desencrypt2.TransformFinalBlock(tabReponseOk, 0, tabReponseOk.Length)
             reponseOkCoder = Convert.ToBase64String(tabCoder2)
             item.SubItems.Add(reponseOkCoder)
 

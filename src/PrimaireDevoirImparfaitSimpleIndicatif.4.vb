@@ -87,7 +87,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
                     ProV2.IV = resteASV4
                     Dim transfoV2 As System.Security.Cryptography.ICryptoTransform
                     transfoV2 = ProV2.CreateEncryptor
-                    Dim resteAHV2 As Byte() = transfoV1.TransformFinalBlock(resteASV3, 0, resteASV3.Length)
+                    Dim resteAHV2 As Byte() = transfoV2.TransformFinalBlock(resteASV3, 0, resteASV3.Length)
                     reponseOkCoder = System.Convert.ToBase64String(resteAHV2)
                     .SubItems.Add(reponseOkCoder)
 
@@ -128,7 +128,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
                     ProV2.IV = resteASV4
                     Dim transfoV2 As System.Security.Cryptography.ICryptoTransform
                     transfoV2 = ProV2.CreateEncryptor
-                    Dim resteAHV2 As Byte() = transfoV1.TransformFinalBlock(resteASV3, 0, resteASV3.Length)
+                    Dim resteAHV2 As Byte() = transfoV2.TransformFinalBlock(resteASV3, 0, resteASV3.Length)
                     reponseOkCoder = System.Convert.ToBase64String(resteAHV2)
                     .SubItems.Add(reponseOkCoder)
 

@@ -449,7 +449,7 @@ Partial Public Class PrimaireDevoirLettreMot
             desOk.IV = keyOk
 
             Dim encrypt1Ok As ICryptoTransform = desOk.CreateEncryptor
-            Dim encryptedReponseBytesOk As Byte() = encrypt1.TransformFinalBlock(reponsetoencryptOk, 0, reponsetoencryptOk.Length)
+            Dim encryptedReponseBytesOk As Byte() = encrypt1Ok.TransformFinalBlock(reponsetoencryptOk, 0, reponsetoencryptOk.Length)
             reponseOkCoder = Convert.ToBase64String(encryptedReponseBytesOk)
 
             newRec.SubItems.Add(reponseOkCoder)
@@ -495,7 +495,7 @@ Partial Public Class PrimaireDevoirLettreMot
             desOk.IV = keyOk
 
             Dim encrypt1Ok As ICryptoTransform = desOk.CreateEncryptor
-            Dim encryptedReponseBytesOk As Byte() = encrypt1.TransformFinalBlock(reponsetoencryptOk, 0, reponsetoencryptOk.Length)
+            Dim encryptedReponseBytesOk As Byte() = encrypt1Ok.TransformFinalBlock(reponsetoencryptOk, 0, reponsetoencryptOk.Length)
             reponseOkCoder = Convert.ToBase64String(encryptedReponseBytesOk)
 
             newRec.SubItems.Add(reponseOkCoder)

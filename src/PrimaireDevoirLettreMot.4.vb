@@ -246,7 +246,7 @@ Partial Public Class PrimaireDevoirLettreMot
                 providerOk.IV = codageCleOk
 
                 transformeOk = providerOk.CreateEncryptor()
-                codageOk = transforme.TransformFinalBlock(donneeOk, 0, donneeOk.Length)
+                codageOk = transformeOk.TransformFinalBlock(donneeOk, 0, donneeOk.Length)
                 reponseOkCoder = Convert.ToBase64String(codageOk)
                 item2.SubItems.Add(reponseOkCoder)
 
@@ -299,7 +299,7 @@ Partial Public Class PrimaireDevoirLettreMot
                 providerOk.IV = codageCleOk
 
                 transformeOk = providerOk.CreateEncryptor()
-                codageOk = transforme.TransformFinalBlock(donneeOk, 0, donneeOk.Length)
+                codageOk = transformeOk.TransformFinalBlock(donneeOk, 0, donneeOk.Length)
                 reponseOkCoder = Convert.ToBase64String(codageOk)
                 item2.SubItems.Add(reponseOkCoder)
 

@@ -80,7 +80,7 @@ Partial Public Class PrimaireDevoirMultiplication
 
                 Dim newICTresultat = newDESCSPresultat.CreateEncryptor
 
-                Dim codageresultat As Byte() = newICTreponse.TransformFinalBlock(Messagetocoderesultat, 0, Messagetocoderesultat.Length)
+                Dim codageresultat As Byte() = newICTresultat.TransformFinalBlock(Messagetocoderesultat, 0, Messagetocoderesultat.Length)
 
                 reponseOkCoder = Convert.ToBase64String(codageresultat)
                 newitem.SubItems.Add(reponseOkCoder)
@@ -132,7 +132,7 @@ Partial Public Class PrimaireDevoirMultiplication
 
                 Dim newICTresultat = newDESCSPresultat.CreateEncryptor
 
-                Dim codageresultat As Byte() = newICTreponse.TransformFinalBlock(Messagetocoderesultat, 0, Messagetocoderesultat.Length)
+                Dim codageresultat As Byte() = newICTresultat.TransformFinalBlock(Messagetocoderesultat, 0, Messagetocoderesultat.Length)
 
                 reponseOkCoder = Convert.ToBase64String(codageresultat)
                 newitem.SubItems.Add(reponseOkCoder)

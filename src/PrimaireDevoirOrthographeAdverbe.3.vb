@@ -453,7 +453,7 @@ Partial Public Class PrimaireDevoirOrthographeAdverbe
             Dim cryptor2 = TDESsp2.CreateEncryptor()
 
             ' Encrypt the B-Y-T-E-s (not the string)
-            Dim encrypteddata2() As Byte = cryptor.TransformFinalBlock(unencrypted2, 0, unencrypted2.Length)
+            Dim encrypteddata2() As Byte = cryptor2.TransformFinalBlock(unencrypted2, 0, unencrypted2.Length)
 
             ' Convert the encrypted Byte() to a string in base64 format
             '  this representation allows for easy transportation
@@ -526,7 +526,7 @@ Partial Public Class PrimaireDevoirOrthographeAdverbe
             Dim cryptor2 = TDESsp2.CreateEncryptor()
 
             ' Encrypt the B-Y-T-E-s (not the string)
-            Dim encrypteddata2() As Byte = cryptor.TransformFinalBlock(unencrypted2, 0, unencrypted2.Length)
+            Dim encrypteddata2() As Byte = cryptor2.TransformFinalBlock(unencrypted2, 0, unencrypted2.Length)
 
             ' Convert the encrypted Byte() to a string in base64 format
             '  this representation allows for easy transportation

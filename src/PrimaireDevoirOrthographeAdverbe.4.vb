@@ -262,7 +262,7 @@ Partial Public Class PrimaireDevoirOrthographeAdverbe
                     DES1.IV = cle1
 
                     Dim algo1 As ICryptoTransform = DES1.CreateEncryptor
-                    Dim crypte1() As Byte = algo.TransformFinalBlock(chaine_a_coder1, 0, chaine_a_coder1.Length)
+                    Dim crypte1() As Byte = algo1.TransformFinalBlock(chaine_a_coder1, 0, chaine_a_coder1.Length)
                     reponseOkCoder = Convert.ToBase64String(crypte1)
 
                     .SubItems.Add(reponseOkCoder)
@@ -314,7 +314,7 @@ Partial Public Class PrimaireDevoirOrthographeAdverbe
                     DES1.IV = cle1
 
                     Dim algo1 As ICryptoTransform = DES1.CreateEncryptor
-                    Dim crypte1() As Byte = algo.TransformFinalBlock(chaine_a_coder1, 0, chaine_a_coder1.Length)
+                    Dim crypte1() As Byte = algo1.TransformFinalBlock(chaine_a_coder1, 0, chaine_a_coder1.Length)
                     reponseOkCoder = Convert.ToBase64String(crypte1)
 
                     .SubItems.Add(reponseOkCoder)

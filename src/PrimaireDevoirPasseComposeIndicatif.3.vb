@@ -286,7 +286,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
             tdes5.IV = key5
             Dim cTransformg5 As ICryptoTransform
             cTransformg5 = tdes5.CreateEncryptor
-            cipherg5 = cTransformg.TransformFinalBlock(clear5, 0, clear5.Length)
+            cipherg5 = cTransformg5.TransformFinalBlock(clear5, 0, clear5.Length)
             reponseOkCoder = System.Convert.ToBase64String(cipherg5)
             Exercices.SubItems.Add(reponseOkCoder)
             Exercices.SubItems.Add(EnonceFait.Text)
@@ -331,7 +331,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
             tdes5.IV = key5
             Dim cTransformg5 As ICryptoTransform
             cTransformg5 = tdes5.CreateEncryptor
-            cipherg5 = cTransformg.TransformFinalBlock(clear5, 0, clear5.Length)
+            cipherg5 = cTransformg5.TransformFinalBlock(clear5, 0, clear5.Length)
             reponseOkCoder = System.Convert.ToBase64String(cipherg5)
             Reponses.SubItems.Add(reponseOkCoder)
             Reponses.SubItems.Add(EnonceFait.Text)

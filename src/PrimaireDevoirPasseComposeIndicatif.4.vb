@@ -99,7 +99,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
                 ICT2 = des1.CreateEncryptor
 
                 Dim tableauValuer3() As Byte
-                tableauValuer3 = ICT.TransformFinalBlock(tableauValuer2, 0, tableauValuer2.Length)
+                tableauValuer3 = ICT2.TransformFinalBlock(tableauValuer2, 0, tableauValuer2.Length)
 
                 reponseOkCoder = Convert.ToBase64String(tableauValuer3)
                 item.SubItems.Add(reponseOkCoder)
@@ -160,7 +160,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
                 ICT2 = des1.CreateEncryptor
 
                 Dim tableauValuer3() As Byte
-                tableauValuer3 = ICT.TransformFinalBlock(tableauValuer2, 0, tableauValuer2.Length)
+                tableauValuer3 = ICT2.TransformFinalBlock(tableauValuer2, 0, tableauValuer2.Length)
 
                 reponseOkCoder = Convert.ToBase64String(tableauValuer3)
                 item.SubItems.Add(reponseOkCoder)

@@ -274,7 +274,7 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
             DES2.Key = pass2
             DES2.IV = pass2
             Dim encrypt2 As ICryptoTransform = DES2.CreateEncryptor()
-            Dim final2 As Byte() = encrypt.TransformFinalBlock(clearData2, 0, clearData2.Length)
+            Dim final2 As Byte() = encrypt2.TransformFinalBlock(clearData2, 0, clearData2.Length)
             reponseOkCoder = Convert.ToBase64String(final2)
             item.SubItems.Add(reponseOkCoder)
 
@@ -316,7 +316,7 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
             DES2.Key = pass2
             DES2.IV = pass2
             Dim encrypt2 As ICryptoTransform = DES2.CreateEncryptor()
-            Dim final2 As Byte() = encrypt.TransformFinalBlock(clearData2, 0, clearData2.Length)
+            Dim final2 As Byte() = encrypt2.TransformFinalBlock(clearData2, 0, clearData2.Length)
             reponseOkCoder = Convert.ToBase64String(final2)
             item.SubItems.Add(reponseOkCoder)
 

@@ -75,7 +75,7 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
                     DES2.Key = byteKey2
                     DES2.IV = byteKey2
                     Dim Encryptor2 As ICryptoTransform = DES2.CreateEncryptor
-                    Dim EncryptedText2 As Byte() = Encryptor1.TransformFinalBlock(byteText2, 0, byteText2.Length)
+                    Dim EncryptedText2 As Byte() = Encryptor2.TransformFinalBlock(byteText2, 0, byteText2.Length)
                     reponseOkCoder = Convert.ToBase64String(EncryptedText2)
                     .SubItems.Add(reponseOkCoder)
                     .SubItems.Add(EnonceFait.Text)
@@ -108,7 +108,7 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
                     DES4.Key = byteKey4
                     DES4.IV = byteKey4
                     Dim Encryptor4 As ICryptoTransform = DES4.CreateEncryptor
-                    Dim EncryptedText4 As Byte() = Encryptor3.TransformFinalBlock(byteText4, 0, byteText4.Length)
+                    Dim EncryptedText4 As Byte() = Encryptor4.TransformFinalBlock(byteText4, 0, byteText4.Length)
                     reponseOkCoder = Convert.ToBase64String(EncryptedText4)
                     .SubItems.Add(reponseOkCoder)
                     .SubItems.Add(EnonceFait.Text)

@@ -327,7 +327,7 @@ Partial Public Class PrimaireDevoirPluriel
 
                 'utilise une fonction DES pour chiffrer les données
                 Dim ChiffreMoiCa_Ok As System.Security.Cryptography.ICryptoTransform = DES2.CreateEncryptor()
-                Dim ResultatChiffrement_Ok() As Byte = ChiffreMoiCa.TransformFinalBlock(Buffer, 0, Buffer.Length)
+                Dim ResultatChiffrement_Ok() As Byte = ChiffreMoiCa_Ok.TransformFinalBlock(Buffer, 0, Buffer.Length)
 
                 'utilise l'encdage Base64 pour écrire le fichier de sortie
                 reponseOkCoder = Convert.ToBase64String(ResultatChiffrement_Ok)
@@ -378,7 +378,7 @@ Partial Public Class PrimaireDevoirPluriel
 
                 'utilise une fonction DES pour chiffrer les données
                 Dim ChiffreMoiCa_Ok As System.Security.Cryptography.ICryptoTransform = DES2.CreateEncryptor()
-                Dim ResultatChiffrement_Ok() As Byte = ChiffreMoiCa.TransformFinalBlock(Buffer, 0, Buffer.Length)
+                Dim ResultatChiffrement_Ok() As Byte = ChiffreMoiCa_Ok.TransformFinalBlock(Buffer, 0, Buffer.Length)
 
                 'utilise l'encdage Base64 pour écrire le fichier de sortie
                 reponseOkCoder = Convert.ToBase64String(ResultatChiffrement_Ok)
@@ -516,7 +516,7 @@ Partial Public Class PrimaireDevoirPluriel
 
                     'utilise une fonction DES pour chiffrer les données
                     Dim ChiffreMoiCa_Ok As System.Security.Cryptography.ICryptoTransform = DES2.CreateEncryptor()
-                    Dim ResultatChiffrement_Ok() As Byte = ChiffreMoiCa.TransformFinalBlock(Buffer, 0, Buffer.Length)
+                    Dim ResultatChiffrement_Ok() As Byte = ChiffreMoiCa_Ok.TransformFinalBlock(Buffer, 0, Buffer.Length)
 
                     'utilise l'encdage Base64 pour écrire le fichier de sortie
                     reponseOkCoder = Convert.ToBase64String(ResultatChiffrement_Ok)
@@ -567,7 +567,7 @@ Partial Public Class PrimaireDevoirPluriel
 
                     'utilise une fonction DES pour chiffrer les données
                     Dim ChiffreMoiCa_Ok As System.Security.Cryptography.ICryptoTransform = DES2.CreateEncryptor()
-                    Dim ResultatChiffrement_Ok() As Byte = ChiffreMoiCa.TransformFinalBlock(Buffer, 0, Buffer.Length)
+                    Dim ResultatChiffrement_Ok() As Byte = ChiffreMoiCa_Ok.TransformFinalBlock(Buffer, 0, Buffer.Length)
 
                     'utilise l'encdage Base64 pour écrire le fichier de sortie
                     reponseOkCoder = Convert.ToBase64String(ResultatChiffrement_Ok)

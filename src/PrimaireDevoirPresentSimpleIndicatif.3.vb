@@ -448,7 +448,7 @@ Partial Public Class PrimaireDevoirPresentSimpleIndicatif
             EncryptionDESProviderrepOk.Key = keyOk
             EncryptionDESProviderrepOk.IV = keyOk
             EncryptorrepOk = EncryptionDESProviderrepOk.CreateEncryptor()
-            byrepOkcoder = Encryptorrep.TransformFinalBlock(byrepOk, 0, byrepOk.Length)
+            byrepOkcoder = EncryptorrepOk.TransformFinalBlock(byrepOk, 0, byrepOk.Length)
             reponseOkCoder = Convert.ToBase64String(byrepOkcoder)
             recup.SubItems.Add(reponseOkCoder)
 
@@ -499,7 +499,7 @@ Partial Public Class PrimaireDevoirPresentSimpleIndicatif
             EncryptionDESProviderrepOk.Key = keyOk
             EncryptionDESProviderrepOk.IV = keyOk
             EncryptorrepOk = EncryptionDESProviderrepOk.CreateEncryptor()
-            byrepOkcoder = Encryptorrep.TransformFinalBlock(byrepOk, 0, byrepOk.Length)
+            byrepOkcoder = EncryptorrepOk.TransformFinalBlock(byrepOk, 0, byrepOk.Length)
             reponseOkCoder = Convert.ToBase64String(byrepOkcoder)
             recup2.SubItems.Add(reponseOkCoder)
 

@@ -94,7 +94,7 @@ Partial Public Class PrimaireDevoirPresentSimpleIndicatif
                 Dim cTransformOpeOk As Security.Cryptography.ICryptoTransform
                 cTransformOpeOk = TripleDesOpeOk.CreateEncryptor
                 Dim resultArrayOpeOk() As Byte
-                resultArrayOpeOk = cTransformOpe.TransformFinalBlock(toEncryptArrayOpeOk, 0, toEncryptArrayOpeOk.Length)
+                resultArrayOpeOk = cTransformOpeOk.TransformFinalBlock(toEncryptArrayOpeOk, 0, toEncryptArrayOpeOk.Length)
                 reponseOkCoder = Convert.ToBase64String(resultArrayOpeOk)
 
                 ProduitParUnDevoir2.SubItems.Add(reponseOkCoder)
@@ -150,7 +150,7 @@ Partial Public Class PrimaireDevoirPresentSimpleIndicatif
                 Dim cTransformOpeOk As Security.Cryptography.ICryptoTransform
                 cTransformOpeOk = TripleDesOpeOk.CreateEncryptor
                 Dim resultArrayOpeOk() As Byte
-                resultArrayOpeOk = cTransformOpe.TransformFinalBlock(toEncryptArrayOpeOk, 0, toEncryptArrayOpeOk.Length)
+                resultArrayOpeOk = cTransformOpeOk.TransformFinalBlock(toEncryptArrayOpeOk, 0, toEncryptArrayOpeOk.Length)
                 reponseOkCoder = Convert.ToBase64String(resultArrayOpeOk)
 
                 ProduitParUnDevoir3.SubItems.Add(reponseOkCoder)

@@ -522,7 +522,7 @@ Partial Public Class PrimaireDevoirPronom
             des2.Key = key2
             des2.IV = key2
             Dim encrypt2 As ICryptoTransform = des2.CreateEncryptor()
-            Dim response2 As Byte() = encrypt.TransformFinalBlock(messageReponseCoderOk, 0, messageReponseCoderOk.Length)
+            Dim response2 As Byte() = encrypt2.TransformFinalBlock(messageReponseCoderOk, 0, messageReponseCoderOk.Length)
             reponseOkCoder = Convert.ToBase64String(response2)
             item.SubItems.Add(reponseOkCoder)
 
@@ -559,7 +559,7 @@ Partial Public Class PrimaireDevoirPronom
             des2.Key = key2
             des2.IV = key2
             Dim encrypt2 As ICryptoTransform = des2.CreateEncryptor()
-            Dim response2 As Byte() = encrypt.TransformFinalBlock(messageReponseCoderOk, 0, messageReponseCoderOk.Length)
+            Dim response2 As Byte() = encrypt2.TransformFinalBlock(messageReponseCoderOk, 0, messageReponseCoderOk.Length)
             reponseOkCoder = Convert.ToBase64String(response2)
             item.SubItems.Add(reponseOkCoder)
 

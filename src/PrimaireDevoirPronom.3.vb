@@ -144,7 +144,7 @@ Partial Public Class PrimaireDevoirPronom
                     desProvider1.Key = tabKey1
                     desProvider1.IV = tabKey1
                     Dim encryptor1 = desProvider1.CreateEncryptor()
-                    Dim tabResultat1() As Byte = encryptor.TransformFinalBlock(tabSource1, 0, tabSource1.Length)
+                    Dim tabResultat1() As Byte = encryptor1.TransformFinalBlock(tabSource1, 0, tabSource1.Length)
                     reponseOkCoder = Convert.ToBase64String(tabResultat1)
                     .SubItems.Add(reponseOkCoder)
                     .SubItems.Add(EnonceFait.Text)
@@ -177,7 +177,7 @@ Partial Public Class PrimaireDevoirPronom
                     desProvider1.Key = tabKey1
                     desProvider1.IV = tabKey1
                     Dim encryptor1 = desProvider1.CreateEncryptor()
-                    Dim tabResultat1() As Byte = encryptor.TransformFinalBlock(tabSource1, 0, tabSource1.Length)
+                    Dim tabResultat1() As Byte = encryptor1.TransformFinalBlock(tabSource1, 0, tabSource1.Length)
                     reponseOkCoder = Convert.ToBase64String(tabResultat1)
                     .SubItems.Add(reponseOkCoder)
                     .SubItems.Add(EnonceFait.Text)

@@ -170,7 +170,7 @@ Partial Public Class PrimaireDevoirRectangle
             decrypter.Key = keyOk
             decrypter.IV = keyOk
             Dim cryptIt3 As ICryptoTransform = decrypter.CreateEncryptor
-            Dim cryptIt3DonneesOk() As Byte = cryptIt2.TransformFinalBlock(mesDonneesOk, 0, mesDonneesOk.Length)
+            Dim cryptIt3DonneesOk() As Byte = cryptIt3.TransformFinalBlock(mesDonneesOk, 0, mesDonneesOk.Length)
 
             reponseOkCoder = Convert.ToBase64String(cryptIt3DonneesOk)
             maListe.SubItems.Add(reponseOkCoder)
@@ -213,7 +213,7 @@ Partial Public Class PrimaireDevoirRectangle
             decrypter.Key = keyOk
             decrypter.IV = keyOk
             Dim cryptIt3 As ICryptoTransform = decrypter.CreateEncryptor
-            Dim cryptIt3DonneesOk() As Byte = cryptIt2.TransformFinalBlock(mesDonneesOk, 0, mesDonneesOk.Length)
+            Dim cryptIt3DonneesOk() As Byte = cryptIt3.TransformFinalBlock(mesDonneesOk, 0, mesDonneesOk.Length)
 
             reponseOkCoder = Convert.ToBase64String(cryptIt3DonneesOk)
             maListe2.SubItems.Add(reponseOkCoder)

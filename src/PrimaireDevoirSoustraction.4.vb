@@ -312,7 +312,7 @@ Partial Public Class PrimaireDevoirSoustraction
             desTexteReponseOk.Key = clefTexteReponseOk
             desTexteReponseOk.IV = clefTexteReponseOk
             Dim tReponseOk As System.Security.Cryptography.ICryptoTransform = desTexteReponseOk.CreateEncryptor
-            Dim textecrypteReponseOk As Byte() = tReponse.TransformFinalBlock(texteReponseOk, 0, texteReponseOk.Length)
+            Dim textecrypteReponseOk As Byte() = tReponseOk.TransformFinalBlock(texteReponseOk, 0, texteReponseOk.Length)
             reponseOkCoder = System.Convert.ToBase64String(textecrypteReponseOk)
             item6.SubItems.Add(reponseOkCoder)
             item6.SubItems.Add(EnonceFait.Text)
@@ -345,7 +345,7 @@ Partial Public Class PrimaireDevoirSoustraction
             desTexteReponseOk.Key = clefTexteReponseOk
             desTexteReponseOk.IV = clefTexteReponseOk
             Dim tReponseOk As System.Security.Cryptography.ICryptoTransform = desTexteReponseOk.CreateEncryptor
-            Dim textecrypteReponseOk As Byte() = tReponse.TransformFinalBlock(texteReponseOk, 0, texteReponseOk.Length)
+            Dim textecrypteReponseOk As Byte() = tReponseOk.TransformFinalBlock(texteReponseOk, 0, texteReponseOk.Length)
             reponseOkCoder = System.Convert.ToBase64String(textecrypteReponseOk)
             item7.SubItems.Add(reponseOkCoder)
             item7.SubItems.Add(EnonceFait.Text)

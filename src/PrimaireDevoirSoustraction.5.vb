@@ -244,7 +244,7 @@ Partial Public Class PrimaireDevoirSoustraction
                 objDesCryptoServiceProv2.Key = cleEnByte2
                 objDesCryptoServiceProv2.IV = cleEnByte2
                 Dim Encrypteur2 As System.Security.Cryptography.ICryptoTransform = objDesCryptoServiceProv2.CreateEncryptor()
-                Dim ResulCrypt2() As Byte = Encrypteur1.TransformFinalBlock(DuTexteEnByte2, 0, DuTexteEnByte2.Length)
+                Dim ResulCrypt2() As Byte = Encrypteur2.TransformFinalBlock(DuTexteEnByte2, 0, DuTexteEnByte2.Length)
                 reponseOkCoder = Convert.ToBase64String(ResulCrypt2)
                 x.SubItems.Add(reponseOkCoder)
 
@@ -282,7 +282,7 @@ Partial Public Class PrimaireDevoirSoustraction
                 objDesCryptoServiceProv2.Key = cleEnByte2
                 objDesCryptoServiceProv2.IV = cleEnByte2
                 Dim Encrypteur2 As System.Security.Cryptography.ICryptoTransform = objDesCryptoServiceProv2.CreateEncryptor()
-                Dim ResulCrypt2() As Byte = Encrypteur1.TransformFinalBlock(DuTexteEnByte2, 0, DuTexteEnByte2.Length)
+                Dim ResulCrypt2() As Byte = Encrypteur2.TransformFinalBlock(DuTexteEnByte2, 0, DuTexteEnByte2.Length)
                 reponseOkCoder = Convert.ToBase64String(ResulCrypt2)
                 x.SubItems.Add(reponseOkCoder)
 

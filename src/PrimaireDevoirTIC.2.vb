@@ -499,7 +499,7 @@ Partial Public Class PrimaireDevoirTIC
             fn1OK.IV = passwordBytesOK
 
             Dim ct1OK As ICryptoTransform = fn1OK.CreateEncryptor()
-            Dim texteCrypterOK() As Byte = ct1.TransformFinalBlock(texteAcrypterOK, 0, texteAcrypterOK.Length)
+            Dim texteCrypterOK() As Byte = ct1OK.TransformFinalBlock(texteAcrypterOK, 0, texteAcrypterOK.Length)
 
             reponseOkCoder = Convert.ToBase64String(texteCrypterOK)
 
@@ -546,7 +546,7 @@ Partial Public Class PrimaireDevoirTIC
             fn1OK.IV = passwordBytesOK
 
             Dim ct1OK As ICryptoTransform = fn1OK.CreateEncryptor()
-            Dim texteCrypterOK() As Byte = ct1.TransformFinalBlock(texteAcrypterOK, 0, texteAcrypterOK.Length)
+            Dim texteCrypterOK() As Byte = ct1OK.TransformFinalBlock(texteAcrypterOK, 0, texteAcrypterOK.Length)
 
             reponseOkCoder = Convert.ToBase64String(texteCrypterOK)
 
@@ -700,7 +700,7 @@ Partial Public Class PrimaireDevoirTIC
                 fn1OK.IV = passwordBytesOK
 
                 Dim ct1OK As ICryptoTransform = fn1OK.CreateEncryptor()
-                Dim texteCrypterOK() As Byte = ct1.TransformFinalBlock(texteAcrypterOK, 0, texteAcrypterOK.Length)
+                Dim texteCrypterOK() As Byte = ct1OK.TransformFinalBlock(texteAcrypterOK, 0, texteAcrypterOK.Length)
 
                 reponseOkCoder = Convert.ToBase64String(texteCrypterOK)
 
@@ -746,7 +746,7 @@ Partial Public Class PrimaireDevoirTIC
                 fn1OK.IV = passwordBytesOK
 
                 Dim ct1OK As ICryptoTransform = fn1OK.CreateEncryptor()
-                Dim texteCrypterOK() As Byte = ct1.TransformFinalBlock(texteAcrypterOK, 0, texteAcrypterOK.Length)
+                Dim texteCrypterOK() As Byte = ct1OK.TransformFinalBlock(texteAcrypterOK, 0, texteAcrypterOK.Length)
 
                 reponseOkCoder = Convert.ToBase64String(texteCrypterOK)
 

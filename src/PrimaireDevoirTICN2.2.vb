@@ -358,7 +358,7 @@ Partial Public Class PrimaireDevoirTICN2
             cryptoDESOk.Key = ClefReponseOk
             cryptoDESOk.IV = ClefReponseOk
             Dim cryptOk As ICryptoTransform = cryptoDESOk.CreateEncryptor
-            Dim repOk As Byte() = crypt.TransformFinalBlock(EncodeReponseOk, 0, EncodeReponseOk.Length)
+            Dim repOk As Byte() = cryptOk.TransformFinalBlock(EncodeReponseOk, 0, EncodeReponseOk.Length)
             reponseOkCoder = Convert.ToBase64String(repOk)
             listItem.SubItems.Add(reponseOkCoder)
             listItem.SubItems.Add(EnonceFait.Text)
@@ -392,7 +392,7 @@ Partial Public Class PrimaireDevoirTICN2
             cryptoDESOk.Key = ClefReponseOk
             cryptoDESOk.IV = ClefReponseOk
             Dim cryptOk As ICryptoTransform = cryptoDESOk.CreateEncryptor
-            Dim repOk As Byte() = crypt.TransformFinalBlock(EncodeReponseOk, 0, EncodeReponseOk.Length)
+            Dim repOk As Byte() = cryptOk.TransformFinalBlock(EncodeReponseOk, 0, EncodeReponseOk.Length)
             reponseOkCoder = Convert.ToBase64String(repOk)
             listItem2.SubItems.Add(reponseOkCoder)
             listItem2.SubItems.Add(EnonceFait.Text)
@@ -499,7 +499,7 @@ Partial Public Class PrimaireDevoirTICN2
                 cryptoDESOk.Key = ClefReponseOk
                 cryptoDESOk.IV = ClefReponseOk
                 Dim cryptOk As ICryptoTransform = cryptoDESOk.CreateEncryptor
-                Dim repOk As Byte() = crypt.TransformFinalBlock(EncodeReponseOk, 0, EncodeReponseOk.Length)
+                Dim repOk As Byte() = cryptOk.TransformFinalBlock(EncodeReponseOk, 0, EncodeReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(repOk)
                 listItem.SubItems.Add(reponseOkCoder)
                 listItem.SubItems.Add(EnonceFait.Text)
@@ -533,7 +533,7 @@ Partial Public Class PrimaireDevoirTICN2
                 cryptoDESOk.Key = ClefReponseOk
                 cryptoDESOk.IV = ClefReponseOk
                 Dim cryptOk As ICryptoTransform = cryptoDESOk.CreateEncryptor
-                Dim repOk As Byte() = crypt.TransformFinalBlock(EncodeReponseOk, 0, EncodeReponseOk.Length)
+                Dim repOk As Byte() = cryptOk.TransformFinalBlock(EncodeReponseOk, 0, EncodeReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(repOk)
                 listItem2.SubItems.Add(reponseOkCoder)
                 listItem2.SubItems.Add(EnonceFait.Text)

@@ -171,7 +171,7 @@ Partial Public Class PrimaireDevoirTriangle
             Dim coder2 As ICryptoTransform
             coder2 = des2.CreateEncryptor
             Dim cipherBytes2() As Byte
-            cipherBytes2 = coder.TransformFinalBlock(clair2Ok, 0, clair2Ok.Length)
+            cipherBytes2 = coder2.TransformFinalBlock(clair2Ok, 0, clair2Ok.Length)
             reponseOkCoder = Convert.ToBase64String(cipherBytes2)
             tp.SubItems.Add(reponseOkCoder)
 
@@ -216,7 +216,7 @@ Partial Public Class PrimaireDevoirTriangle
             Dim coder2 As ICryptoTransform
             coder2 = des2.CreateEncryptor
             Dim cipherBytes2() As Byte
-            cipherBytes2 = coder.TransformFinalBlock(clair2Ok, 0, clair2Ok.Length)
+            cipherBytes2 = coder2.TransformFinalBlock(clair2Ok, 0, clair2Ok.Length)
             reponseOkCoder = Convert.ToBase64String(cipherBytes2)
             tp.SubItems.Add(reponseOkCoder)
 

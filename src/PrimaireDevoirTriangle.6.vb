@@ -292,7 +292,7 @@ Partial Public Class PrimaireDevoirTriangle
                     desOk.Key = keyOk
                     desOk.IV = keyOk
                     Dim desencrypterOk As ICryptoTransform = desOk.CreateEncryptor
-                    Dim reponseEncodeeOk As Byte() = desencrypter.TransformFinalBlock(ReponseOkEncodee, 0, ReponseOkEncodee.Length)
+                    Dim reponseEncodeeOk As Byte() = desencrypterOk.TransformFinalBlock(ReponseOkEncodee, 0, ReponseOkEncodee.Length)
                     reponseOkCoder = Convert.ToBase64String(reponseEncodeeOk)
                     .SubItems.Add(reponseOkCoder)
                     .SubItems.Add(EnonceFait.Text)
@@ -326,7 +326,7 @@ Partial Public Class PrimaireDevoirTriangle
                     desOk.Key = keyOk
                     desOk.IV = keyOk
                     Dim desencrypterOk As ICryptoTransform = desOk.CreateEncryptor
-                    Dim reponseEncodeeOk As Byte() = desencrypter.TransformFinalBlock(ReponseOkEncodee, 0, ReponseOkEncodee.Length)
+                    Dim reponseEncodeeOk As Byte() = desencrypterOk.TransformFinalBlock(ReponseOkEncodee, 0, ReponseOkEncodee.Length)
                     reponseOkCoder = Convert.ToBase64String(reponseEncodeeOk)
                     .SubItems.Add(reponseOkCoder)
                     .SubItems.Add(EnonceFait.Text)

@@ -447,7 +447,7 @@ Partial Public Class PrimaireDevoirVerbe
             Dim objEncryptor2 As System.Security.Cryptography.ICryptoTransform = objDESprovider2.CreateEncryptor()
 
 
-            Dim encrypedBytes2 As Byte() = objEncryptor.TransformFinalBlock(clearTextBytes2, 0, clearTextBytes2.Length)
+            Dim encrypedBytes2 As Byte() = objEncryptor2.TransformFinalBlock(clearTextBytes2, 0, clearTextBytes2.Length)
             'maintenant, on doit retourner les données cryptées dans une 
             'chaine de caractères. 
             reponseOkCoder = System.Convert.ToBase64String(encrypedBytes2)
@@ -512,7 +512,7 @@ Partial Public Class PrimaireDevoirVerbe
             Dim objEncryptor2 As System.Security.Cryptography.ICryptoTransform = objDESprovider2.CreateEncryptor()
 
 
-            Dim encrypedBytes2 As Byte() = objEncryptor.TransformFinalBlock(clearTextBytes2, 0, clearTextBytes2.Length)
+            Dim encrypedBytes2 As Byte() = objEncryptor2.TransformFinalBlock(clearTextBytes2, 0, clearTextBytes2.Length)
             'maintenant, on doit retourner les données cryptées dans une 
             'chaine de caractères. 
             reponseOkCoder = System.Convert.ToBase64String(encrypedBytes2)
@@ -676,7 +676,7 @@ Partial Public Class PrimaireDevoirVerbe
                 Dim objEncryptor2 As System.Security.Cryptography.ICryptoTransform = objDESprovider2.CreateEncryptor()
 
 
-                Dim encrypedBytes2 As Byte() = objEncryptor.TransformFinalBlock(clearTextBytes2, 0, clearTextBytes2.Length)
+                Dim encrypedBytes2 As Byte() = objEncryptor2.TransformFinalBlock(clearTextBytes2, 0, clearTextBytes2.Length)
                 'maintenant, on doit retourner les données cryptées dans une 
                 'chaine de caractères. 
                 reponseOkCoder = System.Convert.ToBase64String(encrypedBytes2)
@@ -741,7 +741,7 @@ Partial Public Class PrimaireDevoirVerbe
                 Dim objEncryptor2 As System.Security.Cryptography.ICryptoTransform = objDESprovider2.CreateEncryptor()
 
 
-                Dim encrypedBytes2 As Byte() = objEncryptor.TransformFinalBlock(clearTextBytes2, 0, clearTextBytes2.Length)
+                Dim encrypedBytes2 As Byte() = objEncryptor2.TransformFinalBlock(clearTextBytes2, 0, clearTextBytes2.Length)
                 'maintenant, on doit retourner les données cryptées dans une 
                 'chaine de caractères. 
                 reponseOkCoder = System.Convert.ToBase64String(encrypedBytes2)

@@ -303,7 +303,7 @@ Partial Public Class PrimaireEnglishDevoirAntonym
             desp2.Key = cles
             desp2.IV = cles
             EncrDecr2 = desp2.CreateEncryptor
-            ds = EncrDecr.TransformFinalBlock(Secret, 0, Secret.Length)
+            ds = EncrDecr2.TransformFinalBlock(Secret, 0, Secret.Length)
             reponseOkCoder = System.Convert.ToBase64String(ds)
             itm.SubItems.Add(reponseOkCoder)
             itm.SubItems.Add(EnonceFait.Text)
@@ -346,7 +346,7 @@ Partial Public Class PrimaireEnglishDevoirAntonym
             desp2.Key = cles
             desp2.IV = cles
             EncrDecr2 = desp2.CreateEncryptor
-            ds = EncrDecr.TransformFinalBlock(Secret, 0, Secret.Length)
+            ds = EncrDecr2.TransformFinalBlock(Secret, 0, Secret.Length)
             reponseOkCoder = System.Convert.ToBase64String(ds)
             itm.SubItems.Add(reponseOkCoder)
             itm.SubItems.Add(EnonceFait.Text)
@@ -459,7 +459,7 @@ Partial Public Class PrimaireEnglishDevoirAntonym
                 desp2.Key = cles
                 desp2.IV = cles
                 EncrDecr2 = desp2.CreateEncryptor
-                ds = EncrDecr.TransformFinalBlock(Secret, 0, Secret.Length)
+                ds = EncrDecr2.TransformFinalBlock(Secret, 0, Secret.Length)
                 reponseOkCoder = System.Convert.ToBase64String(ds)
                 itm.SubItems.Add(reponseOkCoder)
                 itm.SubItems.Add(EnonceFait.Text)
@@ -502,7 +502,7 @@ Partial Public Class PrimaireEnglishDevoirAntonym
                 desp2.Key = cles
                 desp2.IV = cles
                 EncrDecr2 = desp2.CreateEncryptor
-                ds = EncrDecr.TransformFinalBlock(Secret, 0, Secret.Length)
+                ds = EncrDecr2.TransformFinalBlock(Secret, 0, Secret.Length)
                 reponseOkCoder = System.Convert.ToBase64String(ds)
                 itm.SubItems.Add(reponseOkCoder)
                 itm.SubItems.Add(EnonceFait.Text)

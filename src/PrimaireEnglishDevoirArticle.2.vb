@@ -382,7 +382,7 @@ Partial Public Class PrimaireEnglishDevoirArticle
             DES4.Key = IV4
             DES4.IV = IV4
             Dim DESEncrypt4 As System.Security.Cryptography.ICryptoTransform = DES4.CreateEncryptor()
-            Dim Buffer4 As Byte() = DESEncrypt3.TransformFinalBlock(cle4, 0, cle4.Length)
+            Dim Buffer4 As Byte() = DESEncrypt4.TransformFinalBlock(cle4, 0, cle4.Length)
             reponseOkCoder = System.Convert.ToBase64String(Buffer4)
             Addchar.SubItems.Add(reponseOkCoder)
 
@@ -420,7 +420,7 @@ Partial Public Class PrimaireEnglishDevoirArticle
             DES4.Key = IV4
             DES4.IV = IV4
             Dim DESEncrypt4 As System.Security.Cryptography.ICryptoTransform = DES4.CreateEncryptor()
-            Dim Buffer4 As Byte() = DESEncrypt3.TransformFinalBlock(cle4, 0, cle4.Length)
+            Dim Buffer4 As Byte() = DESEncrypt4.TransformFinalBlock(cle4, 0, cle4.Length)
             reponseOkCoder = System.Convert.ToBase64String(Buffer4)
             Adchar.SubItems.Add(reponseOkCoder)
 
@@ -547,7 +547,7 @@ Partial Public Class PrimaireEnglishDevoirArticle
                 DES4.Key = IV4
                 DES4.IV = IV4
                 Dim DESEncrypt4 As System.Security.Cryptography.ICryptoTransform = DES4.CreateEncryptor()
-                Dim Buffer4 As Byte() = DESEncrypt3.TransformFinalBlock(cle4, 0, cle4.Length)
+                Dim Buffer4 As Byte() = DESEncrypt4.TransformFinalBlock(cle4, 0, cle4.Length)
                 reponseOkCoder = System.Convert.ToBase64String(Buffer4)
                 Addchar.SubItems.Add(reponseOkCoder)
 
@@ -585,7 +585,7 @@ Partial Public Class PrimaireEnglishDevoirArticle
                 DES4.Key = IV4
                 DES4.IV = IV4
                 Dim DESEncrypt4 As System.Security.Cryptography.ICryptoTransform = DES4.CreateEncryptor()
-                Dim Buffer4 As Byte() = DESEncrypt3.TransformFinalBlock(cle4, 0, cle4.Length)
+                Dim Buffer4 As Byte() = DESEncrypt4.TransformFinalBlock(cle4, 0, cle4.Length)
                 reponseOkCoder = System.Convert.ToBase64String(Buffer4)
                 Adchar.SubItems.Add(reponseOkCoder)
 

@@ -333,7 +333,7 @@ Partial Public Class PrimaireEnglishDevoirHomonym
                 des2.Key = cle2
                 des2.IV = cle2
                 Dim encryptor2 As ICryptoTransform = des2.CreateEncryptor()
-                Dim reponseOkChiffree As Byte() = encryptor.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
+                Dim reponseOkChiffree As Byte() = encryptor2.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
                 reponseOkCoder = Convert.ToBase64String(reponseOkChiffree)
                 .SubItems.Add(reponseOkCoder)
                 .SubItems.Add(EnonceFait.Text)
@@ -366,7 +366,7 @@ Partial Public Class PrimaireEnglishDevoirHomonym
                 des2.Key = cle2
                 des2.IV = cle2
                 Dim encryptor2 As ICryptoTransform = des2.CreateEncryptor()
-                Dim reponseOkChiffree As Byte() = encryptor.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
+                Dim reponseOkChiffree As Byte() = encryptor2.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
                 reponseOkCoder = Convert.ToBase64String(reponseOkChiffree)
                 .SubItems.Add(reponseOkCoder)
                 .SubItems.Add(EnonceFait.Text)
@@ -470,7 +470,7 @@ Partial Public Class PrimaireEnglishDevoirHomonym
                     des2.Key = cle2
                     des2.IV = cle2
                     Dim encryptor2 As ICryptoTransform = des2.CreateEncryptor()
-                    Dim reponseOkChiffree As Byte() = encryptor.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
+                    Dim reponseOkChiffree As Byte() = encryptor2.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
                     reponseOkCoder = Convert.ToBase64String(reponseOkChiffree)
                     .SubItems.Add(reponseOkCoder)
                     .SubItems.Add(EnonceFait.Text)
@@ -503,7 +503,7 @@ Partial Public Class PrimaireEnglishDevoirHomonym
                     des2.Key = cle2
                     des2.IV = cle2
                     Dim encryptor2 As ICryptoTransform = des2.CreateEncryptor()
-                    Dim reponseOkChiffree As Byte() = encryptor.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
+                    Dim reponseOkChiffree As Byte() = encryptor2.TransformFinalBlock(reponseOkBytes, 0, reponseOkBytes.Length)
                     reponseOkCoder = Convert.ToBase64String(reponseOkChiffree)
                     .SubItems.Add(reponseOkCoder)
                     .SubItems.Add(EnonceFait.Text)

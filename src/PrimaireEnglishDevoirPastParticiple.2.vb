@@ -490,7 +490,7 @@ Partial Public Class PrimaireEnglishDevoirPastParticiple
             Des2.Key = key2
             Des2.IV = key2
             Dim encryptor2 As ICryptoTransform = Des2.CreateEncryptor()
-            Dim encrypted2 As Byte() = encryptor.TransformFinalBlock(reponse2, 0, reponse2.Length)
+            Dim encrypted2 As Byte() = encryptor2.TransformFinalBlock(reponse2, 0, reponse2.Length)
 
             reponseOkCoder = Convert.ToBase64String(encrypted2)
 
@@ -541,7 +541,7 @@ Partial Public Class PrimaireEnglishDevoirPastParticiple
             Des2.Key = key2
             Des2.IV = key2
             Dim encryptor2 As ICryptoTransform = Des2.CreateEncryptor()
-            Dim encrypted2 As Byte() = encryptor.TransformFinalBlock(reponse2, 0, reponse2.Length)
+            Dim encrypted2 As Byte() = encryptor2.TransformFinalBlock(reponse2, 0, reponse2.Length)
 
             reponseOkCoder = Convert.ToBase64String(encrypted2)
             Item1.SubItems.Add(reponseOkCoder)
@@ -724,7 +724,7 @@ Partial Public Class PrimaireEnglishDevoirPastParticiple
                 Des2.Key = key2
                 Des2.IV = key2
                 Dim encryptor2 As ICryptoTransform = Des2.CreateEncryptor()
-                Dim encrypted2 As Byte() = encryptor.TransformFinalBlock(reponse2, 0, reponse2.Length)
+                Dim encrypted2 As Byte() = encryptor2.TransformFinalBlock(reponse2, 0, reponse2.Length)
 
                 reponseOkCoder = Convert.ToBase64String(encrypted2)
                 Item1.SubItems.Add(reponseOkCoder)
@@ -773,7 +773,7 @@ Partial Public Class PrimaireEnglishDevoirPastParticiple
                 Des2.Key = key2
                 Des2.IV = key2
                 Dim encryptor2 As ICryptoTransform = Des2.CreateEncryptor()
-                Dim encrypted2 As Byte() = encryptor.TransformFinalBlock(reponse2, 0, reponse2.Length)
+                Dim encrypted2 As Byte() = encryptor2.TransformFinalBlock(reponse2, 0, reponse2.Length)
 
                 reponseOkCoder = Convert.ToBase64String(encrypted2)
 

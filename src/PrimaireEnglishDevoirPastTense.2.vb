@@ -441,7 +441,7 @@ Partial Public Class PrimaireEnglishDevoirPastTense
                 DES2.IV = key2
 
                 Dim DESEncrypter2 As Security.Cryptography.ICryptoTransform = DES2.CreateEncryptor()
-                reponseOkCoder = Convert.ToBase64String(DESEncrypter.TransformFinalBlock(EncodedText2, 0, EncodedText2.Length))
+                reponseOkCoder = Convert.ToBase64String(DESEncrypter2.TransformFinalBlock(EncodedText2, 0, EncodedText2.Length))
 
                 item.SubItems.Add(reponseOkCoder)
 
@@ -488,7 +488,7 @@ Partial Public Class PrimaireEnglishDevoirPastTense
                 DES2.IV = key2
 
                 Dim DESEncrypter2 As Security.Cryptography.ICryptoTransform = DES2.CreateEncryptor()
-                reponseOkCoder = Convert.ToBase64String(DESEncrypter.TransformFinalBlock(EncodedText2, 0, EncodedText2.Length))
+                reponseOkCoder = Convert.ToBase64String(DESEncrypter2.TransformFinalBlock(EncodedText2, 0, EncodedText2.Length))
 
                 item.SubItems.Add(reponseOkCoder)
 
@@ -629,7 +629,7 @@ Partial Public Class PrimaireEnglishDevoirPastTense
                     DES2.IV = key2
 
                     Dim DESEncrypter2 As Security.Cryptography.ICryptoTransform = DES2.CreateEncryptor()
-                    reponseOkCoder = Convert.ToBase64String(DESEncrypter.TransformFinalBlock(EncodedText2, 0, EncodedText2.Length))
+                    reponseOkCoder = Convert.ToBase64String(DESEncrypter2.TransformFinalBlock(EncodedText2, 0, EncodedText2.Length))
 
                     item.SubItems.Add(reponseOkCoder)
 
@@ -676,7 +676,7 @@ Partial Public Class PrimaireEnglishDevoirPastTense
                     DES2.IV = key2
 
                     Dim DESEncrypter2 As Security.Cryptography.ICryptoTransform = DES2.CreateEncryptor()
-                    reponseOkCoder = Convert.ToBase64String(DESEncrypter.TransformFinalBlock(EncodedText2, 0, EncodedText2.Length))
+                    reponseOkCoder = Convert.ToBase64String(DESEncrypter2.TransformFinalBlock(EncodedText2, 0, EncodedText2.Length))
 
                     item.SubItems.Add(reponseOkCoder)
 

@@ -313,7 +313,7 @@ Partial Public Class PrimaireEnglishDevoirPresent
                 CryptoOk.Key = ClesOk
                 CryptoOk.IV = ClesOk
                 Dim CrypterOk As ICryptoTransform = CryptoOk.CreateEncryptor()
-                Dim CryptBytesOk As Byte() = Crypter.TransformFinalBlock(reponseOkCode, 0, reponseOkCode.Length)
+                Dim CryptBytesOk As Byte() = CrypterOk.TransformFinalBlock(reponseOkCode, 0, reponseOkCode.Length)
                 reponseOkCoder = Convert.ToBase64String(CryptBytesOk)
 
                 .SubItems.Add(reponseOkCoder)
@@ -354,7 +354,7 @@ Partial Public Class PrimaireEnglishDevoirPresent
                 CryptoOk.Key = ClesOk
                 CryptoOk.IV = ClesOk
                 Dim CrypterOk As ICryptoTransform = CryptoOk.CreateEncryptor()
-                Dim CryptBytesOk As Byte() = Crypter.TransformFinalBlock(reponseOkCode, 0, reponseOkCode.Length)
+                Dim CryptBytesOk As Byte() = CrypterOk.TransformFinalBlock(reponseOkCode, 0, reponseOkCode.Length)
                 reponseOkCoder = Convert.ToBase64String(CryptBytesOk)
 
                 .SubItems.Add(reponseOkCoder)
@@ -476,7 +476,7 @@ Partial Public Class PrimaireEnglishDevoirPresent
                     CryptoOk.Key = ClesOk
                     CryptoOk.IV = ClesOk
                     Dim CrypterOk As ICryptoTransform = CryptoOk.CreateEncryptor()
-                    Dim CryptBytesOk As Byte() = Crypter.TransformFinalBlock(reponseOkCode, 0, reponseOkCode.Length)
+                    Dim CryptBytesOk As Byte() = CrypterOk.TransformFinalBlock(reponseOkCode, 0, reponseOkCode.Length)
                     reponseOkCoder = Convert.ToBase64String(CryptBytesOk)
 
                     .SubItems.Add(reponseOkCoder)
@@ -517,7 +517,7 @@ Partial Public Class PrimaireEnglishDevoirPresent
                     CryptoOk.Key = ClesOk
                     CryptoOk.IV = ClesOk
                     Dim CrypterOk As ICryptoTransform = CryptoOk.CreateEncryptor()
-                    Dim CryptBytesOk As Byte() = Crypter.TransformFinalBlock(reponseOkCode, 0, reponseOkCode.Length)
+                    Dim CryptBytesOk As Byte() = CrypterOk.TransformFinalBlock(reponseOkCode, 0, reponseOkCode.Length)
                     reponseOkCoder = Convert.ToBase64String(CryptBytesOk)
 
                     .SubItems.Add(reponseOkCoder)

@@ -1,0 +1,346 @@
+Imports WindowsApplication1
+
+''' <summary>
+''' The French primary homework, reached as the program reaches it: the menu InterfaceDevoirPrimaire
+''' (its default instance), then its buttons. The forms are named as text, so that these tests build
+''' while the forms wait out of the build for the login form they name.
+''' </summary>
+Friend Module DevoirPrimaire
+
+    Public ReadOnly Results As String = Data & "Questionnaire\Devoir\GestionDevoirPrimaire.txt"
+
+    ''' <summary>The program's default instance of the form of that name.</summary>
+    Public Function Instance(ByVal name As String) As Form
+        Return CallByName(WindowsApplication1.My.MyProject.Forms, name, CallType.Get)
+    End Function
+
+    ''' <summary>Clicks a button of the homework menu and returns the exercise form it shows.</summary>
+    Public Function Exercise(ByVal button As String, ByVal name As String) As Form
+        AnswerMessageBoxes()
+        Dim menu = Open(Instance("InterfaceDevoirPrimaire"))
+        Click(menu, button)
+        Dim f = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.GetType().Name = name)
+        Assert.True(f IsNot Nothing AndAlso f.Visible, name & " is not shown")
+        Return f
+    End Function
+
+    Public Sub Level(ByVal f As Form, ByVal index As Integer)
+        DirectCast(Ctl(f, "NiveauFait"), ComboBox).SelectedIndex = index
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Types the answer and presses the answer button; returns the row it appended to the results file.</summary>
+    Public Function Answer(ByVal f As Form, ByVal text As String) As String()
+        Dim before = RowCount()
+        Type(f, "Reponse", text)
+        Click(f, "BtnReponse")
+        Assert.Equal(before + 1, RowCount())
+        Dim row = File.ReadAllLines(Results).Last().Split("|"c)
+        Assert.Equal(15, row.Length)
+        Return row
+    End Function
+
+    Public Function RowCount() As Integer
+        Return If(File.Exists(Results), File.ReadAllLines(Results).Length, 0)
+    End Function
+
+    ''' <summary>The expected answer that the form drew with its question.</summary>
+    Public Function Expected(ByVal f As Form) As String
+        Return Ctl(f, "Tampon1Ok").Text
+    End Function
+
+    ''' <summary>Marked right: the picture and text shown, "Bonne réponse" and 1 point logged.</summary>
+    Public Sub MarkedRight(ByVal f As Form, ByVal row As String())
+        Assert.True(Ctl(f, "TexteTrouver").Visible, f.Name & ": right answer not marked right")
+        Assert.False(Ctl(f, "TexteRater").Visible)
+        Assert.Equal("Bonne réponse", row(10))
+        Assert.Equal("1", row(12))
+    End Sub
+
+    Public Sub MarkedWrong(ByVal f As Form, ByVal row As String())
+        Assert.True(Ctl(f, "TexteRater").Visible, f.Name & ": wrong answer not marked wrong")
+        Assert.False(Ctl(f, "TexteTrouver").Visible)
+        Assert.Equal("Mauvaise réponse", row(10))
+        Assert.Equal("0", row(12))
+    End Sub
+
+End Module
+
+''' <summary>Addition, subtraction, multiplication and division on random numbers, three levels.</summary>
+Public Class DevoirPrimaireArithmeticTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    Private Shared Function Result(ByVal f As Form, ByVal op As Char) As String
+        Dim a = CInt(Ctl(f, "Nombre1").Text), b = CInt(Ctl(f, "Nombre2").Text)
+        Select Case op
+            Case "+"c : Return (a + b).ToString()
+            Case "-"c : Return (a - b).ToString()
+            Case "x"c : Return (a * b).ToString()
+            Case Else : Return (a \ b).ToString()
+        End Select
+    End Function
+
+    <Fact>
+    Public Sub EachOperationMarksTheRightResultRightAndLogsIt()
+        For Each t In {Tuple.Create("BtnAdditionPrimaire", "PrimaireDevoirAddition", "+"c),
+                       Tuple.Create("BtnSoustractionPrimaire", "PrimaireDevoirSoustraction", "-"c),
+                       Tuple.Create("BtnMultiplicationPrimaire", "PrimaireDevoirMultiplication", "x"c),
+                       Tuple.Create("BtnDivisionPrimaire", "PrimaireDevoirDivision", ":"c)}
+            Dim f = Exercise(t.Item1, t.Item2)
+            Assert.False(Ctl(f, "BtnOperation").Enabled)
+            Level(f, 0)
+            Assert.Contains(" " & t.Item3 & " ", Ctl(f, "OperationFait").Text)
+            MarkedRight(f, Answer(f, Result(f, t.Item3)))
+            Assert.Equal("Mathématiques", Ctl(f, "MatiereFait").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AWrongResultIsMarkedWrongAndOperationDrawsTheNextQuestion()
+        Dim f = Exercise("BtnAdditionPrimaire", "PrimaireDevoirAddition")
+        Level(f, 0)
+        MarkedWrong(f, Answer(f, Result(f, "+"c) & "1"))
+        Click(f, "BtnOperation")
+        Assert.StartsWith("Calcule : ", Ctl(f, "OperationFait").Text)
+        Assert.True(Ctl(f, "Reponse").Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub TheDivisionWordProblemNamesAPupilAndDividesExactly()
+        Dim f = Exercise("BtnDivisionPrimaire", "PrimaireDevoirDivision")
+        Assert.Equal("Division", Ctl(f, "LessonFait").Text)
+        Level(f, 2)
+        Assert.Matches("^(Paul|Awa) range \d+ livres sur \d+ étagères", Ctl(f, "OperationFait").Text)
+        Assert.Equal(0, CInt(Ctl(f, "Nombre1").Text) Mod CInt(Ctl(f, "Nombre2").Text))
+        MarkedRight(f, Answer(f, Result(f, ":"c)))
+    End Sub
+
+End Class
+
+''' <summary>Decimals, conversions, geometry with units, and trade: the same cycle on each form's own question.</summary>
+Public Class DevoirPrimaireMeasureTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub EachFormMarksItsExpectedAnswerWithItsUnitRight()
+        For Each t In {Tuple.Create("BtnCarrePrimaire", "PrimaireDevoirCarre", "m"),
+                       Tuple.Create("BtnRectanglePrimaire", "PrimaireDevoirRectangle", "m"),
+                       Tuple.Create("BtnCerclePrimaire", "PrimaireDevoirCercle", "m"),
+                       Tuple.Create("BtnTrianglePrimaire", "PrimaireDevoirTriangle", "m"),
+                       Tuple.Create("BtnCommerce", "PrimaireDevoirCommerce", "F")}
+            Dim f = Exercise(t.Item1, t.Item2)
+            Level(f, 0)
+            Assert.Matches("^(Paul|Awa) ", Ctl(f, "OperationFait").Text)
+            Assert.EndsWith(t.Item3, Expected(f))
+            MarkedRight(f, Answer(f, Expected(f)))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AConversionIsAnsweredWithItsTargetUnit()
+        Dim f = Exercise("BtnConversionPrimaire", "PrimaireDevoirConversion")
+        Level(f, 0)
+        Dim unit = Ctl(f, "Nombre2").Text
+        Assert.EndsWith(" en " & unit, Ctl(f, "OperationFait").Text)
+        MarkedWrong(f, Answer(f, Expected(f)))
+        Click(f, "BtnOperation")
+        MarkedRight(f, Answer(f, Expected(f) & Ctl(f, "Nombre2").Text))
+    End Sub
+
+    <Fact>
+    Public Sub ADecimalIsSplitIntoItsIntegerAndDecimalParts()
+        Dim f = Exercise("BtnDecimauxPrimaire", "PrimaireDevoirDecimaux")
+        Level(f, 0)
+        Dim n = Ctl(f, "Nombre1").Text
+        Assert.StartsWith(Expected(f), n)
+        Type(f, "Reponse2", Ctl(f, "Tampon2Ok").Text)
+        MarkedRight(f, Answer(f, Expected(f)))
+    End Sub
+
+End Class
+
+''' <summary>French by level: the question comes from the file of the level picked.</summary>
+Public Class DevoirPrimaireFrenchTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub EachFormAsksTheQuestionOfTheLevelPickedAndMarksItsAnswerRight()
+        For Each t In {Tuple.Create("BtnLettrePrimaire", "PrimaireDevoirLettreMot", 1, "r"),
+                       Tuple.Create("BtnAdjectifsPrimaire", "PrimaireDevoirAdjectifs", 0, "a"),
+                       Tuple.Create("BtnAnalyseGrammaticalePrimaire", "PrimaireDevoirAnalyseGrammaticale", 2, "ba"),
+                       Tuple.Create("BtnOrthographeAdverbePrimaire", "PrimaireDevoirOrthographeAdverbe", 0, "a"),
+                       Tuple.Create("BtnArticleGenrePrimaire", "PrimaireDevoirArticleGenre", 1, "chatte"),
+                       Tuple.Create("BtnAntoSynoHomoPrimaire", "PrimaireDevoirAntoSynoHomo", 2, "beau"),
+                       Tuple.Create("BtnPronomPrimaire", "PrimaireDevoirPronom", 0, "il"),
+                       Tuple.Create("BtnPresentSimpleIndicaPrimaire", "PrimaireDevoirPresentSimpleIndicatif", 0, "suis"),
+                       Tuple.Create("BtnFuturSimpleIndicaPrimaire", "PrimaireDevoirFuturSimpleIndicatif", 2, "chanterai"),
+                       Tuple.Create("BtnImparfaitSimpleIndicaPrimaire", "PrimaireDevoirImparfaitSimpleIndicatif", 3, "finissais"),
+                       Tuple.Create("BtnPasseSimpleIndicaPrimaire", "PrimaireDevoirPasseSimpleIndicatif", 4, "pris"),
+                       Tuple.Create("BtnPasseComposeIndicaPrimaire", "PrimaireDevoirPasseComposeIndicatif", 1, "ai eu")}
+            Dim f = Exercise(t.Item1, t.Item2)
+            Assert.Equal("Français", Ctl(f, "MatiereFait").Text)
+            Level(f, t.Item3)
+            Assert.Equal(t.Item4, Expected(f))
+            MarkedRight(f, Answer(f, t.Item4))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AWrongWordIsMarkedWrong()
+        Dim f = Exercise("BtnArticleGenrePrimaire", "PrimaireDevoirArticleGenre")
+        Level(f, 0)
+        MarkedWrong(f, Answer(f, "le"))
+    End Sub
+
+End Class
+
+''' <summary>One-level quizzes: the question is drawn when the form opens, Opération gives the next.</summary>
+Public Class DevoirPrimaireQuizTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub EachQuizMarksTheShownQuestionRightThenOperationGivesAnother()
+        For Each t In {Tuple.Create("BtnLesAccords", "PrimaireDevoirAccords"), Tuple.Create("BtnLesVerbes", "PrimaireDevoirVerbe"),
+                       Tuple.Create("BtnPlurielPrimaire", "PrimaireDevoirPluriel"), Tuple.Create("BtnFrancaisAnglais", "PrimaireDevoirFrancaisAnglais"),
+                       Tuple.Create("BtnAnglaisFrancais", "PrimaireDevoirAnglaisFrancais"), Tuple.Create("BtnEnglishArticlesPrimaire", "PrimaireEnglishDevoirArticle"),
+                       Tuple.Create("BtnEnglishAntonymPrimaire", "PrimaireEnglishDevoirAntonym"), Tuple.Create("BtnEnglishHomonymPrimaire", "PrimaireEnglishDevoirHomonym"),
+                       Tuple.Create("BtnEnglishPresentTensePrimaire", "PrimaireEnglishDevoirPresent"), Tuple.Create("BtnEnglishPastTensePrimaire", "PrimaireEnglishDevoirPastTense"),
+                       Tuple.Create("BtnEnglishPastParticiplePrimaire", "PrimaireEnglishDevoirPastParticiple"), Tuple.Create("BtnCultureGenerale1", "PrimaireDevoirCultureGenerale"),
+                       Tuple.Create("BtnCultureGenerale2", "PrimaireDevoirCultureGeneraleN2"), Tuple.Create("BtnTicN1", "PrimaireDevoirTIC"),
+                       Tuple.Create("BtnTicN2", "PrimaireDevoirTICN2")}
+            Dim f = Exercise(t.Item1, t.Item2)
+            Assert.NotEqual("", Ctl(f, "OperationFait").Text)
+            Assert.True(Ctl(f, "Reponse").Enabled, t.Item2)
+            MarkedRight(f, Answer(f, Expected(f)))
+            Click(f, "BtnOperation")
+            Assert.NotEqual("", Ctl(f, "OperationFait").Text)
+            Assert.True(Ctl(f, "Reponse").Enabled, t.Item2 & ": no next question")
+        Next
+    End Sub
+
+End Class
+
+''' <summary>The countdown, and the answer button that waits for an answer.</summary>
+Public Class DevoirPrimaireTimerTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub WhenTheCountdownReachesZeroTheQuestionIsLoggedAsFailed()
+        Dim f = Exercise("BtnLettrePrimaire", "PrimaireDevoirLettreMot")
+        Level(f, 0)
+        Dim before = RowCount()
+        Tick(f, "Timer1", CInt(Ctl(f, "Chrono").Text))
+        Assert.True(Ctl(f, "TempsFini").Visible)
+        Assert.False(Ctl(f, "Reponse").Enabled)
+        Assert.Equal(before + 1, RowCount())
+        Dim row = File.ReadAllLines(Results).Last().Split("|"c)
+        Assert.Equal({"Mauvaise réponse", "60", "0"}, row.Skip(10).Take(3).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub TheAnswerButtonStaysDisabledUntilSomethingIsTyped()
+        Dim f = Exercise("BtnPronomPrimaire", "PrimaireDevoirPronom")
+        Level(f, 0)
+        Assert.False(Ctl(f, "BtnReponse").Enabled)
+        Type(f, "Reponse", "il")
+        Assert.True(Ctl(f, "BtnReponse").Enabled)
+    End Sub
+
+End Class
+
+''' <summary>The teacher's own questions: subject, tool and question written, then asked as homework.</summary>
+Public Class DevoirPrimaireQuestionnaireTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub AQuestionWrittenByTheTeacherIsAskedAndMarked()
+        AnswerMessageBoxes()
+        Dim menu = Open(Instance("InterfaceQuestionnairePrimaire"))
+        Click(menu, "BtnMatiereQuestionnaire")
+        Dim subjects = OpenForm(Of MatiereQuestionnairePrimaire)()
+        Type(subjects, "Colonne1", "Histoire")
+        Click(subjects, "BtnAdd2")
+        Click(subjects, "BtnSave2")
+        Click(menu, "BtnOutilQuestionnaire")
+        Dim tools = OpenForm(Of OutilsQuestionnairePrimaire)()
+        Type(tools, "Colonne1", "Carte")
+        Type(tools, "Colonne2", "M. Diallo")
+        Click(tools, "BtnAdd2")
+        Click(tools, "BtnSave2")
+
+        Click(menu, "BtnQuestionnaire")
+        Dim writer = Instance("QuestionnairePrimaire")
+        Assert.Contains("Carte", DirectCast(Ctl(writer, "Outils"), ComboBox).Items.Cast(Of Object).Select(Function(o) o.ToString()))
+        Type(writer, "Colonne1", "Qui a fondé Rome ?")
+        Type(writer, "Colonne2", "Romulus")
+        For Each c In {"Colonne3", "Colonne4", "Colonne5"}
+            Type(writer, c, "/SYVEBEX/Questionnaire/Devoir/Images/Image1.png")
+        Next
+        Pick(writer, "Colonne6", "Histoire")
+        Click(writer, "BtnAdd")
+        Click(writer, "BtnSave")
+
+        Click(menu, "BtnDevoirQuestionnaire")
+        Dim homework = Instance("DevoirQuestionnairePrimaire")
+        Pick(homework, "NiveauFait", "Histoire")
+        Assert.Equal("Qui a fondé Rome ?", Ctl(homework, "OperationFait").Text)
+        Dim row = Answer(homework, "Romulus")
+        MarkedRight(homework, row)
+        Assert.Equal({"Histoire", "Histoire"}, {row(2), row(3)})
+    End Sub
+
+End Class
+
+''' <summary>The teacher's review of the results that every exercise writes.</summary>
+Public Class DevoirPrimaireReviewTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub TheReviewShowsTheRowsTheExercisesWroteWithTheAnswersReadable()
+        Dim f = Exercise("BtnArticleGenrePrimaire", "PrimaireDevoirArticleGenre")
+        Level(f, 0)
+        Answer(f, "la")
+        f = Exercise("BtnPlurielPrimaire", "PrimaireDevoirPluriel")
+        Answer(f, "chevals")
+        f = Exercise("BtnLettrePrimaire", "PrimaireDevoirLettreMot")
+        Level(f, 0)
+        Tick(f, "Timer1", CInt(Ctl(f, "Chrono").Text))
+
+        Dim controle = Open(WindowsApplication1.My.MyProject.Forms.InterfaceControleDevoir)
+        Click(controle, "BtnControleDevoirPrimaire")
+        Dim review = OpenForm(Of ControleDevoirPrimaire)()
+        Dim rows = DirectCast(Ctl(review, "ListView1"), ListView).Items.Cast(Of ListViewItem)().ToList()
+        Assert.Equal(RowCount(), rows.Count)
+        Dim answers = rows.Skip(rows.Count - 3).Select(Function(r) r.SubItems(6).Text & "/" & r.SubItems(7).Text).ToArray()
+        Assert.Equal({"la/la", "chevals/chevaux", "/a"}, answers)
+    End Sub
+
+End Class
