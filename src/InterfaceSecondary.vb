@@ -197,10 +197,6 @@ Public Class InterfaceSecondary
         End If
     End Sub
 
-    Private Sub DefComputer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        FC1DefInfo.Visible = True
-    End Sub
-
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         FSearch.Visible = True
     End Sub
@@ -228,6 +224,10 @@ Public Class InterfaceSecondary
 
     Private Sub BtnEconomics_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEconomics.Click
         FC1Economics.Visible = True
+    End Sub
+
+    Private Sub BtnLenses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnLenses.Click
+        FC2Lentille.Visible = True
     End Sub
 
     Private Sub DefPhysics_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefPhysics.Click
