@@ -5,17 +5,22 @@ Imports WindowsApplication1
 ''' (its default instance), then its buttons. The forms are named as text, so that these tests build
 ''' while the forms wait out of the build for the login form they name.
 ''' </summary>
-Friend Module DevoirPrimaire
+Public MustInherit Class DevoirPrimaireTestBase
+    Implements IDisposable
 
-    Public ReadOnly Results As String = Data & "Questionnaire\Devoir\GestionDevoirPrimaire.txt"
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    Protected Shared ReadOnly Results As String = Data & "Questionnaire\Devoir\GestionDevoirPrimaire.txt"
 
     ''' <summary>The program's default instance of the form of that name.</summary>
-    Public Function Instance(ByVal name As String) As Form
+    Protected Shared Function Instance(ByVal name As String) As Form
         Return CallByName(WindowsApplication1.My.MyProject.Forms, name, CallType.Get)
     End Function
 
     ''' <summary>Clicks a button of the homework menu and returns the exercise form it shows.</summary>
-    Public Function Exercise(ByVal button As String, ByVal name As String) As Form
+    Protected Shared Function Exercise(ByVal button As String, ByVal name As String) As Form
         AnswerMessageBoxes()
         Dim menu = Open(Instance("InterfaceDevoirPrimaire"))
         Click(menu, button)
@@ -24,13 +29,13 @@ Friend Module DevoirPrimaire
         Return f
     End Function
 
-    Public Sub Level(ByVal f As Form, ByVal index As Integer)
+    Protected Shared Sub Level(ByVal f As Form, ByVal index As Integer)
         DirectCast(Ctl(f, "NiveauFait"), ComboBox).SelectedIndex = index
         Application.DoEvents()
     End Sub
 
     ''' <summary>Types the answer and presses the answer button; returns the row it appended to the results file.</summary>
-    Public Function Answer(ByVal f As Form, ByVal text As String) As String()
+    Protected Shared Function Answer(ByVal f As Form, ByVal text As String) As String()
         Dim before = RowCount()
         Type(f, "Reponse", text)
         Click(f, "BtnReponse")
@@ -40,39 +45,35 @@ Friend Module DevoirPrimaire
         Return row
     End Function
 
-    Public Function RowCount() As Integer
+    Protected Shared Function RowCount() As Integer
         Return If(File.Exists(Results), File.ReadAllLines(Results).Length, 0)
     End Function
 
     ''' <summary>The expected answer that the form drew with its question.</summary>
-    Public Function Expected(ByVal f As Form) As String
+    Protected Shared Function Expected(ByVal f As Form) As String
         Return Ctl(f, "Tampon1Ok").Text
     End Function
 
     ''' <summary>Marked right: the picture and text shown, "Bonne réponse" and 1 point logged.</summary>
-    Public Sub MarkedRight(ByVal f As Form, ByVal row As String())
+    Protected Shared Sub MarkedRight(ByVal f As Form, ByVal row As String())
         Assert.True(Ctl(f, "TexteTrouver").Visible, f.Name & ": right answer not marked right")
         Assert.False(Ctl(f, "TexteRater").Visible)
         Assert.Equal("Bonne réponse", row(10))
         Assert.Equal("1", row(12))
     End Sub
 
-    Public Sub MarkedWrong(ByVal f As Form, ByVal row As String())
+    Protected Shared Sub MarkedWrong(ByVal f As Form, ByVal row As String())
         Assert.True(Ctl(f, "TexteRater").Visible, f.Name & ": wrong answer not marked wrong")
         Assert.False(Ctl(f, "TexteTrouver").Visible)
         Assert.Equal("Mauvaise réponse", row(10))
         Assert.Equal("0", row(12))
     End Sub
 
-End Module
+End Class
 
 ''' <summary>Addition, subtraction, multiplication and division on random numbers, three levels.</summary>
 Public Class DevoirPrimaireArithmeticTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits DevoirPrimaireTestBase
 
     Private Shared Function Result(ByVal f As Form, ByVal op As Char) As String
         Dim a = CInt(Ctl(f, "Nombre1").Text), b = CInt(Ctl(f, "Nombre2").Text)
@@ -123,11 +124,7 @@ End Class
 
 ''' <summary>Decimals, conversions, geometry with units, and trade: the same cycle on each form's own question.</summary>
 Public Class DevoirPrimaireMeasureTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits DevoirPrimaireTestBase
 
     <Fact>
     Public Sub EachFormMarksItsExpectedAnswerWithItsUnitRight()
@@ -169,11 +166,7 @@ End Class
 
 ''' <summary>French by level: the question comes from the file of the level picked.</summary>
 Public Class DevoirPrimaireFrenchTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits DevoirPrimaireTestBase
 
     <Fact>
     Public Sub EachFormAsksTheQuestionOfTheLevelPickedAndMarksItsAnswerRight()
@@ -208,11 +201,7 @@ End Class
 
 ''' <summary>One-level quizzes: the question is drawn when the form opens, Opération gives the next.</summary>
 Public Class DevoirPrimaireQuizTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits DevoirPrimaireTestBase
 
     <Fact>
     Public Sub EachQuizMarksTheShownQuestionRightThenOperationGivesAnother()
@@ -238,11 +227,7 @@ End Class
 
 ''' <summary>The countdown, and the answer button that waits for an answer.</summary>
 Public Class DevoirPrimaireTimerTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits DevoirPrimaireTestBase
 
     <Fact>
     Public Sub WhenTheCountdownReachesZeroTheQuestionIsLoggedAsFailed()
@@ -270,11 +255,7 @@ End Class
 
 ''' <summary>The teacher's own questions: subject, tool and question written, then asked as homework.</summary>
 Public Class DevoirPrimaireQuestionnaireTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits DevoirPrimaireTestBase
 
     <Fact>
     Public Sub AQuestionWrittenByTheTeacherIsAskedAndMarked()
@@ -317,11 +298,7 @@ End Class
 
 ''' <summary>The teacher's review of the results that every exercise writes.</summary>
 Public Class DevoirPrimaireReviewTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits DevoirPrimaireTestBase
 
     <Fact>
     Public Sub TheReviewShowsTheRowsTheExercisesWroteWithTheAnswersReadable()
