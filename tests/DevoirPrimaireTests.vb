@@ -1,9 +1,8 @@
 Imports WindowsApplication1
 
 ''' <summary>
-''' The French primary homework, reached as the program reaches it: the menu InterfaceDevoirPrimaire
-''' (its default instance), then its buttons. The forms are named as text, so that these tests build
-''' while the forms wait out of the build for the login form they name.
+''' The French primary homework, reached as the program reaches it: the Primaire menu's homework
+''' button, then the buttons of InterfaceDevoirPrimaire.
 ''' </summary>
 Public MustInherit Class DevoirPrimaireTestBase
     Implements IDisposable
@@ -22,7 +21,9 @@ Public MustInherit Class DevoirPrimaireTestBase
     ''' <summary>Clicks a button of the homework menu and returns the exercise form it shows.</summary>
     Protected Shared Function Exercise(ByVal button As String, ByVal name As String) As Form
         AnswerMessageBoxes()
-        Dim menu = Open(Instance("InterfaceDevoirPrimaire"))
+        Click(Open(Instance("InterfacePrimaire")), "BtnDevoirPrimaire")
+        Dim menu = Instance("InterfaceDevoirPrimaire")
+        Assert.True(menu.Visible)
         Click(menu, button)
         Dim f = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.GetType().Name = name)
         Assert.True(f IsNot Nothing AndAlso f.Visible, name & " is not shown")
@@ -260,7 +261,8 @@ Public Class DevoirPrimaireQuestionnaireTests
     <Fact>
     Public Sub AQuestionWrittenByTheTeacherIsAskedAndMarked()
         AnswerMessageBoxes()
-        Dim menu = Open(Instance("InterfaceQuestionnairePrimaire"))
+        Click(Open(Instance("InterfaceQuestionnaire")), "BtnQuestionnairePrimaire")
+        Dim menu = Instance("InterfaceQuestionnairePrimaire")
         Click(menu, "BtnMatiereQuestionnaire")
         Dim subjects = OpenForm(Of MatiereQuestionnairePrimaire)()
         Type(subjects, "Colonne1", "Histoire")
