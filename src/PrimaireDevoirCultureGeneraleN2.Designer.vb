@@ -466,7 +466,7 @@ Partial Class PrimaireDevoirCultureGeneraleN2
         Me.BtnReponse.Name = "BtnReponse"
         Me.BtnReponse.Size = New System.Drawing.Size(113, 33)
         Me.BtnReponse.TabIndex = 5
-        Me.BtnReponse.Text = "Answer"
+        Me.BtnReponse.Text = "Réponse"
         Me.BtnReponse.UseVisualStyleBackColor = False
         '
         'BtnOperation
@@ -478,7 +478,7 @@ Partial Class PrimaireDevoirCultureGeneraleN2
         Me.BtnOperation.Name = "BtnOperation"
         Me.BtnOperation.Size = New System.Drawing.Size(134, 33)
         Me.BtnOperation.TabIndex = 6
-        Me.BtnOperation.Text = "Next"
+        Me.BtnOperation.Text = "Suivant"
         Me.BtnOperation.UseVisualStyleBackColor = False
         '
         'Reponse
@@ -579,7 +579,7 @@ Partial Class PrimaireDevoirCultureGeneraleN2
         Me.TempsFini.Name = "TempsFini"
         Me.TempsFini.Size = New System.Drawing.Size(142, 16)
         Me.TempsFini.TabIndex = 8
-        Me.TempsFini.Text = "Oups, time is finished!!!"
+        Me.TempsFini.Text = "Désolé, le temps est fini !!!"
         '
         'masquer
         '
@@ -2355,7 +2355,7 @@ Partial Class PrimaireDevoirCultureGeneraleN2
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(127, 24)
         Me.Label1.TabIndex = 89
-        Me.Label1.Text = "Your answer"
+        Me.Label1.Text = "Ta réponse"
         '
         'Tampon1Ok
         '
