@@ -55,19 +55,24 @@ Public MustInherit Class DevoirPrimaireTestBase
         Return Ctl(f, "Tampon1Ok").Text
     End Function
 
-    ''' <summary>Marked right: the picture and text shown, "Bonne réponse" and 1 point logged.</summary>
+    ''' <summary>Observation, points and time limit that OptionResultat.txt gives on its line 0 (right) or 1 (wrong, time-out).</summary>
+    Protected Shared Function Outcome(ByVal line As Integer) As String()
+        Return File.ReadAllLines(Data & "Questionnaire\Devoir\OptionResultat.txt")(line).Split("|"c)
+    End Function
+
+    ''' <summary>Marked right: the picture and text shown, the observation and points of a right answer logged.</summary>
     Protected Shared Sub MarkedRight(ByVal f As Form, ByVal row As String())
         Assert.True(Ctl(f, "TexteTrouver").Visible, f.Name & ": right answer not marked right")
         Assert.False(Ctl(f, "TexteRater").Visible)
-        Assert.Equal("Bonne réponse", row(10))
-        Assert.Equal("1", row(12))
+        Assert.Equal(Outcome(0)(0), row(10))
+        Assert.Equal(Outcome(0)(1), row(12))
     End Sub
 
     Protected Shared Sub MarkedWrong(ByVal f As Form, ByVal row As String())
         Assert.True(Ctl(f, "TexteRater").Visible, f.Name & ": wrong answer not marked wrong")
         Assert.False(Ctl(f, "TexteTrouver").Visible)
-        Assert.Equal("Mauvaise réponse", row(10))
-        Assert.Equal("0", row(12))
+        Assert.Equal(Outcome(1)(0), row(10))
+        Assert.Equal(Outcome(1)(1), row(12))
     End Sub
 
 End Class
@@ -240,7 +245,7 @@ Public Class DevoirPrimaireTimerTests
         Assert.False(Ctl(f, "Reponse").Enabled)
         Assert.Equal(before + 1, RowCount())
         Dim row = File.ReadAllLines(Results).Last().Split("|"c)
-        Assert.Equal({"Mauvaise réponse", "60", "0"}, row.Skip(10).Take(3).ToArray())
+        Assert.Equal({Outcome(1)(0), Outcome(0)(2), Outcome(1)(1)}, row.Skip(10).Take(3).ToArray())
     End Sub
 
     <Fact>
