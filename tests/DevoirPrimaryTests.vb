@@ -2,16 +2,17 @@ Imports System.Security.Cryptography
 Imports System.Text
 Imports WindowsApplication1
 
-''' <summary>Opens the English-section homework exercises as the program does: from InterfaceDevoirPrimary.</summary>
+''' <summary>Opens the English-section homework exercises as the program does: the Primary menu opens InterfaceDevoirPrimary, whose buttons open them.</summary>
 Public Module DevoirPrimary
 
     Public ReadOnly Results As String = Data & "Questionnaire\Devoir\GestionDevoirPrimaire.txt"
 
-    ''' <summary>Clicks a button of the homework menu and returns the exercise window it showed.</summary>
+    ''' <summary>Opens the homework menu from the Primary menu, clicks one of its buttons and returns the exercise window it showed.</summary>
     Public Function OpenExercise(ByVal button As String, ByVal typeName As String) As Form
-        ' Late bound, so that this file builds while the homework forms wait for Identification.
-        Dim forms As Object = Global.WindowsApplication1.My.MyProject.Forms
-        Dim menu = Open(CType(forms.InterfaceDevoirPrimary, Form))
+        Dim primary = Open(WindowsApplication1.My.MyProject.Forms.InterfacePrimary)
+        Click(primary, "BtnDevoirPrimary")
+        Dim menu = OpenForm(Of InterfaceDevoirPrimary)()
+        Assert.True(menu.Visible)
         Click(menu, button)
         Dim f = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Visible AndAlso x.GetType().Name = typeName)
         Assert.True(f IsNot Nothing, button & " did not open " & typeName)
