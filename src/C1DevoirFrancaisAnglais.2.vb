@@ -460,7 +460,7 @@ Partial Public Class C1DevoirFrancaisAnglais
             desReponseOk.Key = keyVarReponseOk
             desReponseOk.IV = keyVarReponseOk
             Dim transformReponseOk As ICryptoTransform = desReponseOk.CreateEncryptor()
-            Dim retvalueReponseOk As Byte() = transformReponse.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
+            Dim retvalueReponseOk As Byte() = transformReponseOk.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
             reponseOkCoder = Convert.ToBase64String(retvalueReponseOk)
             itm.SubItems.Add(reponseOkCoder)
 
@@ -506,7 +506,7 @@ Partial Public Class C1DevoirFrancaisAnglais
             desReponseOk.Key = keyVarReponseOk
             desReponseOk.IV = keyVarReponseOk
             Dim transformReponseOk As ICryptoTransform = desReponseOk.CreateEncryptor()
-            Dim retvalueReponseOk As Byte() = transformReponse.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
+            Dim retvalueReponseOk As Byte() = transformReponseOk.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
             reponseOkCoder = Convert.ToBase64String(retvalueReponseOk)
             itm.SubItems.Add(reponseOkCoder)
 
@@ -601,7 +601,7 @@ Partial Public Class C1DevoirFrancaisAnglais
             Reponse.Enabled = False
             NiveauFait.Enabled = True
 
-            item4 = ListView4.Items(i)
+            item4 = ListView4.Items(1)
 
             Observation.Text = ListView4.Items(1).SubItems(0).Text
             Point.Text = ListView4.Items(1).SubItems(1).Text
@@ -642,7 +642,7 @@ Partial Public Class C1DevoirFrancaisAnglais
                 desReponseOk.Key = keyVarReponseOk
                 desReponseOk.IV = keyVarReponseOk
                 Dim transformReponseOk As ICryptoTransform = desReponseOk.CreateEncryptor()
-                Dim retvalueReponseOk As Byte() = transformReponse.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
+                Dim retvalueReponseOk As Byte() = transformReponseOk.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(retvalueReponseOk)
                 itm.SubItems.Add(reponseOkCoder)
 
@@ -689,7 +689,7 @@ Partial Public Class C1DevoirFrancaisAnglais
                 desReponseOk.Key = keyVarReponseOk
                 desReponseOk.IV = keyVarReponseOk
                 Dim transformReponseOk As ICryptoTransform = desReponseOk.CreateEncryptor()
-                Dim retvalueReponseOk As Byte() = transformReponse.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
+                Dim retvalueReponseOk As Byte() = transformReponseOk.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(retvalueReponseOk)
                 itm.SubItems.Add(reponseOkCoder)
 

@@ -69,6 +69,7 @@ Public Class InterfaceSecondaire
         Maths43.Items.Add("Triangle rectangle-Trigonométrie")
         Maths43.Items.Add("Système d'équations")
         Maths43.Items.Add("Coordonnées et équations de droites")
+        Maths43.Items.Add("Les fractions")
 
 
         PCT43.Items.Add("PCT")
@@ -349,6 +350,9 @@ Public Class InterfaceSecondaire
 
         If Maths43.SelectedIndex = 11 Then
             C1InterfaceRepere.Visible = True
+        End If
+        If Maths43.SelectedIndex = 12 Then
+            C1Fraction.Visible = True
         End If
     End Sub
 
@@ -644,7 +648,7 @@ Public Class InterfaceSecondaire
         End If
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         C1PCT1.Visible = True
     End Sub
 
@@ -697,6 +701,10 @@ Public Class InterfaceSecondaire
     ''' <summary>
     ''' Same hide-instead-of-close rule as the exam-prep buttons.
     ''' </summary>
+    Private Sub BtnExercice3eme_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExercice3eme.Click
+        Exercice3eme.Visible = True
+    End Sub
+
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         CoursInfo3eme.Visible = True
         Me.Visible = False

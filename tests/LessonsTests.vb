@@ -3,22 +3,6 @@ Imports WindowsApplication1.My
 ''' <summary>Helpers of the lesson tests. Each form opens as its menu opens it: through the default instance.</summary>
 Public Module Lessons
 
-    ''' <summary>
-    ''' Mono's File.Exists does not map "C:\SYVEBEX\..." (backslashes after a drive) to the C: link the
-    ''' way FileStream does, so every reader that tests File.Exists on such a path finds nothing. Until
-    ''' the start-up folder provides it, a link named as each such path stands in the working folder.
-    ''' </summary>
-    Public Sub MapDrivePaths()
-        For Each f In Directory.GetFiles("/SYVEBEX/Questionnaire", "*.txt", SearchOption.AllDirectories)
-            Dim name = "C:" & f.Replace("/", "\")
-            If Not File.Exists(name) Then CreateLink(name, f)
-        Next
-    End Sub
-
-    Private Sub CreateLink(ByVal name As String, ByVal target As String)
-        Process.Start(New ProcessStartInfo("ln", "-sfn """ & target & """ """ & name & """") With {.UseShellExecute = False}).WaitForExit()
-    End Sub
-
     ''' <summary>The shipped lines of a data file, split on "|".</summary>
     Public Function Rows(ByVal relative As String) As List(Of String())
         Return File.ReadAllLines(Data & relative).Select(Function(l) l.Split("|"c)).ToList()
@@ -34,7 +18,6 @@ Public Class FlashcardTests
     Implements IDisposable
 
     Public Sub New()
-        MapDrivePaths()
         AnswerMessageBoxes()
     End Sub
 
@@ -56,6 +39,16 @@ Public Class FlashcardTests
     End Sub
 
     <Fact>
+    Public Sub ATopicDrawsFromItsOwnFile()
+        MyProject.Forms.CepCultureGenerale.Visible = True
+        Dim f = OpenForm(Of WindowsApplication1.CepCultureGenerale)()
+        Pick(f, "Lecons", "Géograpgie")
+        Dim row = Rows("Questionnaire\CEP\CepGeographie.txt").Single(Function(r) r(0) = Ctl(f, "Enonce").Text)
+        Click(f, "BtnReponse")
+        Assert.Equal(row(1), Ctl(f, "Reponse").Text)
+    End Sub
+
+    <Fact>
     Public Sub TheEnglishDefinitionCardsReadTheirOwnFiles()
         MyProject.Forms.FC1DefPhysics.Visible = True
         MyProject.Forms.FC1DefChemistry.Visible = True
@@ -69,7 +62,6 @@ Public Class DrillAndQuizTests
     Implements IDisposable
 
     Public Sub New()
-        MapDrivePaths()
         AnswerMessageBoxes()
     End Sub
 
@@ -213,7 +205,7 @@ Public Class GeneratedMathsTests
     End Sub
 
     <Fact>
-    Public Sub APointIsPlacedByClickAndReadByItsCoordinates()
+    Public Sub TheRepereMenuLessonsPlaceReadAndLocateAPoint()
         MyProject.Forms.C1InterfaceRepere.Visible = True
         Dim menu = OpenForm(Of WindowsApplication1.C1InterfaceRepere)()
         Click(menu, "Button2")
@@ -228,6 +220,12 @@ Public Class GeneratedMathsTests
         Click(g, "BtnReponse")
         Assert.Equal("Faux", Ctl(g, "BtnReponse").Text)
         Assert.Contains("A(" & Ctl(g, "ReponseXOK").Text & " ; " & Ctl(g, "ReponseYOK").Text & ")", Ctl(g, "Solution").Text)
+        Click(menu, "Button1")
+        Dim h = OpenForm(Of WindowsApplication1.C1RepereGeneralite)()
+        Dim m = Ctl(h, "Enonce").Text.Split({"M(", " ; ", ")"}, StringSplitOptions.None)
+        Type(h, "Reponse", If(CInt(m(1)) > 0, If(CInt(m(2)) > 0, "1", "4"), If(CInt(m(2)) > 0, "2", "3")))
+        Click(h, "BtnReponse")
+        Assert.Equal("Juste", Ctl(h, "BtnReponse").Text)
     End Sub
 
     <Fact>
@@ -302,10 +300,6 @@ End Class
 
 Public Class SearchAndPuzzleTests
     Implements IDisposable
-
-    Public Sub New()
-        MapDrivePaths()
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
