@@ -12,6 +12,38 @@ Public Module Lessons
         Return Ctl(f, name).Visible
     End Function
 
+    ''' <summary>Brings forward the menu tab that holds the control, as the user does before using it.</summary>
+    Private Sub ShowTab(ByVal f As Form, ByVal name As String)
+        Dim p = Ctl(f, name).Parent
+        While p IsNot Nothing
+            If TypeOf p Is TabPage Then DirectCast(p.Parent, TabControl).SelectedTab = DirectCast(p, TabPage)
+            p = p.Parent
+        End While
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks a button of a menu, on whatever tab it stands.</summary>
+    Public Sub Press(ByVal menu As Form, ByVal button As String)
+        ShowTab(menu, button)
+        Click(menu, button)
+    End Sub
+
+    ''' <summary>Picks an entry of a menu's list, on whatever tab it stands.</summary>
+    Public Sub Choose(ByVal menu As Form, ByVal list As String, ByVal entry As String)
+        ShowTab(menu, list)
+        Pick(menu, list, entry)
+    End Sub
+
+    ''' <summary>The French secondary menu (4ème/3ème and cycle 2), behind the main menu.</summary>
+    Public Function Secondaire() As Form
+        Return Open(MyProject.Forms.InterfaceSecondaire)
+    End Function
+
+    ''' <summary>The English secondary menu (forms 1 to 5), behind the main menu.</summary>
+    Public Function Secondary() As Form
+        Return Open(MyProject.Forms.InterfaceSecondary)
+    End Function
+
 End Module
 
 Public Class FlashcardTests
@@ -28,7 +60,7 @@ Public Class FlashcardTests
     <Fact>
     Public Sub APromptIsDrawnAndReponseShowsItsAnswer()
         Dim cards = Rows("Questionnaire\BEPC\BepcDefInfo.txt")
-        MyProject.Forms.BepcDefInfo.Visible = True
+        Press(Secondaire(), "BtnDefInfo")
         Dim f = OpenForm(Of WindowsApplication1.BepcDefInfo)()
         Dim row = cards.Single(Function(r) r(0) = Ctl(f, "Enonce").Text)
         Click(f, "BtnReponse")
@@ -40,7 +72,7 @@ Public Class FlashcardTests
 
     <Fact>
     Public Sub ATopicDrawsFromItsOwnFile()
-        MyProject.Forms.CepCultureGenerale.Visible = True
+        Press(Open(MyProject.Forms.InterfacePrimaire), "BtnCepCultureGenerale")
         Dim f = OpenForm(Of WindowsApplication1.CepCultureGenerale)()
         Pick(f, "Lecons", "Géograpgie")
         Dim row = Rows("Questionnaire\CEP\CepGeographie.txt").Single(Function(r) r(0) = Ctl(f, "Enonce").Text)
@@ -50,8 +82,9 @@ Public Class FlashcardTests
 
     <Fact>
     Public Sub TheEnglishDefinitionCardsReadTheirOwnFiles()
-        MyProject.Forms.FC1DefPhysics.Visible = True
-        MyProject.Forms.FC1DefChemistry.Visible = True
+        Dim menu = Secondary()
+        Press(menu, "DefPhysics")
+        Press(menu, "DefChemistry")
         Assert.Contains(Ctl(OpenForm(Of WindowsApplication1.FC1DefPhysics)(), "Enonce").Text, Rows("Questionnaire\F1F5\C1DefPhysics.txt").Select(Function(r) r(0)))
         Assert.Contains(Ctl(OpenForm(Of WindowsApplication1.FC1DefChemistry)(), "Enonce").Text, Rows("Questionnaire\F1F5\C1DefChemistry.txt").Select(Function(r) r(0)))
     End Sub
@@ -71,7 +104,7 @@ Public Class DrillAndQuizTests
 
     <Fact>
     Public Sub ATypedDrillMarksRightAndWrongAndTimeUpLocksTheAnswer()
-        MyProject.Forms.C2Langue1.Visible = True
+        Choose(Secondaire(), "Francais21", "Figures de style")
         Dim f = OpenForm(Of WindowsApplication1.C2Langue1)()
         Dim row = Rows("Questionnaire\CYCLE2\C2Langue.txt").Single(Function(r) r(0) = Ctl(f, "Enonce").Text)
         Type(f, "Solution", row(1))
@@ -89,7 +122,7 @@ Public Class DrillAndQuizTests
 
     <Fact>
     Public Sub AnEnglishQuizTurnsTheButtonGoodOrNotWithTheExplanation()
-        MyProject.Forms.FCPhysics.Visible = True
+        Press(Secondary(), "Button8")
         Dim f = OpenForm(Of WindowsApplication1.FCPhysics)()
         Dim row = Rows("Questionnaire\F1F5\Physics1.txt")(0)
         Type(f, "Solution", row(2))
@@ -104,6 +137,7 @@ Public Class DrillAndQuizTests
 
     <Fact>
     Public Sub ThePhysicsExerciseMarksTheStoredAnswerRight()
+        ' the menu's "Physics Form 1" button is hidden: the form opens as that button's handler opens it
         MyProject.Forms.FC1F1Physics.Visible = True
         Dim f = OpenForm(Of WindowsApplication1.FC1F1Physics)()
         Pick(f, "TypeTriangle", "Exercise 1")
@@ -116,7 +150,7 @@ Public Class DrillAndQuizTests
 
     <Fact>
     Public Sub APictureQuizShowsTheAnswerPicture()
-        MyProject.Forms.FCLogic.Visible = True
+        Press(Secondary(), "Button11")
         Dim f = OpenForm(Of WindowsApplication1.FCLogic)()
         Dim row = Rows("Questionnaire\F1F5\Logic1.txt")(0)
         Assert.NotNull(DirectCast(Ctl(f, "Photo1"), PictureBox).Image)
@@ -138,7 +172,7 @@ Public Class PictureCardTests
 
     <Fact>
     Public Sub QuestionThenReponseShowTheCardPictures()
-        MyProject.Forms.C2Fonction.Visible = True
+        Choose(Secondaire(), "MathsSecondaire", "Les fonctions")
         Dim f = OpenForm(Of WindowsApplication1.C2Fonction)()
         Click(f, "BtnOperation1")
         Assert.NotNull(DirectCast(Ctl(f, "Question2"), PictureBox).Image)
@@ -149,7 +183,9 @@ Public Class PictureCardTests
 
     <Fact>
     Public Sub ABepcExerciseUncoversItsAnswer()
-        Dim f = Open(New WindowsApplication1.BepcMathematique1())
+        Press(Secondaire(), "BtnExercice3eme")
+        Press(OpenForm(Of WindowsApplication1.Exercice3eme)(), "BtnBepcMaths1")
+        Dim f = OpenForm(Of WindowsApplication1.BepcMathematique1)()
         Click(f, "BtnSuivant")
         Assert.False(Shows(f, "Masquer"))
         Click(f, "BtnReponse")
@@ -168,7 +204,7 @@ Public Class GeneratedMathsTests
 
     <Fact>
     Public Sub ComplexNumbersAreMarkedAndSolved()
-        MyProject.Forms.C2Complexe.Visible = True
+        Choose(Secondaire(), "MathsSecondaire", "Complexes")
         Dim f = OpenForm(Of WindowsApplication1.C2Complexe)()
         Click(f, "BtnOperation1")
         Dim z = Ctl(f, "Enonce").Text.Replace("i", "").Split({"z1 = ", " et z2 = ", ". Calculer z1 "}, StringSplitOptions.None)
@@ -188,7 +224,7 @@ Public Class GeneratedMathsTests
 
     <Fact>
     Public Sub AMatrixProductIsMarked()
-        MyProject.Forms.FC2Matrice.Visible = True
+        Choose(Secondary(), "MathsSecondary", "Matrix")
         Dim f = OpenForm(Of WindowsApplication1.FC2Matrice)()
         Click(f, "BtnOperation1")
         Dim m = Function(n As String) Ctl(f, n).Text.Replace("|", " ").Split({" "c, vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(s) CInt(s)).ToArray()
@@ -206,7 +242,7 @@ Public Class GeneratedMathsTests
 
     <Fact>
     Public Sub TheRepereMenuLessonsPlaceReadAndLocateAPoint()
-        MyProject.Forms.C1InterfaceRepere.Visible = True
+        Choose(Secondaire(), "Maths43", "Coordonnées et équations de droites")
         Dim menu = OpenForm(Of WindowsApplication1.C1InterfaceRepere)()
         Click(menu, "Button2")
         Dim f = OpenForm(Of WindowsApplication1.C1ReperePlacerPoint)()
@@ -230,7 +266,7 @@ Public Class GeneratedMathsTests
 
     <Fact>
     Public Sub TheLevelLineMAMBIsACircleOfRadiusHalfTheRoot()
-        MyProject.Forms.C2Barycentre.Visible = True
+        Choose(Secondaire(), "MathsSecondaire", "Barycentres")
         Dim f = OpenForm(Of WindowsApplication1.C2Barycentre)()
         DirectCast(Ctl(f, "TabControl1"), TabControl).SelectedIndex = 2
         Do
@@ -243,8 +279,14 @@ Public Class GeneratedMathsTests
     End Sub
 
     <Fact>
+    Public Sub TheFractionsEntryOfTheFrenchMenuOpensItsLesson()
+        Choose(Secondaire(), "Maths43", "Les fractions")
+        Assert.True(OpenForm(Of WindowsApplication1.C1Fraction)().Visible)
+    End Sub
+
+    <Fact>
     Public Sub TheEnglishCoordinatesMenuOpensItsLessons()
-        MyProject.Forms.FC1InterfaceRepere.Visible = True
+        Choose(Secondary(), "MathsSecondary", "Co-ordinates And vectors")
         Dim menu = OpenForm(Of WindowsApplication1.FC1InterfaceRepere)()
         Click(menu, "Button3")
         Click(menu, "Button4")
@@ -265,7 +307,7 @@ Public Class SimulationTests
 
     <Fact>
     Public Sub TheLensGivesTheImageAndKeepsTheRays()
-        MyProject.Forms.C2Lentille.Visible = True
+        Choose(Secondaire(), "PhysiqueSecondaire", "Les lentilles")
         Dim f = OpenForm(Of WindowsApplication1.C2Lentille)()
         f.WindowState = FormWindowState.Maximized
         f.Activate()
@@ -285,8 +327,14 @@ Public Class SimulationTests
     End Sub
 
     <Fact>
+    Public Sub TheEnglishLensesOpenFromTheQuestionsTab()
+        Press(Secondary(), "BtnLenses")
+        Assert.True(OpenForm(Of WindowsApplication1.FC2Lentille)().Visible)
+    End Sub
+
+    <Fact>
     Public Sub TheWeightIsMassTimesGravity()
-        MyProject.Forms.C1PoidsCorps.Visible = True
+        Choose(Secondaire(), "PCT43", "Poids d'un corps")
         Dim f = OpenForm(Of WindowsApplication1.C1PoidsCorps)()
         While Ctl(f, "Grandeur").Text <> "m = "
             Click(f, "BtnSuivant")
@@ -307,7 +355,7 @@ Public Class SearchAndPuzzleTests
 
     <Fact>
     Public Sub ATopicListsItsTermsAndATermShowsItsDefinition()
-        MyProject.Forms.C1RechercheDefinition.Visible = True
+        Press(Secondaire(), "Button9")
         Dim f = OpenForm(Of WindowsApplication1.C1RechercheDefinition)()
         Pick(f, "Colonne1", "SVT")
         Dim list = DirectCast(Ctl(f, "ListView1"), ListView)
@@ -320,7 +368,8 @@ Public Class SearchAndPuzzleTests
     <Fact>
     Public Sub ASolvedGridIsRecognisedAndTimeOutShowsTheSolution()
         Dim tiles = Rows("Questionnaire\Primaire\PuzzelConjugaison.txt")(0)
-        Dim f = Open(New WindowsApplication1.PuzzelConjugaison())
+        Choose(Open(MyProject.Forms.InterfacePrimaire), "FrancaisPF", "Puzzle de conjugaison")
+        Dim f = OpenForm(Of WindowsApplication1.PuzzelConjugaison)()
         Click(f, "BtnCommencer")
         For n = 1 To 8
             Type(f, "Button" & n, tiles(n - 1))
@@ -331,6 +380,29 @@ Public Class SearchAndPuzzleTests
         Tick(f, "Timer1", 300)
         Assert.True(Shows(f, "TempsFini"))
         Assert.Equal(tiles, Enumerable.Range(1, 8).Select(Function(n) Ctl(f, "Button" & n).Text))
+    End Sub
+
+End Class
+
+Public Class ExamPreparationTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub APaperPickedIsHandedToThePdfReader()
+        Dim paper = Rows("BEPC\pe\be\maths\bepcmaths.txt")(1)
+        Press(Secondaire(), "Button5")
+        Dim f = OpenForm(Of WindowsApplication1.PrepaBepc)()
+        Pick(f, "MathsMenu", paper(0))
+        Assert.Equal(paper(1), DirectCast(Ctl(f, "AxAcroPDF1"), AxAcroPDFLib.AxAcroPDF).src)
+        Dim course = Rows("BEPC\pe\be\info\cours\bepcinfo.txt")(1)
+        Press(Secondaire(), "Button11")
+        Dim c = OpenForm(Of WindowsApplication1.CoursInfo3eme)()
+        Pick(c, "InfoMenu", course(0))
+        Assert.Equal(course(1), DirectCast(Ctl(c, "AxAcroPDF1"), AxAcroPDFLib.AxAcroPDF).src)
     End Sub
 
 End Class
