@@ -23,7 +23,7 @@ Partial Public Class C1DevoirSymetriePoint
             Reponse.Enabled = False
             NiveauFait.Enabled = True
 
-            item4 = ListView4.Items.Item(i)
+            item4 = ListView4.Items.Item(1)
             Observation.Text = ListView4.Items.Item(1).SubItems.Item(0).Text
             Point.Text = ListView4.Items.Item(1).SubItems.Item(1).Text
             Temps.Text = ListView4.Items.Item(0).SubItems.Item(2).Text - Chrono.Text
@@ -49,7 +49,7 @@ Partial Public Class C1DevoirSymetriePoint
                 objdesEncryptor1.Key = bytesToBeEncrypted1
                 objdesEncryptor1.IV = bytesToBeEncrypted1
                 Dim EncrcryptorObj1 As ICryptoTransform = objdesEncryptor1.CreateEncryptor
-                Dim EncryptedValue1 As Byte() = EncrcryptorObj.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
+                Dim EncryptedValue1 As Byte() = EncrcryptorObj1.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(EncryptedValue1)
                 item1.SubItems.Add(reponseOkCoder)
                 item1.SubItems.Add(EnonceFait.Text)
@@ -82,7 +82,7 @@ Partial Public Class C1DevoirSymetriePoint
                 objdesEncryptor1.Key = bytesToBeEncrypted1
                 objdesEncryptor1.IV = bytesToBeEncrypted1
                 Dim EncrcryptorObj1 As ICryptoTransform = objdesEncryptor1.CreateEncryptor
-                Dim EncryptedValue1 As Byte() = EncrcryptorObj.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
+                Dim EncryptedValue1 As Byte() = EncrcryptorObj1.TransformFinalBlock(bytesReponseOk, 0, bytesReponseOk.Length)
                 reponseOkCoder = Convert.ToBase64String(EncryptedValue1)
                 item1.SubItems.Add(reponseOkCoder)
                 item1.SubItems.Add(EnonceFait.Text)
@@ -118,7 +118,7 @@ Partial Public Class C1DevoirSymetriePoint
         End If
     End Sub
 
-    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles AnglesC.TextChanged, AnglesB.TextChanged, AnglesA.TextChanged
+    Private Sub Reponse_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles AnglesC.TextChanged, AnglesB.TextChanged, AnglesA.TextChanged, Reponse.TextChanged
         BtnReponse.Enabled = True
     End Sub
 End Class
