@@ -2,8 +2,7 @@ Imports System.Text.RegularExpressions
 Imports WindowsApplication1
 
 ' The primary activities and the educational games, opened from the menus as the program opens them:
-' Primaire, Primary, the educational games menu and FCulture. The 6e/5e games that InterfaceSecondaire
-' opens (its Load needs FichierSon.txt, not shipped yet) open through their default instances.
+' Primaire, Primary, Secondaire (its 6e/5e games), the educational games menu, and FCulture.
 Public MustInherit Class GamesTest
     Implements IDisposable
 
@@ -21,6 +20,10 @@ Public MustInherit Class GamesTest
 
     Protected Shared Function Primary() As Form
         Return Open(WindowsApplication1.My.MyProject.Forms.InterfacePrimary)
+    End Function
+
+    Protected Shared Function Secondaire() As Form
+        Return Open(WindowsApplication1.My.MyProject.Forms.InterfaceSecondaire)
     End Function
 
     Protected Shared Function Jeux() As Form
@@ -88,9 +91,9 @@ Public Class GamesArithmeticTests
         Play(Via(Of JeuxPAAddition)(Primary, "MathsPrimary", 1), 2, Function(a, b) a + b)
         Play(Via(Of JeuxPFSoustraction)(Primaire, "Maths_Primaire", 2), 1, Function(a, b) a - b)
         Play(Via(Of JeuxPASoustraction)(Primary, "MathsPrimary", 2), 3, Function(a, b) a - b)
-        Play(Open(WindowsApplication1.My.MyProject.Forms.JeuxPFMultiplication), 2, Function(a, b) a * b)
+        Play(Via(Of JeuxPFMultiplication)(Secondaire, "Maths65", 2), 2, Function(a, b) a * b)
         Play(Via(Of JeuxPAMultiplication)(Primary, "MathsPrimary", 3), 1, Function(a, b) a * b)
-        Dim division = Open(WindowsApplication1.My.MyProject.Forms.JeuxPFDivision)
+        Dim division = Via(Of JeuxPFDivision)(Secondaire, "Maths65", 3)
         Play(division, 1, Function(a, b) a \ b)
         For Each f In New Form() {Via(Of JeuxPADivision)(Primary, "MathsPrimary", 4), division}
             Choose(f, "Niveau", 2)
@@ -104,8 +107,7 @@ Public Class GamesArithmeticTests
 
     <Fact>
     Public Sub TheDecimalsGameMarksTheResultOfItsOperation()
-        ' InterfaceSecondaire's "Les nombres décimaux" opens it.
-        Dim f = Open(WindowsApplication1.My.MyProject.Forms.JeuxPFDecimaux)
+        Dim f = Via(Of JeuxPFDecimaux)(Secondaire, "Maths65", 11)
         Dim ops As Func(Of Double, Double, Double)() = {Function(a, b) a + b, Function(a, b) a - b, Function(a, b) a * b}
         For level = 1 To 3
             Choose(f, "Niveau", level)
@@ -120,7 +122,7 @@ Public Class GamesArithmeticTests
 
     <Fact>
     Public Sub FractionsConversionAndNumbersInWordsAreMarked()
-        For Each f In New Form() {Open(WindowsApplication1.My.MyProject.Forms.JeuxPFFraction), Via(Of JeuxPAFraction)(Primary, "MathsPrimary", 5)}
+        For Each f In New Form() {Via(Of JeuxPFFraction)(Secondaire, "Maths65", 1), Via(Of JeuxPAFraction)(Primary, "MathsPrimary", 5)}
             Choose(f, "Niveau", 4) ' addition with the same denominator
             Answer(f, True, "Reponse1N", (Num(f, "Nbre5") + Num(f, "Nbre7")).ToString(), "Reponse1D", Num(f, "Nbre8").ToString())
             Click(f, "BtnOperation")
@@ -128,7 +130,7 @@ Public Class GamesArithmeticTests
         Next
 
         Dim units = {"mm", "cm", "dm", "m", "dam", "hm", "km"}
-        For Each f In New Form() {Open(WindowsApplication1.My.MyProject.Forms.JeuxPFConversion), Via(Of JeuxPAConversion)(Primary, "MathsPrimary", 7)}
+        For Each f In New Form() {Via(Of JeuxPFConversion)(Secondaire, "Maths65", 5), Via(Of JeuxPAConversion)(Primary, "MathsPrimary", 7)}
             For round = 1 To 5
                 If round = 1 Then Choose(f, "Conversion", 1) Else Click(f, "BtnOperation")
                 Dim given = Regex.Match(Ctl(f, "Conver1").Text, "^(\d+)([a-z]+)$")
@@ -140,7 +142,7 @@ Public Class GamesArithmeticTests
 
         Dim french = "zéro un deux trois quatre cinq six sept huit neuf dix onze douze treize quatorze quinze seize dix-sept dix-huit dix-neuf vingt".Split(" "c)
         Dim english = "Zero one two three four five six seven eight nine ten eleven twelve thirteen fourteen fifteen sixteen seventeen eighteen nineteen twenty".Split(" "c)
-        For Each c In {Tuple.Create(DirectCast(Open(WindowsApplication1.My.MyProject.Forms.JeuxPFNombre), Form), french), Tuple.Create(DirectCast(Via(Of JeuxPANombre)(Primary, "MathsPrimary", 6), Form), english)}
+        For Each c In {Tuple.Create(DirectCast(Via(Of JeuxPFNombre)(Secondaire, "Maths65", 4), Form), french), Tuple.Create(DirectCast(Via(Of JeuxPANombre)(Primary, "MathsPrimary", 6), Form), english)}
             Dim f = c.Item1
             Choose(f, "Nombre", 1)
             Answer(f, True, "Reponse1", c.Item2(Num(f, "Nbre1")), "Reponse2", c.Item2(Num(f, "Nbre2")), "Reponse3", c.Item2(Num(f, "Nbre3")))
@@ -164,28 +166,28 @@ Public Class GamesGeometryTests
 
     <Fact>
     Public Sub ThePerimeterAndAreaWithTheirUnitsAreMarkedRight()
-        For Each f In New Form() {Open(WindowsApplication1.My.MyProject.Forms.JeuxPFCarre), Via(Of JeuxPACarre)(Primary, "MathsPrimary", 11)}
+        For Each f In New Form() {Via(Of JeuxPFCarre)(Secondaire, "Maths65", 9), Via(Of JeuxPACarre)(Primary, "MathsPrimary", 11)}
             Dim c = Num(f, "Longueur")
             Answer(f, True, "Reponse", 4 * c & "m", "Reponse2", c * c & "m²")
             Click(f, "BtnOperation")
             AreaWrong(f, 4 * Num(f, "Longueur") & "m", Num(f, "Longueur") & "m²")
         Next
-        For Each f In New Form() {Open(WindowsApplication1.My.MyProject.Forms.JeuxPFRectangle), Via(Of JeuxPARectangle)(Primary, "MathsPrimary", 9)}
+        For Each f In New Form() {Via(Of JeuxPFRectangle)(Secondaire, "Maths65", 7), Via(Of JeuxPARectangle)(Primary, "MathsPrimary", 9)}
             Dim l = Num(f, "Longueur"), w = Num(f, "Largeur")
             Answer(f, True, "Reponse", 2 * (l + w) & "m", "Reponse2", l * w & "m²")
         Next
-        For Each f In New Form() {Open(WindowsApplication1.My.MyProject.Forms.JeuxPFCercle), Via(Of JeuxPACercle)(Primary, "MathsPrimary", 10)}
+        For Each f In New Form() {Via(Of JeuxPFCercle)(Secondaire, "Maths65", 8), Via(Of JeuxPACercle)(Primary, "MathsPrimary", 10)}
             Dim r = Num(f, "Rayon")
             Answer(f, True, "Reponse", Math.Round(2 * r * 3.14, 3) & "m", "Reponse2", Math.Round(r * r * 3.14, 3) & "m²")
         Next
         ' A rhombus has half the product of its diagonals for area: 50m and 30m give 750m².
-        For Each f In New Form() {Open(WindowsApplication1.My.MyProject.Forms.JeuxPFLosange), Via(Of JeuxPALosange)(Primary, "MathsPrimary", 12)}
+        For Each f In New Form() {Via(Of JeuxPFLosange)(Secondaire, "Maths65", 10), Via(Of JeuxPALosange)(Primary, "MathsPrimary", 12)}
             Dim big = Num(f, "Gd"), small = Num(f, "Pd")
             Answer(f, True, "Reponse", 4 * Num(f, "Cote") & "m", "Reponse2", big * small / 2 & "m²")
             Click(f, "BtnOperation")
             AreaWrong(f, 4 * Num(f, "Cote") & "m", Num(f, "Gd") * Num(f, "Pd") & "m²")
         Next
-        For Each f In New Form() {Open(WindowsApplication1.My.MyProject.Forms.JeuxPFTriangle), Via(Of JeuxPATriangle)(Primary, "MathsPrimary", 8)}
+        For Each f In New Form() {Via(Of JeuxPFTriangle)(Secondaire, "Maths65", 6), Via(Of JeuxPATriangle)(Primary, "MathsPrimary", 8)}
             Choose(f, "TypeTriangle", 1)
             Answer(f, True, "Reponse", Num(f, "Lon1") + Num(f, "Lon2") + Num(f, "Lon3") & "m", "Reponse2", Math.Round(Num(f, "Lon3") * Num(f, "Haut") / 2, 3) & "m²")
         Next
