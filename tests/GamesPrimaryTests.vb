@@ -295,10 +295,10 @@ Public Class GamesWordTests
         Answer(Via(Of JeuxQuiManque1)(Jeux, "QuiManque", 1), True, "Reponse", "6")
         Answer(Via(Of JeuxQuiManque2)(Jeux, "QuiManque", 2), False, "Reponse", "5")
 
-        ' The odd number out breaks the divisibility rule that the three others follow.
+        ' The odd number out stands alone on its side of a divisibility rule (by 2, 3, 5 or 9) that the three others share.
         Dim g = Via(Of JeuxEcrisIntrus22)(Jeux, "Intrus", 3)
         Dim n = {"Enonce1", "Enonce2", "Enonce3", "Enonce4"}.Select(Function(x) CInt(Ctl(g, x).Text)).ToArray()
-        Dim odd = {2, 3, 5, 9}.Select(Function(d) n.Where(Function(x) x Mod d <> 0).ToArray()).Where(Function(o) o.Length = 1).Select(Function(o) o(0)).ToList()
+        Dim odd = {2, 3, 5, 9}.SelectMany(Function(d) {n.Where(Function(x) x Mod d <> 0).ToArray(), n.Where(Function(x) x Mod d = 0).ToArray()}).Where(Function(o) o.Length = 1).Select(Function(o) o(0)).ToList()
         Assert.Contains(CInt(Ctl(g, "Tampon").Text), odd)
         Answer(g, True, "Reponse", Ctl(g, "Tampon").Text)
     End Sub
