@@ -43,7 +43,7 @@ Public MustInherit Class GamesTest
     End Function
 
     Protected Shared Function Num(ByVal f As Form, ByVal name As String) As Integer
-        Return CInt(Regex.Match(Ctl(f, name).Text, "\d+").Value)
+        Return CInt(Regex.Match(Ctl(f, name).Text, "-?\d+").Value)
     End Function
 
     Protected Shared Sub Choose(ByVal f As Form, ByVal combo As String, ByVal index As Integer)
@@ -238,11 +238,12 @@ Public Class GamesArcadeTests
 
     <Fact>
     Public Sub ARightNumberScoresAndAnEscapedTargetEndsTheGameWithTheScore()
-        For Each c In {Tuple.Create(Of Form, Integer, String)(Via(Of JeuxPFNbrePair)(Primaire, "Maths_Primaire", 5), 0, "Tu as 1 point"),
-                       Tuple.Create(Of Form, Integer, String)(Via(Of JeuxPANbrePair)(Primary, "MathsPrimary", 15), 0, ""),
-                       Tuple.Create(Of Form, Integer, String)(Via(Of JeuxPFNbreImpair)(Primaire, "Maths_Primaire", 6), 1, "Tu as 1 point"),
-                       Tuple.Create(Of Form, Integer, String)(Via(Of JeuxPANbreImpair)(Primary, "MathsPrimary", 16), 1, "")}
-            Dim f = c.Item1
+        ' Each game opens only when its turn comes: its clock runs from the start.
+        Dim games As Func(Of Form)() = {Function() Via(Of JeuxPFNbrePair)(Primaire, "Maths_Primaire", 5), Function() Via(Of JeuxPANbrePair)(Primary, "MathsPrimary", 15),
+                                       Function() Via(Of JeuxPFNbreImpair)(Primaire, "Maths_Primaire", 6), Function() Via(Of JeuxPANbreImpair)(Primary, "MathsPrimary", 16)}
+        For g = 0 To 3
+            Dim f = games(g)()
+            Dim c = Tuple.Create(f, g \ 2, If(g Mod 2 = 0, "Tu as 1 point", ""))
             Click(f, "Nombre1")
             Assert.Equal("1", Ctl(f, "gains").Text)
             Assert.Equal(c.Item2, CInt(Ctl(f, "Nombre1").Text) Mod 2)
@@ -258,7 +259,10 @@ Public Class GamesArcadeTests
 
     <Fact>
     Public Sub UpAndDownMoveTheCarAndTheRoundEndsWithTheScore()
-        For Each f In New Form() {Via(Of JeuxVoitureN1)(Jeux, "JeuxVoiture", 1), Via(Of JeuxVoitureN2)(Jeux, "JeuxVoiture", 2), Via(Of JeuxVoitureN3)(Jeux, "JeuxVoiture", 3)}
+        ' Each level opens only when its turn comes: its cars run from the start.
+        Dim levels As Func(Of Form)() = {Function() Via(Of JeuxVoitureN1)(Jeux, "JeuxVoiture", 1), Function() Via(Of JeuxVoitureN2)(Jeux, "JeuxVoiture", 2), Function() Via(Of JeuxVoitureN3)(Jeux, "JeuxVoiture", 3)}
+        For Each level In levels
+            Dim f = level()
             Dim car = Ctl(f, "VoiturePrincipale1")
             Raise(f, "OnKeyDown", New KeyEventArgs(Keys.Up))
             Assert.Equal(230, car.Top)
