@@ -47,6 +47,7 @@ Partial Class InterfaceMaternelle
         Me.JeuxMathsMF = New System.Windows.Forms.ComboBox()
         Me.SyllabesMF = New System.Windows.Forms.ComboBox()
         Me.BtnDevoirMaternelle = New System.Windows.Forms.Button()
+        Me.BtnObjets = New System.Windows.Forms.Button()
         Me.TabMatiere.SuspendLayout()
         Me.LeconsMF.SuspendLayout()
         Me.SuspendLayout()
@@ -86,6 +87,7 @@ Partial Class InterfaceMaternelle
         Me.LeconsMF.Controls.Add(Me.JeuxMathsMF)
         Me.LeconsMF.Controls.Add(Me.SyllabesMF)
         Me.LeconsMF.Controls.Add(Me.BtnDevoirMaternelle)
+        Me.LeconsMF.Controls.Add(Me.BtnObjets)
         Me.LeconsMF.Location = New System.Drawing.Point(4, 27)
         Me.LeconsMF.Name = "LeconsMF"
         Me.LeconsMF.Padding = New System.Windows.Forms.Padding(3)
@@ -357,6 +359,18 @@ Partial Class InterfaceMaternelle
         Me.BtnDevoirMaternelle.Text = "Devoirs"
         Me.BtnDevoirMaternelle.UseVisualStyleBackColor = False
         '
+        'BtnObjets
+        '
+        Me.BtnObjets.BackColor = System.Drawing.Color.Blue
+        Me.BtnObjets.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnObjets.ForeColor = System.Drawing.Color.White
+        Me.BtnObjets.Location = New System.Drawing.Point(192, 244)
+        Me.BtnObjets.Name = "BtnObjets"
+        Me.BtnObjets.Size = New System.Drawing.Size(182, 32)
+        Me.BtnObjets.TabIndex = 22
+        Me.BtnObjets.Text = "Les objets"
+        Me.BtnObjets.UseVisualStyleBackColor = False
+        '
         'InterfaceMaternelle
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -399,4 +413,5 @@ Partial Class InterfaceMaternelle
     Friend WithEvents JeuxMathsMF As System.Windows.Forms.ComboBox
     Friend WithEvents SyllabesMF As System.Windows.Forms.ComboBox
     Friend WithEvents BtnDevoirMaternelle As System.Windows.Forms.Button
+    Friend WithEvents BtnObjets As System.Windows.Forms.Button
 End Class

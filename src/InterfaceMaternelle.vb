@@ -114,4 +114,8 @@ Public Class InterfaceMaternelle
     Private Sub BtnDevoirMaternelle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDevoirMaternelle.Click
         InterfaceDevoirMaternelle.Visible = True
     End Sub
+
+    Private Sub BtnObjets_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnObjets.Click
+        Recherche.Visible = True
+    End Sub
 End Class

@@ -231,7 +231,6 @@ Partial Class InterfaceSecondary
         Me.Button13.TabIndex = 73
         Me.Button13.Text = "Aditional Mathematics"
         Me.Button13.UseVisualStyleBackColor = False
-        Me.Button13.Visible = False
         '
         'ListView1
         '
@@ -481,7 +480,6 @@ Partial Class InterfaceSecondary
         Me.Button4.TabIndex = 34
         Me.Button4.Text = "Physics Form 1"
         Me.Button4.UseVisualStyleBackColor = False
-        Me.Button4.Visible = False
         '
         'BtnBiology1
         '
@@ -494,7 +492,6 @@ Partial Class InterfaceSecondary
         Me.BtnBiology1.TabIndex = 33
         Me.BtnBiology1.Text = "Exercises Biology 1"
         Me.BtnBiology1.UseVisualStyleBackColor = False
-        Me.BtnBiology1.Visible = False
         '
         'DefChemistry
         '
@@ -730,7 +727,6 @@ Partial Class InterfaceSecondary
         Me.Button7.TabIndex = 25
         Me.Button7.Text = "Sport"
         Me.Button7.UseVisualStyleBackColor = False
-        Me.Button7.Visible = False
         '
         'Button29
         '
@@ -743,7 +739,6 @@ Partial Class InterfaceSecondary
         Me.Button29.TabIndex = 24
         Me.Button29.Text = "English"
         Me.Button29.UseVisualStyleBackColor = False
-        Me.Button29.Visible = False
         '
         'Button25
         '

@@ -81,6 +81,19 @@ Public Class CultureTests
     End Sub
 
     <Fact>
+    Public Sub TheObjectsDictionaryFiltersAndShowsBothNames()
+        Click(Open(WindowsApplication1.My.MyProject.Forms.InterfaceMaternelle), "BtnObjets")
+        Dim f = OpenForm(Of Recherche)()
+        Type(f, "Colonne1", "meub")
+        Dim list = CType(Ctl(f, "ListView1"), ListView)
+        Assert.Equal(1, list.Items.Count)
+        list.Items(0).Selected = True
+        Application.DoEvents()
+        Assert.Equal("chaise", Ctl(f, "NomObjet").Text)
+        Assert.Equal("chair", Ctl(f, "NameObject").Text)
+    End Sub
+
+    <Fact>
     Public Sub AWordAddedToTheSearchBaseIsFoundWithBothDefinitions()
         Click(Open(WindowsApplication1.My.MyProject.Forms.InterfaceAdministration), "BtnBDRecherche")
         Dim editor = OpenForm(Of BDRecherche)()

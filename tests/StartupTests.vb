@@ -183,7 +183,7 @@ Public Class LevelMenuTests
     <Fact>
     Public Sub MaternelleOpensEachOfItsForms()
         Dim opened = Walk(Open(WindowsApplication1.My.MyProject.Forms.InterfaceMaternelle))
-        Assert.Equal(40, opened.Distinct().Count())
+        Assert.Equal(41, opened.Distinct().Count())
     End Sub
 
 
