@@ -2,6 +2,7 @@ Imports System.Security.Permissions
 Imports System.IO
 Public Class AutoEcoleCroisement
 
+    Private Son As System.Media.SoundPlayer
     'aLEATOIRE
     Dim a As Double ' suite de nombre 1 à 100
     Dim b As Double
@@ -91,9 +92,9 @@ Public Class AutoEcoleCroisement
         i1 = Int((i1 * Rnd()) + 0)
         item2 = ListView2.Items(i1)
         ' Only SubItems(0) is read here, as the path of a WAV file.
-        Dim player = New System.Media.SoundPlayer("" + item2.SubItems(0).Text + "")
+        Son = New System.Media.SoundPlayer("" + item2.SubItems(0).Text + "")
 
-        player.PlayLooping()
+        Son.PlayLooping()
 
         ' k is 0 or 1.
         k = Int((2 * Rnd()) + 0)
@@ -326,8 +327,7 @@ Public Class AutoEcoleCroisement
             Enoncer.Text = "Voilà, vous avez bien compris la notion de croisement."
             ' A fresh SoundPlayer can still end the loop, because Stop halts whatever sound the
             ' process is playing, not just this instance's.
-            Dim player = New System.Media.SoundPlayer("" + item2.SubItems(0).Text + "")
-            player.Stop()
+            If Son IsNot Nothing Then Son.Stop()
 
         End If
 
@@ -356,8 +356,8 @@ Public Class AutoEcoleCroisement
         i1 = ListView2.Items.Count
         i1 = Int((i1 * Rnd()) + 0)
         item2 = ListView2.Items(i1)
-        Dim player = New System.Media.SoundPlayer("" + item2.SubItems(0).Text + "")
-        player.PlayLooping()
+        Son = New System.Media.SoundPlayer("" + item2.SubItems(0).Text + "")
+        Son.PlayLooping()
 
         k = Int((2 * Rnd()) + 0)
         If k = 0 Then
@@ -387,7 +387,6 @@ Public Class AutoEcoleCroisement
     ''' Stops the looping sound, which would otherwise keep playing after the form closes.
     ''' </summary>
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Dim player = New System.Media.SoundPlayer("" + item2.SubItems(0).Text + "")
-        player.Stop()
+        If Son IsNot Nothing Then Son.Stop()
     End Sub
 End Class

@@ -5,6 +5,7 @@ Imports System.Media
 
 
 Public Class AutoEcoleDepassement
+    Private Son As System.Media.SoundPlayer
     Dim a, b, c, d, a1, b1, c1, d1, a2, b2, c2, d2, a3, b3, c3, d3 As Double
     Dim x, y, z, dx, dy, dz, k, k1, k2, k3, k4, k5 As Double
     Dim m, n, p, m1, n1, p1 As Double
@@ -54,8 +55,8 @@ Public Class AutoEcoleDepassement
         item2 = ListView2.Items(i1)
         ' This player is local only. Later code stops the music through a new player built from
         ' the same path.
-        Dim player As New Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-        player.PlayLooping()
+        Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
+        Son.PlayLooping()
 
 
         ' k is 0 or 1 and chooses which main car starts behind and overtakes.
@@ -297,8 +298,7 @@ Public Class AutoEcoleDepassement
             Timer2.Stop()
             Enoncer.Text = "Voilà, vous avez bien compris la notion de croisement."
             ' This new player exists only to call Stop.
-            Dim player As New Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-            player.Stop()
+            If Son IsNot Nothing Then Son.Stop()
 
         End If
 
@@ -327,8 +327,8 @@ Public Class AutoEcoleDepassement
         i1 = ListView2.Items.Count
         i1 = Int(i1 * (Rnd() + 0))
         item2 = ListView2.Items(i1)
-        Dim player As New Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-        player.PlayLooping()
+        Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
+        Son.PlayLooping()
 
 
         k = Int(2 * (Rnd() + 0))
@@ -362,7 +362,6 @@ Public Class AutoEcoleDepassement
 
     Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' item2 is set in Load, so it is Nothing here if Load failed before choosing a sound.
-        Dim player As New Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-        player.Stop()
+        If Son IsNot Nothing Then Son.Stop()
     End Sub
 End Class

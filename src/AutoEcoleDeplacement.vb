@@ -2,6 +2,7 @@ Imports System.Media.SoundPlayer
 Imports System.IO
 
 Public Class AutoEcoleDeplacement
+    Private Son As System.Media.SoundPlayer
     Dim a, b, c, d, a1, b1, c1, d1, a2, b2, c2, d2, a3, b3, c3, d3 As Double
     Dim x, y, z, dx, dy, dz, k, k1, k2, k3, k4, k5 As Double
     Dim m, n, p, m1, n1, p1, arrangement, chronometre As Double
@@ -42,10 +43,9 @@ Public Class AutoEcoleDeplacement
         i1 = ListView2.Items.Count
         i1 = Int(i1 * (Rnd() + 0))
         item2 = ListView2.Items.Item(i1)
-        Dim monplayer As System.Media.SoundPlayer
         ' The looping sound is the first field of the chosen row in JeuxVoitureSons.txt.
-        monplayer = New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-        monplayer.PlayLooping()
+        Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
+        Son.PlayLooping()
         ' Puts the main car back at its designer position after the images are loaded.
         VoiturePrincipale1.Location = New Point(1, 340)
 
@@ -140,9 +140,7 @@ Public Class AutoEcoleDeplacement
             Timer1.Stop()
             Timer2.Stop()
             Enoncer.Text = "Voilà, vous avez bien compris la notion de croisement."
-            Dim monplayer As System.Media.SoundPlayer
-            monplayer = New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-            monplayer.Stop()
+            If Son IsNot Nothing Then Son.Stop()
         End If
     End Sub
 
@@ -166,9 +164,8 @@ Public Class AutoEcoleDeplacement
         i1 = ListView2.Items.Count
         i1 = Int(i1 * (Rnd() + 0))
         item2 = ListView2.Items.Item(i1)
-        Dim monplayer As System.Media.SoundPlayer
-        monplayer = New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-        monplayer.PlayLooping()
+        Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
+        Son.PlayLooping()
         ' k is 0 or 1 and picks which pair of car boxes starts on screen.
         k = Int(2 * (Rnd() + 0))
 
@@ -201,9 +198,7 @@ Public Class AutoEcoleDeplacement
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dim monplayer As System.Media.SoundPlayer
-        monplayer = New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-        monplayer.Stop()
+        If Son IsNot Nothing Then Son.Stop()
     End Sub
 
     Private Sub Embrayage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Embrayage.Click

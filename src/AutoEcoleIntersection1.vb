@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.IO.StreamReader
 Public Class AutoEcoleIntersection1
+    Private Son As System.Media.SoundPlayer
     Dim a, b, c, d, a1, b1, c1, d1, a2, b2, c2, d2, a3, b3, c3, d3, x, y, z, dx, dy, dz As Double
     Dim k, k1, k2, k3, k4, k5 As Double
     Dim m, n, p, m1, n1, p1, arrangement, chronometre As Double
@@ -41,8 +42,8 @@ Public Class AutoEcoleIntersection1
         item2 = ListView2.Items.Item(i1)
         ' This player is local and not kept. Later Stop calls build a new instance on the same
         ' file.
-        Dim Sons As New Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-        Sons.PlayLooping()
+        Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
+        Son.PlayLooping()
         ' k picks which pair of cars is fast (20) and which is slow (10).
         k = Int(2 * (Rnd() + 0))
         d = 500
@@ -382,8 +383,7 @@ Public Class AutoEcoleIntersection1
             Timer1.Stop()
             Timer2.Stop()
             Enoncer.Text = "Voilà, vous avez bien compris la notion de croisement."
-            Dim Sons As New Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-            Sons.Stop()
+            If Son IsNot Nothing Then Son.Stop()
         End If
     End Sub
 
@@ -396,8 +396,7 @@ Public Class AutoEcoleIntersection1
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Stop is called on a new player built from the same file as the one started in Load.
-        Dim Sons As New Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-        Sons.Stop()
+        If Son IsNot Nothing Then Son.Stop()
     End Sub
 
     Private Sub TimerRH_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerRH.Tick

@@ -2,6 +2,7 @@ Imports System.IO
 Imports System.Media
 
 Public Class AutoEcoleIntersection1Revision
+    Private Son As System.Media.SoundPlayer
     Dim a, b, c, d As Double
     Dim a1, b1, c1, d1 As Double
     Dim a2, b2, c2, d2 As Double
@@ -42,8 +43,8 @@ Public Class AutoEcoleIntersection1Revision
         i1 = Int(i1 * (Rnd() + 0)) 'Donne un nombre au hasard entre 0 et le nombre de lignes du listview 2'
         item2 = ListView2.Items.Item(i1) 'Prend au hasard une ligne du listview 2
         ' PlayLooping repeats the chosen sound until it is stopped.
-        Dim alarme As New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-        alarme.PlayLooping()
+        Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
+        Son.PlayLooping()
         ' k picks one of two speed sets, 10/20/10/20 or 20/10/20/10 pixels per tick. The start
         ' positions are the same for both.
         k = Int(2 * (Rnd() + 0))
@@ -332,8 +333,7 @@ Public Class AutoEcoleIntersection1Revision
             Timer1.Stop()
             Timer2.Stop()
             Enoncer.Text = "Voilà, vous avez bien compris la notion de croisement."
-            Dim alarme As New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-            alarme.Stop()
+            If Son IsNot Nothing Then Son.Stop()
         End If
     End Sub
 
@@ -346,8 +346,7 @@ Public Class AutoEcoleIntersection1Revision
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Dim alarme As New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-        alarme.Stop()
+        If Son IsNot Nothing Then Son.Stop()
     End Sub
 
     ''' <summary>

@@ -4,6 +4,7 @@
 ''' timer then starts the next one once it has crossed.
 ''' </summary>
 Public Class AutoEcoleIntersection2Revision
+    Private Son As System.Media.SoundPlayer
     Dim a As Double
     Dim b As Double
     Dim c As Double
@@ -93,8 +94,8 @@ Public Class AutoEcoleIntersection2Revision
         ' Only the first field of the sound line is used. The player is local, but the loop keeps
         ' playing after Load returns; the other handlers call Stop on a new player built from the
         ' same path.
-        Dim myPlayer As New System.Media.SoundPlayer("" + item2.SubItems(0).Text + "")
-        myPlayer.PlayLooping()
+        Son = New System.Media.SoundPlayer("" + item2.SubItems(0).Text + "")
+        Son.PlayLooping()
 
         ' These are the numbers the learner types, and Lancer_Click expects them in passing order.
         OrdreHB.Text = 1
@@ -413,8 +414,7 @@ Public Class AutoEcoleIntersection2Revision
             Timer1.Stop()
             TimerGD.Stop()
             Trajet1.Text = "Voilà, vous avez bien compris la notion de croisement."
-            Dim myPlayer As New System.Media.SoundPlayer("" + item2.SubItems(0).Text + "")
-            myPlayer.Stop()
+            If Son IsNot Nothing Then Son.Stop()
         End If
 
     End Sub
@@ -431,8 +431,7 @@ Public Class AutoEcoleIntersection2Revision
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Needs item2 from Load. If Load threw before item2 was set, item2 is Nothing and this
         ' line throws.
-        Dim myPlayer As New System.Media.SoundPlayer("" + item2.SubItems(0).Text + "")
-        myPlayer.Stop()
+        If Son IsNot Nothing Then Son.Stop()
     End Sub
 
     ''' <summary>

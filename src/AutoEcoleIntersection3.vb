@@ -5,6 +5,7 @@ Imports System.IO
 ''' for the right, TimerHB for the top and TimerBH for the bottom.
 ''' </summary>
 Public Class AutoEcoleIntersection3
+    Private Son As System.Media.SoundPlayer
     Dim a, b, c, d, a1, b1, c1, d1, a2, b2, c2, d2, a3, b3, c3, d3, x, y, z, dx, dy, dz, k, k1, k2, k3, k4, k5, m, n, p, m1, n1, p1, arrangement, chronometre As Double
     Dim i, i1, v1, v2, v3, v4, t1 As Integer
     Dim chemin As String
@@ -80,8 +81,8 @@ Public Class AutoEcoleIntersection3
 
         ' The player is local. Timer1_Tick and FormClosing each build a new player on the same
         ' file to call Stop.
-        Dim playsound1 As New System.Media.SoundPlayer("" & item5.SubItems(0).Text & "")
-        playsound1.PlayLooping()
+        Son = New System.Media.SoundPlayer("" & item5.SubItems(0).Text & "")
+        Son.PlayLooping()
         ' k picks one of the eight scenarios, 0 to 7, and every tick handler reads it. Each block
         ' below puts the cars at the same start points. The blocks differ in which cars show, the
         ' route texts and the yield signs. Trajet4 is set only for k = 5 to 7.
@@ -444,8 +445,7 @@ Public Class AutoEcoleIntersection3
             Timer1.Stop()
             TimerGD.Stop()
             Trajet1.Text = "Voilà, vous avez bien compris la notion de croisement."
-            Dim playsound1 As New System.Media.SoundPlayer("" & item5.SubItems(0).Text & "")
-            playsound1.Stop()
+            If Son IsNot Nothing Then Son.Stop()
         End If
     End Sub
     Private Sub BtnRejouer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnRejouer.Click
@@ -458,8 +458,7 @@ Public Class AutoEcoleIntersection3
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' item5 is set in Load. If Load threw before picking the sound, item5 is Nothing and this
         ' line throws while closing.
-        Dim playsound1 As New System.Media.SoundPlayer("" & item5.SubItems(0).Text & "")
-        playsound1.Stop()
+        If Son IsNot Nothing Then Son.Stop()
     End Sub
 
     '*******************************************************************************

@@ -7,6 +7,7 @@ Imports System.IO
 ''' another to order the crossings.
 ''' </summary>
 Public Class AutoEcoleIntersection3Revision
+    Private Son As System.Media.SoundPlayer
     Dim a As Double 'coordonnees de la voiture du bas
     Dim b As Double
     Dim c As Double
@@ -115,8 +116,8 @@ Public Class AutoEcoleIntersection3Revision
 
         ' The player is local to Load. The Stop calls in Timer1_Tick and FormClosing each build
         ' their own SoundPlayer on the same file.
-        Dim wPlayer As New System.Media.SoundPlayer(item5.SubItems(0).Text)
-        wPlayer.PlayLooping()
+        Son = New System.Media.SoundPlayer(item5.SubItems(0).Text)
+        Son.PlayLooping()
 
         'Definition des proprietes des carrefours
 
@@ -473,8 +474,7 @@ Public Class AutoEcoleIntersection3Revision
             Trajet1.Text = "Voilà, vous avez bien compris la notion de croisement."
             ' The looping player from Load is not kept in a field, so a new SoundPlayer on the
             ' same file is made to call Stop.
-            Dim wPlayer As New System.Media.SoundPlayer(item5.SubItems(0).Text)
-            wPlayer.Stop()
+            If Son IsNot Nothing Then Son.Stop()
         End If
     End Sub
 
@@ -486,8 +486,7 @@ Public Class AutoEcoleIntersection3Revision
     End Sub
 
     Private Sub Form1_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Dim wPlayer As New System.Media.SoundPlayer(item5.SubItems(0).Text)
-        wPlayer.Stop()
+        If Son IsNot Nothing Then Son.Stop()
     End Sub
 
     ''' <summary>

@@ -1,5 +1,6 @@
 Public Class AutoEcoleLigneContinue
 
+    Private Son As System.Media.SoundPlayer
     Private a As Double
     Private b As Double
     Private c As Double
@@ -78,8 +79,8 @@ Public Class AutoEcoleLigneContinue
         i1 = Int(i1 * (Rnd() + 0))
         item2 = ListView2.Items(i1)
         ' PlayLooping repeats the chosen sound until a Stop call is made.
-        Dim song As New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-        song.PlayLooping()
+        Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
+        Son.PlayLooping()
 
         'direction à droite
         k = Int(2 * (Rnd() + 0))
@@ -358,8 +359,7 @@ Public Class AutoEcoleLigneContinue
             Timer1.Stop()
             Timer2.Stop()
             Enoncer.Text = "Voilà, vous avez bien compris la notion de croisement."
-            Dim song As New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-            song.Stop()
+            If Son IsNot Nothing Then Son.Stop()
 
         End If
     End Sub
@@ -388,8 +388,8 @@ Public Class AutoEcoleLigneContinue
         i1 = ListView2.Items.Count
         i1 = Int(i1 * (Rnd() + 0))
         item2 = ListView2.Items(i1)
-        Dim song As New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-        song.PlayLooping()
+        Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
+        Son.PlayLooping()
 
         'direction à droite
         k = Int(2 * (Rnd() + 0))
@@ -423,8 +423,7 @@ Public Class AutoEcoleLigneContinue
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Dim song As New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-        song.Stop()
+        If Son IsNot Nothing Then Son.Stop()
 
 
     End Sub

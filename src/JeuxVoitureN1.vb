@@ -2,6 +2,7 @@ Imports System.IO
 
 Public Class JeuxVoitureN1
 
+    Private Son As System.Media.SoundPlayer
     'Declaration variables de positions
     Dim a As Double
     Dim b As Double
@@ -96,8 +97,8 @@ Public Class JeuxVoitureN1
         i1 = Int(i1 * (Rnd() + 0)) : item2 = ListView2.Items(i1)
 
         ' Create a new SoundPlayer and play with looping
-        Dim player As New System.Media.SoundPlayer("" & item2.SubItems(0).Text + "")
-        player.PlayLooping()
+        Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text + "")
+        Son.PlayLooping()
 
         ' k is the lane of the single oncoming car, 0 for y 230 and 1 for y 340. The player starts
         ' in that same lane, and Voiture3 is always hidden.
@@ -388,8 +389,8 @@ Public Class JeuxVoitureN1
             i1 = Int(i1 * (Rnd() + 0)) : item2 = ListView2.Items(i1)
 
             ' Restarts the background loop with the newly drawn sound row after the crash sound.
-            Dim player As New System.Media.SoundPlayer("" & item2.SubItems(0).Text + "")
-            player.PlayLooping()
+            Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text + "")
+            Son.PlayLooping()
 
             k = Int((2 * (Rnd() + 0)))
             'decompte pour definir ou va apprarere la moto correspondant au kew
@@ -436,8 +437,8 @@ Public Class JeuxVoitureN1
             'Generateur de valeur aléatoires : random generator
             i1 = Int(i1 * (Rnd() + 0)) : item2 = ListView2.Items(i1)
 
-            Dim player4 As New System.Media.SoundPlayer("" & item2.SubItems(0).Text + "")
-            player4.PlayLooping()
+            Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text + "")
+            Son.PlayLooping()
 
             k = Int((2 * (Rnd() + 0)))
             'decompte pour definir ou va apprarere la moto correspondant au kew
@@ -480,8 +481,7 @@ Public Class JeuxVoitureN1
             End If
             ' SoundPlayer.Stop halts the sound currently playing through the player API, so a
             ' fresh player stops the background loop started elsewhere.
-            Dim player2 As New System.Media.SoundPlayer("" & item2.SubItems(0).Text + "")
-            player2.Stop()
+            If Son IsNot Nothing Then Son.Stop()
         End If
     End Sub
 
@@ -516,8 +516,8 @@ Public Class JeuxVoitureN1
         i1 = Int(i1 * (Rnd() + 0)) : item2 = ListView2.Items(i1)
 
         ' Create a new SoundPlayer and play with looping
-        Dim player As New System.Media.SoundPlayer("" & item2.SubItems(0).Text + "")
-        player.PlayLooping()
+        Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text + "")
+        Son.PlayLooping()
 
         k = Int((2 * (Rnd() + 0)))
         If k = 0 Then

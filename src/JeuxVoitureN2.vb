@@ -10,6 +10,7 @@ Imports AxWMPLib
 Public Class JeuxVoitureN2
 
 
+    Private Son As System.Media.SoundPlayer
     Private a As Double
     Private b As Double
     Private c As Double
@@ -110,8 +111,8 @@ Public Class JeuxVoitureN2
 
         ' Each row of JeuxVoitureSons.txt holds the looping background sound in column 0 and the
         ' crash sound in column 1.
-        Dim song1 As New System.Media.SoundPlayer("" & item2.SubItems.Item(0).Text & "")
-        song1.PlayLooping()
+        Son = New System.Media.SoundPlayer("" & item2.SubItems.Item(0).Text & "")
+        Son.PlayLooping()
 
 
         ' Rnd is below 1, so k is 0 or 1 with equal odds. The player is placed in the same lane as
@@ -405,8 +406,8 @@ Public Class JeuxVoitureN2
             i1 = Int(i1 * (Rnd() + 0))
 
             item2 = ListView2.Items(i1)
-            Dim song As New System.Media.SoundPlayer("" & item2.SubItems.Item(0).Text & "")
-            song.PlayLooping()
+            Son = New System.Media.SoundPlayer("" & item2.SubItems.Item(0).Text & "")
+            Son.PlayLooping()
 
 
             k = Int(2 * (Rnd() + 0))
@@ -449,8 +450,8 @@ Public Class JeuxVoitureN2
 
             item2 = ListView2.Items(i1)
 
-            Dim song As New System.Media.SoundPlayer("" & item2.SubItems.Item(0).Text & "")
-            song.PlayLooping()
+            Son = New System.Media.SoundPlayer("" & item2.SubItems.Item(0).Text & "")
+            Son.PlayLooping()
 
             k = Int(2 * (Rnd() + 0))
 
@@ -512,8 +513,7 @@ Public Class JeuxVoitureN2
                 ImageRater.Visible = True
             End If
 
-            Dim song9 As New System.Media.SoundPlayer("" & item2.SubItems.Item(0).Text & "")
-            song9.Stop()
+            If Son IsNot Nothing Then Son.Stop()
 
         End If
 
@@ -559,8 +559,8 @@ Public Class JeuxVoitureN2
 
         item2 = ListView2.Items(i1)
 
-        Dim song1 As New System.Media.SoundPlayer("" & item2.SubItems.Item(0).Text & "")
-        song1.PlayLooping()
+        Son = New System.Media.SoundPlayer("" & item2.SubItems.Item(0).Text & "")
+        Son.PlayLooping()
 
         k = Int(2 * (Rnd() + 0))
         If k = 0 Then
@@ -615,7 +615,6 @@ Public Class JeuxVoitureN2
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Dim song As New System.Media.SoundPlayer("" & item2.SubItems.Item(0).Text & "")
-        song.Stop()
+        If Son IsNot Nothing Then Son.Stop()
     End Sub
 End Class

@@ -1,5 +1,6 @@
 Imports System.IO
 Public Class JeuxVoitureN3
+    Private Son As System.Media.SoundPlayer
     ''' <summary>
     ''' k selects the active lane: 0 is the upper lane (Voiture1, Y 230) and 1 the lower lane
     ''' (Voiture2, Y 340). Voiture3 is hidden in every lane choice.
@@ -45,8 +46,8 @@ Public Class JeuxVoitureN3
         item2 = ListView2.Items(i1)
         ' In the sound file, field 0 of a line is the looping music and field 1 is the collision
         ' sound.
-        Dim test2 As New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-        test2.PlayLooping()
+        Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
+        Son.PlayLooping()
 
         k = Int(2 * (Rnd() + 0))
         If k = 0 Then
@@ -259,8 +260,8 @@ Public Class JeuxVoitureN3
 
             ' SoundPlayer plays one sound at a time, so this new loop replaces whatever sound is
             ' playing.
-            Dim test2 As New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-            test2.PlayLooping()
+            Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
+            Son.PlayLooping()
 
             k = Int(2 * (Rnd() + 0))
             If k = 0 Then
@@ -296,8 +297,8 @@ Public Class JeuxVoitureN3
             i1 = Int(i1 * (Rnd() + 0))
             item2 = ListView2.Items(i1)
 
-            Dim test2 As New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-            test2.PlayLooping()
+            Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
+            Son.PlayLooping()
 
             k = Int(2 * (Rnd() + 0))
             If k = 0 Then
@@ -352,8 +353,7 @@ Public Class JeuxVoitureN3
             Else
                 ImageRater.Visible = True
             End If
-            Dim test2 As New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-            test2.Stop()
+            If Son IsNot Nothing Then Son.Stop()
         End If
     End Sub
     Private Sub BtnRejouer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRejouer.Click
@@ -379,8 +379,8 @@ Public Class JeuxVoitureN3
         i1 = ListView2.Items.Count
         i1 = Int(i1 * (Rnd() + 0))
         item2 = ListView2.Items(i1)
-        Dim test2 As New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-        test2.PlayLooping()
+        Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
+        Son.PlayLooping()
 
         k = Int(2 * (Rnd() + 0))
         If k = 0 Then
@@ -426,7 +426,6 @@ Public Class JeuxVoitureN3
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Dim test2 As New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
-        test2.Stop()
+        If Son IsNot Nothing Then Son.Stop()
     End Sub
 End Class

@@ -135,7 +135,7 @@ Public Class AutoEcoleTests
         For i = 1 To 200
             f = Open(New AutoEcoleIntersection2Revision())
             If keys.ContainsKey(CDbl(Field(f, "k"))) Then Exit For
-            f.Dispose()
+            Shut(f)
         Next
         Dim right = keys(CDbl(Field(f, "k")))
         Type(f, "Ordre1", right(0))

@@ -101,10 +101,20 @@ Public Module Harness
 
     ''' <summary>Closes every open form, so that each test starts alone.</summary>
     Public Sub CloseAll()
+        AnswerMessageBoxes()
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-            f.Dispose()
+            Shut(f)
         Next
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>Closes a form as its window's close box does (its FormClosing stops what it plays), then frees it.</summary>
+    Public Sub Shut(ByVal f As Form)
+        Try
+            f.Close()
+        Catch ex As Exception
+        End Try
+        f.Dispose()
     End Sub
 
 End Module

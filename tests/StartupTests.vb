@@ -157,7 +157,7 @@ Public Class LevelMenuTests
                       Dim news = Application.OpenForms.Cast(Of Form)().Except(before).ToList()
                       Assert.Single(news)
                       opened.Add(news(0).GetType().Name)
-                      news(0).Dispose()
+                      Shut(news(0))
                   End Sub
         AnswerMessageBoxes()
         For Each c In entries
