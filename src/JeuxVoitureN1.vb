@@ -363,8 +363,9 @@ Public Class JeuxVoitureN1
             ' A crash takes one point off, so the score can go below zero.
             Points.Text = (Points.Text - 1)
 
-            ' Play on a new SoundPlayer cuts off the looping background sound, which is why the
-            ' loop is restarted below once the next sound row is drawn.
+            ' The crash sound cuts off the looping background sound (one sound plays at a time), which
+            ' is why the loop is restarted below once the next sound row is drawn.
+            If Son IsNot Nothing Then Son.Stop()
             Dim player2 As New System.Media.SoundPlayer("" & item2.SubItems(1).Text + "")
             player2.Play()
 
@@ -415,6 +416,7 @@ Public Class JeuxVoitureN1
 
             Points.Text = (Points.Text - 1)
 
+            If Son IsNot Nothing Then Son.Stop()
             Dim player3 As New System.Media.SoundPlayer("" & item2.SubItems(1).Text + "")
             player3.Play()
 
@@ -479,8 +481,6 @@ Public Class JeuxVoitureN1
             Else
                 ImageRater.Visible = True
             End If
-            ' SoundPlayer.Stop halts the sound currently playing through the player API, so a
-            ' fresh player stops the background loop started elsewhere.
             If Son IsNot Nothing Then Son.Stop()
         End If
     End Sub
@@ -569,11 +569,8 @@ Public Class JeuxVoitureN1
 
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Same stop on close so the looping sound does not outlast the form; item2 must already be
-        ' set, which Load does.
-        Dim playeragain As New System.Media.SoundPlayer("" & item2.SubItems(0).Text + "")
-        'That can be access by the formclosing
-        playeragain.Stop()
+        ' Same stop on close so the looping sound does not outlast the form.
+        If Son IsNot Nothing Then Son.Stop()
     End Sub
 
 End Class

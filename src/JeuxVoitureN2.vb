@@ -386,6 +386,7 @@ Public Class JeuxVoitureN2
         If Math.Abs(VoiturePrincipale1.Location.X - Voiture1.Location.X) < 130 And Math.Abs(VoiturePrincipale1.Location.Y - Voiture1.Location.Y) < 90 Then
             ' There is no lower bound, so repeated hits can take the score below zero.
             Points.Text = Points.Text - 1
+            If Son IsNot Nothing Then Son.Stop()
             Dim song2 As New System.Media.SoundPlayer("" & item2.SubItems.Item(1).Text & "")
             song2.Play()
 
@@ -430,6 +431,7 @@ Public Class JeuxVoitureN2
 
         If Math.Abs(VoiturePrincipale1.Location.X - Voiture2.Location.X) < 130 And Math.Abs(VoiturePrincipale1.Location.Y - Voiture2.Location.Y) < 90 Then
             Points.Text = Points.Text - 1
+            If Son IsNot Nothing Then Son.Stop()
             Dim song3 As New System.Media.SoundPlayer("" & item2.SubItems.Item(1).Text & "")
             song3.Play()
             Voiture2.Location = New Point(965, 340)

@@ -242,6 +242,7 @@ Public Class JeuxVoitureN3
         ' With the player at X 15, a hit happens when the car's Left is under 145.
         If Math.Abs(((VoiturePrincipale1.Location.X) - (Voiture1.Location.X))) < 130 And Math.Abs(((VoiturePrincipale1.Location.Y) - (Voiture1.Location.Y))) < 90 Then
             Points.Text = Points.Text - 1
+            If Son IsNot Nothing Then Son.Stop()
             Dim test As New System.Media.SoundPlayer("" & item2.SubItems(1).Text & "")
             test.Play()
             Voiture1.Location = New Point(965, 230)
@@ -281,6 +282,7 @@ Public Class JeuxVoitureN3
         End If
         If Math.Abs(((VoiturePrincipale1.Location.X) - (Voiture2.Location.X))) < 130 And Math.Abs(((VoiturePrincipale1.Location.Y) - (Voiture2.Location.Y))) < 90 Then
             Points.Text = Points.Text - 1
+            If Son IsNot Nothing Then Son.Stop()
             Dim test As New System.Media.SoundPlayer("" & item2.SubItems(1).Text & "")
             test.Play()
             Voiture2.Location = New Point(965, 340)

@@ -338,7 +338,7 @@ Public Class HomeworkTimingTests
 
     <Fact>
     Public Sub TimeOutLogsAFailure()
-        Dim f = FromMenu("DevoirsFrancais65", "Les accords", "C1DevoirAccord")
+        Dim f = Hold(FromMenu("DevoirsFrancais65", "Les accords", "C1DevoirAccord"))
         Tick(f, "Timer1", CInt(Shipped("OptionResultat.txt", 2)) - 1)
         Assert.False(File.Exists(Results))
         Tick(f, "Timer1")

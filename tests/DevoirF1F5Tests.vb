@@ -164,7 +164,7 @@ Public Class DevoirF1F5TimeOut
 
     <Fact>
     Public Sub TimeUpLogsOneFailure()
-        Dim f = FromMenu(Of FC1DevoirCultureGenerale)("BtnCultureGenerale1")
+        Dim f = Hold(FromMenu(Of FC1DevoirCultureGenerale)("BtnCultureGenerale1"))
         Dim question = Ctl(f, "OperationFait").Text
         Assert.False(Ctl(f, "BtnReponse").Enabled)
         Dim before = Rows().Length

@@ -31,10 +31,11 @@ Public MustInherit Class GamesTest
     End Function
 
     ''' <summary>Picks an entry of a menu's list and returns the form it opened.</summary>
-    Protected Shared Function Via(Of T As Form)(ByVal menu As Form, ByVal list As String, ByVal index As Integer) As T
-        Choose(menu, list, index)
+    Protected Shared Function Via(Of T As Form)(ByVal menu As Form, ByVal list As String, ByVal index As Integer, Optional ByVal held As Boolean = False) As T
+        DirectCast(Ctl(menu, list), ComboBox).SelectedIndex = index
         Dim f = OpenForm(Of T)()
         Assert.NotNull(f)
+        If held Then Hold(f) Else Application.DoEvents()
         Return f
     End Function
 
@@ -238,9 +239,9 @@ Public Class GamesArcadeTests
 
     <Fact>
     Public Sub ARightNumberScoresAndAnEscapedTargetEndsTheGameWithTheScore()
-        ' Each game opens only when its turn comes: its clock runs from the start.
-        Dim games As Func(Of Form)() = {Function() Via(Of JeuxPFNbrePair)(Primaire, "Maths_Primaire", 5), Function() Via(Of JeuxPANbrePair)(Primary, "MathsPrimary", 15),
-                                       Function() Via(Of JeuxPFNbreImpair)(Primaire, "Maths_Primaire", 6), Function() Via(Of JeuxPANbreImpair)(Primary, "MathsPrimary", 16)}
+        ' Each game opens only when its turn comes, its timers held: only the test's ticks move it.
+        Dim games As Func(Of Form)() = {Function() Via(Of JeuxPFNbrePair)(Primaire, "Maths_Primaire", 5, True), Function() Via(Of JeuxPANbrePair)(Primary, "MathsPrimary", 15, True),
+                                       Function() Via(Of JeuxPFNbreImpair)(Primaire, "Maths_Primaire", 6, True), Function() Via(Of JeuxPANbreImpair)(Primary, "MathsPrimary", 16, True)}
         For g = 0 To 3
             Dim f = games(g)()
             Dim c = Tuple.Create(f, g \ 2, If(g Mod 2 = 0, "Tu as 1 point", ""))

@@ -66,7 +66,7 @@ Public Module Harness
     End Sub
 
     ''' <summary>Picks an entry of a combo or list box by its text.</summary>
-    Public Sub Pick(ByVal form As Form, ByVal name As String, ByVal text As String)
+    Public Sub Pick(ByVal form As Form, ByVal name As String, ByVal text As String, Optional ByVal pump As Boolean = True)
         Dim c = Ctl(form, name)
         If TypeOf c Is ComboBox Then
             Dim cb = DirectCast(c, ComboBox)
@@ -76,7 +76,7 @@ Public Module Harness
             Dim lb = DirectCast(c, ListBox)
             lb.SelectedIndex = lb.FindStringExact(text)
         End If
-        Application.DoEvents()
+        If pump Then Application.DoEvents()
     End Sub
 
     ''' <summary>Lets a form's Windows.Forms timer tick once, as its interval elapsing does.</summary>
@@ -88,6 +88,17 @@ Public Module Harness
         Next
         Application.DoEvents()
     End Sub
+
+    ''' <summary>Stops the form's own timers, so that only Tick moves it: a game whose 1 ms timer fires at every
+    ''' pass of DoEvents can otherwise play itself to the end on a slow machine. Pumps the messages after.</summary>
+    Public Function Hold(Of T As Form)(ByVal form As T) As T
+        For Each f In form.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic)
+            Dim timer = TryCast(f.GetValue(form), Timer)
+            If timer IsNot Nothing Then timer.Stop()
+        Next
+        Application.DoEvents()
+        Return form
+    End Function
 
     ''' <summary>Calls a protected On... event raiser of a component.</summary>
     Public Sub Raise(ByVal target As Object, ByVal raiser As String, ByVal e As EventArgs)

@@ -258,8 +258,8 @@ Public Class MaternelleFallingDigitsTests
     <Fact>
     Public Sub ATargetClickedScoresADecoyCostsAPointAndAnEscapedTargetEndsTheGame()
         Dim menu = Open(WindowsApplication1.My.MyProject.Forms.MAMaternelle)
-        Pick(menu, "JeuxMathsMF", "Figure 1")
-        Dim f = OpenForm(Of JeuxMA1)()
+        Pick(menu, "JeuxMathsMF", "Figure 1", pump:=False)
+        Dim f = Hold(OpenForm(Of JeuxMA1)())
         Click(f, "un1")
         Click(f, "un2")
         Assert.Equal("2", Ctl(f, "gains").Text)
@@ -274,8 +274,8 @@ Public Class MaternelleFallingDigitsTests
 
         Dim french = Open(WindowsApplication1.My.MyProject.Forms.InterfaceMaternelle)
         For Each g In {"Le chiffre 0", "Le chiffre 1"}
-            Pick(french, "JeuxMathsMF", g)
-            Dim game = If(g.EndsWith("0"), DirectCast(OpenForm(Of JeuxMF0)(), Form), OpenForm(Of JeuxMF1)())
+            Pick(french, "JeuxMathsMF", g, pump:=False)
+            Dim game = Hold(If(g.EndsWith("0"), DirectCast(OpenForm(Of JeuxMF0)(), Form), OpenForm(Of JeuxMF1)()))
             Click(game, If(g.EndsWith("0"), "zero1", "un1"))
             Assert.Equal("1", Ctl(game, "gains").Text)
         Next
