@@ -356,6 +356,7 @@ Public Class AutoEcoleCroisement
         i1 = ListView2.Items.Count
         i1 = Int((i1 * Rnd()) + 0)
         item2 = ListView2.Items(i1)
+        If Son IsNot Nothing Then Son.Stop()
         Son = New System.Media.SoundPlayer("" + item2.SubItems(0).Text + "")
         Son.PlayLooping()
 

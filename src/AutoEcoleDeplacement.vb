@@ -164,6 +164,7 @@ Public Class AutoEcoleDeplacement
         i1 = ListView2.Items.Count
         i1 = Int(i1 * (Rnd() + 0))
         item2 = ListView2.Items.Item(i1)
+        If Son IsNot Nothing Then Son.Stop()
         Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text & "")
         Son.PlayLooping()
         ' k is 0 or 1 and picks which pair of car boxes starts on screen.

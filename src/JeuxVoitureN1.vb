@@ -516,6 +516,7 @@ Public Class JeuxVoitureN1
         i1 = Int(i1 * (Rnd() + 0)) : item2 = ListView2.Items(i1)
 
         ' Create a new SoundPlayer and play with looping
+        If Son IsNot Nothing Then Son.Stop()
         Son = New System.Media.SoundPlayer("" & item2.SubItems(0).Text + "")
         Son.PlayLooping()
 

@@ -561,6 +561,7 @@ Public Class JeuxVoitureN2
 
         item2 = ListView2.Items(i1)
 
+        If Son IsNot Nothing Then Son.Stop()
         Son = New System.Media.SoundPlayer("" & item2.SubItems.Item(0).Text & "")
         Son.PlayLooping()
 
