@@ -11,8 +11,15 @@ Public Class ControleDevoirPrimaire
 
     Private Sub ControleDevoirPrimaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|")
+        Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\" & Fichier, "|")
     End Sub
+
+    ''' <summary>The homework log this review reads; the secondary and nursery reviews name theirs.</summary>
+    Protected Overridable ReadOnly Property Fichier As String
+        Get
+            Return "GestionDevoirPrimaire.txt"
+        End Get
+    End Property
 
     ''' <summary>
     ''' One row a line, fields split on sSeperator; fields 6 and 7 (answer given, expected answer)
