@@ -62,11 +62,7 @@ Public Class AutoEcoleTests
     <Fact>
     Public Sub TypingATermListsItsLinesAndAPickShowsTheDefinition()
         Dim f = FromMenu(Of RechercheAutoEcole)("BtnAutoEcoleRecher")
-        Type(f, "Colonne1", "permis")
-        Dim list = CType(Ctl(f, "ListView1"), ListView)
-        Assert.Equal(1, list.Items.Count)
-        list.Items(0).Selected = True
-        Application.DoEvents()
+        PickTheOnlyMatch(f, "permis")
         Assert.StartsWith("Document qui autorise", Ctl(f, "Definition").Text)
     End Sub
 

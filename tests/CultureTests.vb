@@ -72,11 +72,7 @@ Public Class CultureTests
     <Fact>
     Public Sub TypingFiltersTheDictionaryAndAClickShowsTheDefinition()
         Dim f = Open(WindowsApplication1.My.MyProject.Forms.RechercheGenerale)
-        Type(f, "Colonne1", "volc")
-        Dim list = CType(Ctl(f, "ListView1"), ListView)
-        Assert.Equal(1, list.Items.Count)
-        list.Items(0).Selected = True
-        Application.DoEvents()
+        PickTheOnlyMatch(f, "volc")
         Assert.StartsWith("Montagne", Ctl(f, "Definition").Text)
     End Sub
 
@@ -84,11 +80,7 @@ Public Class CultureTests
     Public Sub TheObjectsDictionaryFiltersAndShowsBothNames()
         Click(Open(WindowsApplication1.My.MyProject.Forms.InterfaceMaternelle), "BtnObjets")
         Dim f = OpenForm(Of Recherche)()
-        Type(f, "Colonne1", "meub")
-        Dim list = CType(Ctl(f, "ListView1"), ListView)
-        Assert.Equal(1, list.Items.Count)
-        list.Items(0).Selected = True
-        Application.DoEvents()
+        PickTheOnlyMatch(f, "meub")
         Assert.Equal("chaise", Ctl(f, "NomObjet").Text)
         Assert.Equal("chair", Ctl(f, "NameObject").Text)
     End Sub

@@ -36,6 +36,16 @@ Public MustInherit Class DevoirCycle1Base
         Return f
     End Function
 
+    ''' <summary>Opens the form at its level again until it draws a question of that pattern (each draw picks its kind at random).</summary>
+    Protected Shared Function AtLevelAsking(ByVal list As String, ByVal entry As String, ByVal formName As String, ByVal level As Integer, ByVal pattern As String) As Form
+        For i = 1 To 50
+            Dim f = AtLevel(list, entry, formName, level)
+            If Regex.IsMatch(Ctl(f, "OperationFait").Text, pattern) Then Return f
+            CloseAll()
+        Next
+        Throw New Xunit.Sdk.XunitException(formName & " never asked " & pattern)
+    End Function
+
     Protected Shared Sub Answer(ByVal f As Form, ByVal text As String)
         Type(f, "Reponse", text)
         Click(f, "BtnReponse")
@@ -269,14 +279,9 @@ Public Class AlgebraTests
 
     <Fact>
     Public Sub ExpandAProduct()
-        Dim f As Form = Nothing, m As Match = Nothing
-        For i = 1 To 50
-            f = AtLevel("DevoirsMaths43", "Développer - réduire", "C1DevoirDevelop", 1)
-            m = Regex.Match(Ctl(f, "OperationFait").Text, "^([+-]?\d+)\(([+-]?\d+)a ([+-]?\d+)b\)$")
-            If m.Success Then Exit For
-            CloseAll()
-        Next
-        Assert.True(m.Success)
+        Const asked = "^([+-]?\d+)\(([+-]?\d+)a ([+-]?\d+)b\)$"
+        Dim f = AtLevelAsking("DevoirsMaths43", "Développer - réduire", "C1DevoirDevelop", 1, asked)
+        Dim m = Question(f, asked)
         Dim k = CInt(m.Groups(1).Value), p = k * CInt(m.Groups(2).Value), q = k * CInt(m.Groups(3).Value)
         Dim a = p & "a" & If(q < 0, "", "+") & q & "b"
         Answer(f, a)
@@ -285,14 +290,9 @@ Public Class AlgebraTests
 
     <Fact>
     Public Sub FactoriseADifferenceOfSquares()
-        Dim f As Form = Nothing, m As Match = Nothing
-        For i = 1 To 50
-            f = AtLevel("DevoirsMaths43", "La factorisation", "C1DevoirFacto", 1)
-            m = Regex.Match(Ctl(f, "OperationFait").Text, "^(\d*)a² - (\d+)$")
-            If m.Success Then Exit For
-            CloseAll()
-        Next
-        Assert.True(m.Success)
+        Const asked = "^(\d*)a² - (\d+)$"
+        Dim f = AtLevelAsking("DevoirsMaths43", "La factorisation", "C1DevoirFacto", 1, asked)
+        Dim m = Question(f, asked)
         Dim k = If(m.Groups(1).Value = "", "", CInt(Math.Sqrt(CInt(m.Groups(1).Value))).ToString()), r = CInt(Math.Sqrt(CInt(m.Groups(2).Value)))
         Dim a = "(" & k & "a-" & r & ")(" & k & "a+" & r & ")"
         Answer(f, a)
@@ -318,12 +318,7 @@ Public Class GeometryTests
 
     <Fact>
     Public Sub TheMissingAngleOfATriangle()
-        Dim f As Form = Nothing
-        For i = 1 To 50
-            f = AtLevel("DevoirsMaths65", "Les angles", "C1DevoirAngle", 0)
-            If Ctl(f, "OperationFait").Text.StartsWith("Calcule la mesure") Then Exit For
-            CloseAll()
-        Next
+        Dim f = AtLevelAsking("DevoirsMaths65", "Les angles", "C1DevoirAngle", 0, "^Calcule la mesure")
         Dim shown = {"AnglesB", "AnglesC", "AnglesA2", "AnglesB2", "AnglesC2"}.Select(Function(n) Ctl(f, n).Text).Where(Function(s) s <> "").Select(Function(s) CInt(s.TrimEnd("°"c))).ToList()
         Dim a = (If(shown.Count = 1, 90, 180) - shown.Sum()) & "°"
         Answer(f, a)

@@ -79,6 +79,15 @@ Public Module Harness
         If pump Then Application.DoEvents()
     End Sub
 
+    ''' <summary>Types a filter into a search form's Colonne1 and picks the one line its ListView1 then lists.</summary>
+    Public Sub PickTheOnlyMatch(ByVal form As Form, ByVal text As String)
+        Type(form, "Colonne1", text)
+        Dim list = CType(Ctl(form, "ListView1"), ListView)
+        Assert.Equal(1, list.Items.Count)
+        list.Items(0).Selected = True
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>Lets a form's Windows.Forms timer tick once, as its interval elapsing does.</summary>
     Public Sub Tick(ByVal form As Form, ByVal timerName As String, Optional ByVal times As Integer = 1)
         Dim f = form.GetType().GetField("_" & timerName, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
