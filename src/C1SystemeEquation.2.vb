@@ -177,6 +177,8 @@ Partial Public Class C1SystemeEquation
                 d = a * b1 - a1 * b
                 dx = c * b1 - c1 * b
                 dy = a * c1 - a1 * c
+                x = Math.Round(-dx / d, 2)
+                y = Math.Round(-dy / d, 2)
                 If d = 0 And c <> c1 Then
                     Tampon1Ok.Text = "pas de solution"
                     Tampon2Ok.Text = "pas de solution"
@@ -210,6 +212,8 @@ Partial Public Class C1SystemeEquation
                 d = a * b1 - a1 * b
                 dx = c * b1 - c1 * b
                 dy = a * c1 - a1 * c
+                x = Math.Round(-dx / d, 2)
+                y = Math.Round(-dy / d, 2)
                 If d = 0 And c <> c1 Then
                     Tampon1Ok.Text = "pas de solution"
                     Tampon2Ok.Text = "pas de solution"

@@ -310,8 +310,8 @@ Partial Public Class C1SystemeEquation
                 D = (a * b1) - (a1 * b)
                 Dx = (c * b1) - (c1 * b)
                 Dy = (a * c1) - (a1 * c)
-                x = Math.Round(Dx / D, 2)
-                y = Math.Round(Dy / D, 2)
+                x = Math.Round(-Dx / D, 2)
+                y = Math.Round(-Dy / D, 2)
 
                 Enoncer.Text = "Résoudre le système par subtitution"
 
@@ -353,6 +353,8 @@ Partial Public Class C1SystemeEquation
                 D = (a * b1) - (a1 * b)
                 Dx = (c * b1) - (c1 * b)
                 Dy = (a * c1) - (a1 * c)
+                x = Math.Round(-Dx / D, 2)
+                y = Math.Round(-Dy / D, 2)
 
                 Enoncer.Text = "Résoudre le système par combinaison linéaire"
 

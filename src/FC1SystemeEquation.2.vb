@@ -196,6 +196,8 @@ Partial Public Class FC1SystemeEquation
                 d = a * b1 - a1 * b
                 dx = c * b1 - c1 * b
                 dy = a * c1 - a1 * c
+                x = Math.Round(-dx / d, 2)
+                y = Math.Round(-dy / d, 2)
                 If d = 0 And Not (c = c1) Then
                     Tampon1Ok.Text = "no solution"
                     Tampon2Ok.Text = "no solution"
@@ -234,6 +236,8 @@ Partial Public Class FC1SystemeEquation
                 d = a * b1 - a1 * b
                 dx = c * b1 - c1 * b
                 dy = a * c1 - a1 * c
+                x = Math.Round(-dx / d, 2)
+                y = Math.Round(-dy / d, 2)
                 If d = 0 And Not (c = c1) Then
                     Tampon1Ok.Text = "no solution"
                     Tampon2Ok.Text = "no solution"

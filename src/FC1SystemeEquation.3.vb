@@ -286,8 +286,8 @@ Partial Public Class FC1SystemeEquation
                 dx = ((c * b1) - (c1 * b))
                 dy = ((a * c1) - (a1 * c))
 
-                x = Math.Round(dx / d, 2)
-                y = Math.Round(dy / d, 2)
+                x = Math.Round(-dx / d, 2)
+                y = Math.Round(-dy / d, 2)
                 Enoncer.Text = "To solve the system by subtitution"
 
 
@@ -327,8 +327,8 @@ Partial Public Class FC1SystemeEquation
                 dx = ((c * b1) - (c1 * b))
                 dy = ((a * c1) - (a1 * c))
 
-                x = Math.Round(dx / d, 2)
-                y = Math.Round(dy / d, 2)
+                x = Math.Round(-dx / d, 2)
+                y = Math.Round(-dy / d, 2)
                 Enoncer.Text = "To solve the system by linear combination"
 
 

@@ -648,7 +648,7 @@ Public Class InterfaceSecondaire
         End If
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         C1PCT1.Visible = True
     End Sub
 

@@ -40,8 +40,8 @@ Public Class JeuxPFDecimaux
         Timer1.Start()
         Chrono.Text = "120"
         Randomize()
-        Dim nombre1 As Double = Int(1000 * (Rnd() + 0)) / 10
-        Dim nombre2 As Double = Int(1000 * (Rnd() + 0)) / 10
+        Dim nombre1 As Double = CDbl(Int(1000 * (Rnd() + 0))) / 10
+        Dim nombre2 As Double = CDbl(Int(1000 * (Rnd() + 0))) / 10
         If Niveau.SelectedIndex = 1 Then
             Label1.Text = "+"
         End If
@@ -55,7 +55,7 @@ Public Class JeuxPFDecimaux
         End If
         If Niveau.SelectedIndex = 3 Then
             Label1.Text = "x"
-            nombre2 = Int(100 * (Rnd() + 0)) / 10
+            nombre2 = CDbl(Int(100 * (Rnd() + 0))) / 10
         End If
         TextBox1.Text = nombre1.ToString
         TextBox2.Text = nombre2.ToString

@@ -112,6 +112,7 @@ Public Class GamesArithmeticTests
         Dim ops As Func(Of Double, Double, Double)() = {Function(a, b) a + b, Function(a, b) a - b, Function(a, b) a * b}
         For level = 1 To 3
             Choose(f, "Niveau", level)
+            Assert.Matches("^\d+([.,]\d)? \d+([.,]\d)?$", Ctl(f, "TextBox1").Text & " " & Ctl(f, "TextBox2").Text)
             Dim a = CDbl(Ctl(f, "TextBox1").Text), b = CDbl(Ctl(f, "TextBox2").Text)
             Assert.True(a >= b Or level <> 2)
             Answer(f, True, "Reponse", Math.Round(ops(level - 1)(a, b), 2).ToString())
@@ -427,6 +428,18 @@ Public Class GamesQuizTests
         Loop
         Return path
     End Function
+
+    <Fact>
+    Public Sub TheNumberPuzzlesTilesShowTheirNumbers()
+        For Each f In New Form() {Via(Of PAPuzzelAdditions)(Primary, "MathsPrimary", 17), Via(Of PAPuzzelRacineCarre)(Primary, "MathsPrimary", 18)}
+            Click(f, "BtnCommencer")
+            For i = 1 To 8
+                ' Mono draws a button's text within 4 pixels of its edges, and none of it if it doesn't fit there
+                Dim b = Ctl(f, "Button" & i), size = TextRenderer.MeasureText(b.Text, b.Font), room = Rectangle.Inflate(b.ClientRectangle, -4, -4)
+                Assert.True(size.Width <= room.Width And size.Height <= room.Height, f.Name & ": " & size.ToString() & " in " & room.Size.ToString())
+            Next
+        Next
+    End Sub
 
     <Fact>
     Public Sub TheWordPuzzleRecognisesItsSolvedGrid()

@@ -279,6 +279,28 @@ Public Class GeneratedMathsTests
     End Sub
 
     <Fact>
+    Public Sub TheSubstitutionAndCombinationLessonsAcceptTheSolutionOfTheShownSystem()
+        Choose(Secondaire(), "Maths43", "Système d'équations")
+        Choose(Secondary(), "MathsSecondary", "System of equations")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1SystemeEquation)(), OpenForm(Of WindowsApplication1.FC1SystemeEquation)()}
+            For lesson = 2 To 3
+                DirectCast(Ctl(f, "TypeTriangle"), ComboBox).SelectedIndex = lesson
+                For draw = 1 To 2 ' the lesson's choice draws a system, then "Opération" draws the next
+                    If draw = 2 Then Click(f, "BtnOperation")
+                    ' ax + by + c = 0 and a1x + b1y + c1 = 0: a, b, c, 0, a1, b1, c1, 0
+                    Dim k = (Ctl(f, "S1").Text & " " & Ctl(f, "S2").Text).Split(" xy+=".ToCharArray(), StringSplitOptions.RemoveEmptyEntries).Select(Function(n) CDbl(n)).ToArray()
+                    Dim d = k(0) * k(5) - k(4) * k(1)
+                    If d = 0 Then Continue For
+                    Type(f, "Reponse", CStr(Math.Round((k(1) * k(6) - k(5) * k(2)) / d, 2)))
+                    Type(f, "Reponse2", CStr(Math.Round((k(4) * k(2) - k(0) * k(6)) / d, 2)))
+                    Click(f, "BtnReponse")
+                    Assert.True(Shows(f, "ImageTrouver"), f.Name & " lesson " & lesson & ": " & Ctl(f, "S1").Text & " / " & Ctl(f, "S2").Text)
+                Next
+            Next
+        Next
+    End Sub
+
+    <Fact>
     Public Sub TheFractionsEntryOfTheFrenchMenuOpensItsLesson()
         Choose(Secondaire(), "Maths43", "Les fractions")
         Assert.True(OpenForm(Of WindowsApplication1.C1Fraction)().Visible)
@@ -396,6 +418,7 @@ Public Class ExamPreparationTests
         Dim paper = Rows("BEPC\pe\be\maths\bepcmaths.txt")(1)
         Press(Secondaire(), "Button5")
         Dim f = OpenForm(Of WindowsApplication1.PrepaBepc)()
+        Assert.Null(OpenForm(Of WindowsApplication1.C1PCT1)())
         Pick(f, "MathsMenu", paper(0))
         Assert.Equal(paper(1), DirectCast(Ctl(f, "AxAcroPDF1"), AxAcroPDFLib.AxAcroPDF).src)
         Dim course = Rows("BEPC\pe\be\info\cours\bepcinfo.txt")(1)
