@@ -214,6 +214,15 @@ Public Class WordProblemTests
     End Sub
 
     <Fact>
+    Public Sub RectangleWidthFromThePerimeter()
+        Dim f = AtLevel("DevoirsMaths65", "Le Rectangle", "C1DevoirRectangle", 2)
+        Dim m = Question(f, "de périmètre (\d+)m et de longueur (\d+)m\. Quelle est sa largeur \?$")
+        Dim w = (CInt(m.Groups(1).Value) \ 2 - CInt(m.Groups(2).Value)) & "m"
+        Answer(f, w)
+        AssertRight(f, w)
+    End Sub
+
+    <Fact>
     Public Sub CircleDiameter()
         Dim f = AtLevel("DevoirsMaths65", "Le Cercle", "C1DevoirCercle", 0)
         Dim d = (2 * CInt(Question(f, "rayon (\d+)m").Groups(1).Value)) & "m"
@@ -224,7 +233,7 @@ Public Class WordProblemTests
     <Fact>
     Public Sub TriangleThirdSide()
         Dim f = AtLevel("DevoirsMaths65", "Le Triangle", "C1DevoirTriangle", 2)
-        Dim m = Question(f, "(\d+)m; (\d+)m\D+(\d+)m")
+        Dim m = Question(f, "(\d+)m; (\d+)m et de périmètre (\d+)m\. Quel est le troisième côté \?$")
         Dim s = (CInt(m.Groups(3).Value) - CInt(m.Groups(1).Value) - CInt(m.Groups(2).Value)) & "m"
         Answer(f, s)
         AssertRight(f, s)

@@ -148,6 +148,31 @@ Public Class DevoirPrimaireMeasureTests
     End Sub
 
     <Fact>
+    Public Sub TheTradeProblemNamesEachSumThenAsksTheLevelsQuestion()
+        Dim f = Exercise("BtnCommerce", "PrimaireDevoirCommerce")
+        Level(f, 5)
+        Assert.Matches("de transport et, pour la manutention, \d+F\. \d+ sacs sont abîmés ; il vend les sacs restants à \d+F le sac\. Quel est son bénéfice ou sa perte \?$", Ctl(f, "OperationFait").Text)
+    End Sub
+
+    <Fact>
+    Public Sub TheRectangleWidthProblemGivesThePerimeterAndTheLength()
+        Dim f = Exercise("BtnRectanglePrimaire", "PrimaireDevoirRectangle")
+        Level(f, 2)
+        Dim m = System.Text.RegularExpressions.Regex.Match(Ctl(f, "OperationFait").Text, "de périmètre (\d+)m et de longueur (\d+)m\. Quelle est sa largeur \?$")
+        Assert.True(m.Success, Ctl(f, "OperationFait").Text)
+        Assert.Equal((CInt(m.Groups(1).Value) \ 2 - CInt(m.Groups(2).Value)) & "m", Expected(f))
+    End Sub
+
+    <Fact>
+    Public Sub TheTriangleProblemsNameTheHeightAndThePerimeter()
+        Dim f = Exercise("BtnTrianglePrimaire", "PrimaireDevoirTriangle")
+        Level(f, 1)
+        Assert.Matches("^(Paul|Awa) a un champ triangulaire de hauteur \d+m et de base \d+m\. Quelle est son aire \?$", Ctl(f, "OperationFait").Text)
+        Level(f, 2)
+        Assert.Matches("^(Paul|Awa) a un champ triangulaire de côtés \d+m; \d+m et de périmètre \d+m\. Quel est le troisième côté \?$", Ctl(f, "OperationFait").Text)
+    End Sub
+
+    <Fact>
     Public Sub AConversionIsAnsweredWithItsTargetUnit()
         Dim f = Exercise("BtnConversionPrimaire", "PrimaireDevoirConversion")
         Level(f, 0)

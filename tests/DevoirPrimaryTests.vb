@@ -91,6 +91,15 @@ Public Class DevoirPrimaryArithmeticTests
         Next
     End Sub
 
+    <Theory>
+    <InlineData("BtnAdditionPrimaire", "PrimaryDevoirAddition")>
+    <InlineData("BtnSoustractionPrimaire", "PrimaryDevoirSoustraction")>
+    Public Sub TheLevel2SentenceNamesWhoHasTheMarbles(button As String, typeName As String)
+        Dim f = OpenExercise(button, typeName)
+        Pick(f, "NiveauFait", "2")
+        Assert.Matches("^\w+ has \d+ marbles and \w+ \d+ marbles\.", Ctl(f, "OperationFait").Text)
+    End Sub
+
     <Fact>
     Public Sub DecimalsTakeTheWholeAndTheDecimalPartInTwoBoxes()
         Dim f = OpenExercise("BtnDecimauxPrimaire", "PrimaryDevoirDecimaux")
@@ -139,6 +148,13 @@ Public Class DevoirPrimaryGeometryTests
         Click(f, "BtnOperation")
         expected = Ctl(f, "Tampon1Ok").Text
         AnswerAndCheck(f, expected.Substring(0, expected.Length - unit.Length), False)
+    End Sub
+
+    <Fact>
+    Public Sub TheTradeProblemNamesEachSumThenAsksTheLevelsQuestion()
+        Dim f = OpenExercise("BtnCommerce", "PrimaryDevoirCommerce")
+        Pick(f, "NiveauFait", "Benefit or loss ")
+        Assert.Matches("for transport and, for storage, \d+F\. \d+ bags are damaged; he sells the other bags at \d+F a bag\. What is his profit or loss\?$", Ctl(f, "OperationFait").Text)
     End Sub
 
 End Class
