@@ -60,11 +60,11 @@ Partial Public Class PrimaryDevoirMultiplivation
         Fill_TreeView6(chemin + "\SYVEBEX\Questionnaire\Devoir\QuestionAdditionN3.txt", "|")
 
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView7(chemin + "\SYVEBEX\Questionnaire\Devoir\QuestionMultiplication.txt", "|")
+        Fill_TreeView7(chemin + "\SYVEBEX\Questionnaire\Devoir\PrimaryQuestionMultiplication.txt", "|")
 
 
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView8(chemin + "\SYVEBEX\Questionnaire\Devoir\QuestionMultiplicationN3.txt", "|")
+        Fill_TreeView8(chemin + "\SYVEBEX\Questionnaire\Devoir\PrimaryQuestionMultiplicationN3.txt", "|")
 
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView9(chemin + "\SYVEBEX\Questionnaire\Devoir\QuestionSoustraction.txt", "|")

@@ -92,6 +92,16 @@ Public Class DevoirPrimaryArithmeticTests
     End Sub
 
     <Fact>
+    Public Sub MultiplicationProblemsAreAskedInEnglish()
+        Dim f = OpenExercise("BtnMultiplicationPrimaire", "PrimaryDevoirMultiplivation")
+        Pick(f, "NiveauFait", "2")
+        Assert.Matches("^\w+ buys \d+ packs of \d+ sweets\. How many sweets in all\?$", Ctl(f, "OperationFait").Text)
+        AnswerAndCheck(f, "x", False)
+        Pick(f, "NiveauFait", "3")
+        Assert.Matches("^\w+ arranges \d+ rows of \d+ chairs\. How many chairs in all\?$", Ctl(f, "OperationFait").Text)
+    End Sub
+
+    <Fact>
     Public Sub DecimalsTakeTheWholeAndTheDecimalPartInTwoBoxes()
         Dim f = OpenExercise("BtnDecimauxPrimaire", "PrimaryDevoirDecimaux")
         Pick(f, "NiveauFait", "Whole part and partue decimal")
