@@ -184,6 +184,30 @@ Public Class DevoirPrimaryLevelDrillTests
         AnswerAndCheck(f, answer & "x", False, answer)
     End Sub
 
+    ''' <summary>The question on screen and the corrected sentence in the log, with {0} {1} the numbers drawn and {2} the answer.</summary>
+    <Theory>
+    <InlineData("BtnEnglishPresentTensePrimary", "PrimaryEnglishDevoirPresent", "", "Give the present tense of ""to be"": I ... happy.", "I am happy.")>
+    <InlineData("BtnEnglishAntonymPrimary", "PrimaryEnglishDevoirAntonym", "", "Give the antonym of ""hot""", """hot"" is the antonym of cold")>
+    <InlineData("BtnEnglishHomonymPrimary", "PrimaryEnglishDevoirHomonym", "", "Give the homonym of ""sea""", """sea"" is a homonym of see")>
+    <InlineData("BtnEnglishPastTensePrimary", "PrimaryEnglishDevoirPastTense", "", "Give the past tense of ""go""", """go"" in the past tense is went")>
+    <InlineData("BtnEnglishPastParticiplePrimary", "PrimaryEnglishDevoirPastParticiple", "", "Give the past participle of ""eat""", """eat"" has the past participle eaten")>
+    <InlineData("BtnPlurielPrimaire", "PrimaryDevoirPluriel", "", "Donne le pluriel de « cheval »", "Pluriel de « cheval » : chevaux")>
+    <InlineData("BtnAntoSynoHomoPrimaire", "PrimaryDevoirAntoSynoHomo", "Antonyme", "Donne l'antonyme de « grand »", "Antonyme de « grand » : petit")>
+    <InlineData("BtnAntoSynoHomoPrimaire", "PrimaryDevoirAntoSynoHomo", "Homonyme", "Quel est l'homonyme de « vert » (couleur) qui désigne un récipient ?", "Homonyme de « vert » : verre")>
+    <InlineData("BtnAntoSynoHomoPrimaire", "PrimaryDevoirAntoSynoHomo", "Synonyme", "Quel est le synonyme de « joli » ?", "Synonyme de « joli » : beau")>
+    <InlineData("BtnArticleGenrePrimaire", "PrimaryDevoirArticleGenre", "L'article d'un mot", "Donne l'article du nom maison", "la maison")>
+    <InlineData("BtnArticleGenrePrimaire", "PrimaryDevoirArticleGenre", "Le féminin des noms", "Donne le féminin de « chat »", "Féminin de « chat » : chatte")>
+    <InlineData("BtnArticleGenrePrimaire", "PrimaryDevoirArticleGenre", "Le masculin des noms", "Donne le masculin de « lionne »", "Masculin de « lionne » : lion")>
+    <InlineData("BtnDecimauxPrimaire", "PrimaryDevoirDecimaux", "Comparison", "Compare {0} and {1}", "The answer is {2}")>
+    Public Sub TheQuestionAndTheLoggedSentenceReadWithoutFiller(button As String, typeName As String, level As String, question As String, sentence As String)
+        Dim f = OpenExercise(button, typeName)
+        If level <> "" Then Pick(f, "NiveauFait", level)
+        Dim n1 = Ctl(f, "Nombre1").Text, n2 = Ctl(f, "Nombre2").Text, answer = Ctl(f, "Tampon1Ok").Text
+        Assert.Equal(String.Format(question, n1, n2), Ctl(f, "OperationFait").Text)
+        AnswerAndCheck(f, answer, True, answer)
+        Assert.Equal(String.Format(sentence, n1, n2, answer), ResultRows().Last().Split("|"c)(9))
+    End Sub
+
 End Class
 
 Public Class DevoirPrimarySingleLevelDrillTests
