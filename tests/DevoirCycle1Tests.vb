@@ -190,6 +190,19 @@ Public Class LevelQuizTests
         Assert.Equal({accord, article}, Rows().Select(Function(r) Decrypt(r(6))).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub EachSubjectOfTheQuestionnaireAsksOneOfItsQuestions()
+        Dim f = FromMenu("", "Button13", "DevoirQuestionnaireC1")
+        Dim questions = File.ReadAllLines(Data & "Questionnaire\Devoir\QuestionnaireC1.txt").Select(Function(l) l.Split("|"c))
+        For Each subject In CType(Ctl(f, "NiveauFait"), ComboBox).Items.Cast(Of String)().ToList()
+            Pick(f, "NiveauFait", subject)
+            Dim q = questions.FirstOrDefault(Function(l) l(0) = Ctl(f, "OperationFait").Text)
+            Assert.True(q IsNot Nothing AndAlso q(5) = subject, subject & " asked """ & Ctl(f, "OperationFait").Text & """")
+            Answer(f, q(1))
+            AssertRight(f, q(1))
+        Next
+    End Sub
+
 End Class
 
 ''' <summary>(d) Word problems with generated numbers: the answer is the value with its unit.</summary>
