@@ -111,6 +111,7 @@ Partial Public Class AgricultureGestionMateriel
         ' Colonne17, Colonne21, Colonne23 and Colonne24 are not cleared and carry over to the next
         ' entry.
         Colonne2.Text = Date.Now
+        Colonne3.SelectedIndex = -1
         Colonne3.Text = ""
         Colonne4.Text = ""
         Colonne5.Text = ""
@@ -205,6 +206,7 @@ Partial Public Class AgricultureGestionMateriel
         Next
         Colonne1.Text = (i + 1.ToString)
         Colonne2.Text = Date.Now
+        Colonne3.SelectedIndex = -1
         Colonne3.Text = ""
         Colonne4.Text = ""
         Colonne5.Text = ""
@@ -247,9 +249,10 @@ Partial Public Class AgricultureGestionMateriel
 
 
 
-        ' SelectedIndex must line up with the row order of ListView2; an index of -1 makes
-        ' Items(i) throw.
+        ' SelectedIndex must line up with the row order of ListView2; no selection (-1, as
+        ' after Add) fills nothing.
         i = Colonne3.SelectedIndex
+        If i = -1 Then Exit Sub
         item2 = ListView2.Items(i)
 
         Colonne4.Text = item2.SubItems(3).Text

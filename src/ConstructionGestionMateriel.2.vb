@@ -125,6 +125,7 @@ Partial Public Class ConstructionGestionMateriel
         Colonne1.Text = i + 1.ToString
         ' The date is converted to text using the current culture.
         Colonne2.Text = DateTime.Now
+        Colonne3.SelectedIndex = -1
         Colonne3.Text = ""
         Colonne4.Text = ""
         Colonne5.Text = ""
@@ -224,6 +225,7 @@ Partial Public Class ConstructionGestionMateriel
 
         Colonne1.Text = n + 1.ToString
         Colonne2.Text = DateTime.Now
+        Colonne3.SelectedIndex = -1
         Colonne3.Text = ""
         Colonne4.Text = ""
         Colonne5.Text = ""
@@ -266,8 +268,9 @@ Partial Public Class ConstructionGestionMateriel
 
     Private Sub Colonne3_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles Colonne3.SelectedIndexChanged
         ' SelectedIndex is used as a row index into ListView2, so the combo items must be in the
-        ' same order as its rows. With no selection (-1), Item(i) throws.
+        ' same order as its rows. No selection (-1, as after Add) fills nothing.
         i = Colonne3.SelectedIndex
+        If i = -1 Then Exit Sub
         item2 = ListView2.Items.Item(i)
         ' Setting Colonne4 recomputes Colonne6 with the previous Colonne5, before Colonne5 is
         ' cleared below.

@@ -212,6 +212,7 @@ Public Class InventaireMateriel
 
         'remettre les colonnes à vide apres l'ajout 
         Colonne1.Text = Date.Today
+        Colonne2.SelectedIndex = -1
         Colonne2.Text = ""
         Colonne3.Text = ""
         Colonne4.Text = ""
@@ -282,6 +283,7 @@ Public Class InventaireMateriel
         Colonne1.Text = Date.Today
         ' Clearing Colonne3, Colonne4 and Colonne7 fires handlers that write zeros into later
         ' boxes. Those boxes are cleared afterwards for that reason.
+        Colonne2.SelectedIndex = -1
         Colonne2.Text = ""
         Colonne3.Text = ""
         Colonne4.Text = ""
@@ -300,6 +302,7 @@ Public Class InventaireMateriel
     Private Sub Colonne2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Colonne2.SelectedIndexChanged
         'recuperation du prix unitaire
         i = Colonne2.SelectedIndex 'recuperer l'index de la designation
+        If i = -1 Then Exit Sub
         ' Combo index i is used as a row index into ListView2, so both must be filled from the
         ' designation file in the same order. Sorting or filtering either one breaks the price
         ' lookup.

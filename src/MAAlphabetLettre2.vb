@@ -44,7 +44,6 @@ Public Class MAAlphabetLettre2
     Dim Son = New SoundPlayer(chemin & "\SYVEBEX\Audio\MOTS ANGLAIS\click and listens.wav")
 
     Private Sub MFAlphabetLettre2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        sonA.Play()
         Timer1.Start()
         BtnLecture1.Visible = True
         ' Randomize seeds Rnd from the system timer. Without it every run would draw the same

@@ -207,8 +207,8 @@ Public Class MANombres
     ''' <summary>
     ''' Advances the count by one. The Enabled states of both buttons are decided from the count
     ''' before the increment. Writing NbreFruit.Text then runs the TextChanged handler, which
-    ''' applies the full display for the new count, and the matching block below applies the visible
-    ''' pictures, text and clip a second time.
+    ''' applies the full display for the new count and plays its clip, and the matching block below
+    ''' applies the visible pictures and text a second time.
     ''' </summary>
     Private Sub BtnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
         ' Both branches enable Previous, so after any Next click it is enabled whatever the count
@@ -239,13 +239,11 @@ Public Class MANombres
 
         ' At most one of these blocks matches, since nothing inside them changes i. Each block
         ' only turns pictures 1..n on; the pictures above n were already hidden by the TextChanged
-        ' pass. Its Play call comes after that pass has started the same clip, so the clip starts
-        ' again from the beginning.
+        ' pass, which has also started the clip.
         If i = 1 Then ' Un couple de fruit
             un.Visible = True
             Chiffre.Text = 1
             Lettre.Text = "one"
-            unfruit.play()
         End If
 
 
@@ -254,7 +252,6 @@ Public Class MANombres
             deux.Visible = True
             Chiffre.Text = 2
             Lettre.Text = "two"
-            deuxfruit.play()
         End If
 
         If i = 3 Then ' trois couple de fruit
@@ -263,7 +260,6 @@ Public Class MANombres
             trois.Visible = True
             Chiffre.Text = 3
             Lettre.Text = "three"
-            troisfruit.play()
 
         End If
 
@@ -275,7 +271,6 @@ Public Class MANombres
             quatre.Visible = True
             Chiffre.Text = 4
             Lettre.Text = "four"
-            quatrefruit.play()
         End If
 
 
@@ -287,7 +282,6 @@ Public Class MANombres
             cinq.Visible = True
             Chiffre.Text = 5
             Lettre.Text = "five"
-            cinqfruit.play()
 
         End If
 
@@ -300,7 +294,6 @@ Public Class MANombres
             six.Visible = True
             Chiffre.Text = 6
             Lettre.Text = "six"
-            sixfruit.play()
 
         End If
 
@@ -314,7 +307,6 @@ Public Class MANombres
             sept.Visible = True
             Chiffre.Text = 7
             Lettre.Text = "seven"
-            septfruit.play()
 
         End If
 
@@ -330,7 +322,6 @@ Public Class MANombres
 
             Chiffre.Text = 8
             Lettre.Text = "eight"
-            huitfruit.play()
 
         End If
 
@@ -348,7 +339,6 @@ Public Class MANombres
             neuf.Visible = True
             Chiffre.Text = 9
             Lettre.Text = "nine"
-            neuffruit.play()
 
         End If
 
@@ -365,7 +355,6 @@ Public Class MANombres
             dix.Visible = True
             Chiffre.Text = 10
             Lettre.Text = "ten"
-            dixfruit.play()
 
         End If
 
@@ -383,7 +372,6 @@ Public Class MANombres
             onze.Visible = True
             Chiffre.Text = 11
             Lettre.Text = "eleven"
-            onzefruit.play()
 
         End If
 
@@ -402,7 +390,6 @@ Public Class MANombres
             douze.Visible = True
             Chiffre.Text = 12
             Lettre.Text = "twelve"
-            douzefruit.play()
 
         End If
 
@@ -422,7 +409,6 @@ Public Class MANombres
             treize.Visible = True
             Chiffre.Text = 13
             Lettre.Text = "thirteen"
-            treizefruit.play()
 
         End If
 
@@ -443,7 +429,6 @@ Public Class MANombres
             quatorze.Visible = True
             Chiffre.Text = 14
             Lettre.Text = "fourteen"
-            quatorzefruit.play()
 
         End If
 
@@ -465,7 +450,6 @@ Public Class MANombres
             quinze.Visible = True
             Chiffre.Text = 15
             Lettre.Text = "fifteen"
-            quinzefruit.play()
 
         End If
 
@@ -489,7 +473,6 @@ Public Class MANombres
             seize.Visible = True
             Chiffre.Text = 16
             Lettre.Text = "sixteen"
-            seizefruit.play()
 
         End If
 
@@ -513,7 +496,6 @@ Public Class MANombres
             DixSept.Visible = True
             Chiffre.Text = 17
             Lettre.Text = "seventeen"
-            dixseptfruit.play()
 
         End If
 
@@ -539,7 +521,6 @@ Public Class MANombres
             DixHuit.Visible = True
             Chiffre.Text = 18
             Lettre.Text = "eighteen"
-            dixhuitfruit.play()
 
         End If
 
@@ -567,7 +548,6 @@ Public Class MANombres
             DixNeuf.Visible = True
             Chiffre.Text = 19
             Lettre.Text = "nineteen"
-            dixneuffruit.play()
 
         End If
 
@@ -594,7 +574,6 @@ Public Class MANombres
             Vingt.Visible = True
             Chiffre.Text = 20
             Lettre.Text = "twenty"
-            vingtfruit.play()
 
         End If
 
@@ -622,7 +601,6 @@ Public Class MANombres
             VingtUn.Visible = True
             Chiffre.Text = 21
             Lettre.Text = "twenty one"
-            vingtunfruit.play()
 
         End If
 
@@ -651,7 +629,6 @@ Public Class MANombres
             VingtDeux.Visible = True
             Chiffre.Text = 22
             Lettre.Text = "twenty two"
-            vingtdeuxfruit.play()
 
         End If
 
@@ -681,7 +658,6 @@ Public Class MANombres
             VingtTrois.Visible = True
             Chiffre.Text = 23
             Lettre.Text = "twenty three"
-            vingttroisfruit.play()
 
         End If
 
@@ -712,7 +688,6 @@ Public Class MANombres
             VingtQuatre.Visible = True
             Chiffre.Text = 24
             Lettre.Text = "twenty four"
-            vingtquatrefruit.play()
 
         End If
 
@@ -745,7 +720,6 @@ Public Class MANombres
             VingtCinq.Visible = True
             Chiffre.Text = 25
             Lettre.Text = "twenty five"
-            vingtcinqfruit.play()
 
         End If
 
@@ -779,7 +753,6 @@ Public Class MANombres
             VingtSix.Visible = True
             Chiffre.Text = 26
             Lettre.Text = "twenty six"
-            vingtsixfruit.play()
 
         End If
 
@@ -814,7 +787,6 @@ Public Class MANombres
             VingtSept.Visible = True
             Chiffre.Text = 27
             Lettre.Text = "twenty seven"
-            vingtseptfruit.play()
 
         End If
 
@@ -849,7 +821,6 @@ Public Class MANombres
             VingtHuit.Visible = True
             Chiffre.Text = 28
             Lettre.Text = "twenty eight"
-            vingthuitfruit.play()
 
         End If
 
@@ -886,7 +857,6 @@ Public Class MANombres
             VingtNeuf.Visible = True
             Chiffre.Text = 29
             Lettre.Text = "twenty nine"
-            vingtneuffruit.play()
 
         End If
 
@@ -926,7 +896,6 @@ Public Class MANombres
             Trente.Visible = True
             Chiffre.Text = 30
             Lettre.Text = "thirty"
-            trentefruit.play()
 
         End If
 
@@ -937,7 +906,7 @@ Public Class MANombres
     ''' <summary>
     ''' Steps the count down by one. Writing NbreFruit.Text runs the TextChanged handler first, so
     ''' the pictures, Chiffre, Lettre and clip are already set for the new count when the blocks
-    ''' below run. These blocks then set the same state again and restart the clip.
+    ''' below run. These blocks then set the same pictures and text again.
     ''' </summary>
     Private Sub BtnPrecedent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrecedent.Click
         ' There is no lower clamp here. The count stops at zero only because the i = 0 block below
@@ -946,13 +915,6 @@ Public Class MANombres
         ' and the sound stay as they were.
         i = i - 1
         NbreFruit.Text = i
-
-
-        ' The TextChanged pass has already started the zero clip for this count, so this call
-        ' plays it again from the start.
-        If i = 0 Then
-            zerofruit.play()
-        End If
 
         ' Both branches enable Previous; only the i = 0 block below disables it.
         If i > 0 Or Val(NbreFruit.Text) > 0 Then
@@ -1016,7 +978,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 1
             Lettre.Text = "one"
-            unfruit.play()
         End If
 
 
@@ -1053,7 +1014,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 2
             Lettre.Text = "two"
-            deuxfruit.play()
         End If
 
 
@@ -1090,7 +1050,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 3
             Lettre.Text = "three"
-            troisfruit.play()
 
         End If
 
@@ -1128,7 +1087,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 4
             Lettre.Text = "four"
-            quatrefruit.play()
         End If
 
         If i = 5 Then 'cinq couple de fruit
@@ -1164,7 +1122,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 5
             Lettre.Text = "five"
-            cinqfruit.play()
         End If
 
 
@@ -1201,7 +1158,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 6
             Lettre.Text = "six"
-            sixfruit.play()
 
         End If
 
@@ -1238,7 +1194,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 7
             Lettre.Text = "seven"
-            septfruit.play()
 
         End If
 
@@ -1275,7 +1230,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 8
             Lettre.Text = "eight"
-            huitfruit.play()
 
         End If
 
@@ -1314,7 +1268,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 9
             Lettre.Text = "nine"
-            neuffruit.play()
 
         End If
 
@@ -1351,7 +1304,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 10
             Lettre.Text = "ten"
-            dixfruit.play()
 
         End If
 
@@ -1388,7 +1340,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 11
             Lettre.Text = "eleven"
-            onzefruit.play()
 
         End If
 
@@ -1425,7 +1376,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 12
             Lettre.Text = "twelve"
-            douzefruit.play()
 
         End If
 
@@ -1462,7 +1412,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 13
             Lettre.Text = "thirteen"
-            treizefruit.play()
 
         End If
 
@@ -1499,7 +1448,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 14
             Lettre.Text = "fourteen"
-            quatorzefruit.play()
 
         End If
 
@@ -1536,7 +1484,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 15
             Lettre.Text = "fifteen"
-            quinzefruit.play()
 
         End If
 
@@ -1574,7 +1521,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 16
             Lettre.Text = "sixteen"
-            seizefruit.play()
 
         End If
 
@@ -1611,7 +1557,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 17
             Lettre.Text = "seventeen"
-            dixseptfruit.play()
 
         End If
 
@@ -1649,7 +1594,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 18
             Lettre.Text = "eighteen"
-            dixhuitfruit.play()
 
         End If
 
@@ -1686,7 +1630,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 19
             Lettre.Text = "nineteen"
-            dixneuffruit.play()
 
         End If
 
@@ -1723,7 +1666,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 20
             Lettre.Text = "twenty"
-            vingtfruit.play()
 
         End If
 
@@ -1760,7 +1702,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 21
             Lettre.Text = "twenty one"
-            vingtunfruit.play()
 
         End If
 
@@ -1797,7 +1738,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 22
             Lettre.Text = "twenty two"
-            vingtdeuxfruit.play()
 
         End If
 
@@ -1834,7 +1774,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 23
             Lettre.Text = "twenty three"
-            vingttroisfruit.play()
 
         End If
 
@@ -1871,7 +1810,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 24
             Lettre.Text = "twenty four"
-            vingtquatrefruit.play()
 
         End If
 
@@ -1909,7 +1847,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 25
             Lettre.Text = "twenty five"
-            vingtcinqfruit.play()
 
         End If
 
@@ -1947,7 +1884,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 26
             Lettre.Text = "twenty six"
-            vingtsixfruit.play()
 
         End If
 
@@ -1985,7 +1921,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 27
             Lettre.Text = "twenty seven"
-            vingtseptfruit.play()
 
         End If
 
@@ -2022,7 +1957,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 28
             Lettre.Text = "twenty eight"
-            vingthuitfruit.play()
 
         End If
 
@@ -2060,7 +1994,6 @@ Public Class MANombres
             Trente.Visible = False
             Chiffre.Text = 29
             Lettre.Text = "twenty nine"
-            vingtneuffruit.play()
 
         End If
 
@@ -2097,7 +2030,6 @@ Public Class MANombres
             Trente.Visible = True
             Chiffre.Text = 30
             Lettre.Text = "thirty"
-            trentefruit.play()
 
         End If
     End Sub

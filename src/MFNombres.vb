@@ -156,9 +156,8 @@ Public Class MFNombres
         ' Integer becomes its digits through an implicit conversion, so 7 becomes "7".
         NbreFruit.Text = i
         ' These blocks only switch pictures on and never hide any. Pictures above i are already
-        ' hidden, because NbreFruit_ValueChanged has just set the full state. Each block then
-        ' writes the labels again and calls Play on the same recording, which starts it over from
-        ' the beginning. Counts above 30 match no block.
+        ' hidden, because NbreFruit_ValueChanged has just set the full state and started the
+        ' recording. Each block then writes the labels again. Counts above 30 match no block.
         If i = 1 Then
 
             un.Visible = True
@@ -166,14 +165,12 @@ Public Class MFNombres
             ' every block of this class.
             Chiffre.Text = 1
             Lettre.Text = "un"
-            unfruit.play()
         End If
         If i = 2 Then
             un.Visible = True
             deux.Visible = True
             Chiffre.Text = 2
             Lettre.Text = "deux"
-            deuxfruit.play()
         End If
         If i = 3 Then
             un.Visible = True
@@ -181,7 +178,6 @@ Public Class MFNombres
             trois.Visible = True
             Chiffre.Text = 3
             Lettre.Text = "trois"
-            troisfruit.play()
         End If
         If i = 4 Then
             un.Visible = True
@@ -190,7 +186,6 @@ Public Class MFNombres
             quatre.Visible = True
             Chiffre.Text = 4
             Lettre.Text = "quatre"
-            quatrefruit.play()
         End If
         If i = 5 Then
             un.Visible = True
@@ -200,7 +195,6 @@ Public Class MFNombres
             cinq.Visible = True
             Chiffre.Text = 5
             Lettre.Text = "cinq"
-            cinqfruit.play()
         End If
         If i = 6 Then
             un.Visible = True
@@ -211,7 +205,6 @@ Public Class MFNombres
             six.Visible = True
             Chiffre.Text = 6
             Lettre.Text = "six"
-            sixfruit.play()
         End If
         If i = 7 Then
             un.Visible = True
@@ -223,7 +216,6 @@ Public Class MFNombres
             sept.Visible = True
             Chiffre.Text = 7
             Lettre.Text = "sept"
-            septfruit.play()
         End If
         If i = 8 Then
             un.Visible = True
@@ -236,7 +228,6 @@ Public Class MFNombres
             huit.Visible = True
             Chiffre.Text = 8
             Lettre.Text = "huit"
-            huitfruit.play()
         End If
         If i = 9 Then
             un.Visible = True
@@ -250,7 +241,6 @@ Public Class MFNombres
             neuf.Visible = True
             Chiffre.Text = 9
             Lettre.Text = "neuf"
-            neuffruit.play()
         End If
         If i = 10 Then
             un.Visible = True
@@ -265,7 +255,6 @@ Public Class MFNombres
             dix.Visible = True
             Chiffre.Text = 10
             Lettre.Text = "dix"
-            dixfruit.play()
         End If
         If i = 11 Then
             un.Visible = True
@@ -281,7 +270,6 @@ Public Class MFNombres
             onze.Visible = True
             Chiffre.Text = 11
             Lettre.Text = "onze"
-            onzefruit.play()
         End If
         If i = 12 Then
             un.Visible = True
@@ -298,7 +286,6 @@ Public Class MFNombres
             douze.Visible = True
             Chiffre.Text = 12
             Lettre.Text = "douze"
-            douzefruit.play()
         End If
         If i = 13 Then
             un.Visible = True
@@ -316,7 +303,6 @@ Public Class MFNombres
             treize.Visible = True
             Chiffre.Text = 13
             Lettre.Text = "treize"
-            treizefruit.play()
         End If
         If i = 14 Then
             un.Visible = True
@@ -335,7 +321,6 @@ Public Class MFNombres
             quatorze.Visible = True
             Chiffre.Text = 14
             Lettre.Text = "quatorze"
-            quatorzefruit.play()
         End If
         If i = 15 Then
             un.Visible = True
@@ -355,7 +340,6 @@ Public Class MFNombres
             quinze.Visible = True
             Chiffre.Text = 15
             Lettre.Text = "quinze"
-            quinzefruit.play()
         End If
         If i = 16 Then
             un.Visible = True
@@ -376,7 +360,6 @@ Public Class MFNombres
             seize.Visible = True
             Chiffre.Text = 16
             Lettre.Text = "seize"
-            seizefruit.play()
         End If
         If i = 17 Then
             un.Visible = True
@@ -398,7 +381,6 @@ Public Class MFNombres
             DixSept.Visible = True
             Chiffre.Text = 17
             Lettre.Text = "dix-sept"
-            dixseptfruit.play()
         End If
         If i = 18 Then
             un.Visible = True
@@ -421,7 +403,6 @@ Public Class MFNombres
             DixHuit.Visible = True
             Chiffre.Text = 18
             Lettre.Text = "dix-huit"
-            dixhuitfruit.play()
         End If
         ' NbreFruit.Text was set from i a few lines up and nothing since has changed it, so the
         ' string always holds a number here. The comparison converts it to a number, which makes
@@ -448,7 +429,6 @@ Public Class MFNombres
             DixNeuf.Visible = True
             Chiffre.Text = 19
             Lettre.Text = "dix-neuf"
-            dixneuffruit.play()
         End If
         If i = 20 Then
             un.Visible = True
@@ -473,7 +453,6 @@ Public Class MFNombres
             Vingt.Visible = True
             Chiffre.Text = 20
             Lettre.Text = "vingt"
-            vingtfruit.play()
         End If
 
         If i = 21 Then
@@ -500,7 +479,6 @@ Public Class MFNombres
             VingtUn.Visible = True
             Chiffre.Text = 21
             Lettre.Text = "vingt-un"
-            vingtunfruit.play()
         End If
         If i = 22 Then
             un.Visible = True
@@ -527,7 +505,6 @@ Public Class MFNombres
             VingtDeux.Visible = True
             Chiffre.Text = 22
             Lettre.Text = "vingt-deux"
-            vingtdeuxfruit.play()
         End If
         If i = 23 Then
             un.Visible = True
@@ -555,7 +532,6 @@ Public Class MFNombres
             VingtTrois.Visible = True
             Chiffre.Text = 23
             Lettre.Text = "vingt-trois"
-            vingttroisfruit.play()
         End If
         If i = 24 Then
             un.Visible = True
@@ -584,7 +560,6 @@ Public Class MFNombres
             VingtQuatre.Visible = True
             Chiffre.Text = 24
             Lettre.Text = "vingt-quatre"
-            vingtquatrefruit.play()
         End If
         If i = 25 Then
             un.Visible = True
@@ -614,7 +589,6 @@ Public Class MFNombres
             VingtCinq.Visible = True
             Chiffre.Text = 25
             Lettre.Text = "vingt-cinq"
-            vingtcinqfruit.play()
         End If
         If i = 26 Then
             un.Visible = True
@@ -645,7 +619,6 @@ Public Class MFNombres
             VingtSix.Visible = True
             Chiffre.Text = 26
             Lettre.Text = "vingt-six"
-            vingtsixfruit.play()
         End If
         If i = 27 Then
             un.Visible = True
@@ -677,7 +650,6 @@ Public Class MFNombres
             VingtSept.Visible = True
             Chiffre.Text = 27
             Lettre.Text = "vingt-sept"
-            vingtseptfruit.play()
         End If
         If i = 28 Then
             un.Visible = True
@@ -710,7 +682,6 @@ Public Class MFNombres
             VingtHuit.Visible = True
             Chiffre.Text = 28
             Lettre.Text = "vingt-huit"
-            vingthuitfruit.play()
         End If
         If i = 29 Then
             un.Visible = True
@@ -744,7 +715,6 @@ Public Class MFNombres
             VingtNeuf.Visible = True
             Chiffre.Text = 29
             Lettre.Text = "vingt-neuf"
-            vingtneuffruit.play()
         End If
         ' Thirty is the highest count with pictures and a recording. The click that reaches it
         ' from 29 has already disabled Suivant, through the test made before the increment.
@@ -781,14 +751,13 @@ Public Class MFNombres
             Trente.Visible = True
             Chiffre.Text = 30
             Lettre.Text = "trente"
-            trentefruit.play()
         End If
     End Sub
 
     ''' <summary>
     ''' Steps the count down by one. As in BtnSuivant_Click, writing NbreFruit.Text runs
     ''' NbreFruit_ValueChanged before the lines below. For 0 to 30, the pictures, labels and
-    ''' recording are therefore already set when the blocks here set them again. The only lower stop
+    ''' recording are therefore already set when the blocks here set the pictures and labels again. The only lower stop
     ''' is that the button is disabled when the count reaches zero.
     ''' </summary>
     Private Sub BtnPrecedent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrecedent.Click
@@ -796,12 +765,6 @@ Public Class MFNombres
         ' This assignment raises TextChanged before the next line. For example, going from 4 to 3
         ' has already hidden quatre and started troisfruit by the time the line after runs.
         NbreFruit.Text = i
-        ' NbreFruit_ValueChanged started the zero recording moments ago, when the text became "0".
-        ' This call restarts it from its beginning.
-        If i = 0 Then
-
-            zerofruit.play()
-        End If
 
 
         ' Both branches enable Précédent. It is disabled only further down, when i is 0.
@@ -866,7 +829,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 1
             Lettre.Text = "un"
-            unfruit.play()
 
         End If
 
@@ -904,7 +866,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 2
             Lettre.Text = "deux"
-            deuxfruit.play()
         End If
         If i = 3 Then
             un.Visible = True
@@ -939,7 +900,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 3
             Lettre.Text = "trois"
-            troisfruit.play()
         End If
         If i = 4 Then
             un.Visible = True
@@ -974,7 +934,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 4
             Lettre.Text = "quatre"
-            quatrefruit.play()
         End If
         If i = 5 Then
             un.Visible = True
@@ -1009,7 +968,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 5
             Lettre.Text = "cinq"
-            cinqfruit.play()
         End If
         If i = 6 Then
             un.Visible = True
@@ -1044,7 +1002,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 6
             Lettre.Text = "six"
-            sixfruit.play()
         End If
         If i = 7 Then
             un.Visible = True
@@ -1079,7 +1036,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 7
             Lettre.Text = "sept"
-            septfruit.play()
         End If
         If i = 8 Then
             un.Visible = True
@@ -1114,7 +1070,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 8
             Lettre.Text = "huit"
-            huitfruit.play()
         End If
         If i = 9 Then
             un.Visible = True
@@ -1149,7 +1104,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 9
             Lettre.Text = "neuf"
-            neuffruit.play()
         End If
         If i = 10 Then
             un.Visible = True
@@ -1184,7 +1138,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 10
             Lettre.Text = "dix"
-            dixfruit.play()
         End If
         If i = 11 Then
             un.Visible = True
@@ -1219,7 +1172,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 11
             Lettre.Text = "onze"
-            onzefruit.play()
         End If
         If i = 12 Then
             un.Visible = True
@@ -1254,7 +1206,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 12
             Lettre.Text = "douze"
-            douzefruit.play()
         End If
         If i = 13 Then
             un.Visible = True
@@ -1289,7 +1240,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 13
             Lettre.Text = "treize"
-            treizefruit.play()
         End If
         If i = 14 Then
             un.Visible = True
@@ -1324,7 +1274,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 14
             Lettre.Text = "quatorze"
-            quatorzefruit.play()
         End If
         If i = 15 Then
             un.Visible = True
@@ -1359,7 +1308,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 15
             Lettre.Text = "quinze"
-            quinzefruit.play()
         End If
         If i = 16 Then
             un.Visible = True
@@ -1394,7 +1342,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 16
             Lettre.Text = "seize"
-            seizefruit.play()
         End If
         If i = 17 Then
             un.Visible = True
@@ -1429,7 +1376,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 17
             Lettre.Text = "dix-sept"
-            dixseptfruit.play()
         End If
         If i = 18 Then
             un.Visible = True
@@ -1464,7 +1410,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 18
             Lettre.Text = "dix-huit"
-            dixhuitfruit.play()
         End If
         If i = 19 Then
             un.Visible = True
@@ -1499,7 +1444,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 19
             Lettre.Text = "dix-neuf"
-            dixneuffruit.play()
         End If
         If i = 20 Then
             un.Visible = True
@@ -1534,7 +1478,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 20
             Lettre.Text = "vingt"
-            vingtfruit.play()
         End If
         If i = 21 Then
             un.Visible = True
@@ -1569,7 +1512,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 21
             Lettre.Text = "vingt-un"
-            vingtunfruit.play()
         End If
         If i = 22 Then
             un.Visible = True
@@ -1604,7 +1546,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 22
             Lettre.Text = "vingt-deux"
-            vingtdeuxfruit.play()
         End If
         If i = 23 Then
             un.Visible = True
@@ -1639,7 +1580,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 23
             Lettre.Text = "vingt-trois"
-            vingttroisfruit.play()
         End If
         If i = 24 Then
             un.Visible = True
@@ -1674,7 +1614,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 24
             Lettre.Text = "vingt-quatre"
-            vingtquatrefruit.play()
         End If
         If i = 25 Then
             un.Visible = True
@@ -1709,7 +1648,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 25
             Lettre.Text = "vingt-cinq"
-            vingtcinqfruit.play()
         End If
         If i = 26 Then
             un.Visible = True
@@ -1744,7 +1682,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 26
             Lettre.Text = "vingt-six"
-            vingtsixfruit.play()
         End If
         If i = 27 Then
             un.Visible = True
@@ -1779,7 +1716,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 27
             Lettre.Text = "vingt-sept"
-            vingtseptfruit.play()
         End If
         If i = 28 Then
             un.Visible = True
@@ -1814,7 +1750,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 28
             Lettre.Text = "vingt-huit"
-            vingthuitfruit.play()
         End If
         If i = 29 Then
             un.Visible = True
@@ -1849,7 +1784,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 29
             Lettre.Text = "vingt-neuf"
-            vingtneuffruit.play()
         End If
         If i = 30 Then
             un.Visible = True
@@ -1884,7 +1818,6 @@ Public Class MFNombres
             Trente.Visible = True
             Chiffre.Text = 30
             Lettre.Text = "trente"
-            trentefruit.play()
         End If
 
     End Sub
@@ -1944,8 +1877,6 @@ Public Class MFNombres
             Trente.Visible = False
             Chiffre.Text = 0
             Lettre.Text = "zéro"
-            ' On a step down to zero, BtnPrecedent_Click calls this same player again right after
-            ' this handler returns.
             zerofruit.play()
         End If
         ' Each If tests one exact value and they are not chained, so at most one block runs. Every

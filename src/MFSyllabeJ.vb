@@ -20,6 +20,11 @@ Public Class MFSyllabeJ
     Dim sonju = New System.Media.SoundPlayer("C:\SYVEBEX\Audio\francais\Lecture\SYLLABE\ju.wav")
     Dim sonjy = New System.Media.SoundPlayer("C:\SYVEBEX\Audio\francais\Lecture\SYLLABE\ja.wav")
 
+    Private Sub MFSyllabeJ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        by.Visible = False
+        by1.Visible = False
+        by2.Visible = False
+    End Sub
 
     ''' <summary>
     ''' Every row handler plays the sound first, then sets all eighteen labels so that only the

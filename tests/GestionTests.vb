@@ -158,6 +158,19 @@ Public Class InventoryTests
         Assert.Equal("Manquant", Ctl(f, "Colonne14").Text)
     End Sub
 
+    <Fact>
+    Public Sub AStockOutOfTheArticleJustCountedFillsItsPricesAgain()
+        Dim f = FromGestion("Button8", "InterfaceInventaitreMateriel", "Button1", "InventaireMateriel")
+        For Each final In {"10", "4"}
+            Pick(f, "Colonne2", "Table")
+            Type(f, "Colonne4", "10")
+            Type(f, "Colonne7", final)
+            Click(f, "BtnAdd")
+        Next
+        Click(f, "BtnSave")
+        Assert.Contains(Lines("Gestion\InventaireMateriel.txt"), Function(l) l.EndsWith("|Table|1000|10|10000|1000|4|4000|6|6000|900|5400|600|Manquant"))
+    End Sub
+
 End Class
 
 Public Class EquipmentStockTests
@@ -178,6 +191,8 @@ Public Class EquipmentStockTests
         Type(f, "Colonne5", "300")
         Assert.Equal("45000", Ctl(f, "Colonne6").Text)
         Click(f, "BtnAdd")
+        Pick(f, "Colonne3", "Brouette") ' the same designation again fills its fields again
+        Assert.Equal("150", Ctl(f, "Colonne4").Text)
         Click(f, "BtnSave")
         f = Shown(part & "GestionMateriel")
         Pick(f, "Colonne3", "Brouette")

@@ -157,6 +157,38 @@ Public Class MaternelleNumbersTests
         Next
     End Sub
 
+    ''' <summary>Counts the clips started: the forms' players are untyped fields, so this stands in their place.</summary>
+    Public Class Clips
+        Public Count As Integer
+        Public Sub Play()
+            Count += 1
+        End Sub
+    End Class
+
+    Private Shared Function Listen(ByVal f As Form) As Clips
+        Dim clips As New Clips
+        For Each p In f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) TypeOf x.GetValue(f) Is Media.SoundPlayer)
+            p.SetValue(f, clips)
+        Next
+        Return clips
+    End Function
+
+    ' Under Mono a player started twice at once can end the program: each step plays its clip once.
+    <Fact>
+    Public Sub EachStepPlaysItsNumberOnce()
+        For Each f In New Form() {FromMenu(Of MANombres)("BtnEcritureNombre"), FromFrench(Of MFNombres)("BtnEcritureNombre")}
+            Dim clips = Listen(f)
+            Click(f, "BtnSuivant")
+            Click(f, "BtnSuivant")
+            Click(f, "BtnPrecedent")
+            Click(f, "BtnPrecedent")
+            Assert.Equal(4, clips.Count)
+        Next
+        Dim letters = Listen(WindowsApplication1.My.MyProject.Forms.MAAlphabetLettre2)
+        FromMenu(Of MAAlphabetLettre2)("BtnAlphabetLettre2")
+        Assert.Equal(1, letters.Count)
+    End Sub
+
 End Class
 
 Public Class MaternelleReadingTests
@@ -219,6 +251,15 @@ Public Class MaternelleSyllablesTests
             Click(f, "BtnAfficher")
             Assert.True(Shown(f, "ba") And Shown(f, "bo1"), t.Name)
         Next
+    End Sub
+
+    <Fact>
+    Public Sub TheJSyllablesOpenWithoutTheRowCopiedFromH()
+        Dim menu = Open(WindowsApplication1.My.MyProject.Forms.InterfaceMaternelle)
+        Pick(menu, "SyllabesMF", "Syllabes de la lettre J")
+        Dim f = OpenForm(Of MFSyllabeJ)()
+        Assert.True(Shown(f, "ba"))
+        Assert.False(Shown(f, "by") Or Shown(f, "by1") Or Shown(f, "by2"))
     End Sub
 
 End Class
