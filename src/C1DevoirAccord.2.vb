@@ -28,7 +28,7 @@ Partial Public Class C1DevoirAccord
         Me.Text = My.Application.Info.AssemblyName
         Call Fill_TreeView5(chemin + "\SYVEBEX\Questionnaire\Devoir\QuestionAccord.txt", "|")
 
-        NiveauFait.Items.Add("Articles")
+        NiveauFait.Items.Add("Les accords")
         NiveauFait.Text = NiveauFait.Items(0)
         ImageRater.Visible = False
         ImageTrouver.Visible = False
@@ -43,7 +43,7 @@ Partial Public Class C1DevoirAccord
         Reste.Visible = False
         DateDuJour.Text = DateTime.Now
         NomUtilisateur.Text = Identification.Login.Text
-        MatiereFait.Text = ListView2.Items(2).SubItems(0).Text
+        MatiereFait.Text = ListView2.Items(1).SubItems(0).Text
         LessonFait.Text = ListView3.Items(11).SubItems(1).Text
         QuestionAccord = ListView5.Items(i)
         Timer1.Start()

@@ -173,7 +173,7 @@ Partial Public Class C1DevoirDecimaux
 
         End If
         '------------------------------------------------------------------------------
-        If Reponse.Text = ReponseOk.Text Then
+        If Reponse.Text = ReponseOk.Text And NiveauFait.SelectedIndex <> 0 Then
             Timer1.Stop()
             ImageTrouver.Visible = True
             TexteTrouver.Visible = True
@@ -181,8 +181,6 @@ Partial Public Class C1DevoirDecimaux
             TexteRater.Visible = False
             TempsFini.Visible = False
             Reponse.Enabled = False
-            BtnOperation.Enabled = True
-            NiveauFait.Enabled = True
         End If
         If Reponse.Text <> ReponseOk.Text Then
             Timer1.Stop()
@@ -191,11 +189,11 @@ Partial Public Class C1DevoirDecimaux
             ImageTrouver.Visible = False
             TexteTrouver.Visible = False
             TempsFini.Visible = False
-            BtnOperation.Enabled = True
-            NiveauFait.Enabled = True
             Reponse.Enabled = False
 
         End If
+        BtnOperation.Enabled = True
+        NiveauFait.Enabled = True
 
         'Commencé l'encryptage
         If ListView1.Items.Count() = 0 Then

@@ -16,7 +16,7 @@ Partial Public Class C1DevoirPresent
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\EnglishQuestionDevoirPresent.txt", "|")
 
-        NiveauFait.Items.Add("Articles")
+        NiveauFait.Items.Add("Present tense")
         NiveauFait.Text = NiveauFait.Items(0)
 
         ImageRater.Visible = False

@@ -107,7 +107,7 @@ Partial Public Class C1DevoirTIC
         DateDuJour.Text = Date.Now
         NomUtilisateur.Text = Identification.Login.Text
         MatiereFait.Text = ListView2.Items(4).SubItems(0).Text
-        LessonFait.Text = ListView3.Items(0).SubItems(4).Text
+        LessonFait.Text = ListView3.Items(1).SubItems(4).Text
 
         C1QuestionTIC = ListView5.Items(i)
 

@@ -60,7 +60,7 @@ Partial Public Class C1DevoirVerbe
 
         Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionVerbe.txt", "|")
 
-        NiveauFait.Items.Add("Les accords")
+        NiveauFait.Items.Add("Les verbes")
 
         NiveauFait.Text = NiveauFait.Items(0)
         ImageRater.Visible = False
@@ -79,7 +79,7 @@ Partial Public Class C1DevoirVerbe
         DateDuJour.Text = Date.Now
         NomUtilisateur.Text = Identification.Login.Text
 
-        MatiereFait.Text = ListView2.Items(2).SubItems(0).Text
+        MatiereFait.Text = ListView2.Items(1).SubItems(0).Text
 
         LessonFait.Text = ListView3.Items(5).SubItems(1).Text
 

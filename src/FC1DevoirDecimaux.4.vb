@@ -149,7 +149,7 @@ Partial Public Class FC1DevoirDecimaux
             End If
         End If
 
-        If Reponse.Text = ReponseOk.Text Then
+        If Reponse.Text = ReponseOk.Text And NiveauFait.SelectedIndex <> 0 Then
             Timer1.Stop()
             ImageTrouver.Visible = True
             TexteTrouver.Visible = True
@@ -157,8 +157,6 @@ Partial Public Class FC1DevoirDecimaux
             TexteRater.Visible = False
             TempsFini.Visible = False
             Reponse.Enabled = False
-            BtnOperation.Enabled = True
-            NiveauFait.Enabled = True
 
         End If
         If Reponse.Text <> ReponseOk.Text Then
@@ -168,10 +166,10 @@ Partial Public Class FC1DevoirDecimaux
             ImageTrouver.Visible = False
             TexteTrouver.Visible = False
             TempsFini.Visible = False
-            BtnOperation.Enabled = True
-            NiveauFait.Enabled = True
             Reponse.Enabled = False
         End If
+        BtnOperation.Enabled = True
+        NiveauFait.Enabled = True
 
         '////////////////////////////////Ajoute à la liste/////////////////////////////////////
 

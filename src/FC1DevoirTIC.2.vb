@@ -69,7 +69,7 @@ Partial Public Class FC1DevoirTIC
         NomUtilisateur.Text = Identification.Login.Text
 
         MatiereFait.Text = ListView2.Items(4).SubItems(0).Text
-        LessonFait.Text = ListView3.Items(0).SubItems(4).Text
+        LessonFait.Text = ListView3.Items(1).SubItems(4).Text
         FQuestionTIC = ListView5.Items.Item(i)
         Timer1.Start()
         Chrono.Text = ListView4.Items.Item(0).SubItems(2).Text

@@ -16,6 +16,7 @@ Partial Public Class PrimaireDevoirAddition
             NiveauFait.Enabled = True
             Observation.Text = ListView4.Items(1).SubItems(0).Text
             Point.Text = ListView4.Items(1).SubItems(1).Text
+            ReponseOk.Text = Int(Nombre1.Text) + Int(Nombre2.Text)
             Temps.Text = ListView4.Items(0).SubItems(2).Text - Chrono.Text
             'FACILE
             If NiveauFait.SelectedIndex = 0 Then

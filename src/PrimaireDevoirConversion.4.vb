@@ -177,12 +177,12 @@ Partial Public Class PrimaireDevoirConversion
 
             ElseIf Entier2Tire - Entier1Tire = -5 Then
 
-                Tampon1Ok.Text = ElémentTire / 100000
+                Tampon1Ok.Text = Format(ElémentTire / 100000, "0.#######")
 
 
             ElseIf Entier2Tire - Entier1Tire = -6 Then
 
-                Tampon1Ok.Text = ElémentTire / 1000000
+                Tampon1Ok.Text = Format(ElémentTire / 1000000, "0.#######")
 
 
             ElseIf Entier2Tire - Entier1Tire = 0 Then
@@ -391,11 +391,11 @@ Partial Public Class PrimaireDevoirConversion
 
             ElseIf Entier2Tire - Entier1Tire = -5 Then
 
-                Tampon1Ok.Text = ElémentTire / 100000
+                Tampon1Ok.Text = Format(ElémentTire / 100000, "0.#######")
 
             ElseIf Entier2Tire - Entier1Tire = -6 Then
 
-                Tampon1Ok.Text = ElémentTire / 1000000
+                Tampon1Ok.Text = Format(ElémentTire / 1000000, "0.#######")
 
             ElseIf Entier2Tire - Entier1Tire = 0 Then
 
@@ -584,7 +584,7 @@ Partial Public Class PrimaireDevoirConversion
 
             ElseIf Entier2Tire - Entier1Tire = -5 Then
 
-                Tampon1Ok.Text = ElémentTire / 100000
+                Tampon1Ok.Text = Format(ElémentTire / 100000, "0.#######")
 
             ElseIf Entier2Tire - Entier1Tire = 0 Then
 

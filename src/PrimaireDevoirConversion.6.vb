@@ -99,9 +99,9 @@ Partial Public Class PrimaireDevoirConversion
             ElseIf uniteDepart1 - uniteCible1 = -4 Then
                 Tampon1Ok.Text = CStr(valeur1 / 10000)
             ElseIf uniteDepart1 - uniteCible1 = -5 Then
-                Tampon1Ok.Text = CStr(valeur1 / 100000)
+                Tampon1Ok.Text = Format(valeur1 / 100000, "0.#######")
             ElseIf uniteDepart1 - uniteCible1 = -6 Then
-                Tampon1Ok.Text = CStr(valeur1 / 1000000)
+                Tampon1Ok.Text = Format(valeur1 / 1000000, "0.#######")
             ElseIf uniteDepart1 - uniteCible1 = 0 Then
                 Tampon1Ok.Text = CStr(valeur1 / 1)
             End If
@@ -245,9 +245,9 @@ Partial Public Class PrimaireDevoirConversion
             ElseIf uniteDepart2 - uniteCible2 = -4 Then
                 Tampon1Ok.Text = CStr(valeur2 / 10000)
             ElseIf uniteDepart2 - uniteCible2 = -5 Then
-                Tampon1Ok.Text = CStr(valeur2 / 100000)
+                Tampon1Ok.Text = Format(valeur2 / 100000, "0.#######")
             ElseIf uniteDepart2 - uniteCible2 = -6 Then
-                Tampon1Ok.Text = CStr(valeur2 / 1000000)
+                Tampon1Ok.Text = Format(valeur2 / 1000000, "0.#######")
             ElseIf uniteDepart2 - uniteCible2 = 0 Then
                 Tampon1Ok.Text = CStr(valeur2 / 1)
             End If
@@ -373,7 +373,7 @@ Partial Public Class PrimaireDevoirConversion
             ElseIf uniteDepart3 - uniteCible3 = -4 Then
                 Tampon1Ok.Text = CStr(valeur3 / 10000)
             ElseIf uniteDepart3 - uniteCible3 = -5 Then
-                Tampon1Ok.Text = CStr(valeur3 / 100000)
+                Tampon1Ok.Text = Format(valeur3 / 100000, "0.#######")
             ElseIf uniteDepart3 - uniteCible3 = 0 Then
                 Tampon1Ok.Text = CStr(valeur3 / 1)
             End If

@@ -24,7 +24,7 @@ Partial Public Class PrimaireDevoirDivision
             Observation.Text = ListView4.Items(1).SubItems(0).Text
             Point.Text = ListView4.Items(1).SubItems(1).Text
             Temps.Text = ListView4.Items(0).SubItems(2).Text - Chrono.Text
-            ReponseOk.Text = Val(Nombre1.Text) * Val(Nombre2.Text)
+            ReponseOk.Text = Int(Nombre1.Text) \ Int(Nombre2.Text)
 
             If NiveauFait.SelectedIndex = 0 Then
                 EnonceFait.Text = Nombre1.Text & " : " & Nombre2.Text & " = " & Reponse.Text

@@ -489,7 +489,7 @@ Partial Class PrimaireDevoirSoustraction
         Me.Signe.Name = "Signe"
         Me.Signe.Size = New System.Drawing.Size(16, 24)
         Me.Signe.TabIndex = 2
-        Me.Signe.Text = ":"
+        Me.Signe.Text = "-"
         '
         'Egal
         '

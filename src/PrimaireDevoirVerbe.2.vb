@@ -62,7 +62,7 @@ Partial Public Class PrimaireDevoirVerbe
 
         Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionVerbe.txt")
 
-        NiveauFait.Items.Add("Les accords")
+        NiveauFait.Items.Add("Les verbes")
         NiveauFait.Text = NiveauFait.Items(0)
         ImageRater.Visible = False ' rendre invisible les objets image
         ImageTrouver.Visible = False
@@ -80,7 +80,7 @@ Partial Public Class PrimaireDevoirVerbe
 
         DateDuJour.Text = Date.Now
         NomUtilisateur.Text = Identification.Login.Text ' on affiche dans la barre
-        MatiereFait.Text = ListView2.Items(2).SubItems(0).Text
+        MatiereFait.Text = ListView2.Items(1).SubItems(0).Text
         LessonFait.Text = ListView3.Items(5).SubItems(1).Text
         QuestionVerbe = ListView5.Items(i)
 

@@ -23,10 +23,10 @@ Partial Public Class PrimaireEnglishDevoirPresent
         Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt")
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\EnglishQuestionDevoirArticle.txt")
+        Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\EnglishQuestionDevoirPresent.txt")
 
         '********** Definition Niveau
-        NiveauFait.Items.Add("Articles")
+        NiveauFait.Items.Add("Present tense")
         NiveauFait.Text = NiveauFait.Items(0)
         '************************
         ImageRater.Visible = False

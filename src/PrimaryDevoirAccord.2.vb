@@ -20,7 +20,7 @@ Partial Public Class PrimaryDevoirAccord
         Fill_TreeView5(chemin + "\SYVEBEX\Questionnaire\Devoir\QuestionAccord.txt", "|")
 
         'Remplacer le texte
-        NiveauFait.Items.Add("Articles")
+        NiveauFait.Items.Add("Les accords")
         NiveauFait.Text = NiveauFait.Items.Item(0)
 
         ImageRater.Visible = False
@@ -39,7 +39,7 @@ Partial Public Class PrimaryDevoirAccord
         DateDuJour.Text = System.DateTime.Now
         NomUtilisateur.Text = Identification.Login.Text
 
-        MatiereFait.Text = ListView2.Items(2).SubItems(0).Text
+        MatiereFait.Text = ListView2.Items(1).SubItems(0).Text
         LessonFait.Text = ListView3.Items(11).SubItems(1).Text
 
         'Aléatoire pour faite le choix des questions dans le listview5 

@@ -45,8 +45,8 @@ Partial Public Class PrimaryDevoirAccords
         DateDuJour.Text = Date.Now
         NomUtilisateur.Text = Identification.Login.Text
 
-        MatiereFait.Text = ListView2.Items(2).SubItems(0).Text
-        LessonFait.Text = ListView3.Items(0).SubItems(2).Text
+        MatiereFait.Text = ListView2.Items(1).SubItems(0).Text
+        LessonFait.Text = ListView3.Items(11).SubItems(1).Text
 
         QuestionAccord = ListView5.Items(i)
 

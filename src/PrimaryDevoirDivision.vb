@@ -62,7 +62,7 @@ Partial Public Class PrimaryDevoirDivision
         DateDuJour.Text = Date.Now
         NomUtilisateur.Text = Identification.Login.Text
         MatiereFait.Text = ListView2.Items(0).SubItems(0).Text
-        LessonFait.Text = ListView3.Items(4).SubItems(0).Text
+        LessonFait.Text = ListView3.Items(2).SubItems(0).Text
     End Sub
 
     Private Function Fill_TreeView(ByVal liste As ListView, ByVal sPath As String) As Boolean

@@ -71,7 +71,7 @@ Partial Public Class PrimaryDevoirVerbe
         Me.Fill_TreeView5(chemin + "\SYVEBEX\Questionnaire\Devoir\QuestionVerbe.txt", "|")
         '########################################
         'Ajouts du niveau de la classe
-        NiveauFait.Items.Add("Les accords")
+        NiveauFait.Items.Add("Les verbes")
         NiveauFait.Text = NiveauFait.Items.Item(0)
         'fin ajout
 
@@ -90,7 +90,7 @@ Partial Public Class PrimaryDevoirVerbe
         'Charger automatique
         DateDuJour.Text = CStr(Date.Now)
         NomUtilisateur.Text = Identification.Login.Text
-        MatiereFait.Text = ListView2.Items.Item(2).SubItems.Item(0).Text
+        MatiereFait.Text = ListView2.Items.Item(1).SubItems.Item(0).Text
         LessonFait.Text = ListView3.Items.Item(5).SubItems.Item(1).Text
         QuestionVerbe = ListView5.Items(i)
         Timer1.Start()

@@ -126,6 +126,16 @@ Public Class QuestionFileQuizTests
         Assert.Equal({Shipped("OptionResultat.txt", 0, 1), Shipped("OptionResultat.txt", 1, 1)}, {row(10), row(12)})
     End Sub
 
+    <Theory>
+    <InlineData("DevoirsFrancais65", "Les accords", "C1DevoirAccord", "Français", "Les accords", "Les accords")>
+    <InlineData("DevoirsFrancais65", "Les verbes", "C1DevoirVerbe", "Français", "Les verbes", "Les verbes")>
+    <InlineData("DevoirsAnglais65", "Present tense", "C1DevoirPresent", "Anglais", "Present tense", "Present tense")>
+    <InlineData("", "BtnTicN1", "C1DevoirTIC", "TIC", "TIC", "1")>
+    Public Sub TheRowNamesTheSubjectLessonAndLevelOfItsForm(ByVal list As String, ByVal entry As String, ByVal formName As String, ByVal subject As String, ByVal lesson As String, ByVal level As String)
+        Answer(FromMenu(list, entry, formName), "x")
+        Assert.Equal({subject, lesson, level}, Rows().Single().Skip(2).Take(3).ToArray())
+    End Sub
+
     <Fact>
     Public Sub NextDrawsAnotherQuestionAndLogsBelowTheFirst()
         Dim f = FromMenu("DevoirsAnglais65", "Antonyms", "C1DevoirAntonym")
@@ -248,6 +258,18 @@ Public Class WordProblemTests
         Type(f, "Reponse2", (n - whole).ToString())
         Answer(f, whole.ToString())
         AssertRight(f, whole.ToString())
+    End Sub
+
+    <Fact>
+    Public Sub DecimalPartsWithAWrongDecimalPartAreWrong()
+        Dim f = AtLevel("DevoirsMaths65", "Les Nombres décimaux", "C1DevoirDecimaux", 0)
+        Dim whole = Decimal.Floor(CDec(Ctl(f, "Nombre1").Text)).ToString()
+        Type(f, "Reponse2", "x")
+        Answer(f, whole)
+        Assert.True(Ctl(f, "TexteRater").Visible)
+        Assert.False(Ctl(f, "TexteTrouver").Visible)
+        Assert.True(Ctl(f, "BtnOperation").Enabled)
+        Assert.Equal(Shipped("OptionResultat.txt", 0, 1), Rows().Single()(10))
     End Sub
 
 End Class

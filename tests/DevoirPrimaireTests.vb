@@ -159,6 +159,23 @@ Public Class DevoirPrimaireMeasureTests
     End Sub
 
     <Fact>
+    Public Sub ASmallConversionIsTheDecimalAPupilWrites()
+        Dim f = Exercise("BtnConversionPrimaire", "PrimaireDevoirConversion")
+        Dim units = {"mm", "cm", "dm", "m", "dam", "hm", "km"}, value = 0, d = 0
+        For i = 1 To 200
+            Level(f, 1)
+            Level(f, 0)
+            Dim shown = Ctl(f, "Nombre1").Text, unit = shown.TrimStart("0123456789".ToCharArray())
+            value = CInt(shown.Substring(0, shown.Length - unit.Length))
+            d = Array.IndexOf(units, Ctl(f, "Nombre2").Text) - Array.IndexOf(units, unit)
+            If d >= 5 And value > 0 Then Exit For
+        Next
+        Assert.True(d >= 5 And value > 0, "no conversion to a unit 5 or 6 ranks larger was drawn")
+        Dim written = (CDec(value) / CDec(10 ^ d)).ToString()
+        MarkedRight(f, Answer(f, written & Ctl(f, "Nombre2").Text))
+    End Sub
+
+    <Fact>
     Public Sub ADecimalIsSplitIntoItsIntegerAndDecimalParts()
         Dim f = Exercise("BtnDecimauxPrimaire", "PrimaireDevoirDecimaux")
         Level(f, 0)
@@ -229,6 +246,23 @@ Public Class DevoirPrimaireQuizTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub ThePresentTenseHomeworkAsksFromItsOwnFile()
+        Dim f = Exercise("BtnEnglishPresentTensePrimaire", "PrimaireEnglishDevoirPresent")
+        Dim shown = Ctl(f, "OperationFait").Text, expect = Expected(f)
+        Assert.Contains(File.ReadAllLines(Data & "Questionnaire\Devoir\EnglishQuestionDevoirPresent.txt").Select(Function(l) l.Split("|"c)),
+                        Function(q) q(0) & q(1) & q(2) & q(4) = shown AndAlso q(3) = expect)
+        Assert.Equal("Present tense", Answer(f, expect)(4))
+    End Sub
+
+    <Fact>
+    Public Sub TheFrenchQuizzesLogTheirOwnSubjectLessonAndLevel()
+        For Each t In {Tuple.Create("BtnLesAccords", "PrimaireDevoirAccords", "Les accords"), Tuple.Create("BtnLesVerbes", "PrimaireDevoirVerbe", "Les verbes")}
+            Dim row = Answer(Exercise(t.Item1, t.Item2), "x")
+            Assert.Equal({"Français", t.Item3, t.Item3}, row.Skip(2).Take(3).ToArray())
+        Next
+    End Sub
+
 End Class
 
 ''' <summary>The countdown, and the answer button that waits for an answer.</summary>
@@ -246,6 +280,23 @@ Public Class DevoirPrimaireTimerTests
         Assert.Equal(before + 1, RowCount())
         Dim row = File.ReadAllLines(Results).Last().Split("|"c)
         Assert.Equal({Outcome(1)(0), Outcome(0)(2), Outcome(1)(1)}, row.Skip(10).Take(3).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub ATimedOutOperationLogsItsQuestionAndItsResult()
+        For Each t In {Tuple.Create("BtnAdditionPrimaire", "PrimaireDevoirAddition", "+"),
+                       Tuple.Create("BtnSoustractionPrimaire", "PrimaireDevoirSoustraction", "-"),
+                       Tuple.Create("BtnDivisionPrimaire", "PrimaireDevoirDivision", ":")}
+            Dim f = Exercise(t.Item1, t.Item2)
+            Level(f, 0)
+            Hold(f)
+            Dim a = CInt(Ctl(f, "Nombre1").Text), b = CInt(Ctl(f, "Nombre2").Text)
+            Dim r = If(t.Item3 = "+", a + b, If(t.Item3 = "-", a - b, a \ b))
+            Tick(f, "Timer1", CInt(Ctl(f, "Chrono").Text))
+            Dim row = File.ReadAllLines(Results).Last().Split("|"c)
+            Assert.EndsWith(a & " " & t.Item3 & " " & b, row(5))
+            Assert.Equal(a & " " & t.Item3 & " " & b & " = " & r, row(9))
+        Next
     End Sub
 
     <Fact>

@@ -233,6 +233,18 @@ Public Class DevoirPrimaryRuleTests
         Assert.Equal(Points(1), row(12))
     End Sub
 
+    <Theory>
+    <InlineData("BtnLesAccords", "PrimaryDevoirAccords", "", "Français", "Les accords", "Les accords")>
+    <InlineData("BtnAccordPrimaire", "PrimaryDevoirAccord", "", "Français", "Les accords", "Les accords")>
+    <InlineData("BtnLesVerbes", "PrimaryDevoirVerbe", "", "Français", "Les verbes", "Les verbes")>
+    <InlineData("BtnDivisionPrimaire", "PrimaryDevoirDivision", "1", "Mathématiques", "Division", "1")>
+    Public Sub TheRowNamesTheSubjectLessonAndLevelOfItsForm(button As String, typeName As String, level As String, subject As String, lesson As String, logged As String)
+        Dim f = OpenExercise(button, typeName)
+        If level <> "" Then Pick(f, "NiveauFait", level)
+        AnswerAndCheck(f, "x", False)
+        Assert.Equal({subject, lesson, logged}, ResultRows().Last().Split("|"c).Skip(2).Take(3).ToArray())
+    End Sub
+
     <Fact>
     Public Sub AnEmptyAnswerLeavesAnswerDisabled()
         Dim f = OpenExercise("BtnMultiplicationPrimaire", "PrimaryDevoirMultiplivation")
