@@ -162,15 +162,15 @@ Public Class DevoirPrimaireMeasureTests
     Public Sub ASmallConversionIsTheDecimalAPupilWrites()
         Dim f = Exercise("BtnConversionPrimaire", "PrimaireDevoirConversion")
         Dim units = {"mm", "cm", "dm", "m", "dam", "hm", "km"}, value = 0, d = 0
-        For i = 1 To 200
+        For i = 1 To 1000
             Level(f, 1)
             Level(f, 0)
             Dim shown = Ctl(f, "Nombre1").Text, unit = shown.TrimStart("0123456789".ToCharArray())
             value = CInt(shown.Substring(0, shown.Length - unit.Length))
             d = Array.IndexOf(units, Ctl(f, "Nombre2").Text) - Array.IndexOf(units, unit)
-            If d >= 5 And value > 0 Then Exit For
+            If value > 0 And value < 10 ^ (d - 4) Then Exit For
         Next
-        Assert.True(d >= 5 And value > 0, "no conversion to a unit 5 or 6 ranks larger was drawn")
+        Assert.True(value > 0 And value < 10 ^ (d - 4), "no conversion below 0.0001 was drawn")
         Dim written = (CDec(value) / CDec(10 ^ d)).ToString()
         MarkedRight(f, Answer(f, written & Ctl(f, "Nombre2").Text))
     End Sub
