@@ -287,7 +287,7 @@ Partial Public Class C1DevoirTriangle
                 'en premier lieu on affiche l'énoncé de la question puis on le complète avec la réponse valide
                 Me.EnonceFait.Text = Me.QuestionTriangle.SubItems(12).Text & peri & "m" & " - (" & cote1 & "m" & " + " & cote2 & "m" & ") = " & Me.Reponse.Text
                 'en second lieu, on affiche la solution
-                Me.ReponseEnonce.Text = Me.QuestionTriangle.SubItems(13).Text & peri & "m" & " - (" & cote1 & "m" & " + " & cote2 & "m" & ") = " & Me.ReponseOk.Text
+                Me.ReponseEnonce.Text = Me.QuestionTriangle.SubItems(12).Text & peri & "m" & " - (" & cote1 & "m" & " + " & cote2 & "m" & ") = " & Me.ReponseOk.Text
 
             End If
 

@@ -85,7 +85,7 @@ Partial Public Class PrimaireDevoirTriangle
         If NiveauFait.SelectedIndex = 2 Then
             ReponseOk.Text = Tampon1Ok.Text
             EnonceFait.Text = QuestionTriangle.SubItems(12).Text & (peri) & "m - (" & (cote1) & "m + " & (cote2) & "m) = " & Reponse.Text
-            ReponseEnonce.Text = QuestionTriangle.SubItems(13).Text & (peri) & "m - (" & (cote1) & "m + " & (cote2) & "m) = " & ReponseOk.Text
+            ReponseEnonce.Text = QuestionTriangle.SubItems(12).Text & (peri) & "m - (" & (cote1) & "m + " & (cote2) & "m) = " & ReponseOk.Text
             If Reponse.Text = ReponseOk.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True

@@ -254,7 +254,7 @@ Partial Public Class PrimaireDevoirTriangle
 
 
                 EnonceFait.Text = QuestionTriangle.SubItems(12).Text & peri & "m - (" & cote1 & "m + " & cote2 & "m) = " & Reponse.Text
-                ReponseEnonce.Text = QuestionTriangle.SubItems(13).Text & peri & "m - (" & cote1 & "m + " & cote2 & "m) = " & ReponseOk.Text
+                ReponseEnonce.Text = QuestionTriangle.SubItems(12).Text & peri & "m - (" & cote1 & "m + " & cote2 & "m) = " & ReponseOk.Text
             End If
 
             Timer1.Stop()

@@ -260,6 +260,7 @@ Public Class WordProblemTests
         Dim s = (CInt(m.Groups(3).Value) - CInt(m.Groups(1).Value) - CInt(m.Groups(2).Value)) & "m"
         Answer(f, s)
         AssertRight(f, s)
+        Assert.Equal("Côté = " & m.Groups(3).Value & "m - (" & m.Groups(1).Value & "m + " & m.Groups(2).Value & "m) = " & s, Rows().Last()(9))
     End Sub
 
     <Fact>
