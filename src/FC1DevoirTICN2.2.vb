@@ -89,7 +89,7 @@ Partial Public Class FC1DevoirTICN2
         NomUtilisateur.Text = Identification.Login.Text
 
         MatiereFait.Text = ListView2.Items.Item(4).SubItems(0).Text
-        LessonFait.Text = ListView3.Items.Item(0).SubItems(4).Text
+        LessonFait.Text = ListView3.Items.Item(1).SubItems(4).Text
 
         FQuestionTICN2 = ListView5.Items.Item(i)
 

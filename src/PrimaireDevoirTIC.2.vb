@@ -98,7 +98,7 @@ Partial Public Class PrimaireDevoirTIC
 
         MatiereFait.Text = ListView2.Items(4).SubItems(0).Text
 
-        LessonFait.Text = ListView3.Items(0).SubItems(4).Text
+        LessonFait.Text = ListView3.Items(1).SubItems(4).Text
 
         QuestionTIC = ListView5.Items(i)
 

@@ -43,7 +43,7 @@ Partial Public Class PrimaireDevoirTICN2
         DateDuJour.Text = Date.Now
         NomUtilisateur.Text = Identification.Login.Text
         MatiereFait.Text = ListView2.Items.Item(4).SubItems(0).Text
-        LessonFait.Text = ListView3.Items.Item(0).SubItems(4).Text
+        LessonFait.Text = ListView3.Items.Item(1).SubItems(4).Text
         QuestionTICN2 = ListView5.Items(i)
         Timer1.Start()
         Chrono.Text = ListView4.Items.Item(0).SubItems(2).Text

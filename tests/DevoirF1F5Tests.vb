@@ -118,6 +118,7 @@ Public Class DevoirF1F5QuestionFiles
         Dim row = Answer(f, expected)
         AssertRight(f, row, expected)
         Assert.Equal(expected, Decrypt(row(7)))
+        If questions.StartsWith("FQuestionTIC") Then Assert.Equal("TIC", row(3))
     End Sub
 End Class
 
@@ -135,8 +136,17 @@ Public Class DevoirF1F5Computed
         Dim value = CInt(given.Substring(0, given.Length - unit.Length))
         Dim steps = Array.IndexOf(units, unit) - Array.IndexOf(units, target)
         Dim expected = If(steps >= 0, CStr(value * CInt(10 ^ steps)), CStr(value / 10 ^ -steps)) & target
-        Assert.Contains(given, Ctl(f, "OperationFait").Text)
+        Assert.Contains("Convert " & given & " into " & target, Ctl(f, "OperationFait").Text)
         AssertRight(f, Answer(f, expected), expected)
+    End Sub
+
+    <Fact>
+    Public Sub DecimalPartsWithAWrongDecimalPartAreWrong()
+        Dim f = FromMenu(Of FC1DevoirDecimaux)(Nothing, 2)
+        Pick(f, "NiveauFait", DirectCast(Ctl(f, "NiveauFait"), ComboBox).Items(0).ToString())
+        Dim whole = Decimal.Floor(CDec(Ctl(f, "Nombre1").Text)).ToString()
+        AssertWrong(f, Answer(f, whole, "x"), whole)
+        Assert.False(Ctl(f, "TexteTrouver").Visible)
     End Sub
 
     <Fact>

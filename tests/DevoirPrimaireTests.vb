@@ -286,6 +286,9 @@ Public Class DevoirPrimaireQuizTests
             Dim row = Answer(Exercise(t.Item1, t.Item2), "x")
             Assert.Equal({"Français", t.Item3, t.Item3}, row.Skip(2).Take(3).ToArray())
         Next
+        For Each t In {Tuple.Create("BtnTicN1", "PrimaireDevoirTIC"), Tuple.Create("BtnTicN2", "PrimaireDevoirTICN2")}
+            Assert.Equal("TIC", Answer(Exercise(t.Item1, t.Item2), "x")(3))
+        Next
     End Sub
 
 End Class
