@@ -285,9 +285,6 @@ Public Class DevoirPrimaireQuestionnaireTests
         Assert.Contains("Carte", DirectCast(Ctl(writer, "Outils"), ComboBox).Items.Cast(Of Object).Select(Function(o) o.ToString()))
         Type(writer, "Colonne1", "Qui a fondé Rome ?")
         Type(writer, "Colonne2", "Romulus")
-        For Each c In {"Colonne3", "Colonne4", "Colonne5"}
-            Type(writer, c, "/SYVEBEX/Questionnaire/Devoir/Images/Image1.png")
-        Next
         Pick(writer, "Colonne6", "Histoire")
         Click(writer, "BtnAdd")
         Click(writer, "BtnSave")
@@ -296,6 +293,7 @@ Public Class DevoirPrimaireQuestionnaireTests
         Dim homework = Instance("DevoirQuestionnairePrimaire")
         Pick(homework, "NiveauFait", "Histoire")
         Assert.Equal("Qui a fondé Rome ?", Ctl(homework, "OperationFait").Text)
+        Assert.NotNull(DirectCast(Ctl(homework, "Image1"), PictureBox).Image)
         Dim row = Answer(homework, "Romulus")
         MarkedRight(homework, row)
         Assert.Equal({"Histoire", "Histoire"}, {row(2), row(3)})
