@@ -48,6 +48,14 @@ Public Class MainMenuTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub AClickInTheMiddleOfEachButtonOfTheMainMenuReachesThatButton()
+        Dim menu = Open(WindowsApplication1.My.MyProject.Forms.InterfaceConnexionstsh)
+        For Each b In menu.Controls.OfType(Of Button)().Where(Function(c) c.Visible AndAlso menu.ClientRectangle.IntersectsWith(c.Bounds))
+            Assert.Same(b, menu.GetChildAtPoint(New Point(b.Left + b.Width \ 2, b.Top + b.Height \ 2)))
+        Next
+    End Sub
+
 End Class
 
 ''' <summary>Login behind the check, the connection log, and the accounts made by the administration forms.</summary>
