@@ -454,7 +454,7 @@ Partial Class InterfaceConnexionstsh
         Me.BtnTapTouchSYVEBEX.Enabled = False
         Me.BtnTapTouchSYVEBEX.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.BtnTapTouchSYVEBEX.ForeColor = System.Drawing.Color.White
-        Me.BtnTapTouchSYVEBEX.Location = New System.Drawing.Point(17, 579)
+        Me.BtnTapTouchSYVEBEX.Location = New System.Drawing.Point(640, 409)
         Me.BtnTapTouchSYVEBEX.Name = "BtnTapTouchSYVEBEX"
         Me.BtnTapTouchSYVEBEX.Size = New System.Drawing.Size(177, 37)
         Me.BtnTapTouchSYVEBEX.TabIndex = 64
@@ -467,7 +467,7 @@ Partial Class InterfaceConnexionstsh
         Me.BtnCaptureEcranSYVEBEX.Enabled = False
         Me.BtnCaptureEcranSYVEBEX.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.BtnCaptureEcranSYVEBEX.ForeColor = System.Drawing.Color.White
-        Me.BtnCaptureEcranSYVEBEX.Location = New System.Drawing.Point(303, 579)
+        Me.BtnCaptureEcranSYVEBEX.Location = New System.Drawing.Point(640, 452)
         Me.BtnCaptureEcranSYVEBEX.Name = "BtnCaptureEcranSYVEBEX"
         Me.BtnCaptureEcranSYVEBEX.Size = New System.Drawing.Size(177, 37)
         Me.BtnCaptureEcranSYVEBEX.TabIndex = 65
@@ -685,7 +685,7 @@ Partial Class InterfaceConnexionstsh
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.ClientSize = New System.Drawing.Size(634, 621)
+        Me.ClientSize = New System.Drawing.Size(829, 582)
         Me.Controls.Add(Me.Annee)
         Me.Controls.Add(Me.BtnAdministration)
         Me.Controls.Add(Me.BtnIdentification)
@@ -734,9 +734,9 @@ Partial Class InterfaceConnexionstsh
         Me.Controls.Add(Me.TamponTemps)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
-        Me.MaximumSize = New System.Drawing.Size(650, 659)
+        Me.MaximumSize = New System.Drawing.Size(845, 620)
         Me.MinimizeBox = False
-        Me.MinimumSize = New System.Drawing.Size(650, 659)
+        Me.MinimumSize = New System.Drawing.Size(845, 620)
         Me.Name = "InterfaceConnexion"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Page de connexion"
