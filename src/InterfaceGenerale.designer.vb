@@ -43,6 +43,8 @@ Partial Class InterfaceGenerale
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
         Me.PictureBox3 = New System.Windows.Forms.PictureBox()
+        Me.AproposClearning = New System.Windows.Forms.Button()
+        Me.Button2 = New System.Windows.Forms.Button()
         CType(Me.AxWindowsMediaPlayer1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Accepter, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LogoClearning, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -248,12 +250,38 @@ Partial Class InterfaceGenerale
         Me.PictureBox3.TabIndex = 66
         Me.PictureBox3.TabStop = False
         '
+        'AproposClearning
+        '
+        Me.AproposClearning.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.AproposClearning.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.AproposClearning.ForeColor = System.Drawing.Color.White
+        Me.AproposClearning.Location = New System.Drawing.Point(7, 160)
+        Me.AproposClearning.Name = "AproposClearning"
+        Me.AproposClearning.Size = New System.Drawing.Size(195, 34)
+        Me.AproposClearning.TabIndex = 64
+        Me.AproposClearning.Text = "A propos de C-Learning"
+        Me.AproposClearning.UseVisualStyleBackColor = False
+        '
+        'Button2
+        '
+        Me.Button2.BackColor = System.Drawing.Color.Blue
+        Me.Button2.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button2.ForeColor = System.Drawing.Color.White
+        Me.Button2.Location = New System.Drawing.Point(7, 204)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(195, 34)
+        Me.Button2.TabIndex = 65
+        Me.Button2.Text = "Journal des connexions"
+        Me.Button2.UseVisualStyleBackColor = False
+        '
         'InterfaceGenerale
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(634, 552)
+        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.AproposClearning)
         Me.Controls.Add(Me.PictureBox3)
         Me.Controls.Add(Me.PictureBox2)
         Me.Controls.Add(Me.PictureBox1)
@@ -306,5 +334,7 @@ Partial Class InterfaceGenerale
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents AproposClearning As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
 
 End Class

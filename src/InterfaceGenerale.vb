@@ -75,10 +75,12 @@ Public Class InterfaceGenerale
         BoutonArrondi(AproposDeNous)
         BoutonArrondi(ProduitService)
         BoutonArrondi(Button1)
+        BoutonArrondi(AproposClearning)
+        BoutonArrondi(Button2)
         BoutonArrondi(BtnSalutation)
     End Sub
 
-    Private Sub AproposClearning_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AproposClearning_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AproposClearning.Click
 
         AproposDeClearning.Visible = True
     End Sub
@@ -143,7 +145,7 @@ Public Class InterfaceGenerale
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         RecapConnexion.Visible = True
     End Sub
 End Class

@@ -23,6 +23,10 @@ Public Class WelcomeTests
         Assert.True(OpenForm(Of NosPartenaire)().Visible)
         Click(welcome, "ProduitService")
         Assert.True(OpenForm(Of RecherchePartenaire)().Visible)
+        Click(welcome, "AproposClearning")
+        Assert.True(OpenForm(Of AproposDeClearning)().Visible)
+        Click(welcome, "Button2")
+        Assert.True(OpenForm(Of RecapConnexion)().Visible)
     End Sub
 
 End Class
