@@ -28,4 +28,7 @@ Public Class FCulture
     Private Sub BtnProverbes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnProverbs.Click
         PAProverbes.Visible = True
     End Sub
+    Private Sub BtnBilinguisme_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBilinguisme.Click
+        Bilinguisme.Visible = True
+    End Sub
 End Class

@@ -47,12 +47,30 @@ Public Class CultureTests
     End Sub
 
     <Fact>
+    Public Sub ADepartmentFoundByTypingShowsItsOwnFacts()
+        Dim f = FromCulture(Of DepartementCamerounRecherche)("BtnDepartementCamerounRecherche")
+        Type(f, "ChoixDepartement", "danay")
+        Dim list = CType(Ctl(f, "ListView1"), ListView)
+        Assert.Equal("Mayo danay", list.Items.Cast(Of ListViewItem)().Single().Text)
+        list.Items(0).Selected = True
+        Click(f, "ListView1")
+        Assert.Equal("Chef-lieu : YAGOUA", Ctl(f, "Info2").Text)
+    End Sub
+
+    <Fact>
     Public Sub AFlashCardShowsItsAnswer()
         Dim f = FromCulture(Of Bilinguisme)("BtnBilinguisme")
         CType(Ctl(f, "Lecons"), ComboBox).SelectedIndex = 1
         Dim prompt = Ctl(f, "Enonce").Text
         Click(f, "BtnReponse")
         Assert.Equal(If(prompt = "maison", "house", "book"), Ctl(f, "Reponse").Text)
+    End Sub
+
+    <Fact>
+    Public Sub TheEnglishCultureMenuOpensTheFlashCardsToo()
+        Click(Open(WindowsApplication1.My.MyProject.Forms.InterfaceCulture), "Button1")
+        Click(OpenForm(Of FCulture)(), "BtnBilinguisme")
+        Assert.True(WindowsApplication1.My.MyProject.Forms.Bilinguisme.Visible)
     End Sub
 
     <Fact>
