@@ -36,330 +36,331 @@ Partial Public Class DepartementCamerounRecherche
             ChkLebialem.Checked = True
             DepartCamerCacher.Visible = False
 
-            ' Each row position maps to exactly one checkbox. The ListView rows must therefore
-            ' stay in this order, 58 rows numbered 0 to 57. Inserting, removing or sorting rows
-            ' shifts every later department onto the wrong box. A row with index above 57 matches
-            ' no branch and shows only its subitem texts. The tests are separate Ifs, not ElseIf,
-            ' so all 58 are evaluated on every click, though Index can equal only one of them.
-            If Ligne.Index = 0 Then
+            ' The row's name gives its place in ChoixDepartement's full list, 0 to 57, as a pick
+            ' there does, so a row keeps its department when a filter lists only some rows. A
+            ' name missing from that list matches no branch and shows only its subitem texts. The
+            ' tests are separate Ifs, not ElseIf, so all 58 are evaluated on every click, though
+            ' Rang can equal only one of them.
+            Dim Rang As Integer = ChoixDepartement.Items.IndexOf(Ligne.Text)
+            If Rang = 0 Then
                 ChkLogonEtChari.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 1 Then
+            If Rang = 1 Then
                 ChkMayoSava.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 2 Then
+            If Rang = 2 Then
                 ChkMayoTsanaga.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 3 Then
+            If Rang = 3 Then
                 ChkDiamare.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 4 Then
+            If Rang = 4 Then
                 ChkMayoKani.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 5 Then
+            If Rang = 5 Then
                 ChkMayoDanay.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 6 Then
+            If Rang = 6 Then
                 ChkMayoLouti.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 7 Then
+            If Rang = 7 Then
                 ChkBenoue.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 8 Then
+            If Rang = 8 Then
                 ChkFaro.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 9 Then
+            If Rang = 9 Then
                 ChkMayoRey.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 10 Then
+            If Rang = 10 Then
                 ChkFaroEtDeo.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 11 Then
+            If Rang = 11 Then
                 ChkMayoBanyo.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 12 Then
+            If Rang = 12 Then
                 ChkDjerem.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 13 Then
+            If Rang = 13 Then
                 ChkVina.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
 
-            If Ligne.Index = 14 Then
+            If Rang = 14 Then
                 ChkMbere.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 15 Then
+            If Rang = 15 Then
                 ChkLomEtDjerem.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 16 Then
+            If Rang = 16 Then
                 ChkHautNyong.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
 
-            If Ligne.Index = 17 Then
+            If Rang = 17 Then
                 ChkKadey.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 18 Then
+            If Rang = 18 Then
                 ChkBoumbaEtNgoko.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
 
-            If Ligne.Index = 19 Then
+            If Rang = 19 Then
                 ChkOcean.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 20 Then
+            If Rang = 20 Then
                 ChkValleeDuNtem.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 21 Then
+            If Rang = 21 Then
                 ChkMvila.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
 
-            If Ligne.Index = 22 Then
+            If Rang = 22 Then
                 ChkDjaEtLobo.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
 
-            If Ligne.Index = 23 Then
+            If Rang = 23 Then
                 ChkMbamEtKim.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
 
-            If Ligne.Index = 24 Then
+            If Rang = 24 Then
                 ChkMbamEtInoubou.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 25 Then
+            If Rang = 25 Then
                 ChkHauteSanaga.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 26 Then
+            If Rang = 26 Then
                 ChkNyongEtKelle.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 27 Then
+            If Rang = 27 Then
                 ChkLekie.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 28 Then
+            If Rang = 28 Then
                 ChkMfoundi.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 29 Then
+            If Rang = 29 Then
                 ChkMefouEtAkono.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 30 Then
+            If Rang = 30 Then
                 ChkNyongEtSoo.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 31 Then
+            If Rang = 31 Then
                 ChkMefouEtAfamba.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 32 Then
+            If Rang = 32 Then
                 ChkNyongEtMfoumou.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
             ' At this point Masquer2 has already been hidden at the start of the click handler.
             ' This line does not change the result and can be removed or kept without effect.
-            If Ligne.Index = 33 Then
+            If Rang = 33 Then
                 Masquer2.Visible = False
                 ChkMoungo.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 34 Then
+            If Rang = 34 Then
                 ChkNkam.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 35 Then
+            If Rang = 35 Then
                 ChkWouri.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 36 Then
+            If Rang = 36 Then
                 ChkSanagaMaritime.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 37 Then
+            If Rang = 37 Then
                 Masquer2.Visible = False
                 ChkNoun.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 38 Then
+            If Rang = 38 Then
                 Masquer2.Visible = False
                 Chkbamboutos.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 39 Then
+            If Rang = 39 Then
                 Masquer2.Visible = False
                 ChkMenoua.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 40 Then
+            If Rang = 40 Then
                 Masquer2.Visible = False
                 ChkHautNkam.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 41 Then
+            If Rang = 41 Then
                 Masquer2.Visible = False
                 ChkHautsPlateaux.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
 
-            If Ligne.Index = 42 Then
+            If Rang = 42 Then
                 Masquer2.Visible = False
                 ChkMifi.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
 
-            If Ligne.Index = 43 Then
+            If Rang = 43 Then
                 Masquer2.Visible = False
                 ChkkoungKhi.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 44 Then
+            If Rang = 44 Then
                 Masquer2.Visible = False
                 ChkNde.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 45 Then
+            If Rang = 45 Then
                 Masquer2.Visible = False
                 ChkMenchum.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
 
-            If Ligne.Index = 46 Then
+            If Rang = 46 Then
                 Masquer2.Visible = False
                 ChkMomo.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
 
-            If Ligne.Index = 47 Then
+            If Rang = 47 Then
                 Masquer2.Visible = False
                 ChkMezam.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
 
-            If Ligne.Index = 48 Then
+            If Rang = 48 Then
                 Masquer2.Visible = False
                 ChkBoyo.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 49 Then
+            If Rang = 49 Then
                 Masquer2.Visible = False
                 ChkNgoKetunjia.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
 
-            If Ligne.Index = 50 Then
+            If Rang = 50 Then
                 Masquer2.Visible = False
                 ChkBui.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
 
-            If Ligne.Index = 51 Then
+            If Rang = 51 Then
                 Masquer2.Visible = False
                 ChkDongaMantung.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
 
-            If Ligne.Index = 52 Then
+            If Rang = 52 Then
                 Masquer2.Visible = False
                 ChkManyu.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 53 Then
+            If Rang = 53 Then
                 Masquer2.Visible = False
                 ChkNdian.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
 
-            If Ligne.Index = 54 Then
+            If Rang = 54 Then
                 Masquer2.Visible = False
                 ChkFako.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
-            If Ligne.Index = 55 Then
+            If Rang = 55 Then
                 Masquer2.Visible = False
                 ChkMeme.Checked = True
                 DepartCamerCacher.Visible = False
             End If
 
 
-            If Ligne.Index = 56 Then
+            If Rang = 56 Then
                 Masquer2.Visible = False
                 ChkKupeManenguba.Checked = True
                 DepartCamerCacher.Visible = False
@@ -369,7 +370,7 @@ Partial Public Class DepartementCamerounRecherche
             ' ChkLebialem was already ticked a few lines above, so this assignment never raises
             ' CheckedChanged. For this row the labels show either Lebialem's fixed text, if the
             ' earlier tick changed the value, or the subitem values read from the row.
-            If Ligne.Index = 57 Then
+            If Rang = 57 Then
                 ChkLebialem.Checked = True
                 DepartCamerCacher.Visible = False
             End If
