@@ -23,6 +23,10 @@ Public Class WelcomeTests
         Assert.True(OpenForm(Of NosPartenaire)().Visible)
         Click(welcome, "ProduitService")
         Assert.True(OpenForm(Of RecherchePartenaire)().Visible)
+        Click(welcome, "AproposClearning")
+        Assert.True(OpenForm(Of AproposDeClearning)().Visible)
+        Click(welcome, "Button2")
+        Assert.True(OpenForm(Of RecapConnexion)().Visible)
     End Sub
 
 End Class
@@ -45,6 +49,14 @@ Public Class MainMenuTests
         For Each b In {"BtnIdentification", "BtnCalculatriceSYVEBEX", "Btnculture", "BtnMoteurRecherche", "BtnJeuxEducatif",
                        "BtnQuestionnaire", "BtnGestion", "BtnMF", "BtnPF", "BtnC1", "BtnNursery", "BtnPrimary", "BtnF1F5", "BtnAdministration"}
             Assert.False(Ctl(menu, b).Enabled, b)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AClickInTheMiddleOfEachButtonOfTheMainMenuReachesThatButton()
+        Dim menu = Open(WindowsApplication1.My.MyProject.Forms.InterfaceConnexionstsh)
+        For Each b In menu.Controls.OfType(Of Button)().Where(Function(c) c.Visible AndAlso menu.ClientRectangle.IntersectsWith(c.Bounds))
+            Assert.Same(b, menu.GetChildAtPoint(New Point(b.Left + b.Width \ 2, b.Top + b.Height \ 2)))
         Next
     End Sub
 
