@@ -82,7 +82,7 @@ Partial Public Class PrimaryDevoirTIC
         NomUtilisateur.Text = Identification.Login.Text
         MatiereFait.Text = ListView2.Items(4).SubItems(0).Text
 
-        LessonFait.Text = ListView3.Items(0).SubItems(4).Text
+        LessonFait.Text = ListView3.Items(1).SubItems(4).Text
         PrimaryQuestionTIC = ListView5.Items.Item(i)
         Timer1.Start()
         Chrono.Text = ListView4.Items(0).SubItems(2).Text

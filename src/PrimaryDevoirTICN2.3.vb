@@ -39,7 +39,7 @@ Partial Public Class PrimaryDevoirTICN2
         DateDuJour.Text = Date.Now
         NomUtilisateur.Text = Identification.Login.Text
         MatiereFait.Text = ListView2.Items.Item(4).SubItems.Item(0).Text
-        LessonFait.Text = ListView3.Items.Item(0).SubItems.Item(4).Text
+        LessonFait.Text = ListView3.Items.Item(1).SubItems.Item(4).Text
 
         PrimaryQuestionTICN2 = ListView5.Items.Item(i)
         Timer1.Start()

@@ -122,7 +122,7 @@ Partial Public Class PrimaryDevoirTriangle
             ReponseOk.Text = Tampon1Ok.Text
 
             EnonceFait.Text = PrimaryQuestionTriangle.SubItems(12).Text & peri & "m - (" & cote1 & "m + " & cote2 & "m) = " & Reponse.Text
-            ReponseEnonce.Text = PrimaryQuestionTriangle.SubItems(13).Text & peri & "m - (" & cote1 & "m + " & cote2 & "m) = " & ReponseOk.Text
+            ReponseEnonce.Text = PrimaryQuestionTriangle.SubItems(12).Text & peri & "m - (" & cote1 & "m + " & cote2 & "m) = " & ReponseOk.Text
 
             '------------------------------------------------------------------------------------------------------------
 

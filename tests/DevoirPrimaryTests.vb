@@ -167,6 +167,21 @@ Public Class DevoirPrimaryGeometryTests
         Assert.Matches("for transport and, for storage, \d+F\. \d+ bags are damaged; he sells the other bags at \d+F a bag\. What is his profit or loss\?$", Ctl(f, "OperationFait").Text)
     End Sub
 
+    <Fact>
+    Public Sub TheThirdSideCorrectionReadsAsItsStatement()
+        Dim f = OpenExercise("BtnTrianglePrimaire", "PrimaryDevoirTriangle")
+        Pick(f, "NiveauFait", "Side")
+        Dim expected = Ctl(f, "Tampon1Ok").Text
+        AnswerAndCheck(f, "x", False, expected)
+        Dim row = ResultRows().Last().Split("|"c)
+        Assert.Equal(row(8).Replace("= x", "= " & expected), row(9))
+        Click(f, "BtnOperation")
+        expected = Ctl(f, "Tampon1Ok").Text
+        Tick(f, "Timer1", 60)
+        row = ResultRows().Last().Split("|"c)
+        Assert.Equal(row(8) & expected, row(9))
+    End Sub
+
 End Class
 
 Public Class DevoirPrimaryLevelDrillTests
@@ -288,6 +303,8 @@ Public Class DevoirPrimaryRuleTests
     <InlineData("BtnAccordPrimaire", "PrimaryDevoirAccord", "", "Français", "Les accords", "Les accords")>
     <InlineData("BtnLesVerbes", "PrimaryDevoirVerbe", "", "Français", "Les verbes", "Les verbes")>
     <InlineData("BtnDivisionPrimaire", "PrimaryDevoirDivision", "1", "Mathématiques", "Division", "1")>
+    <InlineData("BtnTicN1", "PrimaryDevoirTIC", "", "TIC", "TIC", "1")>
+    <InlineData("BtnTicN2", "PrimaryDevoirTICN2", "", "TIC", "TIC", "2")>
     Public Sub TheRowNamesTheSubjectLessonAndLevelOfItsForm(button As String, typeName As String, level As String, subject As String, lesson As String, logged As String)
         Dim f = OpenExercise(button, typeName)
         If level <> "" Then Pick(f, "NiveauFait", level)
