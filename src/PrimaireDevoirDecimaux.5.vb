@@ -199,7 +199,7 @@ Partial Public Class PrimaireDevoirDecimaux
 
         End If
 
-        If Reponse.Text = ReponseOk.Text Then
+        If Reponse.Text = ReponseOk.Text And NiveauFait.SelectedIndex <> 0 Then
 
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -208,8 +208,6 @@ Partial Public Class PrimaireDevoirDecimaux
             TexteRater.Visible = False
             TempsFini.Visible = False
             Reponse.Enabled = False
-            BtnOperation.Enabled = True
-            NiveauFait.Enabled = True
 
         End If
 
@@ -221,10 +219,10 @@ Partial Public Class PrimaireDevoirDecimaux
             ImageTrouver.Visible = False
             TexteTrouver.Visible = False
             TempsFini.Visible = False
-            BtnOperation.Enabled = True
-            NiveauFait.Enabled = True
             Reponse.Enabled = False
         End If
+        BtnOperation.Enabled = True
+        NiveauFait.Enabled = True
 
         ' Conversion et sauvegarde de la réponse cryptée de l'apprenant
         If ListView1.Items.Count = 0 Then

@@ -166,7 +166,7 @@ Partial Public Class PrimaryDevoirDecimaux
         End If
 
 
-        If (Reponse.Text = ReponseOk.Text) Then
+        If (Reponse.Text = ReponseOk.Text And NiveauFait.SelectedIndex <> 0) Then
             Timer1.Stop()
             ImageTrouver.Visible = True
             TexteTrouver.Visible = True
@@ -174,8 +174,6 @@ Partial Public Class PrimaryDevoirDecimaux
             TexteRater.Visible = False
             TempsFini.Visible = False
             Reponse.Enabled = False
-            BtnOperation.Enabled = True
-            NiveauFait.Enabled = True
         End If
 
         If (Reponse.Text <> ReponseOk.Text) Then
@@ -185,10 +183,10 @@ Partial Public Class PrimaryDevoirDecimaux
             ImageTrouver.Visible = False
             TexteTrouver.Visible = False
             TempsFini.Visible = False
-            BtnOperation.Enabled = True
-            NiveauFait.Enabled = True
             Reponse.Enabled = False
         End If
+        BtnOperation.Enabled = True
+        NiveauFait.Enabled = True
 
         'ajout nouveau resultat cryptage
 

@@ -210,6 +210,14 @@ Public Class DevoirPrimaireMeasureTests
         MarkedRight(f, Answer(f, Expected(f)))
     End Sub
 
+    <Fact>
+    Public Sub DecimalPartsWithAWrongDecimalPartAreWrong()
+        Dim f = Exercise("BtnDecimauxPrimaire", "PrimaireDevoirDecimaux")
+        Level(f, 0)
+        Type(f, "Reponse2", "x")
+        MarkedWrong(f, Answer(f, Expected(f)))
+    End Sub
+
 End Class
 
 ''' <summary>French by level: the question comes from the file of the level picked.</summary>

@@ -123,6 +123,14 @@ Public Class DevoirPrimaryArithmeticTests
     End Sub
 
     <Fact>
+    Public Sub DecimalPartsWithAWrongDecimalPartAreWrong()
+        Dim f = OpenExercise("BtnDecimauxPrimaire", "PrimaryDevoirDecimaux")
+        Pick(f, "NiveauFait", "Whole part and partue decimal")
+        Type(f, "Reponse2", "x")
+        AnswerAndCheck(f, Ctl(f, "Tampon1Ok").Text, False)
+    End Sub
+
+    <Fact>
     Public Sub AConversionIsRightWithItsTargetUnit()
         Dim f = OpenExercise("BtnConversionPrimaire", "PrimaryDevoirConversion")
         Pick(f, "NiveauFait", "Length")
