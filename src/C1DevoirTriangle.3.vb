@@ -11,7 +11,7 @@ Partial Public Class C1DevoirTriangle
     Dim o As Integer
     Dim x As Integer
     Dim u As Integer
-    Dim peri, surface, cote1, cote2, cote3, hauteur As Integer
+    Dim peri, cote1, cote2, cote3, hauteur As Integer, surface As Double
 
     Friend WithEvents Nombre2 As System.Windows.Forms.TextBox
     Friend WithEvents ReponseOk As System.Windows.Forms.TextBox
@@ -49,9 +49,8 @@ Partial Public Class C1DevoirTriangle
             ' The height runs 5 to 504 and is used only for the area.
             hauteur = Int(500 * (Rnd() + 0)) + 5
             peri = cote1 + cote2 + cote3
-            ' The division gives a Double. Storing it in an Integer rounds a .5 half to the even
-            ' value, so 13 * 5 / 2 = 32.5 is stored as 32, and 11 * 5 / 2 = 27.5 as 28. The area
-            ' question and its expected answer both take cote1 as the base.
+            ' The division gives a Double, kept as is, so 13 * 5 / 2 = 32.5. The area question and
+            ' its expected answer both take cote1 as the base.
             surface = (Math.Round(((cote1 * hauteur) / 2), 2))
             cote3 = peri - (cote1 + cote2)
             Tampon1Ok.Text = CStr(peri) + "m"

@@ -14,7 +14,7 @@ Partial Public Class PrimaireDevoirTriangle
 
 
     Dim peri As Integer
-    Dim surface As Integer
+    Dim surface As Double
     Dim cote1 As Integer
     Dim cote2 As Integer
     Dim cote3 As Integer
@@ -77,8 +77,7 @@ Partial Public Class PrimaireDevoirTriangle
 
 
             peri = cote1 + cote2 + cote3
-            ' The / operator divides in floating point, and storing the result in an Integer
-            ' rounds halves to even: 25*5/2 = 62.5 becomes 62, while 27*5/2 = 67.5 becomes 68.
+            ' The / operator divides in floating point and surface keeps its half: 25*5/2 = 62.5.
             surface = Math.Round(cote1 * hauteur / 2, 2)
 
 

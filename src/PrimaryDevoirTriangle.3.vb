@@ -23,7 +23,7 @@ Partial Public Class PrimaryDevoirTriangle
     ''' These hold the current triangle. Every level choice overwrites them.
     ''' </summary>
     Private peri As Integer
-    Private surface As Integer
+    Private surface As Double
     Private cote1 As Integer
     Private cote2 As Integer
     Private cote3 As Integer
@@ -70,8 +70,7 @@ Partial Public Class PrimaryDevoirTriangle
             cote3 = b - 15 + c3
             hauteur = Int(500 * (Rnd() + 0)) + 5 'on randomise la hauteur entre 5 et 504
             peri = cote1 + cote2 + cote3 'on calcule le périmètre du triangle puis selon l'exercice choisi on demandera cette réponse
-            ' The result is stored in an Integer, and a .5 result rounds to the even integer: 25 ×
-            ' 5 / 2 = 62.5 is stored as 62.
+            ' The result is stored in a Double, so a .5 result keeps its half: 25 × 5 / 2 = 62.5.
             surface = Math.Round(cote1 * hauteur / 2, 2) 'on calcule la surface du triangle puis selon l'exercice choisi on demandera cette réponse
             ' This keeps cote3 equal to peri minus the two other sides, so the sides shown add up
             ' to the stored perimeter.

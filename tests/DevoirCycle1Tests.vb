@@ -264,6 +264,21 @@ Public Class WordProblemTests
     End Sub
 
     <Fact>
+    Public Sub TriangleAreaOfOddBaseTimesHeightKeepsItsHalf()
+        Dim f = AtLevel("DevoirsMaths65", "Le Triangle", "C1DevoirTriangle", 1), h = 0, b = 0
+        For i = 1 To 200
+            Dim m = Question(f, "hauteur (\d+)m et de base (\d+)m")
+            h = CInt(m.Groups(1).Value) : b = CInt(m.Groups(2).Value)
+            If (h * b) Mod 2 = 1 Then Exit For
+            CType(Ctl(f, "NiveauFait"), ComboBox).SelectedIndex = 2
+            CType(Ctl(f, "NiveauFait"), ComboBox).SelectedIndex = 1
+        Next
+        Dim a = h * b \ 2 & ".5m²"
+        Answer(f, a)
+        AssertRight(f, a)
+    End Sub
+
+    <Fact>
     Public Sub LengthConversionWithItsUnit()
         Dim f = AtLevel("DevoirsMaths65", "La Conversion", "C1DevoirConversion", 0)
         Dim m = Question(f, "(\d+)([a-z]+) en ([a-z]+)$")

@@ -173,6 +173,19 @@ Public Class DevoirPrimaireMeasureTests
     End Sub
 
     <Fact>
+    Public Sub ATriangleAreaOfOddBaseTimesHeightKeepsItsHalf()
+        Dim f = Exercise("BtnTrianglePrimaire", "PrimaireDevoirTriangle"), h = 0, b = 0
+        For i = 1 To 200
+            Level(f, 2)
+            Level(f, 1)
+            Dim m = System.Text.RegularExpressions.Regex.Match(Ctl(f, "OperationFait").Text, "hauteur (\d+)m et de base (\d+)m")
+            h = CInt(m.Groups(1).Value) : b = CInt(m.Groups(2).Value)
+            If (h * b) Mod 2 = 1 Then Exit For
+        Next
+        MarkedRight(f, Answer(f, h * b \ 2 & ".5m²"))
+    End Sub
+
+    <Fact>
     Public Sub AConversionIsAnsweredWithItsTargetUnit()
         Dim f = Exercise("BtnConversionPrimaire", "PrimaireDevoirConversion")
         Level(f, 0)

@@ -161,6 +161,20 @@ Public Class DevoirPrimaryGeometryTests
     End Sub
 
     <Fact>
+    Public Sub ATriangleAreaOfOddBaseTimesHeightKeepsItsHalf()
+        Dim f = OpenExercise("BtnTrianglePrimaire", "PrimaryDevoirTriangle"), h = 0, b = 0
+        For i = 1 To 200
+            Pick(f, "NiveauFait", "Side")
+            Pick(f, "NiveauFait", "Surface")
+            Dim m = System.Text.RegularExpressions.Regex.Match(Ctl(f, "OperationFait").Text, "height of (\d+)m and a base of (\d+)m")
+            h = CInt(m.Groups(1).Value) : b = CInt(m.Groups(2).Value)
+            If (h * b) Mod 2 = 1 Then Exit For
+        Next
+        Dim area = h * b \ 2 & ".5m²"
+        AnswerAndCheck(f, area, True, area)
+    End Sub
+
+    <Fact>
     Public Sub TheTradeProblemNamesEachSumThenAsksTheLevelsQuestion()
         Dim f = OpenExercise("BtnCommerce", "PrimaryDevoirCommerce")
         Pick(f, "NiveauFait", "Benefit or loss ")
