@@ -207,7 +207,9 @@ Public Class DevoirPrimaireMeasureTests
         Dim n = Ctl(f, "Nombre1").Text
         Assert.StartsWith(Expected(f), n)
         Type(f, "Reponse2", Ctl(f, "Tampon2Ok").Text)
-        MarkedRight(f, Answer(f, Expected(f)))
+        Dim row = Answer(f, Expected(f))
+        MarkedRight(f, row)
+        Assert.Equal("Partie entière : " & Expected(f) & " ; Partie décimale : " & Ctl(f, "Tampon2Ok").Text, row(9))
     End Sub
 
 End Class

@@ -160,6 +160,20 @@ Public Class DevoirPrimaryGeometryTests
         AnswerAndCheck(f, expected.Substring(0, expected.Length - unit.Length), False)
     End Sub
 
+    ''' <summary>Each level's logged sentence opens with the name of what it computes, as the French rows do.</summary>
+    <Theory>
+    <InlineData("BtnRectanglePrimaire", "PrimaryDevoirRectangle", "Width")>
+    <InlineData("BtnTrianglePrimaire", "PrimaryDevoirTriangle", "Side")>
+    Public Sub EachLevelsLoggedSentenceNamesWhatItComputes(button As String, typeName As String, third As String)
+        Dim f = OpenExercise(button, typeName)
+        For i = 0 To 2
+            DirectCast(Ctl(f, "NiveauFait"), ComboBox).SelectedIndex = i
+            Application.DoEvents()
+            AnswerAndCheck(f, "x", False)
+            Assert.StartsWith({"Perimeter", "Area", third}(i) & " = ", ResultRows().Last().Split("|"c)(8))
+        Next
+    End Sub
+
     <Fact>
     Public Sub TheTradeProblemNamesEachSumThenAsksTheLevelsQuestion()
         Dim f = OpenExercise("BtnCommerce", "PrimaryDevoirCommerce")
