@@ -1944,8 +1944,8 @@ Partial Public Class AutoEcoleEvaluation
 
             'Génération aléatoire
             Randomize()
-            ' Int(19 * Rnd()) is 0..18, so the draw gives 1..19.
-            NbreManoeuvre = CInt(Int((19 * Rnd()) + 0) + 1)
+            ' Int(20 * Rnd()) is 0..19, so the draw gives 1..20.
+            NbreManoeuvre = CInt(Int((20 * Rnd()) + 0) + 1)
 
             'Effacement de l'Image et des textes qui informent de la réponse
             ImageRater.Visible = False
@@ -2218,8 +2218,8 @@ Partial Public Class AutoEcoleEvaluation
 
             'Génération aléatoire
             Randomize()
-            ' Int(29 * Rnd()) is 0..28, so the draw gives 1..29.
-            NbreCodeRoute = CInt(Int((29 * Rnd()) + 0) + 1)
+            ' Int(30 * Rnd()) is 0..29, so the draw gives 1..30.
+            NbreCodeRoute = CInt(Int((30 * Rnd()) + 0) + 1)
 
             'Effacement de l'Image et des textes qui informent de la réponse
             ImageRater.Visible = False
@@ -2577,8 +2577,8 @@ Partial Public Class AutoEcoleEvaluation
 
             'Génération aléatoire
             Randomize()
-            ' Int(29 * Rnd()) is 0..28, so the draw gives 1..29.
-            NbreCroisement = CInt(Int((29 * Rnd()) + 0) + 1)
+            ' Int(30 * Rnd()) is 0..29, so the draw gives 1..30.
+            NbreCroisement = CInt(Int((30 * Rnd()) + 0) + 1)
 
             'Effacement de l'Image et des textes qui informent de la réponse
             ImageRater.Visible = False
@@ -2789,7 +2789,7 @@ Partial Public Class AutoEcoleEvaluation
 
                 Tampon2Solution.Text = "20"
                 P1.Text = "route"
-                P2.Text = "position"
+                P2.Text = "Croisement"
                 P3.Text = "de recul"
 
             End If
@@ -2981,8 +2981,8 @@ Partial Public Class AutoEcoleEvaluation
 
             'Génération aléatoire
             Randomize()
-            ' Int(69 * Rnd()) is 0..68, so the draw gives 1..69.
-            NbreJeuComplet = CInt(Int((69 * Rnd()) + 0) + 1)
+            ' Int(70 * Rnd()) is 0..69, so the draw gives 1..70.
+            NbreJeuComplet = CInt(Int((70 * Rnd()) + 0) + 1)
 
             'Effacement de l'Image et des textes qui informent de la réponse
             ImageRater.Visible = False
