@@ -10,6 +10,8 @@ Partial Public Class AutoEcoleEvaluation
     ''' reaches PointTotal.
     ''' </summary>
     Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
+        ' True when this question was already judged right before this click.
+        Dim DejaJuge As Boolean = (Tampon1Solution.Text = "ok" And Tampon2Solution.Text = "ok")
 
         ' Each course index has its own block, and the blocks exclude each other, so one answer
         ' key is applied per click. Indexes 1 to 5, 7 and 8 have a block. With index 0, 6 or any
@@ -1528,7 +1530,7 @@ Partial Public Class AutoEcoleEvaluation
             ' Only answers given while NbreQuestion has not passed PointTotal earn a point. Unlike
             ' courses 1 to 5, Timer1 is not stopped on a right answer here. It keeps running from
             ' one question to the next and is stopped only when the last question is reached.
-            If Tampon1Solution.Text = "ok" And Tampon2Solution.Text = "ok" And NbreQuestion <= PointTotal Then
+            If Tampon1Solution.Text = "ok" And Tampon2Solution.Text = "ok" And NbreQuestion <= PointTotal And Not DejaJuge Then
 
                 ' The point is added before the end-of-run check below, so a right answer to the
                 ' last question is already in the total the message box reports. Example:
@@ -1945,7 +1947,7 @@ Partial Public Class AutoEcoleEvaluation
 
             ' The scoring rule is the same as for course index 7. A point is earned only while
             ' NbreQuestion is not above PointTotal, and Timer1 keeps running between questions.
-            If Tampon1Solution.Text = "ok" And Tampon2Solution.Text = "ok" And NbreQuestion <= PointTotal Then
+            If Tampon1Solution.Text = "ok" And Tampon2Solution.Text = "ok" And NbreQuestion <= PointTotal And Not DejaJuge Then
 
                 score += 1
 
