@@ -2407,7 +2407,7 @@ Partial Public Class AutoEcoleEvaluation
             If NbreCor = 20 Then
                 Tampon2Solution.Text = "20"
                 P1.Text = "route"
-                P2.Text = "position"
+                P2.Text = "Croisement"
                 P3.Text = "de recul"
 
             End If
@@ -2604,17 +2604,18 @@ Partial Public Class AutoEcoleEvaluation
                 Timer1.Stop()
                 ' The message is built with + on strings only, so it reads like "Tu as 7
                 ' point(s)/10 en 143s". MsgBox is modal: the handler waits here until the box is
-                ' closed. Afterwards the lines below still run and a new question is still drawn.
+                ' closed. Afterwards the handler returns and no new question is drawn.
                 MsgBox("Tu as " + score.ToString + " point(s)" + "/" + PointTotal.ToString + " en " + TempsMis.ToString + "s")
                 ImageTrouver.Visible = False
                 TexteTrouver.Visible = False
                 P1.Enabled = False
                 P2.Enabled = False
                 P3.Enabled = False
-                ' Only Enabled is set to False on the two buttons. The reset below changes only
-                ' their Visible, so after this point both buttons stay shown but can't be clicked.
+                ' Only Enabled is set to False on the two buttons, so after this point both
+                ' buttons stay shown but can't be clicked.
                 BtnOperation.Enabled = False
                 BtnReponse.Enabled = False
+                Exit Sub
             End If
 
             ' Same screen reset as the course blocks, with two differences. gains is made visible
@@ -2644,7 +2645,7 @@ Partial Public Class AutoEcoleEvaluation
             P3.Enabled = True
             Choix.Visible = True
 
-            ' Reads the slot picked by the draw above. This happens even on the click that ended
+            ' Reads the slot picked by the draw above. This is skipped on the click that ended
             ' the exam.
             Enonce.Text = Cour(NbreCor)
 
@@ -3284,9 +3285,8 @@ Partial Public Class AutoEcoleEvaluation
                 ' Timer1 stops only here. This block has no Timer1.Start, so the time keeps
                 ' running across all exam questions until this branch is reached.
                 Timer1.Stop()
-                ' MsgBox blocks until it is closed, then the rest of the handler still draws and
-                ' shows one more question. The two buttons disabled just below stay disabled,
-                ' because the later lines only change their Visible.
+                ' MsgBox blocks until it is closed, then the handler returns without drawing
+                ' another question. The two buttons disabled just below stay disabled.
                 MsgBox("Tu as " + score.ToString + " point(s)" + "/" + PointTotal.ToString + " en " + TempsMis.ToString + "s")
                 ImageTrouver.Visible = False
                 TexteTrouver.Visible = False
@@ -3295,6 +3295,7 @@ Partial Public Class AutoEcoleEvaluation
                 P3.Enabled = False
                 BtnOperation.Enabled = False
                 BtnReponse.Enabled = False
+                Exit Sub
             End If
 
             ' Reset before loading the drawn question. gains stays visible to keep the running
