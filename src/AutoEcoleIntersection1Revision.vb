@@ -19,9 +19,9 @@ Public Class AutoEcoleIntersection1Revision
     Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName 'Affichage du nom de l'application dans sa barre de titre
         'Affiche du contenu du fichier dans le listview 1'
-        Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture.txt", "|") 'Appel de la procédure Fill_TreeView'
+        If Not Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture.txt", "|") Then Exit Sub 'Appel de la procédure Fill_TreeView'
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|") 'Appel de la procédure Fill_TreeView2'
+        If Not Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|") Then Exit Sub 'Appel de la procédure Fill_TreeView2'
         Timer1.Start()
         Timer2.Start()
         chronometre = 120
@@ -113,7 +113,7 @@ Public Class AutoEcoleIntersection1Revision
             ' The separator argument is always replaced with "|".
             sSeperator = "|"
             ' The reader opens before the File.Exists check, so a missing file throws. The Catch
-            ' swallows it, the function returns False and the list stays empty.
+            ' reports it, the function returns False and the list stays empty.
             Reader = New System.IO.StreamReader(sPath)
             If System.IO.File.Exists(sPath) Then
                 ListView1.View = View.Details
@@ -131,6 +131,7 @@ Public Class AutoEcoleIntersection1Revision
             End If
             Fill_TreeView = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
 
@@ -167,6 +168,7 @@ Public Class AutoEcoleIntersection1Revision
             End If
             Fill_TreeView2 = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
 
@@ -194,7 +196,9 @@ Public Class AutoEcoleIntersection1Revision
             i = ListView1.Items.Count
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items.Item(i) 'Prend au hasard une ligne du listview 1
+            Dim ancienneImage As Image = VoitureHDG1.Image
             VoitureHDG1.Image = Image.FromFile("" & item1.SubItems(0).Text & "") 'Impression de la voiture présente dans la ligne choisie au hasard, case 1
+            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
             i1 = ListView2.Items.Count
             i1 = Int(i1 * (Rnd() + 0)) 'Donne un nombre au hasard entre 0 et le nombre de lignes du listview 2'
             item2 = ListView2.Items.Item(i1) 'Prend au hasard une ligne du listview 2
@@ -213,7 +217,9 @@ Public Class AutoEcoleIntersection1Revision
             i = ListView1.Items.Count
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items.Item(i) 'Prend au hasard une ligne du listview 1
+            Dim ancienneImage As Image = VoitureVHB1.Image
             VoitureVHB1.Image = Image.FromFile("" & item1.SubItems(1).Text & "") 'Impression de la voiture présente dans la ligne choisie au hasard, case 2
+            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
             i1 = ListView2.Items.Count
             i1 = Int(i1 * (Rnd() + 0))
             item2 = ListView2.Items.Item(i1)
@@ -232,7 +238,9 @@ Public Class AutoEcoleIntersection1Revision
             i = ListView1.Items.Count
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items.Item(i) 'Prend au hasard une ligne du listview 1
+            Dim ancienneImage As Image = VoitureHGD1.Image
             VoitureHGD1.Image = Image.FromFile("" & item1.SubItems(3).Text & "") 'Impression de la voiture présente dans la ligne choisie au hasard, case 4
+            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
             k = Int(2 * (Rnd() + 0))
             If k = 0 Then
                 VoitureHGD1.Location = New Point(15, 340)
@@ -248,7 +256,9 @@ Public Class AutoEcoleIntersection1Revision
             i = ListView1.Items.Count
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items.Item(i) 'Prend au hasard une ligne du listview 1
+            Dim ancienneImage As Image = VoitureVBH1.Image
             VoitureVBH1.Image = Image.FromFile("" & item1.SubItems(2).Text & "") 'Impression de la voiture présente dans la ligne choisie au hasard, case 3
+            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
             k = Int(2 * (Rnd() + 0))
             If k = 0 Then
                 VoitureVBH1.Location = New Point(580, 650)
