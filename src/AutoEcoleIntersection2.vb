@@ -63,10 +63,16 @@ Public Class AutoEcoleIntersection2
     Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName 'windows's text's change
 
-        Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture2.txt", "|") 'allows to fill the list by choosing a file
+        If Not Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture2.txt", "|") Then 'allows to fill the list by choosing a file
+            Me.Close()
+            Exit Sub
+        End If
         Me.Text = My.Application.Info.AssemblyName 'windows's text's change
 
-        Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|") 'allows to fill the second list by choosing a file
+        If Not Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|") Then 'allows to fill the second list by choosing a file
+            Me.Close()
+            Exit Sub
+        End If
 
         ' Timer1 ticks every 1000 ms, so 120 ticks make the two-minute round.
         chronometre = 120  ' Chrono's time
@@ -268,8 +274,8 @@ Public Class AutoEcoleIntersection2
             ' passes.
             sSeperator = "|"   ' allows to separate the objects in the list
 
-            ' A missing file throws here, before the Exists test runs. The Catch then returns
-            ' False with the list left empty.
+            ' A missing file throws here, before the Exists test runs. The Catch then reports it
+            ' and returns False with the list left empty.
             oReader = New System.IO.StreamReader(sPath)
             If System.IO.File.Exists(sPath) Then
 
@@ -291,12 +297,11 @@ Public Class AutoEcoleIntersection2
 
             End If
 
-            ' Load ignores this result, so a failed read only shows later, when Load indexes the
-            ' empty list.
+            ' Load checks this result and closes the form when the read fails.
             funcReturnValue = True
 
         Catch ex As System.Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return funcReturnValue
@@ -345,7 +350,7 @@ Public Class AutoEcoleIntersection2
             funcReturnValue = True
 
         Catch ex As System.Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return funcReturnValue
@@ -477,7 +482,7 @@ Public Class AutoEcoleIntersection2
             VoitureHDG1.Left = VoitureHDG1.Left - 20
             TimerBH.Start()
         End If
-        If k = 3 And VoitureVHB1.Left > 322 Then
+        If k = 3 And VoitureVHB1.Top > 322 Then
             VoitureHDG1.Left = VoitureHDG1.Left - 20
         End If
         If k = 4 And VoitureVHB1.Top > 322 Then
