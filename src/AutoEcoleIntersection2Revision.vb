@@ -552,7 +552,7 @@ Public Class AutoEcoleIntersection2Revision
             VoitureHDG1.Left = VoitureHDG1.Left - 20
             TimerBH.Start()
         End If
-        If k = 3 And VoitureVHB1.Left > 322 Then
+        If k = 3 And VoitureVHB1.Top > 322 Then
             VoitureHDG1.Left = VoitureHDG1.Left - 20
         End If
         If k = 4 And VoitureVHB1.Top > 322 Then
@@ -671,7 +671,7 @@ Public Class AutoEcoleIntersection2Revision
         End If
         If k = 3 Then
             TimerHB.Start()
-            If Ordre1.Text = "4" And Ordre2.Text = "1" Then
+            If Ordre1.Text = "1" And Ordre2.Text = "4" Then
                 Observation.Text = "Bravooo !!!"
                 Observation.ForeColor = Color.DarkGreen
 
@@ -685,7 +685,7 @@ Public Class AutoEcoleIntersection2Revision
         If k = 4 Then
             TimerGD.Start()
             ' Three-car scenes also check Ordre3; Ordre4 is not read in any scene.
-            If Ordre1.Text = "3" And Ordre2.Text = "1" And Ordre3.Text = "4" Then
+            If Ordre1.Text = "2" And Ordre2.Text = "1" And Ordre3.Text = "4" Then
                 Observation.Text = "Bravooo !!!"
                 Observation.ForeColor = Color.DarkGreen
             Else
