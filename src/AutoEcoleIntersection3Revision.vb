@@ -508,6 +508,18 @@ Public Class AutoEcoleIntersection3Revision
     End Sub
 
     ''' <summary>
+    ''' Shows the turning picture of a car. The timers call this on every tick of the turn, so the
+    ''' file is read only once and the picture it replaces is disposed.
+    ''' </summary>
+    Private Sub Tourner(ByVal voiture As PictureBox, ByVal fichier As String)
+        If Object.Equals(voiture.Tag, fichier) Then Exit Sub
+        Dim ancienneImage As Image = voiture.Image
+        voiture.Image = Image.FromFile(fichier)
+        voiture.Tag = fichier
+        If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' The left car moves 20 pixels per tick. No Interval is set in the designer, so the timer runs
     ''' at the default 100 ms, about 200 pixels a second. From Left 270 the steps 290, 310, … never
     ''' land exactly on 440 or 565, so one of the strict &lt; or &gt; tests always holds. A start
@@ -540,7 +552,7 @@ Public Class AutoEcoleIntersection3Revision
                 VoitureHGD1.Left += 20
             End If
             If VoitureHGD1.Left > 440 Then
-                VoitureHGD1.Image = Image.FromFile(item4.SubItems(1).Text)
+                Tourner(VoitureHGD1, item4.SubItems(1).Text)
                 VoitureHGD1.Top += 20
                 TimerHB.Start()
             End If
@@ -552,7 +564,7 @@ Public Class AutoEcoleIntersection3Revision
                 VoitureHGD1.Left += 20
             End If
             If VoitureHGD1.Left > 440 Then
-                VoitureHGD1.Image = Image.FromFile(item4.SubItems(1).Text)
+                Tourner(VoitureHGD1, item4.SubItems(1).Text)
                 VoitureHGD1.Top += 20
                 TimerHB.Start()
 
@@ -563,7 +575,7 @@ Public Class AutoEcoleIntersection3Revision
                 VoitureHGD1.Left += 20
             End If
             If VoitureHGD1.Left > 565 Then
-                VoitureHGD1.Image = Image.FromFile(item4.SubItems(2).Text)
+                Tourner(VoitureHGD1, item4.SubItems(2).Text)
                 VoitureHGD1.Top -= 20
                 TimerHB.Start()
             End If
@@ -574,7 +586,7 @@ Public Class AutoEcoleIntersection3Revision
             End If
 
             If VoitureHGD1.Left > 565 Then
-                VoitureHGD1.Image = Image.FromFile(item4.SubItems(2).Text)
+                Tourner(VoitureHGD1, item4.SubItems(2).Text)
                 VoitureHGD1.Top -= 20
                 TimerHB.Start()
             End If
@@ -585,7 +597,7 @@ Public Class AutoEcoleIntersection3Revision
                 VoitureHGD1.Left += 20
             End If
             If VoitureHGD1.Left > 565 Then
-                VoitureHGD1.Image = Image.FromFile(item4.SubItems(2).Text)
+                Tourner(VoitureHGD1, item4.SubItems(2).Text)
                 VoitureHGD1.Top -= 20
                 TimerHB.Start()
             End If
@@ -595,7 +607,7 @@ Public Class AutoEcoleIntersection3Revision
                 VoitureHGD1.Left += 20
             End If
             If VoitureHGD1.Left > 440 Then
-                VoitureHGD1.Image = Image.FromFile(item4.SubItems(1).Text)
+                Tourner(VoitureHGD1, item4.SubItems(1).Text)
                 VoitureHGD1.Top += 20
             End If
         End If
@@ -633,7 +645,7 @@ Public Class AutoEcoleIntersection3Revision
             End If
             If VoitureVHB1.Top > 220 Then
                 VoitureVHB1.Top = 230
-                VoitureVHB1.Image = Image.FromFile(item2.SubItems(1).Text)
+                Tourner(VoitureVHB1, item2.SubItems(1).Text)
                 VoitureVHB1.Left -= 20
             End If
         End If
@@ -647,7 +659,7 @@ Public Class AutoEcoleIntersection3Revision
             If VoitureVHB1.Top > 330 Then
                 VoitureVHB1.Top = 340
 
-                VoitureVHB1.Image = Image.FromFile(item2.SubItems(2).Text)
+                Tourner(VoitureVHB1, item2.SubItems(2).Text)
                 VoitureVHB1.Left += 20
                 ' Scenario 4 releases the bottom car here, but its tick handler still waits until
                 ' this car is past Left 730.
@@ -661,7 +673,7 @@ Public Class AutoEcoleIntersection3Revision
             If VoitureVHB1.Top > 330 Then
                 VoitureVHB1.Top = 340
 
-                VoitureVHB1.Image = Image.FromFile(item2.SubItems(2).Text)
+                Tourner(VoitureVHB1, item2.SubItems(2).Text)
                 VoitureVHB1.Left += 20
                 ' Scenarios 5 and 6 release the right car next instead of the bottom car.
                 TimerDG.Start()
@@ -675,7 +687,7 @@ Public Class AutoEcoleIntersection3Revision
             If VoitureVHB1.Top > 330 Then
                 VoitureVHB1.Top = 340
 
-                VoitureVHB1.Image = Image.FromFile(item2.SubItems(2).Text)
+                Tourner(VoitureVHB1, item2.SubItems(2).Text)
                 VoitureVHB1.Left += 20
                 TimerDG.Start()
 
@@ -687,7 +699,7 @@ Public Class AutoEcoleIntersection3Revision
             End If
             If VoitureVHB1.Top > 220 Then
                 VoitureVHB1.Top = 230
-                VoitureVHB1.Image = Image.FromFile(item2.SubItems(1).Text)
+                Tourner(VoitureVHB1, item2.SubItems(1).Text)
                 VoitureVHB1.Left -= 20
             End If
         End If
@@ -709,7 +721,7 @@ Public Class AutoEcoleIntersection3Revision
             ' 740 − 15 × 20 = 440 is the first value under 454. From then on the car turns down
             ' with the column 1 picture and releases the bottom car.
             If VoitureHDG1.Left < 454 Then
-                VoitureHDG1.Image = Image.FromFile(item1.SubItems(1).Text)
+                Tourner(VoitureHDG1, item1.SubItems(1).Text)
                 VoitureHDG1.Top += 20
                 TimerBH.Start()
             End If
@@ -718,9 +730,9 @@ Public Class AutoEcoleIntersection3Revision
             If VoitureHDG1.Left > 580 Then
                 VoitureHDG1.Left -= 20
             End If
-            If VoitureHDG1.Left > 555 Then
+            If VoitureHDG1.Left <= 580 Then
                 VoitureHDG1.Left = 580
-                VoitureHDG1.Image = Image.FromFile(item1.SubItems(2).Text)
+                Tourner(VoitureHDG1, item1.SubItems(2).Text)
                 VoitureHDG1.Top -= 20
             End If
 
@@ -737,7 +749,7 @@ Public Class AutoEcoleIntersection3Revision
             ' and moves left along the upper lane.
             If VoitureVBH1.Top < 322 Then
                 VoitureVBH1.Top = 233
-                VoitureVBH1.Image = Image.FromFile(item3.SubItems(1).Text)
+                Tourner(VoitureVBH1, item3.SubItems(1).Text)
                 VoitureVBH1.Left -= 20
             End If
         End If
@@ -750,7 +762,7 @@ Public Class AutoEcoleIntersection3Revision
             End If
             If VoitureVBH1.Top < 350 Then
                 VoitureVBH1.Top = 340
-                VoitureVBH1.Image = Image.FromFile(item3.SubItems(2).Text)
+                Tourner(VoitureVBH1, item3.SubItems(2).Text)
                 VoitureVBH1.Left += 20
             End If
         End If
@@ -761,7 +773,7 @@ Public Class AutoEcoleIntersection3Revision
             If VoitureVBH1.Top < 350 Then
                 VoitureVBH1.Top = 340
 
-                VoitureVBH1.Image = Image.FromFile(item3.SubItems(2).Text)
+                Tourner(VoitureVBH1, item3.SubItems(2).Text)
                 VoitureVBH1.Left += 20
             End If
         End If
@@ -771,7 +783,7 @@ Public Class AutoEcoleIntersection3Revision
             End If
             If VoitureVBH1.Top < 350 Then
                 VoitureVBH1.Top = 340
-                VoitureVBH1.Image = Image.FromFile(item3.SubItems(2).Text)
+                Tourner(VoitureVBH1, item3.SubItems(2).Text)
                 VoitureVBH1.Left += 20
             End If
         End If
@@ -786,7 +798,7 @@ Public Class AutoEcoleIntersection3Revision
             End If
             If VoitureVBH1.Top < 322 Then
                 VoitureVBH1.Top = 233
-                VoitureVBH1.Image = Image.FromFile(item3.SubItems(1).Text)
+                Tourner(VoitureVBH1, item3.SubItems(1).Text)
                 VoitureVBH1.Left -= 20
             End If
         End If
@@ -797,7 +809,7 @@ Public Class AutoEcoleIntersection3Revision
             End If
             If VoitureVBH1.Top < 322 Then
                 VoitureVBH1.Top = 233
-                VoitureVBH1.Image = Image.FromFile(item3.SubItems(1).Text)
+                Tourner(VoitureVBH1, item3.SubItems(1).Text)
                 VoitureVBH1.Left -= 20
             End If
         End If
@@ -808,7 +820,7 @@ Public Class AutoEcoleIntersection3Revision
             End If
             If VoitureVBH1.Top < 322 Then
                 VoitureVBH1.Top = 233
-                VoitureVBH1.Image = Image.FromFile(item3.SubItems(1).Text)
+                Tourner(VoitureVBH1, item3.SubItems(1).Text)
                 VoitureVBH1.Left -= 20
 
             End If
@@ -821,7 +833,7 @@ Public Class AutoEcoleIntersection3Revision
             If VoitureVBH1.Top < 350 Then
                 VoitureVBH1.Top = 340
 
-                VoitureVBH1.Image = Image.FromFile(item3.SubItems(2).Text)
+                Tourner(VoitureVBH1, item3.SubItems(2).Text)
                 VoitureVBH1.Left += 20
             End If
         End If
