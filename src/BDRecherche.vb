@@ -48,10 +48,8 @@ Public Class BDRecherche
             If Len(sPath) = 0 Then sPath = textfile1
             sSeperator = "|"
 
-            Dim myReader As New IO.StreamReader(sPath)
-
-
             If IO.File.Exists(sPath) = True Then
+                Dim myReader As New IO.StreamReader(sPath)
 
 
                 'Module display listview
@@ -83,7 +81,8 @@ Public Class BDRecherche
 
             bReturn = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            BtnSave.Enabled = False
         End Try
 
         Return bReturn
@@ -563,7 +562,9 @@ Public Class BDRecherche
         'Image choose 
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             Colonne6.Text = OpenFileDialog1.FileName
+            Dim ancienneImage As Image = ImageRecherche.Image
             ImageRecherche.Image = Image.FromFile("" + Colonne6.Text + "")
+            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
 
         End If
 
