@@ -14,7 +14,7 @@ Public Class BepcExoAllemand2
         Me.Text = My.Application.Info.AssemblyName
         ' The list must be filled before the count check below.
         Fill_TreeView1()
-        Timer1.Start()
+        If ListView1.Items.Count > 0 Then Timer1.Start()
         ' Timer1 ticks every 1000 ms, so 180 ticks make three minutes.
         Chrono.Text = "180"
 
