@@ -119,6 +119,7 @@ Public Class BepcExoEspagnol1
         TexteTrouver.Visible = False
         ImageRater.Visible = False
         TexteRater.Visible = False
+        TempsFini.Visible = False
         Timer1.Start() 'Lancement du Chrono 
         Chrono.Text = "180" 'longueur du chono
 
@@ -168,9 +169,11 @@ Public Class BepcExoEspagnol1
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick 'fonction à lancer lors de l'évènement Timer1.Tick
         ' Chrono.Text is converted to a number and back, so "180" becomes "179".
         Chrono.Text -= 1 'Soustraction de la variable Chrono.Text 
-        ' At zero only the timer stops.
+        ' At zero the timer stops, the time-up label shows and the answer field is locked.
         If Chrono.Text = 0 Then 'Si la variable chrono.Text=0 alors le Chrono s'arrête
             Timer1.Stop()
+            TempsFini.Visible = True
+            Solution.Enabled = False
 
         End If
 
