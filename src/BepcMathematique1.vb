@@ -53,6 +53,7 @@ Public Class BepcMathematique1
         ' comes one second after Start, so the text is set in time.
         Timer1.Start()
         Chrono.Text = "180"
+        TempsFini.Visible = False
         Chrono.Visible = True
         BtnSuivant.Visible = True
         BtnReponse.Visible = True
