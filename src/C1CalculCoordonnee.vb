@@ -94,6 +94,10 @@ Public Class C1CalculCoordonnee
         End If
     End Sub
 
+    Private Sub Form2_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If g IsNot Nothing Then g.Dispose()
+    End Sub
+
     ''' <summary>
     ''' Repeats the draw done in Form2_Load, so the two copies must be kept in step.
     ''' </summary>
