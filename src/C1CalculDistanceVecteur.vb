@@ -245,4 +245,12 @@ Public Class C1CalculDistanceVecteur
         End If
     End Sub
 
+    ''' <summary>
+    ''' Releases the graphics object when the window closes.
+    ''' </summary>
+    Private Sub C1CalculDistanceVecteur_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        If g IsNot Nothing Then g.Dispose()
+        g = Nothing
+    End Sub
+
 End Class
