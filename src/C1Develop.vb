@@ -5,7 +5,7 @@ Public Class C1Develop
     ''' work area until a lesson is chosen.
     ''' </summary>
     Private Sub C1Develop_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Timer1.Start()
+        Timer1.Stop()
         Chrono.Text = "180"
         ImageRater.Visible = False
         ImageTrouver.Visible = False
@@ -287,11 +287,13 @@ Public Class C1Develop
                 Enonce.Text = "(" & a.ToString & "a " & c.ToString & "b" & ")(" & f.ToString & "a " & h.ToString & "b" & ") "
                 ReponseOk1.Text = a.ToString & "a" & "(" & f.ToString & "a " & h.ToString & "b" & ") " & c.ToString & "b" & "(" & f.ToString & "a " & h.ToString & "b" & ")  =  " & (a * f).ToString & "a² + " & "(" & (a * h).ToString & ")ab + " & "(" & (c * f).ToString & ")ab + " & "(" & (c * h).ToString & ")b²"
 
-                ' The four branches only decide whether to insert "+ " before a positive
+                ' The branches only decide whether to insert "+ " before a positive
                 ' coefficient, because a negative value already prints its own "-". c * h is never
                 ' 0, since every magnitude is at least 1. a * h + c * f can be 0, for example with
-                ' +2, -3, +2, +3. In that case no branch matches and ReponseOk2 keeps the empty
-                ' text set above.
+                ' +2, -3, +2, +3. In that case the first branch leaves out the ab term.
+                If a * h + c * f = 0 Then
+                    ReponseOk2.Text = (a * f).ToString & "a² " & If(c * h > 0, "+ ", "") & (c * h).ToString & "b²"
+                End If
                 If a * h + c * f < 0 And c * h < 0 Then
                     ReponseOk2.Text = (a * f).ToString & "a² " & (a * h + c * f).ToString & "ab " & "" & (c * h).ToString & "b²"
 
@@ -628,6 +630,9 @@ Public Class C1Develop
                 Enonce.Text = "(" & a.ToString & "a " & c.ToString & "b" & ")(" & f.ToString & "a " & h.ToString & "b" & ") "
                 ReponseOk1.Text = a.ToString & "a" & "(" & f.ToString & "a " & h.ToString & "b" & ") " & c.ToString & "b" & "(" & f.ToString & "a " & h.ToString & "b" & ")  =  " & (a * f).ToString & "a² + " & "(" & (a * h).ToString & ")ab + " & "(" & (c * f).ToString & ")ab + " & "(" & (c * h).ToString & ")b²"
 
+                If a * h + c * f = 0 Then
+                    ReponseOk2.Text = (a * f).ToString & "a² " & If(c * h > 0, "+ ", "") & (c * h).ToString & "b²"
+                End If
                 If a * h + c * f < 0 And c * h < 0 Then
                     ReponseOk2.Text = (a * f).ToString & "a² " & (a * h + c * f).ToString & "ab " & "" & (c * h).ToString & "b²"
 
