@@ -16,7 +16,10 @@ Partial Public Class C1DevoirAccord
         Call Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt", "|")
 
         Me.Text = My.Application.Info.AssemblyName
-        Call Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|")
+        If Not Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|") Then
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
+            Exit Sub
+        End If
 
         Me.Text = My.Application.Info.AssemblyName
         Call Fill_TreeView3(chemin + "\SYVEBEX\Questionnaire\Devoir\Lecon.txt", "|")
@@ -26,7 +29,10 @@ Partial Public Class C1DevoirAccord
 
 
         Me.Text = My.Application.Info.AssemblyName
-        Call Fill_TreeView5(chemin + "\SYVEBEX\Questionnaire\Devoir\QuestionAccord.txt", "|")
+        If Not Fill_TreeView5(chemin + "\SYVEBEX\Questionnaire\Devoir\QuestionAccord.txt", "|") Then
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
+            Exit Sub
+        End If
 
         NiveauFait.Items.Add("Les accords")
         NiveauFait.Text = NiveauFait.Items(0)
@@ -154,7 +160,7 @@ Partial Public Class C1DevoirAccord
             End If
             bReturn = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return bReturn
     End Function
@@ -190,7 +196,7 @@ Partial Public Class C1DevoirAccord
             End If
             bReturn = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return bReturn
     End Function
@@ -226,7 +232,7 @@ Partial Public Class C1DevoirAccord
             End If
             bReturn = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return bReturn
     End Function
@@ -262,7 +268,7 @@ Partial Public Class C1DevoirAccord
             End If
             bReturn = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return bReturn
     End Function
@@ -424,7 +430,7 @@ Partial Public Class C1DevoirAccord
         Nombre2.Text = ""
         Dim f As StreamWriter = New StreamWriter(textfile1)
         For Each lvItemSave As ListViewItem In ListView1.Items
-            f.WriteLine(lvItemSave.Text & "|" & lvItemSave.SubItems(1).Text & "|" & lvItemSave.SubItems(2).Text & "|" & lvItemSave.SubItems(3).Text & "|" & lvItemSave.SubItems(4).Text & "|" & lvItemSave.SubItems(5).Text & "|" & lvItemSave.SubItems(6).Text & "|" & lvItemSave.SubItems(7).Text & "|" & lvItemSave.SubItems(8).Text & "|" & lvItemSave.SubItems(9).Text & "|" & lvItemSave.SubItems(10).Text & "|" & lvItemSave.SubItems(11).Text & "|" & lvItemSave.SubItems(12).Text & "|" & lvItemSave.SubItems(13).Text & "|" & lvItemSave.SubItems(14).Text)
+            f.WriteLine(lvItemSave.Text & "|" & lvItemSave.SubItems(1).Text & "|" & lvItemSave.SubItems(2).Text & "|" & lvItemSave.SubItems(3).Text & "|" & lvItemSave.SubItems(4).Text & "|" & lvItemSave.SubItems(5).Text & "|" & lvItemSave.SubItems(6).Text & "|" & lvItemSave.SubItems(7).Text & "|" & lvItemSave.SubItems(8).Text.Replace("|", " ") & "|" & lvItemSave.SubItems(9).Text & "|" & lvItemSave.SubItems(10).Text & "|" & lvItemSave.SubItems(11).Text & "|" & lvItemSave.SubItems(12).Text & "|" & lvItemSave.SubItems(13).Text & "|" & lvItemSave.SubItems(14).Text)
         Next
         f.Close()
         BtnReponse.Enabled = False
@@ -600,7 +606,7 @@ Partial Public Class C1DevoirAccord
             Nombre2.Text = ""
             Dim f As StreamWriter = New StreamWriter(textfile1)
             For Each lvItemSave As ListViewItem In ListView1.Items
-                f.WriteLine(lvItemSave.Text & "|" & lvItemSave.SubItems(1).Text & "|" & lvItemSave.SubItems(2).Text & "|" & lvItemSave.SubItems(3).Text & "|" & lvItemSave.SubItems(4).Text & "|" & lvItemSave.SubItems(5).Text & "|" & lvItemSave.SubItems(6).Text & "|" & lvItemSave.SubItems(7).Text & "|" & lvItemSave.SubItems(8).Text & "|" & lvItemSave.SubItems(9).Text & "|" & lvItemSave.SubItems(10).Text & "|" & lvItemSave.SubItems(11).Text & "|" & lvItemSave.SubItems(12).Text & "|" & lvItemSave.SubItems(13).Text & "|" & lvItemSave.SubItems(14).Text)
+                f.WriteLine(lvItemSave.Text & "|" & lvItemSave.SubItems(1).Text & "|" & lvItemSave.SubItems(2).Text & "|" & lvItemSave.SubItems(3).Text & "|" & lvItemSave.SubItems(4).Text & "|" & lvItemSave.SubItems(5).Text & "|" & lvItemSave.SubItems(6).Text & "|" & lvItemSave.SubItems(7).Text & "|" & lvItemSave.SubItems(8).Text.Replace("|", " ") & "|" & lvItemSave.SubItems(9).Text & "|" & lvItemSave.SubItems(10).Text & "|" & lvItemSave.SubItems(11).Text & "|" & lvItemSave.SubItems(12).Text & "|" & lvItemSave.SubItems(13).Text & "|" & lvItemSave.SubItems(14).Text)
             Next
             f.Close()
             BtnReponse.Enabled = False
