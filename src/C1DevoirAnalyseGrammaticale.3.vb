@@ -15,7 +15,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt")
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt")
+        Dim matiereChargee As Boolean = Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt")
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView3(chemin & "\SYVEBEX\Questionnaire\Devoir\Lecon.txt")
         Me.Text = My.Application.Info.AssemblyName
@@ -72,7 +72,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
         ' Runs only after Fill_TreeView2 has loaded Matiere.txt. Items(1) is the second line of
         ' that file, so the file needs at least two lines or this throws. SubItems(0) is the text
         ' before the first "|".
-        MatiereFait.Text = ListView2.Items(1).SubItems(0).Text
+        If matiereChargee Then MatiereFait.Text = ListView2.Items(1).SubItems(0).Text
         ' Runs only after Fill_TreeView3 has loaded Lecon.txt. Items(1) is the second line, and
         ' SubItems(1) is the text between the first and second "|". Example: a second line of
         ' "x|y|z" shows "y". If that line has no "|", there is no SubItems(1) and this throws.
@@ -87,7 +87,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
     ''' Reads a "|"-separated text file line by line into ListView1 and sets detail view with grid
     ''' lines and full-row selection. Returns True on success and False if any step throws.
     ''' Fill_TreeView2 to Fill_TreeView17 follow the same steps for their own list and fallback
-    ''' file.
+    ''' file; Fill_TreeView2 to Fill_TreeView5, whose lists the form reads, also show the error.
     ''' </summary>
     Private Function Fill_TreeView(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
         Dim sSplit() As String
@@ -195,7 +195,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             blnRetour = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -246,7 +246,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             blnRetour = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -297,7 +297,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             blnRetour = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -347,7 +347,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             blnRetour = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
 
