@@ -36,7 +36,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             d = ListView17.Items.Count - 1
 
             'Tirage au sort sur une plage
-            i = Int(i * (Rnd() + 0))
+            i = Int((i + 1) * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             Nombre3 = Int(Nombre3 * (Rnd() + 0))
@@ -107,7 +107,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             u = ListView16.Items.Count - 1
 
             'Tirage au sort sur une plage
-            i = Int(i * (Rnd() + 0))
+            i = Int((i + 1) * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             k = Int(k * (Rnd() + 0))
@@ -174,7 +174,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             u = ListView16.Items.Count - 1
 
             'Tirage au sort sur une plage
-            i = Int(i * (Rnd() + 0))
+            i = Int((i + 1) * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             k = Int(k * (Rnd() + 0))
