@@ -307,7 +307,8 @@ Partial Public Class C1DevoirAngle
         Return bRetVal
     End Function
     ''' <summary>
-    ''' Same loading as Fill_TreeView, into ListView2, falling back to textfile2.
+    ''' Same loading as Fill_TreeView, into ListView2, falling back to textfile2, except that any
+    ''' exception is shown to the user.
     ''' </summary>
     Private Function Fill_TreeView2(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt",
     Optional ByVal sSeperator As String = "|") As Boolean
@@ -345,11 +346,13 @@ Partial Public Class C1DevoirAngle
             bRetVal = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return bRetVal
     End Function
     ''' <summary>
-    ''' Same loading as Fill_TreeView, into ListView3, falling back to textfile3.
+    ''' Same loading as Fill_TreeView, into ListView3, falling back to textfile3, except that any
+    ''' exception is shown to the user.
     ''' </summary>
     Private Function Fill_TreeView3(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt",
     Optional ByVal sSeperator As String = "|") As Boolean
@@ -387,11 +390,13 @@ Partial Public Class C1DevoirAngle
             bRetVal = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return bRetVal
     End Function
     ''' <summary>
-    ''' Same loading as Fill_TreeView, into ListView4, falling back to textfile4.
+    ''' Same loading as Fill_TreeView, into ListView4, falling back to textfile4, except that any
+    ''' exception is shown to the user.
     ''' </summary>
     Private Function Fill_TreeView4(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt",
     Optional ByVal sSeperator As String = "|") As Boolean
@@ -429,11 +434,13 @@ Partial Public Class C1DevoirAngle
             bRetVal = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return bRetVal
     End Function
     ''' <summary>
-    ''' Same loading as Fill_TreeView, into ListView5, falling back to textfile5.
+    ''' Same loading as Fill_TreeView, into ListView5, falling back to textfile5, except that any
+    ''' exception is shown to the user.
     ''' </summary>
     Private Function Fill_TreeView5(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt",
     Optional ByVal sSeperator As String = "|") As Boolean
@@ -471,6 +478,7 @@ Partial Public Class C1DevoirAngle
             bRetVal = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return bRetVal
     End Function
