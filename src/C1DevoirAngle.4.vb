@@ -15,6 +15,7 @@ Partial Public Class C1DevoirAngle
         Dim valIndice2 As Integer
         Dim valIndice3 As Integer
         Dim valIndice4 As Integer
+        Dim ancienneImage As Image = Figure.Image
 
         ' Randomize seeds Rnd from the system timer. Each Int(n * Rnd()) below gives a whole
         ' number from 0 to n - 1, so valIndice1 is 0..2, valIndice2 0..1, valIndice3 0..2 and
@@ -206,6 +207,8 @@ Partial Public Class C1DevoirAngle
                 Tampon1Ok.Text = angleDAE & "°"
             End If
         End If
+
+        If ancienneImage IsNot Nothing AndAlso ancienneImage IsNot Figure.Image Then ancienneImage.Dispose()
 
         ' Previous result messages are cleared. The new-problem button and the level choice are
         ' locked until this problem is finished.
