@@ -69,8 +69,8 @@ Partial Public Class C1DevoirAntoSynoHomo
             sSeperator = "|"
             'Read data from file
 
-            objReader = New System.IO.StreamReader(sPath)
             If System.IO.File.Exists(sPath) Then
+                objReader = New System.IO.StreamReader(sPath)
                 ListView1.View = View.Details
                 ListView1.GridLines = True
                 ListView1.FullRowSelect = True
@@ -86,7 +86,7 @@ Partial Public Class C1DevoirAntoSynoHomo
             End If
             blnReturn = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return blnReturn
 
@@ -123,7 +123,7 @@ Partial Public Class C1DevoirAntoSynoHomo
             End If
             blnReturn = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return blnReturn
 
@@ -160,7 +160,7 @@ Partial Public Class C1DevoirAntoSynoHomo
             End If
             blnReturn = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return blnReturn
 
@@ -197,7 +197,7 @@ Partial Public Class C1DevoirAntoSynoHomo
             End If
             blnReturn = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return blnReturn
 
@@ -234,7 +234,7 @@ Partial Public Class C1DevoirAntoSynoHomo
             End If
             blnReturn = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return blnReturn
 
@@ -251,7 +251,7 @@ Partial Public Class C1DevoirAntoSynoHomo
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * operateur
             'recuperation dynamique du ListView
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionAntoSynoHomo = ListView5.Items(i)
             OperationFait.Text = QuestionAntoSynoHomo.SubItems(0).Text & QuestionAntoSynoHomo.SubItems(1).Text
@@ -278,7 +278,7 @@ Partial Public Class C1DevoirAntoSynoHomo
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             'recuperation dynamique du ListView
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionAntoSynoHomo = ListView5.Items(i)
             OperationFait.Text = QuestionAntoSynoHomo.SubItems(5).Text & QuestionAntoSynoHomo.SubItems(6).Text & QuestionAntoSynoHomo.SubItems(7).Text
@@ -308,7 +308,7 @@ Partial Public Class C1DevoirAntoSynoHomo
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             'recuperation dynamique du ListView
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionAntoSynoHomo = ListView5.Items(i)
             OperationFait.Text = QuestionAntoSynoHomo.SubItems(11).Text & QuestionAntoSynoHomo.SubItems(12).Text & QuestionAntoSynoHomo.SubItems(13).Text
