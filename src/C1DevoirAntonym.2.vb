@@ -108,11 +108,10 @@ Partial Public Class C1DevoirAntonym
 
             sSeperator = "|"
 
-            Dim sr As New System.IO.StreamReader(sPath)
-
             ' Check File exist
             If System.IO.File.Exists(sPath) = True Then
                 'Si le fichier existe on le charge d'abord dans la listView1
+                Dim sr As New System.IO.StreamReader(sPath)
 
                 With ListView1
                     .View = View.Details
@@ -136,6 +135,7 @@ Partial Public Class C1DevoirAntonym
             Fill_TreeView = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
 
@@ -183,6 +183,7 @@ Partial Public Class C1DevoirAntonym
             Fill_TreeView2 = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
 
@@ -231,6 +232,7 @@ Partial Public Class C1DevoirAntonym
             Fill_TreeView3 = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
 
@@ -279,6 +281,7 @@ Partial Public Class C1DevoirAntonym
             Fill_TreeView4 = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
 
@@ -327,6 +330,7 @@ Partial Public Class C1DevoirAntonym
             Fill_TreeView5 = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
 
