@@ -141,6 +141,7 @@ Partial Public Class C1DevoirArticle
             End If
             bSucceeded2 = True
         Catch ex As Exception
+            MessageBox.Show(sPath & " : " & ex.Message)
 
         End Try
         Return bSucceeded2
@@ -178,6 +179,7 @@ Partial Public Class C1DevoirArticle
             End If
             bSucceeded3 = True
         Catch ex As Exception
+            MessageBox.Show(sPath & " : " & ex.Message)
 
         End Try
         Return bSucceeded3
@@ -215,6 +217,7 @@ Partial Public Class C1DevoirArticle
             End If
             bSucceeded4 = True
         Catch ex As Exception
+            MessageBox.Show(sPath & " : " & ex.Message)
 
         End Try
         Return bSucceeded4
@@ -252,6 +255,7 @@ Partial Public Class C1DevoirArticle
             End If
             bSucceeded = True
         Catch ex As Exception
+            MessageBox.Show(sPath & " : " & ex.Message)
 
         End Try
         Return bSucceeded
