@@ -74,7 +74,7 @@ Partial Public Class C1DevoirArticleGenre
             u = ListView16.Items.Count - 1
             d = ListView17.Items.Count - 1
             i = Int(i * (Rnd() + 0))
-            y = Int(y * (Rnd() + 0))
+            y = Int((y + 1) * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             l1 = Int(l1 * (Rnd() + 0))
             x = Int(x * (Rnd() + 0))
@@ -123,7 +123,7 @@ Partial Public Class C1DevoirArticleGenre
             r = ListView15.Items.Count - 1
             u = ListView16.Items.Count - 1
             i = Int(i * (Rnd() + 0))
-            y = Int(y * (Rnd() + 0))
+            y = Int((y + 1) * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             k = Int(k * (Rnd() + 0))
             x = Int(x * (Rnd() + 0))
@@ -174,7 +174,7 @@ Partial Public Class C1DevoirArticleGenre
             r = ListView15.Items.Count - 1
             u = ListView16.Items.Count - 1
             i = Int(i * (Rnd() + 0))
-            y = Int(y * (Rnd() + 0))
+            y = Int((y + 1) * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             k = Int(k * (Rnd() + 0))
             x = Int(x * (Rnd() + 0))
