@@ -16,7 +16,7 @@ Partial Public Class C1DevoirArticleGenre
             Nombre1.Text = CDbl(Nombre2.Text) * a
 
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             a = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -71,7 +71,7 @@ Partial Public Class C1DevoirArticleGenre
             Nombre1.Text = CStr(Int(10000 * Rnd() + 0))
             Nombre2.Text = CStr(Int(100 * Rnd() + 0) + 1)
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -124,7 +124,7 @@ Partial Public Class C1DevoirArticleGenre
             Nombre1.Text = CStr(Int(10000 * Rnd() + 0))
             Nombre2.Text = CStr(Int(100 * Rnd() + 0) + 1)
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
