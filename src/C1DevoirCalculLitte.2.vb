@@ -17,12 +17,14 @@ Partial Public Class C1DevoirCalculLitte
         Me.Text = My.Application.Info.AssemblyName
 
         ' Each loader catches its own errors and returns False, so a missing or unreadable file
-        ' leaves that list empty and loading goes on. Only ListView2 and ListView3 are indexed
-        ' further down, and an empty one there throws out of this handler.
+        ' leaves that list empty and loading goes on; the loaders of ListView2 to ListView4, the
+        ' lists this form reads, also show the error. ListView2 is read further down only when
+        ' its loader succeeded. ListView3 is indexed further down, and an empty one throws out of
+        ' this handler.
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt", "|")
 
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Devoir\MatiereC1.txt", "|")
+        Dim matiereLue As Boolean = Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Devoir\MatiereC1.txt", "|")
 
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView3(chemin + "\SYVEBEX\Questionnaire\Devoir\LeconC1.txt", "|")
@@ -79,7 +81,9 @@ Partial Public Class C1DevoirCalculLitte
 
         ' MatiereC1.txt needs at least one line. The first field of its first line is taken as the
         ' subject.
-        MatiereFait.Text = ListView2.Items(0).SubItems(0).Text
+        If matiereLue Then
+            MatiereFait.Text = ListView2.Items(0).SubItems(0).Text
+        End If
         ' Items keep file order, so index 8 is the ninth line of LeconC1.txt. With fewer than nine
         ' lines this throws ArgumentOutOfRangeException and the load handler fails here.
         LessonFait.Text = ListView3.Items(8).SubItems(0).Text
@@ -188,7 +192,7 @@ Partial Public Class C1DevoirCalculLitte
             End If
             bRet = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, My.Application.Info.AssemblyName)
         End Try
         Return bRet
     End Function
@@ -231,7 +235,7 @@ Partial Public Class C1DevoirCalculLitte
             End If
             bRet = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, My.Application.Info.AssemblyName)
         End Try
         Return bRet
     End Function
@@ -271,7 +275,7 @@ Partial Public Class C1DevoirCalculLitte
             End If
             bRet = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, My.Application.Info.AssemblyName)
         End Try
         Return bRet
     End Function
