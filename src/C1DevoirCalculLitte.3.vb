@@ -125,11 +125,11 @@ Partial Public Class C1DevoirCalculLitte
 
             ' For the expected answer, the x terms and the y terms are summed separately. Example:
             ' +12x -5y +3x +7y gives 15x and 2y, so "P = 15x+2y". A y sum of -8 is written as
-            ' "-8y" through Math.Abs. When the y sum is exactly 0, neither branch runs and
-            ' Tampon1Ok keeps its previous text.
+            ' "-8y" through Math.Abs. A y sum of exactly 0 is written "+0y", as a 0 x sum is
+            ' written "0x".
             If Int(ValeurPossibley) + Int(Deuxiemetampon) < 0 Then
                 Tampon1Ok.Text = AUne(indiceOperation).ToString + " = " + (Int(ValeurPossiblexx) + Int(ValeurPossiblexy)).ToString + "x" + "-" + Math.Abs(Int(Int(ValeurPossibley) + Int(Deuxiemetampon))).ToString + "y"
-            ElseIf Int(ValeurPossibley) + Int(Deuxiemetampon) > 0 Then
+            ElseIf Int(ValeurPossibley) + Int(Deuxiemetampon) >= 0 Then
                 Tampon1Ok.Text = AUne(indiceOperation).ToString + " = " + (Int(ValeurPossiblexx) + Int(ValeurPossiblexy)).ToString + "x" + "+" + Int(Int(ValeurPossibley) + Int(Deuxiemetampon)).ToString + "y"
             End If
 
