@@ -47,9 +47,9 @@ Partial Public Class C1DevoirCarre
     Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
-        ' Every list is filled before the indexing at the end of this method. Each Fill function
-        ' swallows its own errors, so a missing file does not stop here; it shows up later as an
-        ' index error on an empty list.
+        ' Every list is filled before the indexing at the end of this method. A Fill function whose
+        ' list is used shows its error in a message and goes on; the indexing at the end skips a
+        ' list that is too short.
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
 
@@ -124,16 +124,16 @@ Partial Public Class C1DevoirCarre
         NomUtilisateur.Text = Identification.Login.Text
 
         'Contenu Identification et Programmes de cette utilisatrice"GS"'
-        MatiereFait.Text = ListView2.Items(0).SubItems(0).Text
+        If ListView2.Items.Count > 0 Then MatiereFait.Text = ListView2.Items(0).SubItems(0).Text
         ' Item 7 is the eighth line of Lecon.txt, so that file needs at least eight lines.
         ' SubItems(0) is the text before the first |.
-        LessonFait.Text = ListView3.Items(7).SubItems(0).Text
+        If ListView3.Items.Count > 7 Then LessonFait.Text = ListView3.Items(7).SubItems(0).Text
 
         ' QuestionChamp.txt needs more than o lines. The item is taken by reference from
         ' ListView13, not copied.
-        QuestionChamp = ListView13.Items(o)
+        If ListView13.Items.Count > o Then QuestionChamp = ListView13.Items(o)
         ' Nom.txt needs more than r lines for this index to exist.
-        Nom = ListView15.Items(r)
+        If ListView15.Items.Count > r Then Nom = ListView15.Items(r)
 
     End Sub
 
@@ -239,7 +239,7 @@ Partial Public Class C1DevoirCarre
             End If
             bRet = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return bRet
@@ -284,7 +284,7 @@ Partial Public Class C1DevoirCarre
             End If
             bRet = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return bRet
@@ -329,7 +329,7 @@ Partial Public Class C1DevoirCarre
             End If
             bRet = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return bRet
@@ -738,7 +738,7 @@ Partial Public Class C1DevoirCarre
             End If
             bRet = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return bRet
@@ -828,7 +828,7 @@ Partial Public Class C1DevoirCarre
             End If
             bRet = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return bRet
