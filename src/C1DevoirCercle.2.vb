@@ -50,8 +50,8 @@ Partial Public Class C1DevoirCercle
 
         ' Each path is chemin followed by a fixed folder. VB's + treats a Nothing chemin as empty,
         ' so with no chemin set the path starts at the root of the current drive. The Boolean
-        ' results are not checked, so a missing file leaves its list view empty without any
-        ' message.
+        ' results are not checked, so a missing file leaves its list view empty; the lists that are
+        ' used report the error in a message.
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt", "|")
         Me.Text = (My.Application.Info.AssemblyName)
         Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|")
@@ -121,10 +121,11 @@ Partial Public Class C1DevoirCercle
         DateDuJour.Text = DateTime.Now
         ' Copies the login text as it is at load time; later changes to it are not reflected here.
         NomUtilisateur.Text = Identification.Login.Text
-        ' Matiere.txt must have at least one line, otherwise this throws
-        ' ArgumentOutOfRangeException out of Load. The first field of the first line becomes the
-        ' subject.
-        MatiereFait.Text = ListView2.Items(0).SubItems(0).Text
+        ' When Matiere.txt has no line, the subject is left unset. The first field of the first
+        ' line becomes the subject.
+        If ListView2.Items.Count > 0 Then
+            MatiereFait.Text = ListView2.Items(0).SubItems(0).Text
+        End If
         ' Lecon.txt must have at least ten lines, because index 9 is the tenth line. With fewer
         ' lines this throws and the rest of Load is skipped.
         LessonFait.Text = ListView3.Items(9).SubItems(0).Text
@@ -160,7 +161,8 @@ Partial Public Class C1DevoirCercle
             ' Any separator passed in is overwritten, so splitting always uses "|".
             sSeperator = "|"
             ' A missing file makes this constructor throw FileNotFoundException. The function then
-            ' returns False before the Exists test runs.
+            ' returns False before the Exists test runs, without a message: no results file exists
+            ' before the first save.
             oRead = New IO.StreamReader(sPath)
             If (IO.File.Exists(sPath)) Then
                 ' Details view is needed for subitems to show as columns, and only for columns
@@ -224,7 +226,7 @@ Partial Public Class C1DevoirCercle
             End If
             bStatus = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return bStatus
     End Function
@@ -262,7 +264,7 @@ Partial Public Class C1DevoirCercle
             End If
             bStatus = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return bStatus
     End Function
@@ -300,7 +302,7 @@ Partial Public Class C1DevoirCercle
             End If
             bStatus = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return bStatus
     End Function
@@ -376,7 +378,7 @@ Partial Public Class C1DevoirCercle
             End If
             bStatus = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return bStatus
     End Function
@@ -718,7 +720,7 @@ Partial Public Class C1DevoirCercle
             End If
             bStatus = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return bStatus
     End Function
