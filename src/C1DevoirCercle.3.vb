@@ -20,7 +20,7 @@ Partial Public Class C1DevoirCercle
             surface = rayon * rayon * pi
             Tampon1Ok.Text = diametre & "m"
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -29,7 +29,7 @@ Partial Public Class C1DevoirCercle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
@@ -80,7 +80,7 @@ Partial Public Class C1DevoirCercle
             surface = rayon * rayon * pi
             Tampon1Ok.Text = peri & "m"
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -89,7 +89,7 @@ Partial Public Class C1DevoirCercle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
@@ -140,7 +140,7 @@ Partial Public Class C1DevoirCercle
 
             Tampon1Ok.Text = surface & "m²"
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -149,7 +149,7 @@ Partial Public Class C1DevoirCercle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
