@@ -56,7 +56,7 @@ Partial Public Class C1DevoirCercle
             Tampon1Ok.Text = diametre & "m"
 
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -65,7 +65,7 @@ Partial Public Class C1DevoirCercle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Math.Round(Int((i) * Rnd() + 0))
@@ -128,7 +128,7 @@ Partial Public Class C1DevoirCercle
             Tampon1Ok.Text = peri & "m"
 
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -137,7 +137,7 @@ Partial Public Class C1DevoirCercle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Math.Round(Int((i) * Rnd() + 0))
@@ -195,7 +195,7 @@ Partial Public Class C1DevoirCercle
             Tampon1Ok.Text = surface & "m²"
 
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -204,7 +204,7 @@ Partial Public Class C1DevoirCercle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Math.Round(Int((i) * Rnd() + 0))
