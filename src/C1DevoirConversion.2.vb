@@ -64,8 +64,8 @@ Partial Public Class C1DevoirConversion
     Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
-        ' The lists must be filled before the reads further down. Each failure is swallowed inside
-        ' its Fill function, so it only shows up later as an out-of-range index.
+        ' The lists must be filled before the reads further down. A failure is shown in a message by
+        ' its Fill function, but for the results file, which does not exist before the first save.
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|")
@@ -119,9 +119,9 @@ Partial Public Class C1DevoirConversion
         DateDuJour.Text = DateTime.Now
         ' The login text is copied once at load and does not follow later changes.
         NomUtilisateur.Text = Identification.Login.Text
-        ' Needs at least one row in ListView2. SubItems(0) is the item's own text, so this is the
+        ' Read only when ListView2 has a row. SubItems(0) is the item's own text, so this is the
         ' first field of the first line of Matiere.txt.
-        MatiereFait.Text = ListView2.Items(0).SubItems(0).Text
+        If ListView2.Items.Count > 0 Then MatiereFait.Text = ListView2.Items(0).SubItems(0).Text
         ' Needs at least seven rows in ListView3, because index 6 is the seventh line of
         ' Lecon.txt. With fewer rows this throws an ArgumentOutOfRangeException inside Load.
         LessonFait.Text = ListView3.Items(6).SubItems(0).Text
@@ -226,6 +226,7 @@ Partial Public Class C1DevoirConversion
             End If
             bResults = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return bResults
     End Function
