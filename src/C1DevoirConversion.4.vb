@@ -140,8 +140,8 @@ Partial Public Class C1DevoirConversion
 
             ' A negative gap means the given unit is smaller, so the value is divided and becomes
             ' a Double. Example: 25 mm to cm is 1 - 2 = -1, giving 2.5. The stored text uses the
-            ' current culture's decimal separator. Results below 0.00001 take exponent form, so 1
-            ' mm to km gives 1E-06.
+            ' current culture's decimal separator. The two largest steps are formatted so that
+            ' small results keep decimal form: 1 mm to km gives 0.000001, not 1E-06.
             If (chiffre2 - chiffre1) = -1 Then
                 Me.Tampon1Ok.Text = chiffre3 / 10
             ElseIf (chiffre2 - chiffre1) = -2 Then
@@ -151,9 +151,9 @@ Partial Public Class C1DevoirConversion
             ElseIf (chiffre2 - chiffre1) = -4 Then
                 Me.Tampon1Ok.Text = chiffre3 / 10000
             ElseIf (chiffre2 - chiffre1) = -5 Then
-                Me.Tampon1Ok.Text = chiffre3 / 100000
+                Me.Tampon1Ok.Text = (chiffre3 / 100000).ToString("0.######")
             ElseIf (chiffre2 - chiffre1) = -6 Then
-                Me.Tampon1Ok.Text = chiffre3 / 1000000
+                Me.Tampon1Ok.Text = (chiffre3 / 1000000).ToString("0.######")
             ElseIf (chiffre2 - chiffre1) = 0 Then
                 Me.Tampon1Ok.Text = chiffre3 / 1
             End If
@@ -161,21 +161,21 @@ Partial Public Class C1DevoirConversion
             ' From here chiffre1 and chiffre3 are reused as list indices, so their unit and value
             ' meanings are gone. Tampon1Ok must already be filled, and nothing below may read them
             ' as a unit or a value.
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            chiffre1 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            chiffre3 = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            chiffre1 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            chiffre3 = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
+            u = ListView16.Items.Count
 
-            ' Int rounds toward negative infinity, so an empty list gives Count - 1 = -1 and an
-            ' index of -1 or 0. Each of ListView5 to ListView13 and ListView16 must hold at least
+            ' Each index runs from 0 to Count - 1, so an empty list gives a count of 0 and an
+            ' index of 0. Each of ListView5 to ListView13 and ListView16 must hold at least
             ' one item, or the Items lookups below throw.
             i = Int((((i) - 0) * Rnd()) + 0)
             y = Int((((y) - 0) * Rnd()) + 0)
@@ -231,6 +231,7 @@ Partial Public Class C1DevoirConversion
             ' The previous question's answer fields are emptied so the new question starts blank.
             Me.ReponseOk.Text = ""
             Me.Reponse.Text = ""
+            Me.Reponse2.Text = ""
             Me.Reponse2Ok.Text = ""
         End If
 
@@ -328,25 +329,25 @@ Partial Public Class C1DevoirConversion
             ElseIf (chiffre2 - chiffre1) = -4 Then
                 Me.Tampon1Ok.Text = chiffre3 / 10000
             ElseIf (chiffre2 - chiffre1) = -5 Then
-                Me.Tampon1Ok.Text = chiffre3 / 100000
+                Me.Tampon1Ok.Text = (chiffre3 / 100000).ToString("0.######")
             ElseIf (chiffre2 - chiffre1) = -6 Then
-                Me.Tampon1Ok.Text = chiffre3 / 1000000
+                Me.Tampon1Ok.Text = (chiffre3 / 1000000).ToString("0.######")
             ElseIf (chiffre2 - chiffre1) = 0 Then
                 Me.Tampon1Ok.Text = chiffre3 / 1
             End If
 
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            chiffre1 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            chiffre3 = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            chiffre1 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            chiffre3 = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
+            u = ListView16.Items.Count
 
             i = Int((((i) - 0) * Rnd()) + 0)
             y = Int((((y) - 0) * Rnd()) + 0)
@@ -483,23 +484,23 @@ Partial Public Class C1DevoirConversion
             ElseIf (chiffre2 - chiffre1) = -4 Then
                 Me.Tampon1Ok.Text = chiffre3 / 10000
             ElseIf (chiffre2 - chiffre1) = -5 Then
-                Me.Tampon1Ok.Text = chiffre3 / 100000
+                Me.Tampon1Ok.Text = (chiffre3 / 100000).ToString("0.######")
             ElseIf (chiffre2 - chiffre1) = 0 Then
                 Me.Tampon1Ok.Text = chiffre3 / 1
             End If
 
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            chiffre1 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            chiffre3 = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            chiffre1 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            chiffre3 = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
+            u = ListView16.Items.Count
 
             i = Int((((i) - 0) * Rnd()) + 0)
             y = Int((((y) - 0) * Rnd()) + 0)
