@@ -70,8 +70,8 @@ Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.
             If nbr2 - nbr1 = -2 Then Tampon1Ok.Text = (nbr3 / 100)
             If nbr2 - nbr1 = -3 Then Tampon1Ok.Text = (nbr3 / 1000)
             If nbr2 - nbr1 = -4 Then Tampon1Ok.Text = (nbr3 / 10000)
-            If nbr2 - nbr1 = -5 Then Tampon1Ok.Text = (nbr3 / 100000)
-            If nbr2 - nbr1 = -6 Then Tampon1Ok.Text = (nbr3 / 1000000)
+            If nbr2 - nbr1 = -5 Then Tampon1Ok.Text = (nbr3 / 100000).ToString("0.######")
+            If nbr2 - nbr1 = -6 Then Tampon1Ok.Text = (nbr3 / 1000000).ToString("0.######")
             ' A difference of 0 was already handled above and gives the same value here.
             If nbr2 - nbr1 = 0 Then Tampon1Ok.Text = (nbr3 / 1)
 
@@ -89,18 +89,18 @@ Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.
             q = Me.ListView14.Items.Count - 1
             r = Me.ListView15.Items.Count - 1
             u = Me.ListView16.Items.Count - 1
-            i = (Int(i * Rnd()))
-            y = (Int(y * Rnd()))
-            z = (Int(z * Rnd()))
-            nbr1 = (Int(nbr1 * Rnd()))
-            x = (Int(x * Rnd()))
-            p = (Int(p * Rnd()))
-            nbr3 = (Int(nbr3 * Rnd()))
-            n = (Int(n * Rnd()))
-            o = (Int(o * Rnd()))
-            q = (Int(q * Rnd()))
-            r = (Int(r * Rnd()))
-            u = (Int(u * Rnd()))
+            i = (Int((i + 1) * Rnd()))
+            y = (Int((y + 1) * Rnd()))
+            z = (Int((z + 1) * Rnd()))
+            nbr1 = (Int((nbr1 + 1) * Rnd()))
+            x = (Int((x + 1) * Rnd()))
+            p = (Int((p + 1) * Rnd()))
+            nbr3 = (Int((nbr3 + 1) * Rnd()))
+            n = (Int((n + 1) * Rnd()))
+            o = (Int((o + 1) * Rnd()))
+            q = (Int((q + 1) * Rnd()))
+            r = (Int((r + 1) * Rnd()))
+            u = (Int((u + 1) * Rnd()))
 
             ' Each of ListView5 to ListView16 used here needs at least one item, or Items()
             ' throws.
@@ -204,8 +204,8 @@ Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.
             If nbr2 - nbr1 = -2 Then Tampon1Ok.Text = (nbr3 / 100)
             If nbr2 - nbr1 = -3 Then Tampon1Ok.Text = (nbr3 / 1000)
             If nbr2 - nbr1 = -4 Then Tampon1Ok.Text = (nbr3 / 10000)
-            If nbr2 - nbr1 = -5 Then Tampon1Ok.Text = (nbr3 / 100000)
-            If nbr2 - nbr1 = -6 Then Tampon1Ok.Text = (nbr3 / 1000000)
+            If nbr2 - nbr1 = -5 Then Tampon1Ok.Text = (nbr3 / 100000).ToString("0.######")
+            If nbr2 - nbr1 = -6 Then Tampon1Ok.Text = (nbr3 / 1000000).ToString("0.######")
             If nbr2 - nbr1 = 0 Then Tampon1Ok.Text = (nbr3 / 1)
 
 
@@ -223,18 +223,18 @@ Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.
             q = Me.ListView14.Items.Count - 1
             r = Me.ListView15.Items.Count - 1
             u = Me.ListView16.Items.Count - 1
-            i = (Int(i * Rnd()))
-            y = (Int(y * Rnd()))
-            z = (Int(z * Rnd()))
-            nbr1 = (Int(nbr1 * Rnd()))
-            x = (Int(x * Rnd()))
-            p = (Int(p * Rnd()))
-            nbr3 = (Int(nbr3 * Rnd()))
-            n = (Int(n * Rnd()))
-            o = (Int(o * Rnd()))
-            q = (Int(q * Rnd()))
-            r = (Int(r * Rnd()))
-            u = (Int(u * Rnd()))
+            i = (Int((i + 1) * Rnd()))
+            y = (Int((y + 1) * Rnd()))
+            z = (Int((z + 1) * Rnd()))
+            nbr1 = (Int((nbr1 + 1) * Rnd()))
+            x = (Int((x + 1) * Rnd()))
+            p = (Int((p + 1) * Rnd()))
+            nbr3 = (Int((nbr3 + 1) * Rnd()))
+            n = (Int((n + 1) * Rnd()))
+            o = (Int((o + 1) * Rnd()))
+            q = (Int((q + 1) * Rnd()))
+            r = (Int((r + 1) * Rnd()))
+            u = (Int((u + 1) * Rnd()))
 
             QuestionAddition = Me.ListView5.Items(i)
             QuestionAdditionN3 = Me.ListView6.Items(y)
@@ -326,7 +326,7 @@ Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.
             If nbr2 - nbr1 = -2 Then Tampon1Ok.Text = (nbr3 / 100)
             If nbr2 - nbr1 = -3 Then Tampon1Ok.Text = (nbr3 / 1000)
             If nbr2 - nbr1 = -4 Then Tampon1Ok.Text = (nbr3 / 10000)
-            If nbr2 - nbr1 = -5 Then Tampon1Ok.Text = (nbr3 / 100000)
+            If nbr2 - nbr1 = -5 Then Tampon1Ok.Text = (nbr3 / 100000).ToString("0.######")
             If nbr2 - nbr1 = 0 Then Tampon1Ok.Text = (nbr3 / 1)
 
 
@@ -344,18 +344,18 @@ Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.
             q = Me.ListView14.Items.Count - 1
             r = Me.ListView15.Items.Count - 1
             u = Me.ListView16.Items.Count - 1
-            i = (Int(i * Rnd()))
-            y = (Int(y * Rnd()))
-            z = (Int(z * Rnd()))
-            nbr1 = (Int(nbr1 * Rnd()))
-            x = (Int(x * Rnd()))
-            p = (Int(p * Rnd()))
-            nbr3 = (Int(nbr3 * Rnd()))
-            n = (Int(n * Rnd()))
-            o = (Int(o * Rnd()))
-            q = (Int(q * Rnd()))
-            r = (Int(r * Rnd()))
-            u = (Int(u * Rnd()))
+            i = (Int((i + 1) * Rnd()))
+            y = (Int((y + 1) * Rnd()))
+            z = (Int((z + 1) * Rnd()))
+            nbr1 = (Int((nbr1 + 1) * Rnd()))
+            x = (Int((x + 1) * Rnd()))
+            p = (Int((p + 1) * Rnd()))
+            nbr3 = (Int((nbr3 + 1) * Rnd()))
+            n = (Int((n + 1) * Rnd()))
+            o = (Int((o + 1) * Rnd()))
+            q = (Int((q + 1) * Rnd()))
+            r = (Int((r + 1) * Rnd()))
+            u = (Int((u + 1) * Rnd()))
 
             QuestionAddition = Me.ListView5.Items(i)
             QuestionAdditionN3 = Me.ListView6.Items(y)
