@@ -244,6 +244,7 @@ Partial Public Class C1DevoirCultureGenerale
             bRes = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         Return bRes
@@ -306,6 +307,7 @@ Partial Public Class C1DevoirCultureGenerale
             bRes = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         Return bRes
@@ -369,6 +371,7 @@ Partial Public Class C1DevoirCultureGenerale
             bRes = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         Return bRes
@@ -432,6 +435,7 @@ Partial Public Class C1DevoirCultureGenerale
             bRes = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         Return bRes
