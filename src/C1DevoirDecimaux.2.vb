@@ -220,6 +220,7 @@ Partial Public Class C1DevoirDecimaux
             End If
             Retour = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
         Return Retour
     End Function
@@ -258,6 +259,7 @@ Partial Public Class C1DevoirDecimaux
             End If
             Retour = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
 
         Return Retour
@@ -297,6 +299,7 @@ Partial Public Class C1DevoirDecimaux
             End If
             Retour = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
 
         Return Retour
@@ -338,6 +341,7 @@ Partial Public Class C1DevoirDecimaux
             End If
             Retour = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
 
         Return Retour
@@ -378,6 +382,7 @@ Partial Public Class C1DevoirDecimaux
             End If
             Retour = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
 
         Return Retour
@@ -417,6 +422,7 @@ Partial Public Class C1DevoirDecimaux
             End If
             Retour = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
 
         Return Retour
@@ -455,6 +461,7 @@ Partial Public Class C1DevoirDecimaux
             End If
             Retour = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
 
         Return Retour
@@ -494,6 +501,7 @@ Partial Public Class C1DevoirDecimaux
             End If
             Retour = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
 
         Return Retour
@@ -533,6 +541,7 @@ Partial Public Class C1DevoirDecimaux
             End If
             Retour = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
 
         Return Retour
@@ -571,6 +580,7 @@ Partial Public Class C1DevoirDecimaux
             End If
             Retour = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
 
         Return Retour
@@ -610,6 +620,7 @@ Partial Public Class C1DevoirDecimaux
             End If
             Retour = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
 
         Return Retour
@@ -649,6 +660,7 @@ Partial Public Class C1DevoirDecimaux
             End If
             Retour = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
 
         Return Retour
@@ -687,6 +699,7 @@ Partial Public Class C1DevoirDecimaux
             End If
             Retour = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
 
         Return Retour
@@ -725,6 +738,7 @@ Partial Public Class C1DevoirDecimaux
             End If
             Retour = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
 
         Return Retour
@@ -763,6 +777,7 @@ Partial Public Class C1DevoirDecimaux
             End If
             Retour = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
 
         Return Retour
