@@ -87,20 +87,20 @@ Partial Public Class C1DevoirDecimaux
             'choix des questions
 
             'récupération des premières lignes de chaque fichier dataset
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
             ' The operand variables become row indexes here, which only works because the operand
             ' and both expected parts were already written to text boxes.
-            Nombre1Niv1 = ListView11.Items.Count - 1
-            Nombre2Niv1 = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            Nombre1Niv1 = ListView11.Items.Count
+            Nombre2Niv1 = ListView12.Items.Count
+            o = ListView13.Items.Count
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
+            u = ListView16.Items.Count
             'récupérations des premières questions
 
             i = CInt(Int((i * Rnd()) + 0))
@@ -135,7 +135,7 @@ Partial Public Class C1DevoirDecimaux
             TexteRater.Visible = False
             TexteTrouver.Visible = False
             TempsFini.Visible = False
-            Nombre2.Visible = True
+            Nombre2.Visible = False
             ' The buffers holding the expected values stay hidden so the answer is not shown.
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
@@ -156,6 +156,8 @@ Partial Public Class C1DevoirDecimaux
             'effacer reponse
             ReponseOk.Text = ""
             Reponse.Text = ""
+            Reponse2.Text = ""
+            Reponse2Ok.Text = ""
 
         End If
         If NiveauFait.SelectedIndex = 1 Then
@@ -182,6 +184,7 @@ Partial Public Class C1DevoirDecimaux
             ' never below Nombre2, and the difference is never negative.
             Nombre1.Text = Math.Round(Nombre1Niv2 / Nombre2Niv2, 3) + Math.Round(Nombre3Niv2 / Nombre4Niv2, 3) + Nombre5Niv2.ToString
             Nombre2.Text = Math.Round(Nombre3Niv2 / Nombre4Niv2, 3)
+            Nombre2.Visible = True
             'choix du signe
             Signe = CInt(Int((2 * Rnd()) + 0))
             If Signe = 0 Then
@@ -199,18 +202,18 @@ Partial Public Class C1DevoirDecimaux
             'choix des questions
 
             'récupération des premières lignes de chaque fichier dataset
-            Signe = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            Nombre4Niv2 = ListView10.Items.Count - 1
-            Nombre1Niv2 = ListView11.Items.Count - 1
-            Nombre2Niv2 = ListView12.Items.Count - 1
-            Nombre3Niv2 = ListView13.Items.Count - 1
-            Nombre5Niv2 = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            Signe = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            Nombre4Niv2 = ListView10.Items.Count
+            Nombre1Niv2 = ListView11.Items.Count
+            Nombre2Niv2 = ListView12.Items.Count
+            Nombre3Niv2 = ListView13.Items.Count
+            Nombre5Niv2 = ListView14.Items.Count
+            r = ListView15.Items.Count
+            u = ListView16.Items.Count
             'récupérations des premières questions
             Signe = CInt(Int((Signe * Rnd()) + 0))
             y = CInt(Int((y * Rnd()) + 0))
@@ -280,6 +283,7 @@ Partial Public Class C1DevoirDecimaux
             Nombre5Niv3 = CInt(Int((5 * Rnd()) + 0))
             Nombre1.Text = Math.Round(Nombre1Niv3 / Nombre2Niv3, 3)
             Nombre2.Text = Math.Round(Nombre3Niv3 / Nombre4Niv3, 3)
+            Nombre2.Visible = True
             ' The expected answer is the larger of the two rounded operands; when they are equal,
             ' that shared value is the answer.
             Me.Tampon1Ok.Text = Math.Max(Math.Round(Nombre1Niv3 / Nombre2Niv3, 3), Math.Round(Nombre3Niv3 / Nombre4Niv3, 3))
@@ -287,18 +291,18 @@ Partial Public Class C1DevoirDecimaux
             'choix des questions
 
             'récupération des premières lignes de chaque fichier dataset
-            IndexAdditionNiv3 = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            Nombre4Niv3 = ListView10.Items.Count - 1
-            Nombre1Niv3 = ListView11.Items.Count - 1
-            Nombre2Niv3 = ListView12.Items.Count - 1
-            Nombre3Niv3 = ListView13.Items.Count - 1
-            Nombre5Niv3 = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            IndexAdditionNiv3 = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            Nombre4Niv3 = ListView10.Items.Count
+            Nombre1Niv3 = ListView11.Items.Count
+            Nombre2Niv3 = ListView12.Items.Count
+            Nombre3Niv3 = ListView13.Items.Count
+            Nombre5Niv3 = ListView14.Items.Count
+            r = ListView15.Items.Count
+            u = ListView16.Items.Count
             'récupérations des premières questions
             IndexAdditionNiv3 = CInt(Int((IndexAdditionNiv3 * Rnd()) + 0))
             y = CInt(Int((y * Rnd()) + 0))
