@@ -107,12 +107,11 @@ Partial Public Class C1DevoirDevelop
         ' Copies whatever the Login control on Identification holds at load time. A later change
         ' there does not show here.
         NomUtilisateur.Text = Identification.Login.Text
-        ' ListView2 must hold at least one row by now and ListView3 at least eight, or this
-        ' indexing throws out of Load. The fill functions swallow their own errors, but these two
-        ' lines do not.
-        MatiereFait.Text = ListView2.Items(0).SubItems(0).Text
+        ' Each line below runs only when its list holds enough rows. A file that could not be read
+        ' leaves the matching box unset.
+        If ListView2.Items.Count > 0 Then MatiereFait.Text = ListView2.Items(0).SubItems(0).Text
         ' Index 7 is zero-based, so this is the first column of the eighth line of LeconC1.txt.
-        LessonFait.Text = ListView3.Items(7).SubItems(0).Text
+        If ListView3.Items.Count > 7 Then LessonFait.Text = ListView3.Items(7).SubItems(0).Text
     End Sub
     ''' <summary>
     ''' Loads a "|"-separated text file into ListView1, one row per line. Returns True if reading
@@ -171,7 +170,7 @@ Partial Public Class C1DevoirDevelop
 
     ''' <summary>
     ''' Same as Fill_TreeView but fills ListView2, and an empty path falls back to textfile2. Load
-    ''' feeds it MatiereC1.txt, whose first row sets MatiereFait.
+    ''' feeds it MatiereC1.txt, whose first row sets MatiereFait. A read error is shown in a message box.
     ''' </summary>
     Private Function Fill_TreeView2(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
         Dim Line As String
@@ -205,12 +204,13 @@ Partial Public Class C1DevoirDevelop
             End If
             Result = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return Result
     End Function
     ''' <summary>
     ''' Same as Fill_TreeView but fills ListView3, and an empty path falls back to textfile3. Load
-    ''' feeds it LeconC1.txt, whose eighth row sets LessonFait.
+    ''' feeds it LeconC1.txt, whose eighth row sets LessonFait. A read error is shown in a message box.
     ''' </summary>
     Private Function Fill_TreeView3(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
         Dim Line As String
@@ -244,11 +244,13 @@ Partial Public Class C1DevoirDevelop
             End If
             Result = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return Result
     End Function
     ''' <summary>
-    ''' Same as Fill_TreeView but fills ListView4, and an empty path falls back to textfile4.
+    ''' Same as Fill_TreeView but fills ListView4, and an empty path falls back to textfile4. A read error is shown in a message
+    ''' box.
     ''' </summary>
     Private Function Fill_TreeView4(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
         Dim Line As String
@@ -282,6 +284,7 @@ Partial Public Class C1DevoirDevelop
             End If
             Result = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return Result
     End Function
