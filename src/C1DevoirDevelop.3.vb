@@ -180,6 +180,12 @@ Partial Public Class C1DevoirDevelop
                 If Terme1 * Terme4 + Terme2 * Terme3 < 0 And Terme2 * Terme4 > 0 Then
                     Tampon1Ok.Text = (Terme1 * Terme3).ToString & "a²" & (Terme1 * Terme4 + Terme2 * Terme3).ToString & "ab+" & (Terme2 * Terme4).ToString & "b²"
                 End If
+                If Terme1 * Terme4 + Terme2 * Terme3 = 0 And Terme2 * Terme4 < 0 Then
+                    Tampon1Ok.Text = (Terme1 * Terme3).ToString & "a²" & (Terme2 * Terme4).ToString & "b²"
+                End If
+                If Terme1 * Terme4 + Terme2 * Terme3 = 0 And Terme2 * Terme4 > 0 Then
+                    Tampon1Ok.Text = (Terme1 * Terme3).ToString & "a²+" & (Terme2 * Terme4).ToString & "b²"
+                End If
             End If
             If IdenticBis = 2 Then
                 OperationFait.Text = Terme1.ToString & "(" & Terme3.ToString & "a " & Terme4.ToString & "b)"
