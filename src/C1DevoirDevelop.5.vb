@@ -178,6 +178,9 @@ Partial Public Class C1DevoirDevelop
                 If NombreSigne1 * NombreSigne4 + NombreSigne2 * NombreSigne3 < 0 And NombreSigne2 * NombreSigne4 > 0 Then
                     Tampon1Ok.Text = (NombreSigne1 * NombreSigne3).ToString & "a²" & (NombreSigne1 * NombreSigne4 + NombreSigne2 * NombreSigne3).ToString & "ab+" & (NombreSigne2 * NombreSigne4).ToString & "b²"
                 End If
+                If NombreSigne1 * NombreSigne4 + NombreSigne2 * NombreSigne3 = 0 Then
+                    Tampon1Ok.Text = (NombreSigne1 * NombreSigne3).ToString & "a²" & IIf(NombreSigne2 * NombreSigne4 > 0, "+", "") & (NombreSigne2 * NombreSigne4).ToString & "b²"
+                End If
             End If
 
             If resultlettre = 2 Then
