@@ -51,15 +51,15 @@ Partial Public Class C1DevoirDroiteSegment
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Devoir\MatiereC1.txt", "|")
+        If Not Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Devoir\MatiereC1.txt", "|") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView3(chemin + "\SYVEBEX\Questionnaire\Devoir\LeconC1.txt", "|")
+        If Not Fill_TreeView3(chemin + "\SYVEBEX\Questionnaire\Devoir\LeconC1.txt", "|") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView4(chemin + "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt", "|")
+        If Not Fill_TreeView4(chemin + "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt", "|") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView5(chemin + "\SYVEBEX\Questionnaire\Devoir\C1QuestionDroiteSegment.txt", "|")
+        If Not Fill_TreeView5(chemin + "\SYVEBEX\Questionnaire\Devoir\C1QuestionDroiteSegment.txt", "|") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView6(chemin + "\SYVEBEX\Questionnaire\Devoir\ImageDevoirC1.txt", "|")
+        If Not Fill_TreeView6(chemin + "\SYVEBEX\Questionnaire\Devoir\ImageDevoirC1.txt", "|") Then Me.Close() : Exit Sub
 
         NiveauFait.Items.Add("Droites et segment de droites")
         NiveauFait.Text = CStr(NiveauFait.Items(0))
@@ -169,6 +169,7 @@ Partial Public Class C1DevoirDroiteSegment
             RetValue = True
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
         Return RetValue
     End Function
@@ -203,6 +204,7 @@ Partial Public Class C1DevoirDroiteSegment
             RetValue = True
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
         Return RetValue
     End Function
@@ -237,6 +239,7 @@ Partial Public Class C1DevoirDroiteSegment
             RetValue = True
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
         Return RetValue
     End Function
@@ -272,6 +275,7 @@ Partial Public Class C1DevoirDroiteSegment
             RetValue = True
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
         Return RetValue
     End Function
@@ -306,6 +310,7 @@ Partial Public Class C1DevoirDroiteSegment
             RetValue = True
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
         Return RetValue
     End Function
@@ -449,6 +454,7 @@ Partial Public Class C1DevoirDroiteSegment
 
         Dim sw As StreamWriter
         sw = New StreamWriter(textfile1)
+        Try
 
         For Each ltm As ListViewItem In ListView1.Items
             With sw
@@ -456,7 +462,9 @@ Partial Public Class C1DevoirDroiteSegment
             End With
         Next
 
-        sw.Close()
+        Finally
+            sw.Close()
+        End Try
 
         BtnReponse.Enabled = False
 
@@ -474,7 +482,9 @@ Partial Public Class C1DevoirDroiteSegment
 
         If Tirage = 0 Then
 
+            Dim ancienneFigure As Image = Figure.Image
             Figure.Image = Image.FromFile("" + ListView6.Items(0).SubItems(2).Text + "") ' la figure
+            If ancienneFigure IsNot Nothing Then ancienneFigure.Dispose()
 
             AB = Int(70 * (Rnd() + 0)) + 10
 
