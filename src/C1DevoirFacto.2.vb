@@ -46,7 +46,8 @@ Partial Public Class C1DevoirFacto
 
         ' Fill_TreeView N always fills ListViewN, so the question banks land in ListView5 to
         ' ListView14 and names in ListView15. Return values are ignored, so a file that fails to
-        ' load leaves its list empty and Load carries on.
+        ' load leaves its list empty and Load carries on. The subject, lesson and result-option
+        ' files show their read error in a message box.
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt", "|")
 
         Me.Text = My.Application.Info.AssemblyName
@@ -120,9 +121,9 @@ Partial Public Class C1DevoirFacto
         ' reflected here.
         NomUtilisateur.Text = Identification.Login.Text
 
-        ' Needs MatiereC1.txt to have at least one line. With an empty or missing file ListView2
-        ' has no items and this throws ArgumentOutOfRangeException.
-        MatiereFait.Text = ListView2.Items(0).SubItems(0).Text
+        ' Takes the first line of MatiereC1.txt. With an empty or missing file ListView2 has no
+        ' items and the subject is left blank.
+        If ListView2.Items.Count > 0 Then MatiereFait.Text = ListView2.Items(0).SubItems(0).Text
         ' Index 6 is the seventh line of LeconC1.txt, so that file needs at least seven lines or
         ' this throws ArgumentOutOfRangeException.
         LessonFait.Text = ListView3.Items(6).SubItems(0).Text
@@ -194,7 +195,8 @@ Partial Public Class C1DevoirFacto
     End Function
 
     ''' <summary>
-    ''' Same as Fill_TreeView but fills ListView2 and falls back to textfile2. Load takes its first
+    ''' Same as Fill_TreeView but fills ListView2 and falls back to textfile2, and a read failure
+    ''' is shown in a message box before False is returned. Load takes its first
     ''' row as the default subject.
     ''' </summary>
     Private Function Fill_TreeView2(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt",
@@ -237,13 +239,14 @@ Partial Public Class C1DevoirFacto
             End If 'file exist
             bReturn = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
         Return bReturn
     End Function
 
     ''' <summary>
-    ''' Same as Fill_TreeView but fills ListView3 and falls back to textfile3. Load takes its
-    ''' seventh row as the default lesson.
+    ''' Same as Fill_TreeView but fills ListView3 and falls back to textfile3, and a read failure
+    ''' is shown in a message box. Load takes its seventh row as the default lesson.
     ''' </summary>
     Private Function Fill_TreeView3(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt",
       Optional ByVal sSeperator As String = "|") As Boolean
@@ -285,13 +288,14 @@ Partial Public Class C1DevoirFacto
             End If 'file exist
             bReturn = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
         Return bReturn
     End Function
 
     ''' <summary>
-    ''' Same as Fill_TreeView but fills ListView4 and falls back to textfile4. Load gives it the
-    ''' result options file.
+    ''' Same as Fill_TreeView but fills ListView4 and falls back to textfile4, and a read failure
+    ''' is shown in a message box. Load gives it the result options file.
     ''' </summary>
     Private Function Fill_TreeView4(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt",
       Optional ByVal sSeperator As String = "|") As Boolean
@@ -333,6 +337,7 @@ Partial Public Class C1DevoirFacto
             End If 'file exist
             bReturn = True
         Catch er As Exception
+            MessageBox.Show(er.Message)
         End Try
         Return bReturn
     End Function
