@@ -134,7 +134,7 @@ Partial Public Class C1DevoirFacto
                     If Int(n8) + Int(n7) > 0 Then
                         Tampon1Ok.Text = "(" & n5.ToString & "x" & n6.ToString & "y)(" & (Int(n7) + Int(n6)).ToString & "x+" & (Int(n8) + Int(n7)).ToString & "y)"
                     End If
-                    If Int(n8) + Int(n7) < 0 Then
+                    If Int(n8) + Int(n7) <= 0 Then
                         Tampon1Ok.Text = "(" & n5.ToString & "x" & n6.ToString & "y)(" & (Int(n7) + Int(n6)).ToString & "x" & (Int(n8) + Int(n7)).ToString & "y)"
                     End If
                 End If
