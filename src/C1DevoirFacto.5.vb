@@ -112,8 +112,7 @@ Partial Public Class C1DevoirFacto
                 If tampon1(cptm) = "+" Then
                     If Int(rep8) + Int(rep6) > 0 Then
                         Tampon1Ok.Text = "(" + rep4.ToString + "x" + rep5.ToString + "y)(" + (Int(rep6) + Int(rep5)).ToString + "x+" + (Int(rep8) + Int(rep6)).ToString + "y)"
-                    End If
-                    If Int(rep8) + Int(rep6) < 0 Then
+                    Else
                         Tampon1Ok.Text = "(" + rep4.ToString + "x" + rep5.ToString + "y)(" + (Int(rep6) + Int(rep5)).ToString + "x" + (Int(rep8) + Int(rep6)).ToString + "y)"
                     End If
 
