@@ -274,10 +274,10 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
             ' and the largest value is 100 * 19 = 1900.
             Nombre1.Text = Nombre2.Text * X
 
-            ' ListView5 must hold at least one row. With none, Count - 1 is -1 and Int(-1 * Rnd())
-            ' is -1, which is not a valid index.
-            i = ListView5.Items.Count - 1
-            ' With 10 lines in the file, Count - 1 is 9 and Int(9 * Rnd()) gives 0 to 8. With one
+            ' ListView5 must hold at least one row. With none, Count is 0 and Int(0 * Rnd()) is 0,
+            ' which is not a valid index.
+            i = ListView5.Items.Count
+            ' With 10 lines in the file, Count is 10 and Int(10 * Rnd()) gives 0 to 9. With one
             ' line, i is always 0.
             i = Int(i * Rnd() + 0)
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
@@ -317,7 +317,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd() + 0)
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             ' "Auxiliaire avoir" (n = 1) uses columns 5, 6 and 7 for the question and 8 for
@@ -353,7 +353,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd() + 0)
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             ' "Verbe du premier groupe" (n = 2) uses columns 9, 10 and 11 for the question and 12
@@ -385,7 +385,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd() + 0)
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             ' "Verbe du deuxième groupe" (n = 3) uses columns 13, 14 and 15 for the question and
@@ -417,7 +417,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd() + 0)
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             ' "Verbe du troisième groupe" (n = 4) uses columns 17, 18 and 19 for the question and
