@@ -463,7 +463,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * aleatoire
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionFuturSimpleIndicatif = ListView5.Items.Item(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text + QuestionFuturSimpleIndicatif.SubItems(1).Text + QuestionFuturSimpleIndicatif.SubItems(2).Text + QuestionFuturSimpleIndicatif.SubItems(3).Text
@@ -499,7 +499,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionFuturSimpleIndicatif = ListView5.Items.Item(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text + QuestionFuturSimpleIndicatif.SubItems(5).Text + QuestionFuturSimpleIndicatif.SubItems(6).Text + QuestionFuturSimpleIndicatif.SubItems(7).Text
@@ -534,7 +534,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionFuturSimpleIndicatif = ListView5.Items.Item(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text + QuestionFuturSimpleIndicatif.SubItems(9).Text + QuestionFuturSimpleIndicatif.SubItems(10).Text + QuestionFuturSimpleIndicatif.SubItems(11).Text
@@ -569,7 +569,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionFuturSimpleIndicatif = ListView5.Items.Item(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text + QuestionFuturSimpleIndicatif.SubItems(13).Text + QuestionFuturSimpleIndicatif.SubItems(14).Text + QuestionFuturSimpleIndicatif.SubItems(15).Text
@@ -604,7 +604,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionFuturSimpleIndicatif = ListView5.Items.Item(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text + QuestionFuturSimpleIndicatif.SubItems(17).Text + QuestionFuturSimpleIndicatif.SubItems(18).Text + QuestionFuturSimpleIndicatif.SubItems(19).Text
