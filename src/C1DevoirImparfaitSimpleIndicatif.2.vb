@@ -52,7 +52,10 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
         Me.Text = My.Application.Info.AssemblyName
         'affichage du tableau dans la Listview5
         '//////////////////////////////////////////////////////////////////////////////////////////
-        Me.Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionImparfaitSimpleIndicatif.txt", "|")
+        If Not Me.Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionImparfaitSimpleIndicatif.txt", "|") Then
+            Me.Close()
+            Return
+        End If
 
         ' The order of these five entries is the SelectedIndex tested in
         ' Niveau_SelectedIndexChanged. Entry n reads sentence columns 1+4n to 3+4n and answer
@@ -177,7 +180,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
 
             bReturn = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return bReturn
@@ -219,7 +222,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
 
             bReturn = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return bReturn
@@ -262,7 +265,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
 
             bReturn = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return bReturn
@@ -306,7 +309,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
 
             bReturn = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return bReturn
@@ -337,10 +340,10 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
             ' example 7 * 3 = 21, and is 0 when facteur is 0.
             Nombre1.Text = Nombre2.Text * facteur
 
-            ' This range rule is the same in every group. With 10 rows, i starts at 9, and Int(9 *
-            ' 0.99) = 8, so i falls in 0 to Count - 2. With one row i is 0. With no rows i can be
-            ' -1, and Items(-1) throws.
-            i = ListView5.Items.Count - 1
+            ' This range rule is the same in every group. With 10 rows, i starts at 10, and Int(10 *
+            ' 0.99) = 9, so i falls in 0 to Count - 1. With one row i is 0. With no rows i is 0,
+            ' and Items(0) throws.
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
             ' Column 0 is shared by all groups and is joined to this group's three parts with no
@@ -376,7 +379,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
             ' Group 1 uses sentence columns 5 to 7 and answer column 8.
@@ -413,7 +416,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
             ' Group 2 uses sentence columns 9 to 11 and answer column 12.
@@ -446,7 +449,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
             ' Group 3 uses sentence columns 13 to 15 and answer column 16.
@@ -479,7 +482,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
             ' Group 4 uses sentence columns 17 to 19 and answer column 20, so every question row
