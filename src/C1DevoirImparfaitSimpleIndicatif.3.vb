@@ -354,7 +354,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = (Nombre2.Text) * Operation
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
 
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
@@ -386,7 +386,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionImparfaitSimpleIndicatif.SubItems(0).Text & QuestionImparfaitSimpleIndicatif.SubItems(5).Text & QuestionImparfaitSimpleIndicatif.SubItems(6).Text & QuestionImparfaitSimpleIndicatif.SubItems(7).Text
@@ -419,7 +419,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionImparfaitSimpleIndicatif.SubItems(0).Text & QuestionImparfaitSimpleIndicatif.SubItems(9).Text & QuestionImparfaitSimpleIndicatif.SubItems(10).Text & QuestionImparfaitSimpleIndicatif.SubItems(11).Text
@@ -449,7 +449,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionImparfaitSimpleIndicatif.SubItems(0).Text & QuestionImparfaitSimpleIndicatif.SubItems(13).Text & QuestionImparfaitSimpleIndicatif.SubItems(14).Text & QuestionImparfaitSimpleIndicatif.SubItems(15).Text
@@ -480,7 +480,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionImparfaitSimpleIndicatif.SubItems(0).Text & QuestionImparfaitSimpleIndicatif.SubItems(17).Text & QuestionImparfaitSimpleIndicatif.SubItems(18).Text & QuestionImparfaitSimpleIndicatif.SubItems(19).Text
