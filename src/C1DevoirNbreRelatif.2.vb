@@ -75,9 +75,11 @@ Partial Public Class C1DevoirNbreRelatif
         ' The pupil's name is copied from the Login control of the Identification form.
         NomUtilisateur.Text = Identification.Login.Text
         ' This takes the first field of the first row of MatiereC1.txt. If that file is missing,
-        ' empty or unread, there is no row 0 and this line throws.
-        MatiereFait.Text = ListView2.Items(0).SubItems(0).Text
-        ' This follows the same rule as the subject, using the first row of LeconC1.txt.
+        ' empty or unread, there is no row 0 and the subject is left blank.
+        If ListView2.Items.Count > 0 Then
+            MatiereFait.Text = ListView2.Items(0).SubItems(0).Text
+        End If
+        ' This uses the first row of LeconC1.txt, and throws if that file gave no row.
         LessonFait.Text = ListView3.Items(0).SubItems(0).Text
 
         'N.B: Recuperation du temps alloué par le SU sur l'exercice selectionné
@@ -310,6 +312,7 @@ Partial Public Class C1DevoirNbreRelatif
             End If
             mFill_TreeView2 = True
         Catch oException As Exception
+            MessageBox.Show(oException.Message)
 
         End Try
         Return mFill_TreeView2
@@ -348,6 +351,7 @@ Partial Public Class C1DevoirNbreRelatif
             End If
             mFill_TreeView3 = True
         Catch oException As Exception
+            MessageBox.Show(oException.Message)
 
         End Try
         Return mFill_TreeView3
@@ -386,6 +390,7 @@ Partial Public Class C1DevoirNbreRelatif
             End If
             mFill_TreeView4 = True
         Catch oException As Exception
+            MessageBox.Show(oException.Message)
 
         End Try
         Return mFill_TreeView4
