@@ -280,11 +280,11 @@ Partial Public Class C1DevoirNbreRelatif
         Dim tirage As Integer
         Randomize()
 
-        signe1(i + 0) = "-"
-        signe1(i + 1) = "+"
+        signe1(0) = "-"
+        signe1(1) = "+"
 
-        signe2(y + 0) = "-"
-        signe2(y + 1) = "+"
+        signe2(0) = "-"
+        signe2(1) = "+"
 
         tirage = Int(4 * (Rnd() + 0))     ' Générer un nombre aléatoire entre 0 et 3
 
