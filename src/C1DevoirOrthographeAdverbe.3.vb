@@ -74,7 +74,7 @@ Partial Public Class C1DevoirOrthographeAdverbe
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * a
 
-            i = Me.ListView5.Items.Count - 1
+            i = Me.ListView5.Items.Count
             y = Me.ListView6.Items.Count - 1
             z = Me.ListView7.Items.Count - 1
             a = Me.ListView8.Items.Count - 1
@@ -132,7 +132,7 @@ Partial Public Class C1DevoirOrthographeAdverbe
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = Me.ListView5.Items.Count - 1
+            i = Me.ListView5.Items.Count
             y = Me.ListView6.Items.Count - 1
             z = Me.ListView7.Items.Count - 1
             k = Me.ListView8.Items.Count - 1
@@ -192,7 +192,7 @@ Partial Public Class C1DevoirOrthographeAdverbe
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = Me.ListView5.Items.Count - 1
+            i = Me.ListView5.Items.Count
             y = Me.ListView6.Items.Count - 1
             z = Me.ListView7.Items.Count - 1
             k = Me.ListView8.Items.Count - 1
