@@ -20,7 +20,7 @@ Partial Public Class C1DevoirOrthographeAdverbe
             Nombre1.Text = CDbl(Nombre2.Text) * facteur
 
             'declaration du nombre d'index après ajout du premier element de la listview
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             facteur = ListView8.Items.Count - 1
@@ -89,7 +89,7 @@ Partial Public Class C1DevoirOrthographeAdverbe
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
             'declaration du nombre d'index après ajout du premier element de la listview
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -155,7 +155,7 @@ Partial Public Class C1DevoirOrthographeAdverbe
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             'declaration du nombre d'index après ajout du premier element de la listview
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
