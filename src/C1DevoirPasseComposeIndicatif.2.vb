@@ -304,8 +304,8 @@ Partial Public Class C1DevoirPasseComposeIndicatif
             Nombre1.Text = CDbl(Nombre2.Text) * Ordre
 
             ' Int floors, so this index is never negative while the list has rows. With one row it
-            ' is always 0. With no rows it is -1, and the lookup below throws.
-            i = ListView5.Items.Count - 1
+            ' is always 0. With no rows it is 0, and the lookup below throws.
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseComposeIndicatif = ListView5.Items(i)
 
@@ -351,7 +351,7 @@ Partial Public Class C1DevoirPasseComposeIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseComposeIndicatif = ListView5.Items(i)
 
@@ -396,7 +396,7 @@ Partial Public Class C1DevoirPasseComposeIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseComposeIndicatif = ListView5.Items(i)
 
@@ -436,7 +436,7 @@ Partial Public Class C1DevoirPasseComposeIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseComposeIndicatif = ListView5.Items(i)
 
@@ -475,7 +475,7 @@ Partial Public Class C1DevoirPasseComposeIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseComposeIndicatif = ListView5.Items(i)
 
