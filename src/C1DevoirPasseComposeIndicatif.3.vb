@@ -413,7 +413,7 @@ Partial Public Class C1DevoirPasseComposeIndicatif
 
             Nombre1.Text = Nombre2.Text * a
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd()) + 0
 
             QuestionPasseComposeIndicatif = ListView5.Items(i)
@@ -450,7 +450,7 @@ Partial Public Class C1DevoirPasseComposeIndicatif
             Nombre1.Text = Int(10000 * Rnd()) + 0
             Nombre2.Text = Int(100 * Rnd()) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd()) + 0
 
             QuestionPasseComposeIndicatif = ListView5.Items(i)
@@ -488,7 +488,7 @@ Partial Public Class C1DevoirPasseComposeIndicatif
             Nombre1.Text = Int(10000 * Rnd()) + 0
             Nombre2.Text = Int(100 * Rnd()) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd()) + 0
 
             QuestionPasseComposeIndicatif = ListView5.Items(i)
@@ -524,7 +524,7 @@ Partial Public Class C1DevoirPasseComposeIndicatif
             Nombre1.Text = Int(10000 * Rnd()) + 0
             Nombre2.Text = Int(100 * Rnd()) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd()) + 0
 
             QuestionPasseComposeIndicatif = ListView5.Items(i)
@@ -560,7 +560,7 @@ Partial Public Class C1DevoirPasseComposeIndicatif
             Nombre1.Text = Int(10000 * Rnd()) + 0
             Nombre2.Text = Int(100 * Rnd()) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd()) + 0
 
             QuestionPasseComposeIndicatif = ListView5.Items(i)
