@@ -41,13 +41,17 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
         ' All five files are read from chemin followed by SYVEBEX\Questionnaire\Devoir.
         Fill_TreeView(chemin & "\" & "SYVEBEX" & "\" & "Questionnaire" & "\" & "Devoir" & "\" & "GestionDevoirCycle1.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView2(chemin & "\" & "SYVEBEX" & "\" & "Questionnaire" & "\" & "Devoir" & "\" & "Matiere.txt", "|")
+        Dim ok As Boolean = Fill_TreeView2(chemin & "\" & "SYVEBEX" & "\" & "Questionnaire" & "\" & "Devoir" & "\" & "Matiere.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView3(chemin & "\" & "SYVEBEX" & "\" & "Questionnaire" & "\" & "Devoir" & "\" & "Lecon.txt", "|")
+        ok = Fill_TreeView3(chemin & "\" & "SYVEBEX" & "\" & "Questionnaire" & "\" & "Devoir" & "\" & "Lecon.txt", "|") And ok
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView4(chemin & "\" & "SYVEBEX" & "\" & "Questionnaire" & "\" & "Devoir" & "\" & "OptionResultat.txt", "|")
+        ok = Fill_TreeView4(chemin & "\" & "SYVEBEX" & "\" & "Questionnaire" & "\" & "Devoir" & "\" & "OptionResultat.txt", "|") And ok
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView5(chemin & "\" & "SYVEBEX" & "\" & "Questionnaire" & "\" & "Devoir" & "\" & "QuestionPasseSimpleIndicatif.txt", "|")
+        ok = Fill_TreeView5(chemin & "\" & "SYVEBEX" & "\" & "Questionnaire" & "\" & "Devoir" & "\" & "QuestionPasseSimpleIndicatif.txt", "|") And ok
+        If Not ok Then
+            Me.Close()
+            Return
+        End If
         'Remplir les niveaux
         NiveauFait.Items.Add("Auxiliaire être")
         ' The order of these five entries gives the SelectedIndex values 0 to 4 that the level
@@ -175,6 +179,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             End If
             Status = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return Status
@@ -219,6 +224,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
 
             Status = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return Status
@@ -262,6 +268,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             End If
             Status = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return Status
@@ -309,6 +316,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             End If
             Status = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return Status
@@ -333,9 +341,9 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             del = Int(20 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * del
-            i = ListView5.Items.Count - 1
-            ' Rnd returns a value in [0, 1) and Int truncates it down, so i falls in 0 to Count-2.
-            ' With 10 question lines i is 0 to 8, and with a single line it is always 0.
+            i = ListView5.Items.Count
+            ' Rnd returns a value in [0, 1) and Int truncates it down, so i falls in 0 to Count-1.
+            ' With 10 question lines i is 0 to 9, and with a single line it is always 0.
             i = Int(i * (Rnd() + 0))
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             ' Column 0 is shared by all levels. Each level then owns four columns: the first three
@@ -369,7 +377,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             ' 1 to 100.
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseSimpleIndicatif.SubItems(0).Text + QuestionPasseSimpleIndicatif.SubItems(5).Text + QuestionPasseSimpleIndicatif.SubItems(6).Text + QuestionPasseSimpleIndicatif.SubItems(7).Text
@@ -399,7 +407,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             Randomize() 'Pour effectuer une randomisation
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseSimpleIndicatif.SubItems(0).Text + QuestionPasseSimpleIndicatif.SubItems(9).Text + QuestionPasseSimpleIndicatif.SubItems(10).Text + QuestionPasseSimpleIndicatif.SubItems(11).Text
@@ -427,7 +435,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             Randomize() 'Pour effectuer une randomisation
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseSimpleIndicatif.SubItems(0).Text + QuestionPasseSimpleIndicatif.SubItems(13).Text + QuestionPasseSimpleIndicatif.SubItems(14).Text + QuestionPasseSimpleIndicatif.SubItems(15).Text
@@ -455,7 +463,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             Randomize() 'Pour effectuer une randomisation
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseSimpleIndicatif.SubItems(0).Text + QuestionPasseSimpleIndicatif.SubItems(17).Text + QuestionPasseSimpleIndicatif.SubItems(18).Text + QuestionPasseSimpleIndicatif.SubItems(19).Text
