@@ -354,7 +354,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             Numero = Int(20 * Rnd() + 0)
             Nombre2.Text = Int(100 * Rnd() + 0) + 1
             Nombre1.Text = Nombre2.Text * Numero
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd() + 0)
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseSimpleIndicatif.SubItems(0).Text & QuestionPasseSimpleIndicatif.SubItems(1).Text & QuestionPasseSimpleIndicatif.SubItems(2).Text & QuestionPasseSimpleIndicatif.SubItems(3).Text
@@ -386,7 +386,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * Rnd() + 0)
             Nombre2.Text = Int(100 * Rnd() + 0) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd() + 0)
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseSimpleIndicatif.SubItems(0).Text & QuestionPasseSimpleIndicatif.SubItems(5).Text & QuestionPasseSimpleIndicatif.SubItems(6).Text & QuestionPasseSimpleIndicatif.SubItems(7).Text
@@ -418,7 +418,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * Rnd() + 0)
             Nombre2.Text = Int(100 * Rnd() + 0) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd() + 0)
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseSimpleIndicatif.SubItems(0).Text & QuestionPasseSimpleIndicatif.SubItems(9).Text & QuestionPasseSimpleIndicatif.SubItems(10).Text & QuestionPasseSimpleIndicatif.SubItems(11).Text
@@ -450,7 +450,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * Rnd() + 0)
             Nombre2.Text = Int(100 * Rnd() + 0) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd() + 0)
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseSimpleIndicatif.SubItems(0).Text & QuestionPasseSimpleIndicatif.SubItems(13).Text & QuestionPasseSimpleIndicatif.SubItems(14).Text & QuestionPasseSimpleIndicatif.SubItems(15).Text
@@ -482,7 +482,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * Rnd() + 0)
             Nombre2.Text = Int(100 * Rnd() + 0) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd() + 0)
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseSimpleIndicatif.SubItems(0).Text & QuestionPasseSimpleIndicatif.SubItems(17).Text & QuestionPasseSimpleIndicatif.SubItems(18).Text & QuestionPasseSimpleIndicatif.SubItems(19).Text
