@@ -17,22 +17,22 @@ Partial Public Class C1DevoirPastTense
 
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|")
+        If Not Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|") Then Me.Close() : Return
 
 
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView3(chemin & "\SYVEBEX\Questionnaire\Devoir\Lecon.txt", "|")
+        If Not Fill_TreeView3(chemin & "\SYVEBEX\Questionnaire\Devoir\Lecon.txt", "|") Then Me.Close() : Return
 
 
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt", "|")
+        If Not Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt", "|") Then Me.Close() : Return
 
 
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\EnglishQuestionDevoirPastTense.txt", "|")
+        If Not Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\EnglishQuestionDevoirPastTense.txt", "|") Then Me.Close() : Return
 
         NiveauFait.Items.Add("Past Tense")
         NiveauFait.Text = NiveauFait.Items(0)
@@ -257,7 +257,7 @@ Partial Public Class C1DevoirPastTense
             Fill_TreeView2 = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -333,7 +333,7 @@ Partial Public Class C1DevoirPastTense
             Fill_TreeView3 = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -409,7 +409,7 @@ Partial Public Class C1DevoirPastTense
             Fill_TreeView4 = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -485,7 +485,7 @@ Partial Public Class C1DevoirPastTense
             Fill_TreeView5 = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -731,14 +731,14 @@ Partial Public Class C1DevoirPastTense
         Nombre1.Text = ""
         Nombre2.Text = ""
 
-        Dim sw As StreamWriter = New StreamWriter(textfile1)
+        Using sw As StreamWriter = New StreamWriter(textfile1)
 
         For Each lvi As ListViewItem In ListView1.Items
 
             sw.WriteLine(lvi.Text & "|" & lvi.SubItems(1).Text & "|" & lvi.SubItems(2).Text & "|" & lvi.SubItems(3).Text & "|" & lvi.SubItems(4).Text & "|" & lvi.SubItems(5).Text & "|" & lvi.SubItems(6).Text & "|" & lvi.SubItems(7).Text & "|" & lvi.SubItems(8).Text & "|" & lvi.SubItems(9).Text & "|" & lvi.SubItems(10).Text & "|" & lvi.SubItems(11).Text & "|" & lvi.SubItems(12).Text & "|" & lvi.SubItems(13).Text & "|" & lvi.SubItems(14).Text)
 
         Next
-        sw.Close()
+        End Using
 
 
         BtnReponse.Enabled = False
@@ -981,14 +981,14 @@ Partial Public Class C1DevoirPastTense
             Nombre1.Text = ""
             Nombre2.Text = ""
 
-            Dim sw As StreamWriter = New StreamWriter(textfile1)
+            Using sw As StreamWriter = New StreamWriter(textfile1)
 
             For Each lvi As ListViewItem In ListView1.Items
 
                 sw.WriteLine(lvi.Text & "|" & lvi.SubItems(1).Text & "|" & lvi.SubItems(2).Text & "|" & lvi.SubItems(3).Text & "|" & lvi.SubItems(4).Text & "|" & lvi.SubItems(5).Text & "|" & lvi.SubItems(6).Text & "|" & lvi.SubItems(7).Text & "|" & lvi.SubItems(8).Text & "|" & lvi.SubItems(9).Text & "|" & lvi.SubItems(10).Text & "|" & lvi.SubItems(11).Text & "|" & lvi.SubItems(12).Text & "|" & lvi.SubItems(13).Text & "|" & lvi.SubItems(14).Text)
 
             Next
-            sw.Close()
+            End Using
 
             BtnReponse.Enabled = False
             BtnOperation.Enabled = True
