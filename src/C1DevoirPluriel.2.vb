@@ -65,7 +65,7 @@ Partial Public Class C1DevoirPluriel
         ' *******************************************
         '   CHOIX ALEATOIREMENT DU JEU FAIT   
         ' *******************************************
-        i = ListView5.Items.Count - 1
+        i = ListView5.Items.Count
         i = Int(i * (Rnd() + 0))
         QuestionPluriel = ListView5.Items.Item(i)
         ' *************************************************
@@ -601,7 +601,7 @@ Partial Public Class C1DevoirPluriel
         ' *************************************************
         '   CHOIX ALEATOIREMENT DU JEU FAIT   
         ' *************************************************
-        i = ListView5.Items.Count - 1
+        i = ListView5.Items.Count
         i = Int(i * (Rnd() + 0))
         QuestionPluriel = ListView5.Items.Item(i)
         ' *************************************************
