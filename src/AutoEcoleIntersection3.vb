@@ -715,10 +715,9 @@ Public Class AutoEcoleIntersection3
             If VoitureHDG1.Left > 580 Then
                 VoitureHDG1.Left -= 20
             End If
-            ' Any Left above 555 is set to 580, and this car starts at 740. So on its first tick
-            ' it jumps to 580, takes the column 2 image and heads up. The step above only matters
-            ' on that first tick.
-            If VoitureHDG1.Left > 555 Then
+            ' The car drives from 740 to 580 by the step above. Once there it stays at 580,
+            ' takes the column 2 image and heads up.
+            If VoitureHDG1.Left <= 580 Then
                 VoitureHDG1.Left = 580
                 VoitureHDG1.Image = Image.FromFile("" & item1.SubItems(2).Text & "")
                 VoitureHDG1.Top -= 20
