@@ -1699,9 +1699,9 @@ Partial Public Class FAutoEcole
 
             ' Reseeds from the system timer, as in the other courses.
             Randomize()
-            ' Int(19 * Rnd()) + 1 gives 1 to 19. Rnd() = 0.5 yields Int(9.5) + 1 = 10. The
+            ' Int(20 * Rnd()) + 1 gives 1 to 20. Rnd() = 0.5 yields Int(10) + 1 = 11. The
             ' multiplier sets the highest question that can be drawn.
-            dizaine = Int((19 - 0) * Rnd() + 0) + 1
+            dizaine = Int((20 - 0) * Rnd() + 0) + 1
 
             ImageRater.Visible = False
             ImageTrouver.Visible = False
@@ -1905,9 +1905,9 @@ Partial Public Class FAutoEcole
 
             ' Reseeds from the system timer.
             Randomize()
-            ' Int(29 * Rnd()) + 1 gives 1 to 29. Rnd() = 0.5 yields Int(14.5) + 1 = 15, and Rnd()
-            ' = 0.99 yields Int(28.71) + 1 = 29.
-            dizaine = Int((29 - 0) * Rnd() + 0) + 1
+            ' Int(30 * Rnd()) + 1 gives 1 to 30. Rnd() = 0.5 yields Int(15) + 1 = 16, and Rnd()
+            ' = 0.99 yields Int(29.7) + 1 = 30.
+            dizaine = Int((30 - 0) * Rnd() + 0) + 1
 
             ImageRater.Visible = False
             ImageTrouver.Visible = False
@@ -2174,8 +2174,8 @@ Partial Public Class FAutoEcole
 
             ' Reseeds from the system timer.
             Randomize()
-            ' Int(29 * Rnd()) + 1 gives 1 to 29. Rnd() = 0.5 yields 15.
-            dizaine = Int((29 - 0) * Rnd() + 0) + 1
+            ' Int(30 * Rnd()) + 1 gives 1 to 30. Rnd() = 0.5 yields 16.
+            dizaine = Int((30 - 0) * Rnd() + 0) + 1
 
             ImageRater.Visible = False
             ImageTrouver.Visible = False
@@ -2328,7 +2328,7 @@ Partial Public Class FAutoEcole
             If (dizaine = 20) Then
                 Tampon2Solution.Text = "20"
                 P1.Text = "route"
-                P2.Text = "position"
+                P2.Text = "Croisement"
                 P3.Text = "de recul"
             End If
             If (dizaine = 21) Then
@@ -2488,9 +2488,9 @@ Partial Public Class FAutoEcole
 
             ' Reseeds from the system timer.
             Randomize()
-            ' Int(69 * Rnd()) + 1 gives 1 to 69. Rnd() = 0.5 yields Int(34.5) + 1 = 35, and Rnd()
-            ' = 0.99 yields Int(68.31) + 1 = 69.
-            dizaine = Int((69 - 0) * Rnd() + 0) + 1
+            ' Int(70 * Rnd()) + 1 gives 1 to 70. Rnd() = 0.5 yields Int(35) + 1 = 36, and Rnd()
+            ' = 0.99 yields Int(69.3) + 1 = 70.
+            dizaine = Int((70 - 0) * Rnd() + 0) + 1
 
             ImageRater.Visible = False
             ImageTrouver.Visible = False
