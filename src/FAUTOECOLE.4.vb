@@ -11,6 +11,8 @@ Partial Public Class FAutoEcole
     ''' others just show right or wrong.
     ''' </summary>
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
+        ' True when this question was already judged right before this click.
+        Dim DejaJuge As Boolean = (Tampon1Solution.Text = "ok" And Tampon2Solution.Text = "ok")
 
         '---------------------------------------------------------------------------------------------------------------
 
@@ -1944,10 +1946,11 @@ Partial Public Class FAutoEcole
             '---------------------------------------------------------
 
 
-            If Tampon1Solution.Text = "ok" And Tampon2Solution.Text = "ok" And NbreQuestion <= PointTotal Then
+            If Tampon1Solution.Text = "ok" And Tampon2Solution.Text = "ok" And NbreQuestion <= PointTotal And Not DejaJuge Then
                 ' A point is added only for a match while NbreQuestion is at most PointTotal, so
-                ' the last question still counts. It is added on every run of this handler that
-                ' finds both boxes at "ok", and score is never lowered or reset in this method.
+                ' the last question still counts. It is added once per question: a further click
+                ' that finds both boxes already at "ok" adds nothing, and score is never lowered or
+                ' reset in this method.
                 ' This step comes before the end-of-quiz check below, so the final message already
                 ' includes the last question's point.
                 score = score + 1
@@ -2493,7 +2496,7 @@ Partial Public Class FAutoEcole
             ' for line. The same order rules apply, and a change to one must be made in both. Here
             ' too the point comes before the end check, so the final message includes the last
             ' question.
-            If Tampon1Solution.Text = "ok" And Tampon2Solution.Text = "ok" And NbreQuestion <= PointTotal Then
+            If Tampon1Solution.Text = "ok" And Tampon2Solution.Text = "ok" And NbreQuestion <= PointTotal And Not DejaJuge Then
                 score = score + 1
                 gains.Text = score.ToString & "/" & NbreQuestion.ToString
                 ImageTrouver.Visible = True
