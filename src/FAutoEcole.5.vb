@@ -1714,8 +1714,8 @@ Partial Public Class FAutoEcole
 
             Randomize()
 
-            ' Int(19 * Rnd()) + 1 gives 1 to 19. Rnd 0.99 gives Int(18.81) + 1 = 19.
-            Valeur = Int(19 * Rnd()) + 1
+            ' Int(20 * Rnd()) + 1 gives 1 to 20. Rnd 0.99 gives Int(19.8) + 1 = 20.
+            Valeur = Int(20 * Rnd()) + 1
 
             ImageRater.Visible = False
             ImageTrouver.Visible = False
@@ -1939,8 +1939,8 @@ Partial Public Class FAutoEcole
 
             Randomize()
 
-            ' Int(29 * Rnd()) + 1 gives 1 to 29.
-            Valeur = Int(29 * Rnd()) + 1
+            ' Int(30 * Rnd()) + 1 gives 1 to 30.
+            Valeur = Int(30 * Rnd()) + 1
 
             ImageRater.Visible = False
             ImageTrouver.Visible = False
@@ -2233,8 +2233,8 @@ Partial Public Class FAutoEcole
 
             Randomize()
 
-            ' Int(29 * Rnd()) + 1 gives 1 to 29.
-            Valeur = Int(29 * Rnd()) + 1
+            ' Int(30 * Rnd()) + 1 gives 1 to 30.
+            Valeur = Int(30 * Rnd()) + 1
 
             ImageRater.Visible = False
             ImageTrouver.Visible = False
@@ -2400,7 +2400,7 @@ Partial Public Class FAutoEcole
             If Valeur = 20 Then
                 Tampon2Solution.Text = "20"
                 P1.Text = "route"
-                P2.Text = "position"
+                P2.Text = "Croisement"
                 P3.Text = "de recul"
             End If
 
@@ -2572,9 +2572,9 @@ Partial Public Class FAutoEcole
 
             Randomize()
 
-            ' Int(69 * Rnd()) + 1 gives 1 to 69. The draw comes before the count below, so the
+            ' Int(70 * Rnd()) + 1 gives 1 to 70. The draw comes before the count below, so the
             ' next question is already chosen even when the series ends.
-            Valeur = Int(69 * Rnd()) + 1
+            Valeur = Int(70 * Rnd()) + 1
 
             '********************************** CHARGEMENT DU DERNIER ENONCE
             If P1.Enabled = False And P2.Enabled = False And P3.Enabled = False And NbreQuestion < PointTotal Then
@@ -2620,10 +2620,11 @@ Partial Public Class FAutoEcole
                 P2.Enabled = False
                 P3.Enabled = False
 
-                ' Both buttons are disabled here. The reset below sets only their Visible, so they
-                ' remain disabled after the series ends.
+                ' Both buttons are disabled here, and the handler returns without showing the
+                ' question drawn above, so the series stays ended.
                 BtnOperation.Enabled = False
                 BtnReponse.Enabled = False
+                Exit Sub
 
 
             End If  ' ICI TE ARRETE COMPLETEMENT LE JEU
@@ -3256,10 +3257,11 @@ Partial Public Class FAutoEcole
                 P2.Enabled = False
                 P3.Enabled = False
 
-                ' The buttons remain disabled after this, because the reset below sets only their
-                ' Visible.
+                ' The buttons remain disabled, and the handler returns without showing another
+                ' question.
                 BtnOperation.Enabled = False
                 BtnReponse.Enabled = False
+                Exit Sub
 
             End If  ' ICI TE ARRETE COMPLETEMENT LE JEU
 
