@@ -143,4 +143,83 @@ Public Class AutoEcoleTests
         Assert.Equal("Révise encore.", Ctl(f, "Observation").Text)
     End Sub
 
+    ''' <summary>Picks a topic of the driving quiz again (by way of index 0, so the choice changes).</summary>
+    Private Shared Sub PickTopic(ByVal f As Form, ByVal index As Integer)
+        Dim c = CType(Ctl(f, "ChoixCours"), ComboBox)
+        c.SelectedIndex = 0
+        c.SelectedIndex = index
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub PickingATopicCanDrawItsLastQuestion()
+        Dim f = FromMenu(Of AutoEcoleEvaluation)("BtnAutoEcoleEva")
+        For Each topic In {({3, 20}), ({4, 30}), ({5, 30}), ({7, 70})}
+            Dim seen = False
+            For i = 1 To 2000
+                PickTopic(f, topic(0))
+                If Ctl(f, "Tampon2Solution").Text = CStr(topic(1)) Then seen = True : Exit For
+            Next
+            Assert.True(seen, "topic " & topic(0) & " never drew question " & topic(1))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ARightAnswerInTheTestScoresOnceHoweverOftenItIsSent()
+        Dim f = FromMenu(Of AutoEcoleEvaluation)("BtnAutoEcoleEva")
+        For Each mode In {7, 8}
+            For i = 1 To 200
+                PickTopic(f, mode)
+                CType(Ctl(f, "P1"), RadioButton).Checked = True
+                Click(f, "BtnReponse")
+                If Ctl(f, "TexteTrouver").Visible Then Exit For
+            Next
+            Assert.Equal(1, CInt(Field(f, "score")))
+            Click(f, "BtnReponse")
+            Click(f, "BtnReponse")
+            Assert.Equal(1, CInt(Field(f, "score")))
+            Assert.Equal("1/1", Ctl(f, "gains").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TheTestShowsNoQuestionAfterItsLast()
+        AnswerMessageBoxes()
+        Dim f = FromMenu(Of AutoEcoleEvaluation)("BtnAutoEcoleEva")
+        For Each mode In {7, 8}
+            Messages.Clear()
+            PickTopic(f, mode)
+            For i = 2 To 10
+                Click(f, "BtnOperation")
+            Next
+            Dim last = Ctl(f, "Enonce").Text
+            Click(f, "BtnOperation")
+            Assert.Contains(Messages, Function(m) m.StartsWith("Tu as ") AndAlso m.Contains(" point(s)/10"))
+            Assert.Equal(last, Ctl(f, "Enonce").Text)
+            Assert.False(Ctl(f, "P1").Enabled)
+            Ctl(f, "BtnOperation").Enabled = True
+            Ctl(f, "BtnReponse").Enabled = True
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TheRightPassingOrderOfTheTopAndRightCarScenesIsPraised()
+        Dim keys As New Dictionary(Of Double, String()) From {{3, {"1", "4", ""}}, {4, {"2", "1", "4"}}}
+        For Each scene In keys.Keys
+            Dim f As Form = Nothing
+            For i = 1 To 300
+                f = Open(New AutoEcoleIntersection2Revision())
+                If CDbl(Field(f, "k")) = scene Then Exit For
+                Shut(f)
+            Next
+            Assert.Equal(scene, CDbl(Field(f, "k")))
+            Type(f, "Ordre1", keys(scene)(0))
+            Type(f, "Ordre2", keys(scene)(1))
+            Type(f, "Ordre3", keys(scene)(2))
+            Click(f, "Lancer")
+            Assert.Equal("Bravooo !!!", Ctl(f, "Observation").Text)
+            Shut(f)
+        Next
+    End Sub
+
 End Class
