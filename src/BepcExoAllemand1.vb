@@ -109,6 +109,7 @@ Public Class BepcExoAllemand1
         TexteTrouver.Visible = False
         ImageRater.Visible = False
         TexteRater.Visible = False
+        TempsFini.Visible = False
 
         Timer1.Start()
         Chrono.Text = "180"
@@ -173,9 +174,11 @@ Public Class BepcExoAllemand1
         ' Relies on implicit conversion: "180" becomes 179 and is stored back as "179".
         Chrono.Text -= 1
 
-        ' Reaching zero only stops the countdown; the answer can still be checked afterwards.
+        ' At zero the timer stops, the time-up label shows and the answer field is locked.
         If Chrono.Text = 0 Then
             Timer1.Stop()
+            TempsFini.Visible = True
+            Solution.Enabled = False
         End If
     End Sub
 
