@@ -10,9 +10,8 @@ Public Class FC1Develop
     ''' other control and hides the exercise area until a lesson is picked.
     ''' </summary>
     Private Sub C1Develop_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The countdown starts here, before any lesson is chosen and while Chrono is hidden.
-        ' Choosing a lesson or pressing Next sets it back to 180.
-        Timer1.Start()
+        ' The countdown only starts once a lesson is chosen or Next is pressed.
+        Timer1.Stop()
         Chrono.Text = "180"
         ImageRater.Visible = False
         ImageTrouver.Visible = False
@@ -255,8 +254,10 @@ Public Class FC1Develop
                 ReponseOk1.Text = Btnm1.ToString + "a(" + Btnm3.ToString + "a " + Btnm4.ToString + "b) " + Btnm2.ToString + "b(" + Btnm3.ToString + "a " + Btnm4.ToString + "b)  =  " + (Btnm1 * Btnm3).ToString + "a² + (" + (Btnm1 * Btnm4).ToString + ")ab + (" + (Btnm2 * Btnm3).ToString + ")ab + (" + (Btnm2 * Btnm4).ToString + ")b²"
 
                 ' The b² coefficient is never zero, but the ab coefficient can be, as in (+1a
-                ' +1b)(+1a -1b). In that case none of these four branches matches and ReponseOk2
-                ' keeps the empty text set above.
+                ' +1b)(+1a -1b). In that case the first branch leaves out the ab term.
+                If Btnm1 * Btnm4 + Btnm2 * Btnm3 = 0 Then
+                    ReponseOk2.Text = (Btnm1 * Btnm3).ToString + "a² " + If(Btnm2 * Btnm4 > 0, "+ ", "") + (Btnm2 * Btnm4).ToString + "b²"
+                End If
                 If Btnm1 * Btnm4 + Btnm2 * Btnm3 < 0 And Btnm2 * Btnm4 < 0 Then
                     ReponseOk2.Text = (Btnm1 * Btnm3).ToString + "a² " + (Btnm1 * Btnm4 + Btnm2 * Btnm3).ToString + "ab " + (Btnm2 * Btnm4).ToString + "b²"
                 End If
@@ -532,6 +533,9 @@ Public Class FC1Develop
                 Enonce.Text = "(" + Btnm1.ToString + "a " + Btnm2.ToString + "b)" + "(" + Btnm3.ToString + "a " + Btnm4.ToString + "b) "
                 ReponseOk1.Text = Btnm1.ToString + "a(" + Btnm3.ToString + "a " + Btnm4.ToString + "b) " + Btnm2.ToString + "b(" + Btnm3.ToString + "a " + Btnm4.ToString + "b)  =  " + (Btnm1 * Btnm3).ToString + "a² + (" + (Btnm1 * Btnm4).ToString + ")ab + (" + (Btnm2 * Btnm3).ToString + ")ab + (" + (Btnm2 * Btnm4).ToString + ")b²"
 
+                If Btnm1 * Btnm4 + Btnm2 * Btnm3 = 0 Then
+                    ReponseOk2.Text = (Btnm1 * Btnm3).ToString + "a² " + If(Btnm2 * Btnm4 > 0, "+ ", "") + (Btnm2 * Btnm4).ToString + "b²"
+                End If
                 If Btnm1 * Btnm4 + Btnm2 * Btnm3 < 0 And Btnm2 * Btnm4 < 0 Then
                     ReponseOk2.Text = (Btnm1 * Btnm3).ToString + "a² " + (Btnm1 * Btnm4 + Btnm2 * Btnm3).ToString + "ab " + (Btnm2 * Btnm4).ToString + "b²"
                 End If
