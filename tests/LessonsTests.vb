@@ -161,6 +161,29 @@ Public Class DrillAndQuizTests
         Assert.NotNull(DirectCast(Ctl(f, "Photo2"), PictureBox).Image)
     End Sub
 
+    <Fact>
+    Public Sub TimeUpEndsABepcExerciseAndTheNextStartsAfresh()
+        Dim menu = Secondaire()
+        Press(menu, "BtnEspagnol1")
+        Press(menu, "BtnAllemand1")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.BepcExoEspagnol1)(), OpenForm(Of WindowsApplication1.BepcExoAllemand1)()}
+            Tick(f, "Timer1", 180)
+            Assert.True(Shows(f, "TempsFini"), f.Name)
+            Assert.False(Ctl(f, "Solution").Enabled, f.Name)
+            Click(f, "BtnSuivant")
+            Assert.False(Shows(f, "TempsFini"), f.Name)
+            Assert.True(Ctl(f, "Solution").Enabled, f.Name)
+        Next
+        Press(menu, "BtnExercice3eme")
+        Press(OpenForm(Of WindowsApplication1.Exercice3eme)(), "BtnBepcMaths1")
+        Dim g = OpenForm(Of WindowsApplication1.BepcMathematique1)()
+        Click(g, "BtnSuivant")
+        Tick(g, "Timer1", 180)
+        Assert.True(Shows(g, "TempsFini"))
+        Click(g, "BtnSuivant")
+        Assert.False(Shows(g, "TempsFini"))
+    End Sub
+
 End Class
 
 Public Class PictureCardTests
@@ -316,6 +339,39 @@ Public Class GeneratedMathsTests
         Assert.NotNull(OpenForm(Of WindowsApplication1.FC1CalculCoordonnee)())
         Assert.NotNull(OpenForm(Of WindowsApplication1.FC1CalculDistanceVecteur)())
         Assert.NotNull(OpenForm(Of WindowsApplication1.FC1EquationDroite)())
+    End Sub
+
+    <Fact>
+    Public Sub ALessonTwoProductWhoseAbTermsCancelGradesItsTrueExpansion()
+        Choose(Secondaire(), "Maths43", "Dévlopper réduire")
+        Choose(Secondary(), "MathsSecondary", "to develop - to reduce")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1Develop)(), OpenForm(Of WindowsApplication1.FC1Develop)()}
+            DirectCast(Ctl(f, "choix"), ComboBox).SelectedIndex = 2
+            Dim k As Integer() = Nothing
+            For draw = 1 To 20000 ' (a.a + c.b)(f.a + h.b) with a.h + c.f = 0, as (+2a -3b)(+2a +3b)
+                Click(f, "BtnOperation")
+                Dim m = System.Text.RegularExpressions.Regex.Match(Ctl(f, "Enonce").Text, "^\(([+-]\d+)a ([+-]\d+)b\)\(([+-]\d+)a ([+-]\d+)b\) $")
+                If m.Success Then k = Enumerable.Range(1, 4).Select(Function(n) CInt(m.Groups(n).Value)).ToArray()
+                If k IsNot Nothing AndAlso k(0) * k(3) + k(1) * k(2) = 0 Then Exit For
+                k = Nothing
+            Next
+            Assert.NotNull(k)
+            Type(f, "Reponse", k(0) * k(2) & "a² " & If(k(1) * k(3) > 0, "+ ", "") & k(1) * k(3) & "b²")
+            Click(f, "BtnReponse")
+            Assert.True(Shows(f, "ImageTrouver"), f.Name & ": " & Ctl(f, "Enonce").Text & " expects " & Ctl(f, "ReponseOk2").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TheDevelopLessonsCountNoTimeBeforeALessonIsChosen()
+        Choose(Secondaire(), "Maths43", "Dévlopper réduire")
+        Choose(Secondary(), "MathsSecondary", "to develop - to reduce")
+        Dim stopAt = Now.AddMilliseconds(1600)
+        While Now < stopAt
+            Application.DoEvents()
+        End While
+        Assert.Equal("180", Ctl(OpenForm(Of WindowsApplication1.C1Develop)(), "Chrono").Text)
+        Assert.Equal("180", Ctl(OpenForm(Of WindowsApplication1.FC1Develop)(), "Chrono").Text)
     End Sub
 
 End Class
