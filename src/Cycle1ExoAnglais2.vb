@@ -91,7 +91,7 @@ Public Class Cycle1ExoAnglais2
     End Function
 
     Private Sub BtnSuivants_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
-        Solution.Text = "" : Reponse.Text = "" : Reponse.Visible = True : Enonce.Visible = True : Chrono.Visible = True : BtnSuivant.Visible = True : BtnReponse.Visible = True : Solution.Enabled = True : ImageTrouver.Visible = False : TexteTrouver.Visible = False : ImageRater.Visible = False : TexteRater.Visible = False
+        Solution.Text = "" : Reponse.Text = "" : Reponse.Visible = True : Enonce.Visible = True : Chrono.Visible = True : BtnSuivant.Visible = True : BtnReponse.Visible = True : Solution.Enabled = True : ImageTrouver.Visible = False : TexteTrouver.Visible = False : ImageRater.Visible = False : TexteRater.Visible = False : TempsFini.Visible = False
         Timer1.Start()
         Chrono.Text = "180"
         Randomize() ' initialiser la fonction aléatoire
@@ -138,9 +138,10 @@ Public Class Cycle1ExoAnglais2
         ' The arithmetic relies on implicit conversion of Chrono.Text. Starting at "180" with a
         ' 1000 ms interval, it gives three minutes.
         Chrono.Text -= 1
-        ' Once time runs out, typing is locked, but BtnReponse can still reveal the solution.
+        ' At zero the time-up label shows and typing is locked; BtnReponse can still reveal the solution.
         If Chrono.Text = 0 Then
             Timer1.Stop()
+            TempsFini.Visible = True
             Solution.Enabled = False
         End If
     End Sub
