@@ -107,6 +107,7 @@ Public Class FCGrammar2
         TexteTrouver.Visible = False
         ImageRater.Visible = False
         TexteRater.Visible = False
+        TempsFini.Visible = False
 
         Timer1.Start()
         Chrono.Text = "180"
@@ -174,6 +175,7 @@ Public Class FCGrammar2
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
+            TempsFini.Visible = True
             Solution.Enabled = False
         End If
     End Sub
