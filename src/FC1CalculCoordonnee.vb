@@ -90,6 +90,10 @@ Public Class FC1CalculCoordonnee
 
     End Sub
 
+    Private Sub Form2_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If g IsNot Nothing Then g.Dispose()
+    End Sub
+
     ''' <summary>
     ''' Draws a new exercise the same way as the form load. Both lists of patterns must stay
     ''' identical, since the Answer handler assumes the signs each value of k produces.
