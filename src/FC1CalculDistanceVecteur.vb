@@ -237,4 +237,8 @@ Public Class FC1CalculDistanceVecteur
         End If
     End Sub
 
+    Private Sub FC1CalculDistanceVecteur_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        If g IsNot Nothing Then g.Dispose()
+    End Sub
+
 End Class
