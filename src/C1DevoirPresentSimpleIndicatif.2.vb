@@ -281,10 +281,10 @@ Partial Public Class C1DevoirPresentSimpleIndicatif
             ' Text times Integer relies on implicit conversion; with Nombre2 = 7 and Nbre = 3,
             ' Nombre1 is 21, and 0 when Nbre is 0.
             Nombre1.Text = Nombre2.Text * Nbre
-            'Choix aléatoire des questions-reponses -1
-            i = ListView5.Items.Count - 1
-            ' Rnd is in [0, 1), so i runs from 0 to Count - 2; with 11 question lines, i is 0 to
-            ' 9. With one line i is 0, and with no lines i is -1 and the next line throws.
+            'Choix aléatoire des questions-reponses
+            i = ListView5.Items.Count
+            ' Rnd is in [0, 1), so i runs from 0 to Count - 1; with 11 question lines, i is 0 to
+            ' 10. With one line i is 0, and with no lines i is 0 and the next line throws.
             i = Int(i * (Rnd() + 0))
             QuestionPresentSimpleIndicatif = ListView5.Items.Item(i)
             ' Each category reads its own four columns: column 0, then three question parts joined
@@ -318,8 +318,8 @@ Partial Public Class C1DevoirPresentSimpleIndicatif
             ' Here Nombre1 is 0 to 9999 and does not depend on Nombre2.
             Nombre1.Text = (Int(10000 * (Rnd() + 0)))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            'Choix aléatoire des questions-reponses -1
-            i = ListView5.Items.Count - 1
+            'Choix aléatoire des questions-reponses
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPresentSimpleIndicatif = ListView5.Items.Item(i)
             OperationFait.Text = QuestionPresentSimpleIndicatif.SubItems.Item(0).Text + QuestionPresentSimpleIndicatif.SubItems.Item(5).Text + QuestionPresentSimpleIndicatif.SubItems.Item(6).Text + QuestionPresentSimpleIndicatif.SubItems.Item(7).Text
@@ -349,8 +349,8 @@ Partial Public Class C1DevoirPresentSimpleIndicatif
             Randomize()
             Nombre1.Text = (Int(10000 * (Rnd() + 0)))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            'Choix aléatoire des questions-reponses -1
-            i = ListView5.Items.Count - 1
+            'Choix aléatoire des questions-reponses
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPresentSimpleIndicatif = ListView5.Items.Item(i)
             OperationFait.Text = QuestionPresentSimpleIndicatif.SubItems.Item(0).Text + QuestionPresentSimpleIndicatif.SubItems.Item(9).Text + QuestionPresentSimpleIndicatif.SubItems.Item(10).Text + QuestionPresentSimpleIndicatif.SubItems.Item(11).Text
@@ -380,8 +380,8 @@ Partial Public Class C1DevoirPresentSimpleIndicatif
             Randomize()
             Nombre1.Text = (Int(10000 * (Rnd() + 0)))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            'Choix aléatoire des questions-reponses -1
-            i = ListView5.Items.Count - 1
+            'Choix aléatoire des questions-reponses
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPresentSimpleIndicatif = ListView5.Items.Item(i)
             OperationFait.Text = QuestionPresentSimpleIndicatif.SubItems.Item(0).Text + QuestionPresentSimpleIndicatif.SubItems.Item(13).Text + QuestionPresentSimpleIndicatif.SubItems.Item(14).Text + QuestionPresentSimpleIndicatif.SubItems.Item(15).Text
@@ -411,8 +411,8 @@ Partial Public Class C1DevoirPresentSimpleIndicatif
             Randomize()
             Nombre1.Text = (Int(10000 * (Rnd() + 0)))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            'Choix aléatoire des questions-reponses -1
-            i = ListView5.Items.Count - 1
+            'Choix aléatoire des questions-reponses
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPresentSimpleIndicatif = ListView5.Items.Item(i)
             OperationFait.Text = QuestionPresentSimpleIndicatif.SubItems.Item(0).Text + QuestionPresentSimpleIndicatif.SubItems.Item(17).Text + QuestionPresentSimpleIndicatif.SubItems.Item(18).Text + QuestionPresentSimpleIndicatif.SubItems.Item(19).Text
