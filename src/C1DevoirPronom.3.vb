@@ -235,7 +235,7 @@ Partial Public Class C1DevoirPronom
             min = CInt(Int(20 * (Rnd() + 0)))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * min
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
 
             i = CInt(Int(i * (Rnd() + 0)))
 
@@ -270,7 +270,7 @@ Partial Public Class C1DevoirPronom
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
 
             i = CInt(Int(i * (Rnd() + 0)))
 
@@ -307,7 +307,7 @@ Partial Public Class C1DevoirPronom
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
 
             i = CInt(Int(i * (Rnd() + 0)))
 
