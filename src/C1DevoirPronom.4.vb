@@ -22,7 +22,7 @@ Partial Public Class C1DevoirPronom
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * d
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPronom = ListView5.Items(i)
 
@@ -60,7 +60,7 @@ Partial Public Class C1DevoirPronom
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPronom = ListView5.Items(i)
 
@@ -97,7 +97,7 @@ Partial Public Class C1DevoirPronom
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPronom = ListView5.Items(i)
 
