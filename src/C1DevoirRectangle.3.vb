@@ -56,7 +56,7 @@ Partial Public Class C1DevoirRectangle
             ' Expected perimeter. With 45 and 25 this gives "140m".
             Tampon1Ok.Text = ((Longueur + Largeur) * 2) & "m"
 
-            i = ListView5.Items.Count - 1 ' Rectangle Nom
+            i = ListView5.Items.Count ' Rectangle Nom
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
 
@@ -69,7 +69,7 @@ Partial Public Class C1DevoirRectangle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
@@ -88,8 +88,8 @@ Partial Public Class C1DevoirRectangle
             r = Int(r * (Rnd() + 0))
             u = Int(u * (Rnd() + 0))
 
-            ' An empty ListView5 or ListView15 makes the index negative and Items() throws, so
-            ' both lists must hold items.
+            ' An empty ListView5 or ListView15 gives index 0, which holds no item, and Items()
+            ' throws, so both lists must hold items.
             QuestionRectangle = ListView5.Items(i)
             Nom = ListView15.Items(r)
 
@@ -144,7 +144,7 @@ Partial Public Class C1DevoirRectangle
             ' value, 244*224=54656, fits an Integer.
             Tampon1Ok.Text = (Longueur * Largeur) & "m" & ChrW(178)
 
-            i = ListView5.Items.Count - 1 ' Rectangle Nom
+            i = ListView5.Items.Count ' Rectangle Nom
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
 
@@ -157,7 +157,7 @@ Partial Public Class C1DevoirRectangle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
@@ -231,7 +231,7 @@ Partial Public Class C1DevoirRectangle
             Tampon1Ok.Text = Largeur & "m"
 
 
-            i = ListView5.Items.Count - 1 ' Rectangle Nom
+            i = ListView5.Items.Count ' Rectangle Nom
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
 
@@ -244,7 +244,7 @@ Partial Public Class C1DevoirRectangle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
