@@ -24,7 +24,7 @@ Partial Public Class C1DevoirRectangle
             Tampon1Ok.Text = (Longueur + Largeur) * 2 & "m"
 
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -34,7 +34,7 @@ Partial Public Class C1DevoirRectangle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
 
@@ -94,7 +94,7 @@ Partial Public Class C1DevoirRectangle
 
             Tampon1Ok.Text = Longueur * Largeur & "m²"
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -104,7 +104,7 @@ Partial Public Class C1DevoirRectangle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
 
@@ -164,7 +164,7 @@ Partial Public Class C1DevoirRectangle
 
             Tampon1Ok.Text = Largeur & "m"
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -174,7 +174,7 @@ Partial Public Class C1DevoirRectangle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
 
