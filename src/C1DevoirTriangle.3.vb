@@ -55,20 +55,20 @@ Partial Public Class C1DevoirTriangle
             cote3 = peri - (cote1 + cote2)
             Tampon1Ok.Text = CStr(peri) + "m"
 
-            ' Int(n * Rnd()) gives 0 to n-1, so each index here runs 0 to Count-2, and a list with
-            ' one item always yields 0. If ListView10 or ListView15 is empty, the item read below
-            ' throws.
+            ' Int(n * Rnd()) gives 0 to n-1, so p and r, the indexes read below, run 0 to Count-1,
+            ' and a list with one item always yields 0. If ListView10 or ListView15 is empty, the
+            ' item read below throws.
             i = ListView5.Items.Count - 1   ''''variables pour prendre des questions et réponses au hasard !
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
+            p = ListView10.Items.Count
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
@@ -139,12 +139,12 @@ Partial Public Class C1DevoirTriangle
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
+            p = ListView10.Items.Count
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
@@ -214,12 +214,12 @@ Partial Public Class C1DevoirTriangle
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
+            p = ListView10.Items.Count
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
