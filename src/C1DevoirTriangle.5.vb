@@ -33,12 +33,12 @@ Partial Public Class C1DevoirTriangle
             OperationTriangleNiv1 = Me.ListView7.Items.Count - 1
             OperationTriangleNiv2 = Me.ListView8.Items.Count - 1
             TriangleAlea = Me.ListView9.Items.Count - 1
-            EnonceAlea = Me.ListView10.Items.Count - 1
+            EnonceAlea = Me.ListView10.Items.Count
             MaisonAlea = Me.ListView11.Items.Count - 1
             NomAlea = Me.ListView12.Items.Count - 1
             ConversionAlea = Me.ListView13.Items.Count - 1
             SolutionAleaNiv3 = Me.ListView14.Items.Count - 1
-            PersonneAlea = Me.ListView15.Items.Count - 1
+            PersonneAlea = Me.ListView15.Items.Count
 
             FinAlea = Me.ListView16.Items.Count - 1
 
@@ -113,12 +113,12 @@ Partial Public Class C1DevoirTriangle
             OperationTriangleNiv1 = Me.ListView7.Items.Count - 1
             OperationAlea = Me.ListView8.Items.Count - 1
             TriangleAlea = Me.ListView9.Items.Count - 1
-            EnonceAlea = Me.ListView10.Items.Count - 1
+            EnonceAlea = Me.ListView10.Items.Count
             MaisonAlea = Me.ListView11.Items.Count - 1
             NomAlea = Me.ListView12.Items.Count - 1
             ConversionAlea = Me.ListView13.Items.Count - 1
             SolutionAleaNiv3 = Me.ListView14.Items.Count - 1
-            PersonneAlea = Me.ListView15.Items.Count - 1
+            PersonneAlea = Me.ListView15.Items.Count
             FinAlea = Me.ListView16.Items.Count - 1
 
 
@@ -191,12 +191,12 @@ Partial Public Class C1DevoirTriangle
             OperationTriangleNiv1 = Me.ListView7.Items.Count - 1
             OperationAlea = Me.ListView8.Items.Count - 1
             TriangleAlea = Me.ListView9.Items.Count - 1
-            EnonceAlea = Me.ListView10.Items.Count - 1
+            EnonceAlea = Me.ListView10.Items.Count
             MaisonAlea = Me.ListView11.Items.Count - 1
             NomAlea = Me.ListView12.Items.Count - 1
             ConversionAlea = Me.ListView13.Items.Count - 1
             SolutionAleaNiv3 = Me.ListView14.Items.Count - 1
-            PersonneAlea = Me.ListView15.Items.Count - 1
+            PersonneAlea = Me.ListView15.Items.Count
             FinAlea = Me.ListView16.Items.Count - 1
 
             EnonceTriangleNiv2 = Int(EnonceTriangleNiv2 * (Rnd() + 0))
