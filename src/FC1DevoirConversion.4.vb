@@ -141,23 +141,23 @@ Partial Public Class FC1DevoirConversion
             ElseIf tamp1 - a = 0 Then
                 Tampon1Ok.Text = tamp2 / 1
             End If
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
             ' a is reused here as a row index, so the unit draw and the expected answer above must
             ' come first. Moving this line earlier would break the answer.
-            a = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
+            a = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
             ' tamp2 is also reused as a row index, which is only possible because Nombre1 and
             ' Tampon1Ok already hold the quantity.
-            tamp2 = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            tamp2 = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
-            ' Int((Count - 1) * Rnd()) gives an index from 0 to Count - 2, and a list with one
+            u = ListView16.Items.Count
+            ' Int(Count * Rnd()) gives an index from 0 to Count - 1, and a list with one
             ' item always gives 0. Each of these lists must hold at least one item, or the
             ' Items.Item lookups below throw.
             i = Int(i * Rnd())
@@ -292,18 +292,18 @@ Partial Public Class FC1DevoirConversion
             ElseIf t - a = 0 Then
                 Tampon1Ok.Text = nb / 1
             End If
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            t = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            nb = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            t = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            nb = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
             i = Int(i * Rnd())
             y = Int(y * Rnd())
             z = Int(z * Rnd())
@@ -422,18 +422,18 @@ Partial Public Class FC1DevoirConversion
             ElseIf t - a = 0 Then
                 Tampon1Ok.Text = nb / 1
             End If
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            t = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            nb = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            t = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            nb = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
             i = Int(i * Rnd())
             y = Int(y * Rnd())
             z = Int(z * Rnd())
