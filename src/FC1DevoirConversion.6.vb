@@ -120,20 +120,20 @@ Partial Public Class FC1DevoirConversion
 
             '_______________________________________________Choix aléaoire des questions____________________________________________..
 
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
             ' alea1 and alea3 are reused here as list indices, so the unit choice, the question
             ' value and Tampon1Ok must all be set before this point.
-            alea1 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            alea3 = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            alea1 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            alea3 = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             ' Each list must hold at least one item. With one item the index is always 0, and with
             ' none the indexing below throws.
@@ -290,20 +290,20 @@ Partial Public Class FC1DevoirConversion
 
 
             '_______________________________________________Choix aléaoire des questions____________________________________________..
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
             ' alea1 and alea3 are reused as indices here too, so they may only change after the
             ' answer above has been stored.
-            alea1 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            alea3 = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            alea1 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            alea3 = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             i = Int(i * Rnd())
             y = Int(y * Rnd())
@@ -443,19 +443,19 @@ Partial Public Class FC1DevoirConversion
             End If
 
             '_______________________________________________Choix aléaoire des questions____________________________________________..
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
             ' As in the other levels, these reuses must come after the answer has been stored.
-            alea1 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            alea3 = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            alea1 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            alea3 = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             i = Int(i * Rnd())
             y = Int(y * Rnd())
