@@ -90,23 +90,23 @@ Partial Public Class FC1DevoirDecimaux
             ' noise from the subtraction.
             Tampon2Ok.Text = Math.Round(Math.Round(Nbre1 / Nbre2, 3) - Math.Floor(Nbre1 / Nbre2), 3)
 
-            ' Each list index is Count - 1 scaled by Rnd, giving 0 to Count - 2. A list with one
-            ' item always yields 0. An empty list makes Int(-1 * Rnd()) give -1, and Item(-1) then
-            ' throws, so every list from ListView5 to ListView16 needs at least one item.
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
+            ' Each list index read below is Count scaled by Rnd, giving 0 to Count - 1. A list with
+            ' one item always yields 0. An empty list gives 0, and Item(0) then throws, so every
+            ' list read below needs at least one item.
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
             ' The dividend and divisor are already written to the text boxes, so Nbre1 and Nbre2
             ' can be reused as indices.
-            Nbre1 = ListView11.Items.Count - 1
-            Nbre2 = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            Nbre1 = ListView11.Items.Count
+            Nbre2 = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
 
             i = Int((i - 0) * Rnd()) + 0
@@ -222,18 +222,18 @@ Partial Public Class FC1DevoirDecimaux
 
             ' The operator is already fixed in Signe.Text, so operateur and the Nbre variables are
             ' reused as list indices.
-            operateur = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            Nbre4 = ListView10.Items.Count - 1
-            Nbre1 = ListView11.Items.Count - 1
-            Nbre2 = ListView12.Items.Count - 1
-            Nbre3 = ListView13.Items.Count - 1
+            operateur = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            Nbre4 = ListView10.Items.Count
+            Nbre1 = ListView11.Items.Count
+            Nbre2 = ListView12.Items.Count
+            Nbre3 = ListView13.Items.Count
             Nbre5 = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
 
             operateur = Int((operateur - 0) * Rnd()) + 0
@@ -324,20 +324,20 @@ Partial Public Class FC1DevoirDecimaux
             ' 0.25 gives 1.5. Equal values give that value.
             Tampon1Ok.Text = Math.Max(Math.Round(Nbre3 / Nbre4, 3), Math.Round(Nbre5 / Nbre6, 3))
 
-            Nb1 = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
+            Nb1 = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
             ' The quotients are already written out, so these variables are reused as list
             ' indices.
-            Nbre6 = ListView10.Items.Count - 1
-            Nbre3 = ListView11.Items.Count - 1
-            Nbre4 = ListView12.Items.Count - 1
-            Nbre5 = ListView13.Items.Count - 1
+            Nbre6 = ListView10.Items.Count
+            Nbre3 = ListView11.Items.Count
+            Nbre4 = ListView12.Items.Count
+            Nbre5 = ListView13.Items.Count
             Operateur = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
 
             Nb1 = Int((Nb1 - 0) * Rnd()) + 0
