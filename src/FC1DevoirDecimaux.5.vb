@@ -19,18 +19,18 @@ Partial Public Class FC1DevoirDecimaux
             Tampon1Ok.Text = Math.Floor(y1 / z1)
             Tampon2Ok.Text = Math.Round((Math.Round(y1 / z1, 3)) - Math.Floor(y1 / z1), 3)
 
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            y3 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            y1 = ListView11.Items.Count - 1
-            z1 = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            y3 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            y1 = ListView11.Items.Count
+            z1 = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -106,18 +106,18 @@ Partial Public Class FC1DevoirDecimaux
                 Signe.Text = "-"
             End If
 
-            a = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            z2 = ListView10.Items.Count - 1
-            y1 = ListView11.Items.Count - 1
-            z1 = ListView12.Items.Count - 1
-            y2 = ListView13.Items.Count - 1
+            a = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            z2 = ListView10.Items.Count
+            y1 = ListView11.Items.Count
+            z1 = ListView12.Items.Count
+            y2 = ListView13.Items.Count
             y3 = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             a = Int(a * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -179,18 +179,18 @@ Partial Public Class FC1DevoirDecimaux
             Nombre2.Text = Math.Round(y2 / z2, 3)
             Tampon1Ok.Text = Math.Max(Math.Round(z1 / a, 3), Math.Round(y2 / z2, 3))
 
-            c = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            z2 = ListView10.Items.Count - 1
-            z1 = ListView11.Items.Count - 1
-            a = ListView12.Items.Count - 1
-            y2 = ListView13.Items.Count - 1
+            c = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            z2 = ListView10.Items.Count
+            z1 = ListView11.Items.Count
+            a = ListView12.Items.Count
+            y2 = ListView13.Items.Count
             b = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             c = Int(c * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
