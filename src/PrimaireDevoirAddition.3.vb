@@ -515,27 +515,26 @@ Partial Public Class PrimaireDevoirAddition
             Nombre1.Text = Int(25 * (Rnd() + 0))
             Nombre2.Text = Int(25 * (Rnd() + 0))
 
-            ' Each index starts at the last row number of its list and is then scaled by Rnd. An
-            ' empty list leaves -1 here, Int rounds -1 times Rnd down to -1, and Items(-1) throws
-            ' out of this handler, which has no Catch. ListView5 to ListView12 and ListView16
-            ' therefore need at least one row before any level is picked, even the lists that
-            ' level never reads.
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            m = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
+            ' Each index read below starts at the row count of its list and is then scaled by Rnd.
+            ' An empty list leaves 0 here, Int(0 * Rnd) is 0, and Items(0) throws out of this
+            ' handler, which has no Catch. ListView5 to ListView12 and ListView16 therefore need
+            ' at least one row before any level is picked, even the lists that level never reads.
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            m = ListView11.Items.Count
+            n = ListView12.Items.Count
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
 
-            ' Rnd is in [0, 1), so Int(i * Rnd) runs from 0 to Count - 2. With 5 rows, i is 4 and
-            ' the index is 0 to 3. A single-row list always gives 0.
+            ' Rnd is in [0, 1), so Int(i * Rnd) runs from 0 to Count - 1. With 5 rows, i is 5 and
+            ' the index is 0 to 4. A single-row list always gives 0.
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
@@ -595,18 +594,18 @@ Partial Public Class PrimaireDevoirAddition
             Nombre2.Text = Int(25 * (Rnd() + 0))
 
 
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            m = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            m = ListView11.Items.Count
+            n = ListView12.Items.Count
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -668,18 +667,18 @@ Partial Public Class PrimaireDevoirAddition
             Nombre1.Text = Int(10000 * (Rnd() + 0)) + 1000
             Nombre2.Text = Int(10000 * (Rnd() + 0)) + 1000
 
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            m = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            m = ListView11.Items.Count
+            n = ListView12.Items.Count
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
