@@ -60,7 +60,7 @@ Partial Public Class PrimaireDevoirAdjectifs
             Nombre1.Text = CDbl(Nombre2.Text) * Nombre15
 
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             Nombre15 = ListView8.Items.Count - 1
@@ -122,7 +122,7 @@ Partial Public Class PrimaireDevoirAdjectifs
             Nombre1.Text = Int(10000 * Rnd() + 0)
             Nombre2.Text = Int(100 * Rnd() + 0) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -185,7 +185,7 @@ Partial Public Class PrimaireDevoirAdjectifs
             Nombre1.Text = Int(10000 * Rnd() + 0)
             Nombre2.Text = Int(100 * Rnd() + 0) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
