@@ -19,7 +19,7 @@ Partial Public Class PrimaireDevoirAdjectifs
 
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * ValeurLettre
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             ValeurLettre = ListView8.Items.Count - 1
@@ -80,7 +80,7 @@ Partial Public Class PrimaireDevoirAdjectifs
             Nombre1.Text = Int(10000 * (Rnd() + 0))
 
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -140,7 +140,7 @@ Partial Public Class PrimaireDevoirAdjectifs
             Nombre1.Text = Int(10000 * (Rnd() + 0))
 
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
