@@ -85,7 +85,7 @@ Partial Public Class PrimaireDevoirAnalyseGrammaticale
             ' Calcul Multiplication Nombre1 et Multiplicateur
             Nombre1.Text = Nombre2.Text * valeurEntière
             ' Créer Variable Compteur pour Chaque ListView
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             valeurEntière = ListView8.Items.Count - 1
@@ -153,7 +153,7 @@ Partial Public Class PrimaireDevoirAnalyseGrammaticale
             Nombre1.Text = Int((10000) * Rnd() + 0)
             Nombre2.Text = Int((100) * Rnd() + 0) + 1
             ' Créer Variable Compteur pour Chaque ListView
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -223,7 +223,7 @@ Partial Public Class PrimaireDevoirAnalyseGrammaticale
             Nombre1.Text = Int((10000) * Rnd() + 0)
             Nombre2.Text = Int((100) * Rnd() + 0) + 1
             ' Créer Variable Compteur pour Chaque ListView
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
