@@ -13,7 +13,7 @@ Partial Public Class PrimaireDevoirAnalyseGrammaticale
             Nombre1.Text = CDbl(Nombre2.Text) * rang
 
             'Nombre des w
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             rang = ListView8.Items.Count - 1
@@ -74,7 +74,7 @@ Partial Public Class PrimaireDevoirAnalyseGrammaticale
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
             'Nombre des w
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -133,7 +133,7 @@ Partial Public Class PrimaireDevoirAnalyseGrammaticale
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
             'Nombre des w
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
