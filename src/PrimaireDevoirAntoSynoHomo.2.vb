@@ -412,7 +412,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * choix
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionAntoSynoHomo = ListView5.Items(i)
 
@@ -444,7 +444,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionAntoSynoHomo = ListView5.Items(i)
 
@@ -479,7 +479,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionAntoSynoHomo = ListView5.Items(i)
 
