@@ -46,7 +46,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
             Nombre1.Text = CDbl(Nombre2.Text) * A
 
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionAntoSynoHomo = ListView5.Items.Item(i)
             OperationFait.Text = QuestionAntoSynoHomo.SubItems(0).Text + QuestionAntoSynoHomo.SubItems(1).Text
@@ -80,7 +80,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionAntoSynoHomo = ListView5.Items.Item(i)
             OperationFait.Text = QuestionAntoSynoHomo.SubItems(5).Text + QuestionAntoSynoHomo.SubItems(6).Text + QuestionAntoSynoHomo.SubItems(7).Text
@@ -113,7 +113,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionAntoSynoHomo = ListView5.Items.Item(i)
             OperationFait.Text = QuestionAntoSynoHomo.SubItems(11).Text + QuestionAntoSynoHomo.SubItems(12).Text + QuestionAntoSynoHomo.SubItems(13).Text
