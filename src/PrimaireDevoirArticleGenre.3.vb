@@ -57,7 +57,7 @@ Partial Public Class PrimaireDevoirArticleGenre
             Nombre1.Text = Nombre2.Text * DiviseurCode
 
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             DiviseurCode = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -128,7 +128,7 @@ Partial Public Class PrimaireDevoirArticleGenre
 
 
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -200,7 +200,7 @@ Partial Public Class PrimaireDevoirArticleGenre
 
 
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
