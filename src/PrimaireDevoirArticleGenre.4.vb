@@ -17,7 +17,7 @@ Partial Public Class PrimaireDevoirArticleGenre
             Nombre2.Text = (Int(100 * Rnd() + 0)) + 1
             Nombre1.Text = (Nombre2.Text) * ReglesNiveau1
             i = (ListView5.Items.Count - 1)
-            y = (ListView6.Items.Count - 1)
+            y = (ListView6.Items.Count)
             z = (ListView7.Items.Count - 1)
             ReglesNiveau1 = (ListView8.Items.Count - 1)
             x = (ListView9.Items.Count - 1)
@@ -70,7 +70,7 @@ Partial Public Class PrimaireDevoirArticleGenre
             Nombre1.Text = Int(10000 * Rnd() + 0)
             Nombre2.Text = (Int(100 * Rnd() + 0)) + 1
             i = (ListView5.Items.Count - 1)
-            y = (ListView6.Items.Count - 1)
+            y = (ListView6.Items.Count)
             z = (ListView7.Items.Count - 1)
             k = (ListView8.Items.Count - 1)
             x = (ListView9.Items.Count - 1)
@@ -122,7 +122,7 @@ Partial Public Class PrimaireDevoirArticleGenre
             Nombre1.Text = Int(10000 * Rnd() + 0)
             Nombre2.Text = (Int(100 * Rnd() + 0)) + 1
             i = (ListView5.Items.Count - 1)
-            y = (ListView6.Items.Count - 1)
+            y = (ListView6.Items.Count)
             z = (ListView7.Items.Count - 1)
             k = (ListView8.Items.Count - 1)
             x = (ListView9.Items.Count - 1)
