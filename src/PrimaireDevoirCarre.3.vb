@@ -50,9 +50,9 @@ Partial Public Class PrimaireDevoirCarre
             p = ListView10.Items.Count - 1
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -104,9 +104,9 @@ Partial Public Class PrimaireDevoirCarre
             p = ListView10.Items.Count - 1
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -157,9 +157,9 @@ Partial Public Class PrimaireDevoirCarre
             p = ListView10.Items.Count - 1
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
