@@ -27,9 +27,9 @@ Partial Public Class PrimaireDevoirCarre
             p = ListView10.Items.Count - 1
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = CInt(Int(i * Rnd()))
@@ -88,9 +88,9 @@ Partial Public Class PrimaireDevoirCarre
             p = ListView10.Items.Count - 1
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = CInt(Int(i * Rnd()))
@@ -147,9 +147,9 @@ Partial Public Class PrimaireDevoirCarre
             p = ListView10.Items.Count - 1
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = CInt(Int(i * Rnd()))
