@@ -25,7 +25,7 @@ Partial Public Class PrimaireDevoirCercle
             Tampon1Ok.Text = diametre & "m"
 
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -34,7 +34,7 @@ Partial Public Class PrimaireDevoirCercle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = CInt(Int(i * (Rnd() + 0)))
@@ -93,7 +93,7 @@ Partial Public Class PrimaireDevoirCercle
             Tampon1Ok.Text = peri & "m"
 
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -102,7 +102,7 @@ Partial Public Class PrimaireDevoirCercle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = CInt(Int(i * (Rnd() + 0)))
@@ -160,7 +160,7 @@ Partial Public Class PrimaireDevoirCercle
             Tampon1Ok.Text = surface & "m²"
 
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -169,7 +169,7 @@ Partial Public Class PrimaireDevoirCercle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = CInt(Int(i * (Rnd() + 0)))
