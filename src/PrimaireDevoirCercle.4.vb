@@ -64,7 +64,7 @@ Partial Public Class PrimaireDevoirCercle
             '******************************************
             i = ListView5.Items.Count - 1
 
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
 
             z = ListView7.Items.Count - 1
 
@@ -80,7 +80,7 @@ Partial Public Class PrimaireDevoirCercle
             o = ListView13.Items.Count - 1
 
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
 
             u = ListView16.Items.Count - 1
 
@@ -150,7 +150,7 @@ Partial Public Class PrimaireDevoirCercle
             '******************************************
             i = ListView5.Items.Count - 1
 
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
 
             z = ListView7.Items.Count - 1
 
@@ -165,7 +165,7 @@ Partial Public Class PrimaireDevoirCercle
             o = ListView13.Items.Count - 1
 
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
 
             u = ListView16.Items.Count - 1
 
@@ -233,7 +233,7 @@ Partial Public Class PrimaireDevoirCercle
             '******************************************
             i = ListView5.Items.Count - 1
 
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
 
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -247,7 +247,7 @@ Partial Public Class PrimaireDevoirCercle
             o = ListView13.Items.Count - 1
 
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
 
             u = ListView16.Items.Count - 1
 
