@@ -53,14 +53,14 @@ Partial Public Class PrimaireDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
-            ' With i = Count - 1, Int(i * Rnd()) gives an index from 0 to Count - 2, so the last
-            ' row of a list is never drawn and a one-row list always gives 0. With an empty list
-            ' the value can be -1, and the Items lookup that uses it then throws. The same rule
-            ' holds for every index drawn here.
+            ' With q = Count, Int(q * Rnd()) gives an index from 0 to Count - 1, so every row of
+            ' the list can be drawn and a one-row list always gives 0. With an empty list the
+            ' value is 0, and the Items lookup that uses it then throws. The same rule holds for
+            ' r, the other index read below.
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
@@ -144,8 +144,8 @@ Partial Public Class PrimaireDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
@@ -219,8 +219,8 @@ Partial Public Class PrimaireDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
@@ -291,8 +291,8 @@ Partial Public Class PrimaireDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
@@ -362,8 +362,8 @@ Partial Public Class PrimaireDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
@@ -444,8 +444,8 @@ Partial Public Class PrimaireDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
