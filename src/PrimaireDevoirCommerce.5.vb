@@ -57,12 +57,12 @@ Partial Public Class PrimaireDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
-            ' Int(last index * Rnd()) falls between 0 and Count - 2, so the last row of each list
-            ' is never drawn, and a list with a single row always gives index 0.
+            ' Int(Count * Rnd()) falls between 0 and Count - 1 for q and r, so every row of those
+            ' lists can be drawn, and a list with a single row always gives index 0.
             i = Int((i * Rnd()) + 0)
             y = Int((y * Rnd()) + 0)
             z = Int((z * Rnd()) + 0)
@@ -148,8 +148,8 @@ Partial Public Class PrimaireDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int((i * Rnd()) + 0)
@@ -224,8 +224,8 @@ Partial Public Class PrimaireDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int((i * Rnd()) + 0)
@@ -300,8 +300,8 @@ Partial Public Class PrimaireDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int((i * Rnd()) + 0)
@@ -373,8 +373,8 @@ Partial Public Class PrimaireDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int((i * Rnd()) + 0)
@@ -454,8 +454,8 @@ Partial Public Class PrimaireDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int((i * Rnd()) + 0)
