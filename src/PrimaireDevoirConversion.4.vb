@@ -196,21 +196,21 @@ Partial Public Class PrimaireDevoirConversion
             '----------------------------------------------------------------------------------------------------------
 
             'Définition des index des items pour les caractéristiques des problèmes et des nombres
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
             ' Entier1Tire and ElémentTire are reused here as list indices. The answer must already
             ' be written to Tampon1Ok by this point. If the answer blocks were moved below these
             ' lines, they would work from list sizes instead of the drawn units and value.
-            Entier1Tire = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            ElémentTire = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            Entier1Tire = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            ElémentTire = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             'Détermination de la caractéristiques à prendre dans la prochaine question
             i = CInt(Int((i * (Rnd() + 0))))
@@ -405,18 +405,18 @@ Partial Public Class PrimaireDevoirConversion
             '------------------------------------------------------------------------------------------------------------
 
             'Définition des index des items pour les caractéristiques des problèmes et des nombres
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            Entier1Tire = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            ElémentTire = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            Entier1Tire = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            ElémentTire = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             'Détermination de la caractéristiques à prendre dans la prochaine question
             i = CInt(Int((i * (Rnd() + 0))))
@@ -594,18 +594,18 @@ Partial Public Class PrimaireDevoirConversion
             '------------------------------------------------------------------------------------------------------------
 
             'Définition des index des items pour les caractéristiques des problèmes et des nombres
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            Entier1Tire = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            ElémentTire = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            Entier1Tire = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            ElémentTire = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             'Détermination de la caractéristiques à prendre dans la prochaine question
             i = CInt(Int((i * (Rnd() + 0))))
