@@ -108,18 +108,18 @@ Partial Public Class PrimaireDevoirConversion
             ' From here uniteCible1 and valeur1 are reused as list indices. The expected answer
             ' and the Nombre1/Nombre2 texts must therefore be set before this point. Any code
             ' moved below it would read list sizes instead of the drawn unit and quantity.
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            uniteCible1 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            valeur1 = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            uniteCible1 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            valeur1 = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
             ' Each list must hold at least one item. With Count 1 the index is always 0, while an
             ' empty list makes Items throw.
             i = CInt(Int(i * (Rnd() + 0)))
@@ -251,18 +251,18 @@ Partial Public Class PrimaireDevoirConversion
             ElseIf uniteDepart2 - uniteCible2 = 0 Then
                 Tampon1Ok.Text = CStr(valeur2 / 1)
             End If
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            uniteCible2 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            valeur2 = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            uniteCible2 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            valeur2 = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
             i = CInt(Int(i * (Rnd() + 0)))
             y = CInt(Int(y * (Rnd() + 0)))
             z = CInt(Int(z * (Rnd() + 0)))
@@ -377,20 +377,20 @@ Partial Public Class PrimaireDevoirConversion
             ElseIf uniteDepart3 - uniteCible3 = 0 Then
                 Tampon1Ok.Text = CStr(valeur3 / 1)
             End If
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
             ' As in the other levels, uniteCible3 and valeur3 become list indices from here on, so
             ' the answer must already be stored.
-            uniteCible3 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            valeur3 = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            uniteCible3 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            valeur3 = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
             i = CInt(Int(i * (Rnd() + 0)))
             y = CInt(Int(y * (Rnd() + 0)))
             z = CInt(Int(z * (Rnd() + 0)))
