@@ -77,23 +77,23 @@ Partial Public Class PrimaireDevoirDecimaux
             Tampon2Ok.Text = Math.Round(Math.Round(Dividende / Diviseur, 3) - Math.Floor(Dividende / Diviseur), 3)
 
             'listview
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
             ' The dividend and divisor are reused as list indices here, so every computation that
             ' uses them as numbers has to come before this line.
-            Dividende = ListView11.Items.Count - 1
-            Diviseur = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            Dividende = ListView11.Items.Count
+            Diviseur = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
-            ' Each index falls between 0 and Count - 2. An empty list gives -1 (or 0 when Rnd
-            ' returns 0), and the Items lookup below then throws.
+            ' Each index read below falls between 0 and Count - 1. An empty list gives 0, and the
+            ' Items lookup below then throws.
             i = Int(i * Rnd()) + 0
             y = Int(y * Rnd()) + 0
             z = Int(z * Rnd()) + 0
@@ -183,19 +183,19 @@ Partial Public Class PrimaireDevoirDecimaux
             End If
 
             'listview
-            TirageSigne = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            Diviseur2 = ListView10.Items.Count - 1
-            Dividende = ListView11.Items.Count - 1
-            Diviseur = ListView12.Items.Count - 1
-            Dividende2 = ListView13.Items.Count - 1
+            TirageSigne = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            Diviseur2 = ListView10.Items.Count
+            Dividende = ListView11.Items.Count
+            Diviseur = ListView12.Items.Count
+            Dividende2 = ListView13.Items.Count
             ' Entier is reused as an index after it has gone into the first number.
             Entier = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             TirageSigne = Int(TirageSigne * Rnd()) + 0
             y = Int(y * Rnd()) + 0
@@ -272,18 +272,18 @@ Partial Public Class PrimaireDevoirDecimaux
             Tampon1Ok.Text = Math.Max(Math.Round(Dividende / Diviseur, 3), Math.Round(Dividende2 / Diviseur2, 3))
 
             'listview
-            IndexAddition = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            Diviseur2 = ListView10.Items.Count - 1
-            Dividende = ListView11.Items.Count - 1
-            Diviseur = ListView12.Items.Count - 1
+            IndexAddition = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            Diviseur2 = ListView10.Items.Count
+            Dividende = ListView11.Items.Count
+            Diviseur = ListView12.Items.Count
             Dividende2 = ListView13.Items.Count - 1
             Entier = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             IndexAddition = Int(IndexAddition * Rnd()) + 0
             y = Int(y * Rnd()) + 0
