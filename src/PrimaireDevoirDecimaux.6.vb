@@ -31,18 +31,18 @@ Partial Public Class PrimaireDevoirDecimaux
             'l'Item(0) sert à donner le temps de réponse de la fiche
             '-------------------------------------------------------
             Dim v As Integer
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            v = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            N1 = ListView11.Items.Count - 1
-            N2 = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            v = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            N1 = ListView11.Items.Count
+            N2 = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -129,18 +129,18 @@ Partial Public Class PrimaireDevoirDecimaux
             'variable nécessaire pour appeler l'element hasard de la ListView
             'l'Item(0) sert à donner le temps de réponse de la fiche
             '-------------------------------------------------------
-            v = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            N6 = ListView10.Items.Count - 1
-            N3 = ListView11.Items.Count - 1
-            N4 = ListView12.Items.Count - 1
-            N5 = ListView13.Items.Count - 1
+            v = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            N6 = ListView10.Items.Count
+            N3 = ListView11.Items.Count
+            N4 = ListView12.Items.Count
+            N5 = ListView13.Items.Count
             N7 = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             v = Int(v * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -214,18 +214,18 @@ Partial Public Class PrimaireDevoirDecimaux
             'l'Item(0) sert à donner le temps de réponse de la fiche
             '-------------------------------------------------------
             Dim v As Integer
-            v = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            N6 = ListView10.Items.Count - 1
-            N3 = ListView11.Items.Count - 1
-            N4 = ListView12.Items.Count - 1
-            N5 = ListView13.Items.Count - 1
+            v = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            N6 = ListView10.Items.Count
+            N3 = ListView11.Items.Count
+            N4 = ListView12.Items.Count
+            N5 = ListView13.Items.Count
             N7 = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             v = Int(v * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
