@@ -300,7 +300,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
             Nombre2.Text = Int(100 * Rnd()) + 1
             Nombre1.Text = Nombre2.Text * Question
 
-            i = ListView5.Items.Count() - 1
+            i = ListView5.Items.Count()
             i = Int(i * Rnd()) + 0
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             ' The four fields are joined with no separator, so any spaces must already be in the
@@ -335,7 +335,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * Rnd()) + 0
             Nombre2.Text = Int(100 * Rnd()) + 1
-            i = ListView5.Items.Count() - 1
+            i = ListView5.Items.Count()
             i = Int(i * Rnd()) + 0
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             ' Group 1, "Auxiliaire avoir": fields 5 to 7, answer in field 8.
@@ -369,7 +369,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * Rnd()) + 0
             Nombre2.Text = Int(100 * Rnd()) + 1
-            i = ListView5.Items.Count() - 1
+            i = ListView5.Items.Count()
             i = Int(i * Rnd()) + 0
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             ' Group 2, first-group verbs: fields 9 to 11, answer in field 12.
@@ -401,7 +401,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * Rnd()) + 0
             Nombre2.Text = Int(100 * Rnd()) + 1
-            i = ListView5.Items.Count() - 1
+            i = ListView5.Items.Count()
             i = Int(i * Rnd()) + 0
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             ' Group 3, second-group verbs: fields 13 to 15, answer in field 16.
@@ -432,7 +432,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * Rnd()) + 0
             Nombre2.Text = Int(100 * Rnd()) + 1
-            i = ListView5.Items.Count() - 1
+            i = ListView5.Items.Count()
             i = Int(i * Rnd()) + 0
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             ' Group 4, third-group verbs: fields 17 to 19, answer in field 20, the last field
