@@ -350,7 +350,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * valeur_a
             'Operation
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text & QuestionFuturSimpleIndicatif.SubItems(1).Text & QuestionFuturSimpleIndicatif.SubItems(2).Text & QuestionFuturSimpleIndicatif.SubItems(3).Text
@@ -379,7 +379,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             'Operation
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text & QuestionFuturSimpleIndicatif.SubItems(5).Text & QuestionFuturSimpleIndicatif.SubItems(6).Text & QuestionFuturSimpleIndicatif.SubItems(7).Text
@@ -408,7 +408,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             'Operation
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text & QuestionFuturSimpleIndicatif.SubItems(9).Text & QuestionFuturSimpleIndicatif.SubItems(10).Text & QuestionFuturSimpleIndicatif.SubItems(11).Text
@@ -438,7 +438,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             'Operation
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text & QuestionFuturSimpleIndicatif.SubItems(13).Text & QuestionFuturSimpleIndicatif.SubItems(14).Text & QuestionFuturSimpleIndicatif.SubItems(15).Text
@@ -468,7 +468,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             'Operation
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text & QuestionFuturSimpleIndicatif.SubItems(17).Text & QuestionFuturSimpleIndicatif.SubItems(18).Text & QuestionFuturSimpleIndicatif.SubItems(19).Text
