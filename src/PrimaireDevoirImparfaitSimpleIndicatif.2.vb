@@ -345,9 +345,9 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = CDbl(Nombre2.Text) * Multiple
 
-            ' The pick covers indexes 0 to Count-2. With 10 question lines, i = Int(9 * Rnd())
-            ' gives 0 to 8. An empty file gives i = -1 in almost every draw, and Items(-1) throws.
-            i = ListView5.Items.Count() - 1
+            ' The pick covers indexes 0 to Count-1. With 10 question lines, i = Int(10 * Rnd())
+            ' gives 0 to 9. An empty file gives i = 0, and Items(0) throws.
+            i = ListView5.Items.Count()
             i = Int(i * (Rnd() + 0))
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
 
@@ -396,7 +396,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count() - 1
+            i = ListView5.Items.Count()
             i = Int(i * (Rnd() + 0))
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
 
@@ -440,7 +440,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count() - 1
+            i = ListView5.Items.Count()
             i = Int(i * (Rnd() + 0))
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
 
@@ -482,7 +482,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count() - 1
+            i = ListView5.Items.Count()
             i = Int(i * (Rnd() + 0))
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
 
@@ -525,7 +525,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count() - 1
+            i = ListView5.Items.Count()
             i = Int(i * (Rnd() + 0))
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
 
