@@ -384,7 +384,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * Compteur1
 
-            i = (ListView5.Items.Count) - 1
+            i = (ListView5.Items.Count)
             i = Int(i * (Rnd() + 0))
 
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
@@ -421,7 +421,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = (ListView5.Items.Count) - 1
+            i = (ListView5.Items.Count)
             i = Int(i * (Rnd() + 0))
 
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
@@ -457,7 +457,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = (ListView5.Items.Count) - 1
+            i = (ListView5.Items.Count)
             i = Int(i * (Rnd() + 0))
 
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
@@ -493,7 +493,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = (ListView5.Items.Count) - 1
+            i = (ListView5.Items.Count)
             i = Int(i * (Rnd() + 0))
 
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
@@ -529,7 +529,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = (ListView5.Items.Count) - 1
+            i = (ListView5.Items.Count)
             i = Int(i * (Rnd() + 0))
 
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
