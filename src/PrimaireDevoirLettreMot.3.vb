@@ -59,7 +59,7 @@ Partial Public Class PrimaireDevoirLettreMot
             a = Int(20 * Rnd() + 0)
             Nombre2.Text = Int(100 * Rnd() + 1)
             Nombre1.Text = Nombre2.Text * a
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             a = ListView8.Items.Count - 1
@@ -119,7 +119,7 @@ Partial Public Class PrimaireDevoirLettreMot
             Nombre1.Text = Int(10000 * Rnd() + 0)
             Nombre2.Text = Int(100 * Rnd() + 1)
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -183,7 +183,7 @@ Partial Public Class PrimaireDevoirLettreMot
             Nombre1.Text = Int(10000 * Rnd() + 0)
             Nombre2.Text = Int(100 * Rnd() + 1)
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
