@@ -15,7 +15,7 @@ Partial Public Class PrimaireDevoirLettreMot
             de1 = Int(20 * (Rnd() + 0)) '20 premieres table de multiplication
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * de1
-            i = (ListView5.Items.Count - 1)
+            i = (ListView5.Items.Count)
             y = (ListView6.Items.Count - 1)
             z = (ListView7.Items.Count - 1)
             de1 = (ListView8.Items.Count - 1)
@@ -71,7 +71,7 @@ Partial Public Class PrimaireDevoirLettreMot
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = (ListView5.Items.Count - 1)
+            i = (ListView5.Items.Count)
             y = (ListView6.Items.Count - 1)
             z = (ListView7.Items.Count - 1)
             k = (ListView8.Items.Count - 1)
@@ -125,7 +125,7 @@ Partial Public Class PrimaireDevoirLettreMot
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = (ListView5.Items.Count - 1)
+            i = (ListView5.Items.Count)
             y = (ListView6.Items.Count - 1)
             z = (ListView7.Items.Count - 1)
             k = (ListView8.Items.Count - 1)
