@@ -379,21 +379,21 @@ Partial Public Class PrimaireDevoirMultiplication
             ' number from 0 to 9.
             Nombre1.Text = Int(10 * Rnd())
             Nombre2.Text = Int(10 * Rnd())
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            m = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            m = ListView11.Items.Count
+            n = ListView12.Items.Count
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1 '  Prénom des enfants 
-            ' Each index becomes Int((Count - 1) * Rnd), which falls between 0 and Count - 2. With
-            ' 5 rows and Rnd 0.9 this gives Int(3.6) = 3. A list with one row always gives 0, and
-            ' an empty list gives -1, so the Items lookups below throw.
+            u = ListView16.Items.Count '  Prénom des enfants 
+            ' Each index read below becomes Int(Count * Rnd), which falls between 0 and Count - 1.
+            ' With 5 rows and Rnd 0.9 this gives Int(4.5) = 4. A list with one row always gives 0,
+            ' and an empty list gives 0 too, so the Items lookups below throw.
             i = Int(i * Rnd()) ' CONDITIONS ALEATOIRES PAR RAPPORT AU NOMBRE DE TEXTE SAISI 
             y = Int(y * Rnd()) ' CONDITIONS ALEATOIRES PAR RAPPORT AU NOMBRE DE TEXTE SAISI 
             z = Int(z * Rnd()) ' CONDITIONS ALEATOIRES PAR RAPPORT AU NOMBRE DE TEXTE SAISI 
@@ -452,18 +452,18 @@ Partial Public Class PrimaireDevoirMultiplication
             ' for Nombre2.
             Nombre1.Text = Int(100 * Rnd())
             Nombre2.Text = Int(100 * Rnd()) + 100
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            m = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            m = ListView11.Items.Count
+            n = ListView12.Items.Count
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1 '  Prénom des enfants 
+            u = ListView16.Items.Count '  Prénom des enfants 
             i = Int(i * Rnd()) ' CONDITIONS ALEATOIRES PAR RAPPORT AU NOMBRE DE TEXTE SAISI 
             y = Int(y * Rnd()) ' CONDITIONS ALEATOIRES PAR RAPPORT AU NOMBRE DE TEXTE SAISI 
             z = Int(z * Rnd()) ' CONDITIONS ALEATOIRES PAR RAPPORT AU NOMBRE DE TEXTE SAISI 
@@ -516,18 +516,18 @@ Partial Public Class PrimaireDevoirMultiplication
             Nombre1.Text = Int(100 * Rnd())
             ' Nombre2 ranges from 50000 to 149999. Rnd 0.42 gives 42000 + 50000 = 92000.
             Nombre2.Text = Int(100000 * Rnd()) + 50000
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            m = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            m = ListView11.Items.Count
+            n = ListView12.Items.Count
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1 '  Prénom des enfants 
+            u = ListView16.Items.Count '  Prénom des enfants 
             i = Int(i * Rnd()) ' CONDITIONS ALEATOIRES PAR RAPPORT AU NOMBRE DE TEXTE SAISI 
             y = Int(y * Rnd()) ' CONDITIONS ALEATOIRES PAR RAPPORT AU NOMBRE DE TEXTE SAISI 
             z = Int(z * Rnd()) ' CONDITIONS ALEATOIRES PAR RAPPORT AU NOMBRE DE TEXTE SAISI 
