@@ -77,7 +77,7 @@ Partial Public Class PrimaireDevoirOrthographeAdverbe
             multiplicateur = Int(20 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * multiplicateur
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             multiplicateur = ListView8.Items.Count - 1
@@ -134,7 +134,7 @@ Partial Public Class PrimaireDevoirOrthographeAdverbe
             ' renvoie un nombre aléatoire à virgule flottante dans la plage [0, 1[
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -191,7 +191,7 @@ Partial Public Class PrimaireDevoirOrthographeAdverbe
             ' renvoie un nombre aléatoire à virgule flottante dans la plage [0, 1[
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
