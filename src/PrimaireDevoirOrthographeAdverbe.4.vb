@@ -17,7 +17,7 @@ Partial Public Class PrimaireDevoirOrthographeAdverbe
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = CDbl(Nombre2.Text) * valeur
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             valeur = ListView8.Items.Count - 1
@@ -78,7 +78,7 @@ Partial Public Class PrimaireDevoirOrthographeAdverbe
             Nombre1.Text = Int(10000 * Rnd() + 0)
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -138,7 +138,7 @@ Partial Public Class PrimaireDevoirOrthographeAdverbe
 
             'le nombre ne peut pas etre superieur au nombre de choix
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
