@@ -382,10 +382,10 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
             Nombre1.Text = Nombre2.Text * Intensive ''Nombre1 ou Nombre 2
             'Entrée de l'üopération avec la matière et la leçon de la table, la ligne et la colonne
 
-            i = ListView5.Items.Count - 1
-            ' Rnd returns a value in [0, 1), so the index runs from 0 to Count - 2. With 5 rows, i
-            ' starts at 4 and Int(4 * Rnd()) gives 0 to 3. With 1 row the index is always 0. With
-            ' no rows, i is -1 and Int floors -1 * Rnd() to -1 or 0, so Items(i) can throw.
+            i = ListView5.Items.Count
+            ' Rnd returns a value in [0, 1), so the index runs from 0 to Count - 1. With 5 rows, i
+            ' starts at 5 and Int(5 * Rnd()) gives 0 to 4. With 1 row the index is always 0. With
+            ' no rows, i is 0 and Int(0 * Rnd()) is 0, so Items(i) throws.
             i = Int(i * (Rnd() + 0))
 
             QuestionPasseComposeIndicatif = ListView5.Items(i)
@@ -442,7 +442,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
 
             'Entrée de l'üopération avec la matière et la leçon de la table, la ligne et la colonne
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
 
             QuestionPasseComposeIndicatif = ListView5.Items(i)
@@ -491,7 +491,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
 
             'Entrée de l'üopération avec la matière et la leçon de la table, la ligne et la colonne
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
 
             QuestionPasseComposeIndicatif = ListView5.Items(i)
@@ -539,7 +539,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
 
             'Entrée de l'üopération avec la matière et la leçon de la table, la ligne et la colonne
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
 
             QuestionPasseComposeIndicatif = ListView5.Items(i)
@@ -586,7 +586,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
 
             'Entrée de l'üopération avec la matière et la leçon de la table, la ligne et la colonne
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
 
             QuestionPasseComposeIndicatif = ListView5.Items(i)
