@@ -384,7 +384,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
             Dim ibis As Integer = Int(20 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * ibis
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseComposeIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseComposeIndicatif.SubItems(0).Text & QuestionPasseComposeIndicatif.SubItems(1).Text & QuestionPasseComposeIndicatif.SubItems(2).Text & QuestionPasseComposeIndicatif.SubItems(3).Text
@@ -414,7 +414,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseComposeIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseComposeIndicatif.SubItems(0).Text & QuestionPasseComposeIndicatif.SubItems(5).Text & QuestionPasseComposeIndicatif.SubItems(6).Text & QuestionPasseComposeIndicatif.SubItems(7).Text
@@ -444,7 +444,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseComposeIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseComposeIndicatif.SubItems(0).Text & QuestionPasseComposeIndicatif.SubItems(9).Text & QuestionPasseComposeIndicatif.SubItems(10).Text & QuestionPasseComposeIndicatif.SubItems(11).Text
@@ -473,7 +473,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseComposeIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseComposeIndicatif.SubItems(0).Text & QuestionPasseComposeIndicatif.SubItems(13).Text & QuestionPasseComposeIndicatif.SubItems(14).Text & QuestionPasseComposeIndicatif.SubItems(15).Text
@@ -502,7 +502,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseComposeIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseComposeIndicatif.SubItems(0).Text & QuestionPasseComposeIndicatif.SubItems(17).Text & QuestionPasseComposeIndicatif.SubItems(18).Text & QuestionPasseComposeIndicatif.SubItems(19).Text
