@@ -363,9 +363,9 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
             Lecon = Int(20 * Rnd() + 0)
             Nombre2.Text = Int(100 * Rnd() + 0) + 1
             Nombre1.Text = Nombre2.Text * Lecon
-            ' The index drawn is from 0 to Count - 2. For example, 5 rows give 0 to 3. With no
-            ' rows, i becomes -1 and the lookup throws.
-            i = ListView5.Items.Count - 1
+            ' The index drawn is from 0 to Count - 1. For example, 5 rows give 0 to 4. With no
+            ' rows, i stays 0 and the lookup throws.
+            i = ListView5.Items.Count
             i = Int(i * Rnd() + 0)
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             ' The fields are joined with no separator, so any spaces must already be in the file.
@@ -396,7 +396,7 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
             ' Nombre1 is from 0 to 9999 and Nombre2 is from 1 to 100.
             Nombre1.Text = Int(10000 * Rnd() + 0)
             Nombre2.Text = Int(100 * Rnd() + 0) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd() + 0)
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseSimpleIndicatif.SubItems(0).Text & QuestionPasseSimpleIndicatif.SubItems(5).Text & QuestionPasseSimpleIndicatif.SubItems(6).Text & QuestionPasseSimpleIndicatif.SubItems(7).Text
@@ -427,7 +427,7 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * Rnd() + 0)
             Nombre2.Text = Int(100 * Rnd() + 0) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd() + 0)
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             ' Group 2: question text from columns 0 and 9 to 11, answer in column 12.
@@ -457,7 +457,7 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * Rnd() + 0)
             Nombre2.Text = Int(100 * Rnd() + 0) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd() + 0)
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             ' Group 3: question text from columns 0 and 13 to 15, answer in column 16.
@@ -488,7 +488,7 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * Rnd() + 0)
             Nombre2.Text = Int(100 * Rnd() + 0) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd() + 0)
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             ' Group 4: question text from columns 0 and 17 to 19, answer in column 20. This is the
