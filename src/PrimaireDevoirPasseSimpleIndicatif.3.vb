@@ -365,7 +365,7 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = CDbl(Nombre2.Text) * nombreR
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseSimpleIndicatif.SubItems.Item(0).Text + QuestionPasseSimpleIndicatif.SubItems.Item(1).Text + QuestionPasseSimpleIndicatif.SubItems.Item(2).Text + QuestionPasseSimpleIndicatif.SubItems.Item(3).Text
@@ -395,7 +395,7 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseSimpleIndicatif.SubItems.Item(0).Text + QuestionPasseSimpleIndicatif.SubItems.Item(5).Text + QuestionPasseSimpleIndicatif.SubItems.Item(6).Text + QuestionPasseSimpleIndicatif.SubItems.Item(7).Text
@@ -423,7 +423,7 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseSimpleIndicatif.SubItems.Item(0).Text + QuestionPasseSimpleIndicatif.SubItems.Item(9).Text + QuestionPasseSimpleIndicatif.SubItems.Item(10).Text + QuestionPasseSimpleIndicatif.SubItems.Item(11).Text
@@ -451,7 +451,7 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseSimpleIndicatif.SubItems.Item(0).Text + QuestionPasseSimpleIndicatif.SubItems.Item(13).Text + QuestionPasseSimpleIndicatif.SubItems.Item(14).Text + QuestionPasseSimpleIndicatif.SubItems.Item(15).Text
@@ -479,7 +479,7 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPasseSimpleIndicatif.SubItems.Item(0).Text + QuestionPasseSimpleIndicatif.SubItems.Item(17).Text + QuestionPasseSimpleIndicatif.SubItems.Item(18).Text + QuestionPasseSimpleIndicatif.SubItems.Item(19).Text
