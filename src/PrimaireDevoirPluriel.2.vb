@@ -46,7 +46,7 @@ Partial Public Class PrimaireDevoirPluriel
         nb = Int(20 * (Rnd() + 0))
         Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
         Nombre1.Text = Nombre2.Text * nb
-        i = ListView5.Items.Count - 1
+        i = ListView5.Items.Count
 
         i = Int(i * (Rnd() + 0))
         QuestionPluriel = ListView5.Items(i)
@@ -431,7 +431,7 @@ Partial Public Class PrimaireDevoirPluriel
         nb = Int(20 * (Rnd() + 0))
         Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
         Nombre1.Text = Nombre2.Text * nb
-        i = ListView5.Items.Count - 1
+        i = ListView5.Items.Count
 
         i = Int(i * (Rnd() + 0))
         QuestionPluriel = ListView5.Items(i)
