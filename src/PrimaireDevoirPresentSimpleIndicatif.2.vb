@@ -290,7 +290,7 @@ Partial Public Class PrimaireDevoirPresentSimpleIndicatif
             ' relies on implicit conversion between text and numbers.
             Nombre1.Text = Nombre2.Text * letNombre1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             ' Rnd returns a value in [0, 1), and Int truncates the product to a whole row index.
             ' Randomize runs before each draw, so the seed comes from the system timer each time.
             i = Int(i * (Rnd() + 0)) 'génération d'un nombre aléatoire pour choisir la question
@@ -335,7 +335,7 @@ Partial Public Class PrimaireDevoirPresentSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0)) 'génération d'un nombre aléatoire pour choisir la question
             QuestionPresentSimpleIndicatif = ListView5.Items(i)
 
@@ -369,7 +369,7 @@ Partial Public Class PrimaireDevoirPresentSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0)) 'génération d'un nombre aléatoire pour choisir la question
 
             QuestionPresentSimpleIndicatif = ListView5.Items(i)
@@ -402,7 +402,7 @@ Partial Public Class PrimaireDevoirPresentSimpleIndicatif
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0)) 'génération d'un nombre aléatoire pour choisir la question
             QuestionPresentSimpleIndicatif = ListView5.Items(i)
 
@@ -434,7 +434,7 @@ Partial Public Class PrimaireDevoirPresentSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0)) 'génération d'un nombre aléatoire pour choisir la question
             QuestionPresentSimpleIndicatif = ListView5.Items(i)
 
