@@ -274,7 +274,7 @@ Partial Public Class PrimaireDevoirPronom
             nbr = Int(20 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * nbr
-            i = ListView5.Items.Count() - 1
+            i = ListView5.Items.Count()
             i = Int(i * (Rnd() + 0))
             QuestionPronom = ListView5.Items(i)
             OperationFait.Text = QuestionPronom.SubItems(0).Text + QuestionPronom.SubItems(1).Text
@@ -300,7 +300,7 @@ Partial Public Class PrimaireDevoirPronom
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count() - 1
+            i = ListView5.Items.Count()
             i = Int(i * (Rnd() + 0))
             QuestionPronom = ListView5.Items(i)
             OperationFait.Text = QuestionPronom.SubItems(3).Text + QuestionPronom.SubItems(4).Text
@@ -329,7 +329,7 @@ Partial Public Class PrimaireDevoirPronom
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count() - 1
+            i = ListView5.Items.Count()
             i = Int(i * (Rnd() + 0))
             QuestionPronom = ListView5.Items(i)
             OperationFait.Text = QuestionPronom.SubItems(6).Text + QuestionPronom.SubItems(7).Text + QuestionPronom.SubItems(8).Text + QuestionPronom.SubItems(9).Text
