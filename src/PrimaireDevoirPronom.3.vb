@@ -12,7 +12,7 @@ Partial Public Class PrimaireDevoirPronom
             Nombre3 = Int(20 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = CDbl(Nombre2.Text) * Nombre3
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPronom = ListView5.Items(i)
             OperationFait.Text = QuestionPronom.SubItems.Item(0).Text & QuestionPronom.SubItems.Item(1).Text
@@ -41,7 +41,7 @@ Partial Public Class PrimaireDevoirPronom
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPronom = ListView5.Items(i)
             OperationFait.Text = QuestionPronom.SubItems.Item(3).Text & QuestionPronom.SubItems.Item(4).Text
@@ -69,7 +69,7 @@ Partial Public Class PrimaireDevoirPronom
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPronom = ListView5.Items(i)
             OperationFait.Text = QuestionPronom.SubItems.Item(6).Text & QuestionPronom.SubItems.Item(7).Text _
