@@ -50,8 +50,8 @@ Partial Public Class PrimaireDevoirRectangle
             ' Expected answer, with unit. Example: (62 + 38) * 2 = 200m.
             Tampon1Ok.Text = ((Longueur + Largeur) * (2)) & "m"
             ' ListView5 and ListView15 must hold at least one item. With an empty list the index
-            ' stays negative or hits no item, and the Item lookup throws.
-            i = ListView5.Items.Count - (1)
+            ' is 0 and hits no item, and the Item lookup throws.
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - (1)
             z = ListView7.Items.Count - (1)
             k = ListView8.Items.Count - (1)
@@ -61,7 +61,7 @@ Partial Public Class PrimaireDevoirRectangle
             n = ListView12.Items.Count - (1)
             o = ListView13.Items.Count - (1)
             q = ListView14.Items.Count - (1)
-            r = ListView15.Items.Count - (1)
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - (1)
             i = Int(i * Rnd())
             y = Int(y * Rnd())
@@ -116,7 +116,7 @@ Partial Public Class PrimaireDevoirRectangle
             Largeur = (lar - lon).ToString
             ' Example: 62 * 38 = 2356m².
             Tampon1Ok.Text = ((Longueur * Largeur) & "m²")
-            i = ListView5.Items.Count - (1)
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - (1)
             z = ListView7.Items.Count - (1)
             k = ListView8.Items.Count - (1)
@@ -126,7 +126,7 @@ Partial Public Class PrimaireDevoirRectangle
             n = ListView12.Items.Count - (1)
             o = ListView13.Items.Count - (1)
             q = ListView14.Items.Count - (1)
-            r = ListView15.Items.Count - (1)
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - (1)
             i = Int(i * Rnd())
             y = Int(y * Rnd())
@@ -179,7 +179,7 @@ Partial Public Class PrimaireDevoirRectangle
             Peri = ((Longueur + Largeur) * 2)
             ' The expected answer is the width, not the perimeter.
             Tampon1Ok.Text = (Largeur) & "m"
-            i = ListView5.Items.Count - (1)
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - (1)
             z = ListView7.Items.Count - (1)
             k = ListView8.Items.Count - (1)
@@ -189,7 +189,7 @@ Partial Public Class PrimaireDevoirRectangle
             n = ListView12.Items.Count - (1)
             o = ListView13.Items.Count - (1)
             q = ListView14.Items.Count - (1)
-            r = ListView15.Items.Count - (1)
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - (1)
             i = Int(i * Rnd())
             y = Int(y * Rnd())
