@@ -15,7 +15,7 @@ Partial Public Class PrimaireDevoirRectangle
             Largeur = (lar - lon).ToString
             Tampon1Ok.Text = ((Longueur + Largeur) * 2).ToString + "m"
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             nb1 = ListView8.Items.Count - 1
@@ -25,7 +25,7 @@ Partial Public Class PrimaireDevoirRectangle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
@@ -77,7 +77,7 @@ Partial Public Class PrimaireDevoirRectangle
             Longueur = (lar + lon).ToString
             Largeur = (lar - lon).ToString
             Tampon1Ok.Text = (Longueur * Largeur).ToString + "m²"
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -87,7 +87,7 @@ Partial Public Class PrimaireDevoirRectangle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
@@ -138,7 +138,7 @@ Partial Public Class PrimaireDevoirRectangle
             Largeur = (lar - lon).ToString
             Peri = (Longueur + Largeur) * 2
             Tampon1Ok.Text = Largeur.ToString + "m"
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -148,7 +148,7 @@ Partial Public Class PrimaireDevoirRectangle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
