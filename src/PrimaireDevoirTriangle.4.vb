@@ -93,14 +93,14 @@ Partial Public Class PrimaireDevoirTriangle
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
+            p = ListView10.Items.Count
 
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
 
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * Rnd() + 0)
@@ -204,7 +204,7 @@ Partial Public Class PrimaireDevoirTriangle
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
+            p = ListView10.Items.Count
 
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
@@ -212,7 +212,7 @@ Partial Public Class PrimaireDevoirTriangle
 
 
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * Rnd() + 0)
@@ -309,14 +309,14 @@ Partial Public Class PrimaireDevoirTriangle
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
+            p = ListView10.Items.Count
 
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
 
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * Rnd() + 0)
