@@ -62,7 +62,7 @@ Partial Public Class PrimaryDevoirAdjectifs
             Me.Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Me.Nombre1.Text = CDbl(Me.Nombre2.Text) * r
 
-            Me.i = Me.ListView5.Items.Count - 1
+            Me.i = Me.ListView5.Items.Count
             Me.y = Me.ListView6.Items.Count - 1
             Me.z = Me.ListView7.Items.Count - 1
             r = Me.ListView8.Items.Count - 1
@@ -113,7 +113,7 @@ Partial Public Class PrimaryDevoirAdjectifs
             Randomize()
             Me.Nombre1.Text = Int(10000 * (Rnd() + 0))
             Me.Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            Me.i = Me.ListView5.Items.Count - 1
+            Me.i = Me.ListView5.Items.Count
             Me.y = Me.ListView6.Items.Count - 1
             Me.z = Me.ListView7.Items.Count - 1
             Me.k = Me.ListView8.Items.Count - 1
@@ -167,7 +167,7 @@ Partial Public Class PrimaryDevoirAdjectifs
 
             Me.Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            Me.i = Me.ListView5.Items.Count - 1
+            Me.i = Me.ListView5.Items.Count
             Me.y = Me.ListView6.Items.Count - 1
             Me.z = Me.ListView7.Items.Count - 1
             Me.k = Me.ListView8.Items.Count - 1
