@@ -20,7 +20,7 @@ Partial Public Class PrimaryDevoirAdjectifs
             Nombre2.Text = Int(100 * Rnd()) + 1
             Nombre1.Text = Nombre2.Text * s
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             s = ListView8.Items.Count - 1
@@ -81,7 +81,7 @@ Partial Public Class PrimaryDevoirAdjectifs
             Nombre1.Text = Int(10000 * Rnd()) + 0
             Nombre2.Text = Int(100 * Rnd()) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -141,7 +141,7 @@ Partial Public Class PrimaryDevoirAdjectifs
             Nombre1.Text = Int(10000 * Rnd()) + 0
             Nombre2.Text = Int(100 * Rnd()) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
