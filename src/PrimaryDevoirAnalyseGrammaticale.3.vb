@@ -64,7 +64,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
             facteur = Int(20 * (Rnd() + 0))
             Me.Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Me.Nombre1.Text = Me.Nombre2.Text * facteur
-            Me.i = Me.ListView5.Items.Count - 1
+            Me.i = Me.ListView5.Items.Count
             y = Me.ListView6.Items.Count - 1
             z = Me.ListView7.Items.Count - 1
             facteur = Me.ListView8.Items.Count - 1
@@ -124,7 +124,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
             Me.Nombre1.Text = Int(10000 * (Rnd() + 0))
             Me.Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            Me.i = Me.ListView5.Items.Count - 1  'Cherche le nombre total de lignes dans le fichier
+            Me.i = Me.ListView5.Items.Count  'Cherche le nombre total de lignes dans le fichier
             y = Me.ListView6.Items.Count - 1
             z = Me.ListView7.Items.Count - 1
             k = Me.ListView8.Items.Count - 1
@@ -181,7 +181,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
             Me.Nombre1.Text = Int(10000 * (Rnd() + 0))
             Me.Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            Me.i = Me.ListView5.Items.Count - 1  'Cherche le nombre total de lignes dans le fichier
+            Me.i = Me.ListView5.Items.Count  'Cherche le nombre total de lignes dans le fichier
 
             y = Me.ListView6.Items.Count - 1
             z = Me.ListView7.Items.Count - 1
