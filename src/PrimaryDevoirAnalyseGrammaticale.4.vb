@@ -11,7 +11,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
             multiplicateur = Int(20 * (Rnd() + 0))
             Nombre2.Text = CStr(Int(100 * (Rnd() + 0)) + 1)
             Nombre1.Text = CDbl(Nombre2.Text) * multiplicateur
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             multiplicateur = ListView8.Items.Count - 1
@@ -63,7 +63,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
             Randomize()
             Nombre1.Text = CStr(Int(10000 * (Rnd() + 0)))
             Nombre2.Text = CStr(Int(100 * (Rnd() + 0)) + 1)
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -113,7 +113,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
             Randomize()
             Nombre1.Text = CStr(Int(10000 * (Rnd() + 0)))
             Nombre2.Text = CStr(Int(100 * (Rnd() + 0)) + 1)
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
