@@ -220,7 +220,7 @@ Partial Public Class PrimaryDevoirAntoSynoHomo
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * x
             'variable aleatoire pour recuperer ll'equation dans le fichier questionnaire
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int((i) * (Rnd() + 0))
             QuestionAntoSynoHomo = ListView5.Items(i)
             OperationFait.Text = QuestionAntoSynoHomo.SubItems(0).Text & QuestionAntoSynoHomo.SubItems(1).Text
@@ -248,7 +248,7 @@ Partial Public Class PrimaryDevoirAntoSynoHomo
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             'variable aleatoire pour recuperer ll'equation dans le fichier questionnaire
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int((i) * (Rnd() + 0))
             QuestionAntoSynoHomo = ListView5.Items(i)
             OperationFait.Text = QuestionAntoSynoHomo.SubItems(5).Text & QuestionAntoSynoHomo.SubItems(6).Text & QuestionAntoSynoHomo.SubItems(7).Text
@@ -279,7 +279,7 @@ Partial Public Class PrimaryDevoirAntoSynoHomo
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             'variable aleatoire pour recuperer ll'equation dans le fichier questionnaire
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int((i) * (Rnd() + 0))
             QuestionAntoSynoHomo = ListView5.Items(i)
             OperationFait.Text = QuestionAntoSynoHomo.SubItems(11).Text & QuestionAntoSynoHomo.SubItems(12).Text & QuestionAntoSynoHomo.SubItems(13).Text
