@@ -50,7 +50,7 @@ Partial Public Class PrimaryDevoirAntoSynoHomo
             Q = Int(20 * Rnd())
             Nombre2.Text = Int(100 * Rnd()) + 1
             Nombre1.Text = Nombre2.Text * Q
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd())
             QuestionAntoSynoHomo = ListView5.Items(i)
             OperationFait.Text = QuestionAntoSynoHomo.SubItems(0).Text & QuestionAntoSynoHomo.SubItems(1).Text
@@ -78,7 +78,7 @@ Partial Public Class PrimaryDevoirAntoSynoHomo
             Randomize()
             Nombre1.Text = Int(10000 * Rnd())
             Nombre2.Text = Int(100 * Rnd()) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd())
             QuestionAntoSynoHomo = ListView5.Items(i)
             OperationFait.Text = QuestionAntoSynoHomo.SubItems(5).Text & QuestionAntoSynoHomo.SubItems(6).Text & QuestionAntoSynoHomo.SubItems(7).Text
@@ -106,7 +106,7 @@ Partial Public Class PrimaryDevoirAntoSynoHomo
             Randomize()
             Nombre1.Text = Int(10000 * Rnd())
             Nombre2.Text = Int(100 * Rnd()) + 1
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd())
             QuestionAntoSynoHomo = ListView5.Items(i)
             OperationFait.Text = QuestionAntoSynoHomo.SubItems(11).Text & QuestionAntoSynoHomo.SubItems(12).Text & QuestionAntoSynoHomo.SubItems(13).Text
