@@ -73,7 +73,7 @@ Partial Public Class PrimaryDevoirArticleGenre
             Nombre2.Text = Int(100 * Rnd() + 0) + 1
             Nombre1.Text = Nombre2.Text * T
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             T = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -127,7 +127,7 @@ Partial Public Class PrimaryDevoirArticleGenre
             Nombre2.Text = Int(100 * Rnd() + 0) + 1
 
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -183,7 +183,7 @@ Partial Public Class PrimaryDevoirArticleGenre
             Nombre2.Text = Int(100 * Rnd() + 0) + 1
 
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
