@@ -24,7 +24,7 @@ Partial Public Class PrimaryDevoirArticleGenre
             Nombre1.Text = Nombre2.Text * a
 
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             a = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -88,7 +88,7 @@ Partial Public Class PrimaryDevoirArticleGenre
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -150,7 +150,7 @@ Partial Public Class PrimaryDevoirArticleGenre
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
