@@ -20,9 +20,9 @@ Partial Public Class PrimaryDevoirCarre
             p = ListView10.Items.Count - 1
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
@@ -81,9 +81,9 @@ Partial Public Class PrimaryDevoirCarre
             p = ListView10.Items.Count - 1
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
@@ -138,9 +138,9 @@ Partial Public Class PrimaryDevoirCarre
             p = ListView10.Items.Count - 1
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0))
