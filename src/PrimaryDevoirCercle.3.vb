@@ -22,7 +22,7 @@ Partial Public Class PrimaryDevoirCercle
 
             Tampon1Ok.Text = diametre & "m"
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -31,7 +31,7 @@ Partial Public Class PrimaryDevoirCercle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * Rnd() + 0)
@@ -89,7 +89,7 @@ Partial Public Class PrimaryDevoirCercle
 
             Tampon1Ok.Text = peri & "m"
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -98,7 +98,7 @@ Partial Public Class PrimaryDevoirCercle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * Rnd() + 0)
@@ -155,7 +155,7 @@ Partial Public Class PrimaryDevoirCercle
 
             Tampon1Ok.Text = surface & "m²"
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -164,7 +164,7 @@ Partial Public Class PrimaryDevoirCercle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * Rnd() + 0)
