@@ -55,8 +55,8 @@ Partial Public Class PrimaryDevoirCommerce
             ' Tampon1Ok holds the expected answer for this level: the purchase cost, with the "F"
             ' suffix that all the money answers carry.
             Tampon1Ok.Text = PRIXACHAT & "F"
-            ' Count - 1 is scaled by Rnd below, which gives an index from 0 to Count - 2. An empty
-            ' list gives -1, or 0 when Rnd returns 0.
+            ' For q and r, Count is scaled by Rnd below, which gives an index from 0 to Count - 1.
+            ' An empty list gives 0.
             i = ListView5.Items.Count - 1
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
@@ -66,8 +66,8 @@ Partial Public Class PrimaryDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -82,7 +82,7 @@ Partial Public Class PrimaryDevoirCommerce
             r = Int(r * (Rnd() + 0))
             u = Int(u * (Rnd() + 0))
             ' Only q and r choose what is shown. If ListView14 or ListView15 is empty, the index
-            ' is -1 and Items(q) or Items(r) throws.
+            ' is 0 and Items(q) or Items(r) throws.
             PrimaryQuestionCommerce = ListView14.Items(q)
             Nom = ListView15.Items(r)
             ' Visual Basic names are not case-sensitive, so quantite and QuantiteGate are the same
@@ -159,8 +159,8 @@ Partial Public Class PrimaryDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -242,8 +242,8 @@ Partial Public Class PrimaryDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -321,8 +321,8 @@ Partial Public Class PrimaryDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -398,8 +398,8 @@ Partial Public Class PrimaryDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -481,8 +481,8 @@ Partial Public Class PrimaryDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
