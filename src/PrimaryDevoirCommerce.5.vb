@@ -67,8 +67,8 @@ Partial Public Class PrimaryDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0)) ' pour le random(générateur de chiffre aléatoire) en visual basic on multiplie toujours le Rnd+0 à un nombre
@@ -161,8 +161,8 @@ Partial Public Class PrimaryDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0)) ' pour le random(générateur de chiffre aléatoire) en visual basic on multiplie toujours le Rnd+0 à un nombre
@@ -242,8 +242,8 @@ Partial Public Class PrimaryDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0)) ' pour le random(générateur de chiffre aléatoire) en visual basic on multiplie toujours le Rnd+0 à un nombre
@@ -322,8 +322,8 @@ Partial Public Class PrimaryDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0)) ' pour le random(générateur de chiffre aléatoire) en visual basic on multiplie toujours le Rnd+0 à un nombre
@@ -404,8 +404,8 @@ Partial Public Class PrimaryDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0)) ' pour le random(générateur de chiffre aléatoire) en visual basic on multiplie toujours le Rnd+0 à un nombre
@@ -494,8 +494,8 @@ Partial Public Class PrimaryDevoirCommerce
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
             i = Int(i * (Rnd() + 0)) ' pour le random(générateur de chiffre aléatoire) en visual basic on multiplie toujours le Rnd+0 à un nombre
