@@ -129,24 +129,24 @@ Partial Public Class PrimaryDevoirConversion
                 Tampon1Ok.Text = random2bis / 1
             End If
 
-            ' Every list from ListView5 to ListView16 needs at least one item. With an empty list
-            ' the count is -1, Int(-1 * Rnd()) rounds down to -1, and Items(-1) throws.
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
+            ' Every list read below needs at least one item. With an empty list the count is 0,
+            ' Int(0 * Rnd()) is 0, and Items(0) throws.
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
             ' random1 and random2bis are reused as list indices here. That is only possible
             ' because their unit and quantity values are already stored in Nombre1, Nombre2 and
             ' Tampon1Ok. This reuse must stay below the answer computation.
-            random1 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            random2bis = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            random1 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            random2bis = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
-            ' Int(c * Rnd()) lies between 0 and c - 1 for c = Count - 1. A single-item list always
+            u = ListView16.Items.Count
+            ' Int(c * Rnd()) lies between 0 and c - 1 for c = Count. A single-item list always
             ' gives 0.
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -293,18 +293,18 @@ Partial Public Class PrimaryDevoirConversion
 
             ' The same non-empty list requirement and index reuse as in the length level apply
             ' here.
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            random1 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            random2bis = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            random1 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            random2bis = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
@@ -431,18 +431,18 @@ Partial Public Class PrimaryDevoirConversion
 
             ' The same non-empty list requirement and index reuse as in the length level apply
             ' here.
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            random1 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            random2bis = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            random1 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            random2bis = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
