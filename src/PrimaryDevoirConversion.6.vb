@@ -116,22 +116,22 @@ Partial Public Class PrimaryDevoirConversion
             ' This reuses A and n2 as list indices. That is only valid because Nombre1, Nombre2
             ' and Tampon1Ok already hold this question's values. Moving these lines above the
             ' conversion would corrupt the expected answer.
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            A = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            n2 = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            A = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            n2 = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
-            ' Rnd returns a value from 0 up to but not including 1. Int of (Count - 1) * Rnd
-            ' therefore yields 0 to Count - 2, and always 0 when a list holds one or two items. An
-            ' empty list gives -1 here, and the Items lookup below then throws.
+            ' Rnd returns a value from 0 up to but not including 1. Int of Count * Rnd therefore
+            ' yields 0 to Count - 1 for each index read below, and always 0 when a list holds one
+            ' item. An empty list gives 0 here, and the Items lookup below then throws.
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
@@ -277,20 +277,20 @@ Partial Public Class PrimaryDevoirConversion
                 Tampon1Ok.Text = n2 / 1
             End If
 
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
             ' As in the length block, the answer in Tampon1Ok must be computed before Total and n2
             ' are overwritten here.
-            Total = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            n2 = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            Total = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            n2 = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -424,18 +424,18 @@ Partial Public Class PrimaryDevoirConversion
             End If
 
 
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            A = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            n2 = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            A = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            n2 = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
