@@ -73,20 +73,20 @@ Partial Public Class PrimaryDevoirDecimaux
             Tampon2Ok.Text = Math.Round(Math.Round(a / b, 3) - Math.Floor(a / b), 3) ' décimal
 
             '' Randomise la Question
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
             ' a and b are reused as list indexes from here on, so the exercise values must already
             ' be written to the text boxes.
-            a = ListView11.Items.Count - 1
-            b = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            a = ListView11.Items.Count
+            b = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             ' Each prompt list must hold at least one item, or the item lookup below fails.
             i = Int(i * (Rnd() + 0))
@@ -194,20 +194,20 @@ Partial Public Class PrimaryDevoirDecimaux
 
 
             '' Randomise la Question
-            tamponchoix = ListView5.Items.Count - 1
+            tamponchoix = ListView5.Items.Count
             ' tamponchoix, a, b, a1, b1 and a2 are reused as list sizes and indexes from here on,
             ' so the sign and the expected answer must already be set.
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            b1 = ListView10.Items.Count - 1
-            a = ListView11.Items.Count - 1
-            b = ListView12.Items.Count - 1
-            a1 = ListView13.Items.Count - 1
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            b1 = ListView10.Items.Count
+            a = ListView11.Items.Count
+            b = ListView12.Items.Count
+            a1 = ListView13.Items.Count
             a2 = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             tamponchoix = Int(tamponchoix * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -292,20 +292,20 @@ Partial Public Class PrimaryDevoirDecimaux
             Tampon1Ok.Text = Math.Max((Math.Round(a / b, 3)), (Math.Round(a1 / b1, 3)))
 
             '' Randomise la Question
-            c = ListView5.Items.Count - 1
+            c = ListView5.Items.Count
             ' a, b, a1, b1 and c1 are reused as list indexes from here on, so Nombre1, Nombre2 and
             ' Tampon1Ok must already be set.
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            b1 = ListView10.Items.Count - 1
-            a = ListView11.Items.Count - 1
-            b = ListView12.Items.Count - 1
-            a1 = ListView13.Items.Count - 1
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            b1 = ListView10.Items.Count
+            a = ListView11.Items.Count
+            b = ListView12.Items.Count
+            a1 = ListView13.Items.Count
             c1 = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             c = Int(c * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
