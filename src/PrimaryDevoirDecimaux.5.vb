@@ -17,18 +17,18 @@ Partial Public Class PrimaryDevoirDecimaux
             Tampon1Ok.Text = Math.Floor(NombreA / NombreB)
             Tampon2Ok.Text = Math.Round(Math.Round(NombreA / NombreB, 3) - Math.Floor(NombreA / NombreB), 3)
 
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            NombreC = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            NombreA = ListView11.Items.Count - 1
-            NombreB = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            NombreC = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            NombreA = ListView11.Items.Count
+            NombreB = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -116,18 +116,18 @@ Partial Public Class PrimaryDevoirDecimaux
                 Signe.Text = "-"
 
             End If
-            NombreF = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            NombreD = ListView10.Items.Count - 1
-            NombreA = ListView11.Items.Count - 1
-            NombreB = ListView12.Items.Count - 1
-            NombreC = ListView13.Items.Count - 1
+            NombreF = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            NombreD = ListView10.Items.Count
+            NombreA = ListView11.Items.Count
+            NombreB = ListView12.Items.Count
+            NombreC = ListView13.Items.Count
             NombreE = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             NombreF = Int(NombreF * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -203,18 +203,18 @@ Partial Public Class PrimaryDevoirDecimaux
 
             Tampon1Ok.Text = Math.Max(Math.Round(NombreA / NombreB, 3), Math.Round(NombreC / NombreD, 3))
 
-            NombreF = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            NombreD = ListView10.Items.Count - 1
-            NombreB = ListView11.Items.Count - 1
-            NombreA = ListView12.Items.Count - 1
-            NombreC = ListView13.Items.Count - 1
+            NombreF = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            NombreD = ListView10.Items.Count
+            NombreB = ListView11.Items.Count
+            NombreA = ListView12.Items.Count
+            NombreC = ListView13.Items.Count
             NombreE = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             NombreF = Int(NombreF * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
