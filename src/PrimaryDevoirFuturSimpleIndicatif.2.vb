@@ -325,9 +325,9 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
             base = Int(20 * (Rnd() + 0))
             Nombre2.Text = (Int(100 * (Rnd() + 0)) + 1)
             Nombre1.Text = Nombre2.Text * base
-            i = ListView5.Items.Count - 1
-            ' Rnd is in [0,1), so the index falls in 0 to Count−2. With 10 rows, Int(9 × Rnd)
-            ' gives 0 to 8. With one row it is always 0. With an empty list it is −1 and the
+            i = ListView5.Items.Count
+            ' Rnd is in [0,1), so the index falls in 0 to Count−1. With 10 rows, Int(10 × Rnd)
+            ' gives 0 to 9. With one row it is always 0. With an empty list it is 0 and the
             ' indexer throws.
             i = Int(i * (Rnd() + 0))
             QuestionFuturSimpleIndicatif = ListView5.Items.Item(i)
@@ -361,7 +361,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
             ' Nombre1 is 0 to 9999 and Nombre2 is 1 to 100.
             Nombre1.Text = (Int(10000 * (Rnd() + 0)))
             Nombre2.Text = (Int(100 * (Rnd() + 0)) + 1)
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionFuturSimpleIndicatif = ListView5.Items.Item(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text + QuestionFuturSimpleIndicatif.SubItems(5).Text + QuestionFuturSimpleIndicatif.SubItems(6).Text + QuestionFuturSimpleIndicatif.SubItems(7).Text
@@ -392,7 +392,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
             Randomize()
             Nombre1.Text = (Int(10000 * (Rnd() + 0)))
             Nombre2.Text = (Int(100 * (Rnd() + 0)) + 1)
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionFuturSimpleIndicatif = ListView5.Items.Item(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text + QuestionFuturSimpleIndicatif.SubItems(9).Text + QuestionFuturSimpleIndicatif.SubItems(10).Text + QuestionFuturSimpleIndicatif.SubItems(11).Text
@@ -421,7 +421,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
             Randomize()
             Nombre1.Text = (Int(10000 * (Rnd() + 0)))
             Nombre2.Text = (Int(100 * (Rnd() + 0)) + 1)
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionFuturSimpleIndicatif = ListView5.Items.Item(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text + QuestionFuturSimpleIndicatif.SubItems(13).Text + QuestionFuturSimpleIndicatif.SubItems(14).Text + QuestionFuturSimpleIndicatif.SubItems(15).Text
@@ -450,7 +450,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
             Randomize()
             Nombre1.Text = (Int(10000 * (Rnd() + 0)))
             Nombre2.Text = (Int(100 * (Rnd() + 0)) + 1)
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionFuturSimpleIndicatif = ListView5.Items.Item(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text + QuestionFuturSimpleIndicatif.SubItems(17).Text + QuestionFuturSimpleIndicatif.SubItems(18).Text + QuestionFuturSimpleIndicatif.SubItems(19).Text
