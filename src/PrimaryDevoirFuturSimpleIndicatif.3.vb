@@ -338,7 +338,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
             multiplicateur = CInt(Int(20 * (Rnd() + 0)))
             Nombre2.Text = CStr(Int(100 * (Rnd() + 0)) + 1)
             Nombre1.Text = CStr(CDbl(Nombre2.Text) * multiplicateur)
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = CInt(Int(i * (Rnd() + 0)))
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text & QuestionFuturSimpleIndicatif.SubItems(1).Text & QuestionFuturSimpleIndicatif.SubItems(2).Text & QuestionFuturSimpleIndicatif.SubItems(3).Text
@@ -366,7 +366,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
             Randomize()
             Nombre1.Text = CStr(Int(10000 * (Rnd() + 0)))
             Nombre2.Text = CStr(Int(100 * (Rnd() + 0)) + 1)
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = CInt(Int(i * (Rnd() + 0)))
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text & QuestionFuturSimpleIndicatif.SubItems(5).Text & QuestionFuturSimpleIndicatif.SubItems(6).Text & QuestionFuturSimpleIndicatif.SubItems(7).Text
@@ -394,7 +394,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
             Randomize()
             Nombre1.Text = CStr(Int(10000 * (Rnd() + 0)))
             Nombre2.Text = CStr(Int(100 * (Rnd() + 0)) + 1)
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = CInt(Int(i * (Rnd() + 0)))
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text & QuestionFuturSimpleIndicatif.SubItems(9).Text & QuestionFuturSimpleIndicatif.SubItems(10).Text & QuestionFuturSimpleIndicatif.SubItems(11).Text
@@ -422,7 +422,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
             Randomize()
             Nombre1.Text = CStr(Int(10000 * (Rnd() + 0)))
             Nombre2.Text = CStr(Int(100 * (Rnd() + 0)) + 1)
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = CInt(Int(i * (Rnd() + 0)))
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text & QuestionFuturSimpleIndicatif.SubItems(13).Text & QuestionFuturSimpleIndicatif.SubItems(14).Text & QuestionFuturSimpleIndicatif.SubItems(15).Text
@@ -450,7 +450,7 @@ Partial Public Class PrimaryDevoirFuturSimpleIndicatif
             Randomize()
             Nombre1.Text = CStr(Int(10000 * (Rnd() + 0)))
             Nombre2.Text = CStr(Int(100 * (Rnd() + 0)) + 1)
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = CInt(Int(i * (Rnd() + 0)))
             QuestionFuturSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionFuturSimpleIndicatif.SubItems(0).Text & QuestionFuturSimpleIndicatif.SubItems(17).Text & QuestionFuturSimpleIndicatif.SubItems(18).Text & QuestionFuturSimpleIndicatif.SubItems(19).Text
