@@ -339,7 +339,7 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
    ''' <summary>
    ''' Runs on each category pick. The chosen branch starts Timer1, picks a random question row,
    ''' builds the question from field 0 plus three fields for that category, and keeps the expected
-   ''' answer in Tampon1Ok. If QuestionImparfaitSimpleIndicatif.txt loaded no rows, i becomes -1 and
+   ''' answer in Tampon1Ok. If QuestionImparfaitSimpleIndicatif.txt loaded no rows, i stays 0 and
    ''' the item lookup throws.
    ''' </summary>
    Private Sub Niveau_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NiveauFait.SelectedIndexChanged
@@ -366,8 +366,8 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
            Nombre1.Text = Nombre2.Text * Nombre11
            'importe les nombre dans le premier et le deuxieme textbox.
            'on initialise un la variable "max" à  la taille (ou au nombre d'élement)
-           'de la liste principale avec "-1" car un tableau commence + 0
-           i = ListView5.Items.Count - 1
+           'de la liste principale; le tirage donne un indice de 0 à taille - 1 car un tableau commence + 0
+           i = ListView5.Items.Count
            'on crée une variable aléatoire
 
            i = Int(i * (Rnd() + 0))
@@ -412,8 +412,8 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
 
            'importe les nombre dans le premier et le deuxieme textbox.
            'on initialise un la variable "max" à  la taille (ou au nombre d'élement)
-           'de la liste principale avec "-1" car un tableau commence + 0
-           i = ListView5.Items.Count - 1
+           'de la liste principale; le tirage donne un indice de 0 à taille - 1 car un tableau commence + 0
+           i = ListView5.Items.Count
            'on crée une variable aléatoire
 
            i = Int(i * (Rnd() + 0))
@@ -456,8 +456,8 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
 
            'importe les nombre dans le premier et le deuxieme textbox.
            'on initialise un la variable "max" à  la taille (ou au nombre d'élement)
-           'de la liste principale avec "-1" car un tableau commence + 0
-           i = ListView5.Items.Count - 1
+           'de la liste principale; le tirage donne un indice de 0 à taille - 1 car un tableau commence + 0
+           i = ListView5.Items.Count
            'on crée une variable aléatoire
 
            i = Int(i * (Rnd() + 0))
@@ -497,8 +497,8 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
 
            'importe les nombre dans le premier et le deuxieme textbox.
            'on initialise un la variable "max" à  la taille (ou au nombre d'élement)
-           'de la liste principale avec "-1" car un tableau commence + 0
-           i = ListView5.Items.Count - 1
+           'de la liste principale; le tirage donne un indice de 0 à taille - 1 car un tableau commence + 0
+           i = ListView5.Items.Count
            'on crée une variable aléatoire
 
            i = Int(i * (Rnd() + 0))
@@ -538,8 +538,8 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
 
            'importe les nombre dans le premier et le deuxieme textbox.
            'on initialise un la variable "max" à  la taille (ou au nombre d'élement)
-           'de la liste principale avec "-1" car un tableau commence + 0
-           i = ListView5.Items.Count - 1
+           'de la liste principale; le tirage donne un indice de 0 à taille - 1 car un tableau commence + 0
+           i = ListView5.Items.Count
            'on crée une variable aléatoire
 
            i = Int(i * (Rnd() + 0))
