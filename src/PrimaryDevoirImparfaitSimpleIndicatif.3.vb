@@ -435,7 +435,7 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * Int1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
 
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
@@ -470,7 +470,7 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
 
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
@@ -504,7 +504,7 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
 
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
@@ -537,7 +537,7 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
 
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
@@ -570,7 +570,7 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
 
             QuestionImparfaitSimpleIndicatif = ListView5.Items(i)
