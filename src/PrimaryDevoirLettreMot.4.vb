@@ -15,7 +15,7 @@ Partial Public Class PrimaryDevoirLettreMot
             Nombre2.Text = Int((100 * Rnd()) + 0) + 1
             Nombre1.Text = Nombre2.Text * nombre3
 
-            i = ListView5.Items.Count() - 1
+            i = ListView5.Items.Count()
             y = ListView6.Items.Count() - 1
             z = ListView7.Items.Count() - 1
             nombre3 = ListView8.Items.Count() - 1
@@ -72,7 +72,7 @@ Partial Public Class PrimaryDevoirLettreMot
             Nombre1.Text = Int((10000 * Rnd()) + 0)
             Nombre2.Text = Int((100 * Rnd()) + 0) + 1
 
-            i = ListView5.Items.Count() - 1
+            i = ListView5.Items.Count()
             y = ListView6.Items.Count() - 1
             z = ListView7.Items.Count() - 1
             k = ListView8.Items.Count() - 1
@@ -130,7 +130,7 @@ Partial Public Class PrimaryDevoirLettreMot
             Nombre1.Text = Int((10000 * Rnd()) + 0)
             Nombre2.Text = Int((100 * Rnd()) + 0) + 1
 
-            i = ListView5.Items.Count() - 1
+            i = ListView5.Items.Count()
             y = ListView6.Items.Count() - 1
             z = ListView7.Items.Count() - 1
             k = ListView8.Items.Count() - 1
