@@ -22,7 +22,7 @@ Partial Public Class PrimaryDevoirLettreMot
             Nombre2.Text = Int(100 * Rnd() + 0) + 1
             Nombre1.Text = Nombre2.Text * zzz
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             zzz = ListView8.Items.Count - 1
@@ -90,7 +90,7 @@ Partial Public Class PrimaryDevoirLettreMot
 
 
             'Combinaison
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -156,7 +156,7 @@ Partial Public Class PrimaryDevoirLettreMot
             Nombre2.Text = Int(100 * Rnd() + 0) + 1
 
             'Combinaison
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
