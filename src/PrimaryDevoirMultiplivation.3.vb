@@ -337,21 +337,21 @@ Partial Public Class PrimaryDevoirMultiplivation
             Nombre1.Text = Int(10 * (Rnd() + minNumber))
             Nombre2.Text = Int(10 * (Rnd() + minNumber))
 
-            ' Each index starts at its list's Count - 1 and is then scaled by Rnd(), which returns
-            ' a value in [0, 1). With 5 rows, Int(4 * Rnd()) gives 0 to 3; with 1 row it is always
-            ' 0.
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            m = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
+            ' Each index read below starts at its list's Count and is then scaled by Rnd(), which
+            ' returns a value in [0, 1). With 5 rows, Int(5 * Rnd()) gives 0 to 4; with 1 row it is
+            ' always 0.
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            m = ListView11.Items.Count
+            n = ListView12.Items.Count
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             i = Int(i * (Rnd() + minNumber))
             y = Int(y * (Rnd() + minNumber))
@@ -368,7 +368,7 @@ Partial Public Class PrimaryDevoirMultiplivation
 
 
             ' Lists 5 to 12 and 16 are indexed here, so each needs at least one row. On an empty
-            ' list the index is -1 or 0, and Items() throws. Lists 13 to 15 are not read, so they
+            ' list the index is 0, and Items() throws. Lists 13 to 15 are not read, so they
             ' may be empty.
             QuestionAddition = ListView5.Items(i)
             QuestionAdditionN3 = ListView6.Items(y)
@@ -419,18 +419,18 @@ Partial Public Class PrimaryDevoirMultiplivation
             Nombre1.Text = Int(100 * (Rnd() + minNumber))
             Nombre2.Text = Int(100 * (Rnd() + minNumber)) + maxNumber
 
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            m = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            m = ListView11.Items.Count
+            n = ListView12.Items.Count
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
             i = Int(i * (Rnd() + minNumber))
             y = Int(y * (Rnd() + minNumber))
             z = Int(z * (Rnd() + minNumber))
@@ -493,18 +493,18 @@ Partial Public Class PrimaryDevoirMultiplivation
             Nombre1.Text = Int(100 * (Rnd() + minNumber))
             Nombre2.Text = Int(100000 * (Rnd() + minNumber)) + maxNumber
 
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            m = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            m = ListView11.Items.Count
+            n = ListView12.Items.Count
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
             i = Int(i * (Rnd() + minNumber))
             y = Int(y * (Rnd() + minNumber))
             z = Int(z * (Rnd() + minNumber))
