@@ -199,18 +199,18 @@ Partial Public Class PrimaryDevoirMultiplivation
             Nombre1.Text = Int(10 * (Rnd() + 0))
             Nombre2.Text = Int(10 * (Rnd() + 0))
 
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            m = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            m = ListView11.Items.Count
+            n = ListView12.Items.Count
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -264,18 +264,18 @@ Partial Public Class PrimaryDevoirMultiplivation
             Nombre1.Text = Int(100 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 100
 
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            m = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            m = ListView11.Items.Count
+            n = ListView12.Items.Count
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -329,18 +329,18 @@ Partial Public Class PrimaryDevoirMultiplivation
             Nombre2.Text = Int(100000 * (Rnd() + 0)) + 50000
 
 
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            m = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            m = ListView11.Items.Count
+            n = ListView12.Items.Count
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
