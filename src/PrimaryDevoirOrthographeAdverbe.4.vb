@@ -15,7 +15,7 @@ Partial Public Class PrimaryDevoirOrthographeAdverbe
             Nombre2.Text = Int(100 * Rnd()) + 1
             Nombre1.Text = Nombre2.Text * facteur
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             facteur = ListView8.Items.Count - 1
@@ -74,7 +74,7 @@ Partial Public Class PrimaryDevoirOrthographeAdverbe
             Nombre1.Text = Int(10000 * Rnd()) + 0
             Nombre2.Text = Int(100 * Rnd()) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -131,7 +131,7 @@ Partial Public Class PrimaryDevoirOrthographeAdverbe
             Nombre1.Text = Int(10000 * Rnd()) + 0
             Nombre2.Text = Int(100 * Rnd()) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
