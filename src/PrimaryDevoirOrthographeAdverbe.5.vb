@@ -24,7 +24,7 @@ Partial Public Class PrimaryDevoirOrthographeAdverbe
 
             '============================= Debut correspondance lettre mot ================================== 
             'définir le nombre total de lignes
-            i = (ListView5.Items.Count - 1)
+            i = (ListView5.Items.Count)
             y = (ListView6.Items.Count - 1)
             z = (ListView7.Items.Count - 1)
             quotient = (ListView8.Items.Count - 1)
@@ -90,7 +90,7 @@ Partial Public Class PrimaryDevoirOrthographeAdverbe
 
             '============================= Debut correspondance lettre mot ================================== 
             'définir le nombre total de lignes
-            i = (ListView5.Items.Count - 1)
+            i = (ListView5.Items.Count)
             y = (ListView6.Items.Count - 1)
             z = (ListView7.Items.Count - 1)
             k = (ListView8.Items.Count - 1)
@@ -154,7 +154,7 @@ Partial Public Class PrimaryDevoirOrthographeAdverbe
 
             '============================= Debut correspondance lettre mot ================================== 
             'définir le nombre total de lignes
-            i = (ListView5.Items.Count - 1)
+            i = (ListView5.Items.Count)
             y = (ListView6.Items.Count - 1)
             z = (ListView7.Items.Count - 1)
             k = (ListView8.Items.Count - 1)
