@@ -400,9 +400,9 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
             Nombre1.Text = Nombre2.Text * numbre
 
 
-            ' ListView5 must hold at least one row. With one row, Count - 1 is 0 and i is always
-            ' 0. With an empty list, i becomes -1 or 0 and Items(i) throws either way.
-            i = ListView5.Items.Count - 1  ' compte le nombre d'enregistrement
+            ' ListView5 must hold at least one row. With one row, Count is 1 and i is always
+            ' 0. With an empty list, i stays 0 and Items(i) throws.
+            i = ListView5.Items.Count  ' compte le nombre d'enregistrement
             i = Int(i * (Rnd() + 0))       ' génère un nombre au hazard
 
             QuestionPasseComposeIndicatif = ListView5.Items(i)
@@ -451,7 +451,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1 ' affiche un nombre au hasard
 
-            i = ListView5.Items.Count - 1  ' compte le nombre d'enregistrement
+            i = ListView5.Items.Count  ' compte le nombre d'enregistrement
             i = Int(i * (Rnd() + 0))       ' génère un nombre au hazard
 
             QuestionPasseComposeIndicatif = ListView5.Items(i)
@@ -495,7 +495,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1 ' affiche un nombre au hasard
 
-            i = ListView5.Items.Count - 1  ' compte le nombre d'enregistrement
+            i = ListView5.Items.Count  ' compte le nombre d'enregistrement
             i = Int(i * (Rnd() + 0))       ' génère un nombre au hazard
 
             QuestionPasseComposeIndicatif = ListView5.Items(i)
@@ -535,7 +535,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1 ' affiche un nombre au hasard
 
-            i = ListView5.Items.Count - 1  ' compte le nombre d'enregistrement
+            i = ListView5.Items.Count  ' compte le nombre d'enregistrement
             i = Int(i * (Rnd() + 0))       ' génère un nombre au hazard
 
             QuestionPasseComposeIndicatif = ListView5.Items(i)
@@ -575,7 +575,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1 ' affiche un nombre au hasard
 
-            i = ListView5.Items.Count - 1  ' compte le nombre d'enregistrement
+            i = ListView5.Items.Count  ' compte le nombre d'enregistrement
             i = Int(i * (Rnd() + 0))       ' génère un nombre au hazard
 
             QuestionPasseComposeIndicatif = ListView5.Items(i)
