@@ -548,7 +548,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
             Dim Nombre1aGenerer = CInt(Int(20 * (Rnd() + 0)))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * Nombre1aGenerer
-            i = ListView5.Items.Count - 1 ' Obtention du nombre d'items de la listview
+            i = ListView5.Items.Count ' Obtention du nombre d'items de la listview
             i = CInt(Int(i * (Rnd() + 0))) ' Nombre aléatoire = i
             QuestionPasseComposeIndicatif = ListView5.Items(i) ' Affichage LIGNE ALEATOIRE de ListView5
             OperationFait.Text = QuestionPasseComposeIndicatif.SubItems(0).Text + QuestionPasseComposeIndicatif.SubItems(1).Text + QuestionPasseComposeIndicatif.SubItems(2).Text + QuestionPasseComposeIndicatif.SubItems(3).Text
@@ -582,7 +582,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
             Nombre1.Text = Int(10000 * (Rnd() + 0))
 
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1 ' Obtention du nombre d'items de la listview
+            i = ListView5.Items.Count ' Obtention du nombre d'items de la listview
             i = CInt(Int(i * (Rnd() + 0))) ' Nombre aléatoire = i
             QuestionPasseComposeIndicatif = ListView5.Items(i) ' Affichage LIGNE ALEATOIRE de ListView5
             OperationFait.Text = QuestionPasseComposeIndicatif.SubItems(0).Text + QuestionPasseComposeIndicatif.SubItems(5).Text + QuestionPasseComposeIndicatif.SubItems(6).Text + QuestionPasseComposeIndicatif.SubItems(7).Text
@@ -616,7 +616,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
 
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1 ' Obtention du nombre d'items de la listview
+            i = ListView5.Items.Count ' Obtention du nombre d'items de la listview
             i = CInt(Int(i * (Rnd() + 0))) ' Nombre aléatoire = i
             QuestionPasseComposeIndicatif = ListView5.Items(i) ' Affichage LIGNE ALEATOIRE de ListView5
             OperationFait.Text = QuestionPasseComposeIndicatif.SubItems(0).Text + QuestionPasseComposeIndicatif.SubItems(9).Text + QuestionPasseComposeIndicatif.SubItems(10).Text + QuestionPasseComposeIndicatif.SubItems(11).Text
@@ -649,7 +649,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1 ' Obtention du nombre d'items de la listview
+            i = ListView5.Items.Count ' Obtention du nombre d'items de la listview
             i = CInt(Int(i * (Rnd() + 0))) ' Nombre aléatoire = i
             QuestionPasseComposeIndicatif = ListView5.Items(i) ' Affichage LIGNE ALEATOIRE de ListView5
             OperationFait.Text = QuestionPasseComposeIndicatif.SubItems(0).Text + QuestionPasseComposeIndicatif.SubItems(13).Text + QuestionPasseComposeIndicatif.SubItems(14).Text + QuestionPasseComposeIndicatif.SubItems(15).Text
@@ -683,7 +683,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1 ' Obtention du nombre d'items de la listview
+            i = ListView5.Items.Count ' Obtention du nombre d'items de la listview
             i = CInt(Int(i * (Rnd() + 0))) ' Nombre aléatoire = i
             QuestionPasseComposeIndicatif = ListView5.Items(i) ' Affichage LIGNE ALEATOIRE de ListView5
             OperationFait.Text = QuestionPasseComposeIndicatif.SubItems(0).Text + QuestionPasseComposeIndicatif.SubItems(17).Text + QuestionPasseComposeIndicatif.SubItems(18).Text + QuestionPasseComposeIndicatif.SubItems(19).Text
