@@ -361,10 +361,10 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
             ' Nombre2. For example, Nombre2 = 7 and nombre = 12 give Nombre1 = 84.
             Nombre1.Text = (CDbl(Nombre2.Text) * nombre)
 
-            ' Int((Count - 1) * Rnd()) yields 0 to Count - 2, so 10 question lines give 0 to 8 and
-            ' the last line is never drawn. A single line always gives 0, and an empty file makes
+            ' Int(Count * Rnd()) yields 0 to Count - 1, so 10 question lines give 0 to 9 and
+            ' the last line can be drawn. A single line always gives 0, and an empty file makes
             ' Items(i) throw.
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd())
 
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
@@ -410,7 +410,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
 
             Nombre2.Text = Int(100 * Rnd()) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd())
 
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
@@ -454,7 +454,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
 
             Nombre2.Text = Int(100 * Rnd()) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd())
 
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
@@ -496,7 +496,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
 
             Nombre2.Text = Int(100 * Rnd()) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd())
 
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
@@ -537,7 +537,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
 
             Nombre2.Text = Int(100 * Rnd()) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * Rnd())
 
             QuestionPasseSimpleIndicatif = ListView5.Items(i)
