@@ -377,7 +377,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
             Nombre1.Text = (Nombre2.Text) * z
 
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
 
             QuestionPasseSimpleIndicatif = ListView5.Items.Item(i)
@@ -411,7 +411,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
 
             QuestionPasseSimpleIndicatif = ListView5.Items.Item(i)
@@ -447,7 +447,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
 
             QuestionPasseSimpleIndicatif = ListView5.Items.Item(i)
@@ -480,7 +480,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
 
             QuestionPasseSimpleIndicatif = ListView5.Items.Item(i)
@@ -513,7 +513,7 @@ Partial Public Class PrimaryDevoirPasseSimpleIndicatif
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
 
             QuestionPasseSimpleIndicatif = ListView5.Items.Item(i)
