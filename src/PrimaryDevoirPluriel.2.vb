@@ -66,7 +66,7 @@ Partial Public Class PrimaryDevoirPluriel
 
         Nombre1.Text = (Nombre2.Text) * Nombre
 
-        i = ListView5.Items.Count - 1
+        i = ListView5.Items.Count
         'prend un questionnaire au hasard dans ListView5
         i = Int(i * Rnd()) + 0
 
@@ -505,7 +505,7 @@ Partial Public Class PrimaryDevoirPluriel
 
         Nombre1.Text = (Nombre2.Text) * Nombre
 
-        i = ListView5.Items.Count - 1
+        i = ListView5.Items.Count
         'prend un questionnaire au hasard dans ListView5
         i = Int(i * Rnd()) + 0
         QuestionPluriel = ListView5.Items(i)
