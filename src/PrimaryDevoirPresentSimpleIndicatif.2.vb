@@ -311,7 +311,7 @@ Partial Public Class PrimaryDevoirPresentSimpleIndicatif
             'Nombre1 produit
             Nombre1.Text = Nombre2.Text * Additionniv1
             ' prise au hazart de la question dans la liste des questions
-            i = (ListView5.Items.Count) - 1 'reçupère le dernier indice de la liste
+            i = (ListView5.Items.Count) 'reçupère le nombre de lignes de la liste
             i = Int(i * (Rnd() + 0)) ' donne le nombre au hazard 
             QuestionPresentSimpleIndicatif = ListView5.Items(i)
             ' Each question row holds 21 pipe-separated fields. Field 0 is shared by every
@@ -357,7 +357,7 @@ Partial Public Class PrimaryDevoirPresentSimpleIndicatif
             ' Nombre2 le multiplicateur(2 chiffres)
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             ' prise au hazart de la question dans la liste des questions
-            i = (ListView5.Items.Count) - 1 'reçupère le dernier indice de la liste
+            i = (ListView5.Items.Count) 'reçupère le nombre de lignes de la liste
             i = Int(i * (Rnd() + 0)) ' donne le nombre au hazard 
             QuestionPresentSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPresentSimpleIndicatif.SubItems(0).Text + QuestionPresentSimpleIndicatif.SubItems(5).Text + QuestionPresentSimpleIndicatif.SubItems(6).Text + _
@@ -396,7 +396,7 @@ Partial Public Class PrimaryDevoirPresentSimpleIndicatif
             ' Nombre2 le multiplicateur(2 chiffres)
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             ' prise au hazart de la question dans la liste des questions
-            i = (ListView5.Items.Count) - 1 'reçupère le dernier indice de la liste
+            i = (ListView5.Items.Count) 'reçupère le nombre de lignes de la liste
             i = Int(i * (Rnd() + 0)) ' donne le nombre au hazard 
             QuestionPresentSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPresentSimpleIndicatif.SubItems(0).Text + QuestionPresentSimpleIndicatif.SubItems(9).Text + QuestionPresentSimpleIndicatif.SubItems(10).Text + _
@@ -433,7 +433,7 @@ Partial Public Class PrimaryDevoirPresentSimpleIndicatif
             ' Nombre2 le multiplicateur(2 chiffres)
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             ' prise au hazart de la question dans la liste des questions
-            i = (ListView5.Items.Count) - 1 'reçupère le dernier indice de la liste
+            i = (ListView5.Items.Count) 'reçupère le nombre de lignes de la liste
             i = Int(i * (Rnd() + 0)) ' donne le nombre au hazard 
             QuestionPresentSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPresentSimpleIndicatif.SubItems(0).Text + QuestionPresentSimpleIndicatif.SubItems(13).Text + QuestionPresentSimpleIndicatif.SubItems(14).Text + _
@@ -470,7 +470,7 @@ Partial Public Class PrimaryDevoirPresentSimpleIndicatif
             ' Nombre2 le multiplicateur(2 chiffres)
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             ' prise au hazart de la question dans la liste des questions
-            i = (ListView5.Items.Count) - 1 'reçupère le dernier indice de la liste
+            i = (ListView5.Items.Count) 'reçupère le nombre de lignes de la liste
             i = Int(i * (Rnd() + 0)) ' donne le nombre au hazard 
             QuestionPresentSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPresentSimpleIndicatif.SubItems(0).Text + QuestionPresentSimpleIndicatif.SubItems(17).Text + QuestionPresentSimpleIndicatif.SubItems(18).Text + _
