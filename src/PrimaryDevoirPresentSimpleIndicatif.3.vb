@@ -373,7 +373,7 @@ Partial Public Class PrimaryDevoirPresentSimpleIndicatif
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * tampon1AleatOK
 
-            i = (ListView5.Items.Count - 1)
+            i = (ListView5.Items.Count)
             i = Int(i * (Rnd + 0))
             QuestionPresentSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPresentSimpleIndicatif.SubItems(0).Text & QuestionPresentSimpleIndicatif.SubItems(1).Text & QuestionPresentSimpleIndicatif.SubItems(2).Text & QuestionPresentSimpleIndicatif.SubItems(3).Text
@@ -405,7 +405,7 @@ Partial Public Class PrimaryDevoirPresentSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = (ListView5.Items.Count - 1)
+            i = (ListView5.Items.Count)
             i = Int(i * (Rnd + 0))
             QuestionPresentSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPresentSimpleIndicatif.SubItems(0).Text & QuestionPresentSimpleIndicatif.SubItems(5).Text & QuestionPresentSimpleIndicatif.SubItems(6).Text & QuestionPresentSimpleIndicatif.SubItems(7).Text
@@ -434,7 +434,7 @@ Partial Public Class PrimaryDevoirPresentSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = (ListView5.Items.Count - 1)
+            i = (ListView5.Items.Count)
             i = Int(i * (Rnd + 0))
             QuestionPresentSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPresentSimpleIndicatif.SubItems(0).Text & QuestionPresentSimpleIndicatif.SubItems(9).Text & QuestionPresentSimpleIndicatif.SubItems(10).Text & QuestionPresentSimpleIndicatif.SubItems(11).Text
@@ -464,7 +464,7 @@ Partial Public Class PrimaryDevoirPresentSimpleIndicatif
             Nombre1.Text = Int(10000 * (Rnd + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = (ListView5.Items.Count - 1)
+            i = (ListView5.Items.Count)
             i = Int(i * (Rnd + 0))
             QuestionPresentSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPresentSimpleIndicatif.SubItems(0).Text & QuestionPresentSimpleIndicatif.SubItems(13).Text & QuestionPresentSimpleIndicatif.SubItems(14).Text & QuestionPresentSimpleIndicatif.SubItems(15).Text
@@ -493,7 +493,7 @@ Partial Public Class PrimaryDevoirPresentSimpleIndicatif
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = (ListView5.Items.Count - 1)
+            i = (ListView5.Items.Count)
             i = Int(i * (Rnd + 0))
             QuestionPresentSimpleIndicatif = ListView5.Items(i)
             OperationFait.Text = QuestionPresentSimpleIndicatif.SubItems(0).Text & QuestionPresentSimpleIndicatif.SubItems(17).Text & QuestionPresentSimpleIndicatif.SubItems(18).Text & QuestionPresentSimpleIndicatif.SubItems(19).Text
