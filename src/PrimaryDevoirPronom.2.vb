@@ -263,7 +263,7 @@ Partial Public Class PrimaryDevoirPronom
             Nombre1.Text = Nombre2.Text * n
 
 
-            i = ListView5.Items.Count - 1 'prend le nombre d'item mis dans ListView5
+            i = ListView5.Items.Count 'prend le nombre d'item mis dans ListView5
             i = Int(i * (Rnd() + 0))
 
             QuestionPronom = ListView5.Items(i)
@@ -294,7 +294,7 @@ Partial Public Class PrimaryDevoirPronom
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1 'prend le nombre d'item mis dans ListView5
+            i = ListView5.Items.Count 'prend le nombre d'item mis dans ListView5
             i = Int(i * (Rnd() + 0))
 
             QuestionPronom = ListView5.Items(i)
@@ -326,7 +326,7 @@ Partial Public Class PrimaryDevoirPronom
             Randomize()
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
-            i = ListView5.Items.Count - 1 'prend le nombre d'item mis dans ListView5
+            i = ListView5.Items.Count 'prend le nombre d'item mis dans ListView5
             i = Int(i * (Rnd() + 0))
             QuestionPronom = ListView5.Items(i)
             OperationFait.Text = QuestionPronom.SubItems(6).Text & QuestionPronom.SubItems(7).Text & QuestionPronom.SubItems(8).Text & QuestionPronom.SubItems(9).Text
