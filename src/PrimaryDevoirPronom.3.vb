@@ -16,7 +16,7 @@ Partial Public Class PrimaryDevoirPronom
             Nombre2.Text = (Int(100 * (Rnd() + 0)) + 1) 'valeur mini=1 et valeur maxi=100
             Nombre1.Text = Nombre2.Text * a
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPronom = ListView5.Items(i)
             OperationFait.Text = QuestionPronom.SubItems(0).Text + QuestionPronom.SubItems(1).Text
@@ -46,7 +46,7 @@ Partial Public Class PrimaryDevoirPronom
             Randomize()
             Nombre1.Text = (Int(10000 * (Rnd() + 0)))
             Nombre2.Text = (Int(100 * (Rnd() + 0)) + 1)
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPronom = ListView5.Items(i)
             OperationFait.Text = QuestionPronom.SubItems(3).Text + QuestionPronom.SubItems(4).Text
@@ -76,7 +76,7 @@ Partial Public Class PrimaryDevoirPronom
             Randomize()
             Nombre1.Text = (Int(10000 * (Rnd() + 0)))
             Nombre2.Text = (Int(100 * (Rnd() + 0)) + 1)
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             i = Int(i * (Rnd() + 0))
             QuestionPronom = ListView5.Items(i)
             OperationFait.Text = QuestionPronom.SubItems(6).Text + QuestionPronom.SubItems(7).Text + QuestionPronom.SubItems(8).Text + QuestionPronom.SubItems(9).Text
