@@ -51,7 +51,7 @@ Partial Public Class PrimaryDevoirRectangle
             ' stored as "140m".
             Tampon1Ok.Text = CStr((Longueur + Largeur) * 2) + "m"
             'assigner un nombre à i pour obtenir une réponse différente
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -61,7 +61,7 @@ Partial Public Class PrimaryDevoirRectangle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             i = Int(i * Rnd())
             y = Int(y * Rnd())
@@ -122,7 +122,7 @@ Partial Public Class PrimaryDevoirRectangle
             ' largest case, 268 * 224 = 60032, fits easily in an Integer.
             Tampon1Ok.Text = CStr(Longueur * Largeur) + "m²"
             'assigner un nombre à i pour obtenir une réponse différente
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -132,7 +132,7 @@ Partial Public Class PrimaryDevoirRectangle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             i = Int(i * Rnd())
             y = Int(y * Rnd())
@@ -190,7 +190,7 @@ Partial Public Class PrimaryDevoirRectangle
             Tampon1Ok.Text = Largeur & "m"
             'assigner un nombre à i pour obtenir une réponse différente
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -200,7 +200,7 @@ Partial Public Class PrimaryDevoirRectangle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             i = Int(i * Rnd())
             y = Int(y * Rnd())
