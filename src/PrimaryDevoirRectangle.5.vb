@@ -19,7 +19,7 @@ Partial Public Class PrimaryDevoirRectangle
             Longueur = (lar + lon).ToString
             Largeur = (lar - lon).ToString
             Tampon1Ok.Text = ((Longueur + Largeur) * 2) & "m"
-            i = ListView5.Items.Count - 1 ' périmètre
+            i = ListView5.Items.Count ' périmètre
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k0 = ListView8.Items.Count - 1
@@ -29,7 +29,7 @@ Partial Public Class PrimaryDevoirRectangle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             'Génération d'une valeur aléatoire i
             i = Int(i * (Rnd() + 0))
@@ -79,7 +79,7 @@ Partial Public Class PrimaryDevoirRectangle
             Longueur = (lar + lon).ToString
             Largeur = (lar - lon).ToString
             Tampon1Ok.Text = ((Longueur * Largeur) & "m²")
-            i = ListView5.Items.Count - 1 ' périmètre
+            i = ListView5.Items.Count ' périmètre
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -89,7 +89,7 @@ Partial Public Class PrimaryDevoirRectangle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             'Génération d'une valeur aléatoire i
             i = Int(i * (Rnd() + 0))
@@ -137,7 +137,7 @@ Partial Public Class PrimaryDevoirRectangle
             Largeur = (lar - lon).ToString
             Peri = (Longueur + Largeur) * 2
             Tampon1Ok.Text = (Largeur) & "m"
-            i = ListView5.Items.Count - 1 ' périmètre
+            i = ListView5.Items.Count ' périmètre
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -147,7 +147,7 @@ Partial Public Class PrimaryDevoirRectangle
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             'Génération d'une valeur aléatoire i
             i = Int(i * (Rnd() + 0))
