@@ -80,17 +80,18 @@ Partial Public Class PrimaryDevoirTriangle
             Tampon1Ok.Text = peri & "m" 'on stock le périmètre du triangle pour la fin de l'exercice
             'on défini le nombre de questions/réponses de la catégorie 1....12 
             i = ListView5.Items.Count - 1
-            ' Count - 1 is the highest valid row index of each list.
+            ' Count - 1 is the highest valid row index of each list. p and r, the indexes read
+            ' below, start at Count so that Int(Count * Rnd()) can reach that last row.
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
+            p = ListView10.Items.Count
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             ' aléatoire sur le nombre de question listview count
             i = Int(i * (Rnd() + 0))
@@ -175,12 +176,12 @@ Partial Public Class PrimaryDevoirTriangle
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
+            p = ListView10.Items.Count
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             ' aléatoire sur le nombre de question listview count
             i = Int(i * (Rnd() + 0))
@@ -251,12 +252,12 @@ Partial Public Class PrimaryDevoirTriangle
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
+            p = ListView10.Items.Count
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
             o = ListView13.Items.Count - 1
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
             ' aléatoire sur le nombre de question listview count
             i = Int(i * (Rnd() + 0))
