@@ -43,12 +43,12 @@ Partial Public Class PrimaryDevoirTriangle
             z = ListView7.Items.Count() - 1
             De4 = ListView8.Items.Count() - 1
             x = ListView9.Items.Count() - 1
-            p = ListView10.Items.Count() - 1
+            p = ListView10.Items.Count()
             m = ListView11.Items.Count() - 1
             n = ListView12.Items.Count() - 1
             o = ListView13.Items.Count() - 1
             q = ListView14.Items.Count() - 1
-            r = ListView15.Items.Count() - 1
+            r = ListView15.Items.Count()
             u = ListView16.Items.Count() - 1
 
             i = Int(i * (Rnd() + 0))
@@ -131,12 +131,12 @@ Partial Public Class PrimaryDevoirTriangle
             z = ListView7.Items.Count() - 1
             k = ListView8.Items.Count() - 1
             x = ListView9.Items.Count() - 1
-            p = ListView10.Items.Count() - 1
+            p = ListView10.Items.Count()
             m = ListView11.Items.Count() - 1
             n = ListView12.Items.Count() - 1
             o = ListView13.Items.Count() - 1
             q = ListView14.Items.Count() - 1
-            r = ListView15.Items.Count() - 1
+            r = ListView15.Items.Count()
             u = ListView16.Items.Count() - 1
 
             i = Int(i * (Rnd() + 0))
@@ -215,12 +215,12 @@ Partial Public Class PrimaryDevoirTriangle
             z = ListView7.Items.Count() - 1
             k = ListView8.Items.Count() - 1
             x = ListView9.Items.Count() - 1
-            p = ListView10.Items.Count() - 1
+            p = ListView10.Items.Count()
             m = ListView11.Items.Count() - 1
             n = ListView12.Items.Count() - 1
             o = ListView13.Items.Count() - 1
             q = ListView14.Items.Count() - 1
-            r = ListView15.Items.Count() - 1
+            r = ListView15.Items.Count()
             u = ListView16.Items.Count() - 1
 
             i = Int(i * (Rnd() + 0))
