@@ -32,7 +32,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             u = ListView16.Items.Count - 1
             d = ListView17.Items.Count - 1
 
-            i = Int(i * (Rnd() + 0))
+            i = Int((i + 1) * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             a = Int(a * (Rnd() + 0))
@@ -90,7 +90,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             r = ListView15.Items.Count - 1
             u = ListView16.Items.Count - 1
 
-            i = Int(i * (Rnd() + 0))
+            i = Int((i + 1) * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             k = Int(k * (Rnd() + 0))
@@ -149,7 +149,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             r = ListView15.Items.Count - 1
             u = ListView16.Items.Count - 1
 
-            i = Int(i * (Rnd() + 0))
+            i = Int((i + 1) * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             k = Int(k * (Rnd() + 0))
