@@ -85,7 +85,7 @@ Partial Public Class C1DevoirAngle
             End If
             rReturn = True
         Catch ex As Exception
-            'stub - do nothing
+            MessageBox.Show(ex.Message)
         End Try
         Return rReturn
     End Function
