@@ -412,4 +412,58 @@ Public Class HomeworkTimingTests
         Assert.True(Ctl(f, "BtnReponse").Enabled)
     End Sub
 
+    ''' <summary>Issue 23: with a question file of two different rows, picking the level and "suivant" both ask the last row too.</summary>
+    <Theory>
+    <InlineData("Antonyme-Synonyme-Homonyme", "C1DevoirAntoSynoHomo", "QuestionAntoSynoHomo.txt")>
+    <InlineData("Les articles et le genre", "C1DevoirArticleGenre", "QuestionArticleGenre.txt")>
+    <InlineData("L'analyse grammaticale", "C1DevoirAnalyseGrammaticale", "QuestionLettreMot.txt")>
+    <InlineData("L'orthographe des adverbes", "C1DevoirOrthographeAdverbe", "QuestionLettreMot.txt")>
+    Public Sub TheLastQuestionOfTheFileIsAsked(ByVal entry As String, ByVal formName As String, ByVal dataFile As String)
+        Dim path = Data & "Questionnaire\Devoir\" & dataFile, shipped = File.ReadAllBytes(path)
+        Dim first = File.ReadAllLines(path)(0)
+        File.WriteAllLines(path, {first, String.Join("|", first.Split("|"c).Select(Function(s) s & "2"))})
+        Try
+            Dim f = AtLevel("DevoirsFrancais65", entry, formName, 0), niveau = CType(Ctl(f, "NiveauFait"), ComboBox)
+            Dim picked As New HashSet(Of String), nexts As New HashSet(Of String)
+            For k = 1 To 30
+                niveau.SelectedIndex = -1
+                niveau.SelectedIndex = 0
+                picked.Add(Ctl(f, "OperationFait").Text)
+                Answer(f, "x")
+                Click(f, "BtnOperation")
+                nexts.Add(Ctl(f, "OperationFait").Text)
+            Next
+            Assert.Equal(2, picked.Count)
+            Assert.Equal(2, nexts.Count)
+        Finally
+            CloseAll()
+            File.WriteAllBytes(path, shipped)
+        End Try
+    End Sub
+
+    ''' <summary>Issue 23: a reduction whose y terms cancel expects "+0y", as the other sums are written, and not the previous exercise's answer.</summary>
+    <Fact>
+    Public Sub AReductionWhoseYTermsCancelIsMarkedRight()
+        Const asked = "(\w) = ([+-]?\d+)x ([+-]) (\d+)y ([+-]) (\d+)x ([+-]) (\d+)y$"
+        Dim f = AtLevel("DevoirsMaths43", "Calcul littéral", "C1DevoirCalculLitte", 0), niveau = CType(Ctl(f, "NiveauFait"), ComboBox)
+        For Each byNext In {False, True}
+            Dim m As Match = Nothing
+            For k = 1 To 1500
+                If byNext Then
+                    Answer(f, "x")
+                    Click(f, "BtnOperation")
+                Else
+                    niveau.SelectedIndex = -1
+                    niveau.SelectedIndex = 0
+                End If
+                m = Question(f, asked)
+                If CInt(m.Groups(3).Value & m.Groups(4).Value) + CInt(m.Groups(7).Value & m.Groups(8).Value) = 0 Then Exit For
+            Next
+            Dim a = m.Groups(1).Value & " = " & (CInt(m.Groups(2).Value) + CInt(m.Groups(5).Value & m.Groups(6).Value)) & "x+0y"
+            Answer(f, a)
+            AssertRight(f, a)
+            Click(f, "BtnOperation")
+        Next
+    End Sub
+
 End Class
