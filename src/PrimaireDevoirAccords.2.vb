@@ -465,7 +465,7 @@ Partial Public Class PrimaireDevoirAccords
 
         For Each oLI As ListViewItem In ListView1.Items 'simiulaire à cible in
             oWriter.WriteLine(oLI.Text & "|" & oLI.SubItems(1).Text & "|" & oLI.SubItems(2).Text & "|" & oLI.SubItems(3).Text & "|" & oLI.SubItems(4).Text & "|" & oLI.SubItems(5).Text & "|" & oLI.SubItems(6).Text & "|" & oLI.SubItems(7).Text _
-                              & "|" & oLI.SubItems(8).Text & "|" & oLI.SubItems(9).Text & "|" & oLI.SubItems(10).Text & "|" & oLI.SubItems(11).Text & "|" & oLI.SubItems(12).Text & "|" & oLI.SubItems(13).Text & "|" & oLI.SubItems(14).Text)
+                              & "|" & oLI.SubItems(8).Text.Replace("|", " ") & "|" & oLI.SubItems(9).Text & "|" & oLI.SubItems(10).Text & "|" & oLI.SubItems(11).Text & "|" & oLI.SubItems(12).Text & "|" & oLI.SubItems(13).Text & "|" & oLI.SubItems(14).Text)
         Next
         oWriter.Close()
 
