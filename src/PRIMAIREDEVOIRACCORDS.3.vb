@@ -156,7 +156,7 @@ Partial Public Class PrimaireDevoirAccords
             Nombre2.Text = ""
             Dim FileWriter As New StreamWriter(textfile1)
             For Each MySelection As ListViewItem In ListView1.Items
-                FileWriter.WriteLine(MySelection.Text & "|" & MySelection.SubItems(1).Text & "|" & MySelection.SubItems(2).Text & "|" & MySelection.SubItems(3).Text & "|" & MySelection.SubItems(4).Text & "|" & MySelection.SubItems(5).Text & "|" & MySelection.SubItems(6).Text & "|" & MySelection.SubItems(7).Text & "|" & MySelection.SubItems(8).Text & "|" & MySelection.SubItems(9).Text & "|" & MySelection.SubItems(10).Text & "|" & MySelection.SubItems(11).Text & "|" & MySelection.SubItems(12).Text & "|" & MySelection.SubItems(13).Text & "|" & MySelection.SubItems(14).Text)
+                FileWriter.WriteLine(MySelection.Text & "|" & MySelection.SubItems(1).Text & "|" & MySelection.SubItems(2).Text & "|" & MySelection.SubItems(3).Text & "|" & MySelection.SubItems(4).Text & "|" & MySelection.SubItems(5).Text & "|" & MySelection.SubItems(6).Text & "|" & MySelection.SubItems(7).Text & "|" & MySelection.SubItems(8).Text.Replace("|", " ") & "|" & MySelection.SubItems(9).Text & "|" & MySelection.SubItems(10).Text & "|" & MySelection.SubItems(11).Text & "|" & MySelection.SubItems(12).Text & "|" & MySelection.SubItems(13).Text & "|" & MySelection.SubItems(14).Text)
             Next
             FileWriter.Close()
             BtnReponse.Enabled = False
