@@ -421,7 +421,7 @@ Partial Public Class PrimaryDevoirAccord
                          item.SubItems(2).Text & "|" & item.SubItems(3).Text & "|" & _
                          item.SubItems(4).Text & "|" & item.SubItems(5).Text & "|" & _
                          item.SubItems(6).Text & "|" & item.SubItems(7).Text & "|" & _
-                         item.SubItems(8).Text & "|" & item.SubItems(9).Text & "|" & _
+                         item.SubItems(8).Text.Replace("|", " ") & "|" & item.SubItems(9).Text & "|" & _
                          item.SubItems(10).Text & "|" & item.SubItems(11).Text & "|" & _
                          item.SubItems(12).Text & "|" & item.SubItems(13).Text & "|" & _
                          item.SubItems(14).Text)
@@ -589,7 +589,7 @@ Partial Public Class PrimaryDevoirAccord
                              item.SubItems(2).Text & "|" & item.SubItems(3).Text & "|" & _
                              item.SubItems(4).Text & "|" & item.SubItems(5).Text & "|" & _
                              item.SubItems(6).Text & "|" & item.SubItems(7).Text & "|" & _
-                             item.SubItems(8).Text & "|" & item.SubItems(9).Text & "|" & _
+                             item.SubItems(8).Text.Replace("|", " ") & "|" & item.SubItems(9).Text & "|" & _
                              item.SubItems(10).Text & "|" & item.SubItems(11).Text & "|" & _
                              item.SubItems(12).Text & "|" & item.SubItems(13).Text & "|" & _
                              item.SubItems(14).Text)
