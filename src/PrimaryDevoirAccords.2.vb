@@ -497,7 +497,7 @@ Partial Public Class PrimaryDevoirAccords
         For Each it As ListViewItem In ListView1.Items
             objWriter.WriteLine(it.Text & "|" & it.SubItems(1).Text & "|" & it.SubItems(2).Text & "|" & it.SubItems(3).Text _
                                 & "|" & it.SubItems(4).Text & "|" & it.SubItems(5).Text & "|" & it.SubItems(6).Text _
-                                & "|" & it.SubItems(7).Text & "|" & it.SubItems(8).Text & "|" & it.SubItems(9).Text _
+                                & "|" & it.SubItems(7).Text & "|" & it.SubItems(8).Text.Replace("|", " ") & "|" & it.SubItems(9).Text _
                                 & "|" & it.SubItems(10).Text & "|" & it.SubItems(11).Text & "|" & it.SubItems(12).Text _
                                 & "|" & it.SubItems(13).Text & "|" & it.SubItems(14).Text)
         Next
@@ -668,7 +668,7 @@ Partial Public Class PrimaryDevoirAccords
             For Each it As ListViewItem In ListView1.Items
                 objWriter.WriteLine(it.Text & "|" & it.SubItems(1).Text & "|" & it.SubItems(2).Text & "|" & it.SubItems(3).Text _
                                     & "|" & it.SubItems(4).Text & "|" & it.SubItems(5).Text & "|" & it.SubItems(6).Text _
-                                    & "|" & it.SubItems(7).Text & "|" & it.SubItems(8).Text & "|" & it.SubItems(9).Text _
+                                    & "|" & it.SubItems(7).Text & "|" & it.SubItems(8).Text.Replace("|", " ") & "|" & it.SubItems(9).Text _
                                     & "|" & it.SubItems(10).Text & "|" & it.SubItems(11).Text & "|" & it.SubItems(12).Text _
                                     & "|" & it.SubItems(13).Text & "|" & it.SubItems(14).Text)
             Next
