@@ -80,6 +80,7 @@ Partial Public Class C1DevoirConversion
             ' Reached only when no exception was thrown while opening or reading.
             Bretour = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return Bretour
@@ -127,6 +128,7 @@ Partial Public Class C1DevoirConversion
 
             Bretour = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return Bretour
@@ -173,6 +175,7 @@ Partial Public Class C1DevoirConversion
 
             Bretour = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return Bretour
@@ -219,6 +222,7 @@ Partial Public Class C1DevoirConversion
 
             Bretour = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return Bretour
@@ -265,6 +269,7 @@ Partial Public Class C1DevoirConversion
 
             Bretour = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return Bretour
@@ -311,6 +316,7 @@ Partial Public Class C1DevoirConversion
 
             Bretour = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return Bretour
@@ -357,6 +363,7 @@ Partial Public Class C1DevoirConversion
 
             Bretour = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return Bretour
@@ -403,6 +410,7 @@ Partial Public Class C1DevoirConversion
 
             Bretour = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return Bretour
@@ -449,6 +457,7 @@ Partial Public Class C1DevoirConversion
 
             Bretour = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return Bretour
@@ -495,6 +504,7 @@ Partial Public Class C1DevoirConversion
 
             Bretour = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return Bretour
@@ -541,6 +551,7 @@ Partial Public Class C1DevoirConversion
 
             Bretour = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return Bretour
@@ -679,6 +690,7 @@ Partial Public Class C1DevoirConversion
 
             Bretour = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return Bretour
