@@ -38,7 +38,6 @@ Partial Public Class C1DevoirDecimaux
                 TempsFini.Visible = False
                 Reponse.Enabled = False
                 Reponse2.Enabled = False
-                Nombre2.Visible = True
                 '--------------Points------------------------
                 Observation.Text = ListView4.Items(0).SubItems(0).Text
                 Point.Text = ListView4.Items(0).SubItems(1).Text
