@@ -151,7 +151,7 @@ Partial Public Class FC1DevoirDecimaux
             TexteRater.Visible = False
             TexteTrouver.Visible = False
             TempsFini.Visible = False
-            Nombre2.Visible = True
+            Nombre2.Visible = False
             ' These boxes hold the expected answer, so they stay hidden while the pupil answers.
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
@@ -171,6 +171,8 @@ Partial Public Class FC1DevoirDecimaux
             Reponse2.Enabled = True
             ReponseOk.Text = ""
             Reponse.Text = ""
+            Reponse2.Text = ""
+            Reponse2Ok.Text = ""
         End If
 
         ' /**************************************************************************************************************************************
@@ -204,6 +206,7 @@ Partial Public Class FC1DevoirDecimaux
             ' The second operand is the same second quotient, so Nombre1 is never smaller than
             ' Nombre2. In the example, Nombre2 is 0.25.
             Nombre2.Text = Math.Round(Nbre3 / Nbre4, 3)
+            Nombre2.Visible = True
 
             ' The operator is 0 or 1, and 0 means addition.
             operateur = Int((1 - 0 + 1) * Rnd()) + 0
@@ -320,6 +323,7 @@ Partial Public Class FC1DevoirDecimaux
 
             Nombre1.Text = Math.Round(Nbre3 / Nbre4, 3)
             Nombre2.Text = Math.Round(Nbre5 / Nbre6, 3)
+            Nombre2.Visible = True
             ' The expected answer is the larger of the two rounded values shown, e.g. 1.5 against
             ' 0.25 gives 1.5. Equal values give that value.
             Tampon1Ok.Text = Math.Max(Math.Round(Nbre3 / Nbre4, 3), Math.Round(Nbre5 / Nbre6, 3))
