@@ -127,7 +127,7 @@ Partial Public Class PrimaireDevoirDecimaux
             TexteRater.Visible = False
             TexteTrouver.Visible = False
             TempsFini.Visible = False
-            Nombre2.Visible = True
+            Nombre2.Visible = False
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
             TamponSolution.Visible = False
@@ -147,6 +147,8 @@ Partial Public Class PrimaireDevoirDecimaux
             ' Earlier answers are cleared so the new question starts blank.
             ReponseOk.Text = ""
             Reponse.Text = ""
+            Reponse2.Text = ""
+            Reponse2Ok.Text = ""
 
         End If
 
@@ -169,6 +171,7 @@ Partial Public Class PrimaireDevoirDecimaux
             ' The second number is b alone, so the first number is never smaller than the second
             ' and a difference is never negative. In the example, 6.583 - 1.25 = 5.333.
             Nombre2.Text = Math.Round(Dividende2 / Diviseur2, 3)
+            Nombre2.Visible = True
             'Sign
             TirageSigne = Int(2 * Rnd()) + 0
             If (TirageSigne = 0) Then
@@ -266,6 +269,7 @@ Partial Public Class PrimaireDevoirDecimaux
             'Display
             Nombre1.Text = Math.Round(Dividende / Diviseur, 3)
             Nombre2.Text = Math.Round(Dividende2 / Diviseur2, 3)
+            Nombre2.Visible = True
             ' Comparing the rounded values keeps the expected answer identical to one of the shown
             ' numbers. For example, 2.333 against 1.25 gives 2.333; when the two are equal, either
             ' one gives the same text.
