@@ -121,7 +121,7 @@ Partial Public Class PrimaryDevoirDecimaux
             TexteRater.Visible = False
             TexteTrouver.Visible = False
             TempsFini.Visible = False
-            Nombre2.Visible = True
+            Nombre2.Visible = False
 
 
             Tampon1Ok.Visible = False
@@ -146,6 +146,8 @@ Partial Public Class PrimaryDevoirDecimaux
 
             ReponseOk.Text = ""
             Reponse.Text = ""
+            Reponse2.Text = ""
+            Reponse2Ok.Text = ""
 
         End If
 
@@ -175,6 +177,7 @@ Partial Public Class PrimaryDevoirDecimaux
             ' Nombre2 is 0.875.
             Nombre1.Text = Math.Round(a / b, 3) + Math.Round(a1 / b1, 3) + a2.ToString 'double
             Nombre2.Text = Math.Round(a1 / b1, 3) 'decimal
+            Nombre2.Visible = True
 
             ' This is 0 or 1 with equal odds: 0 gives an addition and 1 a subtraction.
             tamponchoix = Int(2 * (Rnd() + 0)) 'entier
@@ -286,6 +289,7 @@ Partial Public Class PrimaryDevoirDecimaux
 
             Nombre1.Text = Math.Round(a / b, 3) 'decimal
             Nombre2.Text = Math.Round(a1 / b1, 3) 'decimal
+            Nombre2.Visible = True
 
             ' For a = 5, b = 4 and a1 = 7, b1 = 8, the numbers are 1.25 and 0.875, so the answer
             ' is 1.25. When both numbers are equal, that shared value is the answer.
