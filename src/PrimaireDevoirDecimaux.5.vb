@@ -46,7 +46,6 @@ Partial Public Class PrimaireDevoirDecimaux
 
                 Reponse.Enabled = False
                 Reponse2.Enabled = False
-                Nombre2.Visible = True
 
 
                 Observation.Text = ListView4.Items(0).SubItems(0).Text
