@@ -42,7 +42,6 @@ Partial Public Class PrimaryDevoirDecimaux
                 TempsFini.Visible = False
                 Reponse.Enabled = False
                 Reponse2.Enabled = False
-                Nombre2.Visible = True
                 Observation.Text = ListView4.Items(0).SubItems(0).Text
                 Point.Text = ListView4.Items(0).SubItems(1).Text
                 Temps.Text = (ListView4.Items(0).SubItems(2).Text) - (Chrono.Text)
