@@ -135,9 +135,9 @@ Partial Public Class FC1DevoirConversion
             ElseIf tamp1 - a = -4 Then
                 Tampon1Ok.Text = tamp2 / 10000
             ElseIf tamp1 - a = -5 Then
-                Tampon1Ok.Text = tamp2 / 100000
+                Tampon1Ok.Text = (tamp2 / 100000).ToString("0.######")
             ElseIf tamp1 - a = -6 Then
-                Tampon1Ok.Text = tamp2 / 1000000
+                Tampon1Ok.Text = (tamp2 / 1000000).ToString("0.######")
             ElseIf tamp1 - a = 0 Then
                 Tampon1Ok.Text = tamp2 / 1
             End If
@@ -286,9 +286,9 @@ Partial Public Class FC1DevoirConversion
             ElseIf t - a = -4 Then
                 Tampon1Ok.Text = nb / 10000
             ElseIf t - a = -5 Then
-                Tampon1Ok.Text = nb / 100000
+                Tampon1Ok.Text = (nb / 100000).ToString("0.######")
             ElseIf t - a = -6 Then
-                Tampon1Ok.Text = nb / 1000000
+                Tampon1Ok.Text = (nb / 1000000).ToString("0.######")
             ElseIf t - a = 0 Then
                 Tampon1Ok.Text = nb / 1
             End If
@@ -418,7 +418,7 @@ Partial Public Class FC1DevoirConversion
             ElseIf t - a = -4 Then
                 Tampon1Ok.Text = nb / 10000
             ElseIf t - a = -5 Then
-                Tampon1Ok.Text = nb / 100000
+                Tampon1Ok.Text = (nb / 100000).ToString("0.######")
             ElseIf t - a = 0 Then
                 Tampon1Ok.Text = nb / 1
             End If
