@@ -100,7 +100,8 @@ Partial Public Class FC1DevoirConversion
 
             ' A negative gap divides, giving a Double: 40 cm to m is 2 - 4 = -2, giving 0.4. The
             ' implicit conversion to text uses the current culture, so the decimal separator
-            ' follows the system settings, and 1 mm to km is written as 1E-06.
+            ' follows the system settings; the two largest steps are formatted so that 1 mm to km is
+            ' written as 0.000001, not 1E-06.
             If alea2 - alea1 = -1 Then
                 Tampon1Ok.Text = alea3 / 10
             ElseIf alea2 - alea1 = -2 Then
@@ -110,9 +111,9 @@ Partial Public Class FC1DevoirConversion
             ElseIf alea2 - alea1 = -4 Then
                 Tampon1Ok.Text = alea3 / 10000
             ElseIf alea2 - alea1 = -5 Then
-                Tampon1Ok.Text = alea3 / 100000
+                Tampon1Ok.Text = (alea3 / 100000).ToString("0.######")
             ElseIf alea2 - alea1 = -6 Then
-                Tampon1Ok.Text = alea3 / 1000000
+                Tampon1Ok.Text = (alea3 / 1000000).ToString("0.######")
             ElseIf alea2 - alea1 = 0 Then
                 Tampon1Ok.Text = alea3 / 1
             End If
@@ -281,9 +282,9 @@ Partial Public Class FC1DevoirConversion
             ElseIf alea2 - alea1 = -4 Then
                 Tampon1Ok.Text = alea3 / 10000
             ElseIf alea2 - alea1 = -5 Then
-                Tampon1Ok.Text = alea3 / 100000
+                Tampon1Ok.Text = (alea3 / 100000).ToString("0.######")
             ElseIf alea2 - alea1 = -6 Then
-                Tampon1Ok.Text = alea3 / 1000000
+                Tampon1Ok.Text = (alea3 / 1000000).ToString("0.######")
             ElseIf alea2 - alea1 = 0 Then
                 Tampon1Ok.Text = alea3 / 1
             End If
@@ -437,7 +438,7 @@ Partial Public Class FC1DevoirConversion
             ElseIf alea2 - alea1 = -4 Then
                 Tampon1Ok.Text = alea3 / 10000
             ElseIf alea2 - alea1 = -5 Then
-                Tampon1Ok.Text = alea3 / 100000
+                Tampon1Ok.Text = (alea3 / 100000).ToString("0.######")
             ElseIf alea2 - alea1 = 0 Then
                 Tampon1Ok.Text = alea3 / 1
             End If
