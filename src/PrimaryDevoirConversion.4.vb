@@ -122,9 +122,9 @@ Partial Public Class PrimaryDevoirConversion
             ElseIf random2 - random1 = -4 Then
                 Tampon1Ok.Text = random2bis / 10000
             ElseIf random2 - random1 = -5 Then
-                Tampon1Ok.Text = random2bis / 100000
+                Tampon1Ok.Text = (random2bis / 100000).ToString("0.######")
             ElseIf random2 - random1 = -6 Then
-                Tampon1Ok.Text = random2bis / 1000000
+                Tampon1Ok.Text = (random2bis / 1000000).ToString("0.######")
             ElseIf random2 - random1 = 0 Then
                 Tampon1Ok.Text = random2bis / 1
             End If
@@ -284,9 +284,9 @@ Partial Public Class PrimaryDevoirConversion
             ElseIf random2 - random1 = -4 Then
                 Tampon1Ok.Text = random2bis / 10000
             ElseIf random2 - random1 = -5 Then
-                Tampon1Ok.Text = random2bis / 100000
+                Tampon1Ok.Text = (random2bis / 100000).ToString("0.######")
             ElseIf random2 - random1 = -6 Then
-                Tampon1Ok.Text = random2bis / 1000000
+                Tampon1Ok.Text = (random2bis / 1000000).ToString("0.######")
             ElseIf random2 - random1 = 0 Then
                 Tampon1Ok.Text = random2bis / 1
             End If
@@ -424,7 +424,7 @@ Partial Public Class PrimaryDevoirConversion
             ElseIf random2 - random1 = -4 Then
                 Tampon1Ok.Text = random2bis / 10000
             ElseIf random2 - random1 = -5 Then
-                Tampon1Ok.Text = random2bis / 100000
+                Tampon1Ok.Text = (random2bis / 100000).ToString("0.######")
             ElseIf random2 - random1 = 0 Then
                 Tampon1Ok.Text = random2bis / 1
             End If
