@@ -95,8 +95,8 @@ Partial Public Class PrimaryDevoirConversion
             End If
             ' A negative difference divides instead, and VB's / always returns a Double. For
             ' example, 7 cm to m is 7 / 100 = 0.07. The text is converted with the current
-            ' culture, so the decimal separator follows the machine settings. Quotients below
-            ' 0.0001, such as 5 / 100000, are written in exponent form (5E-05).
+            ' culture, so the decimal separator follows the machine settings. The two largest
+            ' steps are formatted so that 5 / 100000 is written 0.00005, not in exponent form.
             If n1 - A = -1 Then
                 Tampon1Ok.Text = n2 / 10
             ElseIf n1 - A = -2 Then
@@ -106,9 +106,9 @@ Partial Public Class PrimaryDevoirConversion
             ElseIf n1 - A = -4 Then
                 Tampon1Ok.Text = n2 / 10000
             ElseIf n1 - A = -5 Then
-                Tampon1Ok.Text = n2 / 100000
+                Tampon1Ok.Text = (n2 / 100000).ToString("0.######")
             ElseIf n1 - A = -6 Then
-                Tampon1Ok.Text = n2 / 1000000
+                Tampon1Ok.Text = (n2 / 1000000).ToString("0.######")
             ElseIf n1 - A = 0 Then
                 Tampon1Ok.Text = n2 / 1
             End If
@@ -270,9 +270,9 @@ Partial Public Class PrimaryDevoirConversion
             ElseIf n1 - Total = -4 Then
                 Tampon1Ok.Text = n2 / 10000
             ElseIf n1 - Total = -5 Then
-                Tampon1Ok.Text = n2 / 100000
+                Tampon1Ok.Text = (n2 / 100000).ToString("0.######")
             ElseIf n1 - Total = -6 Then
-                Tampon1Ok.Text = n2 / 1000000
+                Tampon1Ok.Text = (n2 / 1000000).ToString("0.######")
             ElseIf n1 - Total = 0 Then
                 Tampon1Ok.Text = n2 / 1
             End If
@@ -418,7 +418,7 @@ Partial Public Class PrimaryDevoirConversion
             ElseIf n1 - A = -4 Then
                 Tampon1Ok.Text = n2 / 10000
             ElseIf n1 - A = -5 Then
-                Tampon1Ok.Text = n2 / 100000
+                Tampon1Ok.Text = (n2 / 100000).ToString("0.######")
             ElseIf n1 - A = 0 Then
                 Tampon1Ok.Text = n2 / 1
             End If
