@@ -209,6 +209,7 @@ Partial Public Class FC1DevoirConversion
             Reponse2.Enabled = True
             ReponseOk.Text = ""
             Reponse.Text = ""
+            Reponse2.Text = ""
             Reponse2Ok.Text = ""
         End If
         ' Same setup as for length, using mass units from mg to kg in the same order.
