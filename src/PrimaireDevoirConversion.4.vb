@@ -271,6 +271,7 @@ Partial Public Class PrimaireDevoirConversion
             Reponse2.Enabled = True
             ReponseOk.Text = ""
             Reponse.Text = ""
+            Reponse2.Text = ""
             Reponse2Ok.Text = ""
 
         End If
