@@ -199,12 +199,13 @@ Partial Public Class PrimaryDevoirConversion
             ' the new one.
             ReponseOk.Text = ""
             Reponse.Text = ""
+            Reponse2.Text = ""
             Reponse2Ok.Text = ""
         End If
 
 
         ' Mass level. This is the same process as the length level but with gram units. It also
-        ' clears Reponse2.Text and makes both buttons visible again.
+        ' makes both buttons visible again.
         If NiveauFait.SelectedIndex = 1 Then
             Timer1.Start()
             Chrono.Text = ListView4.Items(0).SubItems(2).Text
