@@ -284,7 +284,7 @@ Public Class WordProblemTests
         Dim m = Question(f, "(\d+)([a-z]+) en ([a-z]+)$")
         Dim units = {"km", "hm", "dam", "m", "dm", "cm", "mm"}
         Dim v = CDec(m.Groups(1).Value) * CDec(10 ^ (Array.IndexOf(units, m.Groups(3).Value) - Array.IndexOf(units, m.Groups(2).Value)))
-        Dim a = CDbl(v).ToString() & m.Groups(3).Value
+        Dim a = CDbl(v).ToString("0.######") & m.Groups(3).Value
         Answer(f, a)
         AssertRight(f, a)
     End Sub
@@ -308,6 +308,24 @@ Public Class WordProblemTests
         Assert.False(Ctl(f, "TexteTrouver").Visible)
         Assert.True(Ctl(f, "BtnOperation").Enabled)
         Assert.Equal(Shipped("OptionResultat.txt", 0, 1), Rows().Single()(10))
+    End Sub
+
+    <Fact>
+    Public Sub ASmallConversionIsTheDecimalAPupilWrites()
+        Dim f = AtLevel("DevoirsMaths65", "La Conversion", "C1DevoirConversion", 0)
+        Dim units = {"km", "hm", "dam", "m", "dm", "cm", "mm"}, m As Match = Nothing, value = 0, d = 0
+        For i = 1 To 1000
+            m = Question(f, "(\d+)([a-z]+) en ([a-z]+)$")
+            value = CInt(m.Groups(1).Value)
+            d = Array.IndexOf(units, m.Groups(2).Value) - Array.IndexOf(units, m.Groups(3).Value)
+            If value > 0 And value < 10 ^ (d - 4) Then Exit For
+            CType(Ctl(f, "NiveauFait"), ComboBox).SelectedIndex = 1
+            CType(Ctl(f, "NiveauFait"), ComboBox).SelectedIndex = 0
+        Next
+        Assert.True(value > 0 And value < 10 ^ (d - 4), "no conversion below 0.0001 was drawn")
+        Dim a = (CDec(value) / CDec(10 ^ d)).ToString() & m.Groups(3).Value
+        Answer(f, a)
+        AssertRight(f, a)
     End Sub
 
 End Class

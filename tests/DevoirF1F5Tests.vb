@@ -135,7 +135,7 @@ Public Class DevoirF1F5Computed
         Dim unit = units.Where(Function(u) given.EndsWith(u)).OrderByDescending(Function(u) u.Length).First()
         Dim value = CInt(given.Substring(0, given.Length - unit.Length))
         Dim steps = Array.IndexOf(units, unit) - Array.IndexOf(units, target)
-        Dim expected = If(steps >= 0, CStr(value * CInt(10 ^ steps)), CStr(value / 10 ^ -steps)) & target
+        Dim expected = If(steps >= 0, CStr(value * CInt(10 ^ steps)), (value / 10 ^ -steps).ToString("0.######")) & target
         Assert.Contains("Convert " & given & " into " & target, Ctl(f, "OperationFait").Text)
         AssertRight(f, Answer(f, expected), expected)
     End Sub
