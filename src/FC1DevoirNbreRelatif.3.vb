@@ -223,10 +223,10 @@ Partial Public Class FC1DevoirNbreRelatif
         Dim Nombre3, Nombre4 As Integer
 
         Randomize()
-        signe1(i + 0) = "-" 'parenthese ouverte-' 'second signe disponible pour le nombre1'
-        signe1(i + 1) = "+" 'parenthese ouverte+' 'second signe disponible pour le nombre1'
-        signe2(y + 0) = "-" 'parenthese fermer-'
-        signe2(y + 1) = "+" 'parenthese fermer+'
+        signe1(0) = "-" 'parenthese ouverte-' 'second signe disponible pour le nombre1'
+        signe1(1) = "+" 'parenthese ouverte+' 'second signe disponible pour le nombre1'
+        signe2(0) = "-" 'parenthese fermer-'
+        signe2(1) = "+" 'parenthese fermer+'
 
         Operation1 = Int(4 * (Rnd() + 0))      ' choix de l'opération '
         Entier1 = Int(10 * (Rnd() + 0)) + 2
