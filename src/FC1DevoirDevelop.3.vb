@@ -210,6 +210,14 @@ Partial Public Class FC1DevoirDevelop
                     Tampon1Ok.Text = (K5 * K7).ToString & "a²" & ((K5 * K8) + (K6 * K7)).ToString & "ab+" & (K6 * K8).ToString & "b²"
                 End If
 
+                If (K5 * K8) + (K6 * K7) = 0 And K6 * K8 < 0 Then
+                    Tampon1Ok.Text = (K5 * K7).ToString & "a²" & (K6 * K8).ToString & "b²"
+                End If
+
+                If (K5 * K8) + (K6 * K7) = 0 And K6 * K8 > 0 Then
+                    Tampon1Ok.Text = (K5 * K7).ToString & "a²+" & (K6 * K8).ToString & "b²"
+                End If
+
             End If
 
             If S = 2 Then
