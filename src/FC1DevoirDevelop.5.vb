@@ -188,6 +188,8 @@ Partial Public Class FC1DevoirDevelop
                 If (SigneA * SigneD) + (SigneB * SigneC) > 0 And (SigneB * SigneD) > 0 Then Me.Tampon1Ok.Text = (SigneA * SigneC).ToString & "a²+" & (SigneA * SigneD + SigneB * SigneC).ToString & "ab+" & (SigneB * SigneD).ToString & "b²"
                 If (SigneA * SigneD) + (SigneB * SigneC) > 0 And (SigneB * SigneD) < 0 Then Me.Tampon1Ok.Text = (SigneA * SigneC).ToString & "a²+" & (SigneA * SigneD + SigneB * SigneC).ToString & "ab" & (SigneB * SigneD).ToString & "b²"
                 If (SigneA * SigneD) + (SigneB * SigneC) < 0 And (SigneB * SigneD) > 0 Then Me.Tampon1Ok.Text = (SigneA * SigneC).ToString & "a²" & (SigneA * SigneD + SigneB * SigneC).ToString & "ab+" & (SigneB * SigneD).ToString & "b²"
+                If (SigneA * SigneD) + (SigneB * SigneC) = 0 And (SigneB * SigneD) < 0 Then Me.Tampon1Ok.Text = (SigneA * SigneC).ToString & "a²" & (SigneB * SigneD).ToString & "b²"
+                If (SigneA * SigneD) + (SigneB * SigneC) = 0 And (SigneB * SigneD) > 0 Then Me.Tampon1Ok.Text = (SigneA * SigneC).ToString & "a²+" & (SigneB * SigneD).ToString & "b²"
 
             End If
             If t = 2 Then
