@@ -113,7 +113,7 @@ Partial Public Class FC1DevoirFacto
                         ' hand. A negative one brings its own "-".
                         Tampon1Ok.Text = "(" & CAE.ToString & "x" & cacalcul1.ToString & "y)(" & (Int(CF) + (Int(cacalcul1))).ToString & "x+" & (Int(CG) + (Int(CF))).ToString & "y)"
                     End If
-                    If (Int(CG) + Int(CF)) < 0 Then
+                    If (Int(CG) + Int(CF)) <= 0 Then
                         ' With +2, -3, +4, -5 and "+": (2x-3y)(4x-5y) + (2x-3y)(-3x+4y) becomes
                         ' (+2x-3y)(1x-1y).
                         Tampon1Ok.Text = "(" & CAE.ToString & "x" & cacalcul1.ToString & "y)(" & (Int(CF) + (Int(cacalcul1))).ToString & "x" & (Int(CG) + (Int(CF))).ToString & "y)"
