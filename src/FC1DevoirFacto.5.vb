@@ -140,7 +140,7 @@ Partial Public Class FC1DevoirFacto
                     If Int(MD) + (Int(MG)) > 0 Then
                         Me.Tampon1Ok.Text = "(" + ligne33.ToString + "x" + ligne44.ToString + "y)(" + (Int(MG) + (Int(ligne44))).ToString + "x+" + (Int(MD) + (Int(MG))).ToString + "y)"
                     End If
-                    If Int(MD) + (Int(MG)) < 0 Then
+                    If Int(MD) + (Int(MG)) <= 0 Then
                         Me.Tampon1Ok.Text = "(" + ligne33.ToString + "x" + ligne44.ToString + "y)(" + (Int(MG) + (Int(ligne44))).ToString + "x" + (Int(MD) + (Int(MG))).ToString + "y)"
                     End If
                 End If
