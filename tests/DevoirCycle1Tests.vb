@@ -436,6 +436,8 @@ Public Class HomeworkTimingTests
     <InlineData("Les articles et le genre", "C1DevoirArticleGenre", "QuestionArticleGenre.txt")>
     <InlineData("L'analyse grammaticale", "C1DevoirAnalyseGrammaticale", "QuestionLettreMot.txt")>
     <InlineData("L'orthographe des adverbes", "C1DevoirOrthographeAdverbe", "QuestionLettreMot.txt")>
+    <InlineData("Le futur simple de l'indicatif", "C1DevoirFuturSimpleIndicatif", "QuestionFuturSimpleIndicatif.txt")>
+    <InlineData("L'imparfait de l'indicatif", "C1DevoirImparfaitSimpleIndicatif", "QuestionImparfaitSimpleIndicatif.txt")>
     Public Sub TheLastQuestionOfTheFileIsAsked(ByVal entry As String, ByVal formName As String, ByVal dataFile As String)
         Dim path = Data & "Questionnaire\Devoir\" & dataFile, shipped = File.ReadAllBytes(path)
         Dim first = File.ReadAllLines(path)(0)
@@ -482,6 +484,55 @@ Public Class HomeworkTimingTests
             AssertRight(f, a)
             Click(f, "BtnOperation")
         Next
+    End Sub
+
+    ''' <summary>Issue 23: a product whose middle terms cancel still has its expansion (or factorisation) as the expected answer.</summary>
+    <Fact>
+    Public Sub AProductWhoseMiddleTermsCancelIsMarkedRight()
+        Const expand = "^\(([+-]\d+)a ([+-]\d+)b\)\(([+-]\d+)a ([+-]\d+)b\) $"
+        Dim f = AtLevel("DevoirsMaths43", "Développer - réduire", "C1DevoirDevelop", 1)
+        Dim level = CType(Ctl(f, "NiveauFait"), ComboBox), m As Match = Nothing
+        For n = 1 To 5000
+            m = Regex.Match(Ctl(f, "OperationFait").Text, expand)
+            If m.Success AndAlso CInt(m.Groups(1).Value) * CInt(m.Groups(4).Value) + CInt(m.Groups(2).Value) * CInt(m.Groups(3).Value) = 0 Then Exit For
+            level.SelectedIndex = 0
+            level.SelectedIndex = 1
+        Next
+        Dim p = CInt(m.Groups(1).Value) * CInt(m.Groups(3).Value), q = CInt(m.Groups(2).Value) * CInt(m.Groups(4).Value)
+        Dim a = p & "a²" & If(q < 0, "", "+") & q & "b²"
+        Answer(f, a)
+        AssertRight(f, a)
+        CloseAll()
+
+        Const factorise = "^\(([+-]\d+)x ([+-]\d+)y\)\(([+-]\d+)x ([+-]\d+)y\) \+ \(\1x \2y\)\(\2x \3y\)$"
+        f = AtLevel("DevoirsMaths43", "La factorisation", "C1DevoirFacto", 0)
+        level = CType(Ctl(f, "NiveauFait"), ComboBox)
+        For n = 1 To 5000
+            m = Regex.Match(Ctl(f, "OperationFait").Text, factorise)
+            If m.Success AndAlso CInt(m.Groups(3).Value) + CInt(m.Groups(4).Value) = 0 Then Exit For
+            level.SelectedIndex = 1
+            level.SelectedIndex = 0
+        Next
+        a = "(" & m.Groups(1).Value & "x" & m.Groups(2).Value & "y)(" & (CInt(m.Groups(3).Value) + CInt(m.Groups(2).Value)) & "x0y)"
+        Answer(f, a)
+        AssertRight(f, a)
+    End Sub
+
+    ''' <summary>Issue 23: after an exercise with a positive number, the next exercise can have a positive number in that place again.</summary>
+    <Fact>
+    Public Sub RelativeNumbersKeepBothSignsFromOneExerciseToTheNext()
+        Dim f = FromMenu("DevoirsMaths43", "Les Nombres relatifs", "C1DevoirNbreRelatif")
+        Dim plusAfterPlus1 = False, plusAfterPlus2 = False
+        For n = 1 To 60
+            Dim before1 = Ctl(f, "Nombre1").Text.StartsWith("+"), before2 = Ctl(f, "Nombre2").Text.StartsWith("+")
+            Answer(f, "x")
+            Click(f, "BtnOperation")
+            If before1 AndAlso Ctl(f, "Nombre1").Text.StartsWith("+") Then plusAfterPlus1 = True
+            If before2 AndAlso Ctl(f, "Nombre2").Text.StartsWith("+") Then plusAfterPlus2 = True
+            If plusAfterPlus1 AndAlso plusAfterPlus2 Then Exit For
+        Next
+        Assert.True(plusAfterPlus1, "a positive first number is never followed by another")
+        Assert.True(plusAfterPlus2, "a positive second number is never followed by another")
     End Sub
 
 End Class
