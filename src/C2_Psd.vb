@@ -88,14 +88,14 @@ Public Class C2_Psd
         racine.Visible = False
         EnsembleSolution.Visible = False
 
-        signe1(i + 0) = "-"
-        signe1(i + 1) = "+"
+        signe1(0) = "-"
+        signe1(1) = "+"
 
-        signe2(y + 0) = "-"
-        signe2(y + 1) = "+"
+        signe2(0) = "-"
+        signe2(1) = "+"
 
-        signe3(z + 0) = "-"
-        signe3(z + 1) = "+"
+        signe3(0) = "-"
+        signe3(1) = "+"
 
         Randomize()
 
@@ -179,14 +179,14 @@ Public Class C2_Psd
 
         Cacher1.Visible = True
 
-        signe1(i + 0) = "-"
-        signe1(i + 1) = "+"
+        signe1(0) = "-"
+        signe1(1) = "+"
 
-        signe2(y + 0) = "-"
-        signe2(y + 1) = "+"
+        signe2(0) = "-"
+        signe2(1) = "+"
 
-        signe3(z + 0) = "-"
-        signe3(z + 1) = "+"
+        signe3(0) = "-"
+        signe3(1) = "+"
 
 
         Randomize()
