@@ -114,14 +114,14 @@ Public Class FC2_Psd
         racine.Visible = False
         EnsembleSolution.Visible = False
 
-        signe1(i + 0) = "-"
-        signe1(i + 1) = "+"
+        signe1(0) = "-"
+        signe1(1) = "+"
 
-        signe2(y + 0) = "-"
-        signe2(y + 1) = "+"
+        signe2(0) = "-"
+        signe2(1) = "+"
 
-        signe3(z + 0) = "-"
-        signe3(z + 1) = "+"
+        signe3(0) = "-"
+        signe3(1) = "+"
 
         'initialisation des nombres a utiliser
         Randomize()
@@ -250,14 +250,14 @@ Public Class FC2_Psd
         'affectation des signes a chaque indince
         ' cette affectation sert a garder le meme signe  jusq'a la fin du programme
         ' un signe peut etre modifié a partir de la source programme ici
-        signe1(i + 0) = "-"
-        signe1(i + 1) = "+"
+        signe1(0) = "-"
+        signe1(1) = "+"
 
-        signe2(y + 0) = "-"
-        signe2(y + 1) = "+"
+        signe2(0) = "-"
+        signe2(1) = "+"
 
-        signe3(z + 0) = "-"
-        signe3(z + 1) = "+"
+        signe3(0) = "-"
+        signe3(1) = "+"
 
         'initialisation des nombres a utiliser
         Randomize()
