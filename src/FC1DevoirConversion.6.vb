@@ -100,7 +100,8 @@ Partial Public Class FC1DevoirConversion
 
             ' A negative gap divides, giving a Double: 40 cm to m is 2 - 4 = -2, giving 0.4. The
             ' implicit conversion to text uses the current culture, so the decimal separator
-            ' follows the system settings, and 1 mm to km is written as 1E-06.
+            ' follows the system settings; the two largest steps are formatted so that 1 mm to km is
+            ' written as 0.000001, not 1E-06.
             If alea2 - alea1 = -1 Then
                 Tampon1Ok.Text = alea3 / 10
             ElseIf alea2 - alea1 = -2 Then
@@ -110,9 +111,9 @@ Partial Public Class FC1DevoirConversion
             ElseIf alea2 - alea1 = -4 Then
                 Tampon1Ok.Text = alea3 / 10000
             ElseIf alea2 - alea1 = -5 Then
-                Tampon1Ok.Text = alea3 / 100000
+                Tampon1Ok.Text = (alea3 / 100000).ToString("0.######")
             ElseIf alea2 - alea1 = -6 Then
-                Tampon1Ok.Text = alea3 / 1000000
+                Tampon1Ok.Text = (alea3 / 1000000).ToString("0.######")
             ElseIf alea2 - alea1 = 0 Then
                 Tampon1Ok.Text = alea3 / 1
             End If
@@ -120,20 +121,20 @@ Partial Public Class FC1DevoirConversion
 
             '_______________________________________________Choix aléaoire des questions____________________________________________..
 
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
             ' alea1 and alea3 are reused here as list indices, so the unit choice, the question
             ' value and Tampon1Ok must all be set before this point.
-            alea1 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            alea3 = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            alea1 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            alea3 = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             ' Each list must hold at least one item. With one item the index is always 0, and with
             ' none the indexing below throws.
@@ -281,29 +282,29 @@ Partial Public Class FC1DevoirConversion
             ElseIf alea2 - alea1 = -4 Then
                 Tampon1Ok.Text = alea3 / 10000
             ElseIf alea2 - alea1 = -5 Then
-                Tampon1Ok.Text = alea3 / 100000
+                Tampon1Ok.Text = (alea3 / 100000).ToString("0.######")
             ElseIf alea2 - alea1 = -6 Then
-                Tampon1Ok.Text = alea3 / 1000000
+                Tampon1Ok.Text = (alea3 / 1000000).ToString("0.######")
             ElseIf alea2 - alea1 = 0 Then
                 Tampon1Ok.Text = alea3 / 1
             End If
 
 
             '_______________________________________________Choix aléaoire des questions____________________________________________..
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
             ' alea1 and alea3 are reused as indices here too, so they may only change after the
             ' answer above has been stored.
-            alea1 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            alea3 = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            alea1 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            alea3 = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             i = Int(i * Rnd())
             y = Int(y * Rnd())
@@ -437,25 +438,25 @@ Partial Public Class FC1DevoirConversion
             ElseIf alea2 - alea1 = -4 Then
                 Tampon1Ok.Text = alea3 / 10000
             ElseIf alea2 - alea1 = -5 Then
-                Tampon1Ok.Text = alea3 / 100000
+                Tampon1Ok.Text = (alea3 / 100000).ToString("0.######")
             ElseIf alea2 - alea1 = 0 Then
                 Tampon1Ok.Text = alea3 / 1
             End If
 
             '_______________________________________________Choix aléaoire des questions____________________________________________..
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
             ' As in the other levels, these reuses must come after the answer has been stored.
-            alea1 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            alea3 = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            alea1 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            alea3 = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             i = Int(i * Rnd())
             y = Int(y * Rnd())

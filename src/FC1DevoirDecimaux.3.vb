@@ -90,23 +90,23 @@ Partial Public Class FC1DevoirDecimaux
             ' noise from the subtraction.
             Tampon2Ok.Text = Math.Round(Math.Round(Nbre1 / Nbre2, 3) - Math.Floor(Nbre1 / Nbre2), 3)
 
-            ' Each list index is Count - 1 scaled by Rnd, giving 0 to Count - 2. A list with one
-            ' item always yields 0. An empty list makes Int(-1 * Rnd()) give -1, and Item(-1) then
-            ' throws, so every list from ListView5 to ListView16 needs at least one item.
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
+            ' Each list index read below is Count scaled by Rnd, giving 0 to Count - 1. A list with
+            ' one item always yields 0. An empty list gives 0, and Item(0) then throws, so every
+            ' list read below needs at least one item.
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
             ' The dividend and divisor are already written to the text boxes, so Nbre1 and Nbre2
             ' can be reused as indices.
-            Nbre1 = ListView11.Items.Count - 1
-            Nbre2 = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            Nbre1 = ListView11.Items.Count
+            Nbre2 = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
 
             i = Int((i - 0) * Rnd()) + 0
@@ -151,7 +151,7 @@ Partial Public Class FC1DevoirDecimaux
             TexteRater.Visible = False
             TexteTrouver.Visible = False
             TempsFini.Visible = False
-            Nombre2.Visible = True
+            Nombre2.Visible = False
             ' These boxes hold the expected answer, so they stay hidden while the pupil answers.
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
@@ -171,6 +171,8 @@ Partial Public Class FC1DevoirDecimaux
             Reponse2.Enabled = True
             ReponseOk.Text = ""
             Reponse.Text = ""
+            Reponse2.Text = ""
+            Reponse2Ok.Text = ""
         End If
 
         ' /**************************************************************************************************************************************
@@ -204,6 +206,7 @@ Partial Public Class FC1DevoirDecimaux
             ' The second operand is the same second quotient, so Nombre1 is never smaller than
             ' Nombre2. In the example, Nombre2 is 0.25.
             Nombre2.Text = Math.Round(Nbre3 / Nbre4, 3)
+            Nombre2.Visible = True
 
             ' The operator is 0 or 1, and 0 means addition.
             operateur = Int((1 - 0 + 1) * Rnd()) + 0
@@ -222,18 +225,18 @@ Partial Public Class FC1DevoirDecimaux
 
             ' The operator is already fixed in Signe.Text, so operateur and the Nbre variables are
             ' reused as list indices.
-            operateur = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            Nbre4 = ListView10.Items.Count - 1
-            Nbre1 = ListView11.Items.Count - 1
-            Nbre2 = ListView12.Items.Count - 1
-            Nbre3 = ListView13.Items.Count - 1
+            operateur = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            Nbre4 = ListView10.Items.Count
+            Nbre1 = ListView11.Items.Count
+            Nbre2 = ListView12.Items.Count
+            Nbre3 = ListView13.Items.Count
             Nbre5 = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
 
             operateur = Int((operateur - 0) * Rnd()) + 0
@@ -320,24 +323,25 @@ Partial Public Class FC1DevoirDecimaux
 
             Nombre1.Text = Math.Round(Nbre3 / Nbre4, 3)
             Nombre2.Text = Math.Round(Nbre5 / Nbre6, 3)
+            Nombre2.Visible = True
             ' The expected answer is the larger of the two rounded values shown, e.g. 1.5 against
             ' 0.25 gives 1.5. Equal values give that value.
             Tampon1Ok.Text = Math.Max(Math.Round(Nbre3 / Nbre4, 3), Math.Round(Nbre5 / Nbre6, 3))
 
-            Nb1 = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
+            Nb1 = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
             ' The quotients are already written out, so these variables are reused as list
             ' indices.
-            Nbre6 = ListView10.Items.Count - 1
-            Nbre3 = ListView11.Items.Count - 1
-            Nbre4 = ListView12.Items.Count - 1
-            Nbre5 = ListView13.Items.Count - 1
+            Nbre6 = ListView10.Items.Count
+            Nbre3 = ListView11.Items.Count
+            Nbre4 = ListView12.Items.Count
+            Nbre5 = ListView13.Items.Count
             Operateur = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
 
             Nb1 = Int((Nb1 - 0) * Rnd()) + 0

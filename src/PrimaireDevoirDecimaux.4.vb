@@ -77,23 +77,23 @@ Partial Public Class PrimaireDevoirDecimaux
             Tampon2Ok.Text = Math.Round(Math.Round(Dividende / Diviseur, 3) - Math.Floor(Dividende / Diviseur), 3)
 
             'listview
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
             ' The dividend and divisor are reused as list indices here, so every computation that
             ' uses them as numbers has to come before this line.
-            Dividende = ListView11.Items.Count - 1
-            Diviseur = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            Dividende = ListView11.Items.Count
+            Diviseur = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
-            ' Each index falls between 0 and Count - 2. An empty list gives -1 (or 0 when Rnd
-            ' returns 0), and the Items lookup below then throws.
+            ' Each index read below falls between 0 and Count - 1. An empty list gives 0, and the
+            ' Items lookup below then throws.
             i = Int(i * Rnd()) + 0
             y = Int(y * Rnd()) + 0
             z = Int(z * Rnd()) + 0
@@ -127,7 +127,7 @@ Partial Public Class PrimaireDevoirDecimaux
             TexteRater.Visible = False
             TexteTrouver.Visible = False
             TempsFini.Visible = False
-            Nombre2.Visible = True
+            Nombre2.Visible = False
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
             TamponSolution.Visible = False
@@ -147,6 +147,8 @@ Partial Public Class PrimaireDevoirDecimaux
             ' Earlier answers are cleared so the new question starts blank.
             ReponseOk.Text = ""
             Reponse.Text = ""
+            Reponse2.Text = ""
+            Reponse2Ok.Text = ""
 
         End If
 
@@ -169,6 +171,7 @@ Partial Public Class PrimaireDevoirDecimaux
             ' The second number is b alone, so the first number is never smaller than the second
             ' and a difference is never negative. In the example, 6.583 - 1.25 = 5.333.
             Nombre2.Text = Math.Round(Dividende2 / Diviseur2, 3)
+            Nombre2.Visible = True
             'Sign
             TirageSigne = Int(2 * Rnd()) + 0
             If (TirageSigne = 0) Then
@@ -183,19 +186,19 @@ Partial Public Class PrimaireDevoirDecimaux
             End If
 
             'listview
-            TirageSigne = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            Diviseur2 = ListView10.Items.Count - 1
-            Dividende = ListView11.Items.Count - 1
-            Diviseur = ListView12.Items.Count - 1
-            Dividende2 = ListView13.Items.Count - 1
+            TirageSigne = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            Diviseur2 = ListView10.Items.Count
+            Dividende = ListView11.Items.Count
+            Diviseur = ListView12.Items.Count
+            Dividende2 = ListView13.Items.Count
             ' Entier is reused as an index after it has gone into the first number.
             Entier = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             TirageSigne = Int(TirageSigne * Rnd()) + 0
             y = Int(y * Rnd()) + 0
@@ -266,24 +269,25 @@ Partial Public Class PrimaireDevoirDecimaux
             'Display
             Nombre1.Text = Math.Round(Dividende / Diviseur, 3)
             Nombre2.Text = Math.Round(Dividende2 / Diviseur2, 3)
+            Nombre2.Visible = True
             ' Comparing the rounded values keeps the expected answer identical to one of the shown
             ' numbers. For example, 2.333 against 1.25 gives 2.333; when the two are equal, either
             ' one gives the same text.
             Tampon1Ok.Text = Math.Max(Math.Round(Dividende / Diviseur, 3), Math.Round(Dividende2 / Diviseur2, 3))
 
             'listview
-            IndexAddition = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            Diviseur2 = ListView10.Items.Count - 1
-            Dividende = ListView11.Items.Count - 1
-            Diviseur = ListView12.Items.Count - 1
+            IndexAddition = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            Diviseur2 = ListView10.Items.Count
+            Dividende = ListView11.Items.Count
+            Diviseur = ListView12.Items.Count
             Dividende2 = ListView13.Items.Count - 1
             Entier = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             IndexAddition = Int(IndexAddition * Rnd()) + 0
             y = Int(y * Rnd()) + 0

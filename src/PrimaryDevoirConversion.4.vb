@@ -122,31 +122,31 @@ Partial Public Class PrimaryDevoirConversion
             ElseIf random2 - random1 = -4 Then
                 Tampon1Ok.Text = random2bis / 10000
             ElseIf random2 - random1 = -5 Then
-                Tampon1Ok.Text = random2bis / 100000
+                Tampon1Ok.Text = (random2bis / 100000).ToString("0.######")
             ElseIf random2 - random1 = -6 Then
-                Tampon1Ok.Text = random2bis / 1000000
+                Tampon1Ok.Text = (random2bis / 1000000).ToString("0.######")
             ElseIf random2 - random1 = 0 Then
                 Tampon1Ok.Text = random2bis / 1
             End If
 
-            ' Every list from ListView5 to ListView16 needs at least one item. With an empty list
-            ' the count is -1, Int(-1 * Rnd()) rounds down to -1, and Items(-1) throws.
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
+            ' Every list read below needs at least one item. With an empty list the count is 0,
+            ' Int(0 * Rnd()) is 0, and Items(0) throws.
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
             ' random1 and random2bis are reused as list indices here. That is only possible
             ' because their unit and quantity values are already stored in Nombre1, Nombre2 and
             ' Tampon1Ok. This reuse must stay below the answer computation.
-            random1 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            random2bis = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            random1 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            random2bis = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
-            ' Int(c * Rnd()) lies between 0 and c - 1 for c = Count - 1. A single-item list always
+            u = ListView16.Items.Count
+            ' Int(c * Rnd()) lies between 0 and c - 1 for c = Count. A single-item list always
             ' gives 0.
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -199,12 +199,13 @@ Partial Public Class PrimaryDevoirConversion
             ' the new one.
             ReponseOk.Text = ""
             Reponse.Text = ""
+            Reponse2.Text = ""
             Reponse2Ok.Text = ""
         End If
 
 
         ' Mass level. This is the same process as the length level but with gram units. It also
-        ' clears Reponse2.Text and makes both buttons visible again.
+        ' makes both buttons visible again.
         If NiveauFait.SelectedIndex = 1 Then
             Timer1.Start()
             Chrono.Text = ListView4.Items(0).SubItems(2).Text
@@ -284,27 +285,27 @@ Partial Public Class PrimaryDevoirConversion
             ElseIf random2 - random1 = -4 Then
                 Tampon1Ok.Text = random2bis / 10000
             ElseIf random2 - random1 = -5 Then
-                Tampon1Ok.Text = random2bis / 100000
+                Tampon1Ok.Text = (random2bis / 100000).ToString("0.######")
             ElseIf random2 - random1 = -6 Then
-                Tampon1Ok.Text = random2bis / 1000000
+                Tampon1Ok.Text = (random2bis / 1000000).ToString("0.######")
             ElseIf random2 - random1 = 0 Then
                 Tampon1Ok.Text = random2bis / 1
             End If
 
             ' The same non-empty list requirement and index reuse as in the length level apply
             ' here.
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            random1 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            random2bis = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            random1 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            random2bis = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
@@ -424,25 +425,25 @@ Partial Public Class PrimaryDevoirConversion
             ElseIf random2 - random1 = -4 Then
                 Tampon1Ok.Text = random2bis / 10000
             ElseIf random2 - random1 = -5 Then
-                Tampon1Ok.Text = random2bis / 100000
+                Tampon1Ok.Text = (random2bis / 100000).ToString("0.######")
             ElseIf random2 - random1 = 0 Then
                 Tampon1Ok.Text = random2bis / 1
             End If
 
             ' The same non-empty list requirement and index reuse as in the length level apply
             ' here.
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            random1 = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            random2bis = ListView11.Items.Count - 1
-            n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            random1 = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            random2bis = ListView11.Items.Count
+            n = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
             i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))

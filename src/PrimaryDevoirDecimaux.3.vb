@@ -73,20 +73,20 @@ Partial Public Class PrimaryDevoirDecimaux
             Tampon2Ok.Text = Math.Round(Math.Round(a / b, 3) - Math.Floor(a / b), 3) ' décimal
 
             '' Randomise la Question
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
             ' a and b are reused as list indexes from here on, so the exercise values must already
             ' be written to the text boxes.
-            a = ListView11.Items.Count - 1
-            b = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            a = ListView11.Items.Count
+            b = ListView12.Items.Count
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             ' Each prompt list must hold at least one item, or the item lookup below fails.
             i = Int(i * (Rnd() + 0))
@@ -121,7 +121,7 @@ Partial Public Class PrimaryDevoirDecimaux
             TexteRater.Visible = False
             TexteTrouver.Visible = False
             TempsFini.Visible = False
-            Nombre2.Visible = True
+            Nombre2.Visible = False
 
 
             Tampon1Ok.Visible = False
@@ -146,6 +146,8 @@ Partial Public Class PrimaryDevoirDecimaux
 
             ReponseOk.Text = ""
             Reponse.Text = ""
+            Reponse2.Text = ""
+            Reponse2Ok.Text = ""
 
         End If
 
@@ -175,6 +177,7 @@ Partial Public Class PrimaryDevoirDecimaux
             ' Nombre2 is 0.875.
             Nombre1.Text = Math.Round(a / b, 3) + Math.Round(a1 / b1, 3) + a2.ToString 'double
             Nombre2.Text = Math.Round(a1 / b1, 3) 'decimal
+            Nombre2.Visible = True
 
             ' This is 0 or 1 with equal odds: 0 gives an addition and 1 a subtraction.
             tamponchoix = Int(2 * (Rnd() + 0)) 'entier
@@ -194,20 +197,20 @@ Partial Public Class PrimaryDevoirDecimaux
 
 
             '' Randomise la Question
-            tamponchoix = ListView5.Items.Count - 1
+            tamponchoix = ListView5.Items.Count
             ' tamponchoix, a, b, a1, b1 and a2 are reused as list sizes and indexes from here on,
             ' so the sign and the expected answer must already be set.
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            b1 = ListView10.Items.Count - 1
-            a = ListView11.Items.Count - 1
-            b = ListView12.Items.Count - 1
-            a1 = ListView13.Items.Count - 1
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            b1 = ListView10.Items.Count
+            a = ListView11.Items.Count
+            b = ListView12.Items.Count
+            a1 = ListView13.Items.Count
             a2 = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             tamponchoix = Int(tamponchoix * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
@@ -286,26 +289,27 @@ Partial Public Class PrimaryDevoirDecimaux
 
             Nombre1.Text = Math.Round(a / b, 3) 'decimal
             Nombre2.Text = Math.Round(a1 / b1, 3) 'decimal
+            Nombre2.Visible = True
 
             ' For a = 5, b = 4 and a1 = 7, b1 = 8, the numbers are 1.25 and 0.875, so the answer
             ' is 1.25. When both numbers are equal, that shared value is the answer.
             Tampon1Ok.Text = Math.Max((Math.Round(a / b, 3)), (Math.Round(a1 / b1, 3)))
 
             '' Randomise la Question
-            c = ListView5.Items.Count - 1
+            c = ListView5.Items.Count
             ' a, b, a1, b1 and c1 are reused as list indexes from here on, so Nombre1, Nombre2 and
             ' Tampon1Ok must already be set.
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            b1 = ListView10.Items.Count - 1
-            a = ListView11.Items.Count - 1
-            b = ListView12.Items.Count - 1
-            a1 = ListView13.Items.Count - 1
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            b1 = ListView10.Items.Count
+            a = ListView11.Items.Count
+            b = ListView12.Items.Count
+            a1 = ListView13.Items.Count
             c1 = ListView14.Items.Count - 1
             r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            u = ListView16.Items.Count
 
             c = Int(c * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))

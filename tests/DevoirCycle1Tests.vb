@@ -284,7 +284,7 @@ Public Class WordProblemTests
         Dim m = Question(f, "(\d+)([a-z]+) en ([a-z]+)$")
         Dim units = {"km", "hm", "dam", "m", "dm", "cm", "mm"}
         Dim v = CDec(m.Groups(1).Value) * CDec(10 ^ (Array.IndexOf(units, m.Groups(3).Value) - Array.IndexOf(units, m.Groups(2).Value)))
-        Dim a = CDbl(v).ToString() & m.Groups(3).Value
+        Dim a = CDbl(v).ToString("0.######") & m.Groups(3).Value
         Answer(f, a)
         AssertRight(f, a)
     End Sub
@@ -308,6 +308,24 @@ Public Class WordProblemTests
         Assert.False(Ctl(f, "TexteTrouver").Visible)
         Assert.True(Ctl(f, "BtnOperation").Enabled)
         Assert.Equal(Shipped("OptionResultat.txt", 0, 1), Rows().Single()(10))
+    End Sub
+
+    <Fact>
+    Public Sub ASmallConversionIsTheDecimalAPupilWrites()
+        Dim f = AtLevel("DevoirsMaths65", "La Conversion", "C1DevoirConversion", 0)
+        Dim units = {"km", "hm", "dam", "m", "dm", "cm", "mm"}, m As Match = Nothing, value = 0, d = 0
+        For i = 1 To 1000
+            m = Question(f, "(\d+)([a-z]+) en ([a-z]+)$")
+            value = CInt(m.Groups(1).Value)
+            d = Array.IndexOf(units, m.Groups(2).Value) - Array.IndexOf(units, m.Groups(3).Value)
+            If value > 0 And value < 10 ^ (d - 4) Then Exit For
+            CType(Ctl(f, "NiveauFait"), ComboBox).SelectedIndex = 1
+            CType(Ctl(f, "NiveauFait"), ComboBox).SelectedIndex = 0
+        Next
+        Assert.True(value > 0 And value < 10 ^ (d - 4), "no conversion below 0.0001 was drawn")
+        Dim a = (CDec(value) / CDec(10 ^ d)).ToString() & m.Groups(3).Value
+        Answer(f, a)
+        AssertRight(f, a)
     End Sub
 
 End Class
@@ -410,6 +428,111 @@ Public Class HomeworkTimingTests
         Assert.False(Ctl(f, "BtnReponse").Enabled)
         Type(f, "Reponse", Shipped("C1QuestionSymetriePoint.txt", 1))
         Assert.True(Ctl(f, "BtnReponse").Enabled)
+    End Sub
+
+    ''' <summary>Issue 23: with a question file of two different rows, picking the level and "suivant" both ask the last row too.</summary>
+    <Theory>
+    <InlineData("Antonyme-Synonyme-Homonyme", "C1DevoirAntoSynoHomo", "QuestionAntoSynoHomo.txt")>
+    <InlineData("Les articles et le genre", "C1DevoirArticleGenre", "QuestionArticleGenre.txt")>
+    <InlineData("L'analyse grammaticale", "C1DevoirAnalyseGrammaticale", "QuestionLettreMot.txt")>
+    <InlineData("L'orthographe des adverbes", "C1DevoirOrthographeAdverbe", "QuestionLettreMot.txt")>
+    <InlineData("Le futur simple de l'indicatif", "C1DevoirFuturSimpleIndicatif", "QuestionFuturSimpleIndicatif.txt")>
+    <InlineData("L'imparfait de l'indicatif", "C1DevoirImparfaitSimpleIndicatif", "QuestionImparfaitSimpleIndicatif.txt")>
+    Public Sub TheLastQuestionOfTheFileIsAsked(ByVal entry As String, ByVal formName As String, ByVal dataFile As String)
+        Dim path = Data & "Questionnaire\Devoir\" & dataFile, shipped = File.ReadAllBytes(path)
+        Dim first = File.ReadAllLines(path)(0)
+        File.WriteAllLines(path, {first, String.Join("|", first.Split("|"c).Select(Function(s) s & "2"))})
+        Try
+            Dim f = AtLevel("DevoirsFrancais65", entry, formName, 0), niveau = CType(Ctl(f, "NiveauFait"), ComboBox)
+            Dim picked As New HashSet(Of String), nexts As New HashSet(Of String)
+            For k = 1 To 30
+                niveau.SelectedIndex = -1
+                niveau.SelectedIndex = 0
+                picked.Add(Ctl(f, "OperationFait").Text)
+                Answer(f, "x")
+                Click(f, "BtnOperation")
+                nexts.Add(Ctl(f, "OperationFait").Text)
+            Next
+            Assert.Equal(2, picked.Count)
+            Assert.Equal(2, nexts.Count)
+        Finally
+            CloseAll()
+            File.WriteAllBytes(path, shipped)
+        End Try
+    End Sub
+
+    ''' <summary>Issue 23: a reduction whose y terms cancel expects "+0y", as the other sums are written, and not the previous exercise's answer.</summary>
+    <Fact>
+    Public Sub AReductionWhoseYTermsCancelIsMarkedRight()
+        Const asked = "(\w) = ([+-]?\d+)x ([+-]) (\d+)y ([+-]) (\d+)x ([+-]) (\d+)y$"
+        Dim f = AtLevel("DevoirsMaths43", "Calcul littéral", "C1DevoirCalculLitte", 0), niveau = CType(Ctl(f, "NiveauFait"), ComboBox)
+        For Each byNext In {False, True}
+            Dim m As Match = Nothing
+            For k = 1 To 1500
+                If byNext Then
+                    Answer(f, "x")
+                    Click(f, "BtnOperation")
+                Else
+                    niveau.SelectedIndex = -1
+                    niveau.SelectedIndex = 0
+                End If
+                m = Question(f, asked)
+                If CInt(m.Groups(3).Value & m.Groups(4).Value) + CInt(m.Groups(7).Value & m.Groups(8).Value) = 0 Then Exit For
+            Next
+            Dim a = m.Groups(1).Value & " = " & (CInt(m.Groups(2).Value) + CInt(m.Groups(5).Value & m.Groups(6).Value)) & "x+0y"
+            Answer(f, a)
+            AssertRight(f, a)
+            Click(f, "BtnOperation")
+        Next
+    End Sub
+
+    ''' <summary>Issue 23: a product whose middle terms cancel still has its expansion (or factorisation) as the expected answer.</summary>
+    <Fact>
+    Public Sub AProductWhoseMiddleTermsCancelIsMarkedRight()
+        Const expand = "^\(([+-]\d+)a ([+-]\d+)b\)\(([+-]\d+)a ([+-]\d+)b\) $"
+        Dim f = AtLevel("DevoirsMaths43", "Développer - réduire", "C1DevoirDevelop", 1)
+        Dim level = CType(Ctl(f, "NiveauFait"), ComboBox), m As Match = Nothing
+        For n = 1 To 5000
+            m = Regex.Match(Ctl(f, "OperationFait").Text, expand)
+            If m.Success AndAlso CInt(m.Groups(1).Value) * CInt(m.Groups(4).Value) + CInt(m.Groups(2).Value) * CInt(m.Groups(3).Value) = 0 Then Exit For
+            level.SelectedIndex = 0
+            level.SelectedIndex = 1
+        Next
+        Dim p = CInt(m.Groups(1).Value) * CInt(m.Groups(3).Value), q = CInt(m.Groups(2).Value) * CInt(m.Groups(4).Value)
+        Dim a = p & "a²" & If(q < 0, "", "+") & q & "b²"
+        Answer(f, a)
+        AssertRight(f, a)
+        CloseAll()
+
+        Const factorise = "^\(([+-]\d+)x ([+-]\d+)y\)\(([+-]\d+)x ([+-]\d+)y\) \+ \(\1x \2y\)\(\2x \3y\)$"
+        f = AtLevel("DevoirsMaths43", "La factorisation", "C1DevoirFacto", 0)
+        level = CType(Ctl(f, "NiveauFait"), ComboBox)
+        For n = 1 To 5000
+            m = Regex.Match(Ctl(f, "OperationFait").Text, factorise)
+            If m.Success AndAlso CInt(m.Groups(3).Value) + CInt(m.Groups(4).Value) = 0 Then Exit For
+            level.SelectedIndex = 1
+            level.SelectedIndex = 0
+        Next
+        a = "(" & m.Groups(1).Value & "x" & m.Groups(2).Value & "y)(" & (CInt(m.Groups(3).Value) + CInt(m.Groups(2).Value)) & "x0y)"
+        Answer(f, a)
+        AssertRight(f, a)
+    End Sub
+
+    ''' <summary>Issue 23: after an exercise with a positive number, the next exercise can have a positive number in that place again.</summary>
+    <Fact>
+    Public Sub RelativeNumbersKeepBothSignsFromOneExerciseToTheNext()
+        Dim f = FromMenu("DevoirsMaths43", "Les Nombres relatifs", "C1DevoirNbreRelatif")
+        Dim plusAfterPlus1 = False, plusAfterPlus2 = False
+        For n = 1 To 60
+            Dim before1 = Ctl(f, "Nombre1").Text.StartsWith("+"), before2 = Ctl(f, "Nombre2").Text.StartsWith("+")
+            Answer(f, "x")
+            Click(f, "BtnOperation")
+            If before1 AndAlso Ctl(f, "Nombre1").Text.StartsWith("+") Then plusAfterPlus1 = True
+            If before2 AndAlso Ctl(f, "Nombre2").Text.StartsWith("+") Then plusAfterPlus2 = True
+            If plusAfterPlus1 AndAlso plusAfterPlus2 Then Exit For
+        Next
+        Assert.True(plusAfterPlus1, "a positive first number is never followed by another")
+        Assert.True(plusAfterPlus2, "a positive second number is never followed by another")
     End Sub
 
 End Class
