@@ -18,7 +18,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             Nombre1.Text = Nombre2.Text * a
 
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             a = ListView8.Items.Count - 1
@@ -32,7 +32,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             u = ListView16.Items.Count - 1
             d = ListView17.Items.Count - 1
 
-            i = Int((i + 1) * (Rnd() + 0))
+            i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             a = Int(a * (Rnd() + 0))
@@ -77,7 +77,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -90,7 +90,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             r = ListView15.Items.Count - 1
             u = ListView16.Items.Count - 1
 
-            i = Int((i + 1) * (Rnd() + 0))
+            i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             k = Int(k * (Rnd() + 0))
@@ -136,7 +136,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -149,7 +149,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             r = ListView15.Items.Count - 1
             u = ListView16.Items.Count - 1
 
-            i = Int((i + 1) * (Rnd() + 0))
+            i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             k = Int(k * (Rnd() + 0))

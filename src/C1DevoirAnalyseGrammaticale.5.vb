@@ -21,7 +21,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             Nombre1.Text = Nombre2.Text * Nombre3
 
             'permet d'avoir sur une plage une donné
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             Nombre3 = ListView8.Items.Count - 1
@@ -36,7 +36,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             d = ListView17.Items.Count - 1
 
             'Tirage au sort sur une plage
-            i = Int((i + 1) * (Rnd() + 0))
+            i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             Nombre3 = Int(Nombre3 * (Rnd() + 0))
@@ -93,7 +93,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
             'permet d'avoir sur une plage une donné
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -107,7 +107,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             u = ListView16.Items.Count - 1
 
             'Tirage au sort sur une plage
-            i = Int((i + 1) * (Rnd() + 0))
+            i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             k = Int(k * (Rnd() + 0))
@@ -160,7 +160,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
 
             'permet d'avoir sur une plage une donné
-            i = ListView5.Items.Count - 1
+            i = ListView5.Items.Count
             y = ListView6.Items.Count - 1
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
@@ -174,7 +174,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
             u = ListView16.Items.Count - 1
 
             'Tirage au sort sur une plage
-            i = Int((i + 1) * (Rnd() + 0))
+            i = Int(i * (Rnd() + 0))
             y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             k = Int(k * (Rnd() + 0))

@@ -61,7 +61,7 @@ Partial Public Class C1DevoirArticleGenre
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             Nombre1.Text = Nombre2.Text * l1
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             l1 = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -74,7 +74,7 @@ Partial Public Class C1DevoirArticleGenre
             u = ListView16.Items.Count - 1
             d = ListView17.Items.Count - 1
             i = Int(i * (Rnd() + 0))
-            y = Int((y + 1) * (Rnd() + 0))
+            y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             l1 = Int(l1 * (Rnd() + 0))
             x = Int(x * (Rnd() + 0))
@@ -111,7 +111,7 @@ Partial Public Class C1DevoirArticleGenre
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -123,7 +123,7 @@ Partial Public Class C1DevoirArticleGenre
             r = ListView15.Items.Count - 1
             u = ListView16.Items.Count - 1
             i = Int(i * (Rnd() + 0))
-            y = Int((y + 1) * (Rnd() + 0))
+            y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             k = Int(k * (Rnd() + 0))
             x = Int(x * (Rnd() + 0))
@@ -162,7 +162,7 @@ Partial Public Class C1DevoirArticleGenre
             Nombre1.Text = Int(10000 * (Rnd() + 0))
             Nombre2.Text = Int(100 * (Rnd() + 0)) + 1
             i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
+            y = ListView6.Items.Count
             z = ListView7.Items.Count - 1
             k = ListView8.Items.Count - 1
             x = ListView9.Items.Count - 1
@@ -174,7 +174,7 @@ Partial Public Class C1DevoirArticleGenre
             r = ListView15.Items.Count - 1
             u = ListView16.Items.Count - 1
             i = Int(i * (Rnd() + 0))
-            y = Int((y + 1) * (Rnd() + 0))
+            y = Int(y * (Rnd() + 0))
             z = Int(z * (Rnd() + 0))
             k = Int(k * (Rnd() + 0))
             x = Int(x * (Rnd() + 0))

@@ -54,9 +54,9 @@ Partial Public Class C1DevoirCarre
             p = ListView10.Items.Count - 1
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
 
@@ -68,9 +68,9 @@ Partial Public Class C1DevoirCarre
             p = Int(p * (Rnd() + 0))
             m = Int(m * (Rnd() + 0))
             n = Int(n * (Rnd() + 0))
-            o = Int((o + 1) * (Rnd() + 0))
+            o = Int(o * (Rnd() + 0))
             q = Int(q * (Rnd() + 0))
-            r = Int((r + 1) * (Rnd() + 0))
+            r = Int(r * (Rnd() + 0))
             u = Int(u * (Rnd() + 0))
 
             QuestionChamp = ListView13.Items(o)
@@ -125,9 +125,9 @@ Partial Public Class C1DevoirCarre
             p = ListView10.Items.Count - 1
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
 
@@ -139,9 +139,9 @@ Partial Public Class C1DevoirCarre
             p = Int(p * (Rnd() + 0))
             m = Int(m * (Rnd() + 0))
             n = Int(n * (Rnd() + 0))
-            o = Int((o + 1) * (Rnd() + 0))
+            o = Int(o * (Rnd() + 0))
             q = Int(q * (Rnd() + 0))
-            r = Int((r + 1) * (Rnd() + 0))
+            r = Int(r * (Rnd() + 0))
             u = Int(u * (Rnd() + 0))
 
             QuestionChamp = ListView13.Items(o)
@@ -197,9 +197,9 @@ Partial Public Class C1DevoirCarre
             p = ListView10.Items.Count - 1
             m = ListView11.Items.Count - 1
             n = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
+            o = ListView13.Items.Count
             q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
+            r = ListView15.Items.Count
             u = ListView16.Items.Count - 1
 
 
@@ -211,9 +211,9 @@ Partial Public Class C1DevoirCarre
             p = Int(p * (Rnd() + 0))
             m = Int(m * (Rnd() + 0))
             n = Int(n * (Rnd() + 0))
-            o = Int((o + 1) * (Rnd() + 0))
+            o = Int(o * (Rnd() + 0))
             q = Int(q * (Rnd() + 0))
-            r = Int((r + 1) * (Rnd() + 0))
+            r = Int(r * (Rnd() + 0))
             u = Int(u * (Rnd() + 0))
 
             QuestionChamp = ListView13.Items(o)

@@ -77,30 +77,30 @@ Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.
 
             'CHOIX ALEATOIRE DE L'INTITULER'
             '------------------------------------------------------------------'
-            i = Me.ListView5.Items.Count - 1
-            y = Me.ListView6.Items.Count - 1
-            z = Me.ListView7.Items.Count - 1
-            nbr1 = Me.ListView8.Items.Count - 1
-            x = Me.ListView9.Items.Count - 1
-            p = Me.ListView10.Items.Count - 1
-            nbr3 = Me.ListView11.Items.Count - 1
-            n = Me.ListView12.Items.Count - 1
-            o = Me.ListView13.Items.Count - 1
-            q = Me.ListView14.Items.Count - 1
-            r = Me.ListView15.Items.Count - 1
-            u = Me.ListView16.Items.Count - 1
-            i = (Int((i + 1) * Rnd()))
-            y = (Int((y + 1) * Rnd()))
-            z = (Int((z + 1) * Rnd()))
-            nbr1 = (Int((nbr1 + 1) * Rnd()))
-            x = (Int((x + 1) * Rnd()))
-            p = (Int((p + 1) * Rnd()))
-            nbr3 = (Int((nbr3 + 1) * Rnd()))
-            n = (Int((n + 1) * Rnd()))
-            o = (Int((o + 1) * Rnd()))
-            q = (Int((q + 1) * Rnd()))
-            r = (Int((r + 1) * Rnd()))
-            u = (Int((u + 1) * Rnd()))
+            i = Me.ListView5.Items.Count
+            y = Me.ListView6.Items.Count
+            z = Me.ListView7.Items.Count
+            nbr1 = Me.ListView8.Items.Count
+            x = Me.ListView9.Items.Count
+            p = Me.ListView10.Items.Count
+            nbr3 = Me.ListView11.Items.Count
+            n = Me.ListView12.Items.Count
+            o = Me.ListView13.Items.Count
+            q = Me.ListView14.Items.Count
+            r = Me.ListView15.Items.Count
+            u = Me.ListView16.Items.Count
+            i = (Int(i * Rnd()))
+            y = (Int(y * Rnd()))
+            z = (Int(z * Rnd()))
+            nbr1 = (Int(nbr1 * Rnd()))
+            x = (Int(x * Rnd()))
+            p = (Int(p * Rnd()))
+            nbr3 = (Int(nbr3 * Rnd()))
+            n = (Int(n * Rnd()))
+            o = (Int(o * Rnd()))
+            q = (Int(q * Rnd()))
+            r = (Int(r * Rnd()))
+            u = (Int(u * Rnd()))
 
             ' Each of ListView5 to ListView16 used here needs at least one item, or Items()
             ' throws.
@@ -211,30 +211,30 @@ Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.
 
             'CHOIX ALEATOIRE DE L'INTITULER'
             '------------------------------------------------------------------'
-            i = Me.ListView5.Items.Count - 1
-            y = Me.ListView6.Items.Count - 1
-            z = Me.ListView7.Items.Count - 1
-            nbr1 = Me.ListView8.Items.Count - 1
-            x = Me.ListView9.Items.Count - 1
-            p = Me.ListView10.Items.Count - 1
-            nbr3 = Me.ListView11.Items.Count - 1
-            n = Me.ListView12.Items.Count - 1
-            o = Me.ListView13.Items.Count - 1
-            q = Me.ListView14.Items.Count - 1
-            r = Me.ListView15.Items.Count - 1
-            u = Me.ListView16.Items.Count - 1
-            i = (Int((i + 1) * Rnd()))
-            y = (Int((y + 1) * Rnd()))
-            z = (Int((z + 1) * Rnd()))
-            nbr1 = (Int((nbr1 + 1) * Rnd()))
-            x = (Int((x + 1) * Rnd()))
-            p = (Int((p + 1) * Rnd()))
-            nbr3 = (Int((nbr3 + 1) * Rnd()))
-            n = (Int((n + 1) * Rnd()))
-            o = (Int((o + 1) * Rnd()))
-            q = (Int((q + 1) * Rnd()))
-            r = (Int((r + 1) * Rnd()))
-            u = (Int((u + 1) * Rnd()))
+            i = Me.ListView5.Items.Count
+            y = Me.ListView6.Items.Count
+            z = Me.ListView7.Items.Count
+            nbr1 = Me.ListView8.Items.Count
+            x = Me.ListView9.Items.Count
+            p = Me.ListView10.Items.Count
+            nbr3 = Me.ListView11.Items.Count
+            n = Me.ListView12.Items.Count
+            o = Me.ListView13.Items.Count
+            q = Me.ListView14.Items.Count
+            r = Me.ListView15.Items.Count
+            u = Me.ListView16.Items.Count
+            i = (Int(i * Rnd()))
+            y = (Int(y * Rnd()))
+            z = (Int(z * Rnd()))
+            nbr1 = (Int(nbr1 * Rnd()))
+            x = (Int(x * Rnd()))
+            p = (Int(p * Rnd()))
+            nbr3 = (Int(nbr3 * Rnd()))
+            n = (Int(n * Rnd()))
+            o = (Int(o * Rnd()))
+            q = (Int(q * Rnd()))
+            r = (Int(r * Rnd()))
+            u = (Int(u * Rnd()))
 
             QuestionAddition = Me.ListView5.Items(i)
             QuestionAdditionN3 = Me.ListView6.Items(y)
@@ -332,30 +332,30 @@ Private Sub BtnOperation_Click(ByVal sender As System.Object, ByVal e As System.
 
             'CHOIX ALEATOIRE DE L'INTITULER'
             '------------------------------------------------------------------'
-            i = Me.ListView5.Items.Count - 1
-            y = Me.ListView6.Items.Count - 1
-            z = Me.ListView7.Items.Count - 1
-            nbr1 = Me.ListView8.Items.Count - 1
-            x = Me.ListView9.Items.Count - 1
-            p = Me.ListView10.Items.Count - 1
-            nbr3 = Me.ListView11.Items.Count - 1
-            n = Me.ListView12.Items.Count - 1
-            o = Me.ListView13.Items.Count - 1
-            q = Me.ListView14.Items.Count - 1
-            r = Me.ListView15.Items.Count - 1
-            u = Me.ListView16.Items.Count - 1
-            i = (Int((i + 1) * Rnd()))
-            y = (Int((y + 1) * Rnd()))
-            z = (Int((z + 1) * Rnd()))
-            nbr1 = (Int((nbr1 + 1) * Rnd()))
-            x = (Int((x + 1) * Rnd()))
-            p = (Int((p + 1) * Rnd()))
-            nbr3 = (Int((nbr3 + 1) * Rnd()))
-            n = (Int((n + 1) * Rnd()))
-            o = (Int((o + 1) * Rnd()))
-            q = (Int((q + 1) * Rnd()))
-            r = (Int((r + 1) * Rnd()))
-            u = (Int((u + 1) * Rnd()))
+            i = Me.ListView5.Items.Count
+            y = Me.ListView6.Items.Count
+            z = Me.ListView7.Items.Count
+            nbr1 = Me.ListView8.Items.Count
+            x = Me.ListView9.Items.Count
+            p = Me.ListView10.Items.Count
+            nbr3 = Me.ListView11.Items.Count
+            n = Me.ListView12.Items.Count
+            o = Me.ListView13.Items.Count
+            q = Me.ListView14.Items.Count
+            r = Me.ListView15.Items.Count
+            u = Me.ListView16.Items.Count
+            i = (Int(i * Rnd()))
+            y = (Int(y * Rnd()))
+            z = (Int(z * Rnd()))
+            nbr1 = (Int(nbr1 * Rnd()))
+            x = (Int(x * Rnd()))
+            p = (Int(p * Rnd()))
+            nbr3 = (Int(nbr3 * Rnd()))
+            n = (Int(n * Rnd()))
+            o = (Int(o * Rnd()))
+            q = (Int(q * Rnd()))
+            r = (Int(r * Rnd()))
+            u = (Int(u * Rnd()))
 
             QuestionAddition = Me.ListView5.Items(i)
             QuestionAdditionN3 = Me.ListView6.Items(y)

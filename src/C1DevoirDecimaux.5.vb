@@ -28,32 +28,32 @@ Partial Public Class C1DevoirDecimaux
 
             'se délimite la plage de choix des questions dans la liste du niveau 2
 
-            i = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            NombreC = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            p = ListView10.Items.Count - 1
-            NombreA = ListView11.Items.Count - 1
-            NombreB = ListView12.Items.Count - 1
-            o = ListView13.Items.Count - 1
-            q = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            i = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            NombreC = ListView8.Items.Count
+            x = ListView9.Items.Count
+            p = ListView10.Items.Count
+            NombreA = ListView11.Items.Count
+            NombreB = ListView12.Items.Count
+            o = ListView13.Items.Count
+            q = ListView14.Items.Count
+            r = ListView15.Items.Count
+            u = ListView16.Items.Count
 
             'elles sont choisies de façon aléatoire
-            i = CInt(Int((i + 1) * Rnd()) + 0)
-            y = CInt(Int((y + 1) * Rnd()) + 0)
-            z = CInt(Int((z + 1) * Rnd()) + 0)
-            NombreC = CInt(Int((NombreC + 1) * Rnd()) + 0)
-            x = CInt(Int((x + 1) * Rnd()) + 0)
-            p = CInt(Int((p + 1) * Rnd()) + 0)
-            NombreA = CInt(Int((NombreA + 1) * Rnd()) + 0)
-            NombreB = CInt(Int((NombreB + 1) * Rnd()) + 0)
-            o = CInt(Int((o + 1) * Rnd()) + 0)
-            q = CInt(Int((q + 1) * Rnd()) + 0)
-            r = CInt(Int((r + 1) * Rnd()) + 0)
-            u = CInt(Int((u + 1) * Rnd()) + 0)
+            i = CInt(Int(i * Rnd()) + 0)
+            y = CInt(Int(y * Rnd()) + 0)
+            z = CInt(Int(z * Rnd()) + 0)
+            NombreC = CInt(Int(NombreC * Rnd()) + 0)
+            x = CInt(Int(x * Rnd()) + 0)
+            p = CInt(Int(p * Rnd()) + 0)
+            NombreA = CInt(Int(NombreA * Rnd()) + 0)
+            NombreB = CInt(Int(NombreB * Rnd()) + 0)
+            o = CInt(Int(o * Rnd()) + 0)
+            q = CInt(Int(q * Rnd()) + 0)
+            r = CInt(Int(r * Rnd()) + 0)
+            u = CInt(Int(u * Rnd()) + 0)
 
             QuestionAddition = ListView5.Items.Item(i)
             QuestionAdditionN3 = ListView6.Items.Item(y)
@@ -134,33 +134,33 @@ Partial Public Class C1DevoirDecimaux
 
             'se délimite la plage de choix des questions dans la liste du niveau 2
 
-            NombreF = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            NombreD = ListView10.Items.Count - 1
-            NombreA = ListView11.Items.Count - 1
-            NombreB = ListView12.Items.Count - 1
-            NombreC = ListView13.Items.Count - 1
-            NombreE = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            NombreF = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            NombreD = ListView10.Items.Count
+            NombreA = ListView11.Items.Count
+            NombreB = ListView12.Items.Count
+            NombreC = ListView13.Items.Count
+            NombreE = ListView14.Items.Count
+            r = ListView15.Items.Count
+            u = ListView16.Items.Count
 
 
             'elles sont choisies de façon aléatoire
-            NombreF = CInt(Int((NombreF + 1) * Rnd()) + 0)
-            y = CInt(Int((y + 1) * Rnd()) + 0)
-            z = CInt(Int((z + 1) * Rnd()) + 0)
-            k = CInt(Int((k + 1) * Rnd()) + 0)
-            x = CInt(Int((x + 1) * Rnd()) + 0)
-            NombreD = CInt(Int((NombreD + 1) * Rnd()) + 0)
-            NombreA = CInt(Int((NombreA + 1) * Rnd()) + 0)
-            NombreB = CInt(Int((NombreB + 1) * Rnd()) + 0)
-            NombreC = CInt(Int((NombreC + 1) * Rnd()) + 0)
-            NombreE = CInt(Int((NombreE + 1) * Rnd()) + 0)
-            r = CInt(Int((r + 1) * Rnd()) + 0)
-            u = CInt(Int((u + 1) * Rnd()) + 0)
+            NombreF = CInt(Int(NombreF * Rnd()) + 0)
+            y = CInt(Int(y * Rnd()) + 0)
+            z = CInt(Int(z * Rnd()) + 0)
+            k = CInt(Int(k * Rnd()) + 0)
+            x = CInt(Int(x * Rnd()) + 0)
+            NombreD = CInt(Int(NombreD * Rnd()) + 0)
+            NombreA = CInt(Int(NombreA * Rnd()) + 0)
+            NombreB = CInt(Int(NombreB * Rnd()) + 0)
+            NombreC = CInt(Int(NombreC * Rnd()) + 0)
+            NombreE = CInt(Int(NombreE * Rnd()) + 0)
+            r = CInt(Int(r * Rnd()) + 0)
+            u = CInt(Int(u * Rnd()) + 0)
 
             QuestionAddition = ListView5.Items.Item(NombreF)
             QuestionAdditionN3 = ListView6.Items.Item(y)
@@ -227,33 +227,33 @@ Partial Public Class C1DevoirDecimaux
 
             'se délimite la plage de choix des questions dans la liste du niveau 2
 
-            NombreF = ListView5.Items.Count - 1
-            y = ListView6.Items.Count - 1
-            z = ListView7.Items.Count - 1
-            k = ListView8.Items.Count - 1
-            x = ListView9.Items.Count - 1
-            NombreD = ListView10.Items.Count - 1
-            NombreA = ListView11.Items.Count - 1
-            NombreB = ListView12.Items.Count - 1
-            NombreC = ListView13.Items.Count - 1
-            NombreE = ListView14.Items.Count - 1
-            r = ListView15.Items.Count - 1
-            u = ListView16.Items.Count - 1
+            NombreF = ListView5.Items.Count
+            y = ListView6.Items.Count
+            z = ListView7.Items.Count
+            k = ListView8.Items.Count
+            x = ListView9.Items.Count
+            NombreD = ListView10.Items.Count
+            NombreA = ListView11.Items.Count
+            NombreB = ListView12.Items.Count
+            NombreC = ListView13.Items.Count
+            NombreE = ListView14.Items.Count
+            r = ListView15.Items.Count
+            u = ListView16.Items.Count
 
 
             'elles sont choisies de façon aléatoire
-            NombreF = CInt(Int((NombreF + 1) * Rnd()) + 0)
-            y = CInt(Int((y + 1) * Rnd()) + 0)
-            z = CInt(Int((z + 1) * Rnd()) + 0)
-            k = CInt(Int((k + 1) * Rnd()) + 0)
-            x = CInt(Int((x + 1) * Rnd()) + 0)
-            NombreD = CInt(Int((NombreD + 1) * Rnd()) + 0)
-            NombreA = CInt(Int((NombreA + 1) * Rnd()) + 0)
-            NombreB = CInt(Int((NombreB + 1) * Rnd()) + 0)
-            NombreC = CInt(Int((NombreC + 1) * Rnd()) + 0)
-            NombreE = CInt(Int((NombreE + 1) * Rnd()) + 0)
-            r = CInt(Int((r + 1) * Rnd()) + 0)
-            u = CInt(Int((u + 1) * Rnd()) + 0)
+            NombreF = CInt(Int(NombreF * Rnd()) + 0)
+            y = CInt(Int(y * Rnd()) + 0)
+            z = CInt(Int(z * Rnd()) + 0)
+            k = CInt(Int(k * Rnd()) + 0)
+            x = CInt(Int(x * Rnd()) + 0)
+            NombreD = CInt(Int(NombreD * Rnd()) + 0)
+            NombreA = CInt(Int(NombreA * Rnd()) + 0)
+            NombreB = CInt(Int(NombreB * Rnd()) + 0)
+            NombreC = CInt(Int(NombreC * Rnd()) + 0)
+            NombreE = CInt(Int(NombreE * Rnd()) + 0)
+            r = CInt(Int(r * Rnd()) + 0)
+            u = CInt(Int(u * Rnd()) + 0)
 
             QuestionAddition = ListView5.Items.Item(NombreF)
             QuestionAdditionN3 = ListView6.Items.Item(y)
