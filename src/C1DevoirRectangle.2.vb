@@ -242,6 +242,7 @@ Partial Public Class C1DevoirRectangle
             End If
             bRet = True
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
         Return (bRet)
