@@ -267,6 +267,7 @@ Partial Public Class C1DevoirTriangle
             bSuccess = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return bSuccess
@@ -327,6 +328,7 @@ Partial Public Class C1DevoirTriangle
             bSuccess = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return bSuccess
@@ -747,6 +749,7 @@ Partial Public Class C1DevoirTriangle
             bSuccess = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return bSuccess
@@ -1048,6 +1051,7 @@ Partial Public Class C1DevoirTriangle
             bSuccess = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return bSuccess
