@@ -58,7 +58,10 @@ Partial Public Class C1DevoirVerbe
         Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionVerbe.txt", "|")
+        If Not Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionVerbe.txt", "|") Then
+            Me.Close()
+            Return
+        End If
 
         NiveauFait.Items.Add("Les verbes")
 
@@ -143,9 +146,9 @@ Partial Public Class C1DevoirVerbe
             If Len(sPath) = 0 Then sPath = textfile1
 
             sSeperator = "|"
-            myStreamReader = New StreamReader(sPath)
 
             If File.Exists(sPath) Then
+                myStreamReader = New StreamReader(sPath)
                 ' Set some options for the ListView
                 ListView1.View = View.Details
                 ' Show grid lines
@@ -170,7 +173,8 @@ Partial Public Class C1DevoirVerbe
 
             RetourFunction = True
         Catch ex As Exception
-
+        Finally
+            If myStreamReader IsNot Nothing Then myStreamReader.Close()
         End Try
 
         Return RetourFunction
@@ -388,7 +392,7 @@ Optional ByVal sSeperator As String = "|") As Boolean
 
             RetourFunction = True
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
         Return RetourFunction
