@@ -165,11 +165,12 @@ Public Class C1Equation
             End If
 
             If a = 3 Then
+                If u1 = w1 Then w1 = Coeff2(k) + (t1 Mod 50 + 1).ToString
                 Enonce.Text = u1.ToString + "a " + v1.ToString + " = " + w1.ToString + "a " + rr.ToString
                 ReponseOk1.Text = u1.ToString + "a " + v1.ToString + " = " + w1.ToString + "a " + rr.ToString + "  --->  (" + u1.ToString + " -(" + w1.ToString + "))a = " + rr.ToString + " -(" + v1.ToString + ")"
                 ' The sign of u1 - w1 only decides whether the denominator gets brackets. For
-                ' example, "+3a -2 = -5a +8" gives "S = {10/8}". When u1 equals w1 (same sign and
-                ' t1 = t3), neither branch runs and ReponseOk2 stays empty.
+                ' example, "+3a -2 = -5a +8" gives "S = {10/8}". When u1 would equal w1 (same sign
+                ' and t1 = t3), w1 takes the next magnitude, so exactly one branch runs.
                 If u1 - w1 > 0 Then
                     ReponseOk2.Text = "S = {" + (rr - v1).ToString + "/" + (u1 - w1).ToString + "}"
                 End If
@@ -309,6 +310,8 @@ Public Class C1Equation
 
         Masquer2.Visible = False
         Reponse.Enabled = False
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
 
         If choix.SelectedIndex = 1 Then
 
@@ -468,6 +471,7 @@ Public Class C1Equation
             End If
 
             If a = 3 Then
+                If u1 = w1 Then w1 = Coeff2(k) + (t1 Mod 50 + 1).ToString
                 Enonce.Text = u1.ToString + "a " + v1.ToString + " = " + w1.ToString + "a " + rr.ToString
                 ReponseOk1.Text = u1.ToString + "a " + v1.ToString + " = " + w1.ToString + "a " + rr.ToString + "  --->  (" + u1.ToString + " -(" + w1.ToString + "))a = " + rr.ToString + " -(" + v1.ToString + ")"
                 If u1 - w1 > 0 Then
