@@ -60,6 +60,10 @@ Public Class C1EquationDroite
         End If
     End Sub
 
+    Private Sub C1EquationDroite_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        If g IsNot Nothing Then g.Dispose()
+    End Sub
+
     ''' <summary>
     ''' This repeats the draw in Form2_Load and also clears the previous answer.
     ''' </summary>
