@@ -8,7 +8,7 @@ Public Class C1Facto
     ''' picked.
     ''' </summary>
     Private Sub C1Facto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Timer1.Start()
+        Timer1.Stop()
         Chrono.Text = "180"
         ImageRater.Visible = False
         ImageTrouver.Visible = False
@@ -209,7 +209,7 @@ Public Class C1Facto
                     If Int(h) + Int(f) > 0 Then
                         ReponseOk2.Text = " (" & a & "x " & c & "y)(" & Int(f) + Int(c) & "x +" & Int(h) + Int(f) & "y )"
                     End If
-                    If Int(h) + Int(f) < 0 Then
+                    If Int(h) + Int(f) <= 0 Then
                         ReponseOk2.Text = " (" & a & "x " & c & "y)(" & Int(f) + Int(c) & "x " & Int(h) + Int(f) & "y )"
                     End If
                 End If
@@ -553,7 +553,7 @@ Public Class C1Facto
                     If Int(h) + Int(f) > 0 Then
                         ReponseOk2.Text = " (" & a & "x " & c & "y)(" & Int(f) + Int(c) & "x +" & Int(h) + Int(f) & "y )"
                     End If
-                    If Int(h) + Int(f) < 0 Then
+                    If Int(h) + Int(f) <= 0 Then
                         ReponseOk2.Text = " (" & a & "x " & c & "y)(" & Int(f) + Int(c) & "x " & Int(h) + Int(f) & "y )"
                     End If
                 End If
