@@ -230,6 +230,7 @@ Public Class C1Fraction
             Tampon6.Text = F * B
             Tampon7.Text = G * F
             Tampon8.Text = F * B
+            masquerSimplification.Visible = False
             ' Both fractions now share the denominator F*B, so the larger one is the one with the
             ' larger numerator; equal fractions give that common numerator. Example: 3/4 and 5/6
             ' become 18/24 and 20/24, and 20/24 is expected.
@@ -1172,6 +1173,8 @@ Public Class C1Fraction
             TexteTrouver.Visible = False
             Reponse1N.Enabled = False
             Reponse1D.Enabled = False
+            Reponse2N.Enabled = False
+            Reponse2D.Enabled = False
 
         End If
     End Sub
