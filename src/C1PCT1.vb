@@ -56,12 +56,12 @@ Public Class C1PCT1
         Me.Text = My.Application.Info.AssemblyName
 
 
-        Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\CYCLE1\C1PCT1Question.txt", "|")
+        If Not Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\CYCLE1\C1PCT1Question.txt", "|") Then Me.Close() : Return
 
 
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\CYCLE1\C1PCT1Reponse.txt", "|")
+        If Not Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\CYCLE1\C1PCT1Reponse.txt", "|") Then Me.Close() : Return
 
         ' i is still 0 here, so the first row is taken. Load fails if either file gave no rows.
         BaryQuestion = ListView1.Items.Item(i)               'compteur
@@ -110,7 +110,7 @@ Public Class C1PCT1
             End If
             bRet = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return bRet
     End Function
@@ -149,7 +149,7 @@ Public Class C1PCT1
             End If
             bRet = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return bRet
     End Function
@@ -173,8 +173,8 @@ Public Class C1PCT1
             BaryQuestion = ListView1.Items.Item(i)               'lance le nbre aleatoire
             ' Image.FromFile throws if the path in the cell does not exist, and there is no
             ' handler here.
-            Question1.Image = Image.FromFile("" & BaryQuestion.SubItems.Item(0).Text & "")
-            Question2.Image = Image.FromFile("" & BaryQuestion.SubItems.Item(1).Text & "")
+            ChargerImage(Question1, "" & BaryQuestion.SubItems.Item(0).Text & "")
+            ChargerImage(Question2, "" & BaryQuestion.SubItems.Item(1).Text & "")
         End If
     End Sub
 
@@ -185,7 +185,7 @@ Public Class C1PCT1
             ' This reuses the i drawn by the last Question click, so the follow-up comes from the
             ' same row.
             BaryQuestion = ListView1.Items.Item(i)
-            Question1.Image = Image.FromFile("" & BaryQuestion.SubItems.Item(2).Text & "")
+            ChargerImage(Question1, "" & BaryQuestion.SubItems.Item(2).Text & "")
 
         End If
     End Sub
@@ -204,8 +204,8 @@ Public Class C1PCT1
             ' belong to line n of the question file.
             BaryReponse = ListView2.Items.Item(i)
 
-            Reponse1.Image = Image.FromFile("" & BaryReponse.SubItems.Item(0).Text & "")
-            Reponse2.Image = Image.FromFile("" & BaryReponse.SubItems.Item(1).Text & "")
+            ChargerImage(Reponse1, "" & BaryReponse.SubItems.Item(0).Text & "")
+            ChargerImage(Reponse2, "" & BaryReponse.SubItems.Item(1).Text & "")
         End If
     End Sub
 
@@ -215,7 +215,7 @@ Public Class C1PCT1
 
             BaryReponse = ListView2.Items.Item(i)
 
-            Reponse1.Image = Image.FromFile("" & BaryReponse.SubItems.Item(2).Text & "")
+            ChargerImage(Reponse1, "" & BaryReponse.SubItems.Item(2).Text & "")
 
         End If
     End Sub
@@ -226,5 +226,11 @@ Public Class C1PCT1
         ' The text is converted to a number and decremented once per 1000 ms tick, so 180 lasts
         ' three minutes. The timer only stops when the answer is shown, not at zero.
         Chrono.Text -= 1
+    End Sub
+
+    Private Sub ChargerImage(ByVal cible As PictureBox, ByVal fichier As String)
+        Dim ancienne As Image = cible.Image
+        cible.Image = Image.FromFile(fichier)
+        If ancienne IsNot Nothing Then ancienne.Dispose()
     End Sub
 End Class
