@@ -369,7 +369,7 @@ Public Class C1ProprieteThales
             If choixCHOBJ = 0 And TypeTriangle.SelectedIndex = 2 Then
                 mn = Int(10 * (Rnd() + 0)) + 1
                 ac = mn + i
-                bn = Math.Round((bm * bc / mn), 2)
+                bn = Int(mn * (Rnd() + 0)) + 1
                 bc = bn + i + 5
                 bm = Int(10 * (Rnd() + 0)) + 1
                 ba = bm + i
@@ -400,11 +400,11 @@ Public Class C1ProprieteThales
             If choixCHOBJ = 1 And TypeTriangle.SelectedIndex = 2 Then
                 mn = Int(10 * (Rnd() + 0)) + 1
                 ac = mn + i
-                bc = bn + i + 5
+                bc = ac * i
                 bm = Int(10 * (Rnd() + 0)) + 1
                 ba = bm + i
-                ' BN is derived from the other three so that BN/BC = MN/AC up to the two-decimal
-                ' rounding. Example: MN 2, AC 5, BC 12 gives BN = 4.8, and 4.8/12 = 0.4 = 2/5.
+                ' BN is derived from the other three so that BN/BC = MN/AC; BC is a multiple of AC,
+                ' so BN is exact. Example: MN 2, AC 5, i 3, BC 15 gives BN = 6, and 6/15 = 0.4 = 2/5.
                 bn = Math.Round((mn * bc / ac), 2)
 
                 DistMN.Text = "MN = " & mn
@@ -495,6 +495,9 @@ Public Class C1ProprieteThales
     ''' </summary>
     Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
         Image1.Visible = True
+        Dim ancienneImage As Image = Image1.Image
+        Image1.Image = Nothing
+        If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
         ReponseOk.Text = Tampon1Ok.Text
         If TypeTriangle.SelectedIndex = 1 Then
 
@@ -797,7 +800,7 @@ Public Class C1ProprieteThales
             If choixCHOBJ = 0 And TypeTriangle.SelectedIndex = 2 Then
                 mn = Int(10 * (Rnd() + 0)) + 1
                 ac = mn + i
-                bn = Math.Round((bm * bc / mn), 2)
+                bn = Int(mn * (Rnd() + 0)) + 1
                 bc = bn + i + 5
                 bm = Int(10 * (Rnd() + 0)) + 1
                 ba = bm + i
@@ -825,7 +828,7 @@ Public Class C1ProprieteThales
             If choixCHOBJ = 1 And TypeTriangle.SelectedIndex = 2 Then
                 mn = Int(10 * (Rnd() + 0)) + 1
                 ac = mn + i
-                bc = bn + i + 5
+                bc = ac * i
                 bm = Int(10 * (Rnd() + 0)) + 1
                 ba = bm + i
                 bn = Math.Round((mn * bc / ac), 2)
