@@ -503,6 +503,7 @@ Public Class C1RacineCarre
         ' Reponse must be 15 and Reponse2 must be 5. The solution row shows "3 x 5", 25, 15 and 5.
         If choix.SelectedIndex = 4 Then
             Timer1.Start()
+            Reponse2.Enabled = True
             Chrono.Text = "180"
             ImageRater.Visible = False
             ImageTrouver.Visible = False
@@ -1164,6 +1165,7 @@ Public Class C1RacineCarre
 
         If choix.SelectedIndex = 4 Then
             Timer1.Start()
+            Reponse2.Enabled = True
             Chrono.Text = "180"
             ImageRater.Visible = False
             ImageTrouver.Visible = False
