@@ -30,12 +30,12 @@ Public Class C1RechercheDefinition
 
 
         Dim line As String
-        ' Each line's first field, the subject, is added after the fixed subjects without removing
-        ' duplicates, so a subject shows up once per line that names it.
+        ' Each line's first field, the subject, is added after the fixed subjects only if it is
+        ' not already listed, so each subject shows up once.
         For Each line In ChoixObjet
             Dim field As String() = Split(line, "|")
             item1 = ListView1.Items(i)
-            Colonne1.Items.Add(field(0))
+            If Not Colonne1.Items.Contains(field(0)) Then Colonne1.Items.Add(field(0))
         Next
 
         'rajouter un couleur 
