@@ -68,11 +68,11 @@ Partial Public Class C1SystemeEquation
 
                     ' The no-solution test comes first; identical equations have c = c1, so they
                     ' always fall through to the next branch.
-                    If d = 0 And c <> c1 Then
+                    If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
 
                         ReponseOk.Text = "pas de solution"
 
-                    ElseIf a = a1 And b = b1 And c = c1 Then
+                    ElseIf d = 0 Then
 
                         ReponseOk.Text = "S = ]-oo ; +oo["
                     Else
@@ -102,11 +102,11 @@ Partial Public Class C1SystemeEquation
 
                 If Ordre.Text = 0 Then
 
-                    If d = 0 And c <> c1 Then
+                    If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
 
                         ReponseOk.Text = "pas de solution"
 
-                    ElseIf a = a1 And b = b1 And c = c1 Then
+                    ElseIf d = 0 Then
 
                         ReponseOk.Text = "S = ]-oo ; +oo["
                     Else
@@ -148,11 +148,11 @@ Partial Public Class C1SystemeEquation
 
                 If Ordre.Text = 0 Then
 
-                    If d = 0 And c <> c1 Then
+                    If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
 
                         ReponseOk.Text = "pas de solution"
 
-                    ElseIf a = a1 And b = b1 And c = c1 Then
+                    ElseIf d = 0 Then
 
                         ReponseOk.Text = "S = ]-oo ; +oo["
                     Else
