@@ -60,10 +60,16 @@ Public Class C2Chimie
 
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\CYCLE2\C2ChimieQuestion.txt", "|")
+        If Not Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\CYCLE2\C2ChimieQuestion.txt", "|") Then
+            Me.Close()
+            Return
+        End If
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\CYCLE2\C2ChimieReponse.txt", "|")
+        If Not Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\CYCLE2\C2ChimieReponse.txt", "|") Then
+            Me.Close()
+            Return
+        End If
 
         ' Question and answer files are paired by row: line n of one matches line n of the other.
         ' At this point i is still 0, so this needs at least one line in each file.
@@ -118,6 +124,7 @@ Public Class C2Chimie
             ' returns False.
             bRetour = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return bRetour
     End Function
@@ -163,6 +170,7 @@ Public Class C2Chimie
             End If
             bRetour = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return bRetour
     End Function
@@ -188,8 +196,8 @@ Public Class C2Chimie
         k = Int(1 * (Rnd() + 0))
         If k = 0 Then
             BaryQuestion = ListView1.Items(i)
-            Question1.Image = System.Drawing.Image.FromFile("" & BaryQuestion.SubItems(0).Text & "")
-            Question2.Image = System.Drawing.Image.FromFile("" & BaryQuestion.SubItems(1).Text & "")
+            ChargerImage(Question1, "" & BaryQuestion.SubItems(0).Text & "")
+            ChargerImage(Question2, "" & BaryQuestion.SubItems(1).Text & "")
         End If
     End Sub
 
@@ -199,7 +207,7 @@ Public Class C2Chimie
         If k = 0 Then
             BaryQuestion = ListView1.Items(i)
             ' The third question field replaces only the left image.
-            Question1.Image = System.Drawing.Image.FromFile("" & BaryQuestion.SubItems(2).Text & "")
+            ChargerImage(Question1, "" & BaryQuestion.SubItems(2).Text & "")
         End If
     End Sub
 
@@ -212,15 +220,15 @@ Public Class C2Chimie
         BtnSuiteReponse.Enabled = True
         If k = 0 Then
             BaryReponse = ListView2.Items(i)
-            Reponse1.Image = System.Drawing.Image.FromFile("" & BaryReponse.SubItems(0).Text & "")
-            Reponse2.Image = System.Drawing.Image.FromFile("" & BaryReponse.SubItems(1).Text & "")
+            ChargerImage(Reponse1, "" & BaryReponse.SubItems(0).Text & "")
+            ChargerImage(Reponse2, "" & BaryReponse.SubItems(1).Text & "")
         End If
     End Sub
 
     Private Sub BtnSuiteReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuiteReponse.Click
         If k = 0 Then
             BaryReponse = ListView2.Items(i)
-            Reponse1.Image = System.Drawing.Image.FromFile("" & BaryReponse.SubItems(2).Text & "")
+            ChargerImage(Reponse1, "" & BaryReponse.SubItems(2).Text & "")
         End If
     End Sub
 
@@ -228,5 +236,13 @@ Public Class C2Chimie
         ' With Option Strict Off, the text is converted to a number and back, so "180" becomes
         ' "179".
         Chrono.Text -= 1
+    End Sub
+
+    Private Sub ChargerImage(ByVal boite As PictureBox, ByVal fichier As String)
+        Dim ancienne As System.Drawing.Image = boite.Image
+        Using img As System.Drawing.Image = System.Drawing.Image.FromFile(fichier)
+            boite.Image = New System.Drawing.Bitmap(img)
+        End Using
+        If ancienne IsNot Nothing Then ancienne.Dispose()
     End Sub
 End Class
