@@ -287,9 +287,9 @@ Partial Class C2Denombrement
         Tampon2Ok.Text = ""
         appreciation2.Text = ""
         Timer1.Start()
-        ' Chrono and chrono2 start at different values here, and the tick ends the countdown on
+        ' Chrono and chrono2 start at the same value here, and the tick ends the countdown on
         ' whichever reaches zero first.
-        Chrono.Text = "30"
+        Chrono.Text = "90"
         chrono2.Text = "90"
         Chrono3.Text = "90"
         Chrono4.Text = "90"
