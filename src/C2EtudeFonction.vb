@@ -159,8 +159,12 @@ Public Class C2EtudeFonction
 
         If k = 0 Then
             EtudeFonctionQuestion = ListView1.Items(i)      'Déclaration des variables des questions
+            Dim ancienne1 As Image = Question1.Image
+            Dim ancienne2 As Image = Question2.Image
             Question1.Image = Image.FromFile("" & EtudeFonctionQuestion.SubItems(0).Text & "")
             Question2.Image = Image.FromFile("" & EtudeFonctionQuestion.SubItems(1).Text & "")
+            If ancienne1 IsNot Nothing Then ancienne1.Dispose()
+            If ancienne2 IsNot Nothing Then ancienne2.Dispose()
         End If
 
 
@@ -175,7 +179,9 @@ Public Class C2EtudeFonction
             EtudeFonctionQuestion = ListView1.Items(i)      'Déclaration des variables des questions
             ' Uses the i and k of the last "Question" click, so this shows the next picture of the
             ' same exercise.
+            Dim ancienne1 As Image = Question1.Image
             Question1.Image = Image.FromFile("" & EtudeFonctionQuestion.SubItems(2).Text & "")
+            If ancienne1 IsNot Nothing Then ancienne1.Dispose()
         End If
 
     End Sub
@@ -190,8 +196,12 @@ Public Class C2EtudeFonction
 
         If k = 0 Then
             EtudeFonctionReponse = ListView2.Items(i)
+            Dim ancienne1 As Image = Reponse1.Image
+            Dim ancienne2 As Image = Reponse2.Image
             Reponse1.Image = Image.FromFile("" & EtudeFonctionReponse.SubItems(0).Text & "")
             Reponse2.Image = Image.FromFile("" & EtudeFonctionReponse.SubItems(1).Text & "")
+            If ancienne1 IsNot Nothing Then ancienne1.Dispose()
+            If ancienne2 IsNot Nothing Then ancienne2.Dispose()
 
         End If
     End Sub
@@ -202,14 +212,17 @@ Public Class C2EtudeFonction
         If k = 0 Then
             EtudeFonctionReponse = ListView2.Items(i)
             ' Only Reponse1 changes; Reponse2 keeps the second answer picture.
+            Dim ancienne1 As Image = Reponse1.Image
             Reponse1.Image = Image.FromFile("" & EtudeFonctionReponse.SubItems(2).Text & "")
+            If ancienne1 IsNot Nothing Then ancienne1.Dispose()
         End If
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
-        ' The text is turned into a number, lowered by one and stored back. Nothing stops it at 0,
-        ' so it goes negative until the timer is stopped.
+        ' The text is turned into a number, lowered by one and stored back. The timer stops when
+        ' it reaches 0.
         Chrono.Text -= 1
+        If Val(Chrono.Text) <= 0 Then Timer1.Stop()
     End Sub
 End Class
