@@ -133,8 +133,12 @@ Public Class C2Expo
         k = Int(1 * (Rnd() + 0))
         If k = 0 Then
             ExpoQuestion = ListView1.Items.Item(i)
+            Dim oldQuestion1 As Image = Question1.Image
+            Dim oldQuestion2 As Image = Question2.Image
             Question1.Image = Image.FromFile("" & ExpoQuestion.SubItems(0).Text & "")
             Question2.Image = Image.FromFile("" & ExpoQuestion.SubItems(1).Text & "")
+            If oldQuestion1 IsNot Nothing Then oldQuestion1.Dispose()
+            If oldQuestion2 IsNot Nothing Then oldQuestion2.Dispose()
         End If
     End Sub
 
@@ -143,7 +147,9 @@ Public Class C2Expo
         Reponse2.Visible = False
         If k = 0 Then
             ExpoQuestion = ListView1.Items.Item(i)
+            Dim oldQuestion1 As Image = Question1.Image
             Question1.Image = Image.FromFile("" & ExpoQuestion.SubItems(2).Text & "")
+            If oldQuestion1 IsNot Nothing Then oldQuestion1.Dispose()
         End If
     End Sub
 
@@ -158,15 +164,21 @@ Public Class C2Expo
             ' The answer row uses the same index as the question row, so line n of the answer file
             ' must match line n of the question file.
             ExpoReponse = ListView2.Items.Item(i)
+            Dim oldReponse1 As Image = Reponse1.Image
+            Dim oldReponse2 As Image = Reponse2.Image
             Reponse1.Image = Image.FromFile("" & ExpoReponse.SubItems(0).Text & "")
             Reponse2.Image = Image.FromFile("" & ExpoReponse.SubItems(1).Text & "")
+            If oldReponse1 IsNot Nothing Then oldReponse1.Dispose()
+            If oldReponse2 IsNot Nothing Then oldReponse2.Dispose()
         End If
     End Sub
 
     Private Sub BtnSuiteReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnSuiteReponse.Click
         If k = 0 Then
             ExpoReponse = ListView2.Items.Item(i)
+            Dim oldReponse1 As Image = Reponse1.Image
             Reponse1.Image = Image.FromFile("" & ExpoReponse.SubItems(2).Text & "")
+            If oldReponse1 IsNot Nothing Then oldReponse1.Dispose()
         End If
     End Sub
 
