@@ -122,8 +122,12 @@ Public Class C2Fonction
             ' On attribut les proprietes de Formulaire a l'objet créé aléatoirement 
             FonctionQuestion = ListView1.Items.Item(i)
             ' Affecte la valeur (image) du picture à partir des rubriques du .txt
+            Dim ancienneImage1 As Image = Question1.Image
+            Dim ancienneImage2 As Image = Question2.Image
             Question1.Image = Image.FromFile("" + FonctionQuestion.SubItems(0).Text + "")
             Question2.Image = Image.FromFile("" + FonctionQuestion.SubItems(1).Text + "")
+            If ancienneImage1 IsNot Nothing Then ancienneImage1.Dispose()
+            If ancienneImage2 IsNot Nothing Then ancienneImage2.Dispose()
         End If
 
     End Sub
@@ -135,7 +139,9 @@ Public Class C2Fonction
             ' On attribut les proprietes de Formulaire a l'objet créé aléatoirement 
             FonctionQuestion = ListView1.Items.Item(i)
             ' Affecte la valeur (image) du picture à partir des rubriques du .txt
+            Dim ancienneImage As Image = Question1.Image
             Question1.Image = Image.FromFile("" + FonctionQuestion.SubItems(2).Text + "")
+            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
         End If
 
     End Sub
@@ -150,8 +156,12 @@ Public Class C2Fonction
             ' On attribut les proprietes de Formulaire a l'objet créé aléatoirement 
             FonctionReponse = ListView2.Items.Item(i)
             ' Affecte la valeur (image) du picture à partir des rubriques du .txt
+            Dim ancienneImage1 As Image = Reponse1.Image
+            Dim ancienneImage2 As Image = Reponse2.Image
             Reponse1.Image = Image.FromFile("" + FonctionReponse.SubItems(0).Text + "")
             Reponse2.Image = Image.FromFile("" + FonctionReponse.SubItems(1).Text + "")
+            If ancienneImage1 IsNot Nothing Then ancienneImage1.Dispose()
+            If ancienneImage2 IsNot Nothing Then ancienneImage2.Dispose()
         End If
 
     End Sub
@@ -160,13 +170,16 @@ Public Class C2Fonction
             ' On attribut les proprietes de Formulaire a l'objet créé aléatoirement 
             FonctionReponse = ListView2.Items.Item(i)
             ' Affecte la valeur (image) du picture à partir des rubriques du .txt
+            Dim ancienneImage As Image = Reponse1.Image
             Reponse1.Image = Image.FromFile("" + FonctionReponse.SubItems(2).Text + "")
+            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
         End If
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         'Décompte du chrono
         Chrono.Text -= 1
+        If CInt(Chrono.Text) <= 0 Then Timer1.Stop()
     End Sub
 
 End Class
