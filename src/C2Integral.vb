@@ -147,8 +147,12 @@ Public Class C2Integral
         k = Int(1 * (Rnd() + 0))
         If k = 0 Then
             IntegralQuestion = ListView1.Items(i)
+            Dim oldImage1 As System.Drawing.Image = Question1.Image
+            Dim oldImage2 As System.Drawing.Image = Question2.Image
             Question1.Image = System.Drawing.Image.FromFile("" & IntegralQuestion.SubItems(0).Text & "")
             Question2.Image = System.Drawing.Image.FromFile("" & IntegralQuestion.SubItems(1).Text & "")
+            If oldImage1 IsNot Nothing Then oldImage1.Dispose()
+            If oldImage2 IsNot Nothing Then oldImage2.Dispose()
         End If
     End Sub
 
@@ -158,7 +162,9 @@ Public Class C2Integral
         Reponse2.Visible = False
         If k = 0 Then
             IntegralQuestion = ListView1.Items(i)
+            Dim oldImage As System.Drawing.Image = Question1.Image
             Question1.Image = System.Drawing.Image.FromFile("" & IntegralQuestion.SubItems(2).Text & "")
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
 
@@ -172,14 +178,20 @@ Public Class C2Integral
             ' The same row index i is used in both lists, so both files must list the exercises in
             ' the same order.
             IntegralReponse = ListView2.Items(i)
+            Dim oldImage1 As System.Drawing.Image = Reponse1.Image
+            Dim oldImage2 As System.Drawing.Image = Reponse2.Image
             Reponse1.Image = System.Drawing.Image.FromFile("" & IntegralReponse.SubItems(0).Text & "")
             Reponse2.Image = System.Drawing.Image.FromFile("" & IntegralReponse.SubItems(1).Text & "")
+            If oldImage1 IsNot Nothing Then oldImage1.Dispose()
+            If oldImage2 IsNot Nothing Then oldImage2.Dispose()
         End If
     End Sub
     Private Sub BtnSuiteReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuiteReponse.Click
         If k = 0 Then
             IntegralReponse = ListView2.Items(i)
+            Dim oldImage As System.Drawing.Image = Reponse1.Image
             Reponse1.Image = System.Drawing.Image.FromFile("" & IntegralReponse.SubItems(2).Text & "")
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
 
@@ -187,5 +199,8 @@ Public Class C2Integral
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Text is converted to a number, decremented, and stored back as text.
         Chrono.Text -= 1
+        If Val(Chrono.Text) <= 0 Then
+            Timer1.Stop()
+        End If
     End Sub
 End Class
