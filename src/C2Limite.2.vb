@@ -155,67 +155,67 @@ Partial Public Class C2Limite
         If k = 13 Then
             ' At -oo the sign of x matters for odd degree: a·x with a > 0 tends to -oo.
             Limite1.Text = "f(x) = " & a & "x   Calculer la limite à -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             TamponOk.Text = "-oo"
         End If
 
         If k = 14 Then
             Limite1.Text = "f(x) = " & a & "x² + " & b & "x + " & c & "  Calculer la limite à -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             TamponOk.Text = "+oo"
         End If
 
         If k = 15 Then
             Limite1.Text = "f(x) = " & a & "x² + " & b & "x  Calculer la limite à -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             TamponOk.Text = "+oo"
         End If
 
         If k = 16 Then
             ' For x² the sign of x is lost, so only the sign of the leading coefficient decides.
             Limite1.Text = "f(x) = " & -a & "x² + " & b & "x  Calculer la limite à -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             TamponOk.Text = "-oo"
         End If
 
         If k = 17 Then
             ' A negative slope reverses it: -a·x tends to +oo at -oo.
             Limite1.Text = "f(x) = " & (-a) & "x   Calculer la limite à -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             TamponOk.Text = "+oo"
         End If
 
 
         If k = 18 Then
             Limite1.Text = "f(x) = " & a & "x² - " & b & "x + " & c & "  Calculer la limite à -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             TamponOk.Text = "+oo"
         End If
 
         If k = 19 Then
             Limite1.Text = "f(x) = " & a & "x² - " & b & "x - " & c & "  Calculer la limite à -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             TamponOk.Text = "+oo"
         End If
 
         If k = 20 Then
             Limite1.Text = "f(x) = " & a & "x² + " & b & "x - " & c & "  Calculer la limite à -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             TamponOk.Text = "+oo"
         End If
 
         If k = 21 Then
             Limite1.Text = "f(x) = " & -a & "x² - " & b & "x - " & c & "  Calculer la limite à -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             TamponOk.Text = "-oo"
         End If
 
