@@ -191,7 +191,7 @@ Partial Public Class C2Limite
         Reponse2Ok.Text = Tampon1Ok.Text
         ' This is a plain string comparison: case-sensitive, with no trimming and no numeric
         ' parsing. "1.5" does not match "3/2", and "+OO" does not match "+oo".
-        If Reponse2.Text = Reponse2Ok.Text Then
+        If Reponse2Ok.Text <> "" AndAlso Reponse2.Text = Reponse2Ok.Text Then
             appreciation2.Text = "√"
             appreciation2.ForeColor = Color.Lime
         Else
