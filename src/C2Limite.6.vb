@@ -141,8 +141,8 @@ Partial Public Class C2Limite
             Borne111.Text = "-oo" : Borne222.Text = "+oo" : Borne333.Text = b1 & "/" & a1 : Borne444.Text = b1 & "/" & a1
             Num1.Text = a & "x" : Deno1.Text = -a1 & "x" : Lim1.Text = -a & "/" & a1
             Num2.Text = a & "x" : Deno2.Text = -a1 & "x" : Lim2.Text = -a & "/" & a1
-            Num3.Text = Round((b1 / a1) * a + b, 2) : Deno3.Text = Deno.Text : Lim3.Text = "-oo"
-            Num4.Text = Round((b1 / a1) * a + b, 2) : Deno4.Text = Deno.Text : Lim4.Text = "+oo"
+            Num3.Text = Round((b1 / a1) * a + b, 2) : Deno3.Text = Deno.Text : Lim3.Text = "+oo"
+            Num4.Text = Round((b1 / a1) * a + b, 2) : Deno4.Text = Deno.Text : Lim4.Text = "-oo"
         End If
     End Sub
 End Class
