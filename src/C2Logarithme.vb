@@ -120,8 +120,8 @@ Public Class C2Logarithme
         k = Int(1 * (Rnd() + 0))
         If k = 0 Then
             LogarithmeQuestion = ListView1.Items(i)
-            Question1.Image = System.Drawing.Image.FromFile("" & LogarithmeQuestion.SubItems(0).Text & "")
-            Question2.Image = System.Drawing.Image.FromFile("" & LogarithmeQuestion.SubItems(1).Text & "")
+            RemplacerImage(Question1, "" & LogarithmeQuestion.SubItems(0).Text & "")
+            RemplacerImage(Question2, "" & LogarithmeQuestion.SubItems(1).Text & "")
 
         End If
 
@@ -132,7 +132,7 @@ Public Class C2Logarithme
         If k = 0 Then
             LogarithmeQuestion = ListView1.Items(i)
             ' Column 2 holds the next part of the question and replaces only the first image.
-            Question1.Image = System.Drawing.Image.FromFile("" & LogarithmeQuestion.SubItems(2).Text & "")
+            RemplacerImage(Question1, "" & LogarithmeQuestion.SubItems(2).Text & "")
         End If
     End Sub
 
@@ -146,8 +146,8 @@ Public Class C2Logarithme
             ' Row i of the answer file pairs with row i of the question file, so both files need
             ' the same line order.
             LogarithmeReponse = ListView2.Items(i)
-            Reponse1.Image = System.Drawing.Image.FromFile("" & LogarithmeReponse.SubItems(0).Text & "")
-            Reponse2.Image = System.Drawing.Image.FromFile("" & LogarithmeReponse.SubItems(1).Text & "")
+            RemplacerImage(Reponse1, "" & LogarithmeReponse.SubItems(0).Text & "")
+            RemplacerImage(Reponse2, "" & LogarithmeReponse.SubItems(1).Text & "")
 
         End If
     End Sub
@@ -156,14 +156,21 @@ Public Class C2Logarithme
         If k = 0 Then
             LogarithmeReponse = ListView2.Items(i)
             ' Column 2 holds the continuation of the answer and replaces only Reponse1.
-            Reponse1.Image = System.Drawing.Image.FromFile("" & LogarithmeReponse.SubItems(2).Text & "")
+            RemplacerImage(Reponse1, "" & LogarithmeReponse.SubItems(2).Text & "")
         End If
     End Sub
 
 
+    Private Sub RemplacerImage(ByVal boite As PictureBox, ByVal fichier As String)
+        Dim ancienne As System.Drawing.Image = boite.Image
+        boite.Image = System.Drawing.Image.FromFile(fichier)
+        If ancienne IsNot Nothing Then ancienne.Dispose()
+    End Sub
+
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ' Chrono.Text is converted to a number implicitly. Only BtnReponse1 stops Timer1, so the
-        ' count can go below zero.
+        ' Chrono.Text is converted to a number implicitly. Timer1 stops when the count reaches
+        ' zero.
         Chrono.Text -= 1
+        If CDbl(Chrono.Text) <= 0 Then Timer1.Stop()
     End Sub
 End Class
