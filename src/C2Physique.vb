@@ -40,10 +40,10 @@ Public Class C2Physique
     Dim textfile1 As String = chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2PhysiqueQuestion.txt"
     Dim textfile2 As String = chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2PhysiqueReponse.txt"
     ''' <summary>
-    ''' chemin is not assigned before this initializer runs. ReadAllLines throws during construction
+    ''' chemin is not assigned before this initializer runs. The array is left empty during construction
     ''' if the file is missing.
     ''' </summary>
-    Dim C2TrigoQuestion() As String = System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2PhysiqueQuestion.txt")
+    Dim C2TrigoQuestion() As String = If(System.IO.File.Exists(chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2PhysiqueQuestion.txt"), System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2PhysiqueQuestion.txt"), New String() {})
     Dim BaryQuestion As ListViewItem
     Dim BaryReponse As ListViewItem
 
@@ -53,8 +53,8 @@ Public Class C2Physique
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2PhysiqueReponse.txt", "|")
         ' i is still 0 here, so this takes the first row of each list.
-        BaryQuestion = ListView1.Items(i)
-        BaryReponse = ListView2.Items(i)
+        If ListView1.Items.Count > 0 Then BaryQuestion = ListView1.Items(i)
+        If ListView2.Items.Count > 0 Then BaryReponse = ListView2.Items(i)
     End Sub
 
     Private Function Fill_TreeView(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
@@ -177,8 +177,8 @@ Public Class C2Physique
             BaryQuestion = ListView1.Items(i)
             ' Each line holds "|"-separated image paths: columns 0 and 1 for the first page,
             ' column 2 for the follow-up.
-            Question1.Image = Image.FromFile("" & BaryQuestion.SubItems(0).Text & "")
-            Question2.Image = Image.FromFile("" & BaryQuestion.SubItems(1).Text & "")
+            RemplacerImage(Question1, "" & BaryQuestion.SubItems(0).Text & "")
+            RemplacerImage(Question2, "" & BaryQuestion.SubItems(1).Text & "")
         End If
     End Sub
 
@@ -188,7 +188,7 @@ Public Class C2Physique
         If k = 0 Then
             BaryQuestion = ListView1.Items(i)
             ' Only Question1 is replaced; Question2 keeps the first page's second image.
-            Question1.Image = Image.FromFile("" & BaryQuestion.SubItems(2).Text & "")
+            RemplacerImage(Question1, "" & BaryQuestion.SubItems(2).Text & "")
         End If
     End Sub
 
@@ -202,8 +202,8 @@ Public Class C2Physique
 
         If k = 0 Then
             BaryReponse = ListView2.Items(i)
-            Reponse1.Image = Image.FromFile("" & BaryReponse.SubItems(0).Text & "")
-            Reponse2.Image = Image.FromFile("" & BaryReponse.SubItems(1).Text & "")
+            RemplacerImage(Reponse1, "" & BaryReponse.SubItems(0).Text & "")
+            RemplacerImage(Reponse2, "" & BaryReponse.SubItems(1).Text & "")
         End If
     End Sub
 
@@ -211,7 +211,7 @@ Public Class C2Physique
         If k = 0 Then
             BaryReponse = ListView2.Items(i)
             ' Only Reponse1 is replaced; Reponse2 keeps its image.
-            Reponse1.Image = Image.FromFile("" & BaryReponse.SubItems(2).Text & "")
+            RemplacerImage(Reponse1, "" & BaryReponse.SubItems(2).Text & "")
         End If
     End Sub
 
@@ -219,7 +219,14 @@ Public Class C2Physique
         With Chrono
             ' The text is converted to a number implicitly, so "180" becomes 179.
             .Text = .Text - 1
+            If Val(.Text) <= 0 Then Timer1.Stop()
         End With
+    End Sub
+
+    Private Sub RemplacerImage(ByVal cadre As PictureBox, ByVal fichier As String)
+        Dim ancienne As Image = cadre.Image
+        cadre.Image = Image.FromFile(fichier)
+        If ancienne IsNot Nothing Then ancienne.Dispose()
     End Sub
 
 End Class
