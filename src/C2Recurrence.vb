@@ -177,8 +177,12 @@ Public Class C2Recurrence
         k = Int(1 * (Rnd() + 0))
         If k = 0 Then
             RecurrenceQuestion = ListView1.Items(i)
+            Dim oldImage As Image = Question1.Image
             Question1.Image = Image.FromFile("" & RecurrenceQuestion.SubItems(0).Text & "")
+            If oldImage IsNot Nothing Then oldImage.Dispose()
+            oldImage = Question2.Image
             Question2.Image = Image.FromFile("" & RecurrenceQuestion.SubItems(1).Text & "")
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
     Private Sub BtnQuestionSuivante_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnQuestionSuivante.Click
@@ -187,7 +191,9 @@ Public Class C2Recurrence
         Reponse2.Visible = False
         If k = 0 Then
             RecurrenceQuestion = ListView1.Items(i)
+            Dim oldImage As Image = Question1.Image
             Question1.Image = Image.FromFile("" & RecurrenceQuestion.SubItems(2).Text & "")
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse1.Click
@@ -201,22 +207,29 @@ Public Class C2Recurrence
             ' Line i of the answer file must match line i of the question file.
             RecurrenceReponse = ListView2.Items(i)
 
+            Dim oldImage As Image = Reponse1.Image
             Reponse1.Image = Image.FromFile("" & RecurrenceReponse.SubItems(0).Text & "")
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
+            oldImage = Reponse2.Image
             Reponse2.Image = Image.FromFile("" & RecurrenceReponse.SubItems(1).Text & "")
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
 
     Private Sub BtnSuiteReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuiteReponse.Click
         If k = 0 Then
             RecurrenceReponse = ListView2.Items(i)
+            Dim oldImage As Image = Reponse1.Image
             Reponse1.Image = Image.FromFile("" & RecurrenceReponse.SubItems(2).Text & "")
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Timer1 ticks every 1000 ms, so this counts seconds down from the 180 set when a question
         ' is drawn.
         Chrono.Text = CStr(CDbl(Chrono.Text) - 1)
+        If CDbl(Chrono.Text) <= 0 Then Timer1.Stop()
     End Sub
 
 End Class
