@@ -22,7 +22,12 @@ Public Class C2SVT1
         Me.Text = My.Application.Info.AssemblyName
 
         'créer la collection de lecons
-        Fill_TreeView1("C:\SYVEBEX\Questionnaire\CYCLE2\C2SVT1.txt", "|")
+        If Not Fill_TreeView1("C:\SYVEBEX\Questionnaire\CYCLE2\C2SVT1.txt", "|") Then
+            MsgBox("Impossible de charger le questionnaire.")
+            BtnSuivant.Enabled = False
+            BtnReponse.Enabled = False
+            Return
+        End If
 
         ChoixLecon.Items.Add("SVT 1")
         ' Setting the index raises SelectedIndexChanged, which draws the first question, so
@@ -135,7 +140,9 @@ Public Class C2SVT1
             Enonce1.Text = item1.SubItems.Item(0).Text
             Enonce2.Text = item1.SubItems.Item(1).Text
             Enonce3.Text = item1.SubItems.Item(2).Text
+            Dim oldImage1 As System.Drawing.Image = Photo1.Image
             Photo1.Image = System.Drawing.Image.FromFile("" & item1.SubItems.Item(3).Text & "")
+            If oldImage1 IsNot Nothing Then oldImage1.Dispose()
             Tampon1.Text = item1.SubItems.Item(4).Text
             Tampon2.Text = item1.SubItems.Item(5).Text
 
@@ -156,7 +163,9 @@ Public Class C2SVT1
             BtnReponse.Text = "Juste"
             BtnReponse.BackColor = Color.LightGreen
             ReponseEnonce.Text = item1.SubItems.Item(5).Text
+            Dim oldImage2 As System.Drawing.Image = Photo2.Image
             Photo2.Image = System.Drawing.Image.FromFile("" & item1.SubItems.Item(6).Text & "")
+            If oldImage2 IsNot Nothing Then oldImage2.Dispose()
 
 
         End If
@@ -166,7 +175,9 @@ Public Class C2SVT1
             BtnReponse.Text = "Faux"
             BtnReponse.BackColor = Color.OrangeRed
             ReponseEnonce.Text = item1.SubItems.Item(5).Text
+            Dim oldImage2 As System.Drawing.Image = Photo2.Image
             Photo2.Image = System.Drawing.Image.FromFile("" & item1.SubItems.Item(6).Text & "")
+            If oldImage2 IsNot Nothing Then oldImage2.Dispose()
 
 
         End If
@@ -190,7 +201,9 @@ Public Class C2SVT1
                 BtnReponse.Text = "Juste"
                 BtnReponse.BackColor = Color.LightGreen
                 ReponseEnonce.Text = item1.SubItems.Item(5).Text
+                Dim oldImage2 As System.Drawing.Image = Photo2.Image
                 Photo2.Image = System.Drawing.Image.FromFile("" & item1.SubItems.Item(6).Text & "")
+                If oldImage2 IsNot Nothing Then oldImage2.Dispose()
 
 
             End If
@@ -200,7 +213,9 @@ Public Class C2SVT1
                 BtnReponse.Text = "Faux"
                 BtnReponse.BackColor = Color.OrangeRed
                 ReponseEnonce.Text = item1.SubItems.Item(5).Text
+                Dim oldImage2 As System.Drawing.Image = Photo2.Image
                 Photo2.Image = System.Drawing.Image.FromFile("" & item1.SubItems.Item(6).Text & "")
+                If oldImage2 IsNot Nothing Then oldImage2.Dispose()
 
 
             End If
