@@ -55,9 +55,9 @@ Public Class C2Stat
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\CYCLE2" & "\C2StatQuestion.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\CYCLE2" & "\C2StatReponse.txt", "|")
-        ' i is still 0 here, so both files need at least one line or these lookups throw.
-        StatQuestion = ListView1.Items(i)
-        StatReponse = ListView2.Items(i)
+        ' i is still 0 here, so each lookup runs only when its file gave at least one line.
+        If ListView1.Items.Count > 0 Then StatQuestion = ListView1.Items(i)
+        If ListView2.Items.Count > 0 Then StatReponse = ListView2.Items(i)
     End Sub
 
     Private Function Fill_TreeView(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
@@ -151,8 +151,12 @@ Public Class C2Stat
         k = Int(1 * (Rnd() + 0))
         If k = 0 Then
             StatQuestion = ListView1.Items(i)
+            Dim ancienQ1 As Image = Question1.Image
+            Dim ancienQ2 As Image = Question2.Image
             Question1.Image = Image.FromFile("" & StatQuestion.SubItems(0).Text & "")
             Question2.Image = Image.FromFile("" & StatQuestion.SubItems(1).Text & "")
+            If ancienQ1 IsNot Nothing Then ancienQ1.Dispose()
+            If ancienQ2 IsNot Nothing Then ancienQ2.Dispose()
         End If
     End Sub
 
@@ -162,7 +166,9 @@ Public Class C2Stat
         If k = 0 Then
             StatQuestion = ListView1.Items(i)
             ' i is not redrawn, so this shows column 2 of the same question rather than a new one.
+            Dim ancienQ1 As Image = Question1.Image
             Question1.Image = Image.FromFile("" & StatQuestion.SubItems(2).Text & "")
+            If ancienQ1 IsNot Nothing Then ancienQ1.Dispose()
         End If
     End Sub
 
@@ -177,15 +183,21 @@ Public Class C2Stat
             ' Row i of the answer file belongs to row i of the question file, so both files must
             ' list their exercises in the same order.
             StatReponse = ListView2.Items(i)
+            Dim ancienR1 As Image = Reponse1.Image
+            Dim ancienR2 As Image = Reponse2.Image
             Reponse1.Image = Image.FromFile("" & StatReponse.SubItems(0).Text & "")
             Reponse2.Image = Image.FromFile("" & StatReponse.SubItems(1).Text & "")
+            If ancienR1 IsNot Nothing Then ancienR1.Dispose()
+            If ancienR2 IsNot Nothing Then ancienR2.Dispose()
         End If
     End Sub
 
     Private Sub BtnSuiteReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuiteReponse.Click
         If k = 0 Then
             StatReponse = ListView2.Items(i)
+            Dim ancienS1 As Image = Reponse1.Image
             Reponse1.Image = Image.FromFile("" & StatReponse.SubItems(2).Text & "")
+            If ancienS1 IsNot Nothing Then ancienS1.Dispose()
         End If
     End Sub
 
