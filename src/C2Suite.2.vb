@@ -73,8 +73,11 @@ Partial Public Class C2Suite
         Timer1.Stop()
         reponseOk.Text = TamponOk.Text
 
-        ' k is shared with BtnOperation2_Click, so these branches follow whichever generator ran
-        ' last.
+        ' k, i and u are shared with BtnOperation2_Click, so this round's kind, rank and first
+        ' term are read back from its own fields.
+        Dim k As Integer = If(Enonce.Text = "S", 1, 0)
+        Dim i As Integer = Val(nEnonce.Text)
+        Dim u As Integer = Val(Uo.Text)
         If k = 0 Then
             Enonce.Text = "U"
             nEnonce.Text = i
@@ -146,8 +149,14 @@ Partial Public Class C2Suite
             masque11.Visible = False
             masque3.Visible = False
             masque33.Visible = False
-            appreciation2.Text = "x"
-            appreciation2.ForeColor = Color.Red
+            If TamponOk.Text <> "" And appreciation.Text = "" Then
+                appreciation.Text = "x"
+                appreciation.ForeColor = Color.Red
+            End If
+            If Tampon1Ok.Text <> "" And appreciation2.Text = "" Then
+                appreciation2.Text = "x"
+                appreciation2.ForeColor = Color.Red
+            End If
             Timer1.Stop()
             reponseOk.Text = TamponOk.Text
             Reponse1Ok.Text = Tampon1Ok.Text
@@ -157,10 +166,10 @@ Partial Public Class C2Suite
 
     Private Sub BtnOperation2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation2.Click
 
-        reponse.Text = ""
-        reponseOk.Text = ""
-        TamponOk.Text = ""
-        appreciation.Text = ""
+        Reponse1.Text = ""
+        Reponse1Ok.Text = ""
+        Tampon1Ok.Text = ""
+        appreciation2.Text = ""
         masque1.Visible = True
         masque3.Visible = True
 
