@@ -6,9 +6,9 @@ Public Class C2Trigo
     Dim textfile2 As String = chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2TrigoReponse.txt"
     ''' <summary>
     ''' Read while the form is built, before Load. chemin is still Nothing here, so the path starts
-    ''' at the root of the current drive, and a missing file makes construction throw.
+    ''' at the root of the current drive, and a missing file leaves the array empty.
     ''' </summary>
-    Dim C2TrigoQuestion() As String = IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2TrigoQuestion.txt")
+    Dim C2TrigoQuestion() As String = If(IO.File.Exists(chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2TrigoQuestion.txt"), IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2TrigoQuestion.txt"), New String() {})
     Dim trigoQuestion, TrigoReponse As ListViewItem
 
     Private Sub Limite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -17,10 +17,9 @@ Public Class C2Trigo
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2TrigoReponse.txt", "|")
 
-        ' Both lists must be filled first. i is still 0 here, so an empty file makes Item(0)
-        ' throw.
-        trigoQuestion = ListView1.Items.Item(i)
-        TrigoReponse = ListView2.Items.Item(i)
+        ' Both lists must be filled first. i is still 0 here, so an empty list is skipped.
+        If ListView1.Items.Count > i Then trigoQuestion = ListView1.Items.Item(i)
+        If ListView2.Items.Count > i Then TrigoReponse = ListView2.Items.Item(i)
     End Sub
     ' on remplie listview trigo question
     Private Function Fill_TreeView(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
@@ -59,6 +58,7 @@ Public Class C2Trigo
             End If
             Return True
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Function
@@ -95,6 +95,7 @@ Public Class C2Trigo
             End If
             Return True
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Function
@@ -123,8 +124,8 @@ Public Class C2Trigo
 
         If k = 0 Then
             trigoQuestion = ListView1.Items.Item(i)
-            Question1.Image = Image.FromFile("" & trigoQuestion.SubItems(0).Text & "")
-            Question2.Image = Image.FromFile("" & trigoQuestion.SubItems(1).Text & "")
+            ChargerImage(Question1, "" & trigoQuestion.SubItems(0).Text & "")
+            ChargerImage(Question2, "" & trigoQuestion.SubItems(1).Text & "")
 
         End If
 
@@ -138,7 +139,7 @@ Public Class C2Trigo
         If k = 0 Then
             trigoQuestion = ListView1.Items.Item(i)
             ' Only the first picture changes, and Question2 keeps field 1.
-            Question1.Image = Image.FromFile("" & trigoQuestion.SubItems(2).Text & "")
+            ChargerImage(Question1, "" & trigoQuestion.SubItems(2).Text & "")
         End If
 
     End Sub
@@ -154,26 +155,33 @@ Public Class C2Trigo
         BtnReponse1.Enabled = True
         BtnSuiteReponse.Enabled = True
 
-        If k = 0 Then
+        If k = 0 AndAlso i < ListView2.Items.Count Then
             ' The same i picks the answer line, so line n of the answer file must belong to line n
             ' of the question file.
             TrigoReponse = ListView2.Items.Item(i)
-            Reponse1.Image = Image.FromFile("" & TrigoReponse.SubItems(0).Text & "")
-            Reponse2.Image = Image.FromFile("" & TrigoReponse.SubItems(1).Text & "")
+            ChargerImage(Reponse1, "" & TrigoReponse.SubItems(0).Text & "")
+            ChargerImage(Reponse2, "" & TrigoReponse.SubItems(1).Text & "")
         End If
 
     End Sub
 
     Private Sub BtnSuiteReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnSuiteReponse.Click
 
-        If k = 0 Then
+        If k = 0 AndAlso i < ListView2.Items.Count Then
             TrigoReponse = ListView2.Items.Item(i)
-            Reponse1.Image = Image.FromFile("" & TrigoReponse.SubItems(2).Text & "")
+            ChargerImage(Reponse1, "" & TrigoReponse.SubItems(2).Text & "")
         End If
     End Sub
 
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         ' Text is turned into a number, reduced and written back, so it must stay numeric.
         Chrono.Text -= 1
+        If Val(Chrono.Text) <= 0 Then Timer1.Stop()
+    End Sub
+
+    Private Sub ChargerImage(ByVal cible As PictureBox, ByVal fichier As String)
+        Dim ancienne As Image = cible.Image
+        cible.Image = Image.FromFile(fichier)
+        If ancienne IsNot Nothing Then ancienne.Dispose()
     End Sub
 End Class
