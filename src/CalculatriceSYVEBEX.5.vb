@@ -115,6 +115,7 @@ Partial Public Class CalculatriceSYVEBEX
     ''' and anything it does not touch keeps the state the previous topic left.
     ''' </summary>
     Private Sub Choix_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Choix.SelectedIndexChanged
+        Dim ancienneImage As Image = Figure.Image
         ' Masque1 to Masque3 are made visible for every topic, including the placeholder.
         Masque1.Visible = True : Masque2.Visible = True : Masque3.Visible = True
 
@@ -394,6 +395,7 @@ Partial Public Class CalculatriceSYVEBEX
             Enoncer.Text = "Donne les dimensions nécessaires"
             Figure.Visible = True : Figure.Image = Image.FromFile("" + ListView2.Items(12).SubItems(0).Text + "")
         End If
+        If ancienneImage IsNot Nothing AndAlso ancienneImage IsNot Figure.Image Then ancienneImage.Dispose()
     End Sub
 
 End Class
