@@ -2,8 +2,7 @@ Partial Public Class CalculatriceSYVEBEX
     Inherits System.Windows.Forms.Form
 
     Private Sub BtnValider_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnValider.Click
-        ' The button is enabled before any conversion, so it stays enabled even when a CDbl below
-        ' throws. Index 0 and indices above 27 store nothing.
+        ' The button is enabled before any conversion. Index 0 and indices above 27 store nothing.
         BtnReponse.Enabled = True
         If Choix.SelectedIndex = 1 Then
             ' A negative coefficient is shown as " - " plus its absolute value, so -3 gives " - 3"
@@ -13,10 +12,10 @@ Partial Public Class CalculatriceSYVEBEX
             If Val(Nbre4.Text) < 0 Then : n4 = " - " & -Val(Nbre4.Text) : Else : n4 = " + " & Val(Nbre4.Text) : End If
             If Val(Nbre5.Text) < 0 Then : n5 = " - " & -Val(Nbre5.Text) : Else : n5 = " + " & Val(Nbre5.Text) : End If
             If Val(Nbre6.Text) < 0 Then : n6 = " - " & -Val(Nbre6.Text) : Else : n6 = " + " & Val(Nbre6.Text) : End If
-            ' CDbl follows the current culture and throws on empty or non-numeric text, while Val
-            ' above reads only a period as the decimal point.
-            a = CDbl(Nbre1.Text) : b = CDbl(Nbre2.Text) : c = CDbl(Nbre3.Text) 'conversion des textes en nombres réels
-            a1 = CDbl(Nbre4.Text) : b1 = CDbl(Nbre5.Text) : c1 = CDbl(Nbre6.Text)
+            ' Val reads the period as the decimal point, as Load asks, like the display above, and
+            ' gives 0 for text that is not a number, like the other topics.
+            a = Val(Nbre1.Text) : b = Val(Nbre2.Text) : c = Val(Nbre3.Text) 'conversion des textes en nombres réels
+            a1 = Val(Nbre4.Text) : b1 = Val(Nbre5.Text) : c1 = Val(Nbre6.Text)
             ' The first coefficient is printed as is, keeping its own minus sign.
             S1.Text = a & "x" & n2 & "y" & n3 & " = 0" 'creation du systeme pour afficher
             S2.Text = a1 & "x" & n5 & "y" & n6 & " = 0"
@@ -47,11 +46,11 @@ Partial Public Class CalculatriceSYVEBEX
             a = Val(Nbre1.Text) : b = Val(Nbre2.Text)
         End If
         If Choix.SelectedIndex = 8 Then
-            ' The text is converted to a number for this comparison, which throws when the text is
+            ' Val reads the text as a number for this comparison, giving 0 when the text is
             ' empty or not numeric. Zero and negatives get no added "+", so "5" gives "+5" and
             ' "-5" stays "-5".
-            If Nbre1.Text > 0 Then : n1 = "+" & Val(Nbre1.Text) : a = Val(Nbre1.Text) : Else : n1 = Val(Nbre1.Text) : a = Val(Nbre1.Text) : End If
-            If Nbre2.Text > 0 Then : n2 = "+" & Val(Nbre2.Text) : b = Val(Nbre2.Text) : Else : n2 = Val(Nbre2.Text) : b = Val(Nbre2.Text) : End If
+            If Val(Nbre1.Text) > 0 Then : n1 = "+" & Val(Nbre1.Text) : a = Val(Nbre1.Text) : Else : n1 = Val(Nbre1.Text) : a = Val(Nbre1.Text) : End If
+            If Val(Nbre2.Text) > 0 Then : n2 = "+" & Val(Nbre2.Text) : b = Val(Nbre2.Text) : Else : n2 = Val(Nbre2.Text) : b = Val(Nbre2.Text) : End If
         End If
         If Choix.SelectedIndex = 9 Then
             a = Val(Nbre1.Text) : b = Val(Nbre2.Text)
