@@ -437,7 +437,7 @@ Partial Public Class CalculatriceSYVEBEX
             FracS6.Visible = True
         End If
         ' From Choix 13 on, the Entree boxes are disabled and carry fixed label text. Choix 13
-        ' index 1 and indexes 2 to 7 do not set Nbre5, Nbre6, Entree5 or Entree6, so those keep
+        ' index 1 and indexes 2 to 7 do not set Entree5 or Entree6, so those keep
         ' their previous state.
         If Choix.SelectedIndex = 13 And ValeurACalculer.SelectedIndex = 1 Then
 
@@ -445,6 +445,8 @@ Partial Public Class CalculatriceSYVEBEX
             Nbre2.Enabled = False
             Nbre3.Enabled = False
             Nbre4.Enabled = False
+            Nbre5.Enabled = False
+            Nbre6.Enabled = False
             Entree1.Enabled = False
             Entree2.Enabled = False
             Entree3.Enabled = False
@@ -463,6 +465,8 @@ Partial Public Class CalculatriceSYVEBEX
             Nbre2.Enabled = True
             Nbre3.Enabled = True
             Nbre4.Enabled = True
+            Nbre5.Enabled = False
+            Nbre6.Enabled = False
             Entree1.Enabled = False
             Entree2.Enabled = False
             Entree3.Enabled = False
