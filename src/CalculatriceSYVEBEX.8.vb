@@ -118,7 +118,7 @@ Partial Public Class CalculatriceSYVEBEX
                 Else
                     BtnValider.Enabled = True
                 End If
-                If Nbre1.Text = "0" Then
+                If Nbre1.Text = "0" Or Nbre1.Text = "" Or Entree1.Text = "" Then
                     BtnValider.Enabled = False
                 Else
                     BtnValider.Enabled = True
@@ -130,7 +130,7 @@ Partial Public Class CalculatriceSYVEBEX
                 Else
                     BtnValider.Enabled = True
                 End If
-                If Nbre1.Text = "0" Or Nbre2.Text = "0" Then
+                If Nbre1.Text = "0" Or Nbre2.Text = "0" Or Nbre1.Text = "" Or Nbre2.Text = "" Or Entree1.Text = "" Or Entree2.Text = "" Then
                     BtnValider.Enabled = False
                 Else
                     BtnValider.Enabled = True
@@ -138,7 +138,7 @@ Partial Public Class CalculatriceSYVEBEX
             End If
             If ValeurACalculer.SelectedIndex = 7 And (Nbre1.Text = "0" Or Nbre2.Text = "0" Or Entree2.Text = "0") Then
                 BtnValider.Enabled = False
-            Else
+            ElseIf ValeurACalculer.SelectedIndex = 7 Then
                 BtnValider.Enabled = True
             End If
         End If
