@@ -21,7 +21,10 @@ Public Class CaptureEcranSYVEBEX
         g = Graphics.FromImage(screenCapture)
 
         g.CopyFromScreen(0, 0, 0, 0, Screen.PrimaryScreen.Bounds.Size, CopyPixelOperation.SourceCopy)
+        g.Dispose()
+        Dim oldImage As Image = PictureBox1.Image
         PictureBox1.Image = screenCapture
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
     End Sub
 
@@ -66,6 +69,7 @@ Public Class CaptureEcranSYVEBEX
             End If
 
         End If
+        sfy.Dispose()
 
     End Sub
 End Class
