@@ -109,6 +109,7 @@ Public Class CoursInfo3eme
             End If
             bRtn_Value = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return bRtn_Value
     End Function
