@@ -45,7 +45,7 @@ Public Class CultureMonde
         Lecons.Items.AddRange(New Object() {N0, N1, N2, N3})
         ' Index 0 is the "Thèmes" placeholder, and the handlers act only on 1 to 3. This selection
         ' fires the change handler before the files are loaded, and that handler only hides the
-        ' result labels.
+        ' result labels and stops the timer.
         Lecons.SelectedIndex = 0
         ' The title set in the designer is replaced by the assembly name.
         Me.Text = My.Application.Info.AssemblyName
@@ -184,6 +184,7 @@ Public Class CultureMonde
         Return (result)
     End Function
     Private Sub Lecons_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Lecons.SelectedIndexChanged
+        If Lecons.SelectedIndex = 0 Then Timer1.Stop()
         ImageTrouver.Visible = False
         TexteTrouver.Visible = False
         ImageRater.Visible = False
