@@ -144,6 +144,7 @@ Partial Public Class DepartementCamerounRecherche
 
 			ok = True
 		Catch ex As Exception
+			MsgBox(ex.Message, MsgBoxStyle.Exclamation, My.Application.Info.AssemblyName)
 		End Try
 		Return ok
 	End Function
