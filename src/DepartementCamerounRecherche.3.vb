@@ -128,7 +128,7 @@ Partial Public Class DepartementCamerounRecherche
             Masquer2.Visible = False
             Info1.Text = "Région : Adamaoua"
             Info2.Text = "Chef-lieu : BANYO"
-            Info3.Text = "Arrondissements 4 : BANKIM, BANYO, MAYO-DARLE"
+            Info3.Text = "Arrondissements 3 : BANKIM, BANYO, MAYO-DARLE"
             ChkMayoBanyo.Checked = True
             DepartCamerCacher.Visible = False
 
