@@ -2,11 +2,11 @@ Partial Public Class DepartementCamerounRecherche
     Inherits Form
 
     ''' <summary>
-    ''' Although named for selection change, this handler is wired to ListView1.Click. It runs only
-    ''' when a row is clicked with the mouse. Moving the selection with the keyboard does not run
-    ''' it, so the labels keep the last clicked department.
+    ''' Although named for selection change, this handler is wired to ListView1.Click and KeyUp. It
+    ''' runs when a row is clicked and after a key moves the selection, not when ChoixDepartement
+    ''' selects a row.
     ''' </summary>
-    Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.Click
+    Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.Click, ListView1.KeyUp
 
         ' A click can arrive with no row selected, for example after the selection was cleared.
         ' This guard makes such a click do nothing.
@@ -505,7 +505,7 @@ Partial Public Class DepartementCamerounRecherche
         Masquer2.Visible = False
         Info1.Text = "Région : Adamaoua"
         Info2.Text = "Chef-lieu : BANYO"
-        Info3.Text = "Arrondissements 4 : BANKIM, BANYO, MAYO-DARLE"
+        Info3.Text = "Arrondissements 3 : BANKIM, BANYO, MAYO-DARLE"
         DepartCamerCacher.Visible = False
     End Sub
 
