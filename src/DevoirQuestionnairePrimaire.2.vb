@@ -171,6 +171,7 @@ Partial Public Class DevoirQuestionnairePrimaire
             End If
             Fill_TreeView2 = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Function
     Private Function Fill_TreeView3(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
@@ -205,6 +206,7 @@ Partial Public Class DevoirQuestionnairePrimaire
             End If
             Fill_TreeView3 = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Function
 
@@ -240,6 +242,7 @@ Partial Public Class DevoirQuestionnairePrimaire
             End If
             Fill_TreeView4 = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Function
     Private Function Fill_TreeView5(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
@@ -274,6 +277,7 @@ Partial Public Class DevoirQuestionnairePrimaire
             End If
             Fill_TreeView5 = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Function
     Private Function Fill_TreeView6(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
@@ -308,6 +312,7 @@ Partial Public Class DevoirQuestionnairePrimaire
             End If
             Fill_TreeView6 = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Function
 
@@ -345,9 +350,9 @@ Partial Public Class DevoirQuestionnairePrimaire
                 Questionnaire = ListView6.Items.Item(z)
                 OperationFait.Text = Questionnaire.SubItems(0).Text
                 Tampon1Ok.Text = Questionnaire.SubItems(1).Text
-                Image1.Image = Global.System.Drawing.Image.FromFile("" & Questionnaire.SubItems(2).Text & "")
-                Image2.Image = Global.System.Drawing.Image.FromFile("" & Questionnaire.SubItems(3).Text & "")
-                Image3.Image = Global.System.Drawing.Image.FromFile("" & Questionnaire.SubItems(4).Text & "")
+                RemplacerImage(Image1, "" & Questionnaire.SubItems(2).Text & "")
+                RemplacerImage(Image2, "" & Questionnaire.SubItems(3).Text & "")
+                RemplacerImage(Image3, "" & Questionnaire.SubItems(4).Text & "")
             End If
 
         Next
@@ -528,9 +533,9 @@ Partial Public Class DevoirQuestionnairePrimaire
 
 
         Tampon1Ok.Text = Questionnaire.SubItems(1).Text
-        Image1.Image = Global.System.Drawing.Image.FromFile("" & Questionnaire.SubItems(2).Text & "")
-        Image2.Image = Global.System.Drawing.Image.FromFile("" & Questionnaire.SubItems(3).Text & "")
-        Image3.Image = Global.System.Drawing.Image.FromFile("" & Questionnaire.SubItems(4).Text & "")
+        RemplacerImage(Image1, "" & Questionnaire.SubItems(2).Text & "")
+        RemplacerImage(Image2, "" & Questionnaire.SubItems(3).Text & "")
+        RemplacerImage(Image3, "" & Questionnaire.SubItems(4).Text & "")
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False
@@ -551,6 +556,12 @@ Partial Public Class DevoirQuestionnairePrimaire
         Reste.Text = ""
 
 
+    End Sub
+
+    Private Sub RemplacerImage(ByVal cadre As System.Windows.Forms.PictureBox, ByVal fichier As String)
+        Dim ancienne As Global.System.Drawing.Image = cadre.Image
+        cadre.Image = Global.System.Drawing.Image.FromFile(fichier)
+        If ancienne IsNot Nothing Then ancienne.Dispose()
     End Sub
 
 
