@@ -61,7 +61,7 @@ Public Class EnregistrerUsers
             End If
             bSuccess = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         Return bSuccess
     End Function
@@ -206,14 +206,14 @@ Public Class EnregistrerUsers
     Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
         BtnAdd.Enabled = True
 
-        Dim writer As New StreamWriter(textfile1)
+        Using writer As New StreamWriter(textfile1)
         Dim lvitem As ListViewItem
 
         For Each lvitem In ListView1.Items
             writer.WriteLine(lvitem.Text & "|" & lvitem.SubItems(1).Text & "|" & lvitem.SubItems(2).Text _
              & "|" & lvitem.SubItems(3).Text & "|" & lvitem.SubItems(4).Text)
         Next
-        writer.Close()
+        End Using
     End Sub
     Private Sub BtnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDelete.Click
         BtnAdd.Enabled = True
