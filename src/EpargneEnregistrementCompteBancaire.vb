@@ -93,6 +93,11 @@ Public Class EpargneEnregistrementCompteBancaire
 
             b_result = True
         Catch ex As Exception
+            If System.IO.File.Exists(sPath) Then
+                BtnSave.Enabled = False
+                MessageBox.Show("Impossible de lire la liste des comptes : " & ex.Message, _
+                                Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
 
         End Try
         Return b_result
