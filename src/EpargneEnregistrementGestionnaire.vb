@@ -126,7 +126,7 @@ Public Class EpargneEnregistrementGestionnaire
         ' Rewrites the whole file in the current list order.
         Dim x As New System.IO.StreamWriter(textfile1)
         For Each itm As ListViewItem In ListView1.Items
-            x.WriteLine(itm.Text & "|" & itm.SubItems(1).Text & "|" & itm.SubItems(2).Text & "|" & itm.SubItems(3).Text & "|" & itm.SubItems(4).Text & "|" & itm.SubItems(5).Text)
+            x.WriteLine(itm.Text.Replace("|", "/") & "|" & itm.SubItems(1).Text.Replace("|", "/") & "|" & itm.SubItems(2).Text.Replace("|", "/") & "|" & itm.SubItems(3).Text.Replace("|", "/") & "|" & itm.SubItems(4).Text.Replace("|", "/") & "|" & itm.SubItems(5).Text.Replace("|", "/"))
         Next
         x.Close()
     End Sub
