@@ -111,7 +111,7 @@ Public Class Exercice3eme
                 ' Each line is split on "|". The first field becomes the row text and the others
                 ' become sub-items. A blank line still adds a row with empty text. The reader is
                 ' opened before the existence test, so a missing file throws there, the Catch
-                ' swallows it, and the function returns False. Rows added before any failure stay
+                ' shows its message, and the function returns False. Rows added before any failure stay
                 ' in ListView1.
                 Do
                     ' on lit chaque ligne dans notre fichier
@@ -134,6 +134,7 @@ Public Class Exercice3eme
             Fill_TreeView = True
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Function
