@@ -205,6 +205,8 @@ Public Class FC1CalculeLitteral
                 Tampon1Ok.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x - " & Math.Abs(Int(Int(operation2partie2) + Int(operation2partie4))).ToString & "y"
             ElseIf Int(operation2partie2) + Int(operation2partie4) > 0 Then
                 Tampon1Ok.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x + " & Int(Int(operation2partie2) + Int(operation2partie4)).ToString & "y"
+            Else
+                Tampon1Ok.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x"
             End If
         End If
 
@@ -315,6 +317,8 @@ Public Class FC1CalculeLitteral
                 Tampon1.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x - " & Math.Abs(Int(Int(operation2partie2) + Int(operation2partie4))).ToString & "y"
             ElseIf Int(operation2partie2) + Int(operation2partie4) > 0 Then
                 Tampon1.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x + " & Int(Int(operation2partie2) + Int(operation2partie4)).ToString & "y"
+            Else
+                Tampon1.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x"
             End If
 
             'operation dans le tampon
@@ -687,6 +691,8 @@ Public Class FC1CalculeLitteral
                 Tampon1Ok.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x - " & Math.Abs(Int(Int(operation2partie2) + Int(operation2partie4))).ToString & "y"
             ElseIf Int(operation2partie2) + Int(operation2partie4) > 0 Then
                 Tampon1Ok.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x + " & Int(Int(operation2partie2) + Int(operation2partie4)).ToString & "y"
+            Else
+                Tampon1Ok.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x"
             End If
         End If
 
@@ -793,6 +799,8 @@ Public Class FC1CalculeLitteral
                 Tampon1.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x - " & Math.Abs(Int(Int(operation2partie2) + Int(operation2partie4))).ToString & "y"
             ElseIf Int(operation2partie2) + Int(operation2partie4) > 0 Then
                 Tampon1.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x + " & Int(Int(operation2partie2) + Int(operation2partie4)).ToString & "y"
+            Else
+                Tampon1.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x"
             End If
 
             'operation dans le tampon
