@@ -31,6 +31,7 @@ Partial Public Class FC1DevoirAngle
         Me.Indice2.Text = Indice2
         Me.Indice3.Text = Indice3
         Me.Indice4.Text = Indice4
+        Dim ancienneImage As Image = Figure.Image
 
 
         ' AnglesA/B/C label the right-triangle figure and AnglesA2/B2/C2 label the general
@@ -292,6 +293,8 @@ Partial Public Class FC1DevoirAngle
 
             End If
         End If
+
+        If ancienneImage IsNot Nothing AndAlso ancienneImage IsNot Figure.Image Then ancienneImage.Dispose()
 
         ' Clear the previous result and unlock the answer fields. The new-problem button and the
         ' level list stay disabled until other code enables them again.
