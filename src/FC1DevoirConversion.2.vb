@@ -273,6 +273,7 @@ Partial Public Class FC1DevoirConversion
             'True means the function has loaded the file.
             Fill_TreeView2 = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message, My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Function
