@@ -16,39 +16,46 @@ Partial Public Class FC1DevoirDecimaux
     Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' Each file becomes one list: every line is a row and every pipe-separated field a column.
-        ' A missing or unreadable file leaves that list empty without an error here, and the error
-        ' only shows up at the first lookup into that list.
+        ' A missing or unreadable list that the lines below look up makes its call return False,
+        ' and the load then stops before any lookup. The results file does not exist before the
+        ' first save, so its read stays silent.
+        Dim chargeOk As Boolean = True
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|")
+        chargeOk = Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|") And chargeOk
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView3(chemin & "\SYVEBEX\Questionnaire\Devoir\Lecon.txt", "|")
+        chargeOk = Fill_TreeView3(chemin & "\SYVEBEX\Questionnaire\Devoir\Lecon.txt", "|") And chargeOk
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionAddition.txt", "|")
+        chargeOk = Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionAddition.txt", "|") And chargeOk
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView6(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionAdditionN3.txt", "|")
+        chargeOk = Fill_TreeView6(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionAdditionN3.txt", "|") And chargeOk
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView7(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionMultiplication.txt", "|")
+        chargeOk = Fill_TreeView7(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionMultiplication.txt", "|") And chargeOk
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView8(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionMultiplicationN3.txt", "|")
+        chargeOk = Fill_TreeView8(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionMultiplicationN3.txt", "|") And chargeOk
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView9(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionSoustraction.txt", "|")
+        chargeOk = Fill_TreeView9(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionSoustraction.txt", "|") And chargeOk
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView10(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionSoustractionN3.txt", "|")
+        chargeOk = Fill_TreeView10(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionSoustractionN3.txt", "|") And chargeOk
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView11(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionDivision.txt", "|")
+        chargeOk = Fill_TreeView11(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionDivision.txt", "|") And chargeOk
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView12(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionDivisionN3.txt", "|")
+        chargeOk = Fill_TreeView12(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionDivisionN3.txt", "|") And chargeOk
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView13(chemin & "\SYVEBEX\Questionnaire\Devoir\PrimaryQuestionNombreDecimal.txt", "|")
+        chargeOk = Fill_TreeView13(chemin & "\SYVEBEX\Questionnaire\Devoir\PrimaryQuestionNombreDecimal.txt", "|") And chargeOk
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView14(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionChampN3.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView15(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionCommerce.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView16(chemin & "\SYVEBEX\Questionnaire\Devoir\Nom.txt", "|")
+        chargeOk = Fill_TreeView16(chemin & "\SYVEBEX\Questionnaire\Devoir\Nom.txt", "|") And chargeOk
+        If Not chargeOk Then
+            MsgBox("A data file could not be read.")
+            Me.Close()
+            Exit Sub
+        End If
         ' The order of these three entries fixes each level's index in the list: 0 is whole and
         ' decimal part, 1 is operation and 2 is comparison.
         NiveauFait.Items.Add("Whole and decimal part")
