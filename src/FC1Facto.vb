@@ -6,9 +6,8 @@
 Public Class FC1Facto
     '########## 1er formulaire #########
     Private Sub C1Facto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The count starts at load even though Chrono is hidden and masquer covers the work area
-        ' until a lesson is chosen.
-        Timer1.Start()
+        ' The countdown only starts once a lesson is chosen or Next is pressed.
+        Timer1.Stop()
         Chrono.Text = "180"
         ImageRater.Visible = False
         ImageTrouver.Visible = False
@@ -193,12 +192,11 @@ Public Class FC1Facto
                     ' Grouping gives (r3x r4y) + (r2x r3y) = (r3 + r2)x + (r4 + r3)y. Example: r1
                     ' "+2", r2 "-3", r3 "+4", r4 "+5" gives " (+2x -3y)(1x +9y )". A negative y
                     ' coefficient already prints its "-", so only the positive case adds "+". When
-                    ' r4 + r3 is 0, neither branch runs and ReponseOk2 keeps the empty text set
-                    ' above.
+                    ' r4 + r3 is 0, the second branch prints it as "0y".
                     If Int(result4) + Int(result3) > 0 Then
                         ReponseOk2.Text = " (" & result1.ToString & "x " & result2.ToString & "y" & ")" & "(" & (Int(result3) + Int(result2)).ToString & "x +" & (Int(result4) + Int(result3)).ToString & "y )"
                     End If
-                    If Int(result4) + Int(result3) < 0 Then
+                    If Int(result4) + Int(result3) <= 0 Then
                         ReponseOk2.Text = " (" & result1.ToString & "x " & result2.ToString & "y" & ")" & "(" & (Int(result3) + Int(result2)).ToString & "x " & (Int(result4) + Int(result3)).ToString & "y )"
                     End If
                 End If
@@ -539,7 +537,7 @@ Public Class FC1Facto
                     If Int(result4) + Int(result3) > 0 Then
                         ReponseOk2.Text = " (" & result1.ToString & "x " & result2.ToString & "y" & ")" & "(" & (Int(result3) + Int(result2)).ToString & "x +" & (Int(result4) + Int(result3)).ToString & "y )"
                     End If
-                    If Int(result4) + Int(result3) < 0 Then
+                    If Int(result4) + Int(result3) <= 0 Then
                         ReponseOk2.Text = " (" & result1.ToString & "x " & result2.ToString & "y" & ")" & "(" & (Int(result3) + Int(result2)).ToString & "x " & (Int(result4) + Int(result3)).ToString & "y )"
                     End If
                 End If
