@@ -214,14 +214,14 @@ Public Class FC1Equation
 
 
             If A7 = 3 Then
-
+                If Ac = Ap Then Ap = t1(Z3) & (a Mod 50 + 1).ToString
                 Me.Enonce.Text = Ac.ToString & "a " & Bc.ToString & " = " & Ap.ToString & "a " & c1.ToString
                 'C'est une équation de la forme :  100a - 200 = 30a + 40
                 Me.ReponseOk1.Text = Ac.ToString & "a " & Bc.ToString & " = " & Ap.ToString & "a " & c1.ToString & "  --->  (" & Ac.ToString & " -(" & Ap.ToString & "))a = " & c1.ToString & " -(" & Bc.ToString & ")"
 
                 ' For example, "+5a -3 = +2a +9" gives 9 - (-3) = 12 over 5 - 2 = 3, so "S =
-                ' {12/3}", and "+2a +1 = +5a +7" gives "S = {6/(-3)}". When Ac equals Ap, neither
-                ' branch runs and ReponseOk2 keeps the empty text set above.
+                ' {12/3}", and "+2a +1 = +5a +7" gives "S = {6/(-3)}". When Ac would equal Ap,
+                ' Ap takes the next magnitude, so exactly one branch runs.
                 If Ac - Ap > 0 Then ' Si le coefficient de a est positif alors:
                     Me.ReponseOk2.Text = "S = {" & c1 - Bc & "/" & Ac - Ap & "}"
                 End If
@@ -418,6 +418,8 @@ Public Class FC1Equation
         ' freezes the text being checked.
         Me.Masquer2.Visible = False
         Me.Reponse.Enabled = False
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Me.Chrono.Text = 0 Then Exit Sub
 
         'VERIFIER LES REPONSES FOURNI PAR L'UTILISATEUR.
         If Me.choix.SelectedIndex = 1 Then
@@ -607,7 +609,7 @@ Public Class FC1Equation
 
 
             If A7 = 3 Then
-
+                If Ac = Ap Then Ap = t1(Z3) & (a Mod 50 + 1).ToString
                 Me.Enonce.Text = Ac.ToString & "a " & Bc.ToString & " = " & Ap.ToString & "a " & c1.ToString
                 'C'est une équation de la forme :  100a - 200 = 30a + 40
                 Me.ReponseOk1.Text = Ac.ToString & "a " & Bc.ToString & " = " & Ap.ToString & "a " & c1.ToString & "  --->  (" & Ac.ToString & " -(" & Ap.ToString & "))a = " & c1.ToString & " -(" & Bc.ToString & ")"
