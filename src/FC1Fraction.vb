@@ -202,6 +202,7 @@ Public Class FC1Fraction
             reduire.Visible = True
             masquerSimplification2.Visible = True
             masquerAddition.Visible = False
+            masquerSimplification.Visible = False
             Chrono.Visible = True
             Reponse1N.Text = ""
             Reponse1D.Text = ""
@@ -1184,7 +1185,7 @@ Public Class FC1Fraction
 
         ' Chrono holds the remaining seconds as text, and -= 1 converts it to a number and back.
         Chrono.Text -= 1
-        ' At zero the time-out message and the failure picture appear and the first answer pair is
+        ' At zero the time-out message and the failure picture appear and the answer pairs are
         ' locked. The expected answer is not revealed.
         If Chrono.Text = 0 Then
             Timer1.Stop()
@@ -1195,6 +1196,8 @@ Public Class FC1Fraction
 
             Reponse1N.Enabled = False
             Reponse1D.Enabled = False
+            Reponse2N.Enabled = False
+            Reponse2D.Enabled = False
         End If
 
     End Sub
