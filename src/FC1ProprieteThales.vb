@@ -317,7 +317,7 @@ Public Class FC1ProprieteThales
             If Longueur1 = 0 And TypeTriangle.SelectedIndex = 2 Then
                 mn = Int(10 * (Rnd() + 0)) + 1
                 ac = mn + i
-                bn = Math.Round(bm * bc / mn, 2)
+                bn = Int(mn * (Rnd() + 0)) + 1
                 bc = bn + i + 5
                 bm = Int(10 * (Rnd() + 0)) + 1
                 ba = bm + i
@@ -341,11 +341,11 @@ Public Class FC1ProprieteThales
             If Longueur1 = 1 And TypeTriangle.SelectedIndex = 2 Then
                 mn = Int(10 * (Rnd() + 0)) + 1
                 ac = mn + i
-                bc = bn + i + 5
+                bc = ac * i
                 bm = Int(10 * (Rnd() + 0)) + 1
                 ba = bm + i
-                ' bn is set after bc and ac, so BN / BC equals MN / AC up to the two-decimal
-                ' rounding. That equality is what makes "yes" the expected answer here.
+                ' bn is set after bc and ac, so BN / BC equals MN / AC; BC is a multiple of AC, so
+                ' BN is exact. That equality is what makes "yes" the expected answer here.
                 bn = Math.Round(mn * bc / ac, 2)
                 DistMN.Text = "MN = " & mn
                 DistAC.Text = "AC = " & ac
@@ -418,6 +418,7 @@ Public Class FC1ProprieteThales
 
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         Image1.Visible = True
+        Image1.Image = Nothing
         ' The expected answer is copied into ReponseOk whether the pupil was right or wrong.
         ReponseOk.Text = Tampon1Ok.Text
         If TypeTriangle.SelectedIndex = 1 Then
@@ -445,7 +446,7 @@ Public Class FC1ProprieteThales
         If TypeTriangle.SelectedIndex = 2 Then
             If Ordre.Text = 0 Then
                 ' Every parallel-line case uses row 6, so the list needs at least seven rows. For
-                ' Ordre 3 no image is loaded and Image1 keeps the one it had before.
+                ' Ordre 3 no image is loaded and Image1 stays empty.
                 Image1.Image = System.Drawing.Image.FromFile("" & ListView1.Items(6).SubItems(1).Text & "")
             ElseIf Ordre.Text = 1 Then
                 Image1.Image = System.Drawing.Image.FromFile("" & ListView1.Items(6).SubItems(1).Text & "")
@@ -689,7 +690,7 @@ Public Class FC1ProprieteThales
             If Longueur1 = 0 And TypeTriangle.SelectedIndex = 2 Then
                 mn = Int(10 * (Rnd() + 0)) + 1
                 ac = mn + i
-                bn = Math.Round(bm * bc / mn, 2)
+                bn = Int(mn * (Rnd() + 0)) + 1
                 bc = bn + i + 5
                 bm = Int(10 * (Rnd() + 0)) + 1
                 ba = bm + i
@@ -713,7 +714,7 @@ Public Class FC1ProprieteThales
             If Longueur1 = 1 And TypeTriangle.SelectedIndex = 2 Then
                 mn = Int(10 * (Rnd() + 0)) + 1
                 ac = mn + i
-                bc = bn + i + 5
+                bc = ac * i
                 bm = Int(10 * (Rnd() + 0)) + 1
                 ba = bm + i
                 bn = Math.Round(mn * bc / ac, 2)
