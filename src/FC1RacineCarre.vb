@@ -474,6 +474,7 @@ Public Class FC1RacineCarre
         If choix.SelectedIndex = 4 Then
 
             Timer1.Start()
+            Reponse2.Enabled = True
             Chrono.Text = "180"
             ImageRater.Visible = False
             ImageTrouver.Visible = False
@@ -1156,6 +1157,7 @@ Public Class FC1RacineCarre
         If choix.SelectedIndex = 4 Then
 
             Timer1.Start()
+            Reponse2.Enabled = True
             Chrono.Text = "180"
             ImageRater.Visible = False
             ImageTrouver.Visible = False
