@@ -43,10 +43,10 @@ Partial Public Class FC1SystemeEquation
                 solutiony3.Text = "   = " & y
 
                 If Ordre.Text = 0 Then
-                    If d = 0 And c <> c1 Then
+                    If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                         ReponseOk.Text = "no solution"
                     Else
-                        If a = a1 And b = b1 And c = c1 Then
+                        If d = 0 Then
                             ReponseOk.Text = "S = ]-oo ; +oo["
                         Else
                             ReponseOk.Text = "S = { " & x & "  ;  " & y & " }"
@@ -73,10 +73,10 @@ Partial Public Class FC1SystemeEquation
                 x = Math.Round(-(b * y + c) / a, 2)
 
                 If Ordre.Text = 0 Then
-                    If d = 0 And c <> c1 Then
+                    If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                         ReponseOk.Text = "no solution"
                     Else
-                        If a = a1 And b = b1 And c = c1 Then
+                        If d = 0 Then
                             ReponseOk.Text = "S = ]-oo ; +oo["
                         Else
                             ReponseOk.Text = "S = { " & x & "  ;  " & y & " }"
@@ -119,10 +119,10 @@ Partial Public Class FC1SystemeEquation
                 x = Math.Round(-(-b1 * c + b * c1) / (-b1 * a + b * a1), 2)
 
                 If Ordre.Text = 0 Then
-                    If d = 0 And c <> c1 Then
+                    If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                         ReponseOk.Text = "no solution"
                     Else
-                        If a = a1 And b = b1 And c = c1 Then
+                        If d = 0 Then
                             ReponseOk.Text = "S = ]-oo ; +oo["
                         Else
                             ReponseOk.Text = "S = { " & x & "  ;  " & y & " }"
