@@ -374,6 +374,122 @@ Public Class GeneratedMathsTests
         Assert.Equal("180", Ctl(OpenForm(Of WindowsApplication1.FC1Develop)(), "Chrono").Text)
     End Sub
 
+
+    <Fact>
+    Public Sub AnEquationWithTheUnknownOnBothSidesHasOneSolution()
+        Choose(Secondaire(), "Maths43", "Les équations")
+        Choose(Secondary(), "MathsSecondary", "Equation")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1Equation)(), OpenForm(Of WindowsApplication1.FC1Equation)()}
+            DirectCast(Ctl(f, "choix"), ComboBox).SelectedIndex = 1
+            For draw = 1 To 3000 ' ua + v = wa + r: one in 100 had u = w, with no single solution and a blank answer marked right
+                Click(f, "BtnOperation")
+                Dim m = System.Text.RegularExpressions.Regex.Match(Ctl(f, "Enonce").Text, "^([+-]\d+)a [+-]\d+ = ([+-]\d+)a [+-]\d+$")
+                Assert.False(m.Success AndAlso m.Groups(1).Value = m.Groups(2).Value, f.Name & ": " & Ctl(f, "Enonce").Text)
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AnEquationCheckedAfterTimeUpStaysLost()
+        Choose(Secondaire(), "Maths43", "Les équations")
+        Choose(Secondary(), "MathsSecondary", "Equation")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1Equation)(), OpenForm(Of WindowsApplication1.FC1Equation)()}
+            DirectCast(Ctl(f, "choix"), ComboBox).SelectedIndex = 1
+            Dim m As System.Text.RegularExpressions.Match
+            Do ' a + u = v, whose solution is v - u
+                Click(f, "BtnOperation")
+                m = System.Text.RegularExpressions.Regex.Match(Ctl(f, "Enonce").Text, "^a ([+-]\d+) = ([+-]\d+)$")
+            Loop Until m.Success
+            Type(f, "Reponse", "S = {" & CInt(m.Groups(2).Value) - CInt(m.Groups(1).Value) & "}")
+            Hold(f)
+            Tick(f, "Timer1", CInt(Ctl(f, "Chrono").Text))
+            Click(f, "BtnReponse")
+            Assert.True(Shows(f, "TempsFini"), f.Name)
+            Assert.False(Shows(f, "ImageTrouver"), f.Name)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AFactorisationWhoseYTermsCancelGradesItsTrueFactor()
+        Choose(Secondaire(), "Maths43", "La factorisation")
+        Choose(Secondary(), "MathsSecondary", "Factorization")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1Facto)(), OpenForm(Of WindowsApplication1.FC1Facto)()}
+            DirectCast(Ctl(f, "choix"), ComboBox).SelectedIndex = 1
+            Dim m As System.Text.RegularExpressions.Match = Nothing
+            For draw = 1 To 5000 ' (a.x + c.y)(f.x + h.y) + (a.x + c.y)(c.x + f.y) with h + f = 0
+                Click(f, "BtnOperation")
+                m = System.Text.RegularExpressions.Regex.Match(Ctl(f, "Enonce").Text, "^\(([+-]\d+)x ([+-]\d+)y\)\(([+-]\d+)x ([+-]\d+)y\) \+ ")
+                If m.Success AndAlso CInt(m.Groups(4).Value) + CInt(m.Groups(3).Value) = 0 Then Exit For
+            Next
+            Assert.True(m.Success AndAlso CInt(m.Groups(4).Value) + CInt(m.Groups(3).Value) = 0)
+            Type(f, "Reponse", " (" & m.Groups(1).Value & "x " & m.Groups(2).Value & "y)(" & CInt(m.Groups(3).Value) + CInt(m.Groups(2).Value) & "x 0y )")
+            Click(f, "BtnReponse")
+            Assert.True(Shows(f, "ImageTrouver"), f.Name & ": " & Ctl(f, "Enonce").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub SquareRootLessonFourTakesBothAnswersAgainAfterATimeUp()
+        Choose(Secondaire(), "Maths43", "Les racines carrées")
+        Choose(Secondary(), "MathsSecondary", "Square root")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1RacineCarre)(), OpenForm(Of WindowsApplication1.FC1RacineCarre)()}
+            DirectCast(Ctl(f, "choix"), ComboBox).SelectedIndex = 4
+            Hold(f)
+            Tick(f, "Timer1", CInt(Ctl(f, "Chrono").Text))
+            Click(f, "BtnOperation")
+            Assert.True(Ctl(f, "Reponse2").Enabled, f.Name)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AThalesParallelQuestionOnFourLengthsExpectsWhatTheirRatiosSay()
+        Choose(Secondaire(), "Maths43", "Propriété de Thalès")
+        Choose(Secondary(), "MathsSecondary", "Property of Thales")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1ProprieteThales)(), OpenForm(Of WindowsApplication1.FC1ProprieteThales)()}
+            Dim yes = If(TypeOf f Is WindowsApplication1.C1ProprieteThales, "oui", "yes"), no = If(TypeOf f Is WindowsApplication1.C1ProprieteThales, "non", "no")
+            Dim l = Function(n As String) CDbl(Ctl(f, n).Text.Split("="c)(1))
+            DirectCast(Ctl(f, "TypeTriangle"), ComboBox).SelectedIndex = 2
+            For draw = 1 To 60
+                If draw > 1 Then Click(f, "BtnOperation")
+                If Ctl(f, "DistBA").Visible Then Continue For ' the cases that show MN, AC, BN and BC only
+                Type(f, "Reponse", If(l("DistMN") * l("DistBC") = l("DistAC") * l("DistBN"), yes, no))
+                Click(f, "BtnReponse")
+                Assert.True(Shows(f, "ImageTrouver"), f.Name & ": " & String.Join(", ", {"DistMN", "DistAC", "DistBN", "DistBC"}.Select(Function(n) Ctl(f, n).Text)))
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TimeUpOnParallelLinesShowsThereIsNoSolution()
+        Choose(Secondaire(), "Maths43", "Système d'équations")
+        Choose(Secondary(), "MathsSecondary", "System of equations")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1SystemeEquation)(), OpenForm(Of WindowsApplication1.FC1SystemeEquation)()}
+            DirectCast(Ctl(f, "TypeTriangle"), ComboBox).SelectedIndex = 2
+            Dim k As Double() = Nothing
+            For draw = 1 To 10000 ' a.b1 = a1.b and c = c1 with a <> a1, as x + 2y + 3 = 0 and 2x + 4y + 3 = 0
+                Click(f, "BtnOperation")
+                k = (Ctl(f, "S1").Text & " " & Ctl(f, "S2").Text).Split(" xy+=".ToCharArray(), StringSplitOptions.RemoveEmptyEntries).Select(Function(n) CDbl(n)).ToArray()
+                If k(0) * k(5) = k(4) * k(1) AndAlso k(2) = k(6) AndAlso k(0) <> k(4) Then Exit For
+                k = Nothing
+            Next
+            Assert.NotNull(k)
+            Hold(f)
+            Tick(f, "Timer1", CInt(Ctl(f, "Chrono").Text))
+            Assert.Equal(If(TypeOf f Is WindowsApplication1.C1SystemeEquation, "pas de solution", "no solution"), Ctl(f, "ReponseOk").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TheComparisonLevelShowsItsConvertedFractionsAfterTheSimplificationLevel()
+        Choose(Secondaire(), "Maths43", "Les fractions")
+        Choose(Secondary(), "MathsSecondary", "Fractions")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1Fraction)(), OpenForm(Of WindowsApplication1.FC1Fraction)()}
+            DirectCast(Ctl(f, "Niveau"), ComboBox).SelectedIndex = 1
+            DirectCast(Ctl(f, "Niveau"), ComboBox).SelectedIndex = 3
+            Click(f, "BtnReponse")
+            Assert.False(Shows(f, "masquerSimplification"), f.Name)
+        Next
+    End Sub
 End Class
 
 Public Class SimulationTests
@@ -458,6 +574,13 @@ Public Class SearchAndPuzzleTests
         Tick(f, "Timer1", 300)
         Assert.True(Shows(f, "TempsFini"))
         Assert.Equal(tiles, Enumerable.Range(1, 8).Select(Function(n) Ctl(f, "Button" & n).Text))
+    End Sub
+
+    <Fact>
+    Public Sub EachTopicIsListedOnce()
+        Press(Secondaire(), "Button9")
+        Dim topics = DirectCast(Ctl(OpenForm(Of WindowsApplication1.C1RechercheDefinition)(), "Colonne1"), ComboBox).Items.Cast(Of String)().ToList()
+        Assert.Equal(topics.Distinct().Count(), topics.Count)
     End Sub
 
 End Class
