@@ -154,60 +154,60 @@ Partial Public Class FC2Limite
 
         If k = 13 Then
             Limite1.Text = "f(x) = " & a & "x" & "   calculate the limit with -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             ' a*x with a > 0 tends to -oo as x tends to -oo.
             TamponOk.Text = "-oo"
         End If
         If k = 14 Then
             Limite1.Text = "f(x) = " & a & "x² + " & b & "x + " & c & "  calculate the limit with -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             ' An even-degree leading term with a positive coefficient tends to +oo at either end.
             TamponOk.Text = "+oo"
         End If
         If k = 15 Then
             Limite1.Text = "f(x) = " & a & "x² + " & b & "x" & "  calculate the limit with -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             TamponOk.Text = "+oo"
         End If
         If k = 16 Then
             Limite1.Text = "f(x) = " & -a & "x² + " & b & "x" & "  calculate the limit with -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             TamponOk.Text = "-oo"
         End If
         If k = 17 Then
             Limite1.Text = "f(x) = " & -a & "x" & "   calculate the limit with -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             ' -a*x tends to +oo as x tends to -oo, because both factors are negative.
             TamponOk.Text = "+oo"
         End If
         If k = 18 Then
             Limite1.Text = "f(x) = " & a & "x² - " & b & "x + " & c & "  calculate the limit with -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             TamponOk.Text = "+oo"
         End If
         If k = 19 Then
             Limite1.Text = "f(x) = " & a & "x² - " & b & "x - " & c & "  calculate the limit with -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             TamponOk.Text = "+oo"
         End If
         If k = 20 Then
             Limite1.Text = "f(x) = " & a & "x² + " & b & "x - " & c & "  calculate the limit with -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             TamponOk.Text = "+oo"
         End If
 
         If k = 21 Then
             Limite1.Text = "f(x) = " & -a & "x² - " & b & "x - " & c & "  calculate the limit with -oo"
-            Borne1.Text = "+oo"
-            Borne2.Text = "+oo"
+            Borne1.Text = "-oo"
+            Borne2.Text = "-oo"
             TamponOk.Text = "-oo"
         End If
     End Sub
