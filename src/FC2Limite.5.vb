@@ -231,7 +231,7 @@ Partial Public Class FC2Limite
 
         ' This is an exact string match. Spacing, the order of the sign and an unreduced fraction
         ' must all match character for character.
-        If Reponse2.Text = Reponse2Ok.Text Then
+        If Reponse2Ok.Text <> "" AndAlso Reponse2.Text = Reponse2Ok.Text Then
             appreciation2.Text = "√"
             appreciation2.ForeColor = Drawing.Color.Lime
         Else
