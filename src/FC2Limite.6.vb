@@ -180,10 +180,10 @@ Partial Public Class FC2Limite
             Lim2.Text = -a & "/" & a1
             Num3.Text = Math.Round(b1 / a1 * a + b, 2)
             Deno3.Text = Deno.Text
-            Lim3.Text = "-oo"
+            Lim3.Text = "+oo"
             Num4.Text = Math.Round(b1 / a1 * a + b, 2)
             Deno4.Text = Deno.Text
-            Lim4.Text = "+oo"
+            Lim4.Text = "-oo"
         End If
 
     End Sub
