@@ -490,6 +490,61 @@ Public Class GeneratedMathsTests
             Assert.False(Shows(f, "masquerSimplification"), f.Name)
         Next
     End Sub
+
+    ''' <summary>Brings forward the tab of a lesson that holds the control.</summary>
+    Private Shared Sub OnTabOf(ByVal f As Form, ByVal name As String)
+        Dim page = DirectCast(Ctl(f, name).Parent, TabPage)
+        DirectCast(page.Parent, TabControl).SelectedTab = page
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub ALimitAtMinusInfinityShowsMinusInfinityAsItsBound()
+        Choose(Secondaire(), "MathsSecondaire", "Les limites")
+        Dim f = OpenForm(Of WindowsApplication1.C2Limite)()
+        For draw = 1 To 20000
+            Click(f, "BtnOperation1")
+            If Ctl(f, "Limite1").Text.EndsWith("-oo") Then Exit For
+        Next
+        Assert.EndsWith("-oo", Ctl(f, "Limite1").Text)
+        Assert.Equal("-oo", Ctl(f, "Borne1").Text)
+        Assert.Equal("-oo", Ctl(f, "Borne2").Text)
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyLimitAnswerIsWrongBeforeAnyFunctionIsDrawn()
+        Choose(Secondaire(), "MathsSecondaire", "Les limites")
+        Dim f = OpenForm(Of WindowsApplication1.C2Limite)()
+        OnTabOf(f, "BtnReponse2")
+        Click(f, "BtnReponse2")
+        Assert.Equal("x", Ctl(f, "appreciation2").Text)
+    End Sub
+
+    <Fact>
+    Public Sub ADenominatorFallingThroughItsRootGivesPlusInfinityLeftAndMinusInfinityRight()
+        Choose(Secondaire(), "MathsSecondaire", "Les limites")
+        Dim f = OpenForm(Of WindowsApplication1.C2Limite)()
+        OnTabOf(f, "BtnOperation3")
+        For draw = 1 To 20000 ' (ax + b)/(-a1x + b1): the numerator is positive at the root b1/a1
+            Click(f, "BtnOperation3")
+            If Ctl(f, "Deno").Text.StartsWith("-") Then Exit For
+        Next
+        Assert.StartsWith("-", Ctl(f, "Deno").Text)
+        Click(f, "BtnRepons3")
+        Assert.Equal("+oo", Ctl(f, "Lim3").Text)
+        Assert.Equal("-oo", Ctl(f, "Lim4").Text)
+    End Sub
+
+    <Fact>
+    Public Sub TheCombinationDrillIsStillOpenAfterThirtySeconds()
+        Choose(Secondaire(), "MathsSecondaire", "Dénombrement")
+        Dim f = OpenForm(Of WindowsApplication1.C2Denombrement)()
+        OnTabOf(f, "BtnOperation2")
+        Click(f, "BtnOperation2")
+        Tick(f, "Timer1", 30)
+        Assert.Equal("", Ctl(f, "appreciation2").Text)
+        Assert.True(Shows(f, "masque2"))
+    End Sub
 End Class
 
 Public Class SimulationTests
