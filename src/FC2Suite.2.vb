@@ -94,7 +94,11 @@ Partial Public Class FC2Suite
         ' answers.
         reponseOk.Text = TamponOk.Text
 
-
+        ' k, i and u are shared with BtnOperation2_Click, so this round's kind, rank and first
+        ' term are read back from its own fields.
+        Dim k As Integer = If(Enonce.Text = "S", 1, 0)
+        Dim i As Integer = Val(nEnonce.Text)
+        Dim u As Integer = Val(Uo.Text)
 
         If k = 0 Then
 
@@ -188,8 +192,14 @@ Partial Public Class FC2Suite
             masque3.Visible = False
             masque33.Visible = False
 
-            appreciation2.Text = "x"
-            appreciation2.ForeColor = Color.Red
+            If TamponOk.Text <> "" And appreciation.Text = "" Then
+                appreciation.Text = "x"
+                appreciation.ForeColor = Color.Red
+            End If
+            If Tampon1Ok.Text <> "" And appreciation2.Text = "" Then
+                appreciation2.Text = "x"
+                appreciation2.ForeColor = Color.Red
+            End If
 
             Timer1.Stop()
 
@@ -204,12 +214,11 @@ Partial Public Class FC2Suite
     Private Sub BtnOperation2_Click(sender As System.Object, e As System.EventArgs) Handles BtnOperation2.Click
         '--------------------------------------------INITIALISATION--------------------------------------------------
 
-        reponse.Text = ""
-        reponseOk.Text = ""
-        ' Starting question 2 also clears question 1's stored answer and restarts the shared
-        ' timer.
-        TamponOk.Text = ""
-        appreciation.Text = ""
+        Reponse1.Text = ""
+        Reponse1Ok.Text = ""
+        ' Starting question 2 clears its own answer and restarts the shared timer.
+        Tampon1Ok.Text = ""
+        appreciation2.Text = ""
 
         masque1.Visible = True
         masque3.Visible = True
