@@ -11,6 +11,7 @@ Public Class C2_Psd
     Dim discriminant2, discriminant0 As Double
     Dim signe1(2), signe2(2), signe3(2) As String
     Dim a, b, c As String
+    Dim aEquation, bEquation, cEquation As String
     Dim i, y, z As Integer
     Dim nombreA() As Char = {"0"c, "1"c, "2"c, "3"c, "4"c, "5"c, "6"c, "7"c, "8"c, "9"c}
     Dim nombreB() As Char = {"0"c, "1"c, "2"c, "3"c, "4"c, "5"c, "6"c, "7"c, "8"c, "9"c}
@@ -79,6 +80,7 @@ Public Class C2_Psd
 
         equation.Text = a & "x²" & " " & b & "x " & c & " = 0"
         Polynome.Text = "P(x) = " & a & "x²" & " " & b & "x " & c
+        aEquation = a : bEquation = b : cEquation = c
     End Sub
 
     Private Sub GenererEquation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GenererEquation.Click 'TAKIANA NY EQUATION
@@ -121,13 +123,14 @@ Public Class C2_Psd
         c = signe3(z) & (o).ToString
 
         equation.Text = a & "x²" & " " & b & "x " & c & " = 0"
+        aEquation = a : bEquation = b : cEquation = c
 
     End Sub
 
     Private Sub CalculDiscriminant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalculDiscriminant.Click
 
         ' Example: a = "-3", b = "+5", c = "-2" gives 25 - 4·(-3)·(-2) = 1.
-        d = b * b - (4 * a * c)
+        d = bEquation * bEquation - (4 * aEquation * cEquation)
         Discriminant.Visible = True
         observation.Visible = True
 
@@ -145,13 +148,13 @@ Public Class C2_Psd
 
     Private Sub CalculSolution_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalculSolution.Click
 
-        d = b * b - (4 * a * c)
+        d = bEquation * bEquation - (4 * aEquation * cEquation)
 
         Dim x1, x2, X1arrondie, X2arrondie As Double
         ' When d < 0, Math.Sqrt returns NaN, so x1 and x2 are NaN, no branch below matches and the
         ' roots stay hidden.
-        x1 = ((-b) - Math.Sqrt(d)) / (2 * a)
-        x2 = ((-b) + Math.Sqrt(d)) / (2 * a)
+        x1 = ((-bEquation) - Math.Sqrt(d)) / (2 * aEquation)
+        x2 = ((-bEquation) + Math.Sqrt(d)) / (2 * aEquation)
 
         ' Math.Round to 3 decimals rounds midpoints to even by default; 1/3 shows as 0.333.
         X1arrondie = Math.Round(x1, 3)
@@ -160,7 +163,8 @@ Public Class C2_Psd
         If d = 0 Then
             racine.Visible = True
             EnsembleSolution.Visible = True
-            racine.Text = (-b) / (2 * a)
+            racine.Text = (-bEquation) / (2 * aEquation)
+            EnsembleSolution.Text = "S = {" & X1arrondie.ToString & "}"
 
         ElseIf d > 0 Then
             racine.Visible = True
@@ -291,7 +295,7 @@ Public Class C2_Psd
             MsgBox("a doit être différent de 0")
 
         ElseIf Val(NbreB.Text) = 0 And Val(NbreC.Text) = 0 Then
-            Equation2.Text = NbreA.Text & "x² "
+            Equation2.Text = NbreA.Text & "x² = 0"
         ElseIf Val(NbreB.Text) > 0 And Val(NbreC.Text) = 0 Then
             Equation2.Text = NbreA.Text & "x²  + " & NbreB.Text & "x  = 0"
         ElseIf Val(NbreC.Text) > 0 And Val(NbreB.Text) = 0 Then
