@@ -1,7 +1,8 @@
 ''' <summary>
 ''' This form drives both tabs. The random exercises keep their coefficients in form-level fields,
-''' and the equation and polynomial generators overwrite the same fields, so every discriminant,
-''' solution and canonical-form button works on whichever was generated last.
+''' and the equation and polynomial generators overwrite the same fields, so the canonical-form
+''' button works on whichever was generated last. The equation keeps its own copy for its
+''' discriminant and solution buttons.
 ''' </summary>
 Public Class FC2_Psd
 
@@ -26,6 +27,7 @@ Public Class FC2_Psd
     ''' "+3" the discriminant is 25 - 24 = 1.
     ''' </summary>
     Dim a, b, c As String
+    Dim aEquation, bEquation, cEquation As String
     ' variables d'incrémentation
     Dim i, y, z As Integer
 
@@ -106,6 +108,7 @@ Public Class FC2_Psd
 
         equation.Text = a & "x² " & b & "x " & c & " = 0"
         Polynome.Text = "P(x) = " & a & "x² " & b & "x " & c
+        aEquation = a : bEquation = b : cEquation = c
     End Sub
 
     Private Sub GenererEquation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GenererEquation.Click
@@ -158,6 +161,7 @@ Public Class FC2_Psd
 
 
         equation.Text = a & "x² " & b & "x " & c & " = 0"
+        aEquation = a : bEquation = b : cEquation = c
 
     End Sub
 
@@ -166,7 +170,7 @@ Public Class FC2_Psd
     'calcul du discriminant
     Private Sub CalculDiscriminant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalculDiscriminant.Click
         'calcul du discriminant; d= b² -4ac
-        d = (b * b) - (4 * a * c)
+        d = (bEquation * bEquation) - (4 * aEquation * cEquation)
 
         'affichage du discriminant dans la zone textebox discriminant
         Discriminant.Visible = True
@@ -190,15 +194,15 @@ Public Class FC2_Psd
     'calcul de la solution
     Private Sub CalculSolution_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalculSolution.Click
         'calcul du discriminant; d= b² -4ac
-        d = (b * b) - (4 * a * c)
+        d = (bEquation * bEquation) - (4 * aEquation * cEquation)
 
         'calcul des racines d'un trinome; x1= (-b- racine de (d))/2a;
         ' x2= (-b+ racine de (d))/2a;
         'calcul du x1
-        Dim nombre1 As Double = ((-b - Math.Sqrt(d)) / (2 * a))
+        Dim nombre1 As Double = ((-bEquation - Math.Sqrt(d)) / (2 * aEquation))
 
         'calcul du x2
-        Dim nombre2 As Double = ((-b + Math.Sqrt(d)) / (2 * a))
+        Dim nombre2 As Double = ((-bEquation + Math.Sqrt(d)) / (2 * aEquation))
 
         'affichage de l'ensemble solution avec le nombre arrondi 3
         Dim premierA2 As Double = Math.Round(nombre1, 3)
@@ -216,7 +220,8 @@ Public Class FC2_Psd
 
             ' Not rounded, unlike the two-root case. For a = "2", b = "+4" the double root is -4 /
             ' 4 = -1.
-            racine.Text = (-b / (2 * a))
+            racine.Text = (-bEquation / (2 * aEquation))
+            EnsembleSolution.Text = "S = {" & premierA2.ToString & "}"
 
             'si le discriminant est supérieur a zéro; admet 2 racine distincte;
             ' Affiche la valeur des deux racines distinctes
@@ -392,7 +397,7 @@ Public Class FC2_Psd
                 MsgBox("a must be different from 0")
                 'test si le coeficient b et c sont nuls alors ne pas écrire le signe "+ 0"
             ElseIf (Val(NbreB.Text) = 0) And (Val(NbreC.Text) = 0) Then
-                Equation2.Text = NbreA.Text & "x² "
+                Equation2.Text = NbreA.Text & "x² = 0"
             ElseIf (Val(NbreB.Text) > 0) And (Val(NbreC.Text) = 0) Then
                 Equation2.Text = NbreA.Text & "x²  + " & NbreB.Text & "x  = 0"
                 'test si le coeficient b est nul alors ne pas écrire le signe "+ 0"
