@@ -545,6 +545,47 @@ Public Class GeneratedMathsTests
         Assert.Equal("", Ctl(f, "appreciation2").Text)
         Assert.True(Shows(f, "masque2"))
     End Sub
+
+    <Fact>
+    Public Sub AnArithmeticSequenceAnswerIsGradedOnItsOwnRoundAfterAGeometricOneStarts()
+        Choose(Secondaire(), "MathsSecondaire", "Suites numériques")
+        Choose(Secondary(), "MathsSecondary", "Numerical continuations")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C2Suite)(), OpenForm(Of WindowsApplication1.FC2Suite)()}
+            Press(f, "BtnOperation1")
+            Dim n = CInt(Ctl(f, "nEnonce").Text), u = CInt(Ctl(f, "Uo").Text), r = CInt(Ctl(f, "Un1").Text.Split("+"c)(1))
+            Dim expected = If(Ctl(f, "Enonce").Text = "U", u + r * n, n * (2 * u + r * (n - 1)) / 2)
+            Press(f, "BtnOperation2")
+            Type(f, "reponse", CStr(expected))
+            Press(f, "BtnReponse1")
+            Assert.Equal("√", Ctl(f, "appreciation").Text)
+            Assert.Equal(CStr(u + r * n), Ctl(f, "ValeurUn2").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TimeUpMarksTheSequenceRoundThatRanOutAndNotTheOther()
+        Choose(Secondaire(), "MathsSecondaire", "Suites numériques")
+        Choose(Secondary(), "MathsSecondary", "Numerical continuations")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C2Suite)(), OpenForm(Of WindowsApplication1.FC2Suite)()}
+            Press(f, "BtnOperation1")
+            Tick(f, "Timer1", 180)
+            Assert.Equal("x", Ctl(f, "appreciation").Text)
+            Assert.Equal("", Ctl(f, "appreciation2").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TheDiscriminantIsThatOfTheEquationShownAfterAPolynomialIsDrawn()
+        Choose(Secondaire(), "MathsSecondaire", "Polynôme de 2nd degré")
+        Choose(Secondary(), "MathsSecondary", "Polynomial of second degree")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C2_Psd)(), OpenForm(Of WindowsApplication1.FC2_Psd)()}
+            Press(f, "GenererEquation")
+            Dim k = Ctl(f, "equation").Text.Split({"x² ", "x ", " = 0"}, StringSplitOptions.None).Select(Function(t) Val(t)).ToArray()
+            Press(f, "genererPolynome")
+            Press(f, "CalculDiscriminant")
+            Assert.Equal("∆ = " & (k(1) * k(1) - 4 * k(0) * k(2)).ToString(), Ctl(f, "Discriminant").Text)
+        Next
+    End Sub
 End Class
 
 Public Class SimulationTests
