@@ -40,8 +40,8 @@ Public Class FCultureMonde
         N2 = "Country of the world"
 
         Lecons.Items.AddRange({N0, N1, N2})
-        ' This already raises SelectedIndexChanged. At index 0 it only hides the result labels, so
-        ' it is harmless before the lists are filled.
+        ' This already raises SelectedIndexChanged. At index 0 it only hides the result labels and
+        ' stops the timer, so it is harmless before the lists are filled.
         Lecons.SelectedIndex = 0
 
         Me.Text = My.Application.Info.AssemblyName
@@ -124,6 +124,7 @@ Public Class FCultureMonde
         Return IsSuccess
     End Function
     Private Sub Lecons_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lecons.SelectedIndexChanged
+        If Lecons.SelectedIndex = 0 Then Timer1.Stop()
         ImageTrouver.Visible = False
         TexteTrouver.Visible = False
         ImageRater.Visible = False
