@@ -167,4 +167,26 @@ Public Class CultureTests
         Assert.NotNull(CType(Ctl(f, "PictureBox1"), PictureBox).Image)
     End Sub
 
+    <Fact>
+    Public Sub LeavingTheThemeStopsTheCountdown()
+        Dim f = FromCulture(Of CultureMonde)("BtnCultureMonde")
+        Dim g = CType(Open(New FCultureMonde()), FCultureMonde)
+        CType(Ctl(f, "Lecons"), ComboBox).SelectedIndex = 1
+        CType(Ctl(g, "Lecons"), ComboBox).SelectedIndex = 1
+        CType(Ctl(f, "Lecons"), ComboBox).SelectedIndex = 0
+        CType(Ctl(g, "Lecons"), ComboBox).SelectedIndex = 0
+        Assert.False(f.Timer1.Enabled)
+        Assert.False(g.Timer1.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub AFractionWithABlankTermCannotBeValidated()
+        AnswerMessageBoxes()
+        Dim f = Open(WindowsApplication1.My.MyProject.Forms.CalculatriceSYVEBEX)
+        CType(Ctl(f, "Choix"), ComboBox).SelectedIndex = 12
+        CType(Ctl(f, "ValeurACalculer"), ComboBox).SelectedIndex = 1
+        Type(f, "Entree1", "6")
+        Assert.False(Ctl(f, "BtnValider").Enabled)
+    End Sub
+
 End Class
