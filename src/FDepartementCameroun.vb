@@ -26,11 +26,15 @@ Partial Public Class FDepartementCameroun
         Info3.Visible = True
     End Sub
     ''' <summary>
-    ''' Each click starts a fresh round. No radio button is cleared, so one left checked from the
-    ''' last round raises no CheckedChanged if clicked again. Departments can repeat between rounds.
+    ''' Each click starts a fresh round. The radio buttons are cleared first, so the one left checked
+    ''' from the last round raises CheckedChanged again if it is the answer. Departments can repeat
+    ''' between rounds.
     ''' </summary>
     Private Sub BtnSuivant_Click(sender As System.Object, e As System.EventArgs) Handles BtnSuivant.Click
         BtnSuivant.Text = "Next"
+        For Each r As RadioButton In Controls.OfType(Of RadioButton)()
+            r.Checked = False
+        Next
         ' A Windows Forms timer ticks on the UI thread, so no tick can run before Chrono is reset
         ' to 180 below, even though the timer starts first.
         Timer1.Start()
