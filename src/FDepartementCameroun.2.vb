@@ -262,7 +262,7 @@ Partial Public Class FDepartementCameroun
             Masquer2.Visible = False
             Info1.Text = "Region : Adamawa"
             Info2.Text = "Chief town : BANYO"
-            Info3.Text = "Districts 4 : BANKIM, BANYO, MAYO-DARLE"
+            Info3.Text = "Districts 3 : BANKIM, BANYO, MAYO-DARLE"
         Else
             ImageTrouver.Visible = False
             TexteTrouver.Visible = False
