@@ -189,4 +189,28 @@ Public Class CultureTests
         Assert.False(Ctl(f, "BtnValider").Enabled)
     End Sub
 
+    <Fact>
+    Public Sub ADepartmentAskedAgainWhileItsBoxIsTickedCanBeFound()
+        For Each f As Form In {FromCulture(Of DepartementCameroun)("BtnDepartementCameroun"), Open(New FDepartementCameroun())}
+            AnswerDepartment(f, "Mfoundi", "ChkMfoundi")
+            AnswerDepartment(f, "Mfoundi", "ChkMfoundi")
+            Assert.True(Ctl(f, "TexteTrouver").Visible)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ADepartmentReachedWithTheArrowKeysShowsItsOwnFacts()
+        Dim f = FromCulture(Of DepartementCamerounRecherche)("BtnDepartementCamerounRecherche")
+        Type(f, "ChoixDepartement", "mayo")
+        Dim list = CType(Ctl(f, "ListView1"), ListView)
+        Assert.Equal("Mayo Banyo", list.Items(6).Text)
+        list.Items(5).Selected = True
+        Click(f, "ListView1")
+        list.Items(5).Selected = False
+        list.Items(6).Selected = True
+        Raise(list, "OnKeyUp", New KeyEventArgs(Keys.Down))
+        Application.DoEvents()
+        Assert.Equal("Arrondissements 3 : BANKIM, BANYO, MAYO-DARLE", Ctl(f, "Info3").Text)
+    End Sub
+
 End Class
