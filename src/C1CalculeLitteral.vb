@@ -296,10 +296,12 @@ Public Class C1CalculeLitteral
             If (Int(Rs6) + Int(Rs8)) < 0 Then
 
                 ' Here Tampon1 holds the reduced form, shown as the step before substitution. When
-                ' the y sum is 0 it stays at the empty text set above.
+                ' the y sum is 0, only the x term is left.
                 Tampon1.Text = Variable(l1).ToString + " = " + (Int(Rs5) + Int(Rs7)).ToString() + "x - " + Math.Abs(Int(Int(Rs6) + Int(Rs8))).ToString() + "y"
             ElseIf (Int(Rs6) + Int(Rs8)) > 0 Then
                 Tampon1.Text = Variable(l1).ToString + " = " + (Int(Rs5) + Int(Rs7)).ToString() + "x + " + Int(Int(Rs6) + Int(Rs8)).ToString() + "y"
+            Else
+                Tampon1.Text = Variable(l1).ToString + " = " + (Int(Rs5) + Int(Rs7)).ToString() + "x"
 
             End If
             'on définit le résultat littéral
@@ -634,6 +636,8 @@ Public Class C1CalculeLitteral
                 Tampon1Ok.Text = Variable(l1).ToString + " = " + (Int(Rs5) + Int(Rs7)).ToString() + "x - " + Math.Abs(Int(Int(Rs6) + Int(Rs8))).ToString() + "y"
             ElseIf (Int(Rs6) + Int(Rs8)) > 0 Then
                 Tampon1Ok.Text = Variable(l1).ToString + " = " + (Int(Rs5) + Int(Rs7)).ToString() + "x + " + Int(Int(Rs6) + Int(Rs8)).ToString() + "y"
+            Else
+                Tampon1Ok.Text = Variable(l1).ToString + " = " + (Int(Rs5) + Int(Rs7)).ToString() + "x"
 
             End If
         End If
@@ -726,6 +730,8 @@ Public Class C1CalculeLitteral
                 Tampon1.Text = Variable(l1).ToString + " = " + (Int(Rs5) + Int(Rs7)).ToString() + "x - " + Math.Abs(Int(Int(Rs6) + Int(Rs8))).ToString() + "y"
             ElseIf (Int(Rs6) + Int(Rs8)) > 0 Then
                 Tampon1.Text = Variable(l1).ToString + " = " + (Int(Rs5) + Int(Rs7)).ToString() + "x + " + Int(Int(Rs6) + Int(Rs8)).ToString() + "y"
+            Else
+                Tampon1.Text = Variable(l1).ToString + " = " + (Int(Rs5) + Int(Rs7)).ToString() + "x"
 
             End If
             'on définit le résultat littéral
