@@ -586,6 +586,26 @@ Public Class GeneratedMathsTests
             Assert.Equal("∆ = " & (k(1) * k(1) - 4 * k(0) * k(2)).ToString(), Ctl(f, "Discriminant").Text)
         Next
     End Sub
+
+    <Fact>
+    Public Sub AReductionWhoseYTermsCancelGradesItsXTerm()
+        Choose(Secondaire(), "Maths43", "Calcule littéral")
+        Choose(Secondary(), "MathsSecondary", "literal calculation")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1CalculeLitteral)(), OpenForm(Of WindowsApplication1.FC1CalculeLitteral)()}
+            DirectCast(Ctl(f, "choix"), ComboBox).SelectedIndex = 1
+            Dim m As System.Text.RegularExpressions.Match = Nothing
+            For draw = 1 To 20000 ' "Next" draws P = ax + by + cx + dy until b + d = 0, as P = 7x + 5y - 3x - 5y
+                Click(f, "BtnOperation")
+                m = System.Text.RegularExpressions.Regex.Match(Ctl(f, "TextBox1").Text, "^(\w) = ([+-]?\d+)x ([+-]) (\d+)y ([+-]) (\d+)x ([+-]) (\d+)y$")
+                If m.Success AndAlso CInt(m.Groups(3).Value & m.Groups(4).Value) + CInt(m.Groups(7).Value & m.Groups(8).Value) = 0 Then Exit For
+                m = Nothing
+            Next
+            Assert.NotNull(m)
+            Type(f, "Reponse1", m.Groups(1).Value & " = " & (CInt(m.Groups(2).Value) + CInt(m.Groups(5).Value & m.Groups(6).Value)) & "x")
+            Click(f, "BtnReponse")
+            Assert.True(Shows(f, "ImageTrouver"), f.Name & ": " & Ctl(f, "TextBox1").Text & " expects " & Ctl(f, "TextBox3").Text)
+        Next
+    End Sub
 End Class
 
 Public Class SimulationTests
