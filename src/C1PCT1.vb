@@ -224,8 +224,9 @@ Public Class C1PCT1
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' The text is converted to a number and decremented once per 1000 ms tick, so 180 lasts
-        ' three minutes. The timer only stops when the answer is shown, not at zero.
+        ' three minutes. The timer stops when the answer is shown, or at zero.
         Chrono.Text -= 1
+        If Val(Chrono.Text) <= 0 Then Timer1.Stop()
     End Sub
 
     Private Sub ChargerImage(ByVal cible As PictureBox, ByVal fichier As String)
