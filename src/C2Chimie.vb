@@ -234,8 +234,9 @@ Public Class C2Chimie
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' With Option Strict Off, the text is converted to a number and back, so "180" becomes
-        ' "179".
+        ' "179". The timer stops when the count reaches 0.
         Chrono.Text -= 1
+        If Val(Chrono.Text) <= 0 Then Timer1.Stop()
     End Sub
 
     Private Sub ChargerImage(ByVal boite As PictureBox, ByVal fichier As String)
