@@ -186,6 +186,7 @@ Public Class C2Expo
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         'CHRONOMETRE
         Chrono.Text = Chrono.Text - 1
+        If Val(Chrono.Text) <= 0 Then Timer1.Stop()
     End Sub
 
 End Class
