@@ -203,8 +203,8 @@ Public Class C2Stat
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' The string is converted to a number and back on each tick. With Interval = 1000, the
-        ' starting "180" is three minutes. Only BtnReponse1 stops Timer1, so the value goes below
-        ' 0.
+        ' starting "180" is three minutes. Timer1 stops when the count reaches 0.
         Chrono.Text -= 1
+        If Val(Chrono.Text) <= 0 Then Timer1.Stop()
     End Sub
 End Class
