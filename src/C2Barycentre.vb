@@ -182,9 +182,10 @@ Public Class C2Barycentre
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ' The text is converted to a number and back once a second (Interval 1000). The count goes
-        ' below zero, because only BtnReponse_Click stops Timer1.
+        ' The text is converted to a number and back once a second (Interval 1000). Timer1 stops
+        ' when the count reaches 0.
         Chrono.Text -= 1
+        If Val(Chrono.Text) <= 0 Then Timer1.Stop()
     End Sub
 
 #End Region
