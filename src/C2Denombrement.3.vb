@@ -153,11 +153,11 @@ Partial Public Class C2Denombrement
         TamponFacto.Text = ""
         appreciation3.Text = ""
         Timer1.Start()
-        ' All four countdown fields restart together, at 30, 90, 90 and 30.
-        Chrono.Text = "30"
+        ' All four countdown fields restart together, at 90.
+        Chrono.Text = "90"
         chrono2.Text = "90"
         Chrono3.Text = "90"
-        Chrono4.Text = "30"
+        Chrono4.Text = "90"
 
         ' Reseed from the system timer so each click draws a new sequence.
         Randomize()
