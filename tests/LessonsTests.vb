@@ -216,6 +216,22 @@ Public Class PictureCardTests
         Assert.Contains(f.Controls.Cast(Of Control)(), Function(c) c.Name.StartsWith("Reponse") AndAlso c.Visible)
     End Sub
 
+    <Fact>
+    Public Sub TheCardCountdownStopsAtZero()
+        Dim menu = Secondaire()
+        For Each lesson In {"Statistiques", "Barycentres", "Exponentielle"}
+            Choose(menu, "MathsSecondaire", lesson)
+        Next
+        Choose(menu, "ChimieSecondaire", "Chimie 1")
+        Choose(menu, "PCT43", "Exercices")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C2Stat)(), OpenForm(Of WindowsApplication1.C2Barycentre)(), OpenForm(Of WindowsApplication1.C2Expo)(), OpenForm(Of WindowsApplication1.C2Chimie)(), OpenForm(Of WindowsApplication1.C1PCT1)()}
+            Click(f, "BtnOperation1")
+            Tick(f, "Timer1", 180)
+            Dim countdown = DirectCast(f.GetType().GetField("_Timer1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f), Timer)
+            Assert.False(countdown.Enabled, f.Name & " counts on past " & Ctl(f, "Chrono").Text)
+        Next
+    End Sub
+
 End Class
 
 Public Class GeneratedMathsTests
@@ -544,6 +560,10 @@ Public Class GeneratedMathsTests
         Tick(f, "Timer1", 30)
         Assert.Equal("", Ctl(f, "appreciation2").Text)
         Assert.True(Shows(f, "masque2"))
+        OnTabOf(f, "BtnOperation3")
+        Click(f, "BtnOperation3")
+        Tick(f, "Timer1", 30)
+        Assert.True(Shows(f, "masque3"), "the factorial drill")
     End Sub
 
     <Fact>
