@@ -142,11 +142,11 @@ Partial Public Class C1SystemeEquation
                 y = Math.Round(dy / d, 2)
                 Enoncer.Text = "Résoudre le système par déterminant"
                 ' This test comes before the identical-equations test. That order is safe because
-                ' identical equations always have c = c1, so they never match here.
-                If d = 0 And c <> c1 Then
+                ' proportional equations have zero cross products, so they never match here.
+                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     Tampon1Ok.Text = "pas de solution"
                     Tampon2Ok.Text = "pas de solution"
-                ElseIf a = a1 And b = b1 And c = c1 Then 'la droites sont confondu '
+                ElseIf d = 0 Then 'la droites sont confondu '
                     Tampon1Ok.Text = ("-oo")
                     Tampon2Ok.Text = ("+oo")
                 Else : Tampon1Ok.Text = (x)
@@ -179,10 +179,10 @@ Partial Public Class C1SystemeEquation
                 dy = a * c1 - a1 * c
                 x = Math.Round(-dx / d, 2)
                 y = Math.Round(-dy / d, 2)
-                If d = 0 And c <> c1 Then
+                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     Tampon1Ok.Text = "pas de solution"
                     Tampon2Ok.Text = "pas de solution"
-                ElseIf a = a1 And b = b1 And c = c1 Then 'la droites sont confondu '
+                ElseIf d = 0 Then 'la droites sont confondu '
                     Tampon1Ok.Text = ("-oo")
                     Tampon2Ok.Text = ("+oo")
                 Else : Tampon1Ok.Text = (x)
@@ -214,10 +214,10 @@ Partial Public Class C1SystemeEquation
                 dy = a * c1 - a1 * c
                 x = Math.Round(-dx / d, 2)
                 y = Math.Round(-dy / d, 2)
-                If d = 0 And c <> c1 Then
+                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     Tampon1Ok.Text = "pas de solution"
                     Tampon2Ok.Text = "pas de solution"
-                ElseIf a = a1 And b = b1 And c = c1 Then 'la droites sont confondu '
+                ElseIf d = 0 Then 'la droites sont confondu '
                     Tampon1Ok.Text = ("-oo")
                     Tampon2Ok.Text = ("+oo")
                 Else : Tampon1Ok.Text = (x)
