@@ -51,9 +51,9 @@ Partial Public Class C1SystemeEquation
             ' Ordre is set to 0 only once coefficients have been drawn, so the solution set is
             ' filled only after a draw.
             If Ordre.Text = 0 Then
-                If D = 0 And c <> c1 Then
+                If D = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     ReponseOk.Text = "pas de solution"
-                ElseIf (a = a1 And b = b1) And (c = c1) Then
+                ElseIf D = 0 Then
                     ReponseOk.Text = "S = ]-oo ; +oo["
                 Else
                     ReponseOk.Text = "S = { " & x & "  ;  " & y & " }"
@@ -96,9 +96,9 @@ Partial Public Class C1SystemeEquation
             Dy = (a * c1) - (a1 * c)
 
             If Ordre.Text = 0 Then
-                If D = 0 And c <> c1 Then
+                If D = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     ReponseOk.Text = "pas de solution"
-                ElseIf (a = a1 And b = b1) And (c = c1) Then
+                ElseIf D = 0 Then
                     ReponseOk.Text = "S = ]-oo ; +oo["
                 Else
                     ReponseOk.Text = "S = { " & x & "  ;  " & y & " }"
@@ -152,9 +152,9 @@ Partial Public Class C1SystemeEquation
             Dy = (a * c1) - (a1 * c)
 
             If Ordre.Text = 0 Then
-                If D = 0 And c <> c1 Then
+                If D = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     ReponseOk.Text = "pas de solution"
-                ElseIf (a = a1 And b = b1) And (c = c1) Then
+                ElseIf D = 0 Then
                     ReponseOk.Text = "S = ]-oo ; +oo["
                 Else
                     ReponseOk.Text = "S = { " & x & "  ;  " & y & " }"
@@ -269,12 +269,12 @@ Partial Public Class C1SystemeEquation
 
                 Enoncer.Text = "Résoudre le système par déterminant"
 
-                If D = 0 And c <> c1 Then
+                If D = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     ' Both boxes expect the same phrase when there is no solution.
                     Tampon1Ok.Text = "pas de solution"
                     Tampon2Ok.Text = "pas de solution"
-                ElseIf (a = a1 And b = b1) And (c = c1) Then
-                    ' Only identical equations count as infinitely many solutions, and the student
+                ElseIf D = 0 Then
+                    ' Proportional equations have infinitely many solutions, and the student
                     ' must type "-oo" and "+oo" literally.
                     Tampon1Ok.Text = "-oo"
                     Tampon2Ok.Text = "+oo"
@@ -315,10 +315,10 @@ Partial Public Class C1SystemeEquation
 
                 Enoncer.Text = "Résoudre le système par subtitution"
 
-                If D = 0 And c <> c1 Then
+                If D = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     Tampon1Ok.Text = "pas de solution"
                     Tampon2Ok.Text = "pas de solution"
-                ElseIf (a = a1 And b = b1) And (c = c1) Then
+                ElseIf D = 0 Then
                     Tampon1Ok.Text = "-oo"
                     Tampon2Ok.Text = "+oo"
                 Else
@@ -358,10 +358,10 @@ Partial Public Class C1SystemeEquation
 
                 Enoncer.Text = "Résoudre le système par combinaison linéaire"
 
-                If D = 0 And c <> c1 Then
+                If D = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     Tampon1Ok.Text = "pas de solution"
                     Tampon2Ok.Text = "pas de solution"
-                ElseIf (a = a1 And b = b1) And (c = c1) Then
+                ElseIf D = 0 Then
                     Tampon1Ok.Text = "-oo"
                     Tampon2Ok.Text = "+oo"
                 Else
