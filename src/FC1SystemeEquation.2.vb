@@ -148,12 +148,12 @@ Partial Public Class FC1SystemeEquation
                 x = Math.Round(dx / d, 2)
                 y = Math.Round(dy / d, 2)
                 Enoncer.Text = "To solve the system by determinant"
-                ' The order matters. Identical equations have c = c1, so they never reach this
+                ' The order matters. Proportional equations have zero cross products, so they never reach this
                 ' first branch and fall through to the -oo/+oo case.
-                If d = 0 And Not (c = c1) Then
+                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     Tampon1Ok.Text = "no solution"
                     Tampon2Ok.Text = "no solution"
-                ElseIf a = a1 And b = b1 And c = c1 Then
+                ElseIf d = 0 Then
                     Tampon1Ok.Text = "-oo"
                     Tampon2Ok.Text = "+oo"
                 Else
@@ -198,10 +198,10 @@ Partial Public Class FC1SystemeEquation
                 dy = a * c1 - a1 * c
                 x = Math.Round(-dx / d, 2)
                 y = Math.Round(-dy / d, 2)
-                If d = 0 And Not (c = c1) Then
+                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     Tampon1Ok.Text = "no solution"
                     Tampon2Ok.Text = "no solution"
-                ElseIf a = a1 And b = b1 And c = c1 Then
+                ElseIf d = 0 Then
                     Tampon1Ok.Text = "-oo"
                     Tampon2Ok.Text = "+oo"
                 Else
@@ -238,10 +238,10 @@ Partial Public Class FC1SystemeEquation
                 dy = a * c1 - a1 * c
                 x = Math.Round(-dx / d, 2)
                 y = Math.Round(-dy / d, 2)
-                If d = 0 And Not (c = c1) Then
+                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     Tampon1Ok.Text = "no solution"
                     Tampon2Ok.Text = "no solution"
-                ElseIf a = a1 And b = b1 And c = c1 Then
+                ElseIf d = 0 Then
                     Tampon1Ok.Text = "-oo"
                     Tampon2Ok.Text = "+oo"
                 Else
