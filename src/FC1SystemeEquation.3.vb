@@ -39,9 +39,9 @@ Partial Public Class FC1SystemeEquation
 
             'PAS DE SOLUTION  x = dx/0
             If Ordre.Text = 0 Then
-                If (d = 0) And (c <> c1) Then
+                If (d = 0) And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     ReponseOk.Text = "no solution"
-                ElseIf (a = a1) And (b = b1) And (c = c1) Then
+                ElseIf (d = 0) Then
                     ReponseOk.Text = "S = ]-oo ; +oo["
                 Else
                     ReponseOk.Text = "S = { " & x & "  ;  " & y & " }"
@@ -77,9 +77,9 @@ Partial Public Class FC1SystemeEquation
 
             'PAS DE SOLUTION  x = dx/0
             If Ordre.Text = 0 Then
-                If (d = 0) And (c <> c1) Then
+                If (d = 0) And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     ReponseOk.Text = "no solution"
-                ElseIf (a = a1) And (b = b1) And (c = c1) Then
+                ElseIf (d = 0) Then
                     ReponseOk.Text = "S = ]-oo ; +oo["
                 Else
                     ReponseOk.Text = "S = { " & x & "  ;  " & y & " }"
@@ -125,9 +125,9 @@ Partial Public Class FC1SystemeEquation
 
             'PAS DE SOLUTION  x = dx/0
             If Ordre.Text = 0 Then
-                If (d = 0) And (c <> c1) Then
+                If (d = 0) And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     ReponseOk.Text = "no solution"
-                ElseIf (a = a1) And (b = b1) And (c = c1) Then
+                ElseIf (d = 0) Then
                     ReponseOk.Text = "S = ]-oo ; +oo["
                 Else
                     ReponseOk.Text = "S = { " & x & "  ;  " & y & " }"
@@ -244,13 +244,13 @@ Partial Public Class FC1SystemeEquation
                 y = Math.Round(dy / d, 2)
                 Enoncer.Text = "To solve the system by determinant"
 
-                ' Identical equations also give d = 0, but c = c1 then fails this test and they
+                ' Proportional equations also give d = 0, but zero cross products fail this test and they
                 ' fall to the next branch. Example: 2x + 4y = 6 twice gives d = 2 x 4 - 2 x 4 = 0.
-                If (d = 0) And (c <> c1) Then
+                If (d = 0) And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     Tampon1Ok.Text = "no solution"
                     Tampon2Ok.Text = "no solution"
-                ElseIf (a = a1) And (b = b1) And (c = c1) Then
-                    ' For identical equations the student has to type -oo in the first box and +oo
+                ElseIf (d = 0) Then
+                    ' For proportional equations the student has to type -oo in the first box and +oo
                     ' in the second.
                     Tampon1Ok.Text = "-oo"
                     Tampon2Ok.Text = "+oo"
@@ -291,10 +291,10 @@ Partial Public Class FC1SystemeEquation
                 Enoncer.Text = "To solve the system by subtitution"
 
 
-                If (d = 0) And (c <> c1) Then
+                If (d = 0) And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     Tampon1Ok.Text = "no solution"
                     Tampon2Ok.Text = "no solution"
-                ElseIf (a = a1) And (b = b1) And (c = c1) Then
+                ElseIf (d = 0) Then
                     Tampon1Ok.Text = "-oo"
                     Tampon2Ok.Text = "+oo"
                 Else
@@ -332,10 +332,10 @@ Partial Public Class FC1SystemeEquation
                 Enoncer.Text = "To solve the system by linear combination"
 
 
-                If (d = 0) And (c <> c1) Then
+                If (d = 0) And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     Tampon1Ok.Text = "no solution"
                     Tampon2Ok.Text = "no solution"
-                ElseIf (a = a1) And (b = b1) And (c = c1) Then
+                ElseIf (d = 0) Then
                     Tampon1Ok.Text = "-oo"
                     Tampon2Ok.Text = "+oo"
                 Else
