@@ -11,8 +11,8 @@ Public Class C1Equation
         Dim T2 As String = "Equation : leçon 1"
         Dim T3 As String = "Equation : leçon 2"
 
-        ' The countdown runs from load, with Chrono hidden until a lesson is chosen.
-        Timer1.Start()
+        ' The countdown only starts once a lesson is chosen.
+        Timer1.Stop()
         chrono.Text = "180"
 
         ImageRater.Visible = False
