@@ -10,9 +10,9 @@ Public Class C1RacineCarre
     ''' the lesson list filled with "Choix" at index 0.
     ''' </summary>
     Private Sub C1RacineCarre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The countdown runs from load on, even before a lesson is picked. Chrono itself stays
-        ' hidden until a lesson branch shows it.
-        Timer1.Start()
+        ' The countdown only starts once a lesson is picked. Chrono itself stays hidden until a
+        ' lesson branch shows it.
+        Timer1.Stop()
         Chrono.Text = "180"
 
         ImageRater.Visible = False
