@@ -9,9 +9,8 @@ Public Class C1CalculeLitteral
 
     Private Sub C1NbRelatif_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        ' The countdown starts at load, before any exercise is chosen, so time can run out while
-        ' "Choix" is still selected.
-        Timer1.Start()
+        ' The countdown only starts once an exercise is chosen.
+        Timer1.Stop()
         Chrono.Text = "180"
         ImageRater.Visible = False
         ImageTrouver.Visible = False
