@@ -1,9 +1,8 @@
 Public Class FC1CalculeLitteral
 
     Private Sub C1NbRelatif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The countdown starts at form load, before any mode is chosen. It keeps running while
-        ' "Choice" stays selected.
-        Timer1.Start()
+        ' The countdown only starts once a mode is chosen.
+        Timer1.Stop()
 
         Chrono.Text = "180"
         ImageRater.Visible = False
