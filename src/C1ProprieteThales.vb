@@ -70,6 +70,7 @@ Public Class C1ProprieteThales
         'charger liste cas------------------
         TypeTriangle.Items.AddRange(New String() {Choix, BouleAble, Demonstration})
         TypeTriangle.SelectedIndex = 0
+        Timer1.Stop()
 
     End Sub
 
