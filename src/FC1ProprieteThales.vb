@@ -53,9 +53,10 @@ Public Class FC1ProprieteThales
         ' distance, and 2 asks about parallel lines. The handlers test 1 and 2 by number, so
         ' reordering these items changes the behaviour.
         TypeTriangle.Items.AddRange(New Object() {Reponse3, Reponse4, Reponse5})
-        ' Setting the index after the items are added raises SelectedIndexChanged once. The
-        ' countdown therefore starts at load, even though index 0 produces no question.
+        ' Setting the index after the items are added raises SelectedIndexChanged once, which
+        ' starts the countdown; index 0 produces no question, so it is stopped again.
         TypeTriangle.SelectedIndex = 0
+        Timer1.Stop()
     End Sub
     ''' <summary>
     ''' Each line of the file becomes one ListView1 row, with its fields split on "|". The function
