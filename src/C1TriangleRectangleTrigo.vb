@@ -65,9 +65,10 @@ Public Class C1TriangleRectangleTrigo
         ' The order of these items is the SelectedIndex contract used by every handler: 0 draws no
         ' question, 1 distance, 2 cosine, 3 sine, 4 tangent, 5 right-angle demonstration.
         TypeTriangle.Items.AddRange(New Object() {[module], distance, cosinus, sinus, tangente, demon})
-        ' Going from -1 to 0 raises SelectedIndexChanged, so the 180-second countdown starts even
-        ' on "Choix", where no question is drawn.
+        ' Going from -1 to 0 raises SelectedIndexChanged, which starts the 180-second countdown;
+        ' "Choix" draws no question, so it is stopped again.
         TypeTriangle.SelectedIndex = 0 'Chosir Choix comme l'index par defaut
+        Timer1.Stop()
 
     End Sub
 
