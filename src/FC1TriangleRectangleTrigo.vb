@@ -66,8 +66,9 @@ Public Class FC1TriangleRectangleTrigo
         ' the ListView row mapping in BtnReponse_Click. Index 0, "Choice", generates no exercise.
         TypeTriangle.Items.AddRange(New Object() {items1, items2, items3, items4, items5, items6})
         ' The index changes from -1 to 0 here, which raises SelectedIndexChanged. That starts the
-        ' 180 s countdown even though no exercise has been drawn yet.
+        ' 180 s countdown, stopped again as no exercise has been drawn yet.
         TypeTriangle.SelectedIndex = 0
+        Timer1.Stop()
     End Sub
 
     ''' <summary>
