@@ -38,9 +38,10 @@ Public Class FC1F1Physics
         Reponse2.Text = ""
 
         TypeTriangle.Items.AddRange(New String() {"Choice", "Exercise 1"})
-        ' Setting SelectedIndex raises SelectedIndexChanged, so the countdown starts at 180 as
-        ' soon as the form loads, even on "Choice".
+        ' Setting SelectedIndex raises SelectedIndexChanged, which starts the countdown at 180;
+        ' "Choice" draws no exercise, so it is stopped again.
         TypeTriangle.SelectedIndex = 0
+        Timer1.Stop()
 
     End Sub
 
