@@ -28,9 +28,10 @@ Partial Public Class C1SystemeEquation
         Reponse.Text = ""
         Reponse2.Text = ""
         TypeTriangle.Items.AddRange(New Object() {"Choix", "Résolution par Déterminant", "Résolution par Subtitution", "Résolution par Combinaison linéaire"})
-        ' Setting SelectedIndex from -1 to 0 raises SelectedIndexChanged, so the countdown already
-        ' starts and Chrono shows 180 while "Choix" is selected at load.
+        ' Setting SelectedIndex from -1 to 0 raises SelectedIndexChanged, which starts the
+        ' countdown; "Choix" draws no system, so it is stopped again and Chrono shows 180.
         TypeTriangle.SelectedIndex = 0
+        Timer1.Stop()
 
     End Sub
     ''' <summary>
