@@ -27,8 +27,9 @@ Partial Public Class FC1SystemeEquation
         TypeTriangle.Items.AddRange(New Object() {"Choice", "Resolution by determinant", "Resolution by subtitution", "Resolution by linear combination"})
         ' Setting SelectedIndex raises SelectedIndexChanged when the index changes, so the handler
         ' can run here with index 0. It then starts Timer1 and sets Chrono to 180 before the
-        ' learner picks anything.
+        ' learner picks anything, so the timer is stopped again.
         TypeTriangle.SelectedIndex = 0
+        Timer1.Stop()
     End Sub
 
     ''' <summary>
