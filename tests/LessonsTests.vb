@@ -626,6 +626,53 @@ Public Class GeneratedMathsTests
             Assert.True(Shows(f, "ImageTrouver"), f.Name & ": " & Ctl(f, "TextBox1").Text & " expects " & Ctl(f, "TextBox3").Text)
         Next
     End Sub
+
+    <Fact>
+    Public Sub ProportionalEquationsAreGradedAsHavingInfinitelyManySolutions()
+        Choose(Secondaire(), "Maths43", "Système d'équations")
+        Choose(Secondary(), "MathsSecondary", "System of equations")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1SystemeEquation)(), OpenForm(Of WindowsApplication1.FC1SystemeEquation)()}
+            Dim lesson = DirectCast(Ctl(f, "TypeTriangle"), ComboBox)
+            For Each byChoice In {True, False} ' the lesson's choice draws a system, and so does "Opération"
+                Dim k As Double() = Nothing
+                For draw = 1 To 20000 ' ax + by = c and a1x + b1y = c1, the second a multiple of the first, as x + 2y = 3 and 2x + 4y = 6
+                    If byChoice Then lesson.SelectedIndex = 0 : lesson.SelectedIndex = 1 Else Click(f, "BtnOperation")
+                    k = (Ctl(f, "S1").Text & " " & Ctl(f, "S2").Text).Split(" xy+=".ToCharArray(), StringSplitOptions.RemoveEmptyEntries).Select(Function(n) CDbl(n)).ToArray()
+                    If k(0) * k(4) = k(3) * k(1) AndAlso k(0) * k(5) = k(3) * k(2) AndAlso k(2) <> k(5) Then Exit For
+                    k = Nothing
+                Next
+                Assert.NotNull(k)
+                Type(f, "Reponse", "-oo")
+                Type(f, "Reponse2", "+oo")
+                Click(f, "BtnReponse")
+                Assert.True(Shows(f, "ImageTrouver"), f.Name & ": " & Ctl(f, "S1").Text & " / " & Ctl(f, "S2").Text)
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TheOtherLessonsCountNoTimeBeforeALessonIsChosen()
+        For Each entry In {"Les équations", "Les racines carrées", "Calcule littéral", "Propriété de Thalès", "Triangle rectangle-Trigonométrie", "Système d'équations"}
+            Choose(Secondaire(), "Maths43", entry)
+        Next
+        For Each entry In {"Equation", "Square root", "literal calculation", "Property of Thales", "Property of pythagore", "System of equations"}
+            Choose(Secondary(), "MathsSecondary", entry)
+        Next
+        MyProject.Forms.FC1F1Physics.Visible = True ' as the menu's hidden "Physics Form 1" button opens it
+        Dim stopAt = Now.AddMilliseconds(1600)
+        While Now < stopAt
+            Application.DoEvents()
+        End While
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1Equation)(), OpenForm(Of WindowsApplication1.FC1Equation)(),
+                                  OpenForm(Of WindowsApplication1.C1RacineCarre)(), OpenForm(Of WindowsApplication1.FC1RacineCarre)(),
+                                  OpenForm(Of WindowsApplication1.C1CalculeLitteral)(), OpenForm(Of WindowsApplication1.FC1CalculeLitteral)(),
+                                  OpenForm(Of WindowsApplication1.C1ProprieteThales)(), OpenForm(Of WindowsApplication1.FC1ProprieteThales)(),
+                                  OpenForm(Of WindowsApplication1.C1TriangleRectangleTrigo)(), OpenForm(Of WindowsApplication1.FC1TriangleRectangleTrigo)(),
+                                  OpenForm(Of WindowsApplication1.C1SystemeEquation)(), OpenForm(Of WindowsApplication1.FC1SystemeEquation)(),
+                                  OpenForm(Of WindowsApplication1.FC1F1Physics)()}
+            Assert.Equal(f.Name & " 180", f.Name & " " & Ctl(f, "Chrono").Text)
+        Next
+    End Sub
 End Class
 
 Public Class SimulationTests
