@@ -10,9 +10,9 @@ Public Class C1RacineCarre
     ''' the lesson list filled with "Choix" at index 0.
     ''' </summary>
     Private Sub C1RacineCarre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The countdown runs from load on, even before a lesson is picked. Chrono itself stays
-        ' hidden until a lesson branch shows it.
-        Timer1.Start()
+        ' The countdown only starts once a lesson is picked. Chrono itself stays hidden until a
+        ' lesson branch shows it.
+        Timer1.Stop()
         Chrono.Text = "180"
 
         ImageRater.Visible = False
@@ -503,6 +503,7 @@ Public Class C1RacineCarre
         ' Reponse must be 15 and Reponse2 must be 5. The solution row shows "3 x 5", 25, 15 and 5.
         If choix.SelectedIndex = 4 Then
             Timer1.Start()
+            Reponse2.Enabled = True
             Chrono.Text = "180"
             ImageRater.Visible = False
             ImageTrouver.Visible = False
@@ -1164,6 +1165,7 @@ Public Class C1RacineCarre
 
         If choix.SelectedIndex = 4 Then
             Timer1.Start()
+            Reponse2.Enabled = True
             Chrono.Text = "180"
             ImageRater.Visible = False
             ImageTrouver.Visible = False

@@ -28,9 +28,10 @@ Partial Public Class C1SystemeEquation
         Reponse.Text = ""
         Reponse2.Text = ""
         TypeTriangle.Items.AddRange(New Object() {"Choix", "Résolution par Déterminant", "Résolution par Subtitution", "Résolution par Combinaison linéaire"})
-        ' Setting SelectedIndex from -1 to 0 raises SelectedIndexChanged, so the countdown already
-        ' starts and Chrono shows 180 while "Choix" is selected at load.
+        ' Setting SelectedIndex from -1 to 0 raises SelectedIndexChanged, which starts the
+        ' countdown; "Choix" draws no system, so it is stopped again and Chrono shows 180.
         TypeTriangle.SelectedIndex = 0
+        Timer1.Stop()
 
     End Sub
     ''' <summary>
@@ -142,11 +143,11 @@ Partial Public Class C1SystemeEquation
                 y = Math.Round(dy / d, 2)
                 Enoncer.Text = "Résoudre le système par déterminant"
                 ' This test comes before the identical-equations test. That order is safe because
-                ' identical equations always have c = c1, so they never match here.
-                If d = 0 And c <> c1 Then
+                ' proportional equations have zero cross products, so they never match here.
+                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     Tampon1Ok.Text = "pas de solution"
                     Tampon2Ok.Text = "pas de solution"
-                ElseIf a = a1 And b = b1 And c = c1 Then 'la droites sont confondu '
+                ElseIf d = 0 Then 'la droites sont confondu '
                     Tampon1Ok.Text = ("-oo")
                     Tampon2Ok.Text = ("+oo")
                 Else : Tampon1Ok.Text = (x)
@@ -179,10 +180,10 @@ Partial Public Class C1SystemeEquation
                 dy = a * c1 - a1 * c
                 x = Math.Round(-dx / d, 2)
                 y = Math.Round(-dy / d, 2)
-                If d = 0 And c <> c1 Then
+                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     Tampon1Ok.Text = "pas de solution"
                     Tampon2Ok.Text = "pas de solution"
-                ElseIf a = a1 And b = b1 And c = c1 Then 'la droites sont confondu '
+                ElseIf d = 0 Then 'la droites sont confondu '
                     Tampon1Ok.Text = ("-oo")
                     Tampon2Ok.Text = ("+oo")
                 Else : Tampon1Ok.Text = (x)
@@ -214,10 +215,10 @@ Partial Public Class C1SystemeEquation
                 dy = a * c1 - a1 * c
                 x = Math.Round(-dx / d, 2)
                 y = Math.Round(-dy / d, 2)
-                If d = 0 And c <> c1 Then
+                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     Tampon1Ok.Text = "pas de solution"
                     Tampon2Ok.Text = "pas de solution"
-                ElseIf a = a1 And b = b1 And c = c1 Then 'la droites sont confondu '
+                ElseIf d = 0 Then 'la droites sont confondu '
                     Tampon1Ok.Text = ("-oo")
                     Tampon2Ok.Text = ("+oo")
                 Else : Tampon1Ok.Text = (x)

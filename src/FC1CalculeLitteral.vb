@@ -1,9 +1,8 @@
 Public Class FC1CalculeLitteral
 
     Private Sub C1NbRelatif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The countdown starts at form load, before any mode is chosen. It keeps running while
-        ' "Choice" stays selected.
-        Timer1.Start()
+        ' The countdown only starts once a mode is chosen.
+        Timer1.Stop()
 
         Chrono.Text = "180"
         ImageRater.Visible = False
@@ -205,6 +204,8 @@ Public Class FC1CalculeLitteral
                 Tampon1Ok.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x - " & Math.Abs(Int(Int(operation2partie2) + Int(operation2partie4))).ToString & "y"
             ElseIf Int(operation2partie2) + Int(operation2partie4) > 0 Then
                 Tampon1Ok.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x + " & Int(Int(operation2partie2) + Int(operation2partie4)).ToString & "y"
+            Else
+                Tampon1Ok.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x"
             End If
         End If
 
@@ -315,6 +316,8 @@ Public Class FC1CalculeLitteral
                 Tampon1.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x - " & Math.Abs(Int(Int(operation2partie2) + Int(operation2partie4))).ToString & "y"
             ElseIf Int(operation2partie2) + Int(operation2partie4) > 0 Then
                 Tampon1.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x + " & Int(Int(operation2partie2) + Int(operation2partie4)).ToString & "y"
+            Else
+                Tampon1.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x"
             End If
 
             'operation dans le tampon
@@ -687,6 +690,8 @@ Public Class FC1CalculeLitteral
                 Tampon1Ok.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x - " & Math.Abs(Int(Int(operation2partie2) + Int(operation2partie4))).ToString & "y"
             ElseIf Int(operation2partie2) + Int(operation2partie4) > 0 Then
                 Tampon1Ok.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x + " & Int(Int(operation2partie2) + Int(operation2partie4)).ToString & "y"
+            Else
+                Tampon1Ok.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x"
             End If
         End If
 
@@ -793,6 +798,8 @@ Public Class FC1CalculeLitteral
                 Tampon1.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x - " & Math.Abs(Int(Int(operation2partie2) + Int(operation2partie4))).ToString & "y"
             ElseIf Int(operation2partie2) + Int(operation2partie4) > 0 Then
                 Tampon1.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x + " & Int(Int(operation2partie2) + Int(operation2partie4)).ToString & "y"
+            Else
+                Tampon1.Text = TableauReduire(IndiceTableauReduire).ToString & " = " & (Int(operation2partie1) + Int(operation2partie3)).ToString & "x"
             End If
 
             'operation dans le tampon

@@ -1,9 +1,9 @@
 Public Class FC1RacineCarre
 
     Private Sub C1RacineCarre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The countdown starts at load while Chrono is hidden, so it runs before a lesson is
-        ' chosen. Each lesson choice or new exercise sets it back to 180.
-        Timer1.Start()
+        ' The countdown only starts once a lesson is chosen. Each lesson choice or new exercise
+        ' sets it back to 180.
+        Timer1.Stop()
         Chrono.Text = "180"
         ImageRater.Visible = False
         ImageTrouver.Visible = False
@@ -474,6 +474,7 @@ Public Class FC1RacineCarre
         If choix.SelectedIndex = 4 Then
 
             Timer1.Start()
+            Reponse2.Enabled = True
             Chrono.Text = "180"
             ImageRater.Visible = False
             ImageTrouver.Visible = False
@@ -1156,6 +1157,7 @@ Public Class FC1RacineCarre
         If choix.SelectedIndex = 4 Then
 
             Timer1.Start()
+            Reponse2.Enabled = True
             Chrono.Text = "180"
             ImageRater.Visible = False
             ImageTrouver.Visible = False

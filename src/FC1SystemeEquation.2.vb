@@ -27,8 +27,9 @@ Partial Public Class FC1SystemeEquation
         TypeTriangle.Items.AddRange(New Object() {"Choice", "Resolution by determinant", "Resolution by subtitution", "Resolution by linear combination"})
         ' Setting SelectedIndex raises SelectedIndexChanged when the index changes, so the handler
         ' can run here with index 0. It then starts Timer1 and sets Chrono to 180 before the
-        ' learner picks anything.
+        ' learner picks anything, so the timer is stopped again.
         TypeTriangle.SelectedIndex = 0
+        Timer1.Stop()
     End Sub
 
     ''' <summary>
@@ -148,12 +149,12 @@ Partial Public Class FC1SystemeEquation
                 x = Math.Round(dx / d, 2)
                 y = Math.Round(dy / d, 2)
                 Enoncer.Text = "To solve the system by determinant"
-                ' The order matters. Identical equations have c = c1, so they never reach this
+                ' The order matters. Proportional equations have zero cross products, so they never reach this
                 ' first branch and fall through to the -oo/+oo case.
-                If d = 0 And Not (c = c1) Then
+                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     Tampon1Ok.Text = "no solution"
                     Tampon2Ok.Text = "no solution"
-                ElseIf a = a1 And b = b1 And c = c1 Then
+                ElseIf d = 0 Then
                     Tampon1Ok.Text = "-oo"
                     Tampon2Ok.Text = "+oo"
                 Else
@@ -198,10 +199,10 @@ Partial Public Class FC1SystemeEquation
                 dy = a * c1 - a1 * c
                 x = Math.Round(-dx / d, 2)
                 y = Math.Round(-dy / d, 2)
-                If d = 0 And Not (c = c1) Then
+                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     Tampon1Ok.Text = "no solution"
                     Tampon2Ok.Text = "no solution"
-                ElseIf a = a1 And b = b1 And c = c1 Then
+                ElseIf d = 0 Then
                     Tampon1Ok.Text = "-oo"
                     Tampon2Ok.Text = "+oo"
                 Else
@@ -238,10 +239,10 @@ Partial Public Class FC1SystemeEquation
                 dy = a * c1 - a1 * c
                 x = Math.Round(-dx / d, 2)
                 y = Math.Round(-dy / d, 2)
-                If d = 0 And Not (c = c1) Then
+                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
                     Tampon1Ok.Text = "no solution"
                     Tampon2Ok.Text = "no solution"
-                ElseIf a = a1 And b = b1 And c = c1 Then
+                ElseIf d = 0 Then
                     Tampon1Ok.Text = "-oo"
                     Tampon2Ok.Text = "+oo"
                 Else

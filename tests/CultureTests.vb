@@ -167,4 +167,50 @@ Public Class CultureTests
         Assert.NotNull(CType(Ctl(f, "PictureBox1"), PictureBox).Image)
     End Sub
 
+    <Fact>
+    Public Sub LeavingTheThemeStopsTheCountdown()
+        Dim f = FromCulture(Of CultureMonde)("BtnCultureMonde")
+        Dim g = CType(Open(New FCultureMonde()), FCultureMonde)
+        CType(Ctl(f, "Lecons"), ComboBox).SelectedIndex = 1
+        CType(Ctl(g, "Lecons"), ComboBox).SelectedIndex = 1
+        CType(Ctl(f, "Lecons"), ComboBox).SelectedIndex = 0
+        CType(Ctl(g, "Lecons"), ComboBox).SelectedIndex = 0
+        Assert.False(f.Timer1.Enabled)
+        Assert.False(g.Timer1.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub AFractionWithABlankTermCannotBeValidated()
+        AnswerMessageBoxes()
+        Dim f = Open(WindowsApplication1.My.MyProject.Forms.CalculatriceSYVEBEX)
+        CType(Ctl(f, "Choix"), ComboBox).SelectedIndex = 12
+        CType(Ctl(f, "ValeurACalculer"), ComboBox).SelectedIndex = 1
+        Type(f, "Entree1", "6")
+        Assert.False(Ctl(f, "BtnValider").Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub ADepartmentAskedAgainWhileItsBoxIsTickedCanBeFound()
+        For Each f As Form In {FromCulture(Of DepartementCameroun)("BtnDepartementCameroun"), Open(New FDepartementCameroun())}
+            AnswerDepartment(f, "Mfoundi", "ChkMfoundi")
+            AnswerDepartment(f, "Mfoundi", "ChkMfoundi")
+            Assert.True(Ctl(f, "TexteTrouver").Visible)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ADepartmentReachedWithTheArrowKeysShowsItsOwnFacts()
+        Dim f = FromCulture(Of DepartementCamerounRecherche)("BtnDepartementCamerounRecherche")
+        Type(f, "ChoixDepartement", "mayo")
+        Dim list = CType(Ctl(f, "ListView1"), ListView)
+        Assert.Equal("Mayo Banyo", list.Items(6).Text)
+        list.Items(5).Selected = True
+        Click(f, "ListView1")
+        list.Items(5).Selected = False
+        list.Items(6).Selected = True
+        Raise(list, "OnKeyUp", New KeyEventArgs(Keys.Down))
+        Application.DoEvents()
+        Assert.Equal("Arrondissements 3 : BANKIM, BANYO, MAYO-DARLE", Ctl(f, "Info3").Text)
+    End Sub
+
 End Class

@@ -216,6 +216,22 @@ Public Class PictureCardTests
         Assert.Contains(f.Controls.Cast(Of Control)(), Function(c) c.Name.StartsWith("Reponse") AndAlso c.Visible)
     End Sub
 
+    <Fact>
+    Public Sub TheCardCountdownStopsAtZero()
+        Dim menu = Secondaire()
+        For Each lesson In {"Statistiques", "Barycentres", "Exponentielle"}
+            Choose(menu, "MathsSecondaire", lesson)
+        Next
+        Choose(menu, "ChimieSecondaire", "Chimie 1")
+        Choose(menu, "PCT43", "Exercices")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C2Stat)(), OpenForm(Of WindowsApplication1.C2Barycentre)(), OpenForm(Of WindowsApplication1.C2Expo)(), OpenForm(Of WindowsApplication1.C2Chimie)(), OpenForm(Of WindowsApplication1.C1PCT1)()}
+            Click(f, "BtnOperation1")
+            Tick(f, "Timer1", 180)
+            Dim countdown = DirectCast(f.GetType().GetField("_Timer1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f), Timer)
+            Assert.False(countdown.Enabled, f.Name & " counts on past " & Ctl(f, "Chrono").Text)
+        Next
+    End Sub
+
 End Class
 
 Public Class GeneratedMathsTests
@@ -374,6 +390,289 @@ Public Class GeneratedMathsTests
         Assert.Equal("180", Ctl(OpenForm(Of WindowsApplication1.FC1Develop)(), "Chrono").Text)
     End Sub
 
+
+    <Fact>
+    Public Sub AnEquationWithTheUnknownOnBothSidesHasOneSolution()
+        Choose(Secondaire(), "Maths43", "Les équations")
+        Choose(Secondary(), "MathsSecondary", "Equation")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1Equation)(), OpenForm(Of WindowsApplication1.FC1Equation)()}
+            DirectCast(Ctl(f, "choix"), ComboBox).SelectedIndex = 1
+            For draw = 1 To 3000 ' ua + v = wa + r: one in 100 had u = w, with no single solution and a blank answer marked right
+                Click(f, "BtnOperation")
+                Dim m = System.Text.RegularExpressions.Regex.Match(Ctl(f, "Enonce").Text, "^([+-]\d+)a [+-]\d+ = ([+-]\d+)a [+-]\d+$")
+                Assert.False(m.Success AndAlso m.Groups(1).Value = m.Groups(2).Value, f.Name & ": " & Ctl(f, "Enonce").Text)
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AnEquationCheckedAfterTimeUpStaysLost()
+        Choose(Secondaire(), "Maths43", "Les équations")
+        Choose(Secondary(), "MathsSecondary", "Equation")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1Equation)(), OpenForm(Of WindowsApplication1.FC1Equation)()}
+            DirectCast(Ctl(f, "choix"), ComboBox).SelectedIndex = 1
+            Dim m As System.Text.RegularExpressions.Match
+            Do ' a + u = v, whose solution is v - u
+                Click(f, "BtnOperation")
+                m = System.Text.RegularExpressions.Regex.Match(Ctl(f, "Enonce").Text, "^a ([+-]\d+) = ([+-]\d+)$")
+            Loop Until m.Success
+            Type(f, "Reponse", "S = {" & CInt(m.Groups(2).Value) - CInt(m.Groups(1).Value) & "}")
+            Hold(f)
+            Tick(f, "Timer1", CInt(Ctl(f, "Chrono").Text))
+            Click(f, "BtnReponse")
+            Assert.True(Shows(f, "TempsFini"), f.Name)
+            Assert.False(Shows(f, "ImageTrouver"), f.Name)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AFactorisationWhoseYTermsCancelGradesItsTrueFactor()
+        Choose(Secondaire(), "Maths43", "La factorisation")
+        Choose(Secondary(), "MathsSecondary", "Factorization")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1Facto)(), OpenForm(Of WindowsApplication1.FC1Facto)()}
+            DirectCast(Ctl(f, "choix"), ComboBox).SelectedIndex = 1
+            Dim m As System.Text.RegularExpressions.Match = Nothing
+            For draw = 1 To 5000 ' (a.x + c.y)(f.x + h.y) + (a.x + c.y)(c.x + f.y) with h + f = 0
+                Click(f, "BtnOperation")
+                m = System.Text.RegularExpressions.Regex.Match(Ctl(f, "Enonce").Text, "^\(([+-]\d+)x ([+-]\d+)y\)\(([+-]\d+)x ([+-]\d+)y\) \+ ")
+                If m.Success AndAlso CInt(m.Groups(4).Value) + CInt(m.Groups(3).Value) = 0 Then Exit For
+            Next
+            Assert.True(m.Success AndAlso CInt(m.Groups(4).Value) + CInt(m.Groups(3).Value) = 0)
+            Type(f, "Reponse", " (" & m.Groups(1).Value & "x " & m.Groups(2).Value & "y)(" & CInt(m.Groups(3).Value) + CInt(m.Groups(2).Value) & "x 0y )")
+            Click(f, "BtnReponse")
+            Assert.True(Shows(f, "ImageTrouver"), f.Name & ": " & Ctl(f, "Enonce").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub SquareRootLessonFourTakesBothAnswersAgainAfterATimeUp()
+        Choose(Secondaire(), "Maths43", "Les racines carrées")
+        Choose(Secondary(), "MathsSecondary", "Square root")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1RacineCarre)(), OpenForm(Of WindowsApplication1.FC1RacineCarre)()}
+            DirectCast(Ctl(f, "choix"), ComboBox).SelectedIndex = 4
+            Hold(f)
+            Tick(f, "Timer1", CInt(Ctl(f, "Chrono").Text))
+            Click(f, "BtnOperation")
+            Assert.True(Ctl(f, "Reponse2").Enabled, f.Name)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AThalesParallelQuestionOnFourLengthsExpectsWhatTheirRatiosSay()
+        Choose(Secondaire(), "Maths43", "Propriété de Thalès")
+        Choose(Secondary(), "MathsSecondary", "Property of Thales")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1ProprieteThales)(), OpenForm(Of WindowsApplication1.FC1ProprieteThales)()}
+            Dim yes = If(TypeOf f Is WindowsApplication1.C1ProprieteThales, "oui", "yes"), no = If(TypeOf f Is WindowsApplication1.C1ProprieteThales, "non", "no")
+            Dim l = Function(n As String) CDbl(Ctl(f, n).Text.Split("="c)(1))
+            DirectCast(Ctl(f, "TypeTriangle"), ComboBox).SelectedIndex = 2
+            For draw = 1 To 60
+                If draw > 1 Then Click(f, "BtnOperation")
+                If Ctl(f, "DistBA").Visible Then Continue For ' the cases that show MN, AC, BN and BC only
+                Type(f, "Reponse", If(l("DistMN") * l("DistBC") = l("DistAC") * l("DistBN"), yes, no))
+                Click(f, "BtnReponse")
+                Assert.True(Shows(f, "ImageTrouver"), f.Name & ": " & String.Join(", ", {"DistMN", "DistAC", "DistBN", "DistBC"}.Select(Function(n) Ctl(f, n).Text)))
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TimeUpOnParallelLinesShowsThereIsNoSolution()
+        Choose(Secondaire(), "Maths43", "Système d'équations")
+        Choose(Secondary(), "MathsSecondary", "System of equations")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1SystemeEquation)(), OpenForm(Of WindowsApplication1.FC1SystemeEquation)()}
+            DirectCast(Ctl(f, "TypeTriangle"), ComboBox).SelectedIndex = 2
+            Dim k As Double() = Nothing
+            For draw = 1 To 10000 ' a.b1 = a1.b and c = c1 with a <> a1, as x + 2y + 3 = 0 and 2x + 4y + 3 = 0
+                Click(f, "BtnOperation")
+                k = (Ctl(f, "S1").Text & " " & Ctl(f, "S2").Text).Split(" xy+=".ToCharArray(), StringSplitOptions.RemoveEmptyEntries).Select(Function(n) CDbl(n)).ToArray()
+                If k(0) * k(5) = k(4) * k(1) AndAlso k(2) = k(6) AndAlso k(0) <> k(4) Then Exit For
+                k = Nothing
+            Next
+            Assert.NotNull(k)
+            Hold(f)
+            Tick(f, "Timer1", CInt(Ctl(f, "Chrono").Text))
+            Assert.Equal(If(TypeOf f Is WindowsApplication1.C1SystemeEquation, "pas de solution", "no solution"), Ctl(f, "ReponseOk").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TheComparisonLevelShowsItsConvertedFractionsAfterTheSimplificationLevel()
+        Choose(Secondaire(), "Maths43", "Les fractions")
+        Choose(Secondary(), "MathsSecondary", "Fractions")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1Fraction)(), OpenForm(Of WindowsApplication1.FC1Fraction)()}
+            DirectCast(Ctl(f, "Niveau"), ComboBox).SelectedIndex = 1
+            DirectCast(Ctl(f, "Niveau"), ComboBox).SelectedIndex = 3
+            Click(f, "BtnReponse")
+            Assert.False(Shows(f, "masquerSimplification"), f.Name)
+        Next
+    End Sub
+
+    ''' <summary>Brings forward the tab of a lesson that holds the control.</summary>
+    Private Shared Sub OnTabOf(ByVal f As Form, ByVal name As String)
+        Dim page = DirectCast(Ctl(f, name).Parent, TabPage)
+        DirectCast(page.Parent, TabControl).SelectedTab = page
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub ALimitAtMinusInfinityShowsMinusInfinityAsItsBound()
+        Choose(Secondaire(), "MathsSecondaire", "Les limites")
+        Dim f = OpenForm(Of WindowsApplication1.C2Limite)()
+        For draw = 1 To 20000
+            Click(f, "BtnOperation1")
+            If Ctl(f, "Limite1").Text.EndsWith("-oo") Then Exit For
+        Next
+        Assert.EndsWith("-oo", Ctl(f, "Limite1").Text)
+        Assert.Equal("-oo", Ctl(f, "Borne1").Text)
+        Assert.Equal("-oo", Ctl(f, "Borne2").Text)
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyLimitAnswerIsWrongBeforeAnyFunctionIsDrawn()
+        Choose(Secondaire(), "MathsSecondaire", "Les limites")
+        Dim f = OpenForm(Of WindowsApplication1.C2Limite)()
+        OnTabOf(f, "BtnReponse2")
+        Click(f, "BtnReponse2")
+        Assert.Equal("x", Ctl(f, "appreciation2").Text)
+    End Sub
+
+    <Fact>
+    Public Sub ADenominatorFallingThroughItsRootGivesPlusInfinityLeftAndMinusInfinityRight()
+        Choose(Secondaire(), "MathsSecondaire", "Les limites")
+        Dim f = OpenForm(Of WindowsApplication1.C2Limite)()
+        OnTabOf(f, "BtnOperation3")
+        For draw = 1 To 20000 ' (ax + b)/(-a1x + b1): the numerator is positive at the root b1/a1
+            Click(f, "BtnOperation3")
+            If Ctl(f, "Deno").Text.StartsWith("-") Then Exit For
+        Next
+        Assert.StartsWith("-", Ctl(f, "Deno").Text)
+        Click(f, "BtnRepons3")
+        Assert.Equal("+oo", Ctl(f, "Lim3").Text)
+        Assert.Equal("-oo", Ctl(f, "Lim4").Text)
+    End Sub
+
+    <Fact>
+    Public Sub TheCombinationDrillIsStillOpenAfterThirtySeconds()
+        Choose(Secondaire(), "MathsSecondaire", "Dénombrement")
+        Dim f = OpenForm(Of WindowsApplication1.C2Denombrement)()
+        OnTabOf(f, "BtnOperation2")
+        Click(f, "BtnOperation2")
+        Tick(f, "Timer1", 30)
+        Assert.Equal("", Ctl(f, "appreciation2").Text)
+        Assert.True(Shows(f, "masque2"))
+        OnTabOf(f, "BtnOperation3")
+        Click(f, "BtnOperation3")
+        Tick(f, "Timer1", 30)
+        Assert.True(Shows(f, "masque3"), "the factorial drill")
+    End Sub
+
+    <Fact>
+    Public Sub AnArithmeticSequenceAnswerIsGradedOnItsOwnRoundAfterAGeometricOneStarts()
+        Choose(Secondaire(), "MathsSecondaire", "Suites numériques")
+        Choose(Secondary(), "MathsSecondary", "Numerical continuations")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C2Suite)(), OpenForm(Of WindowsApplication1.FC2Suite)()}
+            Press(f, "BtnOperation1")
+            Dim n = CInt(Ctl(f, "nEnonce").Text), u = CInt(Ctl(f, "Uo").Text), r = CInt(Ctl(f, "Un1").Text.Split("+"c)(1))
+            Dim expected = If(Ctl(f, "Enonce").Text = "U", u + r * n, n * (2 * u + r * (n - 1)) / 2)
+            Press(f, "BtnOperation2")
+            Type(f, "reponse", CStr(expected))
+            Press(f, "BtnReponse1")
+            Assert.Equal("√", Ctl(f, "appreciation").Text)
+            Assert.Equal(CStr(u + r * n), Ctl(f, "ValeurUn2").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TimeUpMarksTheSequenceRoundThatRanOutAndNotTheOther()
+        Choose(Secondaire(), "MathsSecondaire", "Suites numériques")
+        Choose(Secondary(), "MathsSecondary", "Numerical continuations")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C2Suite)(), OpenForm(Of WindowsApplication1.FC2Suite)()}
+            Press(f, "BtnOperation1")
+            Tick(f, "Timer1", 180)
+            Assert.Equal("x", Ctl(f, "appreciation").Text)
+            Assert.Equal("", Ctl(f, "appreciation2").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TheDiscriminantIsThatOfTheEquationShownAfterAPolynomialIsDrawn()
+        Choose(Secondaire(), "MathsSecondaire", "Polynôme de 2nd degré")
+        Choose(Secondary(), "MathsSecondary", "Polynomial of second degree")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C2_Psd)(), OpenForm(Of WindowsApplication1.FC2_Psd)()}
+            Press(f, "GenererEquation")
+            Dim k = Ctl(f, "equation").Text.Split({"x² ", "x ", " = 0"}, StringSplitOptions.None).Select(Function(t) Val(t)).ToArray()
+            Press(f, "genererPolynome")
+            Press(f, "CalculDiscriminant")
+            Assert.Equal("∆ = " & (k(1) * k(1) - 4 * k(0) * k(2)).ToString(), Ctl(f, "Discriminant").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AReductionWhoseYTermsCancelGradesItsXTerm()
+        Choose(Secondaire(), "Maths43", "Calcule littéral")
+        Choose(Secondary(), "MathsSecondary", "literal calculation")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1CalculeLitteral)(), OpenForm(Of WindowsApplication1.FC1CalculeLitteral)()}
+            DirectCast(Ctl(f, "choix"), ComboBox).SelectedIndex = 1
+            Dim m As System.Text.RegularExpressions.Match = Nothing
+            For draw = 1 To 20000 ' "Next" draws P = ax + by + cx + dy until b + d = 0, as P = 7x + 5y - 3x - 5y
+                Click(f, "BtnOperation")
+                m = System.Text.RegularExpressions.Regex.Match(Ctl(f, "TextBox1").Text, "^(\w) = ([+-]?\d+)x ([+-]) (\d+)y ([+-]) (\d+)x ([+-]) (\d+)y$")
+                If m.Success AndAlso CInt(m.Groups(3).Value & m.Groups(4).Value) + CInt(m.Groups(7).Value & m.Groups(8).Value) = 0 Then Exit For
+                m = Nothing
+            Next
+            Assert.NotNull(m)
+            Type(f, "Reponse1", m.Groups(1).Value & " = " & (CInt(m.Groups(2).Value) + CInt(m.Groups(5).Value & m.Groups(6).Value)) & "x")
+            Click(f, "BtnReponse")
+            Assert.True(Shows(f, "ImageTrouver"), f.Name & ": " & Ctl(f, "TextBox1").Text & " expects " & Ctl(f, "TextBox3").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ProportionalEquationsAreGradedAsHavingInfinitelyManySolutions()
+        Choose(Secondaire(), "Maths43", "Système d'équations")
+        Choose(Secondary(), "MathsSecondary", "System of equations")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1SystemeEquation)(), OpenForm(Of WindowsApplication1.FC1SystemeEquation)()}
+            Dim lesson = DirectCast(Ctl(f, "TypeTriangle"), ComboBox)
+            For Each byChoice In {True, False} ' the lesson's choice draws a system, and so does "Opération"
+                Dim k As Double() = Nothing
+                For draw = 1 To 20000 ' ax + by = c and a1x + b1y = c1, the second a multiple of the first, as x + 2y = 3 and 2x + 4y = 6
+                    If byChoice Then lesson.SelectedIndex = 0 : lesson.SelectedIndex = 1 Else Click(f, "BtnOperation")
+                    k = (Ctl(f, "S1").Text & " " & Ctl(f, "S2").Text).Split(" xy+=".ToCharArray(), StringSplitOptions.RemoveEmptyEntries).Select(Function(n) CDbl(n)).ToArray()
+                    If k(0) * k(4) = k(3) * k(1) AndAlso k(0) * k(5) = k(3) * k(2) AndAlso k(2) <> k(5) Then Exit For
+                    k = Nothing
+                Next
+                Assert.NotNull(k)
+                Type(f, "Reponse", "-oo")
+                Type(f, "Reponse2", "+oo")
+                Click(f, "BtnReponse")
+                Assert.True(Shows(f, "ImageTrouver"), f.Name & ": " & Ctl(f, "S1").Text & " / " & Ctl(f, "S2").Text)
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TheOtherLessonsCountNoTimeBeforeALessonIsChosen()
+        For Each entry In {"Les équations", "Les racines carrées", "Calcule littéral", "Propriété de Thalès", "Triangle rectangle-Trigonométrie", "Système d'équations"}
+            Choose(Secondaire(), "Maths43", entry)
+        Next
+        For Each entry In {"Equation", "Square root", "literal calculation", "Property of Thales", "Property of pythagore", "System of equations"}
+            Choose(Secondary(), "MathsSecondary", entry)
+        Next
+        MyProject.Forms.FC1F1Physics.Visible = True ' as the menu's hidden "Physics Form 1" button opens it
+        Dim stopAt = Now.AddMilliseconds(1600)
+        While Now < stopAt
+            Application.DoEvents()
+        End While
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1Equation)(), OpenForm(Of WindowsApplication1.FC1Equation)(),
+                                  OpenForm(Of WindowsApplication1.C1RacineCarre)(), OpenForm(Of WindowsApplication1.FC1RacineCarre)(),
+                                  OpenForm(Of WindowsApplication1.C1CalculeLitteral)(), OpenForm(Of WindowsApplication1.FC1CalculeLitteral)(),
+                                  OpenForm(Of WindowsApplication1.C1ProprieteThales)(), OpenForm(Of WindowsApplication1.FC1ProprieteThales)(),
+                                  OpenForm(Of WindowsApplication1.C1TriangleRectangleTrigo)(), OpenForm(Of WindowsApplication1.FC1TriangleRectangleTrigo)(),
+                                  OpenForm(Of WindowsApplication1.C1SystemeEquation)(), OpenForm(Of WindowsApplication1.FC1SystemeEquation)(),
+                                  OpenForm(Of WindowsApplication1.FC1F1Physics)()}
+            Assert.Equal(f.Name & " 180", f.Name & " " & Ctl(f, "Chrono").Text)
+        Next
+    End Sub
 End Class
 
 Public Class SimulationTests
@@ -458,6 +757,13 @@ Public Class SearchAndPuzzleTests
         Tick(f, "Timer1", 300)
         Assert.True(Shows(f, "TempsFini"))
         Assert.Equal(tiles, Enumerable.Range(1, 8).Select(Function(n) Ctl(f, "Button" & n).Text))
+    End Sub
+
+    <Fact>
+    Public Sub EachTopicIsListedOnce()
+        Press(Secondaire(), "Button9")
+        Dim topics = DirectCast(Ctl(OpenForm(Of WindowsApplication1.C1RechercheDefinition)(), "Colonne1"), ComboBox).Items.Cast(Of String)().ToList()
+        Assert.Equal(topics.Distinct().Count(), topics.Count)
     End Sub
 
 End Class
