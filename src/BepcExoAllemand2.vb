@@ -14,7 +14,6 @@ Public Class BepcExoAllemand2
         Me.Text = My.Application.Info.AssemblyName
         ' The list must be filled before the count check below.
         Fill_TreeView1()
-        If ListView1.Items.Count > 0 Then Timer1.Start()
         ' Timer1 ticks every 1000 ms, so 180 ticks make three minutes.
         Chrono.Text = "180"
 
@@ -30,6 +29,7 @@ Public Class BepcExoAllemand2
             MsgBox("Rubrique pas encore disponible")
 
         Else
+            Timer1.Start()
             y = ListView1.Items.Count
             ' Rnd returns a value from 0 up to but not including 1, so i runs from 0 to y - 1;
             ' with y = 5 and Rnd = 0.93, i = 4.
