@@ -129,7 +129,7 @@ Partial Public Class C1DevoirCalculLitte
             ' written "0x".
             If Int(ValeurPossibley) + Int(Deuxiemetampon) < 0 Then
                 Tampon1Ok.Text = AUne(indiceOperation).ToString + " = " + (Int(ValeurPossiblexx) + Int(ValeurPossiblexy)).ToString + "x" + "-" + Math.Abs(Int(Int(ValeurPossibley) + Int(Deuxiemetampon))).ToString + "y"
-            ElseIf Int(ValeurPossibley) + Int(Deuxiemetampon) >= 0 Then
+            Else
                 Tampon1Ok.Text = AUne(indiceOperation).ToString + " = " + (Int(ValeurPossiblexx) + Int(ValeurPossiblexy)).ToString + "x" + "+" + Int(Int(ValeurPossibley) + Int(Deuxiemetampon)).ToString + "y"
             End If
 

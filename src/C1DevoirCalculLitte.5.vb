@@ -105,7 +105,7 @@ Partial Public Class C1DevoirCalculLitte
             If Int(terme2) + Int(nombre4) < 0 Then
                 Tampon1Ok.Text = _
                 tableau_variable(tableau_variable_indice).ToString + " = " + (Int(terme1) + Int(nombre3)).ToString + "x-" + Math.Abs(Int(Int(terme2) + Int(nombre4))).ToString + "y"
-            ElseIf Int(terme2) + Int(nombre4) >= 0 Then
+            Else
                 Tampon1Ok.Text = _
                 tableau_variable(tableau_variable_indice).ToString + " = " + (Int(terme1) + Int(nombre3)).ToString + "x+" + Int(Int(terme2) + Int(nombre4)).ToString + "y"
 

@@ -133,8 +133,7 @@ Partial Public Class C1DevoirFacto
                     ' negative value already carries its own "-".
                     If Int(n8) + Int(n7) > 0 Then
                         Tampon1Ok.Text = "(" & n5.ToString & "x" & n6.ToString & "y)(" & (Int(n7) + Int(n6)).ToString & "x+" & (Int(n8) + Int(n7)).ToString & "y)"
-                    End If
-                    If Int(n8) + Int(n7) <= 0 Then
+                    Else
                         Tampon1Ok.Text = "(" & n5.ToString & "x" & n6.ToString & "y)(" & (Int(n7) + Int(n6)).ToString & "x" & (Int(n8) + Int(n7)).ToString & "y)"
                     End If
                 End If
