@@ -9,8 +9,7 @@ Public Class C1CalculeLitteral
 
     Private Sub C1NbRelatif_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        ' The countdown only starts once an exercise is chosen.
-        Timer1.Stop()
+        ' The countdown only starts once an exercise is chosen; the designer leaves Timer1 off.
         Chrono.Text = "180"
         ImageRater.Visible = False
         ImageTrouver.Visible = False

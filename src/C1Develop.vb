@@ -5,7 +5,6 @@ Public Class C1Develop
     ''' work area until a lesson is chosen.
     ''' </summary>
     Private Sub C1Develop_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Timer1.Stop()
         Chrono.Text = "180"
         ImageRater.Visible = False
         ImageTrouver.Visible = False
