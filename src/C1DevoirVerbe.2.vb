@@ -167,8 +167,6 @@ Partial Public Class C1DevoirVerbe
                     End If
                 Loop Until sLine Is Nothing
 
-                myStreamReader.Close()
-
             End If
 
             RetourFunction = True
