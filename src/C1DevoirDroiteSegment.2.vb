@@ -452,19 +452,13 @@ Partial Public Class C1DevoirDroiteSegment
         NomUtilisateur.Text = Identification.Login.Text
         OperationFait.Text = "" : Reponse.Text = "" : ReponseOk.Text = "" : EnonceFait.Text = "" : ReponseEnonce.Text = "" : Observation.Text = "" : Point.Text = "" : Reste.Text = "" : Nombre1.Text = "" : Nombre2.Text = ""
 
-        Dim sw As StreamWriter
-        sw = New StreamWriter(textfile1)
-        Try
-
-        For Each ltm As ListViewItem In ListView1.Items
-            With sw
-                .WriteLine(ltm.Text + "|" + ltm.SubItems(1).Text + "|" + ltm.SubItems(2).Text + "|" + ltm.SubItems(3).Text + "|" + ltm.SubItems(4).Text + "|" + ltm.SubItems(5).Text + "|" + ltm.SubItems(6).Text + "|" + ltm.SubItems(7).Text + "|" + ltm.SubItems(8).Text + "|" + ltm.SubItems(9).Text + "|" + ltm.SubItems(10).Text + "|" + ltm.SubItems(11).Text + "|" + ltm.SubItems(12).Text + "|" + ltm.SubItems(13).Text + "|" + ltm.SubItems(14).Text)
-            End With
-        Next
-
-        Finally
-            sw.Close()
-        End Try
+        Using sw As New StreamWriter(textfile1)
+            For Each ltm As ListViewItem In ListView1.Items
+                With sw
+                    .WriteLine(ltm.Text + "|" + ltm.SubItems(1).Text + "|" + ltm.SubItems(2).Text + "|" + ltm.SubItems(3).Text + "|" + ltm.SubItems(4).Text + "|" + ltm.SubItems(5).Text + "|" + ltm.SubItems(6).Text + "|" + ltm.SubItems(7).Text + "|" + ltm.SubItems(8).Text + "|" + ltm.SubItems(9).Text + "|" + ltm.SubItems(10).Text + "|" + ltm.SubItems(11).Text + "|" + ltm.SubItems(12).Text + "|" + ltm.SubItems(13).Text + "|" + ltm.SubItems(14).Text)
+                End With
+            Next
+        End Using
 
         BtnReponse.Enabled = False
 
