@@ -142,9 +142,9 @@ Partial Public Class C1SystemeEquation
                 x = Math.Round(dx / d, 2)
                 y = Math.Round(dy / d, 2)
                 Enoncer.Text = "Résoudre le système par déterminant"
-                ' This test comes before the identical-equations test. That order is safe because
-                ' proportional equations have zero cross products, so they never match here.
-                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                ' This test comes before the proportional-equations test. That order is safe
+                ' because proportional equations have dx = dy = 0, so they never match here.
+                If d = 0 And (dx <> 0 Or dy <> 0) Then
                     Tampon1Ok.Text = "pas de solution"
                     Tampon2Ok.Text = "pas de solution"
                 ElseIf d = 0 Then 'la droites sont confondu '
@@ -180,7 +180,7 @@ Partial Public Class C1SystemeEquation
                 dy = a * c1 - a1 * c
                 x = Math.Round(-dx / d, 2)
                 y = Math.Round(-dy / d, 2)
-                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                If d = 0 And (dx <> 0 Or dy <> 0) Then
                     Tampon1Ok.Text = "pas de solution"
                     Tampon2Ok.Text = "pas de solution"
                 ElseIf d = 0 Then 'la droites sont confondu '
@@ -215,7 +215,7 @@ Partial Public Class C1SystemeEquation
                 dy = a * c1 - a1 * c
                 x = Math.Round(-dx / d, 2)
                 y = Math.Round(-dy / d, 2)
-                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                If d = 0 And (dx <> 0 Or dy <> 0) Then
                     Tampon1Ok.Text = "pas de solution"
                     Tampon2Ok.Text = "pas de solution"
                 ElseIf d = 0 Then 'la droites sont confondu '

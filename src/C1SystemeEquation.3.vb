@@ -51,7 +51,7 @@ Partial Public Class C1SystemeEquation
             ' Ordre is set to 0 only once coefficients have been drawn, so the solution set is
             ' filled only after a draw.
             If Ordre.Text = 0 Then
-                If D = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                If D = 0 And (Dx <> 0 Or Dy <> 0) Then
                     ReponseOk.Text = "pas de solution"
                 ElseIf D = 0 Then
                     ReponseOk.Text = "S = ]-oo ; +oo["
@@ -96,7 +96,7 @@ Partial Public Class C1SystemeEquation
             Dy = (a * c1) - (a1 * c)
 
             If Ordre.Text = 0 Then
-                If D = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                If D = 0 And (Dx <> 0 Or Dy <> 0) Then
                     ReponseOk.Text = "pas de solution"
                 ElseIf D = 0 Then
                     ReponseOk.Text = "S = ]-oo ; +oo["
@@ -152,7 +152,7 @@ Partial Public Class C1SystemeEquation
             Dy = (a * c1) - (a1 * c)
 
             If Ordre.Text = 0 Then
-                If D = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                If D = 0 And (Dx <> 0 Or Dy <> 0) Then
                     ReponseOk.Text = "pas de solution"
                 ElseIf D = 0 Then
                     ReponseOk.Text = "S = ]-oo ; +oo["
@@ -269,7 +269,7 @@ Partial Public Class C1SystemeEquation
 
                 Enoncer.Text = "Résoudre le système par déterminant"
 
-                If D = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                If D = 0 And (Dx <> 0 Or Dy <> 0) Then
                     ' Both boxes expect the same phrase when there is no solution.
                     Tampon1Ok.Text = "pas de solution"
                     Tampon2Ok.Text = "pas de solution"
@@ -315,7 +315,7 @@ Partial Public Class C1SystemeEquation
 
                 Enoncer.Text = "Résoudre le système par subtitution"
 
-                If D = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                If D = 0 And (Dx <> 0 Or Dy <> 0) Then
                     Tampon1Ok.Text = "pas de solution"
                     Tampon2Ok.Text = "pas de solution"
                 ElseIf D = 0 Then
@@ -358,7 +358,7 @@ Partial Public Class C1SystemeEquation
 
                 Enoncer.Text = "Résoudre le système par combinaison linéaire"
 
-                If D = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                If D = 0 And (Dx <> 0 Or Dy <> 0) Then
                     Tampon1Ok.Text = "pas de solution"
                     Tampon2Ok.Text = "pas de solution"
                 ElseIf D = 0 Then

@@ -66,9 +66,9 @@ Partial Public Class C1SystemeEquation
                 ' throws InvalidCastException.
                 If Ordre.Text = 0 Then
 
-                    ' The no-solution test comes first; identical equations have c = c1, so they
-                    ' always fall through to the next branch.
-                    If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                    ' The no-solution test comes first; proportional equations have dx = dy = 0,
+                    ' so they always fall through to the next branch.
+                    If d = 0 And (dx <> 0 Or dy <> 0) Then
 
                         ReponseOk.Text = "pas de solution"
 
@@ -102,7 +102,7 @@ Partial Public Class C1SystemeEquation
 
                 If Ordre.Text = 0 Then
 
-                    If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                    If d = 0 And (dx <> 0 Or dy <> 0) Then
 
                         ReponseOk.Text = "pas de solution"
 
@@ -148,7 +148,7 @@ Partial Public Class C1SystemeEquation
 
                 If Ordre.Text = 0 Then
 
-                    If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                    If d = 0 And (dx <> 0 Or dy <> 0) Then
 
                         ReponseOk.Text = "pas de solution"
 
