@@ -30,8 +30,8 @@ Public Class C1ProprieteThales
     Dim item2 As ListViewItem
 
     ''' <summary>
-    ''' Setting SelectedIndex from -1 to 0 raises SelectedIndexChanged, so the countdown already
-    ''' starts on the "Choix" entry.
+    ''' Setting SelectedIndex from -1 to 0 raises SelectedIndexChanged, which starts the countdown;
+    ''' "Choix" draws no question, so it is stopped again.
     ''' </summary>
     Private Sub JeuxPFTriangle_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
