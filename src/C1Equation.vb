@@ -11,8 +11,7 @@ Public Class C1Equation
         Dim T2 As String = "Equation : leçon 1"
         Dim T3 As String = "Equation : leçon 2"
 
-        ' The countdown only starts once a lesson is chosen.
-        Timer1.Stop()
+        ' The countdown only starts once a lesson is chosen: Timer1 is off until then.
         chrono.Text = "180"
 
         ImageRater.Visible = False

@@ -8,7 +8,7 @@ Public Class C1Facto
     ''' picked.
     ''' </summary>
     Private Sub C1Facto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Timer1.Stop()
+        ' The countdown only starts once a lesson is picked: Timer1 is off until then.
         Chrono.Text = "180"
         ImageRater.Visible = False
         ImageTrouver.Visible = False

@@ -10,9 +10,8 @@ Public Class C1RacineCarre
     ''' the lesson list filled with "Choix" at index 0.
     ''' </summary>
     Private Sub C1RacineCarre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The countdown only starts once a lesson is picked. Chrono itself stays hidden until a
-        ' lesson branch shows it.
-        Timer1.Stop()
+        ' The countdown only starts once a lesson is picked: Timer1 is off until then. Chrono
+        ' itself stays hidden until a lesson branch shows it.
         Chrono.Text = "180"
 
         ImageRater.Visible = False
