@@ -39,7 +39,7 @@ Public Class C2_Psd
 
 
         ' On load i, y and z are still 0, so index 0 of each sign table holds "-" and index 1
-        ' holds "+".
+        ' holds "+". Nothing writes these tables again, and every draw reads them.
         signe1(i + 0) = "-"
         signe1(i + 1) = "+"
 
@@ -89,15 +89,6 @@ Public Class C2_Psd
         observation.Visible = False
         racine.Visible = False
         EnsembleSolution.Visible = False
-
-        signe1(0) = "-"
-        signe1(1) = "+"
-
-        signe2(0) = "-"
-        signe2(1) = "+"
-
-        signe3(0) = "-"
-        signe3(1) = "+"
 
         Randomize()
 
@@ -182,16 +173,6 @@ Public Class C2_Psd
     Private Sub genererPolynome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles genererPolynome.Click
 
         Cacher1.Visible = True
-
-        signe1(0) = "-"
-        signe1(1) = "+"
-
-        signe2(0) = "-"
-        signe2(1) = "+"
-
-        signe3(0) = "-"
-        signe3(1) = "+"
-
 
         Randomize()
 
