@@ -40,10 +40,10 @@ Public Class C2Physique
     Dim textfile1 As String = chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2PhysiqueQuestion.txt"
     Dim textfile2 As String = chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2PhysiqueReponse.txt"
     ''' <summary>
-    ''' chemin is not assigned before this initializer runs. The array is left empty during construction
-    ''' if the file is missing.
+    ''' chemin is not assigned before this initializer, or textfile1's above, runs. The array is
+    ''' left empty during construction if the file is missing.
     ''' </summary>
-    Dim C2TrigoQuestion() As String = If(System.IO.File.Exists(chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2PhysiqueQuestion.txt"), System.IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2PhysiqueQuestion.txt"), New String() {})
+    Dim C2TrigoQuestion() As String = If(System.IO.File.Exists(textfile1), System.IO.File.ReadAllLines(textfile1), New String() {})
     Dim BaryQuestion As ListViewItem
     Dim BaryReponse As ListViewItem
 

@@ -8,7 +8,7 @@ Public Class C2Trigo
     ''' Read while the form is built, before Load. chemin is still Nothing here, so the path starts
     ''' at the root of the current drive, and a missing file leaves the array empty.
     ''' </summary>
-    Dim C2TrigoQuestion() As String = If(IO.File.Exists(chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2TrigoQuestion.txt"), IO.File.ReadAllLines(chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2TrigoQuestion.txt"), New String() {})
+    Dim C2TrigoQuestion() As String = If(IO.File.Exists(textfile1), IO.File.ReadAllLines(textfile1), New String() {})
     Dim trigoQuestion, TrigoReponse As ListViewItem
 
     Private Sub Limite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
