@@ -159,12 +159,8 @@ Public Class C2EtudeFonction
 
         If k = 0 Then
             EtudeFonctionQuestion = ListView1.Items(i)      'Déclaration des variables des questions
-            Dim ancienne1 As Image = Question1.Image
-            Dim ancienne2 As Image = Question2.Image
-            Question1.Image = Image.FromFile("" & EtudeFonctionQuestion.SubItems(0).Text & "")
-            Question2.Image = Image.FromFile("" & EtudeFonctionQuestion.SubItems(1).Text & "")
-            If ancienne1 IsNot Nothing Then ancienne1.Dispose()
-            If ancienne2 IsNot Nothing Then ancienne2.Dispose()
+            RemplacerImage(Question1, "" & EtudeFonctionQuestion.SubItems(0).Text & "")
+            RemplacerImage(Question2, "" & EtudeFonctionQuestion.SubItems(1).Text & "")
         End If
 
 
@@ -179,9 +175,7 @@ Public Class C2EtudeFonction
             EtudeFonctionQuestion = ListView1.Items(i)      'Déclaration des variables des questions
             ' Uses the i and k of the last "Question" click, so this shows the next picture of the
             ' same exercise.
-            Dim ancienne1 As Image = Question1.Image
-            Question1.Image = Image.FromFile("" & EtudeFonctionQuestion.SubItems(2).Text & "")
-            If ancienne1 IsNot Nothing Then ancienne1.Dispose()
+            RemplacerImage(Question1, "" & EtudeFonctionQuestion.SubItems(2).Text & "")
         End If
 
     End Sub
@@ -196,12 +190,8 @@ Public Class C2EtudeFonction
 
         If k = 0 Then
             EtudeFonctionReponse = ListView2.Items(i)
-            Dim ancienne1 As Image = Reponse1.Image
-            Dim ancienne2 As Image = Reponse2.Image
-            Reponse1.Image = Image.FromFile("" & EtudeFonctionReponse.SubItems(0).Text & "")
-            Reponse2.Image = Image.FromFile("" & EtudeFonctionReponse.SubItems(1).Text & "")
-            If ancienne1 IsNot Nothing Then ancienne1.Dispose()
-            If ancienne2 IsNot Nothing Then ancienne2.Dispose()
+            RemplacerImage(Reponse1, "" & EtudeFonctionReponse.SubItems(0).Text & "")
+            RemplacerImage(Reponse2, "" & EtudeFonctionReponse.SubItems(1).Text & "")
 
         End If
     End Sub
@@ -212,9 +202,7 @@ Public Class C2EtudeFonction
         If k = 0 Then
             EtudeFonctionReponse = ListView2.Items(i)
             ' Only Reponse1 changes; Reponse2 keeps the second answer picture.
-            Dim ancienne1 As Image = Reponse1.Image
-            Reponse1.Image = Image.FromFile("" & EtudeFonctionReponse.SubItems(2).Text & "")
-            If ancienne1 IsNot Nothing Then ancienne1.Dispose()
+            RemplacerImage(Reponse1, "" & EtudeFonctionReponse.SubItems(2).Text & "")
         End If
     End Sub
 
@@ -224,5 +212,15 @@ Public Class C2EtudeFonction
         ' it reaches 0.
         Chrono.Text -= 1
         If Val(Chrono.Text) <= 0 Then Timer1.Stop()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the picture from fichier in boite and disposes of the one it replaces, which frees
+    ''' its file and its handle.
+    ''' </summary>
+    Private Sub RemplacerImage(ByVal boite As PictureBox, ByVal fichier As String)
+        Dim ancienne As Image = boite.Image
+        boite.Image = Image.FromFile(fichier)
+        If ancienne IsNot Nothing Then ancienne.Dispose()
     End Sub
 End Class

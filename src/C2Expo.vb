@@ -133,12 +133,8 @@ Public Class C2Expo
         k = Int(1 * (Rnd() + 0))
         If k = 0 Then
             ExpoQuestion = ListView1.Items.Item(i)
-            Dim oldQuestion1 As Image = Question1.Image
-            Dim oldQuestion2 As Image = Question2.Image
-            Question1.Image = Image.FromFile("" & ExpoQuestion.SubItems(0).Text & "")
-            Question2.Image = Image.FromFile("" & ExpoQuestion.SubItems(1).Text & "")
-            If oldQuestion1 IsNot Nothing Then oldQuestion1.Dispose()
-            If oldQuestion2 IsNot Nothing Then oldQuestion2.Dispose()
+            RemplacerImage(Question1, "" & ExpoQuestion.SubItems(0).Text & "")
+            RemplacerImage(Question2, "" & ExpoQuestion.SubItems(1).Text & "")
         End If
     End Sub
 
@@ -147,9 +143,7 @@ Public Class C2Expo
         Reponse2.Visible = False
         If k = 0 Then
             ExpoQuestion = ListView1.Items.Item(i)
-            Dim oldQuestion1 As Image = Question1.Image
-            Question1.Image = Image.FromFile("" & ExpoQuestion.SubItems(2).Text & "")
-            If oldQuestion1 IsNot Nothing Then oldQuestion1.Dispose()
+            RemplacerImage(Question1, "" & ExpoQuestion.SubItems(2).Text & "")
         End If
     End Sub
 
@@ -164,21 +158,15 @@ Public Class C2Expo
             ' The answer row uses the same index as the question row, so line n of the answer file
             ' must match line n of the question file.
             ExpoReponse = ListView2.Items.Item(i)
-            Dim oldReponse1 As Image = Reponse1.Image
-            Dim oldReponse2 As Image = Reponse2.Image
-            Reponse1.Image = Image.FromFile("" & ExpoReponse.SubItems(0).Text & "")
-            Reponse2.Image = Image.FromFile("" & ExpoReponse.SubItems(1).Text & "")
-            If oldReponse1 IsNot Nothing Then oldReponse1.Dispose()
-            If oldReponse2 IsNot Nothing Then oldReponse2.Dispose()
+            RemplacerImage(Reponse1, "" & ExpoReponse.SubItems(0).Text & "")
+            RemplacerImage(Reponse2, "" & ExpoReponse.SubItems(1).Text & "")
         End If
     End Sub
 
     Private Sub BtnSuiteReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnSuiteReponse.Click
         If k = 0 Then
             ExpoReponse = ListView2.Items.Item(i)
-            Dim oldReponse1 As Image = Reponse1.Image
-            Reponse1.Image = Image.FromFile("" & ExpoReponse.SubItems(2).Text & "")
-            If oldReponse1 IsNot Nothing Then oldReponse1.Dispose()
+            RemplacerImage(Reponse1, "" & ExpoReponse.SubItems(2).Text & "")
         End If
     End Sub
 
@@ -189,4 +177,13 @@ Public Class C2Expo
         If Val(Chrono.Text) <= 0 Then Timer1.Stop()
     End Sub
 
+    ''' <summary>
+    ''' Shows the picture from fichier in boite and disposes of the one it replaces, which frees
+    ''' its file and its handle.
+    ''' </summary>
+    Private Sub RemplacerImage(ByVal boite As PictureBox, ByVal fichier As String)
+        Dim ancienne As Image = boite.Image
+        boite.Image = Image.FromFile(fichier)
+        If ancienne IsNot Nothing Then ancienne.Dispose()
+    End Sub
 End Class

@@ -122,12 +122,8 @@ Public Class C2Fonction
             ' On attribut les proprietes de Formulaire a l'objet créé aléatoirement 
             FonctionQuestion = ListView1.Items.Item(i)
             ' Affecte la valeur (image) du picture à partir des rubriques du .txt
-            Dim ancienneImage1 As Image = Question1.Image
-            Dim ancienneImage2 As Image = Question2.Image
-            Question1.Image = Image.FromFile("" + FonctionQuestion.SubItems(0).Text + "")
-            Question2.Image = Image.FromFile("" + FonctionQuestion.SubItems(1).Text + "")
-            If ancienneImage1 IsNot Nothing Then ancienneImage1.Dispose()
-            If ancienneImage2 IsNot Nothing Then ancienneImage2.Dispose()
+            RemplacerImage(Question1, "" + FonctionQuestion.SubItems(0).Text + "")
+            RemplacerImage(Question2, "" + FonctionQuestion.SubItems(1).Text + "")
         End If
 
     End Sub
@@ -139,9 +135,7 @@ Public Class C2Fonction
             ' On attribut les proprietes de Formulaire a l'objet créé aléatoirement 
             FonctionQuestion = ListView1.Items.Item(i)
             ' Affecte la valeur (image) du picture à partir des rubriques du .txt
-            Dim ancienneImage As Image = Question1.Image
-            Question1.Image = Image.FromFile("" + FonctionQuestion.SubItems(2).Text + "")
-            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
+            RemplacerImage(Question1, "" + FonctionQuestion.SubItems(2).Text + "")
         End If
 
     End Sub
@@ -156,12 +150,8 @@ Public Class C2Fonction
             ' On attribut les proprietes de Formulaire a l'objet créé aléatoirement 
             FonctionReponse = ListView2.Items.Item(i)
             ' Affecte la valeur (image) du picture à partir des rubriques du .txt
-            Dim ancienneImage1 As Image = Reponse1.Image
-            Dim ancienneImage2 As Image = Reponse2.Image
-            Reponse1.Image = Image.FromFile("" + FonctionReponse.SubItems(0).Text + "")
-            Reponse2.Image = Image.FromFile("" + FonctionReponse.SubItems(1).Text + "")
-            If ancienneImage1 IsNot Nothing Then ancienneImage1.Dispose()
-            If ancienneImage2 IsNot Nothing Then ancienneImage2.Dispose()
+            RemplacerImage(Reponse1, "" + FonctionReponse.SubItems(0).Text + "")
+            RemplacerImage(Reponse2, "" + FonctionReponse.SubItems(1).Text + "")
         End If
 
     End Sub
@@ -170,9 +160,7 @@ Public Class C2Fonction
             ' On attribut les proprietes de Formulaire a l'objet créé aléatoirement 
             FonctionReponse = ListView2.Items.Item(i)
             ' Affecte la valeur (image) du picture à partir des rubriques du .txt
-            Dim ancienneImage As Image = Reponse1.Image
-            Reponse1.Image = Image.FromFile("" + FonctionReponse.SubItems(2).Text + "")
-            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
+            RemplacerImage(Reponse1, "" + FonctionReponse.SubItems(2).Text + "")
         End If
     End Sub
 
@@ -182,4 +170,13 @@ Public Class C2Fonction
         If CInt(Chrono.Text) <= 0 Then Timer1.Stop()
     End Sub
 
+    ''' <summary>
+    ''' Shows the picture from fichier in boite and disposes of the one it replaces, which frees
+    ''' its file and its handle.
+    ''' </summary>
+    Private Sub RemplacerImage(ByVal boite As PictureBox, ByVal fichier As String)
+        Dim ancienne As Image = boite.Image
+        boite.Image = Image.FromFile(fichier)
+        If ancienne IsNot Nothing Then ancienne.Dispose()
+    End Sub
 End Class

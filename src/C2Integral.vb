@@ -147,12 +147,8 @@ Public Class C2Integral
         k = Int(1 * (Rnd() + 0))
         If k = 0 Then
             IntegralQuestion = ListView1.Items(i)
-            Dim oldImage1 As System.Drawing.Image = Question1.Image
-            Dim oldImage2 As System.Drawing.Image = Question2.Image
-            Question1.Image = System.Drawing.Image.FromFile("" & IntegralQuestion.SubItems(0).Text & "")
-            Question2.Image = System.Drawing.Image.FromFile("" & IntegralQuestion.SubItems(1).Text & "")
-            If oldImage1 IsNot Nothing Then oldImage1.Dispose()
-            If oldImage2 IsNot Nothing Then oldImage2.Dispose()
+            RemplacerImage(Question1, "" & IntegralQuestion.SubItems(0).Text & "")
+            RemplacerImage(Question2, "" & IntegralQuestion.SubItems(1).Text & "")
         End If
     End Sub
 
@@ -162,9 +158,7 @@ Public Class C2Integral
         Reponse2.Visible = False
         If k = 0 Then
             IntegralQuestion = ListView1.Items(i)
-            Dim oldImage As System.Drawing.Image = Question1.Image
-            Question1.Image = System.Drawing.Image.FromFile("" & IntegralQuestion.SubItems(2).Text & "")
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            RemplacerImage(Question1, "" & IntegralQuestion.SubItems(2).Text & "")
         End If
     End Sub
 
@@ -178,20 +172,14 @@ Public Class C2Integral
             ' The same row index i is used in both lists, so both files must list the exercises in
             ' the same order.
             IntegralReponse = ListView2.Items(i)
-            Dim oldImage1 As System.Drawing.Image = Reponse1.Image
-            Dim oldImage2 As System.Drawing.Image = Reponse2.Image
-            Reponse1.Image = System.Drawing.Image.FromFile("" & IntegralReponse.SubItems(0).Text & "")
-            Reponse2.Image = System.Drawing.Image.FromFile("" & IntegralReponse.SubItems(1).Text & "")
-            If oldImage1 IsNot Nothing Then oldImage1.Dispose()
-            If oldImage2 IsNot Nothing Then oldImage2.Dispose()
+            RemplacerImage(Reponse1, "" & IntegralReponse.SubItems(0).Text & "")
+            RemplacerImage(Reponse2, "" & IntegralReponse.SubItems(1).Text & "")
         End If
     End Sub
     Private Sub BtnSuiteReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuiteReponse.Click
         If k = 0 Then
             IntegralReponse = ListView2.Items(i)
-            Dim oldImage As System.Drawing.Image = Reponse1.Image
-            Reponse1.Image = System.Drawing.Image.FromFile("" & IntegralReponse.SubItems(2).Text & "")
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            RemplacerImage(Reponse1, "" & IntegralReponse.SubItems(2).Text & "")
         End If
     End Sub
 
@@ -202,5 +190,15 @@ Public Class C2Integral
         If Val(Chrono.Text) <= 0 Then
             Timer1.Stop()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows the picture from fichier in boite and disposes of the one it replaces, which frees
+    ''' its file and its handle.
+    ''' </summary>
+    Private Sub RemplacerImage(ByVal boite As PictureBox, ByVal fichier As String)
+        Dim ancienne As System.Drawing.Image = boite.Image
+        boite.Image = System.Drawing.Image.FromFile(fichier)
+        If ancienne IsNot Nothing Then ancienne.Dispose()
     End Sub
 End Class

@@ -177,12 +177,8 @@ Public Class C2Recurrence
         k = Int(1 * (Rnd() + 0))
         If k = 0 Then
             RecurrenceQuestion = ListView1.Items(i)
-            Dim oldImage As Image = Question1.Image
-            Question1.Image = Image.FromFile("" & RecurrenceQuestion.SubItems(0).Text & "")
-            If oldImage IsNot Nothing Then oldImage.Dispose()
-            oldImage = Question2.Image
-            Question2.Image = Image.FromFile("" & RecurrenceQuestion.SubItems(1).Text & "")
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            RemplacerImage(Question1, "" & RecurrenceQuestion.SubItems(0).Text & "")
+            RemplacerImage(Question2, "" & RecurrenceQuestion.SubItems(1).Text & "")
         End If
     End Sub
     Private Sub BtnQuestionSuivante_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnQuestionSuivante.Click
@@ -191,9 +187,7 @@ Public Class C2Recurrence
         Reponse2.Visible = False
         If k = 0 Then
             RecurrenceQuestion = ListView1.Items(i)
-            Dim oldImage As Image = Question1.Image
-            Question1.Image = Image.FromFile("" & RecurrenceQuestion.SubItems(2).Text & "")
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            RemplacerImage(Question1, "" & RecurrenceQuestion.SubItems(2).Text & "")
         End If
     End Sub
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse1.Click
@@ -207,22 +201,16 @@ Public Class C2Recurrence
             ' Line i of the answer file must match line i of the question file.
             RecurrenceReponse = ListView2.Items(i)
 
-            Dim oldImage As Image = Reponse1.Image
-            Reponse1.Image = Image.FromFile("" & RecurrenceReponse.SubItems(0).Text & "")
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            RemplacerImage(Reponse1, "" & RecurrenceReponse.SubItems(0).Text & "")
 
-            oldImage = Reponse2.Image
-            Reponse2.Image = Image.FromFile("" & RecurrenceReponse.SubItems(1).Text & "")
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            RemplacerImage(Reponse2, "" & RecurrenceReponse.SubItems(1).Text & "")
         End If
     End Sub
 
     Private Sub BtnSuiteReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuiteReponse.Click
         If k = 0 Then
             RecurrenceReponse = ListView2.Items(i)
-            Dim oldImage As Image = Reponse1.Image
-            Reponse1.Image = Image.FromFile("" & RecurrenceReponse.SubItems(2).Text & "")
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            RemplacerImage(Reponse1, "" & RecurrenceReponse.SubItems(2).Text & "")
         End If
     End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
@@ -232,4 +220,13 @@ Public Class C2Recurrence
         If CDbl(Chrono.Text) <= 0 Then Timer1.Stop()
     End Sub
 
+    ''' <summary>
+    ''' Shows the picture from fichier in boite and disposes of the one it replaces, which frees
+    ''' its file and its handle.
+    ''' </summary>
+    Private Sub RemplacerImage(ByVal boite As PictureBox, ByVal fichier As String)
+        Dim ancienne As Image = boite.Image
+        boite.Image = Image.FromFile(fichier)
+        If ancienne IsNot Nothing Then ancienne.Dispose()
+    End Sub
 End Class

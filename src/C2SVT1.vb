@@ -140,9 +140,7 @@ Public Class C2SVT1
             Enonce1.Text = item1.SubItems.Item(0).Text
             Enonce2.Text = item1.SubItems.Item(1).Text
             Enonce3.Text = item1.SubItems.Item(2).Text
-            Dim oldImage1 As System.Drawing.Image = Photo1.Image
-            Photo1.Image = System.Drawing.Image.FromFile("" & item1.SubItems.Item(3).Text & "")
-            If oldImage1 IsNot Nothing Then oldImage1.Dispose()
+            RemplacerImage(Photo1, "" & item1.SubItems.Item(3).Text & "")
             Tampon1.Text = item1.SubItems.Item(4).Text
             Tampon2.Text = item1.SubItems.Item(5).Text
 
@@ -163,9 +161,7 @@ Public Class C2SVT1
             BtnReponse.Text = "Juste"
             BtnReponse.BackColor = Color.LightGreen
             ReponseEnonce.Text = item1.SubItems.Item(5).Text
-            Dim oldImage2 As System.Drawing.Image = Photo2.Image
-            Photo2.Image = System.Drawing.Image.FromFile("" & item1.SubItems.Item(6).Text & "")
-            If oldImage2 IsNot Nothing Then oldImage2.Dispose()
+            RemplacerImage(Photo2, "" & item1.SubItems.Item(6).Text & "")
 
 
         End If
@@ -175,9 +171,7 @@ Public Class C2SVT1
             BtnReponse.Text = "Faux"
             BtnReponse.BackColor = Color.OrangeRed
             ReponseEnonce.Text = item1.SubItems.Item(5).Text
-            Dim oldImage2 As System.Drawing.Image = Photo2.Image
-            Photo2.Image = System.Drawing.Image.FromFile("" & item1.SubItems.Item(6).Text & "")
-            If oldImage2 IsNot Nothing Then oldImage2.Dispose()
+            RemplacerImage(Photo2, "" & item1.SubItems.Item(6).Text & "")
 
 
         End If
@@ -201,9 +195,7 @@ Public Class C2SVT1
                 BtnReponse.Text = "Juste"
                 BtnReponse.BackColor = Color.LightGreen
                 ReponseEnonce.Text = item1.SubItems.Item(5).Text
-                Dim oldImage2 As System.Drawing.Image = Photo2.Image
-                Photo2.Image = System.Drawing.Image.FromFile("" & item1.SubItems.Item(6).Text & "")
-                If oldImage2 IsNot Nothing Then oldImage2.Dispose()
+                RemplacerImage(Photo2, "" & item1.SubItems.Item(6).Text & "")
 
 
             End If
@@ -213,13 +205,20 @@ Public Class C2SVT1
                 BtnReponse.Text = "Faux"
                 BtnReponse.BackColor = Color.OrangeRed
                 ReponseEnonce.Text = item1.SubItems.Item(5).Text
-                Dim oldImage2 As System.Drawing.Image = Photo2.Image
-                Photo2.Image = System.Drawing.Image.FromFile("" & item1.SubItems.Item(6).Text & "")
-                If oldImage2 IsNot Nothing Then oldImage2.Dispose()
+                RemplacerImage(Photo2, "" & item1.SubItems.Item(6).Text & "")
 
 
             End If
         End If
     End Sub
 
+    ''' <summary>
+    ''' Shows the picture from fichier in boite and disposes of the one it replaces, which frees
+    ''' its file and its handle.
+    ''' </summary>
+    Private Sub RemplacerImage(ByVal boite As PictureBox, ByVal fichier As String)
+        Dim ancienne As System.Drawing.Image = boite.Image
+        boite.Image = System.Drawing.Image.FromFile(fichier)
+        If ancienne IsNot Nothing Then ancienne.Dispose()
+    End Sub
 End Class

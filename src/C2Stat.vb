@@ -151,12 +151,8 @@ Public Class C2Stat
         k = Int(1 * (Rnd() + 0))
         If k = 0 Then
             StatQuestion = ListView1.Items(i)
-            Dim ancienQ1 As Image = Question1.Image
-            Dim ancienQ2 As Image = Question2.Image
-            Question1.Image = Image.FromFile("" & StatQuestion.SubItems(0).Text & "")
-            Question2.Image = Image.FromFile("" & StatQuestion.SubItems(1).Text & "")
-            If ancienQ1 IsNot Nothing Then ancienQ1.Dispose()
-            If ancienQ2 IsNot Nothing Then ancienQ2.Dispose()
+            RemplacerImage(Question1, "" & StatQuestion.SubItems(0).Text & "")
+            RemplacerImage(Question2, "" & StatQuestion.SubItems(1).Text & "")
         End If
     End Sub
 
@@ -166,9 +162,7 @@ Public Class C2Stat
         If k = 0 Then
             StatQuestion = ListView1.Items(i)
             ' i is not redrawn, so this shows column 2 of the same question rather than a new one.
-            Dim ancienQ1 As Image = Question1.Image
-            Question1.Image = Image.FromFile("" & StatQuestion.SubItems(2).Text & "")
-            If ancienQ1 IsNot Nothing Then ancienQ1.Dispose()
+            RemplacerImage(Question1, "" & StatQuestion.SubItems(2).Text & "")
         End If
     End Sub
 
@@ -183,21 +177,15 @@ Public Class C2Stat
             ' Row i of the answer file belongs to row i of the question file, so both files must
             ' list their exercises in the same order.
             StatReponse = ListView2.Items(i)
-            Dim ancienR1 As Image = Reponse1.Image
-            Dim ancienR2 As Image = Reponse2.Image
-            Reponse1.Image = Image.FromFile("" & StatReponse.SubItems(0).Text & "")
-            Reponse2.Image = Image.FromFile("" & StatReponse.SubItems(1).Text & "")
-            If ancienR1 IsNot Nothing Then ancienR1.Dispose()
-            If ancienR2 IsNot Nothing Then ancienR2.Dispose()
+            RemplacerImage(Reponse1, "" & StatReponse.SubItems(0).Text & "")
+            RemplacerImage(Reponse2, "" & StatReponse.SubItems(1).Text & "")
         End If
     End Sub
 
     Private Sub BtnSuiteReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuiteReponse.Click
         If k = 0 Then
             StatReponse = ListView2.Items(i)
-            Dim ancienS1 As Image = Reponse1.Image
-            Reponse1.Image = Image.FromFile("" & StatReponse.SubItems(2).Text & "")
-            If ancienS1 IsNot Nothing Then ancienS1.Dispose()
+            RemplacerImage(Reponse1, "" & StatReponse.SubItems(2).Text & "")
         End If
     End Sub
 
@@ -206,5 +194,15 @@ Public Class C2Stat
         ' starting "180" is three minutes. Timer1 stops when the count reaches 0.
         Chrono.Text -= 1
         If Val(Chrono.Text) <= 0 Then Timer1.Stop()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the picture from fichier in boite and disposes of the one it replaces, which frees
+    ''' its file and its handle.
+    ''' </summary>
+    Private Sub RemplacerImage(ByVal boite As PictureBox, ByVal fichier As String)
+        Dim ancienne As Image = boite.Image
+        boite.Image = Image.FromFile(fichier)
+        If ancienne IsNot Nothing Then ancienne.Dispose()
     End Sub
 End Class
