@@ -149,9 +149,9 @@ Partial Public Class FC1SystemeEquation
                 x = Math.Round(dx / d, 2)
                 y = Math.Round(dy / d, 2)
                 Enoncer.Text = "To solve the system by determinant"
-                ' The order matters. Proportional equations have zero cross products, so they never reach this
-                ' first branch and fall through to the -oo/+oo case.
-                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                ' The order matters. Proportional equations have dx = dy = 0, so they never reach
+                ' this first branch and fall through to the -oo/+oo case.
+                If d = 0 And (dx <> 0 Or dy <> 0) Then
                     Tampon1Ok.Text = "no solution"
                     Tampon2Ok.Text = "no solution"
                 ElseIf d = 0 Then
@@ -199,7 +199,7 @@ Partial Public Class FC1SystemeEquation
                 dy = a * c1 - a1 * c
                 x = Math.Round(-dx / d, 2)
                 y = Math.Round(-dy / d, 2)
-                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                If d = 0 And (dx <> 0 Or dy <> 0) Then
                     Tampon1Ok.Text = "no solution"
                     Tampon2Ok.Text = "no solution"
                 ElseIf d = 0 Then
@@ -239,7 +239,7 @@ Partial Public Class FC1SystemeEquation
                 dy = a * c1 - a1 * c
                 x = Math.Round(-dx / d, 2)
                 y = Math.Round(-dy / d, 2)
-                If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                If d = 0 And (dx <> 0 Or dy <> 0) Then
                     Tampon1Ok.Text = "no solution"
                     Tampon2Ok.Text = "no solution"
                 ElseIf d = 0 Then

@@ -39,7 +39,7 @@ Partial Public Class FC1SystemeEquation
 
             'PAS DE SOLUTION  x = dx/0
             If Ordre.Text = 0 Then
-                If (d = 0) And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                If (d = 0) And (dx <> 0 Or dy <> 0) Then
                     ReponseOk.Text = "no solution"
                 ElseIf (d = 0) Then
                     ReponseOk.Text = "S = ]-oo ; +oo["
@@ -77,7 +77,7 @@ Partial Public Class FC1SystemeEquation
 
             'PAS DE SOLUTION  x = dx/0
             If Ordre.Text = 0 Then
-                If (d = 0) And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                If (d = 0) And (dx <> 0 Or dy <> 0) Then
                     ReponseOk.Text = "no solution"
                 ElseIf (d = 0) Then
                     ReponseOk.Text = "S = ]-oo ; +oo["
@@ -125,7 +125,7 @@ Partial Public Class FC1SystemeEquation
 
             'PAS DE SOLUTION  x = dx/0
             If Ordre.Text = 0 Then
-                If (d = 0) And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                If (d = 0) And (dx <> 0 Or dy <> 0) Then
                     ReponseOk.Text = "no solution"
                 ElseIf (d = 0) Then
                     ReponseOk.Text = "S = ]-oo ; +oo["
@@ -244,9 +244,9 @@ Partial Public Class FC1SystemeEquation
                 y = Math.Round(dy / d, 2)
                 Enoncer.Text = "To solve the system by determinant"
 
-                ' Proportional equations also give d = 0, but zero cross products fail this test and they
-                ' fall to the next branch. Example: 2x + 4y = 6 twice gives d = 2 x 4 - 2 x 4 = 0.
-                If (d = 0) And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                ' Proportional equations also give d = 0, but with dx = dy = 0 they fail this test
+                ' and fall to the next branch. Example: 2x + 4y = 6 twice gives d = 2 x 4 - 2 x 4 = 0.
+                If (d = 0) And (dx <> 0 Or dy <> 0) Then
                     Tampon1Ok.Text = "no solution"
                     Tampon2Ok.Text = "no solution"
                 ElseIf (d = 0) Then
@@ -291,7 +291,7 @@ Partial Public Class FC1SystemeEquation
                 Enoncer.Text = "To solve the system by subtitution"
 
 
-                If (d = 0) And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                If (d = 0) And (dx <> 0 Or dy <> 0) Then
                     Tampon1Ok.Text = "no solution"
                     Tampon2Ok.Text = "no solution"
                 ElseIf (d = 0) Then
@@ -332,7 +332,7 @@ Partial Public Class FC1SystemeEquation
                 Enoncer.Text = "To solve the system by linear combination"
 
 
-                If (d = 0) And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                If (d = 0) And (dx <> 0 Or dy <> 0) Then
                     Tampon1Ok.Text = "no solution"
                     Tampon2Ok.Text = "no solution"
                 ElseIf (d = 0) Then

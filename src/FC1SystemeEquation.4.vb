@@ -43,7 +43,7 @@ Partial Public Class FC1SystemeEquation
                 solutiony3.Text = "   = " & y
 
                 If Ordre.Text = 0 Then
-                    If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                    If d = 0 And (dx <> 0 Or dy <> 0) Then
                         ReponseOk.Text = "no solution"
                     Else
                         If d = 0 Then
@@ -73,7 +73,7 @@ Partial Public Class FC1SystemeEquation
                 x = Math.Round(-(b * y + c) / a, 2)
 
                 If Ordre.Text = 0 Then
-                    If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                    If d = 0 And (dx <> 0 Or dy <> 0) Then
                         ReponseOk.Text = "no solution"
                     Else
                         If d = 0 Then
@@ -119,7 +119,7 @@ Partial Public Class FC1SystemeEquation
                 x = Math.Round(-(-b1 * c + b * c1) / (-b1 * a + b * a1), 2)
 
                 If Ordre.Text = 0 Then
-                    If d = 0 And (a * c1 - a1 * c <> 0 Or b * c1 - b1 * c <> 0) Then
+                    If d = 0 And (dx <> 0 Or dy <> 0) Then
                         ReponseOk.Text = "no solution"
                     Else
                         If d = 0 Then
