@@ -2,8 +2,6 @@ Public Class FC1CalculeLitteral
 
     Private Sub C1NbRelatif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The countdown only starts once a mode is chosen.
-        Timer1.Stop()
-
         Chrono.Text = "180"
         ImageRater.Visible = False
         ImageTrouver.Visible = False

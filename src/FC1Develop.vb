@@ -11,7 +11,6 @@ Public Class FC1Develop
     ''' </summary>
     Private Sub C1Develop_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The countdown only starts once a lesson is chosen or Next is pressed.
-        Timer1.Stop()
         Chrono.Text = "180"
         ImageRater.Visible = False
         ImageTrouver.Visible = False

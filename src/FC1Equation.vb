@@ -11,7 +11,7 @@ Public Class FC1Equation
     ''' </summary>
     Private Sub C1Equation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Timer1.Stop()
+        ' The countdown only starts once a lesson is chosen or Next is pressed.
         ' Timer1 ticks every 1000 ms and each tick takes 1 from this text, so 180 gives 180
         ' seconds.
         Chrono.Text = "180"

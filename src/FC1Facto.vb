@@ -7,7 +7,6 @@ Public Class FC1Facto
     '########## 1er formulaire #########
     Private Sub C1Facto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The countdown only starts once a lesson is chosen or Next is pressed.
-        Timer1.Stop()
         Chrono.Text = "180"
         ImageRater.Visible = False
         ImageTrouver.Visible = False
