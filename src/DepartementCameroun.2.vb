@@ -42,7 +42,9 @@ Partial Public Class DepartementCameroun
         BtnSuivant.Text = "Suivant"
         ' Clears the previous pick before anything is reset, so every button can raise a change
         ' event for the new question.
-        DecocherReponses(Me)
+        For Each r As RadioButton In Controls.OfType(Of RadioButton)()
+            r.Checked = False
+        Next
         Timer1.Start()
         ' The countdown restarts from "30" on every click, even if the timer was still running
         ' from an unanswered question.
@@ -198,14 +200,6 @@ Partial Public Class DepartementCameroun
         If nombreAleatoire1 = 57 Then Tampon1.Text = "KupeManenguba"
         If nombreAleatoire1 = 58 Then Tampon1.Text = "Lebialem"
 
-    End Sub
-
-    Private Sub DecocherReponses(ByVal parent As System.Windows.Forms.Control)
-        For Each c As System.Windows.Forms.Control In parent.Controls
-            Dim r As System.Windows.Forms.RadioButton = TryCast(c, System.Windows.Forms.RadioButton)
-            If r IsNot Nothing Then r.Checked = False
-            DecocherReponses(c)
-        Next
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
