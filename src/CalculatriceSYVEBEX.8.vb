@@ -113,11 +113,6 @@ Partial Public Class CalculatriceSYVEBEX
         End If
         If Choix.SelectedIndex = 12 Then
             If ValeurACalculer.SelectedIndex = 1 Then
-                If Nbre1.Text = "" Or Entree1.Text = "" Then
-                    BtnValider.Enabled = False
-                Else
-                    BtnValider.Enabled = True
-                End If
                 If Nbre1.Text = "0" Or Nbre1.Text = "" Or Entree1.Text = "" Then
                     BtnValider.Enabled = False
                 Else
@@ -125,11 +120,6 @@ Partial Public Class CalculatriceSYVEBEX
                 End If
             End If
             If ValeurACalculer.SelectedIndex = 2 Or ValeurACalculer.SelectedIndex = 3 Or ValeurACalculer.SelectedIndex = 4 Or ValeurACalculer.SelectedIndex = 5 Or ValeurACalculer.SelectedIndex = 6 Then
-                If Nbre1.Text = "" Or Nbre2.Text = "" Or Entree1.Text = "" Or Entree2.Text = "" Then
-                    BtnValider.Enabled = False
-                Else
-                    BtnValider.Enabled = True
-                End If
                 If Nbre1.Text = "0" Or Nbre2.Text = "0" Or Nbre1.Text = "" Or Nbre2.Text = "" Or Entree1.Text = "" Or Entree2.Text = "" Then
                     BtnValider.Enabled = False
                 Else
