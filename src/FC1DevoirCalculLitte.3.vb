@@ -112,7 +112,7 @@ Partial Public Class FC1DevoirCalculLitte
                 ' Math.Abs with a literal "x-" avoids a double sign. With the numbers above, -5 +
                 ' -7 = -12 gives "P = 42x-12y", not "42x+-12y".
                 Tampon1Ok.Text = TableauLettre(ElementLettre).ToString() & " = " & (Int(EntierX1) + Int(EntierA2)).ToString() & "x-" & Math.Abs(Int(Int(EntierY1) + Int(EntierB2))).ToString() & "y" 'ecrase la réponse à chaque tampon
-            ElseIf (Int(EntierY1) + Int(EntierB2)) >= 0 Then
+            Else
                 Tampon1Ok.Text = TableauLettre(ElementLettre).ToString() & " = " & (Int(EntierX1) + Int(EntierA2)).ToString() & "x+" & Int(Int(EntierY1) + Int(EntierB2)).ToString() & "y" 'ecrase la réponse à chaque tampon
             End If
 

@@ -116,7 +116,7 @@ Partial Public Class FC1DevoirCalculLitte
             If Int(NombreSomme12) + Int(NombreSomme14) < 0 Then
                 Tampon1Ok.Text = alpha(v).ToString & " = " & Int(NombreSomme11) + Int(NombreSomme13) & "x-" & Math.Abs(Int(Int(NombreSomme12) + Int(NombreSomme14))).ToString & "y"
 
-            ElseIf Int(NombreSomme12) + Int(NombreSomme14) >= 0 Then
+            Else
                 Tampon1Ok.Text = alpha(v).ToString & " = " & Int(NombreSomme11) + Int(NombreSomme13) & "x+" & Int(Int(NombreSomme12) + Int(NombreSomme14)) & "y"
 
             End If
