@@ -12,8 +12,8 @@ Public Module Lessons
         Return Ctl(f, name).Visible
     End Function
 
-    ''' <summary>Brings forward the menu tab that holds the control, as the user does before using it.</summary>
-    Private Sub ShowTab(ByVal f As Form, ByVal name As String)
+    ''' <summary>Brings forward the tab (of a menu or a lesson) that holds the control, as the user does before using it.</summary>
+    Public Sub ShowTab(ByVal f As Form, ByVal name As String)
         Dim p = Ctl(f, name).Parent
         While p IsNot Nothing
             If TypeOf p Is TabPage Then DirectCast(p.Parent, TabControl).SelectedTab = DirectCast(p, TabPage)
@@ -507,13 +507,6 @@ Public Class GeneratedMathsTests
         Next
     End Sub
 
-    ''' <summary>Brings forward the tab of a lesson that holds the control.</summary>
-    Private Shared Sub OnTabOf(ByVal f As Form, ByVal name As String)
-        Dim page = DirectCast(Ctl(f, name).Parent, TabPage)
-        DirectCast(page.Parent, TabControl).SelectedTab = page
-        Application.DoEvents()
-    End Sub
-
     <Fact>
     Public Sub ALimitAtMinusInfinityShowsMinusInfinityAsItsBound()
         Choose(Secondaire(), "MathsSecondaire", "Les limites")
@@ -531,8 +524,7 @@ Public Class GeneratedMathsTests
     Public Sub AnEmptyLimitAnswerIsWrongBeforeAnyFunctionIsDrawn()
         Choose(Secondaire(), "MathsSecondaire", "Les limites")
         Dim f = OpenForm(Of WindowsApplication1.C2Limite)()
-        OnTabOf(f, "BtnReponse2")
-        Click(f, "BtnReponse2")
+        Press(f, "BtnReponse2")
         Assert.Equal("x", Ctl(f, "appreciation2").Text)
     End Sub
 
@@ -540,7 +532,7 @@ Public Class GeneratedMathsTests
     Public Sub ADenominatorFallingThroughItsRootGivesPlusInfinityLeftAndMinusInfinityRight()
         Choose(Secondaire(), "MathsSecondaire", "Les limites")
         Dim f = OpenForm(Of WindowsApplication1.C2Limite)()
-        OnTabOf(f, "BtnOperation3")
+        ShowTab(f, "BtnOperation3")
         For draw = 1 To 20000 ' (ax + b)/(-a1x + b1): the numerator is positive at the root b1/a1
             Click(f, "BtnOperation3")
             If Ctl(f, "Deno").Text.StartsWith("-") Then Exit For
@@ -555,13 +547,11 @@ Public Class GeneratedMathsTests
     Public Sub TheCombinationDrillIsStillOpenAfterThirtySeconds()
         Choose(Secondaire(), "MathsSecondaire", "Dénombrement")
         Dim f = OpenForm(Of WindowsApplication1.C2Denombrement)()
-        OnTabOf(f, "BtnOperation2")
-        Click(f, "BtnOperation2")
+        Press(f, "BtnOperation2")
         Tick(f, "Timer1", 30)
         Assert.Equal("", Ctl(f, "appreciation2").Text)
         Assert.True(Shows(f, "masque2"))
-        OnTabOf(f, "BtnOperation3")
-        Click(f, "BtnOperation3")
+        Press(f, "BtnOperation3")
         Tick(f, "Timer1", 30)
         Assert.True(Shows(f, "masque3"), "the factorial drill")
     End Sub
