@@ -379,19 +379,6 @@ Public Class GeneratedMathsTests
     End Sub
 
     <Fact>
-    Public Sub TheDevelopLessonsCountNoTimeBeforeALessonIsChosen()
-        Choose(Secondaire(), "Maths43", "Dévlopper réduire")
-        Choose(Secondary(), "MathsSecondary", "to develop - to reduce")
-        Dim stopAt = Now.AddMilliseconds(1600)
-        While Now < stopAt
-            Application.DoEvents()
-        End While
-        Assert.Equal("180", Ctl(OpenForm(Of WindowsApplication1.C1Develop)(), "Chrono").Text)
-        Assert.Equal("180", Ctl(OpenForm(Of WindowsApplication1.FC1Develop)(), "Chrono").Text)
-    End Sub
-
-
-    <Fact>
     Public Sub AnEquationWithTheUnknownOnBothSidesHasOneSolution()
         Choose(Secondaire(), "Maths43", "Les équations")
         Choose(Secondary(), "MathsSecondary", "Equation")
@@ -641,11 +628,11 @@ Public Class GeneratedMathsTests
     End Sub
 
     <Fact>
-    Public Sub TheOtherLessonsCountNoTimeBeforeALessonIsChosen()
-        For Each entry In {"Les équations", "Les racines carrées", "Calcule littéral", "Propriété de Thalès", "Triangle rectangle-Trigonométrie", "Système d'équations"}
+    Public Sub TheLessonsCountNoTimeBeforeALessonIsChosen()
+        For Each entry In {"Dévlopper réduire", "Les équations", "Les racines carrées", "Calcule littéral", "Propriété de Thalès", "Triangle rectangle-Trigonométrie", "Système d'équations"}
             Choose(Secondaire(), "Maths43", entry)
         Next
-        For Each entry In {"Equation", "Square root", "literal calculation", "Property of Thales", "Property of pythagore", "System of equations"}
+        For Each entry In {"to develop - to reduce", "Equation", "Square root", "literal calculation", "Property of Thales", "Property of pythagore", "System of equations"}
             Choose(Secondary(), "MathsSecondary", entry)
         Next
         MyProject.Forms.FC1F1Physics.Visible = True ' as the menu's hidden "Physics Form 1" button opens it
@@ -653,7 +640,8 @@ Public Class GeneratedMathsTests
         While Now < stopAt
             Application.DoEvents()
         End While
-        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1Equation)(), OpenForm(Of WindowsApplication1.FC1Equation)(),
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1Develop)(), OpenForm(Of WindowsApplication1.FC1Develop)(),
+                                  OpenForm(Of WindowsApplication1.C1Equation)(), OpenForm(Of WindowsApplication1.FC1Equation)(),
                                   OpenForm(Of WindowsApplication1.C1RacineCarre)(), OpenForm(Of WindowsApplication1.FC1RacineCarre)(),
                                   OpenForm(Of WindowsApplication1.C1CalculeLitteral)(), OpenForm(Of WindowsApplication1.FC1CalculeLitteral)(),
                                   OpenForm(Of WindowsApplication1.C1ProprieteThales)(), OpenForm(Of WindowsApplication1.FC1ProprieteThales)(),
@@ -663,6 +651,7 @@ Public Class GeneratedMathsTests
             Assert.Equal(f.Name & " 180", f.Name & " " & Ctl(f, "Chrono").Text)
         Next
     End Sub
+
 End Class
 
 Public Class SimulationTests
