@@ -213,6 +213,37 @@ Public Class LevelQuizTests
         Next
     End Sub
 
+    ''' <summary>Issue 23: with a question file of two different rows, picking the level and "suivant" both ask the last row too.</summary>
+    <Theory>
+    <InlineData("Antonyme-Synonyme-Homonyme", "C1DevoirAntoSynoHomo", "QuestionAntoSynoHomo.txt")>
+    <InlineData("Les articles et le genre", "C1DevoirArticleGenre", "QuestionArticleGenre.txt")>
+    <InlineData("L'analyse grammaticale", "C1DevoirAnalyseGrammaticale", "QuestionLettreMot.txt")>
+    <InlineData("L'orthographe des adverbes", "C1DevoirOrthographeAdverbe", "QuestionLettreMot.txt")>
+    <InlineData("Le futur simple de l'indicatif", "C1DevoirFuturSimpleIndicatif", "QuestionFuturSimpleIndicatif.txt")>
+    <InlineData("L'imparfait de l'indicatif", "C1DevoirImparfaitSimpleIndicatif", "QuestionImparfaitSimpleIndicatif.txt")>
+    Public Sub TheLastQuestionOfTheFileIsAsked(ByVal entry As String, ByVal formName As String, ByVal dataFile As String)
+        Dim path = Data & "Questionnaire\Devoir\" & dataFile, shipped = File.ReadAllBytes(path)
+        Dim first = File.ReadAllLines(path)(0)
+        File.WriteAllLines(path, {first, String.Join("|", first.Split("|"c).Select(Function(s) s & "2"))})
+        Try
+            Dim f = AtLevel("DevoirsFrancais65", entry, formName, 0), niveau = CType(Ctl(f, "NiveauFait"), ComboBox)
+            Dim picked As New HashSet(Of String), nexts As New HashSet(Of String)
+            For k = 1 To 30
+                niveau.SelectedIndex = -1
+                niveau.SelectedIndex = 0
+                picked.Add(Ctl(f, "OperationFait").Text)
+                Answer(f, "x")
+                Click(f, "BtnOperation")
+                nexts.Add(Ctl(f, "OperationFait").Text)
+            Next
+            Assert.Equal(2, picked.Count)
+            Assert.Equal(2, nexts.Count)
+        Finally
+            CloseAll()
+            File.WriteAllBytes(path, shipped)
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>(d) Word problems with generated numbers: the answer is the value with its unit.</summary>
@@ -377,90 +408,6 @@ Public Class AlgebraTests
         AssertRight(f, a)
     End Sub
 
-End Class
-
-''' <summary>(f) Geometry on a figure: the figure is shown and the answer marked.</summary>
-Public Class GeometryTests
-    Inherits DevoirCycle1Base
-
-    <Theory>
-    <InlineData("La symétrie par rapport à un point", "C1DevoirSymetriePoint", "C1QuestionSymetriePoint.txt")>
-    <InlineData("La symétrie par rapport à une droite", "C1DevoirSymetrieDroite", "C1QuestionSymetrieDroite.txt")>
-    <InlineData("Les droites et segments", "C1DevoirDroiteSegment", "C1QuestionDroiteSegment.txt")>
-    Public Sub TheQuestionOnTheFigureIsMarked(ByVal entry As String, ByVal formName As String, ByVal dataFile As String)
-        Dim f = FromMenu("DevoirsMaths65", entry, formName), expected = Shipped(dataFile, 1)
-        Assert.NotNull(CType(Ctl(f, "Figure"), PictureBox).Image)
-        Answer(f, expected)
-        AssertRight(f, expected)
-    End Sub
-
-    <Fact>
-    Public Sub TheMissingAngleOfATriangle()
-        Dim f = AtLevelAsking("DevoirsMaths65", "Les angles", "C1DevoirAngle", 0, "^Calcule la mesure")
-        Dim shown = {"AnglesB", "AnglesC", "AnglesA2", "AnglesB2", "AnglesC2"}.Select(Function(n) Ctl(f, n).Text).Where(Function(s) s <> "").Select(Function(s) CInt(s.TrimEnd("°"c))).ToList()
-        Dim a = (If(shown.Count = 1, 90, 180) - shown.Sum()) & "°"
-        Answer(f, a)
-        AssertRight(f, a)
-    End Sub
-
-End Class
-
-''' <summary>The countdown and the answer button, as every homework form runs them.</summary>
-Public Class HomeworkTimingTests
-    Inherits DevoirCycle1Base
-
-    <Fact>
-    Public Sub TimeOutLogsAFailure()
-        Dim f = Hold(FromMenu("DevoirsFrancais65", "Les accords", "C1DevoirAccord"))
-        Tick(f, "Timer1", CInt(Shipped("OptionResultat.txt", 2)) - 1)
-        Assert.False(File.Exists(Results))
-        Tick(f, "Timer1")
-        Assert.True(Ctl(f, "TempsFini").Visible)
-        Assert.False(Ctl(f, "Reponse").Enabled)
-        Dim row = Rows().Single()
-        Assert.Equal({Shipped("OptionResultat.txt", 0, 1), Shipped("OptionResultat.txt", 2), Shipped("OptionResultat.txt", 1, 1)}, {row(10), row(11), row(12)})
-        Assert.Equal(Shipped("QuestionAccord.txt", 3), Decrypt(row(7)))
-    End Sub
-
-    <Fact>
-    Public Sub AnEmptyAnswerLeavesTheAnswerButtonDisabled()
-        Dim f = FromMenu("DevoirsMaths65", "La symétrie par rapport à un point", "C1DevoirSymetriePoint")
-        Assert.False(Ctl(f, "BtnReponse").Enabled)
-        Type(f, "Reponse", Shipped("C1QuestionSymetriePoint.txt", 1))
-        Assert.True(Ctl(f, "BtnReponse").Enabled)
-    End Sub
-
-    ''' <summary>Issue 23: with a question file of two different rows, picking the level and "suivant" both ask the last row too.</summary>
-    <Theory>
-    <InlineData("Antonyme-Synonyme-Homonyme", "C1DevoirAntoSynoHomo", "QuestionAntoSynoHomo.txt")>
-    <InlineData("Les articles et le genre", "C1DevoirArticleGenre", "QuestionArticleGenre.txt")>
-    <InlineData("L'analyse grammaticale", "C1DevoirAnalyseGrammaticale", "QuestionLettreMot.txt")>
-    <InlineData("L'orthographe des adverbes", "C1DevoirOrthographeAdverbe", "QuestionLettreMot.txt")>
-    <InlineData("Le futur simple de l'indicatif", "C1DevoirFuturSimpleIndicatif", "QuestionFuturSimpleIndicatif.txt")>
-    <InlineData("L'imparfait de l'indicatif", "C1DevoirImparfaitSimpleIndicatif", "QuestionImparfaitSimpleIndicatif.txt")>
-    Public Sub TheLastQuestionOfTheFileIsAsked(ByVal entry As String, ByVal formName As String, ByVal dataFile As String)
-        Dim path = Data & "Questionnaire\Devoir\" & dataFile, shipped = File.ReadAllBytes(path)
-        Dim first = File.ReadAllLines(path)(0)
-        File.WriteAllLines(path, {first, String.Join("|", first.Split("|"c).Select(Function(s) s & "2"))})
-        Try
-            Dim f = AtLevel("DevoirsFrancais65", entry, formName, 0), niveau = CType(Ctl(f, "NiveauFait"), ComboBox)
-            Dim picked As New HashSet(Of String), nexts As New HashSet(Of String)
-            For k = 1 To 30
-                niveau.SelectedIndex = -1
-                niveau.SelectedIndex = 0
-                picked.Add(Ctl(f, "OperationFait").Text)
-                Answer(f, "x")
-                Click(f, "BtnOperation")
-                nexts.Add(Ctl(f, "OperationFait").Text)
-            Next
-            Assert.Equal(2, picked.Count)
-            Assert.Equal(2, nexts.Count)
-        Finally
-            CloseAll()
-            File.WriteAllBytes(path, shipped)
-        End Try
-    End Sub
-
     ''' <summary>Issue 23: a reduction whose y terms cancel expects "+0y", as the other sums are written, and not the previous exercise's answer.</summary>
     <Fact>
     Public Sub AReductionWhoseYTermsCancelIsMarkedRight()
@@ -533,6 +480,59 @@ Public Class HomeworkTimingTests
         Next
         Assert.True(plusAfterPlus1, "a positive first number is never followed by another")
         Assert.True(plusAfterPlus2, "a positive second number is never followed by another")
+    End Sub
+
+End Class
+
+''' <summary>(f) Geometry on a figure: the figure is shown and the answer marked.</summary>
+Public Class GeometryTests
+    Inherits DevoirCycle1Base
+
+    <Theory>
+    <InlineData("La symétrie par rapport à un point", "C1DevoirSymetriePoint", "C1QuestionSymetriePoint.txt")>
+    <InlineData("La symétrie par rapport à une droite", "C1DevoirSymetrieDroite", "C1QuestionSymetrieDroite.txt")>
+    <InlineData("Les droites et segments", "C1DevoirDroiteSegment", "C1QuestionDroiteSegment.txt")>
+    Public Sub TheQuestionOnTheFigureIsMarked(ByVal entry As String, ByVal formName As String, ByVal dataFile As String)
+        Dim f = FromMenu("DevoirsMaths65", entry, formName), expected = Shipped(dataFile, 1)
+        Assert.NotNull(CType(Ctl(f, "Figure"), PictureBox).Image)
+        Answer(f, expected)
+        AssertRight(f, expected)
+    End Sub
+
+    <Fact>
+    Public Sub TheMissingAngleOfATriangle()
+        Dim f = AtLevelAsking("DevoirsMaths65", "Les angles", "C1DevoirAngle", 0, "^Calcule la mesure")
+        Dim shown = {"AnglesB", "AnglesC", "AnglesA2", "AnglesB2", "AnglesC2"}.Select(Function(n) Ctl(f, n).Text).Where(Function(s) s <> "").Select(Function(s) CInt(s.TrimEnd("°"c))).ToList()
+        Dim a = (If(shown.Count = 1, 90, 180) - shown.Sum()) & "°"
+        Answer(f, a)
+        AssertRight(f, a)
+    End Sub
+
+End Class
+
+''' <summary>The countdown and the answer button, as every homework form runs them.</summary>
+Public Class HomeworkTimingTests
+    Inherits DevoirCycle1Base
+
+    <Fact>
+    Public Sub TimeOutLogsAFailure()
+        Dim f = Hold(FromMenu("DevoirsFrancais65", "Les accords", "C1DevoirAccord"))
+        Tick(f, "Timer1", CInt(Shipped("OptionResultat.txt", 2)) - 1)
+        Assert.False(File.Exists(Results))
+        Tick(f, "Timer1")
+        Assert.True(Ctl(f, "TempsFini").Visible)
+        Assert.False(Ctl(f, "Reponse").Enabled)
+        Dim row = Rows().Single()
+        Assert.Equal({Shipped("OptionResultat.txt", 0, 1), Shipped("OptionResultat.txt", 2), Shipped("OptionResultat.txt", 1, 1)}, {row(10), row(11), row(12)})
+        Assert.Equal(Shipped("QuestionAccord.txt", 3), Decrypt(row(7)))
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyAnswerLeavesTheAnswerButtonDisabled()
+        Dim f = FromMenu("DevoirsMaths65", "La symétrie par rapport à un point", "C1DevoirSymetriePoint")
+        Assert.False(Ctl(f, "BtnReponse").Enabled)
+        Type(f, "Reponse", Shipped("C1QuestionSymetriePoint.txt", 1))
+        Assert.True(Ctl(f, "BtnReponse").Enabled)
     End Sub
 
 End Class
