@@ -22,7 +22,7 @@ Public Module Lessons
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Clicks a button of a menu, on whatever tab it stands.</summary>
+    ''' <summary>Clicks a button of a menu or a lesson, on whatever tab it stands.</summary>
     Public Sub Press(ByVal menu As Form, ByVal button As String)
         ShowTab(menu, button)
         Click(menu, button)
