@@ -61,6 +61,7 @@ Public Class FC2_Psd
         signe1(i + 0) = "-"
         ' The arrays have three slots (0 to 2), so writing at i + 1 stays in range while i is 0 or
         ' 1; after the pick below only slots 0 and 1 are read.
+        ' Nothing writes these tables again, and every draw reads them.
         signe1(i + 1) = "+"
 
         signe2(y + 0) = "-"
@@ -116,15 +117,6 @@ Public Class FC2_Psd
         observation.Visible = False
         racine.Visible = False
         EnsembleSolution.Visible = False
-
-        signe1(0) = "-"
-        signe1(1) = "+"
-
-        signe2(0) = "-"
-        signe2(1) = "+"
-
-        signe3(0) = "-"
-        signe3(1) = "+"
 
         'initialisation des nombres a utiliser
         Randomize()
