@@ -196,9 +196,7 @@ Public Class AutoEcoleIntersection1Revision
             i = ListView1.Items.Count
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items.Item(i) 'Prend au hasard une ligne du listview 1
-            Dim ancienneImage As Image = VoitureHDG1.Image
-            VoitureHDG1.Image = Image.FromFile("" & item1.SubItems(0).Text & "") 'Impression de la voiture présente dans la ligne choisie au hasard, case 1
-            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
+            RemplacerImage(VoitureHDG1, "" & item1.SubItems(0).Text & "") 'Impression de la voiture présente dans la ligne choisie au hasard, case 1
             i1 = ListView2.Items.Count
             i1 = Int(i1 * (Rnd() + 0)) 'Donne un nombre au hasard entre 0 et le nombre de lignes du listview 2'
             item2 = ListView2.Items.Item(i1) 'Prend au hasard une ligne du listview 2
@@ -217,9 +215,7 @@ Public Class AutoEcoleIntersection1Revision
             i = ListView1.Items.Count
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items.Item(i) 'Prend au hasard une ligne du listview 1
-            Dim ancienneImage As Image = VoitureVHB1.Image
-            VoitureVHB1.Image = Image.FromFile("" & item1.SubItems(1).Text & "") 'Impression de la voiture présente dans la ligne choisie au hasard, case 2
-            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
+            RemplacerImage(VoitureVHB1, "" & item1.SubItems(1).Text & "") 'Impression de la voiture présente dans la ligne choisie au hasard, case 2
             i1 = ListView2.Items.Count
             i1 = Int(i1 * (Rnd() + 0))
             item2 = ListView2.Items.Item(i1)
@@ -238,9 +234,7 @@ Public Class AutoEcoleIntersection1Revision
             i = ListView1.Items.Count
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items.Item(i) 'Prend au hasard une ligne du listview 1
-            Dim ancienneImage As Image = VoitureHGD1.Image
-            VoitureHGD1.Image = Image.FromFile("" & item1.SubItems(3).Text & "") 'Impression de la voiture présente dans la ligne choisie au hasard, case 4
-            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
+            RemplacerImage(VoitureHGD1, "" & item1.SubItems(3).Text & "") 'Impression de la voiture présente dans la ligne choisie au hasard, case 4
             k = Int(2 * (Rnd() + 0))
             If k = 0 Then
                 VoitureHGD1.Location = New Point(15, 340)
@@ -256,9 +250,7 @@ Public Class AutoEcoleIntersection1Revision
             i = ListView1.Items.Count
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items.Item(i) 'Prend au hasard une ligne du listview 1
-            Dim ancienneImage As Image = VoitureVBH1.Image
-            VoitureVBH1.Image = Image.FromFile("" & item1.SubItems(2).Text & "") 'Impression de la voiture présente dans la ligne choisie au hasard, case 3
-            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
+            RemplacerImage(VoitureVBH1, "" & item1.SubItems(2).Text & "") 'Impression de la voiture présente dans la ligne choisie au hasard, case 3
             k = Int(2 * (Rnd() + 0))
             If k = 0 Then
                 VoitureVBH1.Location = New Point(580, 650)

@@ -513,10 +513,8 @@ Public Class AutoEcoleIntersection3Revision
     ''' </summary>
     Private Sub Tourner(ByVal voiture As PictureBox, ByVal fichier As String)
         If Object.Equals(voiture.Tag, fichier) Then Exit Sub
-        Dim ancienneImage As Image = voiture.Image
-        voiture.Image = Image.FromFile(fichier)
+        RemplacerImage(voiture, fichier)
         voiture.Tag = fichier
-        If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
     End Sub
 
     ''' <summary>

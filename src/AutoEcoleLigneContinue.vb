@@ -237,9 +237,7 @@ Public Class AutoEcoleLigneContinue
             i = ListView1.Items.Count
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items(i)
-            Dim ancienneImage As Image = Voiture1.Image
-            Voiture1.Image = Bitmap.FromFile("" & item1.SubItems(0).Text & "")
-            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
+            RemplacerImage(Voiture1, "" & item1.SubItems(0).Text & "")
 
             i1 = ListView2.Items.Count
             i1 = Int(i1 * (Rnd() + 0))
@@ -271,9 +269,7 @@ Public Class AutoEcoleLigneContinue
             i = ListView1.Items.Count
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items(i)
-            Dim ancienneImage As Image = Voiture2.Image
-            Voiture2.Image = Bitmap.FromFile("" & item1.SubItems(1).Text & "")
-            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
+            RemplacerImage(Voiture2, "" & item1.SubItems(1).Text & "")
 
 
             i1 = ListView2.Items.Count
@@ -308,9 +304,7 @@ Public Class AutoEcoleLigneContinue
             i = ListView1.Items.Count
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items(i)
-            Dim ancienneImage As Image = VoiturePrincipale1.Image
-            VoiturePrincipale1.Image = Bitmap.FromFile("" & item1.SubItems(3).Text & "")
-            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
+            RemplacerImage(VoiturePrincipale1, "" & item1.SubItems(3).Text & "")
 
             k = Int(2 * (Rnd() + 0))
             If k = 0 Then
@@ -335,9 +329,7 @@ Public Class AutoEcoleLigneContinue
             i = ListView1.Items.Count
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items(i)
-            Dim ancienneImage As Image = VoiturePrincipale2.Image
-            VoiturePrincipale2.Image = Bitmap.FromFile("" & item1.SubItems(4).Text & "")
-            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
+            RemplacerImage(VoiturePrincipale2, "" & item1.SubItems(4).Text & "")
 
             k = Int(2 * (Rnd() + 0))
             If k = 0 Then

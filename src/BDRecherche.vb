@@ -562,9 +562,7 @@ Public Class BDRecherche
         'Image choose 
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             Colonne6.Text = OpenFileDialog1.FileName
-            Dim ancienneImage As Image = ImageRecherche.Image
-            ImageRecherche.Image = Image.FromFile("" + Colonne6.Text + "")
-            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
+            RemplacerImage(ImageRecherche, "" + Colonne6.Text + "")
 
         End If
 

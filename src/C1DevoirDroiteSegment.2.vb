@@ -476,9 +476,7 @@ Partial Public Class C1DevoirDroiteSegment
 
         If Tirage = 0 Then
 
-            Dim ancienneFigure As Image = Figure.Image
-            Figure.Image = Image.FromFile("" + ListView6.Items(0).SubItems(2).Text + "") ' la figure
-            If ancienneFigure IsNot Nothing Then ancienneFigure.Dispose()
+            RemplacerImage(Figure, "" + ListView6.Items(0).SubItems(2).Text + "") ' la figure
 
             AB = Int(70 * (Rnd() + 0)) + 10
 

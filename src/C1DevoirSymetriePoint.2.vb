@@ -492,9 +492,7 @@ Partial Public Class C1DevoirSymetriePoint
         Randomize()
         Dim parr As Integer = (Int((1 - 0) * (Rnd() + 0)))
         If parr = 0 Then
-            Dim ancienneImage As Image = Figure.Image
-            Figure.Image = Image.FromFile(("" & ListView6.Items(0).SubItems(1).Text & ""))
-            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
+            RemplacerImage(Figure, ("" & ListView6.Items(0).SubItems(1).Text & ""))
             AB = Int(70 * (Rnd() + 0)) + 10
             i = ListView5.Items.Count
             i = (Int(i * (Rnd() + 0)))

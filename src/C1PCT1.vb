@@ -173,8 +173,8 @@ Public Class C1PCT1
             BaryQuestion = ListView1.Items.Item(i)               'lance le nbre aleatoire
             ' Image.FromFile throws if the path in the cell does not exist, and there is no
             ' handler here.
-            ChargerImage(Question1, "" & BaryQuestion.SubItems.Item(0).Text & "")
-            ChargerImage(Question2, "" & BaryQuestion.SubItems.Item(1).Text & "")
+            RemplacerImage(Question1, "" & BaryQuestion.SubItems.Item(0).Text & "")
+            RemplacerImage(Question2, "" & BaryQuestion.SubItems.Item(1).Text & "")
         End If
     End Sub
 
@@ -185,7 +185,7 @@ Public Class C1PCT1
             ' This reuses the i drawn by the last Question click, so the follow-up comes from the
             ' same row.
             BaryQuestion = ListView1.Items.Item(i)
-            ChargerImage(Question1, "" & BaryQuestion.SubItems.Item(2).Text & "")
+            RemplacerImage(Question1, "" & BaryQuestion.SubItems.Item(2).Text & "")
 
         End If
     End Sub
@@ -204,8 +204,8 @@ Public Class C1PCT1
             ' belong to line n of the question file.
             BaryReponse = ListView2.Items.Item(i)
 
-            ChargerImage(Reponse1, "" & BaryReponse.SubItems.Item(0).Text & "")
-            ChargerImage(Reponse2, "" & BaryReponse.SubItems.Item(1).Text & "")
+            RemplacerImage(Reponse1, "" & BaryReponse.SubItems.Item(0).Text & "")
+            RemplacerImage(Reponse2, "" & BaryReponse.SubItems.Item(1).Text & "")
         End If
     End Sub
 
@@ -215,7 +215,7 @@ Public Class C1PCT1
 
             BaryReponse = ListView2.Items.Item(i)
 
-            ChargerImage(Reponse1, "" & BaryReponse.SubItems.Item(2).Text & "")
+            RemplacerImage(Reponse1, "" & BaryReponse.SubItems.Item(2).Text & "")
 
         End If
     End Sub
@@ -227,11 +227,5 @@ Public Class C1PCT1
         ' three minutes. The timer stops when the answer is shown, or at zero.
         Chrono.Text -= 1
         If Val(Chrono.Text) <= 0 Then Timer1.Stop()
-    End Sub
-
-    Private Sub ChargerImage(ByVal cible As PictureBox, ByVal fichier As String)
-        Dim ancienne As Image = cible.Image
-        cible.Image = Image.FromFile(fichier)
-        If ancienne IsNot Nothing Then ancienne.Dispose()
     End Sub
 End Class

@@ -161,12 +161,6 @@ Public Class C2Logarithme
     End Sub
 
 
-    Private Sub RemplacerImage(ByVal boite As PictureBox, ByVal fichier As String)
-        Dim ancienne As System.Drawing.Image = boite.Image
-        boite.Image = System.Drawing.Image.FromFile(fichier)
-        If ancienne IsNot Nothing Then ancienne.Dispose()
-    End Sub
-
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Chrono.Text is converted to a number implicitly. Timer1 stops when the count reaches
         ' zero.

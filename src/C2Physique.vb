@@ -223,10 +223,4 @@ Public Class C2Physique
         End With
     End Sub
 
-    Private Sub RemplacerImage(ByVal cadre As PictureBox, ByVal fichier As String)
-        Dim ancienne As Image = cadre.Image
-        cadre.Image = Image.FromFile(fichier)
-        If ancienne IsNot Nothing Then ancienne.Dispose()
-    End Sub
-
 End Class

@@ -219,14 +219,4 @@ Public Class C2Recurrence
         Chrono.Text = CStr(CDbl(Chrono.Text) - 1)
         If CDbl(Chrono.Text) <= 0 Then Timer1.Stop()
     End Sub
-
-    ''' <summary>
-    ''' Shows the picture from fichier in boite and disposes of the one it replaces, which frees
-    ''' its file and its handle.
-    ''' </summary>
-    Private Sub RemplacerImage(ByVal boite As PictureBox, ByVal fichier As String)
-        Dim ancienne As Image = boite.Image
-        boite.Image = Image.FromFile(fichier)
-        If ancienne IsNot Nothing Then ancienne.Dispose()
-    End Sub
 End Class

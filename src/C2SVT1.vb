@@ -211,14 +211,4 @@ Public Class C2SVT1
             End If
         End If
     End Sub
-
-    ''' <summary>
-    ''' Shows the picture from fichier in boite and disposes of the one it replaces, which frees
-    ''' its file and its handle.
-    ''' </summary>
-    Private Sub RemplacerImage(ByVal boite As PictureBox, ByVal fichier As String)
-        Dim ancienne As System.Drawing.Image = boite.Image
-        boite.Image = System.Drawing.Image.FromFile(fichier)
-        If ancienne IsNot Nothing Then ancienne.Dispose()
-    End Sub
 End Class

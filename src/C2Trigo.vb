@@ -124,8 +124,8 @@ Public Class C2Trigo
 
         If k = 0 Then
             trigoQuestion = ListView1.Items.Item(i)
-            ChargerImage(Question1, "" & trigoQuestion.SubItems(0).Text & "")
-            ChargerImage(Question2, "" & trigoQuestion.SubItems(1).Text & "")
+            RemplacerImage(Question1, "" & trigoQuestion.SubItems(0).Text & "")
+            RemplacerImage(Question2, "" & trigoQuestion.SubItems(1).Text & "")
 
         End If
 
@@ -139,7 +139,7 @@ Public Class C2Trigo
         If k = 0 Then
             trigoQuestion = ListView1.Items.Item(i)
             ' Only the first picture changes, and Question2 keeps field 1.
-            ChargerImage(Question1, "" & trigoQuestion.SubItems(2).Text & "")
+            RemplacerImage(Question1, "" & trigoQuestion.SubItems(2).Text & "")
         End If
 
     End Sub
@@ -159,8 +159,8 @@ Public Class C2Trigo
             ' The same i picks the answer line, so line n of the answer file must belong to line n
             ' of the question file.
             TrigoReponse = ListView2.Items.Item(i)
-            ChargerImage(Reponse1, "" & TrigoReponse.SubItems(0).Text & "")
-            ChargerImage(Reponse2, "" & TrigoReponse.SubItems(1).Text & "")
+            RemplacerImage(Reponse1, "" & TrigoReponse.SubItems(0).Text & "")
+            RemplacerImage(Reponse2, "" & TrigoReponse.SubItems(1).Text & "")
         End If
 
     End Sub
@@ -169,7 +169,7 @@ Public Class C2Trigo
 
         If k = 0 AndAlso i < ListView2.Items.Count Then
             TrigoReponse = ListView2.Items.Item(i)
-            ChargerImage(Reponse1, "" & TrigoReponse.SubItems(2).Text & "")
+            RemplacerImage(Reponse1, "" & TrigoReponse.SubItems(2).Text & "")
         End If
     End Sub
 
@@ -177,11 +177,5 @@ Public Class C2Trigo
         ' Text is turned into a number, reduced and written back, so it must stay numeric.
         Chrono.Text -= 1
         If Val(Chrono.Text) <= 0 Then Timer1.Stop()
-    End Sub
-
-    Private Sub ChargerImage(ByVal cible As PictureBox, ByVal fichier As String)
-        Dim ancienne As Image = cible.Image
-        cible.Image = Image.FromFile(fichier)
-        If ancienne IsNot Nothing Then ancienne.Dispose()
     End Sub
 End Class

@@ -558,11 +558,5 @@ Partial Public Class DevoirQuestionnairePrimaire
 
     End Sub
 
-    Private Sub RemplacerImage(ByVal cadre As System.Windows.Forms.PictureBox, ByVal fichier As String)
-        Dim ancienne As Global.System.Drawing.Image = cadre.Image
-        cadre.Image = Global.System.Drawing.Image.FromFile(fichier)
-        If ancienne IsNot Nothing Then ancienne.Dispose()
-    End Sub
-
 
 End Class

@@ -12,4 +12,14 @@ Module Module1
         vers.Text = tplo
     End Sub
 
+    ''' <summary>
+    ''' Shows the picture of the file in the box and disposes the picture it replaces, so that its
+    ''' file is released.
+    ''' </summary>
+    Sub RemplacerImage(ByVal boite As PictureBox, ByVal fichier As String)
+        Dim ancienne As Image = boite.Image
+        boite.Image = Image.FromFile(fichier)
+        If ancienne IsNot Nothing Then ancienne.Dispose()
+    End Sub
+
 End Module
