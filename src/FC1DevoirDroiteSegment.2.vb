@@ -722,7 +722,7 @@ Partial Public Class FC1DevoirDroiteSegment
         Dim resultat As Integer = Int(1 * (Rnd() + 0))
 
         If resultat = 0 Then
-            Figure.Image = Image.FromFile("" & ListView6.Items(0).SubItems(2).Text & "")
+            RemplacerImage(Figure, "" & ListView6.Items(0).SubItems(2).Text & "")
 
             AB = Int((70) * (Rnd() + 0)) + 10
 
