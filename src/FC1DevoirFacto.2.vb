@@ -40,8 +40,9 @@ Partial Public Class FC1DevoirFacto
 
     ''' <summary>
     ''' Runs once when the form loads. Every list must be filled before the last lines below, which
-    ''' read fixed rows from ListView2 and ListView3. If a file fails to load, its list stays empty
-    ''' and those reads then throw.
+    ''' read fixed rows from ListView2 and ListView3. If the subject or lesson file fails to load,
+    ''' its error is shown in a message box and its list stays empty; if a list is empty or too short,
+    ''' those reads then throw.
     ''' </summary>
     Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -204,8 +205,8 @@ Partial Public Class FC1DevoirFacto
     End Function
     Private Function Fill_TreeView2(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
 
-        ' Same steps as Fill_TreeView, for ListView2 with textfile2 as fallback path. Load reads
-        ' the subject shown from row 0 of this list.
+        ' Same steps as Fill_TreeView, for ListView2 with textfile2 as fallback path, except that
+        ' an open or read error is shown. Load reads the subject shown from row 0 of this list.
         Dim lstChilds As New ArrayList()
         Fill_TreeView2 = False
 
@@ -252,14 +253,14 @@ Partial Public Class FC1DevoirFacto
             Fill_TreeView2 = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Function
     Private Function Fill_TreeView3(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
 
-        ' Same steps as Fill_TreeView, for ListView3 with textfile3 as fallback path. Load reads
-        ' the lesson shown from row index 6 of this list.
+        ' Same steps as Fill_TreeView, for ListView3 with textfile3 as fallback path, except that
+        ' an open or read error is shown. Load reads the lesson shown from row index 6 of this list.
         Dim lstChilds As New ArrayList()
         Fill_TreeView3 = False
 
@@ -306,7 +307,7 @@ Partial Public Class FC1DevoirFacto
             Fill_TreeView3 = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Function
