@@ -676,7 +676,7 @@ Partial Public Class FC1DevoirSymetrieDroite
         If MesFigures = 0 Then
             'Generer de triangle rectangle de maniere aleatoire
             'niveau triangle rectangle en 5e ou 4eme
-            Figure.Image = Image.FromFile("" & ListView6.Items(0).SubItems(1).Text & "")
+            RemplacerImage(Figure, "" & ListView6.Items(0).SubItems(1).Text & "")
             AB = Int((80 - 10) * (Rnd() + 0)) + 10
 
             i = ListView5.Items.Count
