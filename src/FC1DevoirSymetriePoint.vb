@@ -559,7 +559,7 @@ Partial Public Class FC1DevoirSymetriePoint
         Randomize()
         Dim ChoixFigure As Integer = Int(1 * (Rnd() + 0))
         If ChoixFigure = 0 Then
-            Figure.Image = Image.FromFile("" & ListView6.Items(0).SubItems(1).Text & "")
+            RemplacerImage(Figure, "" & ListView6.Items(0).SubItems(1).Text & "")
             AB = Int(70 * (Rnd() + 0)) + 10
             i = ListView5.Items.Count
             i = Int((i) * (Rnd() + 0))
