@@ -339,8 +339,8 @@ Public Class FC1Puissance
             TabPuissance(aaa + 2) = "F"
 
             Randomize()
-            ' Base from 0 to 89, so 0 can appear in this lesson.
-            Aleatoire = Int(90 * Rnd() + 0)
+            ' The + 1 gives a base from 1 to 90, so a negative exponent never applies to base 0.
+            Aleatoire = Int(90 * Rnd() + 0) + 1
             Aleatoire1 = Int(20 * Rnd() + 0)
 
             Aleatoire2 = Int(90 * Rnd() + 0)
@@ -383,10 +383,9 @@ Public Class FC1Puissance
             Tampon1.Text = Aleatoire
 
             ' resultat5 is a string such as "-37" or "+37", and comparing it with 0 converts it to
-            ' a number. When Aleatoire3 is 0 the string is "-0" or "+0", which equals 0. Neither
-            ' branch then runs, so Tampon2, Tampon1Ok and Tampon2Ok keep the values of the
-            ' previous question.
-            If resultat5 < 0 Then
+            ' a number. When Aleatoire3 is 0 the string is "-0" or "+0", which equals 0, so the
+            ' first branch handles it.
+            If resultat5 <= 0 Then
                 Tampon2.Text = resultat4.ToString + " + " + "(" + resultat5.ToString + ")"
                 Tampon1Ok.Text = Aleatoire
                 ' Val reads the sign, so "-12" and "+30" give -12 + 30 = 18. Tampon2 then shows
@@ -527,9 +526,8 @@ Public Class FC1Puissance
             Puissance4.Text = resultat5
             Tampon1.Text = Aleatoire
 
-            ' As in lesson 2, a zero second exponent ("-0" or "+0") passes neither test. Tampon2,
-            ' Tampon1Ok and Tampon2Ok then keep the previous question's values.
-            If resultat5 < 0 Then
+            ' As in lesson 2, a zero second exponent ("-0" or "+0") is handled by the first test.
+            If resultat5 <= 0 Then
                 Tampon2.Text = resultat4.ToString + " + " + Aleatoire3.ToString + ""
                 Tampon1Ok.Text = Aleatoire
                 ' Both operands are strings, and "-" converts them to numbers before subtracting.
@@ -893,7 +891,7 @@ Public Class FC1Puissance
             TabPuissance(aaa + 2) = "F"
 
             Randomize()
-            Aleatoire = Int(90 * Rnd() + 0)
+            Aleatoire = Int(90 * Rnd() + 0) + 1
             Aleatoire1 = Int(20 * Rnd() + 0)
 
             Aleatoire2 = Int(90 * Rnd() + 0)
@@ -932,9 +930,8 @@ Public Class FC1Puissance
 
             Tampon1.Text = Aleatoire
 
-            ' With resultat5 at "-0" or "+0", neither block runs and the stored answers keep their
-            ' old values.
-            If resultat5 < 0 Then
+            ' With resultat5 at "-0" or "+0", the first block runs.
+            If resultat5 <= 0 Then
                 Tampon2.Text = resultat4.ToString + " + " + "(" + resultat5.ToString + ")"
                 Tampon1Ok.Text = Aleatoire
                 Tampon2Ok.Text = Val(resultat4) + Val(resultat5)
@@ -1056,8 +1053,8 @@ Public Class FC1Puissance
             Tampon1.Text = Aleatoire
 
             ' Same zero case as the lesson 3 branch of choix_SelectedIndexChanged: with Aleatoire3
-            ' = 0 neither block runs and the stored answers stay from the previous question.
-            If resultat5 < 0 Then
+            ' = 0 the first block runs.
+            If resultat5 <= 0 Then
                 Tampon2.Text = resultat4.ToString + " + " + Aleatoire3.ToString + ""
                 Tampon1Ok.Text = Aleatoire
                 Tampon2Ok.Text = resultat4 - resultat5
