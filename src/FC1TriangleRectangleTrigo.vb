@@ -404,6 +404,7 @@ Public Class FC1TriangleRectangleTrigo
                 ab = Int(10 * Rnd()) + 10
                 ac = Int(10 * Rnd()) + 10
                 bc = Int(10 * Rnd()) + 20
+                If ab ^ 2 + ac ^ 2 = bc ^ 2 Then bc = bc + 1
                 tanc = ab / ac
                 tanc = Math.Round(tanc, 2)
                 Enoncer.Text = "The triangle ABC is it right-angled?"
@@ -436,43 +437,43 @@ Public Class FC1TriangleRectangleTrigo
         If TypeTriangle.SelectedIndex = 1 Then
             ' Ordre.Text is converted to a number for this comparison.
             If Ordre.Text = 0 Then
-                Image1.Image = Image.FromFile("" & ListView1.Items(0).SubItems(0).Text & "")
+                RemplacerImage(Image1, "" & ListView1.Items(0).SubItems(0).Text & "")
 
             ElseIf Ordre.Text = 1 Then
-                Image1.Image = Image.FromFile("" & ListView1.Items(1).SubItems(0).Text & "")
+                RemplacerImage(Image1, "" & ListView1.Items(1).SubItems(0).Text & "")
 
             ElseIf Ordre.Text = 2 Then
-                Image1.Image = Image.FromFile("" & ListView1.Items(2).SubItems(0).Text & "")
+                RemplacerImage(Image1, "" & ListView1.Items(2).SubItems(0).Text & "")
 
             End If
 
         End If
         If TypeTriangle.SelectedIndex = 2 Then
             If Ordre.Text = 0 Then
-                Image1.Image = Image.FromFile("" & ListView1.Items(3).SubItems(0).Text & "")
+                RemplacerImage(Image1, "" & ListView1.Items(3).SubItems(0).Text & "")
 
             ElseIf Ordre.Text = 1 Then
-                Image1.Image = Image.FromFile("" & ListView1.Items(4).SubItems(0).Text & "")
+                RemplacerImage(Image1, "" & ListView1.Items(4).SubItems(0).Text & "")
 
             End If
 
         End If
         If TypeTriangle.SelectedIndex = 3 Then
             If Ordre.Text = 0 Then
-                Image1.Image = Image.FromFile("" & ListView1.Items(5).SubItems(0).Text & "")
+                RemplacerImage(Image1, "" & ListView1.Items(5).SubItems(0).Text & "")
 
             ElseIf Ordre.Text = 1 Then
-                Image1.Image = Image.FromFile("" & ListView1.Items(6).SubItems(0).Text & "")
+                RemplacerImage(Image1, "" & ListView1.Items(6).SubItems(0).Text & "")
 
             End If
 
         End If
         If TypeTriangle.SelectedIndex = 4 Then
             If Ordre.Text = 0 Then
-                Image1.Image = Image.FromFile("" & ListView1.Items(7).SubItems(0).Text & "")
+                RemplacerImage(Image1, "" & ListView1.Items(7).SubItems(0).Text & "")
 
             ElseIf Ordre.Text = 1 Then
-                Image1.Image = Image.FromFile("" & ListView1.Items(8).SubItems(0).Text & "")
+                RemplacerImage(Image1, "" & ListView1.Items(8).SubItems(0).Text & "")
 
             End If
 
@@ -480,12 +481,12 @@ Public Class FC1TriangleRectangleTrigo
         If TypeTriangle.SelectedIndex = 5 Then
             Demonstration.Visible = True
             If Ordre.Text = 0 Then
-                Image1.Image = Image.FromFile("" & ListView1.Items(9).SubItems(0).Text & "")
+                RemplacerImage(Image1, "" & ListView1.Items(9).SubItems(0).Text & "")
                 ' bc is rounded to two decimals, so for example "3² + 8² = 8.54²" holds only
                 ' approximately.
                 Demonstration.Text = ("" & ab & "² + " & ac & "² = " & bc & "²")
             ElseIf Ordre.Text = 1 Then
-                Image1.Image = Image.FromFile("" & ListView1.Items(9).SubItems(0).Text & "")
+                RemplacerImage(Image1, "" & ListView1.Items(9).SubItems(0).Text & "")
                 Demonstration.Text = ("" & ab & "² + " & ac & "² ≠ " & bc & "²")
             End If
 
@@ -788,6 +789,7 @@ Public Class FC1TriangleRectangleTrigo
                 ab = Int(10 * Rnd()) + 10
                 ac = Int(10 * Rnd()) + 10
                 bc = Int(10 * Rnd()) + 20
+                If ab ^ 2 + ac ^ 2 = bc ^ 2 Then bc = bc + 1
                 tanc = ab / ac
                 tanc = Math.Round(tanc, 2)
                 Enoncer.Text = "The triangle ABC is it right-angled?"
