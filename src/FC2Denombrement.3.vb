@@ -84,14 +84,17 @@ Partial Public Class FC2Denombrement
 
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse1.Click
         ' The timer stops first so a tick cannot reveal the answer or mark a cross after this
-        ' grading.
-        Timer1.Stop()
+        ' grading, unless exercise 2 is drawn and not yet answered (its expected answer is not
+        ' shown yet) and still needs the shared countdown.
+        If Reponse1Ok.Text = Tampon1Ok.Text Then Timer1.Stop()
         reponseOk.Text = TamponOk.Text
         masque1.Visible = False
 
 
-        ' This recomputes the same factorials as the draw, because n and p are unchanged since
-        ' then.
+        ' This recomputes the same factorials as the draw, using the n and p shown at draw time,
+        ' because exercise 2 may have redrawn the shared fields since then.
+        Dim n As Integer = Val(nArrange1.Text)
+        Dim p As Integer = Val(pArrange1.Text)
         If n = 0 Or n = 1 Then ValeurN.Text = 1
         If n = 2 Then ValeurN.Text = 2
         If n = 3 Then ValeurN.Text = 6
