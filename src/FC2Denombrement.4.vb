@@ -372,7 +372,7 @@ Partial Public Class FC2Denombrement
         Reponse4.Text = ""
         masque4.Visible = True
         Reponse4Ok.Text = ""
-        TamponFacto.Text = ""
+        TamponPListe.Text = ""
         appreciation4.Text = ""
 
         Timer1.Start()
@@ -394,6 +394,7 @@ Partial Public Class FC2Denombrement
         d1 = Int(10 * (Rnd() + 0)) + 1
 
         ' i and p are each 0 to 9, so n is 0 to 18 and n ^ p is at most 18 ^ 9 = 198359290368.
+        Dim i, p, n As Integer
         i = Int(10 * (Rnd() + 0))
         p = Int(10 * (Rnd() + 0))
         n = p + i
