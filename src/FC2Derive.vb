@@ -162,10 +162,10 @@ Public Class FC2Derive
             Denominateur.Text = a1 & "x² + " & b1 & "x + " & c1
 
             ' Each term of the answer is written with its own sign, so all four sign cases are
-            ' covered. If the x or constant coefficient is exactly 0, no case matches and
-            ' Tampon1Ok stays empty. Subtraction binds tighter than &, so each difference becomes
+            ' covered. An x or constant coefficient of exactly 0 is written as a "+ 0" term, so
+            ' Tampon1Ok is never empty. Subtraction binds tighter than &, so each difference becomes
             ' a number before it is joined into the text.
-            If (2 * a * c1) - (2 * a1 * c) > 0 And b * c1 - b1 * c > 0 Then
+            If (2 * a * c1) - (2 * a1 * c) >= 0 And b * c1 - b1 * c >= 0 Then
                 ' Expanding (2ax+b)(a1x²+b1x+c1) - (2a1x+b1)(ax²+bx+c) cancels the x³ terms.
                 ' Example: a=1,b=2,c=3,a1=b1=c1=1 gives x² = -1, x = -4, const = -1, shown as
                 ' "-1x² - 4x - 1".
@@ -174,10 +174,10 @@ Public Class FC2Derive
             If (2 * a * c1) - (2 * a1 * c) < 0 And b * c1 - b1 * c < 0 Then
                 Tampon1Ok.Text = (a * b1 - a1 * b) & "x² - " & -((2 * a * c1) - (2 * a1 * c)) & "x - " & -(b * c1 - b1 * c)
             End If
-            If (2 * a * c1) - (2 * a1 * c) < 0 And b * c1 - b1 * c > 0 Then
+            If (2 * a * c1) - (2 * a1 * c) < 0 And b * c1 - b1 * c >= 0 Then
                 Tampon1Ok.Text = (a * b1 - a1 * b) & "x² - " & -((2 * a * c1) - (2 * a1 * c)) & "x + " & b * c1 - b1 * c
             End If
-            If (2 * a * c1) - (2 * a1 * c) > 0 And b * c1 - b1 * c < 0 Then
+            If (2 * a * c1) - (2 * a1 * c) >= 0 And b * c1 - b1 * c < 0 Then
                 Tampon1Ok.Text = (a * b1 - a1 * b) & "x² + " & (2 * a * c1) - (2 * a1 * c) & "x - " & -(b * c1 - b1 * c)
             End If
             Tampon2Ok.Text = "(" & a1 & "x² + " & b1 & "x + " & c1 & ")²"
