@@ -39,9 +39,8 @@ Public Class FC2Systeme3Equation
         S333.Text = a1 * a3 & "x + " & b3 * a1 & "y + " & c3 * a1 & "z = " & a1 * d3
 
         ' The four sign branches print a negative z coefficient as "- 5z" rather than "+ -5z". If
-        ' either coefficient is exactly 0, no branch matches and these boxes keep their previous
-        ' text.
-        If (-c1 * a2 + c2 * a1) > 0 And (-c1 * a3 + c3 * a1) > 0 Then
+        ' either coefficient is exactly 0, it is printed as "+ 0z".
+        If (-c1 * a2 + c2 * a1) >= 0 And (-c1 * a3 + c3 * a1) >= 0 Then
             S1P.Text = a1 & "x + " & b1 & "y + " & c1 & "z =  " & d1
             S2P.Text = "     " & -b1 * a2 + b2 * a1 & "y + " & -c1 * a2 + c2 * a1 & "z =  " & -a2 * d1 + a1 * d2
             S3P.Text = "     " & -b1 * a3 + b3 * a1 & "y + " & -c1 * a3 + c3 * a1 & "z =  " & -a3 * d1 + a1 * d3
@@ -53,14 +52,14 @@ Public Class FC2Systeme3Equation
             S3P.Text = "     " & -b1 * a3 + b3 * a1 & "y - " & -(-c1 * a3 + c3 * a1) & "z =  " & -a3 * d1 + a1 * d3
         End If
 
-        If (-c1 * a2 + c2 * a1) > 0 And (-c1 * a3 + c3 * a1) < 0 Then
+        If (-c1 * a2 + c2 * a1) >= 0 And (-c1 * a3 + c3 * a1) < 0 Then
             S1P.Text = a1 & "x + " & b1 & "y + " & c1 & "z =  " & d1
             S2P.Text = "     " & -b1 * a2 + b2 * a1 & "y + " & -c1 * a2 + c2 * a1 & "z =  " & -a2 * d1 + a1 * d2
             S3P.Text = "     " & -b1 * a3 + b3 * a1 & "y - " & -(-c1 * a3 + c3 * a1) & "z =  " & -a3 * d1 + a1 * d3
 
         End If
 
-        If (-c1 * a2 + c2 * a1) < 0 And (-c1 * a3 + c3 * a1) > 0 Then
+        If (-c1 * a2 + c2 * a1) < 0 And (-c1 * a3 + c3 * a1) >= 0 Then
             S1P.Text = a1 & "x + " & b1 & "y + " & c1 & "z =  " & d1
             S2P.Text = "     " & -b1 * a2 + b2 * a1 & "y - " & -(-c1 * a2 + c2 * a1) & "z =  " & -a2 * d1 + a1 * d2
             S3P.Text = "     " & -b1 * a3 + b3 * a1 & "y + " & -c1 * a3 + c3 * a1 & "z =  " & -a3 * d1 + a1 * d3
@@ -88,22 +87,22 @@ Public Class FC2Systeme3Equation
         x = Math.Round((d1 - b1 * (dy / d) - c1 * (dz / d)) / a1, 4)
 
         S11P.Text = a1 & "x + " & b1 & "y + " & c1 & "z =  " & d1
-        If (-c1 * a2 + c2 * a1) > 0 And (-c1 * a3 + c3 * a1) > 0 Then
+        If (-c1 * a2 + c2 * a1) >= 0 And (-c1 * a3 + c3 * a1) >= 0 Then
             S22P.Text = "     " & -b1 * a2 + b2 * a1 & "y + " & -c1 * a2 + c2 * a1 & "z =  " & -a2 * d1 + a1 * d2
         End If
         If (-c1 * a2 + c2 * a1) < 0 And (-c1 * a3 + c3 * a1) < 0 Then
             S22P.Text = "     " & -b1 * a2 + b2 * a1 & "y - " & -(-c1 * a2 + c2 * a1) & "z =  " & -a2 * d1 + a1 * d2
         End If
-        If (-c1 * a2 + c2 * a1) > 0 And (-c1 * a3 + c3 * a1) < 0 Then
+        If (-c1 * a2 + c2 * a1) >= 0 And (-c1 * a3 + c3 * a1) < 0 Then
             S22P.Text = "     " & -b1 * a2 + b2 * a1 & "y + " & -c1 * a2 + c2 * a1 & "z =  " & -a2 * d1 + a1 * d2
         End If
-        If (-c1 * a2 + c2 * a1) < 0 And (-c1 * a3 + c3 * a1) > 0 Then
+        If (-c1 * a2 + c2 * a1) < 0 And (-c1 * a3 + c3 * a1) >= 0 Then
             S22P.Text = "     " & -b1 * a2 + b2 * a1 & "y - " & -(-c1 * a2 + c2 * a1) & "z =  " & -a2 * d1 + a1 * d2
         End If
 
-        S33P.Text = "                  z =  " & z
+        S33P.Text = If(d = 0, "", "                  z =  " & z)
 
-        solution.Text = "S = {(" & x & " ; " & y & " ; " & z & ")}"
+        solution.Text = If(d = 0, "The system has no unique solution", "S = {(" & x & " ; " & y & " ; " & z & ")}")
 
 
     End Sub
