@@ -18,7 +18,10 @@ Public Class FCAdditionalMath
         ListView1.Visible = False
         SolutionOk.Visible = True
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView1("C:\SYVEBEX\Questionnaire\F1F5\AdditionalMath1.txt")
+        If Not Fill_TreeView1("C:\SYVEBEX\Questionnaire\F1F5\AdditionalMath1.txt") Then
+            MessageBox.Show("The question file could not be read.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return
+        End If
         ChoixLecon.Items.Add("Additional Mathematics")
         ' Setting the index raises SelectedIndexChanged, which picks the first exercise, so the
         ' file must be loaded before this.
