@@ -22,7 +22,10 @@ Public Class FCBiology
         ListView1.Visible = False
         SolutionOk.Visible = True
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView1("C:\SYVEBEX\Questionnaire\F1F5\Biology1.txt", "|")
+        If Not Fill_TreeView1("C:\SYVEBEX\Questionnaire\F1F5\Biology1.txt", "|") OrElse ListView1.Items.Count = 0 Then
+            MessageBox.Show("The question file could not be read.")
+            Return
+        End If
         ChoixLecon.Items.Add("Biology")
         ' Setting the index raises SelectedIndexChanged, which picks the first question, so the
         ' file must be loaded before this line.
