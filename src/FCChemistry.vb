@@ -29,7 +29,11 @@ Partial Public Class FCChemistry
 
         ' The file must be loaded before SelectedIndex is set below, because that selection
         ' already picks a question from ListView1.
-        Fill_TreeView1("C:\SYVEBEX\Questionnaire\F1F5\Chemistry1.txt")
+        If Not Fill_TreeView1("C:\SYVEBEX\Questionnaire\F1F5\Chemistry1.txt") Then
+            MessageBox.Show("The questions file could not be read.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            BtnSuivant.Visible = False
+            Return
+        End If
 
 
         ChoixLecon.Items.Add("Chemistry")
