@@ -16,11 +16,15 @@ Public Class FCCommerce
         ListView1.Visible = False
         SolutionOk.Visible = True
         Me.Text = My.Application.Info.AssemblyName ' titre du formulaire = titre de l'assembly de cette application
-        Fill_TreeView1("C:\SYVEBEX\Questionnaire\F1F5\Commerce1.txt", "|") ' appel de la procédure com
+        Dim bLu As Boolean = Fill_TreeView1("C:\SYVEBEX\Questionnaire\F1F5\Commerce1.txt", "|") ' appel de la procédure com
         ChoixLecon.Items.Add("Commerce") 'premiere lecon dans le combo box
         ' Setting the index raises SelectedIndexChanged, which draws the first question. It must
         ' come after Fill_TreeView1, or the list is still empty.
-        ChoixLecon.SelectedIndex = 0
+        If bLu Then
+            ChoixLecon.SelectedIndex = 0
+        Else
+            MessageBox.Show("The question file could not be read.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
     Private Function Fill_TreeView1(Optional sPath As String = "C:\SYVEBEX\Questionnaire\BEPC\BepcEspagnol1.txt", Optional sSeperator As String = "|") As Boolean
         Dim aFields As String() ' procédure de la lecture des fichiers pour les entrer dans le controle listview
