@@ -81,12 +81,13 @@ Public Class FCEconomics
     End Function
     Private Sub ChoixLecon_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChoixLecon.SelectedIndexChanged
         If ChoixLecon.SelectedIndex = 0 Then
+            If ListView1.Items.Count = 0 Then Exit Sub
             Timer1.Start()
             Chrono.Text = "180"
             Randomize()
             i = ListView1.Items.Count
             ' Rnd() is in [0, 1), so i runs from 0 to Count - 1; with 12 rows and Rnd() = 0.5, i =
-            ' 6. An empty list makes Items(0) throw.
+            ' 6. An empty list is skipped above, before Items(0) is read.
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items(i)
             ' Each row needs at least four "|" fields (two question parts, answer, explanation),
@@ -111,6 +112,7 @@ Public Class FCEconomics
         BtnReponse.BackColor = Color.Turquoise
         Explication.Text = ""
         If ChoixLecon.SelectedIndex = 0 Then
+            If ListView1.Items.Count = 0 Then Exit Sub
             Timer1.Start()
             Chrono.Text = "180"
             Randomize()
