@@ -18,7 +18,9 @@ Public Class FCEnglish
 
         SolutionOk.Visible = True
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView1("C:\SYVEBEX\Questionnaire\F1F5\English1.txt", "|")
+        If Not Fill_TreeView1("C:\SYVEBEX\Questionnaire\F1F5\English1.txt", "|") Then
+            Exit Sub
+        End If
         ChoixLecon.Items.Add("English")
         ' Setting SelectedIndex raises SelectedIndexChanged, which picks the first question, so
         ' the file must already be loaded above.
@@ -78,7 +80,7 @@ Public Class FCEnglish
 
             bReturn = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text)
         End Try
 
         Return bReturn
