@@ -80,12 +80,13 @@ Public Class FCHumanBiology
 
     Private Sub ChoixLecon_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChoixLecon.SelectedIndexChanged
         If (ChoixLecon.SelectedIndex = 0) Then
+            If ListView1.Items.Count = 0 Then Return
             Timer1.Start()
             Chrono.Text = "180"
             Randomize()
             i = ListView1.Items.Count
             ' Rnd() is in [0, 1), so the index is 0 to Count-1. For example, 20 rows with Rnd 0.97
-            ' gives 19. With no rows, Items(0) throws.
+            ' gives 19. With no rows, nothing is drawn.
             i = Int(i * (Rnd() + 0))
 
             item1 = ListView1.Items(i)
@@ -110,6 +111,7 @@ Public Class FCHumanBiology
         Explication.Text = ""
 
         If (ChoixLecon.SelectedIndex = 0) Then
+            If ListView1.Items.Count = 0 Then Return
             Timer1.Start()
             Chrono.Text = "180"
 
