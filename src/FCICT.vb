@@ -61,13 +61,13 @@ Public Class FCICT
             ' True is returned only when no exception was raised.
             IM = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return IM
     End Function
     '
     Private Sub ChoixLecon_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChoixLecon.SelectedIndexChanged
-        If Me.ChoixLecon.SelectedIndex = 0 Then
+        If Me.ChoixLecon.SelectedIndex = 0 AndAlso Me.ListView1.Items.Count > 0 Then
             Me.Timer1.Start()
             Me.Chrono.Text = "180"
             Randomize()
@@ -94,7 +94,7 @@ Public Class FCICT
         Me.BtnReponse.Text = "Answer"
         Me.BtnReponse.BackColor = Color.Turquoise
         Me.Explication.Text = ""
-        If Me.ChoixLecon.SelectedIndex = 0 Then
+        If Me.ChoixLecon.SelectedIndex = 0 AndAlso Me.ListView1.Items.Count > 0 Then
             Me.Timer1.Start()
             Me.Chrono.Text = "180"
             Randomize()
