@@ -20,7 +20,9 @@ Public Class FCLiterature2
         ChoixLecon.Items.Add("Literature") 'on rentre le choix proposé
         ' Setting the index raises SelectedIndexChanged, which picks the first question, so the
         ' file must be loaded above before this line.
-        ChoixLecon.SelectedIndex = 0  'on initialise à la premiere position
+        If ListView1.Items.Count > 0 Then
+            ChoixLecon.SelectedIndex = 0  'on initialise à la premiere position
+        End If
     End Sub
 
     Private Function Fill_TreeView1(Optional ByVal sPath As String = "C:\SYVEBEX\Questionnaire\BEPC\BepcEspagnol1.txt", Optional ByVal sSeperator As String = "|") As Boolean
@@ -62,7 +64,7 @@ Public Class FCLiterature2
             ' This is reached only when the whole file was read without an exception.
             Fill_TreeView1 = True
         Catch ex As Exception
-            ' on ne sait pas le faire
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Function
 
