@@ -95,7 +95,7 @@ Public Class FCLogic
 
     Private Sub ChoixLecon_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChoixLecon.SelectedIndexChanged
 
-        If ChoixLecon.SelectedIndex = 0 Then 'Si c'est à partir du choix 1 dans la combobox
+        If ChoixLecon.SelectedIndex = 0 AndAlso ListView1.Items.Count > 0 Then 'Si c'est à partir du choix 1 dans la combobox
 
             Timer1.Start() 'Démarre le chronometre
             ' Timer1 ticks every 1000 ms, so 180 ticks make the three minutes.
@@ -138,7 +138,7 @@ Public Class FCLogic
         BtnReponse.Text = "Answer"
         BtnReponse.BackColor = Color.Turquoise
 
-        If ChoixLecon.SelectedIndex = 0 Then ' Si la combobox est sur sa première place
+        If ChoixLecon.SelectedIndex = 0 AndAlso ListView1.Items.Count > 0 Then ' Si la combobox est sur sa première place
 
             Timer1.Start()  'Démarre le chronometre
             Chrono.Text = "180"
@@ -153,7 +153,7 @@ Public Class FCLogic
             Enonce1.Text = item1.SubItems(0).Text
             Enonce2.Text = item1.SubItems(1).Text
             Enonce3.Text = item1.SubItems(2).Text
-            Photo1.Image = Image.FromFile("" & item1.SubItems(3).Text & "") 'Pour  mettre l'image dans la picturebox pour la question 1
+            RemplacerImage(Photo1, "" & item1.SubItems(3).Text & "") 'Pour  mettre l'image dans la picturebox pour la question 1
             Tampon1.Text = item1.SubItems(4).Text
             Tampon2.Text = item1.SubItems(5).Text
 
@@ -161,6 +161,7 @@ Public Class FCLogic
     End Sub
 
     Private Sub BtnReponses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
+        If item1 Is Nothing Then Exit Sub
 
         Solution.Enabled = False
         ' The expected answer is shown whether or not the student's answer matches.
@@ -179,7 +180,7 @@ Public Class FCLogic
             ReponseEnonce.Text = item1.SubItems(5).Text
 
 
-            Photo2.Image = Image.FromFile("" & item1.SubItems(6).Text & "")
+            RemplacerImage(Photo2, "" & item1.SubItems(6).Text & "")
         End If
 
         ' Solution.Text does not change between the two tests, so exactly one of the two blocks
@@ -192,7 +193,7 @@ Public Class FCLogic
             BtnReponse.BackColor = Color.OrangeRed
 
             ReponseEnonce.Text = item1.SubItems(5).Text
-            Photo2.Image = Image.FromFile("" & item1.SubItems(6).Text & "")
+            RemplacerImage(Photo2, "" & item1.SubItems(6).Text & "")
         End If
     End Sub
 
@@ -211,6 +212,8 @@ Public Class FCLogic
             ' When time runs out, the typed answer is judged the same way as with the Answer
             ' button.
             Timer1.Stop()
+            Solution.Enabled = False
+            SolutionOk.Text = Tampon1.Text
 
             If Solution.Text = Tampon1.Text Then 'Si la réponse de l'élève est identique à celle pré-enregistrée
 
@@ -223,7 +226,7 @@ Public Class FCLogic
                 ReponseEnonce.Text = item1.SubItems(5).Text
 
 
-                Photo2.Image = Image.FromFile("" & item1.SubItems(6).Text & "")
+                RemplacerImage(Photo2, "" & item1.SubItems(6).Text & "")
             End If
 
             If Solution.Text <> Tampon1.Text Then 'Si la réponse de l'élève est différente à celle pré-enregistrée
@@ -234,7 +237,7 @@ Public Class FCLogic
                 BtnReponse.BackColor = Color.OrangeRed
 
                 ReponseEnonce.Text = item1.SubItems(5).Text
-                Photo2.Image = Image.FromFile("" & item1.SubItems(6).Text & "")
+                RemplacerImage(Photo2, "" & item1.SubItems(6).Text & "")
             End If
 
         End If
