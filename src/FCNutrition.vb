@@ -67,7 +67,7 @@ Public Class FCNutrition
     End Function
     Private Sub ChoixLecon_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChoixLecon.SelectedIndexChanged
 
-        If ChoixLecon.SelectedIndex = 0 Then
+        If ChoixLecon.SelectedIndex = 0 AndAlso ListView1.Items.Count > 0 Then
 
             Timer1.Start()
             ' 180 ticks at the 1000 ms interval make three minutes.
@@ -101,7 +101,7 @@ Public Class FCNutrition
         BtnReponse.Text = "Answer"
         BtnReponse.BackColor = Color.Turquoise
         Explication.Text = ""
-         If ChoixLecon.SelectedIndex = 0 Then
+         If ChoixLecon.SelectedIndex = 0 AndAlso ListView1.Items.Count > 0 Then
 
             Timer1.Start()
             Chrono.Text = "180"
