@@ -65,6 +65,7 @@ Public Class FCPhysics
     End Function
 
     Private Sub ChoixLecon_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChoixLecon.SelectedIndexChanged
+        If ListView1.Items.Count = 0 Then Exit Sub
 
         If ChoixLecon.SelectedIndex = 0 Then
 
@@ -95,6 +96,7 @@ Public Class FCPhysics
         Solution.Enabled = True
         BtnReponse.Text = "Answer"
         BtnReponse.BackColor = Color.Turquoise
+        If ListView1.Items.Count = 0 Then Exit Sub
         If ChoixLecon.SelectedIndex = 0 Then
 
             Timer1.Start()
