@@ -55,19 +55,20 @@ Public Class FCSport
             End If
             Result = True
         Catch ex As System.Exception
+            MsgBox(ex.Message)
         End Try
         Return Result
     End Function
 
     Private Sub ChoixLecon_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChoixLecon.SelectedIndexChanged
-        If ChoixLecon.SelectedIndex = 0 Then
+        If ChoixLecon.SelectedIndex = 0 AndAlso ListView1.Items.Count > 0 Then
             Timer1.Start()
             Chrono.Text = "180"
             Randomize()
             i = ListView1.Items.Count
             ' Rnd returns a value in [0, 1), so the index runs from 0 to Count - 1. For example,
             ' with 40 lines and Rnd = 0.99, Int(39.6) = 39. If the file gave no lines, Count is 0
-            ' and Items.Item(0) throws.
+            ' and this block is skipped.
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items.Item(i)
             Enonce1.Text = item1.SubItems(0).Text
@@ -91,7 +92,7 @@ Public Class FCSport
         BtnReponse.Text = "Answer"
         BtnReponse.BackColor = Color.Turquoise
         Explication.Text = ""
-        If ChoixLecon.SelectedIndex = 0 Then
+        If ChoixLecon.SelectedIndex = 0 AndAlso ListView1.Items.Count > 0 Then
             Timer1.Start()
             Chrono.Text = "180"
             Randomize()
