@@ -321,7 +321,7 @@ Partial Public Class FDepartementCameroun
             Masquer2.Visible = False
             Info1.Text = "Region : West"
             Info2.Text = "Chief town : BAHAM"
-            Info3.Text = "Districts 7 : BAHAM, BAMENDJOU, BANGOU, BATIE"
+            Info3.Text = "Districts 4 : BAHAM, BAMENDJOU, BANGOU, BATIE"
         Else
             ImageTrouver.Visible = False
             TexteTrouver.Visible = False
