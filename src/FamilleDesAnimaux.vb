@@ -72,6 +72,7 @@ Public Class FamilleDesAnimaux
             bOK = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         ' False means opening or reading the file threw; the exception is not passed on.
         Return bOK
@@ -83,12 +84,13 @@ Public Class FamilleDesAnimaux
         ' invisible.
         Masquer.Visible = False
         i = ChoixMets.SelectedIndex
+        If i < 0 OrElse i >= ListView1.Items.Count Then Return
         ' Entry n of the drop-down picks row n, so both text files must list the families in the
         ' same order.
         item1 = ListView1.Items(i)
 
         ' The first field of the row is the picture path.
-        Mets1.Image = Image.FromFile("" & ListView1.Items(i).Text & "")
+        RemplacerImage(Mets1, "" & ListView1.Items(i).Text & "")
 
     End Sub
 
