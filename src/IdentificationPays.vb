@@ -12,7 +12,10 @@ Public Class IdentificationPays
 
     Private Sub MetsDuCameroun_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView1("C:\SYVEBEX\Images\PaysDuMonde\IdentitePays.txt", "|")
+        If Not Fill_TreeView1("C:\SYVEBEX\Images\PaysDuMonde\IdentitePays.txt", "|") Then
+            MessageBox.Show("Impossible de lire le fichier des pays.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ChoixPays.Enabled = False
+        End If
         For Each pays As String In listePays
             ChoixPays.Items.Add(pays)
         Next
@@ -80,14 +83,14 @@ Public Class IdentificationPays
         ' The combo position doubles as the row index, so line N of ListePays.txt and line N of
         ' IdentitePays.txt must describe the same country.
         item1 = ListView1.Items(i)
-        Image1.Image = System.Drawing.Image.FromFile("" + ListView1.Items(i).Text + "")
+        RemplacerImage(Image1, "" + ListView1.Items(i).Text + "")
         '-----------------------
 
-        Image2.Image = System.Drawing.Image.FromFile("" + item1.SubItems(1).Text + "")
+        RemplacerImage(Image2, "" + item1.SubItems(1).Text + "")
 
-        Image3.Image = System.Drawing.Image.FromFile("" + item1.SubItems(2).Text + "")
+        RemplacerImage(Image3, "" + item1.SubItems(2).Text + "")
 
-        Image4.Image = System.Drawing.Image.FromFile("" + item1.SubItems(3).Text + "")
+        RemplacerImage(Image4, "" + item1.SubItems(3).Text + "")
 
         Texte1.Text = item1.SubItems(4).Text
         Texte2.Text = item1.SubItems(5).Text
