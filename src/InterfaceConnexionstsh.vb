@@ -47,7 +47,7 @@ Public Class InterfaceConnexionstsh
             .AddArc(New Rectangle(btn.Width - 20, 0, 20, 40), -90, 90)
             .AddLine(btn.Width, 20, btn.Width, btn.Height - 10)
             .AddArc(New Rectangle(btn.Width - 25, btn.Height - 25, 25, 25), 0, 90)
-            .AddLine(btn.Width - 10, btn.Width, 20, btn.Height)
+            .AddLine(btn.Width - 10, btn.Height, 20, btn.Height)
             .AddArc(New Rectangle(0, btn.Height - 20, 20, 20), 90, 90)
             .CloseFigure()
         End With
@@ -212,11 +212,11 @@ Public Class InterfaceConnexionstsh
         DateDuJour.Text = Date.Now
 
         seconde = seconde + 1
-        If seconde = 59 Then
+        If seconde = 60 Then
             minute = minute + 1
             seconde = "0"
         End If
-        If minute = 59 Then
+        If minute = 60 Then
             heure = heure + 1
             minute = "0"
         End If
