@@ -55,7 +55,7 @@ Public Class InterfaceGenerale
         path.AddArc(New Rectangle(btn.Width - 20, 0, 20, 40), -90, 90)
         path.AddLine(btn.Width, 20, btn.Width, btn.Height - 10)
         path.AddArc(New Rectangle(btn.Width - 25, btn.Height - 25, 25, 25), 0, 90)
-        path.AddLine(btn.Width - 10, btn.Width, 20, btn.Height)
+        path.AddLine(btn.Width - 10, btn.Height, 20, btn.Height)
         path.AddArc(New Rectangle(0, btn.Height - 20, 20, 20), 90, 90)
         path.CloseFigure()
 
