@@ -13,21 +13,23 @@ Public Class InterfaceSecondaire
         Me.Text = My.Application.Info.AssemblyName
         ' This must run before ListView1.Items is read below, because the sound list lives only in
         ' ListView1's rows.
-        Call Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\FichierSon.txt")
+        Dim bSon As Boolean = Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\FichierSon.txt")
         Randomize()
         ' Stops the main window's player first, so its music and this window's clip do not play
         ' over each other.
         InterfaceGenerale.AxWindowsMediaPlayer1.Ctlcontrols.stop()
-        i = ListView1.Items.Count
-        ' Rnd returns a value in [0, 1), so i falls in 0 to Count - 1. For example, 12 rows and
-        ' Rnd = 0.5 give i = 6. With no rows, i is 0 and Items.Item(0) throws.
-        i = Int(i * (Rnd() + 0))
-        item1 = ListView1.Items.Item(i)
-        ' The file needs at least ten lines. The first field of the tenth line must be a path that
-        ' SoundPlayer can open, since it plays WAV data. Play returns at once and the clip keeps
-        ' playing while the form is used.
-        Dim sonMusic1 As New System.Media.SoundPlayer("" + ListView1.Items.Item(9).SubItems(0).Text + "")
-        sonMusic1.Play()
+        If bSon Then
+            i = ListView1.Items.Count
+            ' Rnd returns a value in [0, 1), so i falls in 0 to Count - 1. For example, 12 rows and
+            ' Rnd = 0.5 give i = 6. With no rows, i is 0 and Items.Item(0) throws.
+            i = Int(i * (Rnd() + 0))
+            item1 = ListView1.Items.Item(i)
+            ' The file needs at least ten lines. The first field of the tenth line must be a path
+            ' that SoundPlayer can open, since it plays WAV data. Play returns at once and the clip
+            ' keeps playing while the form is used.
+            Dim sonMusic1 As New System.Media.SoundPlayer("" + ListView1.Items.Item(9).SubItems(0).Text + "")
+            sonMusic1.Play()
+        End If
 
         ' In every combo box, item 0 is a heading. The handlers ignore index 0 and open a window
         ' for indexes 1 and up, so the order of these Add calls must match the If branches in the
