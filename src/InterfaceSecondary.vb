@@ -27,15 +27,17 @@ Public Class InterfaceSecondary
         InterfaceGenerale.AxWindowsMediaPlayer1.Ctlcontrols.stop()
 
         i = ListView1.Items.Count
-        ' Rnd returns a value in [0, 1), so i falls in 0 to Count - 1. For example, 12 rows and
-        ' Rnd = 0.5 give row 6. With no rows, i is 0 and the next line throws.
-        i = Int(i * (Rnd() + 0))
-        item1 = ListView1.Items(i)
-        ' The sound always comes from the first column of the tenth row, whatever row was picked
-        ' above. The list must have at least ten lines or this throws.
-        Dim SoundOfSearch As New System.Media.SoundPlayer("" + ListView1.Items(9).SubItems(0).Text + "")
-        ' Play returns at once and the sound continues while the form finishes loading.
-        SoundOfSearch.Play()
+        If i > 0 Then
+            ' Rnd returns a value in [0, 1), so i falls in 0 to Count - 1. For example, 12 rows and
+            ' Rnd = 0.5 give row 6. With no rows, no sound is played.
+            i = Int(i * (Rnd() + 0))
+            item1 = ListView1.Items(i)
+            ' The sound always comes from the first column of the tenth row, whatever row was
+            ' picked above. The list must have at least ten lines or this throws.
+            Dim SoundOfSearch As New System.Media.SoundPlayer("" + ListView1.Items(9).SubItems(0).Text + "")
+            ' Play returns at once and the sound continues while the form finishes loading.
+            SoundOfSearch.Play()
+        End If
 
         'remplissage de la combobox
         MathsSecondary.Items.Add("Mathematics plays")
