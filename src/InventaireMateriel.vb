@@ -4,11 +4,11 @@ Public Class InventaireMateriel
     Private textfile1 As String = chemin + "\SYVEBEX\Gestion\InventaireMateriel.txt"
     Private textfile2 As String = chemin + "\SYVEBEX\Gestion\DesignationInventaireMateriel.txt" 'vient de chercher la designation dans un fichier texte et la mettre en combox
     ''' <summary>
-    ''' These files are read when the form is built, before Load. A missing file makes form creation
-    ''' throw.
+    ''' These files are read when the form is built, before Load. A missing designation file makes
+    ''' form creation throw; a missing inventory file is read as empty.
     ''' </summary>
     Private listeArticle() As String = IO.File.ReadAllLines(chemin + "\SYVEBEX\Gestion\DesignationInventaireMateriel.txt") 'lis le contenu du fichier texte de gestion 
-    Private GestionBoutique() As String = IO.File.ReadAllLines(chemin + "\SYVEBEX\Gestion\InventaireMateriel.txt") 'lis le contenu du fichier texte de gestion 
+    Private GestionBoutique() As String = If(IO.File.Exists(chemin + "\SYVEBEX\Gestion\InventaireMateriel.txt"), IO.File.ReadAllLines(chemin + "\SYVEBEX\Gestion\InventaireMateriel.txt"), New String() {}) 'lis le contenu du fichier texte de gestion 
     Dim i, y As Integer
     Dim item1 As ListViewItem
     Dim item2 As ListViewItem
@@ -26,7 +26,7 @@ Public Class InventaireMateriel
         textfile1 = inventaire
         textfile2 = articles
         listeArticle = IO.File.ReadAllLines(articles)
-        GestionBoutique = IO.File.ReadAllLines(inventaire)
+        GestionBoutique = If(IO.File.Exists(inventaire), IO.File.ReadAllLines(inventaire), New String() {})
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -370,6 +370,11 @@ Public Class InventaireMateriel
     End Sub
 
     Private Sub Colonne4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Colonne4.TextChanged
+        If Val(Colonne7.Text) < Val(Colonne4.Text) Then
+            Colonne14.Text = "Manquant"
+        Else
+            Colonne14.Text = "RAS"
+        End If
         Colonne8.Text = Val(Colonne6.Text) * Val(Colonne7.Text)
         Colonne5.Text = Val(Colonne3.Text) * Val(Colonne4.Text)
         Colonne9.Text = Val(Colonne4.Text) - Val(Colonne7.Text)
