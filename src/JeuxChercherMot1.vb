@@ -18,7 +18,7 @@ Public Class JeuxChercherMot1
     Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\ChercherMot1.txt")
+        Dim chargementOk As Boolean = Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\ChercherMot1.txt")
 
         'Les Initialisations
         ImageRater.Visible = False
@@ -28,6 +28,12 @@ Public Class JeuxChercherMot1
         TempsFini.Visible = False
         Reponse.Enabled = True
         ReponseOk.Text = ""
+
+        If Not chargementOk Then
+            Reponse.Enabled = False
+            BtnSuivant.Enabled = False
+            Exit Sub
+        End If
 
         Timer1.Start()
         Chrono.Text = "180"
@@ -73,7 +79,7 @@ Public Class JeuxChercherMot1
             End If
             sSeperator = "|"
 
-            ' A missing file throws here, the Catch swallows it, and the function returns False
+            ' A missing file throws here, the Catch reports it, and the function returns False
             ' with the list left empty.
             BDQ = New StreamReader(sPath)
 
@@ -97,7 +103,7 @@ Public Class JeuxChercherMot1
 
             Fill_TreeView = True
         Catch ex As Exception
-
+            MessageBox.Show("Impossible de lire le fichier des questions : " + ex.Message)
         End Try
     End Function
 
