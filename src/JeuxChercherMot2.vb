@@ -17,7 +17,7 @@ Public Class JeuxChercherMot2
 
         ' Every line of the file needs at least six "|" fields: three syllables, then three
         ' accepted answers, or SubItems.Item(5) throws.
-        Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\ChercherMot2.txt", "|")
+        Dim chargementOk As Boolean = Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\ChercherMot2.txt", "|")
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False
@@ -26,6 +26,12 @@ Public Class JeuxChercherMot2
         Reponse.Enabled = True
 
         ReponseOk.Text = ""
+
+        If Not chargementOk Then
+            Reponse.Enabled = False
+            BtnSuivant.Enabled = False
+            Exit Sub
+        End If
 
         Timer1.Start()
         Chrono.Text = "180"
@@ -75,7 +81,7 @@ Public Class JeuxChercherMot2
             If Len(sPath) = 0 Then sPath = textfile1
             sSeperator = "|"
 
-            ' If the file cannot be opened, this constructor throws, the Catch swallows it, and
+            ' If the file cannot be opened, this constructor throws, the Catch reports it, and
             ' the function returns False with the list empty.
             Dim objReader As New System.IO.StreamReader(sPath)
 
@@ -101,6 +107,7 @@ Public Class JeuxChercherMot2
             End If
             LBoolReturn = True
         Catch Ex As Exception
+            MessageBox.Show(Ex.Message)
 
         End Try
 
