@@ -18,7 +18,7 @@ Public Class JeuxChercherMot3
         ' This replaces the designer title with the assembly name.
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\ChercherMot3.txt", "|")
+        Dim chargementOk As Boolean = Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\ChercherMot3.txt", "|")
 
         ImageRater.Visible = False
         ImageTrouver.Visible = False
@@ -27,6 +27,11 @@ Public Class JeuxChercherMot3
         TempsFini.Visible = False
         Reponse.Enabled = True
         ReponseOk.Text = ""
+        If Not chargementOk Then
+            Reponse.Enabled = False
+            BtnSuivant.Enabled = False
+            Exit Sub
+        End If
         Timer1.Start()
         Chrono.Text = "180"
         Randomize()
@@ -97,7 +102,7 @@ Public Class JeuxChercherMot3
             ' ouverture du fichier
             Dim eleves As New System.IO.StreamReader(sPath)
             ' The StreamReader is already open here, so a missing file throws before this check.
-            ' The Catch then swallows it and the function returns False with the list left empty.
+            ' The Catch then reports it and the function returns False with the list left empty.
             If System.IO.File.Exists(sPath) Then
 
                 ' Mise en forme du listview
@@ -128,6 +133,7 @@ Public Class JeuxChercherMot3
 
             blnStatus = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return blnStatus
     End Function
