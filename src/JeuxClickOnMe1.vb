@@ -27,7 +27,10 @@ Public Class JeuxClickOnMe1
     Private Sub JeuxPFAddition_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' With chemin unset, this path is resolved against the current working directory.
-        Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\ClickOnMe1.txt", "|")
+        If Not Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\ClickOnMe1.txt", "|") Then
+            Me.Close()
+            Return
+        End If
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False
@@ -134,6 +137,7 @@ Public Class JeuxClickOnMe1
             End If
             bFilled = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return bFilled
     End Function
@@ -152,9 +156,9 @@ Public Class JeuxClickOnMe1
         i = Int(i * (Rnd() + 0))
         ' Rows are drawn with replacement, so the same question can come up twice in a row.
         item1 = ListView1.Items(i)
-        Photo1.Image = System.Drawing.Image.FromFile("" & item1.SubItems(1).Text & "")
-        Photo2.Image = System.Drawing.Image.FromFile("" & item1.SubItems(2).Text & "")
-        Photo3.Image = System.Drawing.Image.FromFile("" & item1.SubItems(3).Text & "")
+        RemplacerImage(Photo1, "" & item1.SubItems(1).Text & "")
+        RemplacerImage(Photo2, "" & item1.SubItems(2).Text & "")
+        RemplacerImage(Photo3, "" & item1.SubItems(3).Text & "")
         Dim Interro1 As New System.Media.SoundPlayer("" & item1.SubItems(4).Text & "")
         Interro1.Play()
         k = Int(5 * (Rnd() + 0))
@@ -206,9 +210,9 @@ Public Class JeuxClickOnMe1
         i = Me.ListView1.Items.Count
         i = Int(i * (Rnd() + 0))
         item1 = ListView1.Items(i)
-        Photo1.Image = System.Drawing.Image.FromFile("" & item1.SubItems(1).Text & "")
-        Photo2.Image = System.Drawing.Image.FromFile("" & item1.SubItems(2).Text & "")
-        Photo3.Image = System.Drawing.Image.FromFile("" & item1.SubItems(3).Text & "")
+        RemplacerImage(Photo1, "" & item1.SubItems(1).Text & "")
+        RemplacerImage(Photo2, "" & item1.SubItems(2).Text & "")
+        RemplacerImage(Photo3, "" & item1.SubItems(3).Text & "")
         Dim Interro1 As New System.Media.SoundPlayer("" & item1.SubItems(4).Text & "")
         Interro1.Play()
         k = Int(5 * (Rnd() + 0))
@@ -301,9 +305,9 @@ Public Class JeuxClickOnMe1
         i = Me.ListView1.Items.Count
         i = Int(i * (Rnd() + 0))
         item1 = ListView1.Items(i)
-        Photo1.Image = System.Drawing.Image.FromFile("" & item1.SubItems(1).Text & "")
-        Photo2.Image = System.Drawing.Image.FromFile("" & item1.SubItems(2).Text & "")
-        Photo3.Image = System.Drawing.Image.FromFile("" & item1.SubItems(3).Text & "")
+        RemplacerImage(Photo1, "" & item1.SubItems(1).Text & "")
+        RemplacerImage(Photo2, "" & item1.SubItems(2).Text & "")
+        RemplacerImage(Photo3, "" & item1.SubItems(3).Text & "")
 
 
         Dim Interro1 As New System.Media.SoundPlayer("" & item1.SubItems(4).Text & "")
