@@ -50,7 +50,11 @@ Public Class JeuxCliqueImage2
 
     Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
-        Call Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\CliqueMoi2.txt")
+        If Not Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\CliqueMoi2.txt") Then
+            MessageBox.Show("Impossible de lire le fichier des questions.", Me.Text)
+            Me.Close()
+            Exit Sub
+        End If
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False
@@ -74,9 +78,9 @@ Public Class JeuxCliqueImage2
         item1 = ListView1.Items(i)
         ' Each question line needs at least four fields: the question text, then three image
         ' paths. Field 2 goes into Photo2, the picture that scores a point.
-        Photo1.Image = Bitmap.FromFile("" & item1.SubItems(1).Text & "")
-        Photo2.Image = Bitmap.FromFile("" & item1.SubItems(2).Text & "")
-        Photo3.Image = Bitmap.FromFile("" & item1.SubItems(3).Text & "")
+        RemplacerImage(Photo1, "" & item1.SubItems(1).Text & "")
+        RemplacerImage(Photo2, "" & item1.SubItems(2).Text & "")
+        RemplacerImage(Photo3, "" & item1.SubItems(3).Text & "")
 
         ' k runs from 0 to 4 and picks one of five layouts, each putting the three pictures on the
         ' left, top and right spots. Every branch sets the question text, so every k value must
@@ -171,9 +175,9 @@ Public Class JeuxCliqueImage2
         i = Me.ListView1.Items.Count
         i = Int(i * (Rnd() + 0))
         item1 = ListView1.Items(i)
-        Photo1.Image = Bitmap.FromFile("" & item1.SubItems(1).Text & "")
-        Photo2.Image = Bitmap.FromFile("" & item1.SubItems(2).Text & "")
-        Photo3.Image = Bitmap.FromFile("" & item1.SubItems(3).Text & "")
+        RemplacerImage(Photo1, "" & item1.SubItems(1).Text & "")
+        RemplacerImage(Photo2, "" & item1.SubItems(2).Text & "")
+        RemplacerImage(Photo3, "" & item1.SubItems(3).Text & "")
 
         k = Int(5 * (Rnd() + 0))
         If k = 0 Then
@@ -225,9 +229,9 @@ Public Class JeuxCliqueImage2
         i = Me.ListView1.Items.Count
         i = Int(i * (Rnd() + 0))
         item1 = ListView1.Items(i)
-        Photo1.Image = Bitmap.FromFile("" & item1.SubItems(1).Text & "")
-        Photo2.Image = Bitmap.FromFile("" & item1.SubItems(2).Text & "")
-        Photo3.Image = Bitmap.FromFile("" & item1.SubItems(3).Text & "")
+        RemplacerImage(Photo1, "" & item1.SubItems(1).Text & "")
+        RemplacerImage(Photo2, "" & item1.SubItems(2).Text & "")
+        RemplacerImage(Photo3, "" & item1.SubItems(3).Text & "")
 
         k = Int(5 * (Rnd() + 0))
         If k = 0 Then
@@ -303,9 +307,9 @@ Public Class JeuxCliqueImage2
         i = Me.ListView1.Items.Count
         i = Int(i * (Rnd() + 0))
         item1 = ListView1.Items(i)
-        Photo1.Image = Bitmap.FromFile("" & item1.SubItems(1).Text & "")
-        Photo2.Image = Bitmap.FromFile("" & item1.SubItems(2).Text & "")
-        Photo3.Image = Bitmap.FromFile("" & item1.SubItems(3).Text & "")
+        RemplacerImage(Photo1, "" & item1.SubItems(1).Text & "")
+        RemplacerImage(Photo2, "" & item1.SubItems(2).Text & "")
+        RemplacerImage(Photo3, "" & item1.SubItems(3).Text & "")
 
         k = Int(5 * (Rnd() + 0))
         If k = 0 Then
