@@ -57,7 +57,7 @@ Public Class JeuxCliqueIntrus1
         'titre de la fenêtre des jeux
         '----------------------------
         Me.Text = My.Application.Info.AssemblyName()
-        Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\EcrireIntrus1.txt", "|")
+        Dim chargementOk As Boolean = Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\EcrireIntrus1.txt", "|")
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False
@@ -66,6 +66,11 @@ Public Class JeuxCliqueIntrus1
         Reponse.Enabled = True
         ' Cleared so the answer stays hidden until the child clicks a word.
         ReponseOk.Text = ""
+        If Not chargementOk Then
+            Reponse.Enabled = False
+            BtnSuivant.Enabled = False
+            Return
+        End If
         Timer1.Start()
         Chrono.Text = "180"
         '--------------------------------------
@@ -116,7 +121,7 @@ Public Class JeuxCliqueIntrus1
     Private Function Fill_TreeView(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
         Dim lLines As New ArrayList()
         Dim bOk As Boolean = False
-        ' Every exception raised while reading is swallowed, and the caller sees only the False
+        ' Every exception raised while reading is shown in a message, and the caller sees the False
         ' return.
         Try
             Dim row As String
@@ -149,6 +154,7 @@ Public Class JeuxCliqueIntrus1
             End If
             bOk = True
         Catch objException As Exception
+            MessageBox.Show(objException.Message)
         End Try
         Return bOk
     End Function
