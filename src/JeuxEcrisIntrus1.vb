@@ -70,9 +70,9 @@ Public Class JeuxEcrisIntrus1
 
         Randomize()
         i = ListView1.Items.Count
+        If i = 0 Then Exit Sub
         ' Rnd is in [0, 1), so this gives a row index from 0 to Count - 1. For example, with 10
-        ' rows and Rnd = 0.97, 9.7 truncates to 9. An empty list gives 0, and Items.Item(0) then
-        ' throws.
+        ' rows and Rnd = 0.97, 9.7 truncates to 9. An empty list shows no question.
         i = Int(i * (Rnd() + 0))
         item1 = ListView1.Items.Item(i)
 
@@ -202,6 +202,7 @@ Public Class JeuxEcrisIntrus1
 
         ' Questions are drawn independently, so the same row can come up again.
         i = ListView1.Items.Count
+        If i = 0 Then Exit Sub
         i = Int(i * (Rnd() + 0))
         item1 = ListView1.Items.Item(i)
 
