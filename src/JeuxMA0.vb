@@ -6,6 +6,7 @@ Public Class JeuxMA0
     Dim seconde As Integer
     Dim minute As Integer
     Dim heure As Integer
+    Dim prochaineSeconde As Date
     '*****************************************
     Dim timedossier As Integer
     Dim Son As Object = New System.Media.SoundPlayer(chemin & "\SYVEBEX\Audio\MOTS ANGLAIS\" & "click on 0.wav")
@@ -18,6 +19,7 @@ Public Class JeuxMA0
         seconde = "0"
         minute = "0"
         heure = "0"
+        prochaineSeconde = Date.Now.AddSeconds(1)
         TempsDuJeux.Text = "0"
         '////////////////////////////_lancement Du son_////////////////////////
         Son.Play()
@@ -32,14 +34,17 @@ Public Class JeuxMA0
         '___________________________________temps_________________________________________
 
         TempsDuJeux.Text = heure.ToString + " . " + minute.ToString + " . " + seconde.ToString
-        seconde = seconde + 1
-        If seconde = 59 Then
-            minute = minute + 1
-            seconde = "0"
-        End If
-        If minute = 59 Then
-            heure = heure + 1
-            minute = "0"
+        If Date.Now >= prochaineSeconde Then
+            prochaineSeconde = prochaineSeconde.AddSeconds(1)
+            seconde = seconde + 1
+            If seconde = 60 Then
+                minute = minute + 1
+                seconde = "0"
+            End If
+            If minute = 60 Then
+                heure = heure + 1
+                minute = "0"
+            End If
         End If
         '_______________________________________lancements des balles_________________________
 
