@@ -6,12 +6,14 @@ Public Class JeuxMA1
     Dim minute As Integer
     Dim heure As Integer
     Dim timedossier As Integer
+    Dim prochaineSeconde As Date
     Private Sub JeuxMF1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
 
         seconde = "0"
         minute = "0"
         heure = "0"
+        prochaineSeconde = Date.Now.AddSeconds(1)
 
         TempsDuJeux.Text = "0"
 
@@ -25,21 +27,24 @@ Public Class JeuxMA1
     ''' </summary>
     Dim Son = New Media.SoundPlayer(chemin & "\SYVEBEX\Audio\MOTS ANGLAIS\click on 1.wav")
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ' The text is written before the increment, so the display lags one tick. seconde counts
-        ' Timer1 ticks: 100 ms by default, then 70, 50 or 30.
+        ' The text is written before the increment, so the display lags one tick. Timer1 ticks
+        ' every 100 ms by default, then 70, 50 or 30; the clock counts seconds of real time.
         TempsDuJeux.Text = heure.ToString & " . " & minute.ToString & " . " & seconde.ToString
 
-        seconde = seconde + 1
+        If Date.Now >= prochaineSeconde Then
+            prochaineSeconde = prochaineSeconde.AddSeconds(1)
+            seconde = seconde + 1
 
-        ' Rolls over at 59, so the shown value runs 0 to 58.
-        If seconde = 59 Then
-            minute = minute + 1
-            seconde = "0"
-        End If
+            ' Rolls over at 60, so the shown value runs 0 to 59.
+            If seconde = 60 Then
+                minute = minute + 1
+                seconde = "0"
+            End If
 
-        If minute = 59 Then
-            heure = heure + 1
-            minute = "0"
+            If minute = 60 Then
+                heure = heure + 1
+                minute = "0"
+            End If
         End If
         ' Speed is 5 px per tick: 50 px/s at 100 ms, about 167 px/s at 30 ms.
         un1.Top -= 5
