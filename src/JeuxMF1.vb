@@ -4,6 +4,7 @@ Public Class JeuxMF1
     Dim seconde As Integer
     Dim minute As Integer
     Dim heure As Integer
+    Dim prochaineSeconde As Date
     Dim timedossier As Int32
     Dim chemin As String
     ''' <summary>
@@ -19,22 +20,25 @@ Public Class JeuxMF1
         seconde = "0"
         minute = "0"
         heure = "0"
+        prochaineSeconde = Date.Now.AddSeconds(1)
         TempsDuJeux.Text = "0"
         Son.play()
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ' The clock counts Timer1 ticks, not wall-clock seconds, so it runs faster once the
-        ' interval shrinks.
+        ' The clock counts seconds of real time, whatever the interval of Timer1.
         TempsDuJeux.Text = heure.ToString & " . " & minute.ToString & " . " & seconde.ToString
-        seconde = seconde + 1
-        If seconde = 59 Then
-            minute = minute + 1
-            seconde = "0"
-        End If
-        If minute = 59 Then
-            heure = heure + 1
-            minute = "0"
+        If Date.Now >= prochaineSeconde Then
+            prochaineSeconde = prochaineSeconde.AddSeconds(1)
+            seconde = seconde + 1
+            If seconde = 60 Then
+                minute = minute + 1
+                seconde = "0"
+            End If
+            If minute = 60 Then
+                heure = heure + 1
+                minute = "0"
+            End If
         End If
         ' Every number moves 5 pixels per Timer1 tick. At the default 100 ms that is 50 pixels per
         ' second, and a number takes 92 ticks (about 9 seconds) to travel from Y 400 to -60.
