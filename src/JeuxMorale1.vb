@@ -51,7 +51,11 @@ Public Class JeuxMorale1
 
     Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName()
-        Me.Fill_TreeView("" & chemin & "\SYVEBEX\Questionnaire\Jeux\Morale1.txt")
+        If Not Me.Fill_TreeView("" & chemin & "\SYVEBEX\Questionnaire\Jeux\Morale1.txt") Then
+            MessageBox.Show("Le fichier des questions est introuvable ou illisible.")
+            Me.Close()
+            Return
+        End If
 
         ImageRater.Visible = False
         ImageTrouver.Visible = False
@@ -194,9 +198,9 @@ Public Class JeuxMorale1
         item1 = ListView1.Items.Item(i)
 
 
-        Photo1.Image = System.Drawing.Bitmap.FromFile("" & item1.SubItems(1).Text & "")
-        Photo2.Image = System.Drawing.Bitmap.FromFile("" & item1.SubItems(2).Text & "")
-        Photo3.Image = System.Drawing.Bitmap.FromFile("" & item1.SubItems(3).Text & "")
+        RemplacerImage(Photo1, "" & item1.SubItems(1).Text & "")
+        RemplacerImage(Photo2, "" & item1.SubItems(2).Text & "")
+        RemplacerImage(Photo3, "" & item1.SubItems(3).Text & "")
 
         Dim Lecteur1 As New System.Media.SoundPlayer("" & item1.SubItems(4).Text & "")
         Lecteur1.Play()
@@ -240,9 +244,9 @@ Public Class JeuxMorale1
         item1 = ListView1.Items.Item(i)
 
 
-        Photo1.Image = System.Drawing.Bitmap.FromFile("" & item1.SubItems(1).Text & "")
-        Photo2.Image = System.Drawing.Bitmap.FromFile("" & item1.SubItems(2).Text & "")
-        Photo3.Image = System.Drawing.Bitmap.FromFile("" & item1.SubItems(3).Text & "")
+        RemplacerImage(Photo1, "" & item1.SubItems(1).Text & "")
+        RemplacerImage(Photo2, "" & item1.SubItems(2).Text & "")
+        RemplacerImage(Photo3, "" & item1.SubItems(3).Text & "")
 
         Dim Lecteur1 As New System.Media.SoundPlayer("" & item1.SubItems(4).Text & "")
         Lecteur1.Play()
@@ -315,9 +319,9 @@ Public Class JeuxMorale1
         item1 = ListView1.Items.Item(i)
 
 
-        Photo1.Image = System.Drawing.Bitmap.FromFile("" & item1.SubItems(1).Text & "")
-        Photo2.Image = System.Drawing.Bitmap.FromFile("" & item1.SubItems(2).Text & "")
-        Photo3.Image = System.Drawing.Bitmap.FromFile("" & item1.SubItems(3).Text & "")
+        RemplacerImage(Photo1, "" & item1.SubItems(1).Text & "")
+        RemplacerImage(Photo2, "" & item1.SubItems(2).Text & "")
+        RemplacerImage(Photo3, "" & item1.SubItems(3).Text & "")
 
         Dim Lecteur1 As New System.Media.SoundPlayer("" & item1.SubItems(4).Text & "")
         Lecteur1.Play()
