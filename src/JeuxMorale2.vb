@@ -47,7 +47,10 @@ Public Class JeuxMorale2
     Private Sub JeuxPFAddition_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Replaces the designer's title with the assembly name.
         Me.Text = My.Application.Info.AssemblyName                'Récupération du nom du projet
-        Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\Morale2.txt", "|")
+        If Not Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\Morale2.txt", "|") Then
+            Me.Close()
+            Return
+        End If
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False
@@ -132,10 +135,10 @@ Public Class JeuxMorale2
                 objReader.Close()                             'On ferme la lecture du fichier
             End If
             ' False is returned only when opening or reading raised an exception. The Load handler
-            ' ignores the result.
+            ' then closes the form.
             bSuccess = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return bSuccess
     End Function
