@@ -158,16 +158,16 @@ Public Class JeuxPACommerce
         ElseIf typecommercant = 1 Then
             Enonce.Text = (s1(nomcommercant).ToString & " buy " & qte1.ToString & " " & _
             s2(article1).ToString & " with " & prixachat1.ToString & "f one then " & qte3.ToString & " " & _
-            s4(article2).ToString & " with " & prixachat3.ToString & "f one. One sells " & vendu1.ToString & " " & _
+            s4(article3).ToString & " with " & prixachat3.ToString & "f one. One sells " & vendu1.ToString & " " & _
             s2(article1).ToString & " à " & prixvente1.ToString & "f l'unité et " & vendu3.ToString & " " & _
-            s4(article2).ToString & " with " & prixvente3.ToString & "f one. Transport and the taxes cost " & _
+            s4(article3).ToString & " with " & prixvente3.ToString & "f one. Transport and the taxes cost " & _
             charge.ToString & "f.")
         Else
             Enonce.Text = (s1(nomcommercant).ToString & " buy " & qte2.ToString & " " & _
          s3(article2).ToString & " with " & prixachat2.ToString & "f one then " & qte3.ToString & " " & _
-         s4(article2).ToString & " with " & prixachat3.ToString & "f one. One sells " & vendu2.ToString & " " & _
+         s4(article3).ToString & " with " & prixachat3.ToString & "f one. One sells " & vendu2.ToString & " " & _
          s3(article2).ToString & " à " & prixvente2.ToString & "f l'unité et " & vendu3.ToString & " " & _
-         s4(article2).ToString & " with " & prixvente3.ToString & "f one. Transport and the taxes cost " & _
+         s4(article3).ToString & " with " & prixvente3.ToString & "f one. Transport and the taxes cost " & _
          charge.ToString & "f.")
         End If
 
@@ -332,6 +332,10 @@ Public Class JeuxPACommerce
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         If OptionCommerce.SelectedIndex = 1 Then
             Reponse1Ok.Text = (Tampon2Ok.Text)
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             ' This is an exact text comparison with the stored answer, so "34200" without the "f",
             ' or "34 200f", counts as wrong.
             If Reponse.Text = Tampon1Ok.Text Then
@@ -371,6 +375,10 @@ Public Class JeuxPACommerce
 
         If OptionCommerce.SelectedIndex = 2 Then
             Reponse1Ok.Text = (Tampon2Ok.Text)
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             If Reponse.Text = Tampon1Ok.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -412,6 +420,10 @@ Public Class JeuxPACommerce
                 beneficeRealise.Visible = False
                 PerteRealise.Visible = True
             End If
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             If Reponse.Text = Tampon1Ok.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -540,16 +552,16 @@ Public Class JeuxPACommerce
         ElseIf typecommercant = 1 Then
             Enonce.Text = (s1(nomcommercant).ToString & " buy " & qte1.ToString & " " & _
             s2(article1).ToString & " with " & prixachat1.ToString & "f one then " & qte3.ToString & " " & _
-            s4(article2).ToString & " with " & prixachat3.ToString & "f one. One sells " & vendu1.ToString & " " & _
+            s4(article3).ToString & " with " & prixachat3.ToString & "f one. One sells " & vendu1.ToString & " " & _
             s2(article1).ToString & " à " & prixvente1.ToString & "f l'unité et " & vendu3.ToString & " " & _
-            s4(article2).ToString & " with " & prixvente3.ToString & "f one. Transport and the taxes cost " & _
+            s4(article3).ToString & " with " & prixvente3.ToString & "f one. Transport and the taxes cost " & _
             charge.ToString & "f.")
         Else
             Enonce.Text = (s1(nomcommercant).ToString & " buy " & qte2.ToString & " " & _
          s3(article2).ToString & " with " & prixachat2.ToString & "f one then " & qte3.ToString & " " & _
-         s4(article2).ToString & " with " & prixachat3.ToString & "f one. One sells " & vendu2.ToString & " " & _
+         s4(article3).ToString & " with " & prixachat3.ToString & "f one. One sells " & vendu2.ToString & " " & _
          s3(article2).ToString & " à " & prixvente2.ToString & "f l'unité et " & vendu3.ToString & " " & _
-         s4(article2).ToString & " with " & prixvente3.ToString & "f one. Transport and the taxes cost " & _
+         s4(article3).ToString & " with " & prixvente3.ToString & "f one. Transport and the taxes cost " & _
          charge.ToString & "f.")
         End If
 
