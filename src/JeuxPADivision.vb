@@ -194,6 +194,8 @@ Public Class JeuxPADivision
         If Niveau.SelectedIndex = 3 Then
             ReponseOk.Text = Decimal_1.ToString
         End If
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
 
 
         ' Answers are compared as text, so the pupil must type exactly what ToString produces.
