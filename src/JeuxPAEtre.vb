@@ -330,6 +330,8 @@ Public Class JeuxPAEtre
         If TypeEtre.SelectedIndex = 1 Then
             ' The expected sentence is shown whether the answer is right or wrong.
             SolutionOk.Text = TamponSolution.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
 
             ' Plain string equality: the answer must match the stored sentence including spaces,
             ' accents and the final question mark where there is one.
@@ -362,6 +364,8 @@ Public Class JeuxPAEtre
             ' Same judging as for the présent; TamponSolution already holds the futur simple
             ' answer.
             SolutionOk.Text = TamponSolution.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
 
             If Solution.Text = TamponSolution.Text Then
                 Timer1.Stop()
@@ -672,6 +676,7 @@ Public Class JeuxPAEtre
             TempsFini.Visible = True
             ImageTrouver.Visible = False
             TexteTrouver.Visible = False
+            Solution.Enabled = False
         End If
     End Sub
 End Class
