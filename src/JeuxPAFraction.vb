@@ -271,6 +271,7 @@ Public Class JeuxPAFraction
             'le plus grand quotient
             TamponOkN.Text = Math.Max(Int(Tampon5.Text), Int(Tampon7.Text))
             TamponOkD.Text = Tampon6.Text.ToString()
+            masquerSimplification.Visible = False
         End If
 
 
@@ -612,10 +613,14 @@ Public Class JeuxPAFraction
 
         ' These copies run before the per-exercise checks because several checks compare against
         ' ReponseOkN and ReponseOkD.
-        Nbre9.Text = TamponOkN1.Text
-        Nbre10.Text = TamponOkD1.Text
-        ReponseOkN.Text = TamponOkN.Text
-        ReponseOkD.Text = TamponOkD.Text
+        If Niveau.SelectedIndex >= 4 Then
+            Nbre9.Text = TamponOkN1.Text
+            Nbre10.Text = TamponOkD1.Text
+        End If
+        If Niveau.SelectedIndex <> 2 Then
+            ReponseOkN.Text = TamponOkN.Text
+            ReponseOkD.Text = TamponOkD.Text
+        End If
         ' For these exercises the question itself sits in Nbre5 to Nbre8, so those boxes are not
         ' refilled from the Tampon buffers as they are for the other types.
         If (Niveau.SelectedIndex = 4) Or (Niveau.SelectedIndex = 5) Or (Niveau.SelectedIndex = 8) Then
@@ -623,6 +628,8 @@ Public Class JeuxPAFraction
             Nbre6.Visible = True
             Nbre7.Visible = True
             Nbre8.Visible = True
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
 
             ' Answers are compared as text, so only the exact digits match. A leading zero, a
             ' space or a line break typed into these multiline boxes counts as wrong.
@@ -657,6 +664,8 @@ Public Class JeuxPAFraction
             Nbre6.Text = Tampon6.Text
             Nbre7.Text = Tampon7.Text
             Nbre8.Text = Tampon8.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
 
             If Reponse1N.Text = ReponseOkN.Text And Reponse1D.Text = ReponseOkD.Text Then
                 Timer1.Stop()
@@ -686,6 +695,8 @@ Public Class JeuxPAFraction
             Nbre6.Text = Tampon6.Text
             Nbre7.Text = Tampon7.Text
             Nbre8.Text = Tampon8.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             ' au repN repD repN repD
             If Reponse1N.Text = Tampon5.Text And Reponse1D.Text = Tampon6.Text And Reponse2N.Text = Tampon7.Text And Reponse2D.Text = Tampon8.Text Then
                 Timer1.Stop()
@@ -717,6 +728,8 @@ Public Class JeuxPAFraction
         If (Niveau.SelectedIndex = 1) Then
             Nbre3.Text = TamponOkN.Text
             Nbre4.Text = TamponOkD.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
 
             If Reponse1N.Text = TamponOkN.Text And Reponse1D.Text = TamponOkD.Text Then
                 Timer1.Stop()
@@ -750,6 +763,8 @@ Public Class JeuxPAFraction
             Nbre6.Text = Tampon6.Text
             Nbre7.Text = Tampon7.Text
             Nbre8.Text = Tampon8.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             If Reponse1N.Text = TamponOkN.Text And Reponse1D.Text = TamponOkD.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -781,6 +796,8 @@ Public Class JeuxPAFraction
             Nbre6.Text = Tampon6.Text
             Nbre7.Text = Tampon7.Text
             Nbre8.Text = Tampon8.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             If Reponse1N.Text = ReponseOkN.Text And Reponse1D.Text = ReponseOkD.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -998,6 +1015,7 @@ Public Class JeuxPAFraction
             'le plus grand quotient
             TamponOkN.Text = Math.Max(Int(Tampon5.Text), Int(Tampon7.Text))
             TamponOkD.Text = Tampon6.Text.ToString()
+            masquerSimplification.Visible = False
         End If
 
 
@@ -1324,6 +1342,8 @@ Public Class JeuxPAFraction
             ' choice enables them again.
             Reponse1N.Enabled = False
             Reponse1D.Enabled = False
+            Reponse2N.Enabled = False
+            Reponse2D.Enabled = False
         End If
 
     End Sub
