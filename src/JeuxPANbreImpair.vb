@@ -2,6 +2,7 @@ Public Class JeuxPANbreImpair
     Dim score As Integer
     Dim seconde, minute, heure As Integer
     Dim timedossier As Integer
+    Dim prochaineSeconde As Date
 
     Dim pair1, pair2, pair3 As Integer
     Dim impair1, impair2, impair3 As Integer
@@ -11,6 +12,7 @@ Public Class JeuxPANbreImpair
         seconde = "0"
         minute = "0"
         heure = "0"
+        prochaineSeconde = Date.Now.AddSeconds(1)
         TempsDuJeux.Text = "0"
 
 
@@ -41,13 +43,16 @@ Public Class JeuxPANbreImpair
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         TempsDuJeux.Text = heure.ToString & " . " & minute.ToString & " . " & seconde.ToString
-        seconde = seconde + 1
+        If Date.Now >= prochaineSeconde Then
+            seconde = seconde + 1
+            prochaineSeconde = prochaineSeconde.AddSeconds(1)
+        End If
 
-        If seconde = 59 Then
+        If seconde = 60 Then
             minute = minute + 1
             seconde = "0"
         End If
-        If minute = 59 Then
+        If minute = 60 Then
             heure = heure + 1
             minute = "0"
         End If
