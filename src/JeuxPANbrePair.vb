@@ -8,6 +8,8 @@ Public Class JeuxPANbrePair
     Dim minute As Integer
     Dim heure As Integer
     Dim timedossier As Integer
+    Dim chrono As New System.Diagnostics.Stopwatch
+    Dim secondesComptees As Long
     Dim pair1 As Integer
     Dim pair2 As Integer
     Dim pair3 As Integer
@@ -17,6 +19,7 @@ Public Class JeuxPANbrePair
 
     Private Sub JeuxPFNbrePair_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
+        chrono.Start()
         seconde = "0"
         minute = "0"
         heure = "0"
@@ -52,14 +55,16 @@ Public Class JeuxPANbrePair
 
         TempsDuJeux.Text = heure.ToString + " . " + minute.ToString + " . " + seconde.ToString
 
-        seconde = seconde + 1
+        Dim ecoule As Long = chrono.ElapsedMilliseconds \ 1000
+        seconde = seconde + CInt(ecoule - secondesComptees)
+        secondesComptees = ecoule
 
-        If seconde = 59 Then
+        If seconde >= 60 Then
             minute = minute + 1
-            seconde = "0"
+            seconde = seconde - 60
         End If
 
-        If minute = 59 Then
+        If minute = 60 Then
             heure = heure + 1
             minute = "0"
         End If
