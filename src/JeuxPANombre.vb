@@ -1246,6 +1246,8 @@ Public Class JeuxPANombre
             Reponse1Ok.Text = Tampon1Ok.Text
             Reponse2Ok.Text = Tampon2Ok.Text
             Reponse3Ok.Text = Tampon3Ok.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
 
             ' A plain = on strings needs an exact match of what was typed. Under Option Compare
             ' Binary, the VB default, case, spaces and hyphens all count: 0 must be typed "Zero"
@@ -1260,6 +1262,8 @@ Public Class JeuxPANombre
                 TexteRater.Visible = False
                 TempsFini.Visible = False
                 Reponse1.Enabled = False
+                Reponse2.Enabled = False
+                Reponse3.Enabled = False
                 Tampon1Ok.Visible = False
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
@@ -1289,6 +1293,8 @@ Public Class JeuxPANombre
             Reponse1Ok.Text = Tampon1Ok.Text
             Reponse2Ok.Text = Tampon2Ok.Text
             Reponse3Ok.Text = Tampon3Ok.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
 
             If Reponse1.Text = Tampon1Ok.Text And Reponse2.Text = Tampon2Ok.Text And Reponse3.Text = Tampon3Ok.Text Then
                 Timer1.Stop()
@@ -1298,6 +1304,8 @@ Public Class JeuxPANombre
                 TexteRater.Visible = False
                 TempsFini.Visible = False
                 Reponse1.Enabled = False
+                Reponse2.Enabled = False
+                Reponse3.Enabled = False
                 Tampon1Ok.Visible = False
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
@@ -1326,6 +1334,8 @@ Public Class JeuxPANombre
             Reponse1Ok.Text = Tampon1Ok.Text
             Reponse2Ok.Text = Tampon2Ok.Text
             Reponse3Ok.Text = Tampon3Ok.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
 
             If Reponse1.Text = Tampon1Ok.Text And Reponse2.Text = Tampon2Ok.Text And Reponse3.Text = Tampon3Ok.Text Then
                 Timer1.Stop()
@@ -1335,6 +1345,8 @@ Public Class JeuxPANombre
                 TexteRater.Visible = False
                 TempsFini.Visible = False
                 Reponse1.Enabled = False
+                Reponse2.Enabled = False
+                Reponse3.Enabled = False
                 Tampon1Ok.Visible = False
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
@@ -1362,6 +1374,8 @@ Public Class JeuxPANombre
             Reponse1Ok.Text = Tampon1Ok.Text
             Reponse2Ok.Text = Tampon2Ok.Text
             Reponse3Ok.Text = Tampon3Ok.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
 
             If Reponse1.Text = Tampon1Ok.Text And Reponse2.Text = Tampon2Ok.Text And Reponse3.Text = Tampon3Ok.Text Then
                 Timer1.Stop()
@@ -1371,6 +1385,8 @@ Public Class JeuxPANombre
                 TexteRater.Visible = False
                 TempsFini.Visible = False
                 Reponse1.Enabled = False
+                Reponse2.Enabled = False
+                Reponse3.Enabled = False
                 Tampon1Ok.Visible = False
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
@@ -1397,6 +1413,8 @@ Public Class JeuxPANombre
             Reponse1Ok.Text = Tampon1Ok.Text
             Reponse2Ok.Text = Tampon2Ok.Text
             Reponse3Ok.Text = Tampon3Ok.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
 
             If Reponse1.Text = Tampon1Ok.Text And Reponse2.Text = Tampon2Ok.Text And Reponse3.Text = Tampon3Ok.Text Then
                 Timer1.Stop()
@@ -1406,6 +1424,8 @@ Public Class JeuxPANombre
                 TexteRater.Visible = False
                 TempsFini.Visible = False
                 Reponse1.Enabled = False
+                Reponse2.Enabled = False
+                Reponse3.Enabled = False
                 Tampon1Ok.Visible = False
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
@@ -1432,6 +1452,8 @@ Public Class JeuxPANombre
             Reponse1Ok.Text = Tampon1Ok.Text
             Reponse2Ok.Text = Tampon2Ok.Text
             Reponse3Ok.Text = Tampon3Ok.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
 
             If Reponse1.Text = Tampon1Ok.Text And Reponse2.Text = Tampon2Ok.Text And Reponse3.Text = Tampon3Ok.Text Then
                 Timer1.Stop()
@@ -1441,6 +1463,8 @@ Public Class JeuxPANombre
                 TexteRater.Visible = False
                 TempsFini.Visible = False
                 Reponse1.Enabled = False
+                Reponse2.Enabled = False
+                Reponse3.Enabled = False
                 Tampon1Ok.Visible = False
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
@@ -1466,6 +1490,8 @@ Public Class JeuxPANombre
         If Nombre.SelectedIndex = 7 Then
             ' Reponse2Ok and Reponse3Ok stay empty, as the round setup left them.
             Reponse1Ok.Text = Tampon1Ok.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
 
             ' This is an exact text match against a digit string. For example, "905" passes and
             ' "0905" fails.
@@ -2670,8 +2696,7 @@ Public Class JeuxPANombre
             ImageTrouver.Visible = False
             TexteTrouver.Visible = False
             ' The entry boxes are closed, but BtnReponse stays visible. Pressing it after time
-            ' runs out still reveals the correct answers, and its failure branch hides TempsFini
-            ' again.
+            ' runs out still reveals the correct answers, and TempsFini stays.
             Reponse1.Enabled = False
             Reponse2.Enabled = False
             Reponse3.Enabled = False
