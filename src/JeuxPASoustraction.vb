@@ -120,6 +120,8 @@ Public Class JeuxPASoustraction
         ' The expected result is recomputed from the two shown operands, so it must be set before
         ' the comparison below.
         ReponseOk.Text = Int(CObj(TextBox1.Text)) - Int(CObj(TextBox2.Text))
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
         ' The check compares text, so a typed answer counts only when it is written exactly like
         ' the computed number, with no spaces or leading zeros.
         If Reponse.Text = ReponseOk.Text Then
