@@ -744,6 +744,16 @@ Public Class JeuxPATriangle
                 Masquer3.Visible = False
             End If
         End If
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = "0" Then
+            ImageRater.Visible = True
+            TempsFini.Visible = True
+            ImageTrouver.Visible = False
+            TexteTrouver.Visible = False
+            TexteRater.Visible = False
+            RaterSurface.Visible = False
+            RaterPerimetre.Visible = False
+        End If
     End Sub
 
     ''' <summary>
