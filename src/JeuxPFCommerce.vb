@@ -164,9 +164,9 @@ Public Class JeuxPFCommerce
         If PrixLot = 0 Then
             Enonce.Text = Prénom(IndicePrenom).ToString + " achète " + PrixaAAKG.ToString + " " + Légume(IndiceLegume).ToString + " à " + Prix1a.ToString + "f l'unité puis " + PrixbAAKG.ToString + " " + Unité(IndiceUnite).ToString + " à " + Prix1b.ToString + "f l'unité. On vend " + nombresa1Vendu.ToString + " " + Légume(IndiceLegume).ToString + " à " + Prix2a.ToString + "f l'unité et " + nombresb1Vendu.ToString + " " + Unité(IndiceUnite).ToString + " à " + Prix2b.ToString + "f l'unité. Le transport et les taxes ont coûtés " + Deplacement.ToString + "f."
         ElseIf PrixLot = 1 Then
-            Enonce.Text = Prénom(IndicePrenom).ToString + " achète " + PrixaAAKG.ToString + " " + Légume(IndiceLegume).ToString + " à " + Prix1a.ToString + "f l'unité puis " + PrixcAAKG.ToString + " " + UnitéLot(IndiceUnite).ToString + " à " + Prix1c.ToString + "f l'unité. On vend " + nombresa1Vendu.ToString + " " + Légume(IndiceLegume).ToString + " à " + Prix2a.ToString + "f l'unité et " + nombresc1Vendu.ToString + " " + UnitéLot(IndiceUnite).ToString + " à " + Prix2c.ToString + "f l'unité. Le transport et les taxes ont coûtés " + Deplacement.ToString + "f."
+            Enonce.Text = Prénom(IndicePrenom).ToString + " achète " + PrixaAAKG.ToString + " " + Légume(IndiceLegume).ToString + " à " + Prix1a.ToString + "f l'unité puis " + PrixcAAKG.ToString + " " + UnitéLot(IndiceLot).ToString + " à " + Prix1c.ToString + "f l'unité. On vend " + nombresa1Vendu.ToString + " " + Légume(IndiceLegume).ToString + " à " + Prix2a.ToString + "f l'unité et " + nombresc1Vendu.ToString + " " + UnitéLot(IndiceLot).ToString + " à " + Prix2c.ToString + "f l'unité. Le transport et les taxes ont coûtés " + Deplacement.ToString + "f."
         Else
-            Enonce.Text = Prénom(IndicePrenom).ToString + " achète " + PrixbAAKG.ToString + " " + Unité(IndiceUnite).ToString + " à " + Prix1b.ToString + "f l'unité puis " + PrixcAAKG.ToString + " " + UnitéLot(IndiceUnite).ToString + " à " + Prix1c.ToString + "f l'unité. On vend " + nombresb1Vendu.ToString + " " + Unité(IndiceUnite).ToString + " à " + Prix2b.ToString + "f l'unité et " + nombresc1Vendu.ToString + " " + UnitéLot(IndiceUnite).ToString + " à " + Prix2c.ToString + "f l'unité. Le transport et les taxes ont coûtés " + Deplacement.ToString + "f."
+            Enonce.Text = Prénom(IndicePrenom).ToString + " achète " + PrixbAAKG.ToString + " " + Unité(IndiceUnite).ToString + " à " + Prix1b.ToString + "f l'unité puis " + PrixcAAKG.ToString + " " + UnitéLot(IndiceLot).ToString + " à " + Prix1c.ToString + "f l'unité. On vend " + nombresb1Vendu.ToString + " " + Unité(IndiceUnite).ToString + " à " + Prix2b.ToString + "f l'unité et " + nombresc1Vendu.ToString + " " + UnitéLot(IndiceLot).ToString + " à " + Prix2c.ToString + "f l'unité. Le transport et les taxes ont coûtés " + Deplacement.ToString + "f."
         End If
 
         ' Cost price mode. PR is the sum of quantity bought times Prix1 for the two goods, plus
@@ -333,6 +333,10 @@ Public Class JeuxPFCommerce
             ' Copied before the check, so the worked line appears whether the answer is right or
             ' wrong.
             Reponse1Ok.Text = Tampon2Ok.Text
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             If Reponse.Text = Tampon1Ok.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -369,6 +373,10 @@ Public Class JeuxPFCommerce
 
         If OptionCommerce.SelectedIndex = 2 Then
             Reponse1Ok.Text = Tampon2Ok.Text
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             If Reponse.Text = Tampon1Ok.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -410,6 +418,10 @@ Public Class JeuxPFCommerce
                 beneficeRealise.Visible = False
                 PerteRealise.Visible = True
             End If
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             If Reponse.Text = Tampon1Ok.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -537,9 +549,9 @@ Public Class JeuxPFCommerce
         If PrixLot = 0 Then
             Enonce.Text = Prénom(IndicePrenom).ToString + " achète " + PrixaAAKG.ToString + " " + Légume(IndiceLegume).ToString + " à " + Prix1a.ToString + "f l'unité puis " + PrixbAAKG.ToString + " " + Unité(IndiceUnite).ToString + " à " + Prix1b.ToString + "f l'unité. On vend " + nombresa1Vendu.ToString + " " + Légume(IndiceLegume).ToString + " à " + Prix2a.ToString + "f l'unité et " + nombresb1Vendu.ToString + " " + Unité(IndiceUnite).ToString + " à " + Prix2b.ToString + "f l'unité. Le transport et les taxes ont coûtés " + Deplacement.ToString + "f."
         ElseIf PrixLot = 1 Then
-            Enonce.Text = Prénom(IndicePrenom).ToString + " achète " + PrixaAAKG.ToString + " " + Légume(IndiceLegume).ToString + " à " + Prix1a.ToString + "f l'unité puis " + PrixcAAKG.ToString + " " + UnitéLot(IndiceUnite).ToString + " à " + Prix1c.ToString + "f l'unité. On vend " + nombresa1Vendu.ToString + " " + Légume(IndiceLegume).ToString + " à " + Prix2a.ToString + "f l'unité et " + nombresc1Vendu.ToString + " " + UnitéLot(IndiceUnite).ToString + " à " + Prix2c.ToString + "f l'unité. Le transport et les taxes ont coûtés " + Deplacement.ToString + "f."
+            Enonce.Text = Prénom(IndicePrenom).ToString + " achète " + PrixaAAKG.ToString + " " + Légume(IndiceLegume).ToString + " à " + Prix1a.ToString + "f l'unité puis " + PrixcAAKG.ToString + " " + UnitéLot(IndiceLot).ToString + " à " + Prix1c.ToString + "f l'unité. On vend " + nombresa1Vendu.ToString + " " + Légume(IndiceLegume).ToString + " à " + Prix2a.ToString + "f l'unité et " + nombresc1Vendu.ToString + " " + UnitéLot(IndiceLot).ToString + " à " + Prix2c.ToString + "f l'unité. Le transport et les taxes ont coûtés " + Deplacement.ToString + "f."
         Else
-            Enonce.Text = Prénom(IndicePrenom).ToString + " achète " + PrixbAAKG.ToString + " " + Unité(IndiceUnite).ToString + " à " + Prix1b.ToString + "f l'unité puis " + PrixcAAKG.ToString + " " + UnitéLot(IndiceUnite).ToString + " à " + Prix1c.ToString + "f l'unité. On vend " + nombresb1Vendu.ToString + " " + Unité(IndiceUnite).ToString + " à " + Prix2b.ToString + "f l'unité et " + nombresc1Vendu.ToString + " " + UnitéLot(IndiceUnite).ToString + " à " + Prix2c.ToString + "f l'unité. Le transport et les taxes ont coûtés " + Deplacement.ToString + "f."
+            Enonce.Text = Prénom(IndicePrenom).ToString + " achète " + PrixbAAKG.ToString + " " + Unité(IndiceUnite).ToString + " à " + Prix1b.ToString + "f l'unité puis " + PrixcAAKG.ToString + " " + UnitéLot(IndiceLot).ToString + " à " + Prix1c.ToString + "f l'unité. On vend " + nombresb1Vendu.ToString + " " + Unité(IndiceUnite).ToString + " à " + Prix2b.ToString + "f l'unité et " + nombresc1Vendu.ToString + " " + UnitéLot(IndiceLot).ToString + " à " + Prix2c.ToString + "f l'unité. Le transport et les taxes ont coûtés " + Deplacement.ToString + "f."
         End If
 
         If OptionCommerce.SelectedIndex = 1 Then
