@@ -365,6 +365,15 @@ Public Class JeuxPFDroite
     ''' Index 0 has no branch, so clicking with "Choix" selected does nothing.
     ''' </summary>
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
+        ' After time-up the solution is shown, but the time-up result stays.
+        If TypeDroite.SelectedIndex = 2 And Chrono.Text = "0" Then
+            SolutionOk.Text = TamponSolution.Text
+            Nbre2.Visible = True
+        End If
+        ' Once a result or the time-out is shown, the round is over until a new one starts.
+        If ImageRater.Visible Or ImageTrouver.Visible Then
+            Exit Sub
+        End If
         If Me.TypeDroite.SelectedIndex = 1 Then
             ' Figures 1, 3 and 9 expect RadioButton1 (Parallèles). Figures 2, 10, 11 and 12 expect
             ' RadioButton2 (Perpendiculaires). Figures 4 to 8 expect RadioButton3 (Obliques).
