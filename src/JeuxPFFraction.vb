@@ -246,6 +246,7 @@ Public Class JeuxPFFraction
             ' shared numerator, and numerators can be 0.
             TamponOkN.Text = Math.Max(Int(Tampon5.Text), Int(Tampon7.Text))
             TamponOkD.Text = Tampon6.Text.ToString
+            masquerSimplification.Visible = False
         End If
 
         '-------------------------------------------------------------------------------------------------------
@@ -549,15 +550,19 @@ Public Class JeuxPFFraction
     ''' Shows the worked solution and grades the answer. The check compares text, not numbers, so
     ''' "06", a space or a line break typed in these multiline boxes does not match "6". In each
     ''' branch the two Ifs are complementary, so exactly one outcome shows. Both stop the timer and
-    ''' lock the answer boxes. At index 0 only the copy of the solution runs.
+    ''' lock the answer boxes. At index 0 only the copy of the expected answer runs.
     ''' </summary>
     Private Sub BtnReponse_Click(sender As Object, e As EventArgs) Handles BtnReponse.Click
         ' Branches 4 to 9 grade against ReponseOkN and ReponseOkD, so this copy must run before
         ' them.
-        Nbre9.Text = TamponOkN1.Text
-        Nbre10.Text = TamponOkD1.Text
-        ReponseOkN.Text = TamponOkN.Text
-        ReponseOkD.Text = TamponOkD.Text
+        If Niveau.SelectedIndex >= 4 Then
+            Nbre9.Text = TamponOkN1.Text
+            Nbre10.Text = TamponOkD1.Text
+        End If
+        If Niveau.SelectedIndex <> 2 Then
+            ReponseOkN.Text = TamponOkN.Text
+            ReponseOkD.Text = TamponOkD.Text
+        End If
 
         ' ADDITION AVEC MEME DENOMINATEUR----------------------------------------------------------------------------------
 
@@ -566,6 +571,8 @@ Public Class JeuxPFFraction
             Nbre6.Visible = True
             Nbre7.Visible = True
             Nbre8.Visible = True
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
 
             If Reponse1N.Text = ReponseOkN.Text And Reponse1D.Text = ReponseOkD.Text Then
                 Timer1.Stop()
@@ -600,6 +607,8 @@ Public Class JeuxPFFraction
             Nbre6.Text = Tampon6.Text
             Nbre7.Text = Tampon7.Text
             Nbre8.Text = Tampon8.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
 
             If Reponse1N.Text = ReponseOkN.Text And Reponse1D.Text = ReponseOkD.Text Then
                 Timer1.Stop()
@@ -631,6 +640,8 @@ Public Class JeuxPFFraction
             Nbre6.Text = Tampon6.Text
             Nbre7.Text = Tampon7.Text
             Nbre8.Text = Tampon8.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
 
 
             ' All four boxes must match Tampon5 to Tampon8. This is the only branch that also
@@ -669,6 +680,8 @@ Public Class JeuxPFFraction
             ' after a wrong answer.
             Nbre3.Text = TamponOkN.Text
             Nbre4.Text = TamponOkD.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             If Reponse1N.Text = TamponOkN.Text And Reponse1D.Text = TamponOkD.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -699,6 +712,8 @@ Public Class JeuxPFFraction
             Nbre6.Text = Tampon6.Text
             Nbre7.Text = Tampon7.Text
             Nbre8.Text = Tampon8.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
 
 
             If Reponse1N.Text = TamponOkN.Text And Reponse1D.Text = TamponOkD.Text Then
@@ -732,6 +747,8 @@ Public Class JeuxPFFraction
             Nbre6.Text = Tampon6.Text
             Nbre7.Text = Tampon7.Text
             Nbre8.Text = Tampon8.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             If Reponse1N.Text = ReponseOkN.Text And Reponse1D.Text = ReponseOkD.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -925,6 +942,7 @@ Public Class JeuxPFFraction
             Tampon8.Text = Denominateur8 * Denominateur9
             TamponOkN.Text = Math.Max(Int(Tampon5.Text), Int(Tampon7.Text))
             TamponOkD.Text = Tampon6.Text.ToString
+            masquerSimplification.Visible = False
         End If
 
         '-------------------------------------------------------------------------------------------------------
@@ -1213,10 +1231,12 @@ Public Class JeuxPFFraction
             TempsFini.Visible = True
             ImageTrouver.Visible = False
             TexteTrouver.Visible = False
-            ' Only Reponse1N and Reponse1D are locked. BtnReponse stays visible, so the solution
+            ' The answer boxes are locked. BtnReponse stays visible, so the solution
             ' can still be shown after the time-out.
             Reponse1N.Enabled = False
             Reponse1D.Enabled = False
+            Reponse2N.Enabled = False
+            Reponse2D.Enabled = False
         End If
     End Sub
 End Class
