@@ -1,5 +1,8 @@
+Imports System.Diagnostics
+
 Public Class JeuxPFNbreImpair
     Dim score, seconde, minute, heure, timedossier As Integer
+    Dim chrono As New Stopwatch
     Dim pair1 As Integer
     Dim pair2 As Integer
     Dim pair3 As Integer
@@ -8,6 +11,7 @@ Public Class JeuxPFNbreImpair
     Dim impair3 As Integer
     Private Sub JeuxPFNbreImpair_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
+        chrono.Start()
         seconde = "0"
         minute = "0"
         heure = "0"
@@ -31,16 +35,17 @@ Public Class JeuxPFNbreImpair
     End Sub
 
     ''' <summary>
-    ''' The clock text and the movement share this tick, so a shorter interval speeds up both.
+    ''' The clock text and the movement share this tick; the clock counts real seconds, the movement
+    ''' speeds up with a shorter interval.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         TempsDuJeux.Text = heure.ToString + " . " + minute.ToString + " . " + seconde.ToString
-        seconde = seconde + 1
-        If seconde = 59 Then
+        seconde = CInt(chrono.ElapsedMilliseconds \ 1000) - heure * 3600 - minute * 60
+        If seconde >= 60 Then
             minute = minute + 1
-            seconde = "0"
+            seconde = seconde - 60
         End If
-        If minute = 59 Then
+        If minute = 60 Then
             heure = heure + 1
             minute = "0"
         End If
