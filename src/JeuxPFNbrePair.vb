@@ -5,6 +5,8 @@ Public Class JeuxPFNbrePair
     Dim seconde, minute, heure As Integer
     'variable pour le temps du dossier
     Dim timedossier As Integer
+    Dim chrono As New System.Diagnostics.Stopwatch
+    Dim secondesComptees As Long
     Dim pair1, pair2, pair3, impair1, impair2, impair3 As Integer
 
 
@@ -12,6 +14,7 @@ Public Class JeuxPFNbrePair
 
         'temps de départ du jeu
         Timer1.Start()
+        chrono.Start()
         ' Assigning "0" to an Integer relies on implicit string conversion (Option Strict Off).
         seconde = "0"
         minute = "0"
@@ -41,14 +44,15 @@ Public Class JeuxPFNbrePair
 
         'calcul du temps du jeu
         TempsDuJeux.Text = heure.ToString + " . " + minute.ToString + " . " + seconde.ToString
-        ' The clock counts Timer1 ticks, not real seconds, so it advances faster once the interval
-        ' is shortened.
-        seconde = seconde + 1
-        If seconde = 59 Then
+        ' The clock counts real seconds, whatever the interval of Timer1.
+        Dim ecoule As Long = chrono.ElapsedMilliseconds \ 1000
+        seconde = seconde + CInt(ecoule - secondesComptees)
+        secondesComptees = ecoule
+        If seconde >= 60 Then
             minute = minute + 1
-            seconde = "0"
+            seconde = seconde - 60
         End If
-        If minute = 59 Then
+        If minute = 60 Then
             heure = heure + 1
             minute = "0"
         End If
