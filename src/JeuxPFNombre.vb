@@ -1244,6 +1244,8 @@ Public Class JeuxPFNombre
             ' round is won or lost.
             Reponse2Ok.Text = Tampon2Ok.Text
             Reponse3Ok.Text = Tampon3Ok.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             ' Win requires all three boxes to match. Each comparison is an exact string match, so
             ' an extra space, a missing hyphen or a missing accent counts as wrong. Stopping
             ' Timer1 here keeps the countdown from later showing TempsFini over the result.
@@ -1261,6 +1263,8 @@ Public Class JeuxPFNombre
                 TempsFini.Visible = False
                 'Extinction de la partie droite
                 Reponse1.Enabled = False
+                Reponse2.Enabled = False
+                Reponse3.Enabled = False
                 Tampon1Ok.Visible = False
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
@@ -1297,6 +1301,8 @@ Public Class JeuxPFNombre
             Reponse1Ok.Text = Tampon1Ok.Text
             Reponse2Ok.Text = Tampon2Ok.Text
             Reponse3Ok.Text = Tampon3Ok.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             ' Same exact-match rule as index 1: all three boxes must equal the stored words.
             If Reponse1.Text = Tampon1Ok.Text And Reponse2.Text = Tampon2Ok.Text And Reponse3.Text = Tampon3Ok.Text Then
                 'Extinction du temps
@@ -1312,6 +1318,8 @@ Public Class JeuxPFNombre
                 TempsFini.Visible = False
                 'Extinction de la partie droite
                 Reponse1.Enabled = False
+                Reponse2.Enabled = False
+                Reponse3.Enabled = False
                 Tampon1Ok.Visible = False
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
@@ -1344,6 +1352,8 @@ Public Class JeuxPFNombre
             Reponse1Ok.Text = Tampon1Ok.Text
             Reponse2Ok.Text = Tampon2Ok.Text
             Reponse3Ok.Text = Tampon3Ok.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             ' Same exact-match rule: all three boxes must equal the stored words, from "zéro" to
             ' "cent".
             If Reponse1.Text = Tampon1Ok.Text And Reponse2.Text = Tampon2Ok.Text And Reponse3.Text = Tampon3Ok.Text Then
@@ -1360,6 +1370,8 @@ Public Class JeuxPFNombre
                 TempsFini.Visible = False
                 'Extinction de la partie droite
                 Reponse1.Enabled = False
+                Reponse2.Enabled = False
+                Reponse3.Enabled = False
                 Tampon1Ok.Visible = False
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
@@ -1392,6 +1404,8 @@ Public Class JeuxPFNombre
             Reponse1Ok.Text = Tampon1Ok.Text
             Reponse2Ok.Text = Tampon2Ok.Text
             Reponse3Ok.Text = Tampon3Ok.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             ' Same rule in the other direction: all three boxes must equal the stored digit
             ' strings.
             If Reponse1.Text = Tampon1Ok.Text And Reponse2.Text = Tampon2Ok.Text And Reponse3.Text = Tampon3Ok.Text Then
@@ -1408,6 +1422,8 @@ Public Class JeuxPFNombre
                 TempsFini.Visible = False
                 'Extinction de la partie droite
                 Reponse1.Enabled = False
+                Reponse2.Enabled = False
+                Reponse3.Enabled = False
                 Tampon1Ok.Visible = False
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
@@ -1440,6 +1456,8 @@ Public Class JeuxPFNombre
             Reponse1Ok.Text = Tampon1Ok.Text
             Reponse2Ok.Text = Tampon2Ok.Text
             Reponse3Ok.Text = Tampon3Ok.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             ' All three boxes must equal the stored digit strings, 0 to 50.
             If Reponse1.Text = Tampon1Ok.Text And Reponse2.Text = Tampon2Ok.Text And Reponse3.Text = Tampon3Ok.Text Then
                 'Extinction du temps
@@ -1455,6 +1473,8 @@ Public Class JeuxPFNombre
                 TempsFini.Visible = False
                 'Extinction de la partie droite
                 Reponse1.Enabled = False
+                Reponse2.Enabled = False
+                Reponse3.Enabled = False
                 Tampon1Ok.Visible = False
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
@@ -1487,6 +1507,8 @@ Public Class JeuxPFNombre
             Reponse1Ok.Text = Tampon1Ok.Text
             Reponse2Ok.Text = Tampon2Ok.Text
             Reponse3Ok.Text = Tampon3Ok.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             ' All three boxes must equal the stored digit strings, 0 to 100.
             If Reponse1.Text = Tampon1Ok.Text And Reponse2.Text = Tampon2Ok.Text And Reponse3.Text = Tampon3Ok.Text Then
                 'Extinction du temps
@@ -1502,6 +1524,8 @@ Public Class JeuxPFNombre
                 TempsFini.Visible = False
                 'Extinction de la partie droite
                 Reponse1.Enabled = False
+                Reponse2.Enabled = False
+                Reponse3.Enabled = False
                 Tampon1Ok.Visible = False
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
@@ -1532,6 +1556,8 @@ Public Class JeuxPFNombre
             'Niveau4
             'Si c'est gagné
             Reponse1Ok.Text = Tampon1Ok.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             ' Index 7 judges only the first box against the single stored digit string.
             If Reponse1.Text = Tampon1Ok.Text Then
                 'Extinction du temps
