@@ -108,6 +108,8 @@ Public Class JeuxPFSoustraction
 
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = (Int(CObj(TextBox1.Text))) - (Int(CObj(TextBox2.Text)))
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
         ' Texts are compared, not numbers, so "08" or an empty box counts as wrong; since
         ' ReponseOk is filled first, exactly one of the two blocks runs.
         If Reponse.Text = ReponseOk.Text Then
