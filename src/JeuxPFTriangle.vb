@@ -802,6 +802,16 @@ Public Class JeuxPFTriangle
 
         End If
 
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = "0" Then
+            ImageRater.Visible = True
+            TempsFini.Visible = True
+            ImageTrouver.Visible = False
+            TexteTrouver.Visible = False
+            TexteRater.Visible = False
+            RaterSurface.Visible = False
+            RaterPerimetre.Visible = False
+        End If
     End Sub
 
     ''' <summary>
@@ -837,9 +847,9 @@ Public Class JeuxPFTriangle
 
             Timer1.Start()
 
-            ' This branch resets the countdown to 30 seconds. The other branches here, and those
-            ' in TypeTriangle_SelectedIndexChanged, use 120.
-            Chrono.Text = "30"
+            ' This branch resets the countdown to 120 seconds, like the other branches here and
+            ' those in TypeTriangle_SelectedIndexChanged.
+            Chrono.Text = "120"
 
             Dim longtot, cpl2, cpl3, Haut, Longueur1, Longueur2, Longueur3 As Integer
             Dim Decimal1, Decimal2, Decimal3 As Integer
