@@ -201,6 +201,7 @@ Public Class JeuxVoitureN1
             bRempli = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return bRempli
@@ -247,6 +248,7 @@ Public Class JeuxVoitureN1
             bRempli = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return bRempli
@@ -283,9 +285,9 @@ Public Class JeuxVoitureN1
             'Generateur de valeur aléatoires : random generator
             i = Int(i * (Rnd() + 0)) : item1 = ListView1.Items(i)
 
-            Voiture1.Image = Image.FromFile("" & item1.SubItems(0).Text + "")
-            Voiture2.Image = Image.FromFile("" & item1.SubItems(1).Text + "")
-            Voiture3.Image = Image.FromFile("" & item1.SubItems(2).Text + "")
+            RemplacerImage(Voiture1, "" & item1.SubItems(0).Text + "")
+            RemplacerImage(Voiture2, "" & item1.SubItems(1).Text + "")
+            RemplacerImage(Voiture3, "" & item1.SubItems(2).Text + "")
 
             i1 = ListView2.Items.Count
             'Generateur de valeur aléatoires : random generator
@@ -325,9 +327,9 @@ Public Class JeuxVoitureN1
             'Generateur de valeur aléatoires : random generator
             i = Int(i * (Rnd() + 0)) : item1 = ListView1.Items(i)
 
-            Voiture1.Image = Image.FromFile("" & item1.SubItems(0).Text + "")
-            Voiture2.Image = Image.FromFile("" & item1.SubItems(1).Text + "")
-            Voiture3.Image = Image.FromFile("" & item1.SubItems(2).Text + "")
+            RemplacerImage(Voiture1, "" & item1.SubItems(0).Text + "")
+            RemplacerImage(Voiture2, "" & item1.SubItems(1).Text + "")
+            RemplacerImage(Voiture3, "" & item1.SubItems(2).Text + "")
 
             i1 = ListView2.Items.Count
             'Generateur de valeur aléatoires : random generator
@@ -367,7 +369,7 @@ Public Class JeuxVoitureN1
             ' is why the loop is restarted below once the next sound row is drawn.
             If Son IsNot Nothing Then Son.Stop()
             Dim player2 As New System.Media.SoundPlayer("" & item2.SubItems(1).Text + "")
-            player2.Play()
+            player2.PlaySync()
 
             'Randomly repositioning
             Voiture1.Location = New Point(965, 230)
@@ -381,9 +383,9 @@ Public Class JeuxVoitureN1
             'Generateur de valeur aléatoires : random generator
             i = Int(i * (Rnd() + 0)) : item1 = ListView1.Items(i)
 
-            Voiture1.Image = Image.FromFile("" & item1.SubItems(0).Text + "")
-            Voiture2.Image = Image.FromFile("" & item1.SubItems(1).Text + "")
-            Voiture3.Image = Image.FromFile("" & item1.SubItems(2).Text + "")
+            RemplacerImage(Voiture1, "" & item1.SubItems(0).Text + "")
+            RemplacerImage(Voiture2, "" & item1.SubItems(1).Text + "")
+            RemplacerImage(Voiture3, "" & item1.SubItems(2).Text + "")
 
             i1 = ListView2.Items.Count
             'Generateur de valeur aléatoires : random generator
@@ -418,7 +420,7 @@ Public Class JeuxVoitureN1
 
             If Son IsNot Nothing Then Son.Stop()
             Dim player3 As New System.Media.SoundPlayer("" & item2.SubItems(1).Text + "")
-            player3.Play()
+            player3.PlaySync()
 
             'Randomly repositioning
             Voiture2.Location = New Point(965, 340)
@@ -431,9 +433,9 @@ Public Class JeuxVoitureN1
             'Generateur de valeur aléatoires : random generator
             i = Int(i * (Rnd() + 0)) : item1 = ListView1.Items(i)
 
-            Voiture1.Image = Image.FromFile("" & item1.SubItems(0).Text + "")
-            Voiture2.Image = Image.FromFile("" & item1.SubItems(1).Text + "")
-            Voiture3.Image = Image.FromFile("" & item1.SubItems(2).Text + "")
+            RemplacerImage(Voiture1, "" & item1.SubItems(0).Text + "")
+            RemplacerImage(Voiture2, "" & item1.SubItems(1).Text + "")
+            RemplacerImage(Voiture3, "" & item1.SubItems(2).Text + "")
 
             i1 = ListView2.Items.Count
             'Generateur de valeur aléatoires : random generator
@@ -506,10 +508,10 @@ Public Class JeuxVoitureN1
         'Generateur de valeur aléatoires : random generator
         i = Int(i * (Rnd() + 0)) : item1 = ListView1.Items(i)
 
-        Voiture1.Image = Image.FromFile("" & item1.SubItems(0).Text + "")
-        Voiture2.Image = Image.FromFile("" & item1.SubItems(1).Text + "")
-        Voiture3.Image = Image.FromFile("" & item1.SubItems(2).Text + "")
-        VoiturePrincipale1.Image = Image.FromFile("" & item1.SubItems(3).Text + "")
+        RemplacerImage(Voiture1, "" & item1.SubItems(0).Text + "")
+        RemplacerImage(Voiture2, "" & item1.SubItems(1).Text + "")
+        RemplacerImage(Voiture3, "" & item1.SubItems(2).Text + "")
+        RemplacerImage(VoiturePrincipale1, "" & item1.SubItems(3).Text + "")
 
         i1 = ListView2.Items.Count
         'Generateur de valeur aléatoires : random generator
