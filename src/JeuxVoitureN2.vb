@@ -306,9 +306,9 @@ Public Class JeuxVoitureN2
             i = ListView1.Items.Count
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items(i)
-            Voiture1.Image = Image.FromFile("" & item1.SubItems.Item(0).Text & "")
-            Voiture2.Image = Image.FromFile("" & item1.SubItems.Item(1).Text & "")
-            Voiture3.Image = Image.FromFile("" & item1.SubItems.Item(2).Text & "")
+            RemplacerImage(Voiture1, "" & item1.SubItems.Item(0).Text & "")
+            RemplacerImage(Voiture2, "" & item1.SubItems.Item(1).Text & "")
+            RemplacerImage(Voiture3, "" & item1.SubItems.Item(2).Text & "")
 
 
             'sons
@@ -350,9 +350,9 @@ Public Class JeuxVoitureN2
             i = ListView1.Items.Count
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items(i)
-            Voiture1.Image = Image.FromFile("" & item1.SubItems.Item(0).Text & "")
-            Voiture2.Image = Image.FromFile("" & item1.SubItems.Item(1).Text & "")
-            Voiture3.Image = Image.FromFile("" & item1.SubItems.Item(2).Text & "")
+            RemplacerImage(Voiture1, "" & item1.SubItems.Item(0).Text & "")
+            RemplacerImage(Voiture2, "" & item1.SubItems.Item(1).Text & "")
+            RemplacerImage(Voiture3, "" & item1.SubItems.Item(2).Text & "")
 
             'sons
             i1 = ListView2.Items.Count
@@ -388,7 +388,7 @@ Public Class JeuxVoitureN2
             Points.Text = Points.Text - 1
             If Son IsNot Nothing Then Son.Stop()
             Dim song2 As New System.Media.SoundPlayer("" & item2.SubItems.Item(1).Text & "")
-            song2.Play()
+            song2.PlaySync()
 
             Voiture1.Location = New Point(965, 230)
             Voiture1.Left = Voiture1.Left - v
@@ -398,9 +398,9 @@ Public Class JeuxVoitureN2
             i = ListView1.Items.Count
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items(i)
-            Voiture1.Image = Image.FromFile("" & item1.SubItems.Item(0).Text & "")
-            Voiture2.Image = Image.FromFile("" & item1.SubItems.Item(1).Text & "")
-            Voiture3.Image = Image.FromFile("" & item1.SubItems.Item(2).Text & "")
+            RemplacerImage(Voiture1, "" & item1.SubItems.Item(0).Text & "")
+            RemplacerImage(Voiture2, "" & item1.SubItems.Item(1).Text & "")
+            RemplacerImage(Voiture3, "" & item1.SubItems.Item(2).Text & "")
 
             'sons
             i1 = ListView2.Items.Count
@@ -433,7 +433,7 @@ Public Class JeuxVoitureN2
             Points.Text = Points.Text - 1
             If Son IsNot Nothing Then Son.Stop()
             Dim song3 As New System.Media.SoundPlayer("" & item2.SubItems.Item(1).Text & "")
-            song3.Play()
+            song3.PlaySync()
             Voiture2.Location = New Point(965, 340)
 
             Voiture2.Left = Voiture2.Left - v
@@ -442,9 +442,9 @@ Public Class JeuxVoitureN2
             i = ListView1.Items.Count
             i = Int(i * (Rnd() + 0))
             item1 = ListView1.Items(i)
-            Voiture1.Image = Image.FromFile("" & item1.SubItems.Item(0).Text & "")
-            Voiture2.Image = Image.FromFile("" & item1.SubItems.Item(1).Text & "")
-            Voiture3.Image = Image.FromFile("" & item1.SubItems.Item(2).Text & "")
+            RemplacerImage(Voiture1, "" & item1.SubItems.Item(0).Text & "")
+            RemplacerImage(Voiture2, "" & item1.SubItems.Item(1).Text & "")
+            RemplacerImage(Voiture3, "" & item1.SubItems.Item(2).Text & "")
 
             'sons
             i1 = ListView2.Items.Count
@@ -547,10 +547,10 @@ Public Class JeuxVoitureN2
         i = Int(i * (Rnd() + 0))
 
         item1 = ListView1.Items(i)
-        Voiture1.Image = Image.FromFile("" & item1.SubItems.Item(0).Text & "")
-        Voiture2.Image = Image.FromFile("" & item1.SubItems.Item(1).Text & "")
-        Voiture3.Image = Image.FromFile("" & item1.SubItems.Item(2).Text & "")
-        VoiturePrincipale1.Image = Image.FromFile("" & item1.SubItems.Item(3).Text & "")
+        RemplacerImage(Voiture1, "" & item1.SubItems.Item(0).Text & "")
+        RemplacerImage(Voiture2, "" & item1.SubItems.Item(1).Text & "")
+        RemplacerImage(Voiture3, "" & item1.SubItems.Item(2).Text & "")
+        RemplacerImage(VoiturePrincipale1, "" & item1.SubItems.Item(3).Text & "")
 
 
         i1 = ListView2.Items.Count
