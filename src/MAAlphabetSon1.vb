@@ -156,7 +156,7 @@ Public Class MAAlphabetSon1
     ''' This plays "a" when the form loads, whichever letter box first gets focus.
     ''' </summary>
     Private Sub MAAlphabetSon1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        sonA.play()
+        sonA.PlaySync()
 
     End Sub
 End Class
