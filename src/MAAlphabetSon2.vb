@@ -46,9 +46,9 @@ Public Class MAAlphabetSon2
     Dim Son = New System.Media.SoundPlayer(chemin & "\SYVEBEX\Audio\MOTS ANGLAIS\click and listens.wav")
 
     Private Sub MFAlphabetSon2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        ' Only one SoundPlayer sound plays at a time in the process, so the letter sound started
-        ' below replaces this one.
-        Son.play()
+        ' Only one SoundPlayer sound plays at a time in the process, so this one is played to the
+        ' end before the letter sound below starts.
+        Son.PlaySync()
         Timer1.Start()
         BtnLecture1.Visible = True
         ' Randomize seeds Rnd from the system timer, so the first letter differs between launches.
