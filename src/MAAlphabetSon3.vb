@@ -390,7 +390,7 @@ Public Class MAAlphabetSon3
     ''' </summary>
     Private Sub LettreA_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreA.Enter
         ' tampon.Text is converted to a number for the comparison, so "1" matches 1.
-        If tampon.Text = 1 Then
+        If tampon.Text = 1 AndAlso Timer1.Enabled Then
             sonA.Play()
             ' Any answer, right or wrong, stops the countdown and ends the round until the button
             ' starts a new one.
@@ -401,8 +401,8 @@ Public Class MAAlphabetSon3
             TexteRater.Visible = False
             TempsFini.Visible = False
         End If
-        ' The two conditions are exact opposites, so exactly one block runs on each entry. A wrong
-        ' answer plays no sound.
+        ' At most one block runs on each entry; a correct letter after the round has ended runs
+        ' neither. A wrong answer plays no sound.
         If tampon.Text <> 1 Then
             Timer1.Stop()
             ImageRater.Visible = True
@@ -417,7 +417,7 @@ Public Class MAAlphabetSon3
     ''' Position 2, letter b; same steps as for a.
     ''' </summary>
     Private Sub Lettreb_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreB.Enter
-        If tampon.Text = 2 Then
+        If tampon.Text = 2 AndAlso Timer1.Enabled Then
             sonB.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -437,7 +437,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettrec_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreC.Enter
-        If tampon.Text = 3 Then
+        If tampon.Text = 3 AndAlso Timer1.Enabled Then
             sonC.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -457,7 +457,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettred_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreD.Enter
-        If tampon.Text = 4 Then
+        If tampon.Text = 4 AndAlso Timer1.Enabled Then
             sonD.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -477,7 +477,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettree_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreE.Enter
-        If tampon.Text = 5 Then
+        If tampon.Text = 5 AndAlso Timer1.Enabled Then
             sonE.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -497,7 +497,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettref_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreF.Enter
-        If tampon.Text = 6 Then
+        If tampon.Text = 6 AndAlso Timer1.Enabled Then
             sonF.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -517,7 +517,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettreg_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreG.Enter
-        If tampon.Text = 7 Then
+        If tampon.Text = 7 AndAlso Timer1.Enabled Then
             sonG.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -537,7 +537,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettreh_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreH.Enter
-        If tampon.Text = 8 Then
+        If tampon.Text = 8 AndAlso Timer1.Enabled Then
             sonH.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -557,7 +557,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettrei_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreI.Enter
-        If tampon.Text = 9 Then
+        If tampon.Text = 9 AndAlso Timer1.Enabled Then
             sonI.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -577,7 +577,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettrej_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreJ.Enter
-        If tampon.Text = 10 Then
+        If tampon.Text = 10 AndAlso Timer1.Enabled Then
             sonJ.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -597,7 +597,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettrek_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreK.Enter
-        If tampon.Text = 11 Then
+        If tampon.Text = 11 AndAlso Timer1.Enabled Then
             sonK.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -617,7 +617,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettrel_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreL.Enter
-        If tampon.Text = 12 Then
+        If tampon.Text = 12 AndAlso Timer1.Enabled Then
             sonL.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -640,7 +640,7 @@ Public Class MAAlphabetSon3
     ''' Position 13, letter m; same steps as for a.
     ''' </summary>
     Private Sub Lettrem_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreM.Enter
-        If tampon.Text = 13 Then
+        If tampon.Text = 13 AndAlso Timer1.Enabled Then
             sonM.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -660,7 +660,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettren_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreN.Enter
-        If tampon.Text = 14 Then
+        If tampon.Text = 14 AndAlso Timer1.Enabled Then
             sonN.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -680,7 +680,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettreo_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreO.Enter
-        If tampon.Text = 15 Then
+        If tampon.Text = 15 AndAlso Timer1.Enabled Then
             sonO.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -700,7 +700,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettrep_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreP.Enter
-        If tampon.Text = 16 Then
+        If tampon.Text = 16 AndAlso Timer1.Enabled Then
             sonP.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -720,7 +720,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettreq_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreQ.Enter
-        If tampon.Text = 17 Then
+        If tampon.Text = 17 AndAlso Timer1.Enabled Then
             sonQ.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -740,7 +740,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettrer_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreR.Enter
-        If tampon.Text = 18 Then
+        If tampon.Text = 18 AndAlso Timer1.Enabled Then
             sonR.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -760,7 +760,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettres_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreS.Enter
-        If tampon.Text = 19 Then
+        If tampon.Text = 19 AndAlso Timer1.Enabled Then
             sonS.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -780,7 +780,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettret_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreT.Enter
-        If tampon.Text = 20 Then
+        If tampon.Text = 20 AndAlso Timer1.Enabled Then
             sonT.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -800,7 +800,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettreu_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreU.Enter
-        If tampon.Text = 21 Then
+        If tampon.Text = 21 AndAlso Timer1.Enabled Then
             sonU.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -820,7 +820,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettrev_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreV.Enter
-        If tampon.Text = 22 Then
+        If tampon.Text = 22 AndAlso Timer1.Enabled Then
             sonV.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -840,7 +840,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettrew_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreW.Enter
-        If tampon.Text = 23 Then
+        If tampon.Text = 23 AndAlso Timer1.Enabled Then
             sonW.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -860,7 +860,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettrex_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreX.Enter
-        If tampon.Text = 24 Then
+        If tampon.Text = 24 AndAlso Timer1.Enabled Then
             sonX.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -880,7 +880,7 @@ Public Class MAAlphabetSon3
     End Sub
 
     Private Sub Lettrey_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreY.Enter
-        If tampon.Text = 25 Then
+        If tampon.Text = 25 AndAlso Timer1.Enabled Then
             sonY.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -903,7 +903,7 @@ Public Class MAAlphabetSon3
     ''' Position 26, letter z, the highest value k can take.
     ''' </summary>
     Private Sub Lettrez_enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LettreZ.Enter
-        If tampon.Text = 26 Then
+        If tampon.Text = 26 AndAlso Timer1.Enabled Then
             sonZ.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
