@@ -6,12 +6,12 @@
 Public Class MAColoriageMaison
 
     ''' <summary>
-    ''' Despite its name, this handles Paint, not Load, so it runs on every repaint and clears the
-    ''' swatch check marks each time. Unchecking a selected swatch raises its CheckedChanged, which
+    ''' This handles Load, so it runs once when the form opens and clears the swatch check marks
+    ''' then. Unchecking a selected swatch raises its CheckedChanged, which
     ''' rewrites the same name, so tampon keeps the last colour and the next click still paints with
     ''' it.
     ''' </summary>
-    Private Sub MFColoriageMaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Paint
+    Private Sub MFColoriageMaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Enonce.Visible = True
         tampon.Visible = False
