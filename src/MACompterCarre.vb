@@ -798,6 +798,7 @@ Public Class MACompterCarre
     ''' Checks the typed answer against the expected count and ends the round either way.
     ''' </summary>
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
+        If Not Reponse.Enabled Then Exit Sub
         Reponse.Enabled = False
         ' The expected count is shown whether or not the pupil was right. The entry box is locked
         ' first so the answer cannot be changed after the check.
