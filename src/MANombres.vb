@@ -909,11 +909,9 @@ Public Class MANombres
     ''' below run. These blocks then set the same pictures and text again.
     ''' </summary>
     Private Sub BtnPrecedent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrecedent.Click
-        ' There is no lower clamp here. The count stops at zero only because the i = 0 block below
-        ' disables Previous. If Previous is still enabled while the box holds a typed 0, a click
-        ' gives -1. That value matches no block, so Chiffre shows "-1" while the pictures, Lettre
-        ' and the sound stay as they were.
-        i = i - 1
+        ' The count does not go below zero. From zero or a typed negative value a click sets it to
+        ' zero, and the i = 0 block below disables Previous.
+        i = If(i > 0, i - 1, 0)
         NbreFruit.Text = i
 
         ' Both branches enable Previous; only the i = 0 block below disables it.
@@ -932,7 +930,7 @@ Public Class MANombres
         End If
 
 
-        ' Only un is hidden here because, from a non-negative count, this button reaches zero only
+        ' Only un is hidden here because, from a positive count, this button reaches zero only
         ' from 1. The TextChanged pass has already hidden all thirty pictures and set Chiffre and
         ' Lettre.
         If i = 0 Then
@@ -2050,8 +2048,8 @@ Public Class MANombres
         ' Val reads the leading number and skips spaces. So "" and "abc" give 0, "12abc" gives 12,
         ' "1 2" gives 12 and "&H1E" gives 30. The Double is rounded to an Integer with halves
         ' going to the even number, so "3.5" gives 4 and "2.5" gives 2. A value beyond the Integer
-        ' range, such as "99999999999", throws OverflowException on this line.
-        i = Val(NbreFruit.Text)
+        ' range, such as "99999999999", is held at the nearest Integer limit.
+        i = Math.Max(Integer.MinValue, Math.Min(Integer.MaxValue, Val(NbreFruit.Text)))
 
         ' Text with no leading number also lands here, so clearing the box or typing letters shows
         ' the zero state and plays the zero clip. NbreFruit itself keeps whatever was typed.
