@@ -256,7 +256,7 @@ Partial Public Class FC1DevoirDecimaux
             Temps.Text = ListView4.Items(0).SubItems(2).Text - Chrono.Text
 
             ReponseOk.Text = Tampon1Ok.Text
-            Reponse2Ok.Text = Tampon2Ok.Text
+            Reponse2Ok.Text = If(NiveauFait.SelectedIndex = 0, Tampon2Ok.Text, "")
 
             If NiveauFait.SelectedIndex = 0 Then
                 Reponse2.Visible = True
