@@ -535,4 +535,18 @@ Public Class HomeworkTimingTests
         Assert.True(Ctl(f, "BtnReponse").Enabled)
     End Sub
 
+    ''' <summary>Issue 27: an operation on decimals (one answer) that times out after a whole-and-decimal-part question logs no second expected answer.</summary>
+    <Fact>
+    Public Sub ADecimalOperationTimedOutLogsNoSecondExpectedAnswer()
+        Dim f = AtLevel("DevoirsMaths65", "Les Nombres décimaux", "C1DevoirDecimaux", 0)
+        Type(f, "Reponse2", "x")
+        Answer(f, "x")
+        CType(Ctl(f, "NiveauFait"), ComboBox).SelectedIndex = 1
+        Hold(f)
+        Tick(f, "Timer1", CInt(Shipped("OptionResultat.txt", 2)))
+        Dim row = Rows().Last()
+        Assert.Equal("Opération", row(4))
+        Assert.Equal("", row(14))
+    End Sub
+
 End Class

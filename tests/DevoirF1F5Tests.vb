@@ -189,6 +189,20 @@ Public Class DevoirF1F5TimeOut
         Assert.True(Ctl(f, "TempsFini").Visible And Ctl(f, "ImageRater").Visible)
         Assert.True(Ctl(f, "BtnOperation").Enabled)
     End Sub
+
+    ''' <summary>Issue 27: an operation on decimals (one answer) that times out after a whole-and-decimal-part question logs no second expected answer.</summary>
+    <Fact>
+    Public Sub ADecimalOperationTimedOutLogsNoSecondExpectedAnswer()
+        Dim f = FromMenu(Of FC1DevoirDecimaux)(Nothing, 2), level = DirectCast(Ctl(f, "NiveauFait"), ComboBox)
+        level.SelectedIndex = 0
+        Answer(f, "x", "x")
+        level.SelectedIndex = 1
+        Hold(f)
+        Tick(f, "Timer1", CInt(File.ReadAllLines(Data & "Questionnaire\Devoir\OptionResultat.txt")(0).Split("|"c)(2)))
+        Dim row = Rows().Last()
+        Assert.Equal("Operation", row(4))
+        Assert.Equal("", row(14))
+    End Sub
 End Class
 
 ''' <summary>(g) The teacher's question bank: a subject, a tool and a question entered in the bank; the homework asks it and marks it.</summary>
