@@ -188,6 +188,8 @@ Public Class C2SVT1
         ' button.
         If Chrono.Text = 0 Then
             Timer1.Stop()
+            Solution.Enabled = False
+            SolutionOk.Text = Tampon1.Text
 
             If Solution.Text = Tampon1.Text Then
                 Timer1.Stop()
