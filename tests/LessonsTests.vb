@@ -184,6 +184,19 @@ Public Class DrillAndQuizTests
         Assert.False(Shows(g, "TempsFini"))
     End Sub
 
+    <Fact>
+    Public Sub TimeUpOnAPictureQuizLocksTheAnswerAndShowsIt()
+        Press(Secondary(), "Button11")
+        Choose(Secondaire(), "SVTSecondaire", "SVT 1")
+        Dim quizzes = {Tuple.Create(Of Form, String)(OpenForm(Of WindowsApplication1.FCLogic)(), "Questionnaire\F1F5\Logic1.txt"),
+                       Tuple.Create(Of Form, String)(OpenForm(Of WindowsApplication1.C2SVT1)(), "Questionnaire\CYCLE2\C2SVT1.txt")}
+        For Each q In quizzes
+            Tick(q.Item1, "Timer1", 180)
+            Assert.False(Ctl(q.Item1, "Solution").Enabled, q.Item1.Name)
+            Assert.Equal(Rows(q.Item2)(0)(4), Ctl(q.Item1, "SolutionOk").Text)
+        Next
+    End Sub
+
 End Class
 
 Public Class PictureCardTests
