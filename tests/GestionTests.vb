@@ -171,6 +171,16 @@ Public Class InventoryTests
         Assert.Contains(Lines("Gestion\InventaireMateriel.txt"), Function(l) l.EndsWith("|Table|1000|10|10000|1000|4|4000|6|6000|900|5400|600|Manquant"))
     End Sub
 
+    <Fact>
+    Public Sub AStartCountCorrectedToTheFinalCountIsRas()
+        Dim f = FromGestion("Button8", "InterfaceInventaitreMateriel", "Button1", "InventaireMateriel")
+        Pick(f, "Colonne2", "Table")
+        Type(f, "Colonne4", "10")
+        Type(f, "Colonne7", "7")
+        Type(f, "Colonne4", "7")
+        Assert.Equal({"0", "RAS"}, {Ctl(f, "Colonne9").Text, Ctl(f, "Colonne14").Text})
+    End Sub
+
 End Class
 
 Public Class EquipmentStockTests
