@@ -20,7 +20,10 @@ Public Class JeuxCliqueImage1
     Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         'Appelle la fonction pour lire le fichier txt
-        Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\CliqueMoi1.txt", "|")
+        If Not Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\CliqueMoi1.txt", "|") Then
+            Me.Close()
+            Return
+        End If
         'Initialise les variables que nous allons utiliser au début
         ImageRater.Visible = False
         ImageTrouver.Visible = False
@@ -101,8 +104,8 @@ Public Class JeuxCliqueImage1
             If Len(sPath) = 0 Then sPath = textfile1
             sSeperator = "|"
             ' The StreamReader is opened before the Exists check, so a missing file throws here,
-            ' goes to the Catch and returns False with the list unchanged. Load ignores the
-            ' result, so only an empty list shows the failure.
+            ' goes to the Catch and returns False with the list unchanged. Load then closes the
+            ' form.
             Dim sfile As New IO.StreamReader(sPath)
             If IO.File.Exists(sPath) Then
                 ListView1.View = View.Details
