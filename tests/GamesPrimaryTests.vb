@@ -324,6 +324,30 @@ Public Class GamesWordTests
         Verdict(m, True)
     End Sub
 
+    <Fact>
+    Public Sub AGameWhoseQuestionFileIsMissingSaysSoInsteadOfFailingToOpen()
+        ' The private copy of the data, by its own path: the links beside the tests name the shipped files.
+        Dim folder = Data.Replace("\"c, "/"c) & "Questionnaire/Jeux/", files = {"ChercherMot1.txt", "ClickOnMe1.txt"}
+        For Each name In files
+            File.Move(folder & name, folder & name & ".x")
+        Next
+        Try
+            ' The word game opens with no round to play; the picture game, whose pictures are its round, closes.
+            Dim f = Via(Of JeuxChercherMot1)(Jeux, "ChercherMot", 1)
+            Assert.False(Ctl(f, "BtnSuivant").Enabled)
+            DirectCast(Ctl(Jeux, "CliqueImage"), ComboBox).SelectedIndex = 1
+            Application.DoEvents()
+            Dim g = OpenForm(Of JeuxClickOnMe1)()
+            Assert.True(g Is Nothing OrElse g.IsDisposed)
+            Assert.Equal(2, Messages.Count)
+        Finally
+            CloseAll()
+            For Each name In files
+                File.Move(folder & name & ".x", folder & name)
+            Next
+        End Try
+    End Sub
+
 End Class
 
 Public Class GamesQuizTests

@@ -322,4 +322,14 @@ Public Class MaternelleFallingDigitsTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub TheTimeOfTheGameCountsSecondsNotMoves()
+        Dim clock = Stopwatch.StartNew()
+        Pick(Open(WindowsApplication1.My.MyProject.Forms.MAMaternelle), "JeuxMathsMF", "Figure 1", pump:=False)
+        Dim f = Hold(OpenForm(Of JeuxMA1)())
+        ' Thirty moves at once: the clock shows no more seconds than have passed.
+        Tick(f, "Timer1", 30)
+        Assert.InRange(CInt(Ctl(f, "TempsDuJeux").Text.Split("."c).Last()), 0, CInt(Math.Floor(clock.Elapsed.TotalSeconds)))
+    End Sub
+
 End Class
