@@ -359,6 +359,21 @@ Public Class DevoirPrimaireTimerTests
         Assert.True(Ctl(f, "BtnReponse").Enabled)
     End Sub
 
+    ''' <summary>Issue 27: an operation on decimals (one answer) that times out after a whole-and-decimal-part question logs no second expected answer.</summary>
+    <Fact>
+    Public Sub ADecimalOperationTimedOutLogsNoSecondExpectedAnswer()
+        Dim f = Exercise("BtnDecimauxPrimaire", "PrimaireDevoirDecimaux")
+        Level(f, 0)
+        Type(f, "Reponse2", "x")
+        Answer(f, "x")
+        Level(f, 1)
+        Hold(f)
+        Tick(f, "Timer1", CInt(Ctl(f, "Chrono").Text))
+        Dim row = File.ReadAllLines(Results).Last().Split("|"c)
+        Assert.Equal("Opération", row(4))
+        Assert.Equal("", row(14))
+    End Sub
+
 End Class
 
 ''' <summary>The teacher's own questions: subject, tool and question written, then asked as homework.</summary>

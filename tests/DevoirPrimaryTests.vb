@@ -356,4 +356,19 @@ Public Class DevoirPrimaryRuleTests
         Assert.False(Ctl(f, "BtnReponse").Enabled)
     End Sub
 
+    ''' <summary>Issue 27: an operation on decimals (one answer) that times out after a whole-and-decimal-part question logs no second expected answer.</summary>
+    <Fact>
+    Public Sub ADecimalOperationTimedOutLogsNoSecondExpectedAnswer()
+        Dim f = OpenExercise("BtnDecimauxPrimaire", "PrimaryDevoirDecimaux")
+        Pick(f, "NiveauFait", "Whole part and partue decimal")
+        Type(f, "Reponse2", "x")
+        AnswerAndCheck(f, "x", False)
+        Pick(f, "NiveauFait", "Operation")
+        Hold(f)
+        Tick(f, "Timer1", CInt(Ctl(f, "Chrono").Text))
+        Dim row = ResultRows().Last().Split("|"c)
+        Assert.Equal("Operation", row(4))
+        Assert.Equal("", row(14))
+    End Sub
+
 End Class
