@@ -281,9 +281,9 @@ Public Class C1Puissance
             Tampon(0) = "P" : Tampon(1) = "Q" : Tampon(2) = "F"
 
             Randomize()
-            ' A is 0..89 and the exponents C and D1 are each 0..89. B is drawn but not shown in
-            ' this lesson.
-            A = Int((90 * Rnd()) + 0)
+            ' A is 1..90, as base 0 has no negative powers, and the exponents C and D1 are each
+            ' 0..89. B is drawn but not shown in this lesson.
+            A = Int((90 * Rnd()) + 0) + 1
             B = Int((20 * Rnd()) + 0)
             C = Int((90 * Rnd()) + 0)
             D1 = Int((90 * Rnd()) + 0)
@@ -737,7 +737,7 @@ Public Class C1Puissance
             Tampon(0) = "P" : Tampon(1) = "Q" : Tampon(2) = "F"
 
             Randomize()
-            A = Int((90 * Rnd()) + 0)
+            A = Int((90 * Rnd()) + 0) + 1
             B = Int((20 * Rnd()) + 0)
             C = Int((90 * Rnd()) + 0)
             D1 = Int((90 * Rnd()) + 0)
