@@ -417,6 +417,7 @@ Public Class C1TriangleRectangleTrigo
                 ab = Int(10 * (Rnd() + 0)) + 10
                 ac = Int(10 * (Rnd() + 0)) + 10
                 bc = Int(10 * (Rnd() + 0)) + 20
+                If ab ^ 2 + ac ^ 2 = bc ^ 2 Then bc = bc + 1
                 tanc = Math.Round(ab / ac, 2)
 
                 Enoncer.Text = "Le triangle ABC est-il rectangle?"
@@ -815,6 +816,7 @@ Public Class C1TriangleRectangleTrigo
                     ab = Int(10 * (Rnd() + 0)) + 10
                     ac = Int(10 * (Rnd() + 0)) + 10
                     bc = Int(10 * (Rnd() + 0)) + 20
+                    If ab ^ 2 + ac ^ 2 = bc ^ 2 Then bc = bc + 1
                     tanc = Math.Round(ab / ac, 2)
 
                     Enoncer.Text = "Le triangle ABC est-il rectangle?"
