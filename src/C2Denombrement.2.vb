@@ -145,14 +145,17 @@ Partial Class C2Denombrement
 
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse1.Click
 
-        ' Stopping the countdown here freezes the remaining time once the answer is revealed.
-        Timer1.Stop()
+        ' Stopping the countdown here freezes the remaining time once the answer is revealed,
+        ' unless exercise 2 is drawn and not yet answered and still needs the shared countdown.
+        If Reponse1Ok.Text = Tampon1Ok.Text Then Timer1.Stop()
         reponseOk.Text = TamponOk.Text
         masque1.Visible = False
 
 
-        ' n and p are unchanged since the draw, so this rebuilds the same factorials and the shown
-        ' formula matches the stored answer.
+        ' n and p are read back from the draw shown, since another exercise may have redrawn the
+        ' shared fields, so this rebuilds the same factorials and the formula matches the answer.
+        Dim n As Integer = Val(nArrange1.Text)
+        Dim p As Integer = Val(pArrange1.Text)
         If n = 0 Or n = 1 Then
             ValeurN.Text = 1
         End If
