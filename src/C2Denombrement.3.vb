@@ -303,7 +303,7 @@ Partial Public Class C2Denombrement
         ' The mask covers the result until BtnReponse4_Click hides it.
         masque4.Visible = True
         Reponse4Ok.Text = ""
-        TamponFacto.Text = ""
+        TamponPListe.Text = ""
         appreciation4.Text = ""
         Timer1.Start()
         Chrono.Text = "30"
@@ -320,7 +320,8 @@ Partial Public Class C2Denombrement
         b1 = Int((10) * Rnd()) + 1
         c1 = Int((10) * Rnd()) + 1
         d1 = Int((10) * Rnd()) + 1
-        ' Here i and p are both 0..9, so n is 0..18.
+        ' Here i and p are both 0..9, so n is 0..18. They are local, so exercise 3's p stays.
+        Dim i, p, n As Integer
         i = Int((10) * Rnd())
         p = Int((10) * Rnd())
         n = p + i
