@@ -76,7 +76,7 @@ Public Class C2Systeme3Equation
         p1 = -a3 * d1 + a1 * d3
         ' Cramer's rule on the reduced pair m y + n z = p, m1 y + n1 z = p1. With m=2, n=1, p=5,
         ' m1=1, n1=3, p1=10: d=5, dy=5, dz=15, so y=1 and z=3. When d is 0 the Double divisions
-        ' give Infinity or NaN rather than an exception, and that text is displayed.
+        ' give Infinity or NaN rather than an exception, which are not shown.
         d = (m * n1) - (m1 * n)
         dy = (p * n1) - (p1 * n)
         dz = (m * p1) - (m1 * p)
@@ -106,8 +106,8 @@ Public Class C2Systeme3Equation
             S22P.Text = "     " & -b1 * a2 + b2 * a1 & "y" & " - " & -(-c1 * a2 + c2 * a1) & "z =  " & -a2 * d1 + a1 * d2
         End If
 
-        S33P.Text = "                  z =  " & z
-        solution.Text = "S = " & "{" & "(" & x & " ; " & y & " ; " & z & ")" & "}"
+        S33P.Text = If(d = 0, "", "                  z =  " & z)
+        solution.Text = If(d = 0, "Le système n'a pas de solution unique", "S = " & "{" & "(" & x & " ; " & y & " ; " & z & ")" & "}")
     End Sub
     ''' <summary>
     ''' This is the same draw as on load. The step and solution boxes keep the previous system's
