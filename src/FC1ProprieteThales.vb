@@ -419,7 +419,9 @@ Public Class FC1ProprieteThales
 
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         Image1.Visible = True
+        Dim ancienneImage As Image = Image1.Image
         Image1.Image = Nothing
+        If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
         ' The expected answer is copied into ReponseOk whether the pupil was right or wrong.
         ReponseOk.Text = Tampon1Ok.Text
         If TypeTriangle.SelectedIndex = 1 Then
