@@ -87,19 +87,19 @@ Partial Public Class FC2Limite
             End If
         End If
 
-        ' This is the same denominator as k = 1, but the leading term of the numerator is written
-        ' with -a. The limits at infinity therefore show -a.
+        ' The denominator is x - a1, as for k = 0, so the root is a1 and the numerator there is
+        ' -a*a1 + b. The leading term of the numerator is -a, so the limits at infinity show -a.
         If k = 2 Then
-            DomaineDefinition.Text = "x + " & a1 & " ≠ 0  --->  x ≠ -" & a1 & "       Df = ]-oo ; " & -a1 & " [U] " & -a1 & " +oo["
+            DomaineDefinition.Text = "x - " & a1 & " ≠ 0  --->  x ≠ " & a1 & "       Df = ]-oo ; " & a1 & " [U] " & a1 & " +oo["
             DenoSigne.Text = Deno.Text
-            Racine.Text = -a1
+            Racine.Text = a1
             Signe1.Text = "-"
             Signe2.Text = "+"
-            ValeurNum.Text = "When x ---> " & -a1 & "   ;   " & Num.Text & " ---> " & -a * a1 + b
+            ValeurNum.Text = "When x ---> " & a1 & "   ;   " & Num.Text & " ---> " & -a * a1 + b
             Borne111.Text = "-oo"
             Borne222.Text = "+oo"
-            Borne333.Text = -a1
-            Borne444.Text = -a1
+            Borne333.Text = a1
+            Borne444.Text = a1
             Num1.Text = -a & "x"
             Deno1.Text = "x"
             Lim1.Text = -a
