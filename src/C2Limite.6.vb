@@ -74,13 +74,13 @@ Partial Public Class C2Limite
         End If
 
         If k = 2 Then
-            DomaineDefinition.Text = "x + " & a1 & " ≠ 0" & "  --->  x ≠ -" & a1 & "       Df = ]-oo ; " & -a1 & " [U] " & -a1 & " +oo["
+            DomaineDefinition.Text = "x - " & a1 & " ≠ 0" & "  --->  x ≠ " & a1 & "       Df = ]-oo ; " & a1 & " [U] " & a1 & " +oo["
             DenoSigne.Text = Deno.Text
-            Racine.Text = -a1
+            Racine.Text = a1
             Signe1.Text = "-"
             Signe2.Text = "+"
-            ValeurNum.Text = "Quand x ---> " & -a1 & "   ;   " & Num.Text & " ---> " & (-a * a1 + b)
-            Borne111.Text = "-oo" : Borne222.Text = "+oo" : Borne333.Text = -a1 : Borne444.Text = -a1
+            ValeurNum.Text = "Quand x ---> " & a1 & "   ;   " & Num.Text & " ---> " & (-a * a1 + b)
+            Borne111.Text = "-oo" : Borne222.Text = "+oo" : Borne333.Text = a1 : Borne444.Text = a1
             Num1.Text = -a & "x" : Deno1.Text = "x" : Lim1.Text = -a
             Num2.Text = -a & "x" : Deno2.Text = "x" : Lim2.Text = -a
 
