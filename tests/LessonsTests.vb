@@ -665,6 +665,78 @@ Public Class GeneratedMathsTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub AProductOfPowersWithAZeroExponentExpectsItsOwnBaseAndSum()
+        Choose(Secondaire(), "Maths43", "Les puissances")
+        Choose(Secondary(), "MathsSecondary", "Powers")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C1Puissance)(), OpenForm(Of WindowsApplication1.FC1Puissance)()}
+            DirectCast(Ctl(f, "choix"), ComboBox).SelectedIndex = 2
+            For draw = 1 To 20000 ' a^m x a^n with n written "+0" or "-0"
+                If Val(Ctl(f, "Puissance5").Text) = 0 Then Exit For
+                Click(f, "BtnOperation")
+            Next
+            Assert.Equal(0, Val(Ctl(f, "Puissance5").Text))
+            Type(f, "Reponse", Ctl(f, "NbreEntier").Text)
+            Type(f, "Reponse2", CStr(Val(Ctl(f, "Puissance").Text)))
+            Click(f, "BtnReponse")
+            Assert.True(Shows(f, "ImageTrouver"), f.Name & ": " & Ctl(f, "NbreEntier").Text & "^" & Ctl(f, "Puissance").Text & " x ^" & Ctl(f, "Puissance5").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AQuotientWhoseXOrConstantTermCancelsGradesItsDerivative()
+        Choose(Secondaire(), "MathsSecondaire", "Les dérivées")
+        Choose(Secondary(), "MathsSecondary", "The derivative")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C2Derive)(), OpenForm(Of WindowsApplication1.FC2Derive)()}
+            Dim k As Integer() = Nothing
+            For draw = 1 To 20000 ' (ax² + bx + c)/(a1x² + b1x + c1) with a.c1 = a1.c or b.c1 = b1.c, as (2x² + 3x + 4)/(1x² + 5x + 2)
+                Press(f, "BtnOperation2")
+                k = (Ctl(f, "numerateur").Text & " " & Ctl(f, "Denominateur").Text).Split(" x²+".ToCharArray(), StringSplitOptions.RemoveEmptyEntries).Select(Function(n) CInt(n)).ToArray()
+                If k(0) * k(5) = k(3) * k(2) OrElse k(1) * k(5) = k(4) * k(2) Then Exit For
+                k = Nothing
+            Next
+            Assert.NotNull(k)
+            Dim term = Function(v As Integer) If(v < 0, " - " & -v, " + " & v)
+            Type(f, "Reponse1", (k(0) * k(4) - k(3) * k(1)) & "x²" & term(2 * (k(0) * k(5) - k(3) * k(2))) & "x" & term(k(1) * k(5) - k(4) * k(2)))
+            Type(f, "Reponse2", "(" & Ctl(f, "Denominateur").Text & ")²")
+            Press(f, "BtnReponse2")
+            Assert.Equal(f.Name & " √", f.Name & " " & Ctl(f, "appreciation2").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AFactorialAnsweredAfterTheNextDrillIsDrawnIsStillGraded()
+        Choose(Secondaire(), "MathsSecondaire", "Dénombrement")
+        Choose(Secondary(), "MathsSecondary", "Enumeration")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C2Denombrement)(), OpenForm(Of WindowsApplication1.FC2Denombrement)()}
+            Press(f, "BtnOperation3")
+            Dim p = CInt(Ctl(f, "Factoriel").Text.TrimEnd("!"c))
+            Dim expected = CStr(Enumerable.Range(1, p).Aggregate(1L, Function(acc, i) acc * i))
+            Press(f, "BtnOperation4")
+            Type(f, "Reponse3", expected)
+            Press(f, "BtnReponse3")
+            Assert.Equal(f.Name & " √", f.Name & " " & Ctl(f, "appreciation3").Text)
+            Assert.Equal(expected, Ctl(f, "Factoriel3").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TheCombinationCountdownGoesOnWhenTheArrangementIsAnswered()
+        Choose(Secondaire(), "MathsSecondaire", "Dénombrement")
+        Choose(Secondary(), "MathsSecondary", "Enumeration")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C2Denombrement)(), OpenForm(Of WindowsApplication1.FC2Denombrement)()}
+            Press(f, "BtnOperation1")
+            Press(f, "BtnOperation2")
+            Dim start = Ctl(f, "chrono2").Text
+            Press(f, "BtnReponse1")
+            Dim stopAt = Now.AddMilliseconds(1600)
+            While Now < stopAt
+                Application.DoEvents()
+            End While
+            Assert.NotEqual(f.Name & " " & start, f.Name & " " & Ctl(f, "chrono2").Text)
+        Next
+    End Sub
+
 End Class
 
 Public Class SimulationTests
