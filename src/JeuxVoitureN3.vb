@@ -244,7 +244,7 @@ Public Class JeuxVoitureN3
             Points.Text = Points.Text - 1
             If Son IsNot Nothing Then Son.Stop()
             Dim test As New System.Media.SoundPlayer("" & item2.SubItems(1).Text & "")
-            test.Play()
+            test.PlaySync()
             Voiture1.Location = New Point(965, 230)
             Voiture1.Left = Voiture1.Left - v
             Randomize()
@@ -284,7 +284,7 @@ Public Class JeuxVoitureN3
             Points.Text = Points.Text - 1
             If Son IsNot Nothing Then Son.Stop()
             Dim test As New System.Media.SoundPlayer("" & item2.SubItems(1).Text & "")
-            test.Play()
+            test.PlaySync()
             Voiture2.Location = New Point(965, 340)
             Voiture2.Left = Voiture2.Left - v
             Randomize()
