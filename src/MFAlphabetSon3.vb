@@ -348,13 +348,13 @@ Public Class MFAlphabetSon3
     Private Sub LettreA_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreA.Enter
         ' tampon.Text holds the round's number as text; comparing it with 1 converts it to a
         ' number, so "1" matches the letter a.
-        If tampon.Text = 1 Then
+        If tampon.Text = 1 AndAlso Timer1.Enabled Then
 
             ' Play returns at once and the sound goes on while the pictures below are shown.
             sonA.Play()
 
-            ' Freezes the countdown at its current value. A correct pick made after time ran out
-            ' still lands here and replaces the time-out message with the success one.
+            ' Freezes the countdown at its current value. A correct pick made after the round
+            ' ended (time out or wrong pick) does not land here, so its outcome stays.
             Timer1.Stop()
             ImageTrouver.Visible = True
             TexteTrouver.Visible = True
@@ -365,7 +365,7 @@ Public Class MFAlphabetSon3
             TempsFini.Visible = False
 
         End If
-        ' The exact opposite of the test above, so every pick ends with exactly one outcome shown.
+        ' At most one block runs on each pick; a correct pick after the round has ended runs neither.
         If tampon.Text <> 1 Then
             ' A wrong pick also ends the round. Further picks keep switching between the two
             ' outcomes until BtnLecture2 starts a new round.
@@ -381,7 +381,7 @@ Public Class MFAlphabetSon3
     ''' Same pattern as LettreA_enter; b is number 2.
     ''' </summary>
     Private Sub Lettreb_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreB.Enter
-        If tampon.Text = 2 Then
+        If tampon.Text = 2 AndAlso Timer1.Enabled Then
 
             sonB.Play()
 
@@ -407,7 +407,7 @@ Public Class MFAlphabetSon3
     ''' alphabet.
     ''' </summary>
     Private Sub Lettrec_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreC.Enter
-        If tampon.Text = 3 Then
+        If tampon.Text = 3 AndAlso Timer1.Enabled Then
 
             sonC.Play()
 
@@ -429,7 +429,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettred_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreD.Enter
-        If tampon.Text = 4 Then
+        If tampon.Text = 4 AndAlso Timer1.Enabled Then
 
             sonD.Play()
 
@@ -451,7 +451,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettree_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreE.Enter
-        If tampon.Text = 5 Then
+        If tampon.Text = 5 AndAlso Timer1.Enabled Then
 
             sonE.Play()
 
@@ -473,7 +473,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettref_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreF.Enter
-        If tampon.Text = 6 Then
+        If tampon.Text = 6 AndAlso Timer1.Enabled Then
 
             sonF.Play()
 
@@ -495,7 +495,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettreg_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreG.Enter
-        If tampon.Text = 7 Then
+        If tampon.Text = 7 AndAlso Timer1.Enabled Then
 
             sonG.Play()
 
@@ -517,7 +517,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettreh_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreH.Enter
-        If tampon.Text = 8 Then
+        If tampon.Text = 8 AndAlso Timer1.Enabled Then
 
             sonH.Play()
 
@@ -539,7 +539,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettrei_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreI.Enter
-        If tampon.Text = 9 Then
+        If tampon.Text = 9 AndAlso Timer1.Enabled Then
 
             sonI.Play()
 
@@ -565,7 +565,7 @@ Public Class MFAlphabetSon3
     ''' letter can never be a correct pick.
     ''' </summary>
     Private Sub Lettrej_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreJ.Enter
-        If tampon.Text = 10 Then
+        If tampon.Text = 10 AndAlso Timer1.Enabled Then
 
             sonJ.Play()
 
@@ -587,7 +587,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettrek_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreK.Enter
-        If tampon.Text = 11 Then
+        If tampon.Text = 11 AndAlso Timer1.Enabled Then
 
             sonK.Play()
 
@@ -609,7 +609,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettrel_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreL.Enter
-        If tampon.Text = 12 Then
+        If tampon.Text = 12 AndAlso Timer1.Enabled Then
 
             sonL.Play()
 
@@ -631,7 +631,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettrem_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreM.Enter
-        If tampon.Text = 13 Then
+        If tampon.Text = 13 AndAlso Timer1.Enabled Then
 
             sonM.Play()
 
@@ -653,7 +653,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettren_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreN.Enter
-        If tampon.Text = 14 Then
+        If tampon.Text = 14 AndAlso Timer1.Enabled Then
 
             sonN.Play()
 
@@ -675,7 +675,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettreo_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreO.Enter
-        If tampon.Text = 15 Then
+        If tampon.Text = 15 AndAlso Timer1.Enabled Then
 
             sonO.Play()
 
@@ -697,7 +697,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettrep_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreP.Enter
-        If tampon.Text = 16 Then
+        If tampon.Text = 16 AndAlso Timer1.Enabled Then
 
             sonP.Play()
 
@@ -719,7 +719,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettreq_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreQ.Enter
-        If tampon.Text = 17 Then
+        If tampon.Text = 17 AndAlso Timer1.Enabled Then
 
             sonQ.Play()
 
@@ -744,7 +744,7 @@ Public Class MFAlphabetSon3
     ''' r is 18; the sound file name differs in form from most others but plays the same role.
     ''' </summary>
     Private Sub Lettrer_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreR.Enter
-        If tampon.Text = 18 Then
+        If tampon.Text = 18 AndAlso Timer1.Enabled Then
 
             sonR.Play()
 
@@ -766,7 +766,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettres_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreS.Enter
-        If tampon.Text = 19 Then
+        If tampon.Text = 19 AndAlso Timer1.Enabled Then
 
             sonS.Play()
 
@@ -788,7 +788,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettret_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreT.Enter
-        If tampon.Text = 20 Then
+        If tampon.Text = 20 AndAlso Timer1.Enabled Then
 
             sonT.Play()
 
@@ -810,7 +810,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettreu_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreU.Enter
-        If tampon.Text = 21 Then
+        If tampon.Text = 21 AndAlso Timer1.Enabled Then
 
             sonU.Play()
 
@@ -832,7 +832,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettrev_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreV.Enter
-        If tampon.Text = 22 Then
+        If tampon.Text = 22 AndAlso Timer1.Enabled Then
 
             sonV.Play()
 
@@ -854,7 +854,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettrew_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreW.Enter
-        If tampon.Text = 23 Then
+        If tampon.Text = 23 AndAlso Timer1.Enabled Then
 
             sonW.Play()
 
@@ -876,7 +876,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettrex_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreX.Enter
-        If tampon.Text = 24 Then
+        If tampon.Text = 24 AndAlso Timer1.Enabled Then
 
             sonX.Play()
 
@@ -898,7 +898,7 @@ Public Class MFAlphabetSon3
         End If
     End Sub
     Private Sub Lettrey_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreY.Enter
-        If tampon.Text = 25 Then
+        If tampon.Text = 25 AndAlso Timer1.Enabled Then
 
             sonY.Play()
 
@@ -923,7 +923,7 @@ Public Class MFAlphabetSon3
     ''' z is 26, the top of the 1..26 range drawn by the round setup.
     ''' </summary>
     Private Sub Lettrez_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreZ.Enter
-        If tampon.Text = 26 Then
+        If tampon.Text = 26 AndAlso Timer1.Enabled Then
 
             sonZ.Play()
 
