@@ -1,9 +1,9 @@
 Public Class MFColoriageMaison
     ''' <summary>
-    ''' This handler is bound to Paint, not Load, so it runs on every repaint. Each time, it clears
-    ''' every swatch and hides the two buffer text boxes.
+    ''' This handles Load, so it runs once when the form opens: it clears every swatch and hides
+    ''' the two buffer text boxes.
     ''' </summary>
-    Private Sub MFColoriageMaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Paint
+    Private Sub MFColoriageMaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Enonce.Visible = True
         tampon.Visible = False
         tampon2.Visible = False
