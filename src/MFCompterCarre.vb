@@ -840,7 +840,8 @@ Public Class MFCompterCarre
     ''' Enter (the box is multiline) will not match "7".
     ''' </summary>
     Private Sub BtnReponse_Click(sender As Object, e As EventArgs) Handles BtnReponse.Click
-        ' Locks the answer, so a later click compares the same text again.
+        If Not Reponse.Enabled Then Exit Sub
+        ' Locks the answer, so a later click does nothing.
         Reponse.Enabled = False
         ' Shows the expected count next to "Réponse :" whether the answer is right or wrong.
         ReponseOk1.Text = tampon1.Text
