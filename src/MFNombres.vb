@@ -761,7 +761,9 @@ Public Class MFNombres
     ''' is that the button is disabled when the count reaches zero.
     ''' </summary>
     Private Sub BtnPrecedent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrecedent.Click
-        i = i - 1
+        ' The count does not go below zero: from zero or a typed negative value a click sets it to
+        ' zero, and the i = 0 block below disables Précédent.
+        i = If(i > 0, i - 1, 0)
         ' This assignment raises TextChanged before the next line. For example, going from 4 to 3
         ' has already hidden quatre and started troisfruit by the time the line after runs.
         NbreFruit.Text = i
@@ -1839,9 +1841,9 @@ Public Class MFNombres
         ' and it always takes "." as the decimal point. So "12abc" gives 12, "1 2" gives 12, "abc"
         ' gives 0 and "2,5" gives 2. Storing the Double in the Integer i rounds to the nearest
         ' whole number, with halves going to the even one: "2.5" gives 2, "3.5" gives 4 and "28.7"
-        ' gives 29. Text worth more than an Integer can hold, such as "99999999999", makes this
-        ' conversion throw an OverflowException from inside the handler.
-        i = Val(NbreFruit.Text)
+        ' gives 29. Text worth more than an Integer can hold, such as "99999999999", is held at the
+        ' nearest Integer limit.
+        i = Math.Max(Integer.MinValue, Math.Min(Integer.MaxValue, Val(NbreFruit.Text)))
         ' Text that Val reads as zero lands here too, not only "0". For example, "abc" resets the
         ' screen to zero, replaces the raw text in Chiffre with 0 and plays the zero recording.
         If i = 0 Then
