@@ -66,12 +66,14 @@ End Class
 Public Class MaternelleCountingTests
     Inherits MaternelleTest
 
-    ' Counts the squares on screen the way the question asks (all, green or orange).
+    ' Counts the squares or letters on screen the way the question asks (all, green, orange, consonants or vowels).
     Private Shared Function Count(ByVal f As Form) As Integer
         Dim q = Ctl(f, "Enonce").Text.ToLower()
-        Dim squares = f.Controls.Cast(Of Control)().Where(Function(c) c.Name.StartsWith("Fruit") AndAlso c.Visible)
+        Dim squares = f.Controls.Cast(Of Control)().Where(Function(c) (c.Name.StartsWith("Fruit") Or c.Name Like "Lettre?") AndAlso c.Visible)
         If q.Contains("green") Or q.Contains("vert") Then squares = squares.Where(Function(c) c.BackColor = Color.LimeGreen)
         If q.Contains("orange") Then squares = squares.Where(Function(c) c.BackColor = Color.Orange)
+        If q.Contains("conson") Then squares = squares.Where(Function(c) Not "aeiouy".Contains(c.Text.Trim()))
+        If q.Contains("vowel") Or q.Contains("voyelle") Then squares = squares.Where(Function(c) "aeiouy".Contains(c.Text.Trim()))
         Return squares.Count()
     End Function
 
@@ -87,6 +89,18 @@ Public Class MaternelleCountingTests
             Click(f, "BtnReponse")
             Assert.True(Shown(f, "ImageRater"), f.Name)
             Assert.Equal(n.ToString(), Ctl(f, "ReponseOk1").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ARightCountAnsweredAfterTheTimeIsUpStaysAFailure()
+        For Each f In New Form() {Hold(FromMenu(Of MACompterCarre)("BtnCompterFruit")), Hold(FromFrench(Of MFCompterCarre)("BtnCompterFruit")),
+                                  Hold(FromMenu(Of MACompterLettre)("BtnCompterLettre")), Hold(FromFrench(Of MFCompterLettre)("BtnCompterLettre"))}
+            Type(f, "Reponse", Count(f).ToString())
+            Ctl(f, "Chrono").Text = "1"
+            Tick(f, "Timer1")
+            Click(f, "BtnReponse")
+            Assert.True(Shown(f, "TempsFini") And Not Shown(f, "ImageTrouver"), f.Name)
         Next
     End Sub
 
@@ -116,6 +130,17 @@ Public Class MaternelleAlphabetTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub TheRightLetterTouchedAfterAWrongOneStaysAFailure()
+        For Each f In New Form() {FromMenu(Of MAAlphabetSon3)("BtnAlphabetSon3"), FromFrench(Of MFAlphabetSon3)("BtnAlphabetSon3"),
+                                  FromMenu(Of MAAlphabetLettre3)("BtnAlphabetLettre3"), FromFrench(Of MFAlphabetLettre3)("BtnAlphabetLettre3")}
+            Dim letter = Ctl(f, "Lettre").Text.Trim().Last().ToString().ToUpper()
+            Raise(Ctl(f, "Lettre" & If(letter = "A", "B", "A")), "OnEnter", EventArgs.Empty)
+            Raise(Ctl(f, "Lettre" & letter), "OnEnter", EventArgs.Empty)
+            Assert.True(Shown(f, "ImageRater") And Not Shown(f, "ImageTrouver"), f.Name)
+        Next
+    End Sub
+
 End Class
 
 Public Class MaternelleColouringTests
@@ -135,6 +160,17 @@ Public Class MaternelleColouringTests
                 Click(f, c.Item2)
                 Assert.True(item.ForeColor = colour.Item2 Or item.BackColor = colour.Item2, f.Name & " " & colour.Item1)
             Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ThePickedColourStaysMarkedWhenTheHouseIsRedrawn()
+        For Each f In New Form() {FromMenu(Of MAColoriageMaison)("BtnColoriageMaison"), FromFrench(Of MFColoriageMaison)("BtnColoriageMaison")}
+            Dim red = DirectCast(Ctl(f, "CouleurRouge"), RadioButton)
+            red.Checked = True
+            f.Refresh()
+            Application.DoEvents()
+            Assert.True(red.Checked, f.Name)
         Next
     End Sub
 
@@ -187,6 +223,15 @@ Public Class MaternelleNumbersTests
         Dim letters = Listen(WindowsApplication1.My.MyProject.Forms.MAAlphabetLettre2)
         FromMenu(Of MAAlphabetLettre2)("BtnAlphabetLettre2")
         Assert.Equal(1, letters.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ANumberTooBigToCountLeavesTheFormWorking()
+        For Each f In New Form() {FromMenu(Of MANombres)("BtnEcritureNombre"), FromFrench(Of MFNombres)("BtnEcritureNombre")}
+            Type(f, "NbreFruit", "99999999999")
+            Type(f, "NbreFruit", "3")
+            Assert.Equal(3, Pictures.Count(Function(p) Ctl(f, p).Visible))
+        Next
     End Sub
 
 End Class
