@@ -368,9 +368,9 @@ Public Class MAAlphabetLettre3
     Private Sub LettreA_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreA.Enter
         ' Enter fires when the box gains focus, by touch, click or Tab. It does not fire again for
         ' the box that already has focus, so touching the same letter twice in a row is judged
-        ' only once. A choice is still judged after time has run out, and the result then replaces
-        ' the timeout message.
-        If tampon.Text = 1 Then
+        ' only once. A right letter touched after the round has ended (time out or wrong touch)
+        ' changes nothing; a wrong one still replaces the message shown.
+        If tampon.Text = 1 AndAlso Timer1.Enabled Then
             ' Play returns at once and the sound plays while the praise is shown.
             sonA.Play()
             ' Stopping here freezes Chrono at the seconds left when the choice was made.
@@ -379,13 +379,11 @@ Public Class MAAlphabetLettre3
             TexteTrouver.Visible = True
             ImageRater.Visible = False
             TexteRater.Visible = False
-            ' Hides a timeout message that may still be showing when the correct letter is touched
-            ' after time ran out.
             TempsFini.Visible = False
         End If
 
-        ' This condition is the exact complement of the one above, so exactly one of the two
-        ' blocks runs for each touch.
+        ' At most one of the two blocks runs for each touch; a right letter after the round has
+        ' ended runs neither.
         If tampon.Text <> 1 Then
             ' A wrong touch also ends the round. The child must press BtnLecture2 to get a new
             ' letter and restart the count.
@@ -406,7 +404,7 @@ Public Class MAAlphabetLettre3
     '
     Private Sub Lettreb_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreB.Enter
         ' Same rule as LettreA, with b as index 2.
-        If tampon.Text = 2 Then
+        If tampon.Text = 2 AndAlso Timer1.Enabled Then
             sonB.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -432,7 +430,7 @@ Public Class MAAlphabetLettre3
     '
     Private Sub Lettrec_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreC.Enter
         ' Index 3 is c, matching the third block of the draw chain.
-        If tampon.Text = 3 Then
+        If tampon.Text = 3 AndAlso Timer1.Enabled Then
             sonC.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -458,7 +456,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettred_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreD.Enter
-        If tampon.Text = 4 Then
+        If tampon.Text = 4 AndAlso Timer1.Enabled Then
             sonD.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -483,7 +481,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettree_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreE.Enter
-        If tampon.Text = 5 Then
+        If tampon.Text = 5 AndAlso Timer1.Enabled Then
             sonE.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -508,7 +506,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettref_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreF.Enter
-        If tampon.Text = 6 Then
+        If tampon.Text = 6 AndAlso Timer1.Enabled Then
             sonF.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -533,7 +531,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettreg_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreG.Enter
-        If tampon.Text = 7 Then
+        If tampon.Text = 7 AndAlso Timer1.Enabled Then
             sonG.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -558,7 +556,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettreh_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreH.Enter
-        If tampon.Text = 8 Then
+        If tampon.Text = 8 AndAlso Timer1.Enabled Then
             sonH.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -583,7 +581,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettrei_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreI.Enter
-        If tampon.Text = 9 Then
+        If tampon.Text = 9 AndAlso Timer1.Enabled Then
             sonI.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -610,7 +608,7 @@ Public Class MAAlphabetLettre3
     Private Sub Lettrej_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreJ.Enter
         ' Index 10 is j, matching the draw chain. LettreJ's position in the Controls list does not
         ' affect this.
-        If tampon.Text = 10 Then
+        If tampon.Text = 10 AndAlso Timer1.Enabled Then
             sonJ.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -635,7 +633,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettrek_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreK.Enter
-        If tampon.Text = 11 Then
+        If tampon.Text = 11 AndAlso Timer1.Enabled Then
             sonK.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -660,7 +658,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettrel_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreL.Enter
-        If tampon.Text = 12 Then
+        If tampon.Text = 12 AndAlso Timer1.Enabled Then
             sonL.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -685,7 +683,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettrem_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreM.Enter
-        If tampon.Text = 13 Then
+        If tampon.Text = 13 AndAlso Timer1.Enabled Then
             sonM.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -710,7 +708,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettren_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreN.Enter
-        If tampon.Text = 14 Then
+        If tampon.Text = 14 AndAlso Timer1.Enabled Then
             sonN.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -735,7 +733,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettreo_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreO.Enter
-        If tampon.Text = 15 Then
+        If tampon.Text = 15 AndAlso Timer1.Enabled Then
             sonO.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -760,7 +758,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettrep_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreP.Enter
-        If tampon.Text = 16 Then
+        If tampon.Text = 16 AndAlso Timer1.Enabled Then
             sonP.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -785,7 +783,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettreq_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreQ.Enter
-        If tampon.Text = 17 Then
+        If tampon.Text = 17 AndAlso Timer1.Enabled Then
             sonQ.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -810,7 +808,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettrer_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreR.Enter
-        If tampon.Text = 18 Then
+        If tampon.Text = 18 AndAlso Timer1.Enabled Then
             sonR.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -837,7 +835,7 @@ Public Class MAAlphabetLettre3
     Private Sub Lettres_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreS.Enter
         ' Index 19 is s. LettreS is anchored on all four sides like LettreA, but the form's fixed
         ' size keeps it in place.
-        If tampon.Text = 19 Then
+        If tampon.Text = 19 AndAlso Timer1.Enabled Then
             sonS.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -862,7 +860,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettret_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreT.Enter
-        If tampon.Text = 20 Then
+        If tampon.Text = 20 AndAlso Timer1.Enabled Then
             sonT.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -887,7 +885,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettreu_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreU.Enter
-        If tampon.Text = 21 Then
+        If tampon.Text = 21 AndAlso Timer1.Enabled Then
             sonU.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -912,7 +910,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettrev_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreV.Enter
-        If tampon.Text = 22 Then
+        If tampon.Text = 22 AndAlso Timer1.Enabled Then
             sonV.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -937,7 +935,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettrew_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreW.Enter
-        If tampon.Text = 23 Then
+        If tampon.Text = 23 AndAlso Timer1.Enabled Then
             sonW.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -962,7 +960,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettrex_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreX.Enter
-        If tampon.Text = 24 Then
+        If tampon.Text = 24 AndAlso Timer1.Enabled Then
             sonX.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -987,7 +985,7 @@ Public Class MAAlphabetLettre3
     'When you select the first possibility, it checks the letter you ask and it tells you (Well done) and a picture and aword if it is the good option or (Try again)and a picture and a word if it is a wrong option.
     '
     Private Sub Lettrey_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreY.Enter
-        If tampon.Text = 25 Then
+        If tampon.Text = 25 AndAlso Timer1.Enabled Then
             sonY.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -1014,7 +1012,7 @@ Public Class MAAlphabetLettre3
     Private Sub Lettrez_enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LettreZ.Enter
         ' Index 26 is z, the largest value the draw can produce, so this is the last letter that
         ' can be the target.
-        If tampon.Text = 26 Then
+        If tampon.Text = 26 AndAlso Timer1.Enabled Then
             sonZ.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
