@@ -494,9 +494,9 @@ Public Class MFAlphabetLettre3
     ''' </summary>
     Private Sub LettreA_enter(sender As System.Object, e As System.EventArgs) Handles LettreA.Enter
 
-        ' tampon.Text is converted to a number for this test, and 1 is the position of a. The two
-        ' tests are exact complements, so exactly one branch runs.
-        If (tampon.Text = 1) Then
+        ' tampon.Text is converted to a number for this test, and 1 is the position of a. At most
+        ' one branch runs; a right pick after the round has ended (time out or wrong pick) runs neither.
+        If (tampon.Text = 1 AndAlso Timer1.Enabled) Then
             ' Play returns at once and the sound plays in the background, so the pictures below
             ' change while it is still playing. If the file cannot be loaded, Play throws before
             ' the timer stops and before the pictures change.
@@ -532,7 +532,7 @@ Public Class MFAlphabetLettre3
     ''' letter's position, from c = 3 up to z = 26.
     ''' </summary>
     Private Sub Lettreb_enter(sender As System.Object, e As System.EventArgs) Handles LettreB.Enter
-        If (tampon.Text = 2) Then
+        If (tampon.Text = 2 AndAlso Timer1.Enabled) Then
             sonB.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -554,7 +554,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettrec_enter(sender As System.Object, e As System.EventArgs) Handles LettreC.Enter
-        If (tampon.Text = 3) Then
+        If (tampon.Text = 3 AndAlso Timer1.Enabled) Then
             sonC.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -577,7 +577,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettred_enter(sender As System.Object, e As System.EventArgs) Handles LettreD.Enter
-        If (tampon.Text = 4) Then
+        If (tampon.Text = 4 AndAlso Timer1.Enabled) Then
             sonD.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -600,7 +600,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettree_enter(sender As System.Object, e As System.EventArgs) Handles LettreE.Enter
-        If (tampon.Text = 5) Then
+        If (tampon.Text = 5 AndAlso Timer1.Enabled) Then
             sonE.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -621,7 +621,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettref_enter(sender As System.Object, e As System.EventArgs) Handles LettreF.Enter
-        If (tampon.Text = 6) Then
+        If (tampon.Text = 6 AndAlso Timer1.Enabled) Then
             sonF.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -642,7 +642,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettreg_enter(sender As System.Object, e As System.EventArgs) Handles LettreG.Enter
-        If (tampon.Text = 7) Then
+        If (tampon.Text = 7 AndAlso Timer1.Enabled) Then
             sonG.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -663,7 +663,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettreh_enter(sender As System.Object, e As System.EventArgs) Handles LettreH.Enter
-        If (tampon.Text = 8) Then
+        If (tampon.Text = 8 AndAlso Timer1.Enabled) Then
             sonH.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -684,7 +684,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettrei_enter(sender As System.Object, e As System.EventArgs) Handles LettreI.Enter
-        If (tampon.Text = 9) Then
+        If (tampon.Text = 9 AndAlso Timer1.Enabled) Then
             sonI.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -707,7 +707,7 @@ Public Class MFAlphabetLettre3
 
 
     Private Sub Lettrej_enter(sender As System.Object, e As System.EventArgs) Handles LettreJ.Enter
-        If (tampon.Text = 10) Then
+        If (tampon.Text = 10 AndAlso Timer1.Enabled) Then
             sonJ.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -729,7 +729,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettrek_enter(sender As System.Object, e As System.EventArgs) Handles LettreK.Enter
-        If (tampon.Text = 11) Then
+        If (tampon.Text = 11 AndAlso Timer1.Enabled) Then
             sonK.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -751,7 +751,7 @@ Public Class MFAlphabetLettre3
 
     End Sub
     Private Sub Lettrel_enter(sender As System.Object, e As System.EventArgs) Handles LettreL.Enter
-        If (tampon.Text = 12) Then
+        If (tampon.Text = 12 AndAlso Timer1.Enabled) Then
             sonL.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -773,7 +773,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettrem_enter(sender As System.Object, e As System.EventArgs) Handles LettreM.Enter
-        If (tampon.Text = 13) Then
+        If (tampon.Text = 13 AndAlso Timer1.Enabled) Then
             sonM.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -795,7 +795,7 @@ Public Class MFAlphabetLettre3
 
     End Sub
     Private Sub Lettren_enter(sender As System.Object, e As System.EventArgs) Handles LettreN.Enter
-        If (tampon.Text = 14) Then
+        If (tampon.Text = 14 AndAlso Timer1.Enabled) Then
             sonN.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -816,7 +816,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettreo_enter(sender As System.Object, e As System.EventArgs) Handles LettreO.Enter
-        If (tampon.Text = 15) Then
+        If (tampon.Text = 15 AndAlso Timer1.Enabled) Then
             sonO.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -838,7 +838,7 @@ Public Class MFAlphabetLettre3
 
 
     Private Sub Lettrep_enter(sender As System.Object, e As System.EventArgs) Handles LettreP.Enter
-        If (tampon.Text = 16) Then
+        If (tampon.Text = 16 AndAlso Timer1.Enabled) Then
             sonP.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -859,7 +859,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettreq_enter(sender As System.Object, e As System.EventArgs) Handles LettreQ.Enter
-        If (tampon.Text = 17) Then
+        If (tampon.Text = 17 AndAlso Timer1.Enabled) Then
             sonQ.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -881,7 +881,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettrer_enter(sender As System.Object, e As System.EventArgs) Handles LettreR.Enter
-        If (tampon.Text = 18) Then
+        If (tampon.Text = 18 AndAlso Timer1.Enabled) Then
             sonR.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -902,7 +902,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettres_enter(sender As System.Object, e As System.EventArgs) Handles LettreS.Enter
-        If (tampon.Text = 19) Then
+        If (tampon.Text = 19 AndAlso Timer1.Enabled) Then
             sonS.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -923,7 +923,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettret_enter(sender As System.Object, e As System.EventArgs) Handles LettreT.Enter
-        If (tampon.Text = 20) Then
+        If (tampon.Text = 20 AndAlso Timer1.Enabled) Then
             sonT.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -944,7 +944,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettreu_enter(sender As System.Object, e As System.EventArgs) Handles LettreU.Enter
-        If (tampon.Text = 21) Then
+        If (tampon.Text = 21 AndAlso Timer1.Enabled) Then
             sonU.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -965,7 +965,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettrev_enter(sender As System.Object, e As System.EventArgs) Handles LettreV.Enter
-        If (tampon.Text = 22) Then
+        If (tampon.Text = 22 AndAlso Timer1.Enabled) Then
             sonV.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -986,7 +986,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettrew_enter(sender As System.Object, e As System.EventArgs) Handles LettreW.Enter
-        If (tampon.Text = 23) Then
+        If (tampon.Text = 23 AndAlso Timer1.Enabled) Then
             sonW.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -1007,7 +1007,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettrex_enter(sender As System.Object, e As System.EventArgs) Handles LettreX.Enter
-        If (tampon.Text = 24) Then
+        If (tampon.Text = 24 AndAlso Timer1.Enabled) Then
             sonX.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -1028,7 +1028,7 @@ Public Class MFAlphabetLettre3
     End Sub
 
     Private Sub Lettrey_enter(sender As System.Object, e As System.EventArgs) Handles LettreY.Enter
-        If (tampon.Text = 25) Then
+        If (tampon.Text = 25 AndAlso Timer1.Enabled) Then
             sonY.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -1050,7 +1050,7 @@ Public Class MFAlphabetLettre3
 
     Private Sub Lettrez_enter(sender As System.Object, e As System.EventArgs) Handles LettreZ.Enter
         ' z is position 26, the highest value k can take.
-        If (tampon.Text = 26) Then
+        If (tampon.Text = 26 AndAlso Timer1.Enabled) Then
             sonZ.Play()
             Timer1.Stop()
             ImageTrouver.Visible = True
