@@ -685,6 +685,7 @@ Public Class MACompterLettre
     End Sub
 
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
+        If Not Reponse.Enabled Then Exit Sub
         ' Disabling the box keeps the shown result tied to the answer that was checked.
         Reponse.Enabled = False
         ' The expected answer is shown next to the child's answer whether it was right or wrong.
