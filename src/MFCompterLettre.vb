@@ -555,7 +555,9 @@ Public Class MFCompterLettre
     ''' runs, since their conditions are opposite.
     ''' </summary>
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
-        ' Disabling the box keeps the answer from being changed after it has been checked.
+        If Not Reponse.Enabled Then Exit Sub
+        ' Disabling the box keeps the answer from being changed after it has been checked, and a
+        ' later click, or one after the time-out, does nothing.
         Reponse.Enabled = False
         ReponseOk1.Text = tampon1.Text
         ' This is an exact text comparison. "07" or " 7" does not match "7", and an empty answer
