@@ -365,6 +365,15 @@ Public Class JeuxPADroite
     ''' nothing happens.
     ''' </summary>
     Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
+        ' After time-up the solution is shown, but the time-up result stays.
+        If TypeDroite.SelectedIndex = 2 And Chrono.Text = "0" Then
+            SolutionOk.Text = TamponSolution.Text
+            Nbre2.Visible = True
+        End If
+        ' Once a result or the time-out is shown, the round is over until a new one starts.
+        If ImageRater.Visible Or ImageTrouver.Visible Then
+            Exit Sub
+        End If
         If TypeDroite.SelectedIndex = 1 Then
             ' Pictures 1, 3 and 9 expect RadioButton1 (Parallèles). Pictures 2, 10, 11 and 12
             ' expect RadioButton2 (Perpendiculaires). Pictures 4 to 8 expect RadioButton3
@@ -1000,7 +1009,8 @@ Public Class JeuxPADroite
         ' it reaches "0" after 180 ticks.
         Chrono.Text -= 1
         ' The text is compared as a number. At zero the timer stops and the time out message
-        ' appears, but the answer button remains clickable.
+        ' appears; a click on the answer button then only shows the length solution until a
+        ' new round.
         If Chrono.Text = 0 Then
             Timer1.Stop()
             ImageRater.Visible = True
