@@ -89,6 +89,8 @@ Public Class JeuxPAAddition
         ' The sum is computed from the displayed operands rather than stored values, so it always
         ' matches what the player sees. For example, "12" and "5" give "17".
         ReponseOk.Text = (Int(TextBox1.Text) + Int(TextBox2.Text))
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
         ' This is a string comparison, so the answer must match the digits exactly. "017" or " 17"
         ' counts as wrong.
         If Reponse.Text = ReponseOk.Text Then
