@@ -115,6 +115,8 @@ Public Class JeuxPFAddition
         ' The check compares text, not numbers, so an answer typed with a leading zero or extra
         ' space counts as wrong. At level 3 the sum can reach 999999 + 999999 = 1999998.
         ReponseOk.Text = Int(TextBox1.Text) + Int(TextBox2.Text)
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
         If Reponse.Text = ReponseOk.Text Then
             Timer1.Stop()
             ImageTrouver.Visible = True
