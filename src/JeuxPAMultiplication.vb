@@ -113,6 +113,8 @@ Public Class JeuxPAMultiplication
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         'remplir la reponse
         ReponseOk.Text = Int(TextBox1.Text) * Int(TextBox2.Text)
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
         ' The comparison is on text, so an answer with leading zeros or spaces, such as "06" for
         ' 6, is judged wrong.
         If Reponse.Text = ReponseOk.Text Then
