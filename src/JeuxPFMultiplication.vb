@@ -95,6 +95,8 @@ Public Class JeuxPFMultiplication
         ' Int converts each factor's text to a number. The largest level-3 product is 999 × 999 =
         ' 998001.
         ReponseOk.Text = (Int(TextBox1.Text) * Int(TextBox2.Text))
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
 
         ' The answer is compared as text, so "012" or " 12" does not match "12". ReponseOk.Text
         ' does not change between the two tests, so exactly one branch runs.
