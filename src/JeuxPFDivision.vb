@@ -163,6 +163,8 @@ Public Class JeuxPFDivision
         If Niveau.SelectedIndex = 3 Then
             ReponseOk.Text = ReponseDecimaleLeader.ToString
         End If
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
 
         If Niveau.SelectedIndex = 1 And Reponse.Text = ReponseOk.Text Then
             ' Stopping the timer and disabling the inputs freezes the round. A new round starts
