@@ -91,6 +91,8 @@ Public Class JeuxPFDecimaux
         End If
         ' Le résultat est comparé comme texte, avec le séparateur décimal du système.
         ReponseOk.Text = Math.Round(ReponseDecimale, 2).ToString
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
 
         Timer1.Stop()
         Reponse.Enabled = False
