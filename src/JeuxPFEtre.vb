@@ -318,6 +318,8 @@ Public Class JeuxPFEtre
         If TypeEtre.SelectedIndex = 1 Then
             ' The expected sentence is shown whether the pupil is right or wrong.
             SolutionOk.Text = TamponSolution.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             ' This is a plain string equality with no trimming. An extra space, a different
             ' capital or a missing accent therefore counts as wrong.
             If Solution.Text = TamponSolution.Text Then
@@ -350,6 +352,8 @@ Public Class JeuxPFEtre
         ' index tests cannot both hold.
         If TypeEtre.SelectedIndex = 2 Then
             SolutionOk.Text = TamponSolution.Text
+            ' After time-up the solution is shown, but the time-up result stays.
+            If Chrono.Text = 0 Then Exit Sub
             If Solution.Text = TamponSolution.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -647,15 +651,15 @@ Public Class JeuxPFEtre
         ' reduced to 119 and written back as "119". It only works because Chrono is read-only and
         ' is only ever set to digits by this class.
         Chrono.Text -= 1
-        ' The text is compared as a number, so "0" matches and the timer stops. Solution is left
-        ' enabled here, so a later click on BtnReponse still grades the answer and replaces this
-        ' message.
+        ' The text is compared as a number, so "0" matches and the timer stops. Solution is closed
+        ' here; a later click on BtnReponse still shows the answer but keeps this message.
         If Chrono.Text = 0 Then
             Timer1.Stop()
             ImageRater.Visible = True
             TempsFini.Visible = True
             ImageTrouver.Visible = False
             TexteTrouver.Visible = False
+            Solution.Enabled = False
         End If
     End Sub
 
