@@ -153,6 +153,29 @@ Public Class GamesArithmeticTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub AWonRoundOfNumbersInWordsClosesAllItsBoxes()
+        For Each f In New Form() {Via(Of JeuxPFNombre)(Secondaire, "Maths65", 4), Via(Of JeuxPANombre)(Primary, "MathsPrimary", 6)}
+            Choose(f, "Nombre", 2)
+            Answer(f, True, "Reponse1", Ctl(f, "Tampon1Ok").Text, "Reponse2", Ctl(f, "Tampon2Ok").Text, "Reponse3", Ctl(f, "Tampon3Ok").Text)
+            Assert.False(Ctl(f, "Reponse2").Enabled Or Ctl(f, "Reponse3").Enabled, f.Name)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AFractionExerciseShowsNothingOfTheExerciseBefore()
+        For Each f In New Form() {Via(Of JeuxPFFraction)(Secondaire, "Maths65", 1), Via(Of JeuxPAFraction)(Primary, "MathsPrimary", 5)}
+            Choose(f, "Niveau", 4)
+            Click(f, "BtnReponse")
+            Choose(f, "Niveau", 2) ' common denominator: its answer is the two fractions, no single expected fraction
+            Click(f, "BtnReponse")
+            Assert.Equal("", Ctl(f, "Nbre9").Text & Ctl(f, "ReponseOkN").Text & Ctl(f, "ReponseOkD").Text)
+            Choose(f, "Niveau", 1)
+            Choose(f, "Niveau", 3) ' comparison: its worked step is not covered
+            Assert.False(Shown(f, "masquerSimplification"), f.Name)
+        Next
+    End Sub
+
 End Class
 
 Public Class GamesGeometryTests
@@ -195,6 +218,15 @@ Public Class GamesGeometryTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub ANewTriangleGivesTheWholeTime()
+        Dim f = Via(Of JeuxPFTriangle)(Secondaire, "Maths65", 6)
+        Choose(f, "TypeTriangle", 1)
+        Dim full = Ctl(f, "Chrono").Text
+        Click(f, "BtnOperation")
+        Assert.Equal(full, Ctl(f, "Chrono").Text)
+    End Sub
+
 End Class
 
 Public Class GamesProblemsTests
@@ -230,6 +262,36 @@ Public Class GamesProblemsTests
             Answer(f, True, "Solution", sentence.Replace("(être)", present(sentence.Split(" "c)(0))))
             Click(f, "BtnOperation")
             Answer(f, False, "Solution", Ctl(f, "Enonce").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AfterTheTimeOutTheAnswerIsNotMarkedRight()
+        Dim present As New Dictionary(Of String, String) From {{"Je", "suis"}, {"Tu", "es"}, {"Il", "est"}, {"Nous", "sommes"}, {"Vous", "êtes"}, {"Ils", "sont"}}
+        For Each f In New Form() {Via(Of JeuxPFEtre)(Primaire, "FrancaisPF", 6), Via(Of JeuxPAEtre)(Primary, "EnglishPA", 10)}
+            Choose(f, "TypeEtre", 1)
+            Hold(f)
+            Tick(f, "Timer1", CInt(Ctl(f, "Chrono").Text))
+            Dim sentence = Ctl(f, "Enonce").Text
+            Dim expected = sentence.Replace("(être)", present(sentence.Split(" "c)(0)))
+            Answer(f, False, "Solution", expected)
+            Assert.True(Shown(f, "TempsFini"), f.Name)
+            Assert.Equal(expected, Ctl(f, "SolutionOk").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AWrongLinePickStaysWrong()
+        For Each f In New Form() {Via(Of JeuxPFDroite)(Primaire, "Maths_Primaire", 4), Via(Of JeuxPADroite)(Primary, "MathsPrimary", 14)}
+            Choose(f, "TypeDroite", 1)
+            Dim figure = {"H", "P", "S"}.SelectMany(Function(k) f.Controls.Find("Droite" & Ctl(f, "Tampon2Ok").Text & k, True)).Single()
+            Dim kind = "HPS".IndexOf(figure.Name.Last()) + 1
+            Check(f, "RadioButton" & (kind Mod 3 + 1))
+            Click(f, "BtnReponse")
+            Verdict(f, False)
+            Check(f, "RadioButton" & kind)
+            Click(f, "BtnReponse")
+            Verdict(f, False)
         Next
     End Sub
 
@@ -281,6 +343,19 @@ Public Class GamesArcadeTests
             Tick(f, "Timer1")
             Assert.Equal("Game Over, you have -1 points", Ctl(f, "Enoncer").Text)
             Assert.True(Shown(f, "ImageRater"))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TheGameClockCountsSecondsNotMoves()
+        Dim games As Func(Of Form)() = {Function() Via(Of JeuxPFNbrePair)(Primaire, "Maths_Primaire", 5, True), Function() Via(Of JeuxPANbrePair)(Primary, "MathsPrimary", 15, True),
+                                       Function() Via(Of JeuxPFNbreImpair)(Primaire, "Maths_Primaire", 6, True), Function() Via(Of JeuxPANbreImpair)(Primary, "MathsPrimary", 16, True)}
+        For Each game In games
+            Dim f = game()
+            ' 70 moves take 7 seconds at the starting pace, and the test takes far less than a minute.
+            Tick(f, "Timer1", 70)
+            Assert.StartsWith("0 . 0 . ", Ctl(f, "TempsDuJeux").Text)
+            Shut(f)
         Next
     End Sub
 
