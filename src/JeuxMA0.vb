@@ -34,18 +34,7 @@ Public Class JeuxMA0
         '___________________________________temps_________________________________________
 
         TempsDuJeux.Text = heure.ToString + " . " + minute.ToString + " . " + seconde.ToString
-        If Date.Now >= prochaineSeconde Then
-            prochaineSeconde = prochaineSeconde.AddSeconds(1)
-            seconde = seconde + 1
-            If seconde = 60 Then
-                minute = minute + 1
-                seconde = "0"
-            End If
-            If minute = 60 Then
-                heure = heure + 1
-                minute = "0"
-            End If
-        End If
+        AvancerHorloge(prochaineSeconde, seconde, minute, heure)
         '_______________________________________lancements des balles_________________________
 
         zero1.Top = zero1.Top - 5

@@ -31,21 +31,7 @@ Public Class JeuxMA1
         ' every 100 ms by default, then 70, 50 or 30; the clock counts seconds of real time.
         TempsDuJeux.Text = heure.ToString & " . " & minute.ToString & " . " & seconde.ToString
 
-        If Date.Now >= prochaineSeconde Then
-            prochaineSeconde = prochaineSeconde.AddSeconds(1)
-            seconde = seconde + 1
-
-            ' Rolls over at 60, so the shown value runs 0 to 59.
-            If seconde = 60 Then
-                minute = minute + 1
-                seconde = "0"
-            End If
-
-            If minute = 60 Then
-                heure = heure + 1
-                minute = "0"
-            End If
-        End If
+        AvancerHorloge(prochaineSeconde, seconde, minute, heure)
         ' Speed is 5 px per tick: 50 px/s at 100 ms, about 167 px/s at 30 ms.
         un1.Top -= 5
         un2.Top -= 5

@@ -2,14 +2,14 @@ Public Class JeuxMF0
     Dim score As Integer
     Dim seconde, minute, heure As Integer
     Dim timedossier As Integer
-    Dim debut As Date
+    Dim prochaineSeconde As Date
     Dim chemin As String
     Dim Son = New System.Media.SoundPlayer(chemin & "\SYVEBEX\Audio\MOTS FRANCAIS\clique sur 0.wav")
 
 
     Private Sub JeuxMF0_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        debut = Date.Now
+        prochaineSeconde = Date.Now.AddSeconds(1)
         Timer1.Start()
         seconde = "0"
         minute = "0"
@@ -24,18 +24,7 @@ Public Class JeuxMF0
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         TempsDuJeux.Text = heure.ToString & " . " & minute.ToString & " . " & seconde.ToString
-        If (Date.Now - debut).TotalSeconds >= 1 Then
-            debut = debut.AddSeconds(1)
-            seconde = seconde + 1
-            If (seconde = 60) Then
-                minute = minute + 1
-                seconde = "0"
-            End If
-            If minute = 60 Then
-                heure = heure + 1
-                minute = "0"
-            End If
-        End If
+        AvancerHorloge(prochaineSeconde, seconde, minute, heure)
 
         ' The speed is set only by Timer1.Interval; the step stays 5 px.
         zero1.Top -= 5

@@ -28,18 +28,7 @@ Public Class JeuxMF1
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' The clock counts seconds of real time, whatever the interval of Timer1.
         TempsDuJeux.Text = heure.ToString & " . " & minute.ToString & " . " & seconde.ToString
-        If Date.Now >= prochaineSeconde Then
-            prochaineSeconde = prochaineSeconde.AddSeconds(1)
-            seconde = seconde + 1
-            If seconde = 60 Then
-                minute = minute + 1
-                seconde = "0"
-            End If
-            If minute = 60 Then
-                heure = heure + 1
-                minute = "0"
-            End If
-        End If
+        AvancerHorloge(prochaineSeconde, seconde, minute, heure)
         ' Every number moves 5 pixels per Timer1 tick. At the default 100 ms that is 50 pixels per
         ' second, and a number takes 92 ticks (about 9 seconds) to travel from Y 400 to -60.
         un1.Top -= 5

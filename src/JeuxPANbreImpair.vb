@@ -43,19 +43,7 @@ Public Class JeuxPANbreImpair
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         TempsDuJeux.Text = heure.ToString & " . " & minute.ToString & " . " & seconde.ToString
-        If Date.Now >= prochaineSeconde Then
-            seconde = seconde + 1
-            prochaineSeconde = prochaineSeconde.AddSeconds(1)
-        End If
-
-        If seconde = 60 Then
-            minute = minute + 1
-            seconde = "0"
-        End If
-        If minute = 60 Then
-            heure = heure + 1
-            minute = "0"
-        End If
+        AvancerHorloge(prochaineSeconde, seconde, minute, heure)
 
         ' Timer1 sets no Interval in the designer, so it starts at the 100 ms default. At 5 px per
         ' tick that is 50 px/s, about 9 s to climb from y 400 to -60. At 30 ms it is about 167

@@ -8,8 +8,7 @@ Public Class JeuxPANbrePair
     Dim minute As Integer
     Dim heure As Integer
     Dim timedossier As Integer
-    Dim chrono As New System.Diagnostics.Stopwatch
-    Dim secondesComptees As Long
+    Dim prochaineSeconde As Date
     Dim pair1 As Integer
     Dim pair2 As Integer
     Dim pair3 As Integer
@@ -19,7 +18,7 @@ Public Class JeuxPANbrePair
 
     Private Sub JeuxPFNbrePair_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
-        chrono.Start()
+        prochaineSeconde = Date.Now.AddSeconds(1)
         seconde = "0"
         minute = "0"
         heure = "0"
@@ -55,19 +54,7 @@ Public Class JeuxPANbrePair
 
         TempsDuJeux.Text = heure.ToString + " . " + minute.ToString + " . " + seconde.ToString
 
-        Dim ecoule As Long = chrono.ElapsedMilliseconds \ 1000
-        seconde = seconde + CInt(ecoule - secondesComptees)
-        secondesComptees = ecoule
-
-        If seconde >= 60 Then
-            minute = minute + 1
-            seconde = seconde - 60
-        End If
-
-        If minute = 60 Then
-            heure = heure + 1
-            minute = "0"
-        End If
+        AvancerHorloge(prochaineSeconde, seconde, minute, heure)
         ' fin timer 
 
         Nombre1.Top = Nombre1.Top - 5

@@ -1,8 +1,6 @@
-Imports System.Diagnostics
-
 Public Class JeuxPFNbreImpair
     Dim score, seconde, minute, heure, timedossier As Integer
-    Dim chrono As New Stopwatch
+    Dim prochaineSeconde As Date
     Dim pair1 As Integer
     Dim pair2 As Integer
     Dim pair3 As Integer
@@ -11,7 +9,7 @@ Public Class JeuxPFNbreImpair
     Dim impair3 As Integer
     Private Sub JeuxPFNbreImpair_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
-        chrono.Start()
+        prochaineSeconde = Date.Now.AddSeconds(1)
         seconde = "0"
         minute = "0"
         heure = "0"
@@ -40,15 +38,7 @@ Public Class JeuxPFNbreImpair
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         TempsDuJeux.Text = heure.ToString + " . " + minute.ToString + " . " + seconde.ToString
-        seconde = CInt(chrono.ElapsedMilliseconds \ 1000) - heure * 3600 - minute * 60
-        If seconde >= 60 Then
-            minute = minute + 1
-            seconde = seconde - 60
-        End If
-        If minute = 60 Then
-            heure = heure + 1
-            minute = "0"
-        End If
+        AvancerHorloge(prochaineSeconde, seconde, minute, heure)
         ' Every number rises 5 pixels per tick. At the default 100 ms interval that is 50 pixels
         ' per second; at 30 ms it is about 167.
         Nombre1.Top = Nombre1.Top - 5

@@ -5,8 +5,7 @@ Public Class JeuxPFNbrePair
     Dim seconde, minute, heure As Integer
     'variable pour le temps du dossier
     Dim timedossier As Integer
-    Dim chrono As New System.Diagnostics.Stopwatch
-    Dim secondesComptees As Long
+    Dim prochaineSeconde As Date
     Dim pair1, pair2, pair3, impair1, impair2, impair3 As Integer
 
 
@@ -14,7 +13,7 @@ Public Class JeuxPFNbrePair
 
         'temps de départ du jeu
         Timer1.Start()
-        chrono.Start()
+        prochaineSeconde = Date.Now.AddSeconds(1)
         ' Assigning "0" to an Integer relies on implicit string conversion (Option Strict Off).
         seconde = "0"
         minute = "0"
@@ -45,17 +44,7 @@ Public Class JeuxPFNbrePair
         'calcul du temps du jeu
         TempsDuJeux.Text = heure.ToString + " . " + minute.ToString + " . " + seconde.ToString
         ' The clock counts real seconds, whatever the interval of Timer1.
-        Dim ecoule As Long = chrono.ElapsedMilliseconds \ 1000
-        seconde = seconde + CInt(ecoule - secondesComptees)
-        secondesComptees = ecoule
-        If seconde >= 60 Then
-            minute = minute + 1
-            seconde = seconde - 60
-        End If
-        If minute = 60 Then
-            heure = heure + 1
-            minute = "0"
-        End If
+        AvancerHorloge(prochaineSeconde, seconde, minute, heure)
 
         'déplacement des objets
         Nombre1.Top = Nombre1.Top - 5

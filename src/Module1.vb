@@ -22,4 +22,22 @@ Module Module1
         If ancienne IsNot Nothing Then ancienne.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Moves a game's clock on by one second once a second of real time has passed, whatever the
+    ''' interval of the timer that calls it. Seconds and minutes roll over at 60.
+    ''' </summary>
+    Sub AvancerHorloge(ByRef prochaineSeconde As Date, ByRef seconde As Integer, ByRef minute As Integer, ByRef heure As Integer)
+        If Date.Now < prochaineSeconde Then Exit Sub
+        prochaineSeconde = prochaineSeconde.AddSeconds(1)
+        seconde = seconde + 1
+        If seconde = 60 Then
+            minute = minute + 1
+            seconde = 0
+        End If
+        If minute = 60 Then
+            heure = heure + 1
+            minute = 0
+        End If
+    End Sub
+
 End Module
