@@ -52,12 +52,14 @@ Public Class JeuxPACarre
         Tampon2Ok.Text = nbreErreur2.ToString() + "m²"
         ReponseOk.Text = "P = " + Int(Longueur.Text).ToString() + "m x 4 = " + nbreErreur.ToString() + "m"
         Reponse2Ok.Text = "A = " + Int(Longueur.Text).ToString() + "m x " + Int(Longueur.Text).ToString() + "m = " + nbreErreur2.ToString() + "m²"
-        DefAire.Visible = True
-        DefPerimetre.Visible = True
-        masquer1.Visible = False
-        Masquer2.Visible = False
         ' After time-up the solution is shown, but the time-up result stays.
-        If Chrono.Text = 0 Then Exit Sub
+        If Chrono.Text = 0 Then
+            DefAire.Visible = True
+            DefPerimetre.Visible = True
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            Exit Sub
+        End If
         ' Answers are compared as exact strings, unit included. For side 12 only "48m" and "144m²"
         ' match, so "48 m" or "48" counts as wrong. The four conditions cover every case, and
         ' exactly one block runs.

@@ -55,12 +55,14 @@ Public Class JeuxPACercle
 
         ReponseOk.Text = "P = " & Int(Diametre.Text).ToString & "m" & " x 3,14 = " & resultat1.ToString & "m"
         Reponse2Ok.Text = "A = " & Int(Rayon.Text).ToString & "m" & " x " & Int(Rayon.Text).ToString & "m" & " x 3,14 = " & resultat2.ToString & "m²"
-        DefAire.Visible = True
-        DefPerimetre.Visible = True
-        masquer1.Visible = False
-        Masquer2.Visible = False
         ' After time-up the solution is shown, but the time-up result stays.
-        If Chrono.Text = 0 Then Exit Sub
+        If Chrono.Text = 0 Then
+            DefAire.Visible = True
+            DefPerimetre.Visible = True
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            Exit Sub
+        End If
 
         ' The answers are compared as exact strings, so the pupil must type the number as ToString
         ' formats it in the current culture, followed by "m" or "m²". For example, "188.4m" or

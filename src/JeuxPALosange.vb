@@ -73,10 +73,12 @@ Public Class JeuxPALosange
         ReponseOk.Text = "P = (" & Int(cote2.Text) & "m) x 4 = " & ReponseA & "m"
 
         Reponse2Ok.Text = "A = (" & Int(Gd2.Text) & "m x " & Int(Pd2.Text) & "m) / 2 = " & Reponse2A & "m²"
-        masquer1.Visible = False
-        Masquer2.Visible = False
         ' After time-up the solution is shown, but the time-up result stays.
-        If Me.Chrono.Text = 0 Then Exit Sub
+        If Me.Chrono.Text = 0 Then
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            Exit Sub
+        End If
 
         ' Answers are compared as text against the stored results with their units, so the pupil
         ' must type e.g. "120m" and "2400m²" exactly; "120" alone counts as wrong. The four checks

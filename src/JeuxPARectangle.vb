@@ -68,12 +68,14 @@ Public Class JeuxPARectangle
 
         '*********************************************************************
         Reponse2Ok.Text = "A = " & Int(Longueur.Text).ToString & "m x " & Int(Largeur.Text).ToString & "m = " & quotient2.ToString & "m²"
-        DefAire.Visible = True
-        DefPerimetre.Visible = True
-        masquer1.Visible = False
-        Masquer2.Visible = False
         ' After time-up the solution is shown, but the time-up result stays.
-        If Chrono.Text = 0 Then Exit Sub
+        If Chrono.Text = 0 Then
+            DefAire.Visible = True
+            DefPerimetre.Visible = True
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            Exit Sub
+        End If
 
         ' Answers are matched as exact text, so the pupil must type the unit, as in "160m" and
         ' "1500m²", with no spaces. The four conditions exclude one another and cover every case,

@@ -54,12 +54,14 @@ Public Class JeuxPFCarre
         Tampon2Ok.Text = Resultat2
         ReponseOk.Text = "P = " & Int(Longueur.Text).ToString() & "m x 4 = " & Calcul1.ToString() & "m"
         Reponse2Ok.Text = "A = " & Int(Longueur.Text).ToString() & "m x " & Int(Longueur.Text).ToString() & "m = " & Calcul2.ToString() + "m²"
-        DefAire.Visible = True
-        DefPerimetre.Visible = True
-        masquer1.Visible = False
-        Masquer2.Visible = False
         ' After time-up the solution is shown, but the time-up result stays.
-        If Chrono.Text = 0 Then Exit Sub
+        If Chrono.Text = 0 Then
+            DefAire.Visible = True
+            DefPerimetre.Visible = True
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            Exit Sub
+        End If
 
         ' Answers are compared as exact strings, so the child must type the unit with no space,
         ' such as "80m" and "400m²"; "80" or "80 m" counts as wrong.

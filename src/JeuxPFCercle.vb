@@ -50,12 +50,14 @@ Public Class JeuxPFCercle
         Tampon2Ok.Text = Reponse2Ok.ToString + "m²"
         Me.ReponseOk.Text = "P = " + (Int(Diametre.Text)).ToString + "m x 3,14 = " + ReponseOk.ToString + "m"
         Me.Reponse2Ok.Text = "A = " + (Int(Rayon.Text)).ToString + "m x " + (Int(Rayon.Text)).ToString + "m x 3,14 = " + Reponse2Ok.ToString + "m²"
-        DefAire.Visible = True
-        DefPerimetre.Visible = True
-        masquer1.Visible = False
-        Masquer2.Visible = False
         ' After time-up the solution is shown, but the time-up result stays.
-        If Chrono.Text = 0 Then Exit Sub
+        If Chrono.Text = 0 Then
+            DefAire.Visible = True
+            DefPerimetre.Visible = True
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            Exit Sub
+        End If
 
         ' The answer must match the text exactly, including the "m" or "m²" suffix and the decimal
         ' separator that ToString uses in the current culture.

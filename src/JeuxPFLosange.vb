@@ -50,10 +50,12 @@ Public Class JeuxPFLosange
         Tampon2Ok.Text = x.ToString + "m²"
         ReponseOk.Text = "P = (" + (Int(cote2.Text)).ToString + "m) x 4 = " + y.ToString + "m"
         Reponse2Ok.Text = "A = (" + (Int(Gd2.Text)).ToString + "m x " + (Int(Pd2.Text)).ToString + "m) / 2 = " + x.ToString + "m²"
-        masquer1.Visible = False
-        Masquer2.Visible = False
         ' After time-up the solution is shown, but the time-up result stays.
-        If Chrono.Text = 0 Then Exit Sub
+        If Chrono.Text = 0 Then
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            Exit Sub
+        End If
 
 
         ' Answers are compared as exact text, unit included, so with C 35, Gd 50, Pd 30 the child

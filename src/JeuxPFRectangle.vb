@@ -53,12 +53,14 @@ Public Class JeuxPFRectangle
         Tampon2Ok.Text = (ReponseRectangle2.ToString + "m²")
         ReponseOk.Text = "P = (" + Int(Longueur.Text).ToString + "m + " + Int(Largeur.Text).ToString + "m" + ") x 2" + " = " + ReponseRectangle.ToString + "m"
         Reponse2Ok.Text = "A = " + Int(Longueur.Text).ToString + "m" + " x " + Int(Largeur.Text).ToString + "m" + " = " + ReponseRectangle2.ToString + "m²"
-        DefAire.Visible = True
-        DefPerimetre.Visible = True
-        masquer1.Visible = False
-        Masquer2.Visible = False
         ' After time-up the solution is shown, but the time-up result stays.
-        If Chrono.Text = 0 Then Exit Sub
+        If Chrono.Text = 0 Then
+            DefAire.Visible = True
+            DefPerimetre.Visible = True
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            Exit Sub
+        End If
 
 
         ' Answers are compared as exact text, including the unit. For 50m by 30m, Reponse must
