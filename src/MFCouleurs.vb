@@ -170,9 +170,9 @@ Public Class MFCouleurs
         item2 = ListView2.Items(i)
         NomObjet.Text = item2.SubItems(1).Text
         NameObject.Text = item2.SubItems(5).Text
-        Image1.Image = Image.FromFile("" & item2.SubItems(2).Text & "")
-        Image2.Image = Image.FromFile("" & item2.SubItems(3).Text & "")
-        Image3.Image = Image.FromFile("" & item2.SubItems(4).Text & "")
+        RemplacerImage(Image1, item2.SubItems(2).Text)
+        RemplacerImage(Image2, item2.SubItems(3).Text)
+        RemplacerImage(Image3, item2.SubItems(4).Text)
 
         ListView1.Items.Clear()
 
@@ -235,9 +235,9 @@ Public Class MFCouleurs
             ' Vous pouvez ensuite utiliser la propriété SubItems de selectedItem
             NomObjet.Text = selectedItem.SubItems(1).Text
             NameObject.Text = selectedItem.SubItems(5).Text
-            Image1.Image = Image.FromFile("" & selectedItem.SubItems(2).Text & "")
-            Image2.Image = Image.FromFile("" & selectedItem.SubItems(3).Text & "")
-            Image3.Image = Image.FromFile("" & selectedItem.SubItems(4).Text & "")
+            RemplacerImage(Image1, selectedItem.SubItems(2).Text)
+            RemplacerImage(Image2, selectedItem.SubItems(3).Text)
+            RemplacerImage(Image3, selectedItem.SubItems(4).Text)
 
         End If
     End Sub
@@ -252,11 +252,11 @@ Public Class MFCouleurs
             ' Vous pouvez ensuite utiliser la propriété SubItems de selectedItem
             NomObjet.Text = selectedItem.SubItems(1).Text
             NameObject.Text = selectedItem.SubItems(5).Text
-            Image1.Image = Image.FromFile("" & selectedItem.SubItems(2).Text & "")
-            Image2.Image = Image.FromFile("" & selectedItem.SubItems(3).Text & "")
-            Image3.Image = Image.FromFile("" & selectedItem.SubItems(4).Text & "")
+            RemplacerImage(Image1, selectedItem.SubItems(2).Text)
+            RemplacerImage(Image2, selectedItem.SubItems(3).Text)
+            RemplacerImage(Image3, selectedItem.SubItems(4).Text)
             Dim sp As New System.Media.SoundPlayer("" & selectedItem.SubItems(6).Text & "")
-            sp.Play()
+            sp.PlaySync()
             Dim sp2 As New System.Media.SoundPlayer("" & selectedItem.SubItems(7).Text & "")
             sp2.Play()
         End If
