@@ -13,7 +13,10 @@ Public Class MFElementIdentique
     Public Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Maternelle\ElementIdentique.txt", "|")
+        If Not Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Maternelle\ElementIdentique.txt", "|") Then
+            Me.Close()
+            Return
+        End If
 
         Randomize()
         i = ListView1.Items.Count
@@ -87,6 +90,7 @@ Public Class MFElementIdentique
             End If
             bAns = True
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         Return bAns
     End Function
@@ -105,6 +109,7 @@ Public Class MFElementIdentique
             ' copy.
             senderBis = sender
             sender.DoDragDrop(sender.Image, DragDropEffects.Move)
+            senderBis = Nothing
         End If
         ' The flag is cleared after any move, so one press starts at most one drag.
         mouseIsDown = False
@@ -124,7 +129,7 @@ Public Class MFElementIdentique
     Sub Drag_Drop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PictureBox3.DragDrop, PictureBox7.DragDrop, PictureBox2.DragDrop, PictureBox6.DragDrop, PictureBox1.DragDrop, PictureBox5.DragDrop, PictureBox10.DragDrop, PictureBox4.DragDrop, PictureBox9.DragDrop, PictureBox8.DragDrop
         ' The source is cleared before the target is set, so dropping a picture back on its own
         ' box leaves it in place.
-        senderBis.Image = Nothing
+        If senderBis IsNot Nothing Then senderBis.Image = Nothing
         sender.Image = e.Data.GetData(DataFormats.Bitmap)
     End Sub
 
@@ -136,18 +141,18 @@ Public Class MFElementIdentique
 
 
         item1 = ListView1.Items.Item(i)
-        PictureBox1.Image = Image.FromFile("" & item1.SubItems(2).Text & "")
-        PictureBox2.Image = Image.FromFile("" & item1.SubItems(6).Text & "")
-        PictureBox3.Image = Image.FromFile("" & item1.SubItems(5).Text & "")
+        RemplacerImage(PictureBox1, item1.SubItems(2).Text)
+        RemplacerImage(PictureBox2, item1.SubItems(6).Text)
+        RemplacerImage(PictureBox3, item1.SubItems(5).Text)
 
-        PictureBox4.Image = Image.FromFile("" & item1.SubItems(8).Text & "")
-        PictureBox5.Image = Image.FromFile("" & item1.SubItems(4).Text & "")
-        PictureBox6.Image = Image.FromFile("" & item1.SubItems(7).Text & "")
+        RemplacerImage(PictureBox4, item1.SubItems(8).Text)
+        RemplacerImage(PictureBox5, item1.SubItems(4).Text)
+        RemplacerImage(PictureBox6, item1.SubItems(7).Text)
 
-        PictureBox7.Image = Image.FromFile("" & item1.SubItems(0).Text & "")
-        PictureBox8.Image = Image.FromFile("" & item1.SubItems(1).Text & "")
-        PictureBox9.Image = Image.FromFile("" & item1.SubItems(3).Text & "")
-        PictureBox10.Image = Image.FromFile("" & item1.SubItems(9).Text & "")
+        RemplacerImage(PictureBox7, item1.SubItems(0).Text)
+        RemplacerImage(PictureBox8, item1.SubItems(9).Text)
+        RemplacerImage(PictureBox9, item1.SubItems(3).Text)
+        RemplacerImage(PictureBox10, item1.SubItems(1).Text)
         PictureBox1.AllowDrop = True
         PictureBox2.AllowDrop = True
         PictureBox3.AllowDrop = True
