@@ -62,6 +62,8 @@ Public Class MFSoustraction
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ReponseOk.Text = Int(TextBox1.Text) - Int(TextBox2.Text)
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
         ' This is a text comparison, so an empty answer or "06" counts as wrong. The two Ifs are
         ' exact opposites, so exactly one of them runs.
         If Reponse.Text = ReponseOk.Text Then
