@@ -14,13 +14,17 @@ Public Class MatiereQuestionnaireC1
         ' Replaces the title set in the designer.
         Me.Text = My.Application.Info.AssemblyName
         'FONCTION DE LECTURE DU FICHIER ET AFFICHAGE DANS LA LISTVIEW
-        Fill_TreeView1(chemin & "\SYVEBEX\Questionnaire\Devoir\MatiereQuestionnaireC1.txt", "|")
+        If Not Fill_TreeView1(chemin & "\SYVEBEX\Questionnaire\Devoir\MatiereQuestionnaireC1.txt", "|") Then
+            MessageBox.Show("Impossible de lire le fichier " & textfile1, " Course List ", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            BtnSave2.Enabled = False
+        End If
 
     End Sub
     Private Sub MatriculeArticle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
     ''' <summary>
-    ''' Returns True only when the whole file was read; any exception is swallowed and gives False.
+    ''' Returns True when the whole file was read or there is no file (the list then stays empty);
+    ''' a read error is swallowed and gives False.
     ''' </summary>
     Private Function Fill_TreeView1(Optional ByVal sPath As String = "textfile1", Optional ByVal sSeperator As String = "|") As Boolean
         Dim arrLine() As String
@@ -31,11 +35,11 @@ Public Class MatiereQuestionnaireC1
             Dim sLine As String = ""
             If Len(sPath) = 0 Then sPath = textfile1
             sSeperator = "|"
-            ' A missing file makes this constructor throw, so the function returns False and the
-            ' list stays empty.
-            Dim stmReader As New System.IO.StreamReader(sPath)
+            ' A file that exists but cannot be read makes the reader below throw, so the function
+            ' returns False and the list stays empty.
             If System.IO.File.Exists(sPath) Then
                 'the specified file exists
+                Dim stmReader As New System.IO.StreamReader(sPath)
                 ListView1.View = View.Details
                 ListView1.GridLines = True
                 ListView1.FullRowSelect = True
@@ -89,11 +93,10 @@ Public Class MatiereQuestionnaireC1
 
 
         Else
-            ' Prefix search: with "Maths" in the list, "Math" is refused but "Maths 2" is
-            ' accepted.
+            ' Exact match on the entry text, ignoring case.
             With ListView1
                 'Il est par la suite possible d'utiliser FindItemWithText pour voir si l'élément existe déjà dans la liste
-                If Not .FindItemWithText(Colonne1.Text, True, 0, True) Is Nothing Then
+                If Not .FindItemWithText(Colonne1.Text, True, 0, False) Is Nothing Then
 
 
                     Dim message As String = "L'élément " & Colonne1.Text & "Existe déjà "
