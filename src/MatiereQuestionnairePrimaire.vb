@@ -44,7 +44,7 @@ Public Class MatiereQuestionnairePrimaire
             sSeperator = "|"
 
             ' A missing file makes this constructor throw, so the Exists check below never sees a
-            ' missing file; the Catch swallows the error and the function returns False with the
+            ' missing file; the Catch reports the error and the function returns False with the
             ' list left empty.
             FS = New StreamReader(sPath)
 
@@ -79,7 +79,8 @@ Public Class MatiereQuestionnairePrimaire
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Course List", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If System.IO.File.Exists(sPath) Then BtnSave2.Enabled = False
         End Try
         Return success
 
@@ -97,9 +98,9 @@ Public Class MatiereQuestionnairePrimaire
 
 
     ''' <summary>
-    ''' Runs on Click, so moving the selection with the keyboard does not fill the text box.
+    ''' Runs on Click and on selection change, so keyboard moves also fill the text box.
     ''' </summary>
-    Private Sub listView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.Click
+    Private Sub listView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.Click, ListView1.SelectedIndexChanged
         If ListView1.SelectedItems.Count > 0 Then
             Dim item As ListViewItem = ListView1.SelectedItems(0)
             Colonne1.Text = item.Text
@@ -132,9 +133,8 @@ Public Class MatiereQuestionnairePrimaire
 
         Else
             With Me.ListView1
-                ' Prefix search over subitems too: with "Maths - Fractions" already listed, typing
-                ' "Maths" is reported as existing.
-                Item = .FindItemWithText(Colonne1.Text, True, 0, True)
+                ' Whole-text search over subitems too.
+                Item = .FindItemWithText(Colonne1.Text, True, 0, False)
 
                 If Item IsNot Nothing Then
                     ' Either Yes or No leaves the list unchanged; the answer is not read.
