@@ -265,6 +265,11 @@ Public Class PAAnimaux
     ''' block needs both to be "ok", and the failure block needs neither.
     ''' </summary>
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
+        ' After time-up the typed mode still shows the right name, but the time-up result stays.
+        If Chrono.Text = "0" Then
+            If ChoixAnimaux.SelectedIndex = 2 Then ReponseOk.Text = Tampon1Solution.Text
+            Exit Sub
+        End If
         If ChoixAnimaux.SelectedIndex = 1 Then 'Choix-Nom-Animaux–Niveau1-Facile
             ' The option to check depends on the picture number. With no option checked, nothing
             ' matches, and the round ends as a failure.
@@ -552,9 +557,9 @@ Public Class PAAnimaux
             ReponseOk.Visible = True
             Me.Choix.Visible = False
             Reponse.Text = ""
-            ' This prompt differs from the one set when the mode is picked, which also says "en
+            ' This prompt matches the one set when the mode is picked, which also says "en
             ' minuscule".
-            Enonce.Text = "Quel est le nom de cet animal"
+            Enonce.Text = "Quel est le nom de cet animal : en minuscule"
             Tampon1Solution.Text = Solution(choix)
             If SolutionNom(choix) = "1" Then
                 Image1.Visible = True
@@ -580,8 +585,8 @@ Public Class PAAnimaux
         ' never goes negative.
         If (Chrono.Text = 0) Then
             Timer1.Stop()
-            ' The time-out shows ImageRater with TempsFini instead of TexteRater, and it does not
-            ' disable the answer controls.
+            ' The time-out shows ImageRater with TempsFini instead of TexteRater. The answer
+            ' controls stay enabled, but BtnReponse_Click grades no answer after it.
             ImageRater.Visible = True
             TempsFini.Visible = True
             ImageTrouver.Visible = False
