@@ -107,6 +107,7 @@ Public Class PAOnNeDitPas
         TexteTrouver.Visible = False
         ImageRater.Visible = False
         TexteRater.Visible = False
+        TempsFini.Visible = False
         Timer1.Start()
         Chrono.Text = "180"
         Randomize()
@@ -136,6 +137,8 @@ Public Class PAOnNeDitPas
 
 
         Reponse.Text = Tampon.Text
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
 
         ' This is an exact, case-sensitive comparison. Extra spaces or a line break in the
         ' multiline box count as wrong.
@@ -168,10 +171,12 @@ Public Class PAOnNeDitPas
         ' conversion. At a 1000 ms interval, 180 ticks last about three minutes.
         Chrono.Text -= 1
 
-        ' The timer only stops here. Nothing else changes when time runs out.
+        ' When time runs out, the timer stops, the time-up label shows and the answer field closes.
         If Chrono.Text = 0 Then
 
             Timer1.Stop()
+            TempsFini.Visible = True
+            Solution.Enabled = False
         End If
     End Sub
 
