@@ -136,6 +136,7 @@ Public Class PARegionCameroun
         ' Compared as a number. Stopping at 0 keeps the count from going negative.
         If Chrono.Text = 0 Then
             Timer1.Stop()
+            DepartCamerCacher.Visible = True
             ImageRater.Visible = True
             TempsFini.Visible = True
             ImageTrouver.Visible = False
