@@ -293,6 +293,11 @@ Public Class PFAnimaux
     ''' Checks the answer for the current mode. Success means both buffers now read "ok".
     ''' </summary>
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
+        ' After time-up the typed mode still shows the right name, but the time-up result stays.
+        If Chrono.Text = "0" Then
+            If ChoixAnimaux.SelectedIndex = 2 Then ReponseOk.Text = Tampon1Solution.Text
+            Exit Sub
+        End If
         'Les animaux----------------------------------------------------------------------------------------
         If ChoixAnimaux.SelectedIndex = 1 Then
             ' The right radio depends on the picture: 1 is P2 ("Le coq"), 2 is P1 ("La poule"), 3
@@ -605,7 +610,7 @@ Public Class PFAnimaux
             Choix.Visible = False
             Reponse.Text = ""
 
-            Enonce.Text = "Quel est le nom de cet animal"
+            Enonce.Text = "Quel est le nom de cet animal : en minuscule"
 
             Tampon1Solution.Text = Solution(X)
             If Reponses(X) = "1" Then
