@@ -117,6 +117,7 @@ Public Class PFAntonyme
         TexteTrouver.Visible = False
         ImageRater.Visible = False
         TexteRater.Visible = False
+        TempsFini.Visible = False
 
         Timer1.Start()
         Chrono.Text = "180"
@@ -148,6 +149,8 @@ Public Class PFAntonyme
         ' The pair checked is always the one drawn last, since i is only set by Load or Suivant.
         item1 = ListView1.Items(i)
         Reponse.Text = Tampon.Text
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
 
         If (Solution.Text = Tampon.Text) Then
             Timer1.Stop()
@@ -180,6 +183,8 @@ Public Class PFAntonyme
 
 
             Timer1.Stop()
+            TempsFini.Visible = True
+            Solution.Enabled = False
 
         End If
     End Sub
