@@ -108,6 +108,7 @@ Public Class PFCultureGenerale
         TexteTrouver.Visible = False
         ImageRater.Visible = False
         TexteRater.Visible = False
+        TempsFini.Visible = False
         Timer1.Start()
         Chrono.Text = "120"
 
@@ -133,6 +134,8 @@ Public Class PFCultureGenerale
         End If
         item1 = ListView1.Items.Item(i)
         Reponse.Text = Tampon.Text
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
         ' The comparison is exact, so a difference in case, accents or spaces counts as a wrong
         ' answer.
         If Solution.Text = Tampon.Text Then
@@ -162,6 +165,8 @@ Public Class PFCultureGenerale
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
+            TempsFini.Visible = True
+            Solution.Enabled = False
         End If
     End Sub
 
