@@ -117,6 +117,7 @@ Public Class PFHomonyme
         TexteTrouver.Visible = False
         ImageRater.Visible = False
         TexteRater.Visible = False
+        TempsFini.Visible = False
 
 
         Timer1.Start()
@@ -154,6 +155,8 @@ Public Class PFHomonyme
 
         item1 = ListView1.Items(i)
         Reponse.Text = Tampon.Text
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
 
         ' The comparison is exact and case-sensitive, so extra spaces or capitals count as a miss.
         If Solution.Text = Tampon.Text Then
@@ -189,6 +192,8 @@ Public Class PFHomonyme
         ' At a 1000 ms interval, 120 ticks give the 120-second limit.
         If Chrono.Text = 0 Then
             Timer1.Stop()
+            TempsFini.Visible = True
+            Solution.Enabled = False
 
         End If
 
