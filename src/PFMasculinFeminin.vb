@@ -104,6 +104,7 @@ Public Class PFMasculinFeminin
         TexteTrouver.Visible = False
         ImageRater.Visible = False
         TexteRater.Visible = False
+        TempsFini.Visible = False
         Timer1.Start()
         Chrono.Text = "120"
 
@@ -130,6 +131,8 @@ Public Class PFMasculinFeminin
 
         item1 = ListView1.Items(i)
         Reponse.Text = Tampon.Text
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
 
         If Solution.Text = Tampon.Text Then
             ' Both outcomes stop the countdown and lock the answer box until Suivant is pressed.
@@ -159,6 +162,8 @@ Public Class PFMasculinFeminin
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
+            TempsFini.Visible = True
+            Solution.Enabled = False
         End If
 
     End Sub
