@@ -106,6 +106,7 @@ Public Class PFOnNeDitPas
         TexteTrouver.Visible = False
         ImageRater.Visible = False
         TexteRater.Visible = False
+        TempsFini.Visible = False
 
         Timer1.Start()
         Chrono.Text = "120"
@@ -131,6 +132,8 @@ Public Class PFOnNeDitPas
         End If
         item1 = ListView1.Items(i)
         Reponse.Text = Tampon.Text
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
         ' The comparison is exact, so case, accents and spaces must match the file.
         If Solution.Text = Tampon.Text Then
             Timer1.Stop()
@@ -159,6 +162,8 @@ Public Class PFOnNeDitPas
 
         If Chrono.Text = 0 Then
             Timer1.Stop()
+            TempsFini.Visible = True
+            Solution.Enabled = False
         End If
 
 
