@@ -109,6 +109,7 @@ Public Class PFSynonyme
         TexteTrouver.Visible = False
         ImageRater.Visible = False
         TexteRater.Visible = False
+        TempsFini.Visible = False
         Timer1.Start()
         Chrono.Text = "120"
 
@@ -140,6 +141,8 @@ Public Class PFSynonyme
 
         item1 = ListView1.Items(i)
         Reponse.Text = Tampon.Text
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
 
         ' An exact string match is required.
         If Solution.Text = Tampon.Text Then
@@ -175,6 +178,8 @@ Public Class PFSynonyme
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
+            TempsFini.Visible = True
+            Solution.Enabled = False
         End If
 
     End Sub
