@@ -116,8 +116,8 @@ Partial Public Class PrimaireDevoirAddition
         ' is created, and Login.Text is whatever that new form holds.
         NomUtilisateur.Text = My.Forms.Identification.Login.Text
 
-        ' Matiere.txt and Lecon.txt must each hold at least one line. The Fill functions swallow
-        ' their own errors, so an empty or missing file leaves the list empty and Items(0) throws
+        ' Matiere.txt and Lecon.txt must each hold at least one line. A read error leaves the
+        ' list empty (Fill_TreeView2 shows it, Fill_TreeView3 swallows it), and Items(0) throws
         ' here.
         MatiereFait.Text = ListView2.Items(0).SubItems(0).Text
         LessonFait.Text = ListView3.Items(0).SubItems(0).Text
@@ -189,7 +189,7 @@ Partial Public Class PrimaireDevoirAddition
 
     ''' <summary>
     ''' Same as Fill_TreeView, but fills ListView2 and falls back to textfile2. Load takes row 0 of
-    ''' this list as the subject.
+    ''' this list as the subject. A read error is shown to the user.
     ''' </summary>
     Private Function Fill_TreeView2(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
         ' Populate ListView with contents of a delimited Textfile
@@ -222,7 +222,7 @@ Partial Public Class PrimaireDevoirAddition
             End If
             blnRet = True
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
         Return blnRet
     End Function
@@ -308,7 +308,7 @@ Partial Public Class PrimaireDevoirAddition
 
     ''' <summary>
     ''' Same as Fill_TreeView, but fills ListView5 and falls back to textfile5. Load reads one row
-    ''' of this list as the current addition question.
+    ''' of this list as the current addition question. A read error is shown to the user.
     ''' </summary>
     Private Function Fill_TreeView5(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
         ' Populate ListView with contents of a delimited Textfile
@@ -341,7 +341,7 @@ Partial Public Class PrimaireDevoirAddition
             End If
             blnRet = True
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
         Return blnRet
     End Function
