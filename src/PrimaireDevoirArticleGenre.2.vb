@@ -9,8 +9,9 @@ Partial Public Class PrimaireDevoirArticleGenre
     ''' </summary>
     Private Sub MFAddition_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
-        ' The returned flags are not checked. A file that fails to load leaves its list empty, and
-        ' that only shows up when the list is indexed below.
+        ' The returned flags are not checked. A file that fails to load leaves its list empty.
+        ' Matiere.txt, Lecon.txt and QuestionArticleGenre.txt show the error in a message first;
+        ' for the other files it only shows up when the list is indexed below.
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|")
@@ -173,6 +174,7 @@ Partial Public Class PrimaireDevoirArticleGenre
             Success = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, My.Application.Info.AssemblyName)
 
         End Try
         Return Success
@@ -216,6 +218,7 @@ Partial Public Class PrimaireDevoirArticleGenre
             Success = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, My.Application.Info.AssemblyName)
 
         End Try
         Return Success
@@ -343,6 +346,7 @@ Partial Public Class PrimaireDevoirArticleGenre
             Success = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, My.Application.Info.AssemblyName)
 
         End Try
         Return Success
