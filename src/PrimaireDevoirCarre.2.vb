@@ -54,7 +54,8 @@ Partial Public Class PrimaireDevoirCarre
 
         ' Every path is chemin followed by a part that starts with a backslash, so chemin holds
         ' the base folder. The Boolean results are ignored. A missing file leaves its list empty,
-        ' and that only surfaces at the row reads at the end of this Sub.
+        ' and that only surfaces at the row reads at the end of this Sub (Matiere.txt shows its
+        ' error in a message first).
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
 
@@ -237,6 +238,7 @@ Partial Public Class PrimaireDevoirCarre
 
             RetVal = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return RetVal
     End Function
