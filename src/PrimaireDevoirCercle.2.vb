@@ -51,9 +51,10 @@ Partial Public Class PrimaireDevoirCercle
     ''' </summary>
     Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
-        ' Each Fill_TreeView call appends rows and reports failure only through a False result,
-        ' which is not checked here. A missing or unreadable file therefore shows up as an empty
-        ' list, and later as an index error at the end of this handler.
+        ' Each Fill_TreeView call appends rows and reports failure through a False result, which
+        ' is not checked here. A missing or unreadable file therefore shows up as an empty list,
+        ' and later as an index error at the end of this handler; Matiere.txt and Lecon.txt
+        ' also show the error in a message first.
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|")
@@ -231,6 +232,7 @@ Partial Public Class PrimaireDevoirCercle
             End If
             fill_TreeView2 = True 'Retourner si le programme a bien marcher
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Function
     ''' <summary>
@@ -276,6 +278,7 @@ Partial Public Class PrimaireDevoirCercle
             End If
             fill_TreeView3 = True 'Retourner si le programme a bien marcher
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Function
     ''' <summary>
