@@ -253,7 +253,7 @@ Partial Public Class PrimaireDevoirCommerce
             End If
             bReturn = True
         Catch ex As Exception
-
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
 
         Return bReturn
