@@ -109,7 +109,7 @@ Partial Public Class PrimaireDevoirDecimaux
     ''' <summary>
     ''' Reads a "|"-delimited text file into ListView1, one row per line. Returns True only when no
     ''' exception occurs. Any exception goes to the empty Catch, so the function keeps its default
-    ''' False and the rows added so far stay.
+    ''' False and the rows added so far stay. The loaders below also show the exception's message.
     ''' </summary>
     Private Function Fill_TreeView(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
 
@@ -214,6 +214,7 @@ Partial Public Class PrimaireDevoirDecimaux
             Fill_TreeView2 = True
 
         Catch excp
+            MessageBox.Show(excp.Message)
         End Try
     End Function
     ''' <summary>
@@ -260,6 +261,7 @@ Partial Public Class PrimaireDevoirDecimaux
             Fill_TreeView3 = True
 
         Catch excp
+            MessageBox.Show(excp.Message)
         End Try
     End Function
     ''' <summary>
@@ -306,6 +308,7 @@ Partial Public Class PrimaireDevoirDecimaux
             Fill_TreeView4 = True
 
         Catch excp
+            MessageBox.Show(excp.Message)
         End Try
     End Function
     ''' <summary>
@@ -352,6 +355,7 @@ Partial Public Class PrimaireDevoirDecimaux
             Fill_TreeView5 = True
 
         Catch excp
+            MessageBox.Show(excp.Message)
         End Try
     End Function
     ''' <summary>
@@ -398,6 +402,7 @@ Partial Public Class PrimaireDevoirDecimaux
             Fill_TreeView6 = True
 
         Catch excp
+            MessageBox.Show(excp.Message)
         End Try
     End Function
     ''' <summary>
@@ -444,6 +449,7 @@ Partial Public Class PrimaireDevoirDecimaux
             Fill_TreeView7 = True
 
         Catch excp
+            MessageBox.Show(excp.Message)
         End Try
     End Function
     ''' <summary>
@@ -490,6 +496,7 @@ Partial Public Class PrimaireDevoirDecimaux
             Fill_TreeView8 = True
 
         Catch excp
+            MessageBox.Show(excp.Message)
         End Try
     End Function
     ''' <summary>
@@ -536,6 +543,7 @@ Partial Public Class PrimaireDevoirDecimaux
             Fill_TreeView9 = True
 
         Catch excp
+            MessageBox.Show(excp.Message)
         End Try
     End Function
     ''' <summary>
@@ -582,6 +590,7 @@ Partial Public Class PrimaireDevoirDecimaux
             Fill_TreeView10 = True
 
         Catch excp
+            MessageBox.Show(excp.Message)
         End Try
     End Function
     ''' <summary>
@@ -628,6 +637,7 @@ Partial Public Class PrimaireDevoirDecimaux
             Fill_TreeView11 = True
 
         Catch excp
+            MessageBox.Show(excp.Message)
         End Try
     End Function
     ''' <summary>
@@ -674,6 +684,7 @@ Partial Public Class PrimaireDevoirDecimaux
             Fill_TreeView12 = True
 
         Catch excp
+            MessageBox.Show(excp.Message)
         End Try
     End Function
     ''' <summary>
@@ -720,6 +731,7 @@ Partial Public Class PrimaireDevoirDecimaux
             Fill_TreeView13 = True
 
         Catch excp
+            MessageBox.Show(excp.Message)
         End Try
     End Function
     ''' <summary>
@@ -766,6 +778,7 @@ Partial Public Class PrimaireDevoirDecimaux
             Fill_TreeView14 = True
 
         Catch excp
+            MessageBox.Show(excp.Message)
         End Try
     End Function
     ''' <summary>
@@ -812,6 +825,7 @@ Partial Public Class PrimaireDevoirDecimaux
             Fill_TreeView15 = True
 
         Catch excp
+            MessageBox.Show(excp.Message)
         End Try
     End Function
     ''' <summary>
@@ -859,6 +873,7 @@ Partial Public Class PrimaireDevoirDecimaux
             Fill_TreeView16 = True
 
         Catch excp
+            MessageBox.Show(excp.Message)
         End Try
     End Function
 #End Region
