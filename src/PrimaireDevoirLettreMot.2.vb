@@ -16,7 +16,8 @@ Partial Public Class PrimaireDevoirLettreMot
 
 
         ' The Boolean returned by each fill is ignored. A missing or unreadable file only shows up
-        ' as an empty list, and then the indexed reads below throw.
+        ' as an empty list, and then the indexed reads below throw; the loaders of ListView2,
+        ' ListView3 and ListView5, which those reads need, show the error first.
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|")
@@ -193,6 +194,7 @@ Partial Public Class PrimaireDevoirLettreMot
             End If
             bReturn = True
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         Return bReturn
     End Function
@@ -230,6 +232,7 @@ Partial Public Class PrimaireDevoirLettreMot
             End If
             bReturn = True
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         Return bReturn
     End Function
@@ -306,6 +309,7 @@ Partial Public Class PrimaireDevoirLettreMot
             End If
             bReturn = True
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         Return bReturn
     End Function
