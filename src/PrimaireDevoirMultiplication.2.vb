@@ -174,7 +174,7 @@ Partial Public Class PrimaireDevoirMultiplication
 
     ''' <summary>
     ''' Same steps as Fill_TreeView, but fills ListView2 and falls back to textfile2 when sPath is
-    ''' empty.
+    ''' empty. A read error is shown to the user.
     ''' </summary>
     Private Function Fill_TreeView2(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", _
 Optional ByVal sSeperator As String = "|") As Boolean
@@ -208,13 +208,13 @@ Optional ByVal sSeperator As String = "|") As Boolean
             End If
             Return True
         Catch exP As Exception
-
+            MsgBox(exP.Message)
         End Try
     End Function
 
     ''' <summary>
     ''' Same steps as Fill_TreeView, but fills ListView3 and falls back to textfile3. Load reads row
-    ''' index 3, so this file needs at least four lines.
+    ''' index 3, so this file needs at least four lines. A read error is shown to the user.
     ''' </summary>
     Private Function Fill_TreeView3(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", _
 Optional ByVal sSeperator As String = "|") As Boolean
@@ -248,7 +248,7 @@ Optional ByVal sSeperator As String = "|") As Boolean
             End If
             Return True
         Catch exP As Exception
-
+            MsgBox(exP.Message)
         End Try
     End Function
 
