@@ -105,6 +105,8 @@ Public Class MFAddition
         ' The sum is compared as text, so the typed answer must be the plain digits: for 7 + 5
         ' only "12" matches.
         ReponseOk.Text = (Int(TextBox1.Text) + Int(TextBox2.Text))
+        ' After time-up the solution is shown, but the time-up result stays.
+        If (Chrono.Text = 0) Then Exit Sub
         If (Reponse.Text = ReponseOk.Text) Then
             ' The timer is stopped first so a later tick cannot show the time-up message over this
             ' result.
