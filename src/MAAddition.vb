@@ -118,6 +118,8 @@ Public Class MAAddition
 
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ReponseOk.Text = Int(TextBox1.Text) + Int(TextBox2.Text)
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = CType(0, Double) Then Exit Sub
 
         ' The check compares text, so the typed answer must match the digits exactly. For example,
         ' "07" does not equal "7".
