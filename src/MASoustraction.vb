@@ -78,6 +78,8 @@ Public Class MASoustraction
 
     Private Sub BtnReponse_Click(sender As Object, e As EventArgs) Handles BtnReponse.Click
         Me.ReponseOk.Text = (Int(Me.TextBox1.Text) - Int(Me.TextBox2.Text))
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Me.Chrono.Text = 0 Then Exit Sub
         ' The check compares text, so an answer typed as "06" or with a trailing space counts as
         ' wrong.
         If Me.Reponse.Text = Me.ReponseOk.Text Then
