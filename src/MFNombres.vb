@@ -80,8 +80,8 @@ Public Class MFNombres
         tampon2.Visible = False
         Chiffre.Text = "0"
         Lettre.Text = "zéro"
-        ' Nothing lies below zero. After Load, only the i = 0 branch of BtnPrecedent_Click
-        ' disables this button again. Typing 0 in NbreFruit leaves it as it was.
+        ' Nothing lies below zero. After Load, the i = 0 branch of BtnPrecedent_Click and a typed
+        ' count of 0 or less disable this button again.
         BtnPrecedent.Enabled = False
         ' i starts at 0 to agree with the zero shown in Chiffre and Lettre. BtnSuivant_Click adds
         ' 1 to it before showing anything, so the first click shows one fruit.
@@ -132,8 +132,8 @@ Public Class MFNombres
     ''' NbreFruit_ValueChanged. Only after that do the i = n blocks below run.
     ''' </summary>
     Private Sub BtnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
-        ' Both branches enable Précédent, so any forward step leaves it enabled, whatever the
-        ' count was.
+        ' Both branches enable Précédent, so any forward step to a count above zero leaves it
+        ' enabled.
         If i > 0 Or Val(NbreFruit.Text) > 0 Then
             BtnPrecedent.Enabled = True
         Else
@@ -141,9 +141,8 @@ Public Class MFNombres
         End If
         ' This test runs before i is increased. Clicking at 29 disables Suivant and then moves to
         ' 30, so the button is greyed out on the very click that reaches thirty. A typed count of
-        ' 29 or more has the same effect: 35 disables the button and moves to 36. Once disabled,
-        ' Suivant is turned back on only by BtnPrecedent_Click. Typing a lower number does not
-        ' re-enable it.
+        ' 29 has the same effect, and a typed count of 30 or more has already disabled it. Once
+        ' disabled, Suivant is turned back on by BtnPrecedent_Click or by typing a lower number.
         If i >= 29 Or Val(NbreFruit.Text) >= 29 Then
             BtnSuivant.Enabled = False
         Else
@@ -1828,8 +1827,8 @@ Public Class MFNombres
     ''' This handler runs on every change of NbreFruit.Text, whether from typing or from the two
     ''' button handlers assigning it. It never writes NbreFruit.Text itself, so it does not run
     ''' again from inside. Every keystroke counts: typing 2 then 5 first shows two fruits and plays
-    ''' deux, then shows twenty-five and plays vingt-cinq. It leaves Suivant and Précédent alone, so
-    ''' their enabled state stays as the last button click left it.
+    ''' deux, then shows twenty-five and plays vingt-cinq. It enables Suivant only below thirty and
+    ''' Précédent only above zero.
     ''' </summary>
     Private Sub NbreFruit_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NbreFruit.TextChanged
         ' Chiffre first takes the raw text. For counts 0 to 30, the matching block below
@@ -1844,6 +1843,9 @@ Public Class MFNombres
         ' gives 29. Text worth more than an Integer can hold, such as "99999999999", is held at the
         ' nearest Integer limit.
         i = Math.Max(Integer.MinValue, Math.Min(Integer.MaxValue, Val(NbreFruit.Text)))
+        ' A typed count sets the step buttons as the buttons themselves would.
+        BtnSuivant.Enabled = i < 30
+        BtnPrecedent.Enabled = i > 0
         ' Text that Val reads as zero lands here too, not only "0". For example, "abc" resets the
         ' screen to zero, replaces the raw text in Chiffre with 0 and plays the zero recording.
         If i = 0 Then
