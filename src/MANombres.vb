@@ -160,8 +160,7 @@ Public Class MANombres
         Chiffre.Text = "0"
         Lettre.Text = "zero"
         ' Previous starts disabled at zero, and the first Next click enables it. Typing in
-        ' NbreFruit never changes either button's Enabled state; only Load and the two click
-        ' handlers do.
+        ' NbreFruit sets both buttons from the typed count, as the two click handlers would.
         BtnPrecedent.Enabled = False
 
         i = 0
@@ -211,8 +210,8 @@ Public Class MANombres
     ''' applies the visible pictures and text a second time.
     ''' </summary>
     Private Sub BtnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
-        ' Both branches enable Previous, so after any Next click it is enabled whatever the count
-        ' was.
+        ' Both branches enable Previous, so after a Next click to a count above zero it is
+        ' enabled.
         If i > 0 Or Val(NbreFruit.Text) > 0 Then
             BtnPrecedent.Enabled = True
         Else
@@ -228,8 +227,8 @@ Public Class MANombres
             BtnSuivant.Enabled = True
         End If
 
-        ' The only upper stop is Next being disabled from 29 on. A count typed above 30 still goes
-        ' up by one per click while Next is enabled, and no block below matches it.
+        ' The only upper stop is Next being disabled from 29 on. A typed count of 30 or more has
+        ' already disabled it.
         i = i + 1
         ' Assigning an Integer to Text converts it to its digits. Because the text always differs
         ' from the old one, TextChanged is raised before the next line runs. That handler reads
@@ -2035,9 +2034,9 @@ Public Class MANombres
     ''' <summary>
     ''' Runs on every change to NbreFruit's text. That covers each keystroke and each write by the
     ''' Next and Previous handlers. It resets i from the text and rebuilds the whole display, so it
-    ''' is the one place that fully defines what a count looks like. It never touches the Enabled
-    ''' state of the buttons. Typing 25 runs it twice: first for "2", with two pictures and the two
-    ''' clip, then for "25", whose clip cuts off the first.
+    ''' is the one place that fully defines what a count looks like. It enables Next only below 30
+    ''' and Previous only above 0. Typing 25 runs it twice: first for "2", with two pictures and
+    ''' the two clip, then for "25", whose clip cuts off the first.
     ''' </summary>
     Private Sub NbreFruit_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NbreFruit.TextChanged
         ' Copies the raw text first, and a matching block below replaces it with the plain number.
@@ -2050,6 +2049,9 @@ Public Class MANombres
         ' going to the even number, so "3.5" gives 4 and "2.5" gives 2. A value beyond the Integer
         ' range, such as "99999999999", is held at the nearest Integer limit.
         i = Math.Max(Integer.MinValue, Math.Min(Integer.MaxValue, Val(NbreFruit.Text)))
+        ' A typed count sets the step buttons as the buttons themselves would.
+        BtnSuivant.Enabled = i < 30
+        BtnPrecedent.Enabled = i > 0
 
         ' Text with no leading number also lands here, so clearing the box or typing letters shows
         ' the zero state and plays the zero clip. NbreFruit itself keeps whatever was typed.
