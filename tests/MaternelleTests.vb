@@ -378,3 +378,44 @@ Public Class MaternelleFallingDigitsTests
     End Sub
 
 End Class
+
+Public Class MaternelleTimeUpAndTypedCountTests
+    Inherits MaternelleTest
+
+    <Fact>
+    Public Sub ARightSumAnsweredAfterTheTimeIsUpShowsTheResultButStaysAFailure()
+        For Each c In {Tuple.Create(Of Form, String, Func(Of Integer, Integer, Integer))(FromMenu(Of MAAddition)("BtnAddition"), "3", Function(a, b) a + b),
+                       Tuple.Create(Of Form, String, Func(Of Integer, Integer, Integer))(FromMenu(Of MASoustraction)("BtnSoustraction"), "2", Function(a, b) a - b),
+                       Tuple.Create(Of Form, String, Func(Of Integer, Integer, Integer))(FromFrench(Of MFAddition)("BtnAddition"), "2", Function(a, b) a + b),
+                       Tuple.Create(Of Form, String, Func(Of Integer, Integer, Integer))(FromFrench(Of MFSoustraction)("BtnSoustraction"), "1", Function(a, b) a - b)}
+            Dim f = c.Item1
+            Pick(f, "Niveau", c.Item2)
+            Hold(f)
+            Dim right = c.Item3(CInt(Ctl(f, "TextBox1").Text), CInt(Ctl(f, "TextBox2").Text)).ToString()
+            Type(f, "Reponse", right)
+            Ctl(f, "Chrono").Text = "1"
+            Tick(f, "Timer1")
+            Click(f, "BtnReponse")
+            Assert.True(Shown(f, "TempsFini") And Not Shown(f, "ImageTrouver") And Not Shown(f, "TexteTrouver"), f.Name)
+            Assert.Equal(right, Ctl(f, "ReponseOk").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub NextStepsOnFromATypedCountEvenAfterThirtyAndAfterACountTooBig()
+        For Each f In New Form() {FromMenu(Of MANombres)("BtnEcritureNombre"), FromFrench(Of MFNombres)("BtnEcritureNombre")}
+            Type(f, "NbreFruit", "29")
+            Click(f, "BtnSuivant")
+            Assert.Equal("30", Ctl(f, "Chiffre").Text)
+            Type(f, "NbreFruit", "5")
+            Click(f, "BtnSuivant")
+            Assert.Equal("6", Ctl(f, "Chiffre").Text)
+            Type(f, "NbreFruit", "99999999999")
+            Click(f, "BtnSuivant")
+            Type(f, "NbreFruit", "3")
+            Click(f, "BtnSuivant")
+            Assert.Equal("4", Ctl(f, "Chiffre").Text)
+        Next
+    End Sub
+
+End Class
