@@ -68,9 +68,10 @@ Public Class MatiereQuestionnaireC1
         End If
     End Sub
     ''' <summary>
-    ''' Copies the clicked entry into the text box so Modifier can rename it from there.
+    ''' Copies the clicked or newly selected entry into the text box so Modifier can rename it
+    ''' from there.
     ''' </summary>
-    Private Sub listView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ListView1.Click
+    Private Sub listView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ListView1.Click, ListView1.SelectedIndexChanged
         If ListView1.SelectedItems.Count > 0 Then
             'if user has clicked on some item in listview then Item variable
             'will contain information about that item
