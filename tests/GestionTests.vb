@@ -311,4 +311,64 @@ Public Class TimetableTests
         Assert.NotNull(FromMenu("BtnEnregistrerEnfant", "EnregistrementEnfant"))
     End Sub
 
+    ''' <summary>The subject list of the C1 or the primary question bank, opened from InterfaceQuestionnaire.</summary>
+    Private Shared Function Subjects(ByVal c1 As Boolean) As Form
+        Click(Open(WindowsApplication1.My.MyProject.Forms.InterfaceQuestionnaire), If(c1, "BtnOutilQuestionnaire", "BtnQuestionnairePrimaire"))
+        Click(Shown(If(c1, "InterfaceQuestionnaireC1", "InterfaceQuestionnairePrimaire")), "BtnMatiereQuestionnaire")
+        Return Shown(If(c1, "MatiereQuestionnaireC1", "MatiereQuestionnairePrimaire"))
+    End Function
+
+    <Fact>
+    Public Sub ASubjectThatBeginsLikeAListedOneIsAdded()
+        AnswerMessageBoxes()
+        For Each c1 In {True, False}
+            Dim f = Subjects(c1)
+            Dim before = Rows(f).Count
+            For Each subject In {"Langues vivantes", "Langues"}
+                Type(f, "Colonne1", subject)
+                Click(f, "BtnAdd2")
+            Next
+            Assert.Equal(before + 2, Rows(f).Count)
+            Assert.Empty(Messages)
+            CloseAll()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ASubjectReachedWithTheArrowKeysKeepsItsNameWhenModified()
+        AnswerMessageBoxes()
+        For Each c1 In {True, False}
+            Dim f = Subjects(c1)
+            For Each subject In {"Dessin", "Musique"}
+                Type(f, "Colonne1", subject)
+                Click(f, "BtnAdd2")
+            Next
+            PickRow(f, 0, "Dessin")
+            Dim list = CType(Ctl(f, "ListView1"), ListView)
+            list.SelectedItems(0).Selected = False
+            list.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "Musique").Selected = True
+            Application.DoEvents()
+            Assert.Equal("Musique", Ctl(f, "Colonne1").Text)
+            Click(f, "BtnModifier2")
+            Assert.Equal({"Dessin", "Musique"}, Rows(f).Select(Function(r) r(0)).Where(Function(t) t = "Dessin" OrElse t = "Musique"))
+            CloseAll()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ASubjectListThatCannotBeReadIsNotOverwritten()
+        AnswerMessageBoxes()
+        For Each c1 In {True, False}
+            Dim file = Data & "Questionnaire\Devoir\" & If(c1, "MatiereQuestionnaireC1", "MatiereQuestionnairePrimaire") & ".txt"
+            Dim before = IO.File.ReadAllLines(file)
+            Dim f As Form
+            Using IO.File.Open(file, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None)
+                f = Subjects(c1)
+            End Using
+            Click(f, "BtnSave2")
+            Assert.Equal(before, IO.File.ReadAllLines(file))
+            CloseAll()
+        Next
+    End Sub
+
 End Class
