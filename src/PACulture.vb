@@ -100,6 +100,7 @@ Public Class PACulture
         TexteTrouver.Visible = False
         ImageRater.Visible = False
         TexteRater.Visible = False
+        TempsFini.Visible = False
         Timer1.Start()
         Chrono.Text = "180"
         Randomize()
@@ -122,6 +123,8 @@ Public Class PACulture
         End If
         item1 = ListView1.Items(i)
         Reponse.Text = Tampon.Text
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
         ' The comparison is exact and case-sensitive; Solution is multiline, so a typed Enter or a
         ' stray space makes the answer fail.
         If Solution.Text = Tampon.Text Then
@@ -151,6 +154,7 @@ Public Class PACulture
 
         If Chrono.Text = 0 Then
             Timer1.Stop()
+            TempsFini.Visible = True
         End If
     End Sub
 End Class
