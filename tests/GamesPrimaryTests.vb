@@ -553,4 +553,40 @@ Public Class GamesQuizTests
         Verdict(f, True)
     End Sub
 
+    <Fact>
+    Public Sub AnAnswerAfterTheTimeUpIsNotFoundButTheSolutionIsShown()
+        For Each f In New Form() {Via(Of PFAnimaux)(Primaire, "CulturePF", 2), Via(Of PAAnimaux)(Primary, "CulturePA", 2)}
+            Choose(f, "ChoixAnimaux", 2)
+            Hold(f)
+            Tick(f, "Timer1", CInt(Ctl(f, "Chrono").Text))
+            Dim front = {"Image1", "Image2"}.OrderBy(Function(n) f.Controls.GetChildIndex(Ctl(f, n))).First()
+            Dim name = If(front = "Image1", "le coq", "la poule")
+            Answer(f, False, "Reponse", name)
+            Assert.True(Shown(f, "TempsFini"), f.Name)
+            Assert.Equal(name, Ctl(f, "ReponseOk").Text)
+        Next
+        Dim c = Via(Of PACulture)(Primary, "CulturePA", 1, True)
+        Tick(c, "Timer1", CInt(Ctl(c, "Chrono").Text))
+        Dim row = File.ReadAllLines(Data & "Questionnaire\Primaire\PACulture.txt").Select(Function(l) l.Split("|"c)).First(Function(r) r(0) = Ctl(c, "Enonce").Text)
+        Type(c, "Solution", row(1))
+        Click(c, "BtnReponse")
+        Assert.False(Shown(c, "ImageTrouver"))
+        Assert.True(Shown(c, "TempsFini"))
+        Assert.Equal(row(1), Ctl(c, "Reponse").Text)
+    End Sub
+
+    <Fact>
+    Public Sub AfterTheTimeUpNoRegionOfTheMapCanBeClicked()
+        Dim culture = Open(WindowsApplication1.My.MyProject.Forms.FCulture)
+        Click(culture, "BtnRegionCameroun")
+        Dim r = Hold(OpenForm(Of PARegionCameroun)())
+        Click(r, "BtnSuivant")
+        Hold(r)
+        Tick(r, "Timer1", CInt(Ctl(r, "Chrono").Text))
+        Assert.True(Shown(r, "TempsFini"))
+        For Each b In r.Controls.OfType(Of RadioButton)()
+            Assert.NotSame(b, r.GetChildAtPoint(b.Location + New Size(b.Width \ 2, b.Height \ 2), GetChildAtPointSkip.Invisible))
+        Next
+    End Sub
+
 End Class
