@@ -98,6 +98,7 @@ Public Class PAHomonyme
         TexteTrouver.Visible = False
         ImageRater.Visible = False
         TexteRater.Visible = False
+        TempsFini.Visible = False
         Timer1.Start()
         Chrono.Text = "180"
 
@@ -116,6 +117,8 @@ Public Class PAHomonyme
         ' i is the index from the last draw, so this is the word on screen.
         item1 = ListView1.Items(i)
         Reponse.Text = Tampon.Text
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
         ' Exact, case-sensitive match; Solution is multiline, so a typed Enter adds a line break
         ' that makes it differ.
         If Solution.Text = Tampon.Text Then
@@ -143,6 +146,8 @@ Public Class PAHomonyme
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
+            TempsFini.Visible = True
+            Solution.Enabled = False
         End If
     End Sub
 End Class
