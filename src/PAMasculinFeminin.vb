@@ -126,6 +126,7 @@ Public Class PAMasculinFeminin
         TexteTrouver.Visible = False
         ImageRater.Visible = False
         TexteRater.Visible = False
+        TempsFini.Visible = False
         Timer1.Start()
         Chrono.Text = "180"
         Randomize()
@@ -149,6 +150,8 @@ Public Class PAMasculinFeminin
         ' Uses i from the last draw, so the answer checked is always the word currently shown.
         item1 = ListView1.Items(i)
         Reponse.Text = Tampon.Text
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
         If Solution.Text = Tampon.Text Then
             Timer1.Stop()
             ImageTrouver.Visible = True
@@ -176,6 +179,8 @@ Public Class PAMasculinFeminin
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
+            TempsFini.Visible = True
+            Solution.Enabled = False
         End If
     End Sub
 End Class
