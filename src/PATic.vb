@@ -102,6 +102,7 @@ Public Class PATic
         TexteTrouver.Visible = False
         ImageRater.Visible = False
         TexteRater.Visible = False
+        TempsFini.Visible = False
         Timer1.Start()
         Chrono.Text = "180"
         Randomize()
@@ -124,6 +125,8 @@ Public Class PATic
 
         item1 = ListView1.Items(i)
         Reponse.Text = Tampon.Text
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
         ' Tampon holds the expected answer. This test and the next one are exact opposites, so
         ' exactly one branch runs.
         If Solution.Text = Tampon.Text Then
@@ -151,6 +154,8 @@ Public Class PATic
         Chrono.Text -= 1
         If Chrono.Text = 0 Then
             Timer1.Stop()
+            TempsFini.Visible = True
+            Solution.Enabled = False
         End If
     End Sub
 End Class
