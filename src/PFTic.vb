@@ -115,6 +115,7 @@ Public Class PFTic
         TexteTrouver.Visible = False
         ImageRater.Visible = False
         TexteRater.Visible = False
+        TempsFini.Visible = False
         Timer1.Start()
         Chrono.Text = "120"
         Randomize()
@@ -139,6 +140,8 @@ Public Class PFTic
 
         item1 = ListView1.Items(i)
         Reponse.Text = Tampon.Text
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
         ' Solution is multiline, so pressing Enter adds a line break and the answer no longer
         ' matches.
         If Solution.Text = Tampon.Text Then
@@ -165,6 +168,8 @@ Public Class PFTic
         ' Ticks are 1000 ms apart, so the countdown from 120 lasts two minutes.
         If Chrono.Text = 0 Then
             Timer1.Stop()
+            TempsFini.Visible = True
+            Solution.Enabled = False
         End If
     End Sub
 
