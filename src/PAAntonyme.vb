@@ -136,6 +136,7 @@ Public Class PAAntonyme
         TexteTrouver.Visible = False
         ImageRater.Visible = False
         TexteRater.Visible = False
+        TempsFini.Visible = False
 
         Timer1.Start()
         Chrono.Text = "180"
@@ -166,6 +167,8 @@ Public Class PAAntonyme
         item1 = ListView1.Items(i)
 
         Reponse.Text = Tampon.Text
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
 
         ' The comparison is exact and case-sensitive. Spaces or capitals make the answer count as
         ' wrong.
@@ -210,6 +213,8 @@ Public Class PAAntonyme
         ' than going negative.
         If Chrono.Text = 0 Then
             Timer1.Stop()
+            TempsFini.Visible = True
+            Solution.Enabled = False
 
         End If
 
