@@ -111,6 +111,7 @@ Public Class PASynonyme
         TexteTrouver.Visible = False
         ImageRater.Visible = False
         TexteRater.Visible = False
+        TempsFini.Visible = False
 
         Timer1.Start()
         Chrono.Text = "180"
@@ -142,6 +143,8 @@ Public Class PASynonyme
 
 
         Reponse.Text = Tampon.Text
+        ' After time-up the solution is shown, but the time-up result stays.
+        If Chrono.Text = 0 Then Exit Sub
 
         ' The answer must match Tampon exactly. Solution is multiline, so a typed Enter adds a
         ' line break and makes the answer count as wrong.
@@ -178,6 +181,8 @@ Public Class PASynonyme
         End With
         If Chrono.Text = 0 Then
             Timer1.Stop()
+            TempsFini.Visible = True
+            Solution.Enabled = False
 
         End If
 
