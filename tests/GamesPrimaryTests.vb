@@ -423,6 +423,27 @@ Public Class GamesWordTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AQuizWhoseTimeIsUpSaysSoAndGradesNoLateAnswer()
+        For Each f In New Form() {Via(Of PFAntonyme)(Primaire, "FrancaisPF", 1, True), Via(Of PFSynonyme)(Primaire, "FrancaisPF", 2, True),
+                                  Via(Of PFHomonyme)(Primaire, "FrancaisPF", 3, True), Via(Of PFMasculinFeminin)(Primaire, "FrancaisPF", 4, True),
+                                  Via(Of PFOnNeDitPas)(Primaire, "FrancaisPF", 5, True), Via(Of PFCultureGenerale)(Primaire, "CulturePF", 1, True),
+                                  Via(Of PFTic)(Primaire, "CulturePF", 3, True), Via(Of PAAntonyme)(Primary, "EnglishPA", 1, True),
+                                  Via(Of PASynonyme)(Primary, "EnglishPA", 2, True), Via(Of PAHomonyme)(Primary, "EnglishPA", 3, True),
+                                  Via(Of PAMasculinFeminin)(Primary, "EnglishPA", 4, True), Via(Of PAOnNeDitPas)(Primary, "EnglishPA", 5, True),
+                                  Via(Of PATic)(Primary, "CulturePA", 3, True)}
+            ' The right answer is typed, but Answer is pressed only once the time is up: the solution shows, the time-up stays.
+            Type(f, "Solution", Ctl(f, "Tampon").Text)
+            Tick(f, "Timer1", CInt(Ctl(f, "Chrono").Text))
+            Assert.True(Shown(f, "TempsFini"), f.Name)
+            Click(f, "BtnReponse")
+            Assert.Equal(Ctl(f, "Tampon").Text, Ctl(f, "Reponse").Text)
+            Assert.True(Shown(f, "TempsFini") And Not Shown(f, "ImageTrouver"), f.Name)
+            Click(f, "BtnSuivant")
+            Assert.False(Shown(f, "TempsFini"), f.Name)
+        Next
+    End Sub
+
 End Class
 
 Public Class GamesQuizTests
