@@ -208,7 +208,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
             End If
             bResult = True
         Catch excError As Exception
-
+            MsgBox(excError.Message)
 
         End Try
         Return bResult
@@ -271,7 +271,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
             End If
             bResult = True
         Catch excError As Exception
-
+            MsgBox(excError.Message)
 
         End Try
         Return bResult
@@ -333,7 +333,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
             End If
             bResult = True
         Catch excError As Exception
-
+            MsgBox(excError.Message)
 
         End Try
         Return bResult
@@ -395,7 +395,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
             End If
             bResult = True
         Catch excError As Exception
-
+            MsgBox(excError.Message)
 
         End Try
         Return bResult
