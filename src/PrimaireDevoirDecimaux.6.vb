@@ -119,7 +119,7 @@ Partial Public Class PrimaireDevoirDecimaux
                 Tampon1Ok.Text = Math.Round(N3 / N4, 3) + Math.Round(N5 / N6, 3) + (N7.ToString) + Math.Round(N5 / N6, 3)
                 Signe.Text = "+"
             Else
-                Tampon1Ok.Text = (Nombre1.Text) - (Nombre2.Text)
+                Tampon1Ok.Text = Math.Round((Nombre1.Text) - (Nombre2.Text), 3)
                 Signe.Text = "-"
             End If
 
