@@ -181,7 +181,7 @@ Partial Public Class PrimaireDevoirDecimaux
                 Signe.Text = "+"
             Else
                 ' CDbl reads the texts back in the same current culture that wrote them.
-                Tampon1Ok.Text = CDbl(Nombre1.Text) - CDbl(Nombre2.Text)
+                Tampon1Ok.Text = Math.Round(CDbl(Nombre1.Text) - CDbl(Nombre2.Text), 3)
                 Signe.Text = "-"
             End If
 
