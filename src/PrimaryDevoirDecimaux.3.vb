@@ -190,7 +190,7 @@ Partial Public Class PrimaryDevoirDecimaux
             Else
                 ' Nombre1 already contains Nombre2, so the difference is a/b + a2 and is never
                 ' negative. For example, 4.125 - 0.875 gives 3.25.
-                Tampon1Ok.Text = Nombre1.Text - Nombre2.Text 'decimal
+                Tampon1Ok.Text = Math.Round(Nombre1.Text - Nombre2.Text, 3) 'decimal
                 Signe.Text = "-"
 
             End If
