@@ -112,7 +112,7 @@ Partial Public Class PrimaryDevoirDecimaux
                 Signe.Text = "+"
             Else
 
-                Tampon1Ok.Text = (Nombre1.Text - Nombre2.Text)
+                Tampon1Ok.Text = Math.Round(Nombre1.Text - Nombre2.Text, 3)
                 Signe.Text = "-"
 
             End If
