@@ -195,7 +195,7 @@ Partial Public Class C1DevoirDecimaux
             Else
                 ' Both texts are read back as numbers with the same culture that formatted them.
                 ' Example: 4.75 - 0.25 gives 4.5, which is q1 + n5.
-                Me.Tampon1Ok.Text = Me.Nombre1.Text - Me.Nombre2.Text
+                Me.Tampon1Ok.Text = Math.Round(Me.Nombre1.Text - Me.Nombre2.Text, 3)
                 Me.Signe.Text = "-"
             End If
 
