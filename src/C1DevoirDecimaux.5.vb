@@ -126,7 +126,7 @@ Partial Public Class C1DevoirDecimaux
                 Signe.Text = "+"
             Else
                 'sion fait une soustraction
-                Tampon1Ok.Text = (CDbl(Nombre1.Text) - CDbl(Nombre2.Text))
+                Tampon1Ok.Text = Math.Round(CDbl(Nombre1.Text) - CDbl(Nombre2.Text), 3)
                 Signe.Text = "-"
 
             End If
