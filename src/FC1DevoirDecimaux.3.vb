@@ -218,7 +218,7 @@ Partial Public Class FC1DevoirDecimaux
                 ' Both texts are converted back to Double with the culture they were written in.
                 ' The result is the first quotient plus Nbre5 and never negative: 3.75 - 0.25 =
                 ' 3.5.
-                Tampon1Ok.Text = Nombre1.Text - Nombre2.Text
+                Tampon1Ok.Text = Math.Round(Nombre1.Text - Nombre2.Text, 3)
                 Signe.Text = "-"
             End If
 
