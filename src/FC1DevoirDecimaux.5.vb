@@ -102,7 +102,7 @@ Partial Public Class FC1DevoirDecimaux
                 Tampon1Ok.Text = Math.Round(y1 / z1, 3) + Math.Round(y2 / z2, 3) + (y3.ToString) + Math.Round(y2 / z2, 3)
                 Signe.Text = "+"
             Else
-                Tampon1Ok.Text = Nombre1.Text - Nombre2.Text
+                Tampon1Ok.Text = Math.Round(Nombre1.Text - Nombre2.Text, 3)
                 Signe.Text = "-"
             End If
 
