@@ -549,4 +549,41 @@ Public Class HomeworkTimingTests
         Assert.Equal("", row(14))
     End Sub
 
+    ''' <summary>Issue 29: a subtraction of decimals expects the decimal a student writes, not the leftovers of the double
+    ''' arithmetic, whether the level or the Operation button drew it.</summary>
+    <Fact>
+    Public Sub ADecimalSubtractionIsTheDecimalAStudentWrites()
+        ' Each answer in the search logs a row: the results file goes back as it was, so later forms load it quickly.
+        Dim kept = If(IO.File.Exists(Results), IO.File.ReadAllBytes(Results), Nothing)
+        Try
+            Dim f = AtLevel("DevoirsMaths65", "Les Nombres décimaux", "C1DevoirDecimaux", 1)
+            Dim level = CType(Ctl(f, "NiveauFait"), ComboBox), a = 0.0, b = 0.0
+            Dim leftovers = Function()
+                                a = CDbl(Ctl(f, "Nombre1").Text) : b = CDbl(Ctl(f, "Nombre2").Text)
+                                Return Ctl(f, "Signe").Text = "-" AndAlso (a - b).ToString() <> Math.Round(a - b, 3).ToString()
+                            End Function
+            For i = 1 To 2000
+                If leftovers() Then Exit For
+                level.SelectedIndex = 0
+                level.SelectedIndex = 1
+                Application.DoEvents()
+            Next
+            Assert.True(leftovers(), "no subtraction with leftovers was drawn by the level")
+            Dim written = CDbl(CDec(a) - CDec(b)).ToString()
+            Answer(f, written)
+            AssertRight(f, written)
+            For i = 1 To 2000
+                Click(f, "BtnOperation")
+                If leftovers() Then Exit For
+                Answer(f, "x")
+            Next
+            Assert.True(leftovers(), "no subtraction with leftovers was drawn by Operation")
+            written = CDbl(CDec(a) - CDec(b)).ToString()
+            Answer(f, written)
+            AssertRight(f, written)
+        Finally
+            If kept Is Nothing Then IO.File.Delete(Results) Else IO.File.WriteAllBytes(Results, kept)
+        End Try
+    End Sub
+
 End Class

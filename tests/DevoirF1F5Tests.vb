@@ -344,4 +344,39 @@ Public Class ControleDevoirCycle1Review
         Assert.Contains(shown.SubItems(7).Text, {"Central Processing Unit", "Random Access Memory"})
         Assert.Equal(15, shown.SubItems.Count)
     End Sub
+
+    ''' <summary>Issue 29: a subtraction of decimals expects the decimal a student writes, not the leftovers of the double
+    ''' arithmetic, whether the level or the Operation button drew it.</summary>
+    <Fact>
+    Public Sub ADecimalSubtractionIsTheDecimalAStudentWrites()
+        ' Each answer in the search logs a row: the results file goes back as it was, so later forms load it quickly.
+        Dim kept = If(IO.File.Exists(Results), IO.File.ReadAllBytes(Results), Nothing)
+        Try
+            Dim f = FromMenu(Of FC1DevoirDecimaux)(Nothing, 2), level = DirectCast(Ctl(f, "NiveauFait"), ComboBox)
+            Dim a = 0.0, b = 0.0
+            Dim leftovers = Function()
+                                a = CDbl(Ctl(f, "Nombre1").Text) : b = CDbl(Ctl(f, "Nombre2").Text)
+                                Return Ctl(f, "Signe").Text = "-" AndAlso (a - b).ToString() <> Math.Round(a - b, 3).ToString()
+                            End Function
+            For i = 1 To 2000
+                level.SelectedIndex = 0
+                level.SelectedIndex = 1
+                Application.DoEvents()
+                If leftovers() Then Exit For
+            Next
+            Assert.True(leftovers(), "no subtraction with leftovers was drawn by the level")
+            Dim written = CDbl(CDec(a) - CDec(b)).ToString()
+            AssertRight(f, Answer(f, written), written)
+            For i = 1 To 2000
+                Click(f, "BtnOperation")
+                If leftovers() Then Exit For
+                Answer(f, "x")
+            Next
+            Assert.True(leftovers(), "no subtraction with leftovers was drawn by Operation")
+            written = CDbl(CDec(a) - CDec(b)).ToString()
+            AssertRight(f, Answer(f, written), written)
+        Finally
+            If kept Is Nothing Then IO.File.Delete(Results) Else IO.File.WriteAllBytes(Results, kept)
+        End Try
+    End Sub
 End Class

@@ -374,6 +374,38 @@ Public Class DevoirPrimaireTimerTests
         Assert.Equal("", row(14))
     End Sub
 
+    ''' <summary>Issue 29: a subtraction of decimals expects the decimal a pupil writes (6.106), not the leftovers of
+    ''' the double arithmetic (6.10599999999999), whether the level or the Operation button drew it.</summary>
+    <Fact>
+    Public Sub ADecimalSubtractionIsTheDecimalAPupilWrites()
+        ' Each answer in the search logs a row: the results file goes back as it was, so later forms load it quickly.
+        Dim kept = IO.File.ReadAllBytes(Results)
+        Try
+            Dim f = Exercise("BtnDecimauxPrimaire", "PrimaireDevoirDecimaux")
+            Dim a = 0.0, b = 0.0
+            Dim leftovers = Function()
+                                a = CDbl(Ctl(f, "Nombre1").Text) : b = CDbl(Ctl(f, "Nombre2").Text)
+                                Return Ctl(f, "Signe").Text = "-" AndAlso (a - b).ToString() <> Math.Round(a - b, 3).ToString()
+                            End Function
+            For i = 1 To 2000
+                Level(f, 0)
+                Level(f, 1)
+                If leftovers() Then Exit For
+            Next
+            Assert.True(leftovers(), "no subtraction with leftovers was drawn by the level")
+            MarkedRight(f, Answer(f, CDbl(CDec(a) - CDec(b)).ToString()))
+            For i = 1 To 2000
+                Click(f, "BtnOperation")
+                If leftovers() Then Exit For
+                Answer(f, "x")
+            Next
+            Assert.True(leftovers(), "no subtraction with leftovers was drawn by Operation")
+            MarkedRight(f, Answer(f, CDbl(CDec(a) - CDec(b)).ToString()))
+        Finally
+            IO.File.WriteAllBytes(Results, kept)
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>The teacher's own questions: subject, tool and question written, then asked as homework.</summary>

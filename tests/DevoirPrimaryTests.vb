@@ -371,4 +371,36 @@ Public Class DevoirPrimaryRuleTests
         Assert.Equal("", row(14))
     End Sub
 
+    ''' <summary>Issue 29: a subtraction of decimals expects the decimal a pupil writes, not the leftovers of the double
+    ''' arithmetic, whether the level or the Operation button drew it.</summary>
+    <Fact>
+    Public Sub ADecimalSubtractionIsTheDecimalAPupilWrites()
+        ' Each answer in the search logs a row: the results file goes back as it was, so later forms load it quickly.
+        Dim kept = IO.File.ReadAllBytes(Results)
+        Try
+            Dim f = OpenExercise("BtnDecimauxPrimaire", "PrimaryDevoirDecimaux")
+            Dim a = 0.0, b = 0.0
+            Dim leftovers = Function()
+                                a = CDbl(Ctl(f, "Nombre1").Text) : b = CDbl(Ctl(f, "Nombre2").Text)
+                                Return Ctl(f, "Signe").Text = "-" AndAlso (a - b).ToString() <> Math.Round(a - b, 3).ToString()
+                            End Function
+            For i = 1 To 2000
+                Pick(f, "NiveauFait", "Whole part and partue decimal")
+                Pick(f, "NiveauFait", "Operation")
+                If leftovers() Then Exit For
+            Next
+            Assert.True(leftovers(), "no subtraction with leftovers was drawn by the level")
+            AnswerAndCheck(f, CDbl(CDec(a) - CDec(b)).ToString(), True)
+            For i = 1 To 2000
+                Click(f, "BtnOperation")
+                If leftovers() Then Exit For
+                AnswerAndCheck(f, "x", False)
+            Next
+            Assert.True(leftovers(), "no subtraction with leftovers was drawn by Operation")
+            AnswerAndCheck(f, CDbl(CDec(a) - CDec(b)).ToString(), True)
+        Finally
+            IO.File.WriteAllBytes(Results, kept)
+        End Try
+    End Sub
+
 End Class
