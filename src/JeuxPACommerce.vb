@@ -332,10 +332,12 @@ Public Class JeuxPACommerce
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         If OptionCommerce.SelectedIndex = 1 Then
             Reponse1Ok.Text = (Tampon2Ok.Text)
-            masquer1.Visible = False
-            Masquer2.Visible = False
             ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then Exit Sub
+            If Chrono.Text = 0 Then
+                masquer1.Visible = False
+                Masquer2.Visible = False
+                Exit Sub
+            End If
             ' This is an exact text comparison with the stored answer, so "34200" without the "f",
             ' or "34 200f", counts as wrong.
             If Reponse.Text = Tampon1Ok.Text Then
@@ -375,10 +377,12 @@ Public Class JeuxPACommerce
 
         If OptionCommerce.SelectedIndex = 2 Then
             Reponse1Ok.Text = (Tampon2Ok.Text)
-            masquer1.Visible = False
-            Masquer2.Visible = False
             ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then Exit Sub
+            If Chrono.Text = 0 Then
+                masquer1.Visible = False
+                Masquer2.Visible = False
+                Exit Sub
+            End If
             If Reponse.Text = Tampon1Ok.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -420,10 +424,12 @@ Public Class JeuxPACommerce
                 beneficeRealise.Visible = False
                 PerteRealise.Visible = True
             End If
-            masquer1.Visible = False
-            Masquer2.Visible = False
             ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then Exit Sub
+            If Chrono.Text = 0 Then
+                masquer1.Visible = False
+                Masquer2.Visible = False
+                Exit Sub
+            End If
             If Reponse.Text = Tampon1Ok.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True

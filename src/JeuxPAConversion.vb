@@ -420,11 +420,13 @@ Public Class JeuxPAConversion
             ' The expected answer is displayed before the comparison, whether the learner was
             ' right or wrong.
             ReponseOk.Text = (TamponOk.Text + VConver1.Text)
-            Distance.Visible = True
-            Poids.Visible = False
-            Masquer1.Visible = False
             ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then Exit Sub
+            If Chrono.Text = 0 Then
+                Distance.Visible = True
+                Poids.Visible = False
+                Masquer1.Visible = False
+                Exit Sub
+            End If
 
             ' The answer is checked as plain text against the number text followed directly by the
             ' unit, e.g. "3000m". A space, another number format or another decimal separator
@@ -463,11 +465,13 @@ Public Class JeuxPAConversion
 
         If Conversion.SelectedIndex = 2 Then
             ReponseOk.Text = (TamponOk.Text + VConver1.Text)
-            Distance.Visible = False
-            Poids.Visible = True
-            Masquer1.Visible = False
             ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then Exit Sub
+            If Chrono.Text = 0 Then
+                Distance.Visible = False
+                Poids.Visible = True
+                Masquer1.Visible = False
+                Exit Sub
+            End If
 
             If Reponse.Text = (TamponOk.Text + VConver1.Text) Then
                 Timer1.Stop()
@@ -499,11 +503,13 @@ Public Class JeuxPAConversion
 
         If Conversion.SelectedIndex = 3 Then
             ReponseOk.Text = (TamponOk.Text + VConver1.Text)
-            Distance.Visible = False
-            Poids.Visible = True
-            Masquer1.Visible = False
             ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then Exit Sub
+            If Chrono.Text = 0 Then
+                Distance.Visible = False
+                Poids.Visible = True
+                Masquer1.Visible = False
+                Exit Sub
+            End If
 
             If Reponse.Text = (TamponOk.Text + VConver1.Text) Then
                 Timer1.Stop()

@@ -333,10 +333,12 @@ Public Class JeuxPFCommerce
             ' Copied before the check, so the worked line appears whether the answer is right or
             ' wrong.
             Reponse1Ok.Text = Tampon2Ok.Text
-            masquer1.Visible = False
-            Masquer2.Visible = False
             ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then Exit Sub
+            If Chrono.Text = 0 Then
+                masquer1.Visible = False
+                Masquer2.Visible = False
+                Exit Sub
+            End If
             If Reponse.Text = Tampon1Ok.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -373,10 +375,12 @@ Public Class JeuxPFCommerce
 
         If OptionCommerce.SelectedIndex = 2 Then
             Reponse1Ok.Text = Tampon2Ok.Text
-            masquer1.Visible = False
-            Masquer2.Visible = False
             ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then Exit Sub
+            If Chrono.Text = 0 Then
+                masquer1.Visible = False
+                Masquer2.Visible = False
+                Exit Sub
+            End If
             If Reponse.Text = Tampon1Ok.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -418,10 +422,12 @@ Public Class JeuxPFCommerce
                 beneficeRealise.Visible = False
                 PerteRealise.Visible = True
             End If
-            masquer1.Visible = False
-            Masquer2.Visible = False
             ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then Exit Sub
+            If Chrono.Text = 0 Then
+                masquer1.Visible = False
+                Masquer2.Visible = False
+                Exit Sub
+            End If
             If Reponse.Text = Tampon1Ok.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True

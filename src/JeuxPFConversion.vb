@@ -426,11 +426,13 @@ Public Class JeuxPFConversion
         If Conversion.SelectedIndex = 1 Then
             ' The correct answer is shown on every click, whether or not the pupil's text matches.
             ReponseOk.Text = TamponOk.Text & VConver1.Text
-            Distance.Visible = True
-            Poids.Visible = False
-            Masquer1.Visible = False
             ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then Exit Sub
+            If Chrono.Text = 0 Then
+                Distance.Visible = True
+                Poids.Visible = False
+                Masquer1.Visible = False
+                Exit Sub
+            End If
             ' The check is an exact string match with the number text followed by the unit and no
             ' space. For example "250" & "cm" gives "250cm", so "250 cm", "250CM" or a different
             ' decimal separator all count as wrong.
@@ -467,11 +469,13 @@ Public Class JeuxPFConversion
 
         If Conversion.SelectedIndex = 2 Then
             ReponseOk.Text = TamponOk.Text & VConver1.Text
-            Distance.Visible = False
-            Poids.Visible = True
-            Masquer1.Visible = False
             ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then Exit Sub
+            If Chrono.Text = 0 Then
+                Distance.Visible = False
+                Poids.Visible = True
+                Masquer1.Visible = False
+                Exit Sub
+            End If
             If Reponse.Text = TamponOk.Text & VConver1.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -501,11 +505,13 @@ Public Class JeuxPFConversion
 
         If Conversion.SelectedIndex = 3 Then
             ReponseOk.Text = TamponOk.Text & VConver1.Text
-            Distance.Visible = False
-            Poids.Visible = True
-            Masquer1.Visible = False
             ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then Exit Sub
+            If Chrono.Text = 0 Then
+                Distance.Visible = False
+                Poids.Visible = True
+                Masquer1.Visible = False
+                Exit Sub
+            End If
             If Reponse.Text = TamponOk.Text & VConver1.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
