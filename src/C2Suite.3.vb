@@ -27,7 +27,7 @@ Partial Public Class C2Suite
         End If
 
         If k = 1 Then
-            Enonce.Text = "S"
+            VEnonce.Text = "S"
             VoS.Text = u
             Snum1.Text = 1 & " - " & q
             nS.Text = i

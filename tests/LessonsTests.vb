@@ -573,6 +573,22 @@ Public Class GeneratedMathsTests
     End Sub
 
     <Fact>
+    Public Sub AnsweringAGeometricSumLeavesTheArithmeticQuestionAsAsked()
+        Choose(Secondaire(), "MathsSecondaire", "Suites numériques")
+        Choose(Secondary(), "MathsSecondary", "Numerical continuations")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C2Suite)(), OpenForm(Of WindowsApplication1.FC2Suite)()}
+            Do
+                Press(f, "BtnOperation1")
+            Loop Until Ctl(f, "Enonce").Text = "U"
+            Do
+                Press(f, "BtnOperation2")
+            Loop Until Ctl(f, "VEnonce").Text = "S"
+            Press(f, "BtnReponse2")
+            Assert.Equal(f.Name & " U", f.Name & " " & Ctl(f, "Enonce").Text)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub TimeUpMarksTheSequenceRoundThatRanOutAndNotTheOther()
         Choose(Secondaire(), "MathsSecondaire", "Suites numériques")
         Choose(Secondary(), "MathsSecondary", "Numerical continuations")
