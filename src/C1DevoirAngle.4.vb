@@ -15,7 +15,6 @@ Partial Public Class C1DevoirAngle
         Dim valIndice2 As Integer
         Dim valIndice3 As Integer
         Dim valIndice4 As Integer
-        Dim ancienneImage As Image = Figure.Image
 
         ' Randomize seeds Rnd from the system timer. Each Int(n * Rnd()) below gives a whole
         ' number from 0 to n - 1, so valIndice1 is 0..2, valIndice2 0..1, valIndice3 0..2 and
@@ -43,7 +42,7 @@ Partial Public Class C1DevoirAngle
             AnglesC2.Visible = False
 
             If valIndice1 = 0 And valIndice2 = 0 Then
-                Figure.Image = Image.FromFile("" & ListView6.Items(0).SubItems(0).Text & "")
+                RemplacerImage(Figure, "" & ListView6.Items(0).SubItems(0).Text & "")
                 angleA = 90
                 ' angleB is 10..79, so angleC = 90 - angleB is 11..80 and both acute angles stay
                 ' positive. For example, angleB 35 gives angleC 55.
@@ -61,7 +60,7 @@ Partial Public Class C1DevoirAngle
                 Tampon1Ok.Text = angleC & "°"
             End If
             If valIndice1 = 0 And valIndice2 = 1 Then
-                Figure.Image = Image.FromFile("" & ListView6.Items(0).SubItems(0).Text & "")
+                RemplacerImage(Figure, "" & ListView6.Items(0).SubItems(0).Text & "")
                 angleA = 90
                 angleC = Int(70 * (Rnd() + 0)) + 10
                 angleB = 90 - angleC
@@ -86,7 +85,7 @@ Partial Public Class C1DevoirAngle
             ' Row 1 of ListView6 holds the general triangle picture. Row 0 holds the right
             ' triangle and row 2 the shared-vertex figure. Image.FromFile throws if the path is
             ' missing, and the file stays locked while the image is in use.
-            Figure.Image = Image.FromFile("" & ListView6.Items(1).SubItems(0).Text & "")
+            RemplacerImage(Figure, "" & ListView6.Items(1).SubItems(0).Text & "")
 
             If valIndice1 = 1 And valIndice3 = 0 Then
                 ' angleA and angleB are each 10..59, so their sum is at most 118 and angleC is
@@ -134,7 +133,7 @@ Partial Public Class C1DevoirAngle
         ' This figure has no angle boxes, so all six are hidden and every given measure goes into
         ' the question text.
         If valIndice1 = 2 Then
-            Figure.Image = Image.FromFile("" & ListView6.Items(2).SubItems(0).Text & "")
+            RemplacerImage(Figure, "" & ListView6.Items(2).SubItems(0).Text & "")
             AnglesA.Visible = False
             AnglesA2.Visible = False
             AnglesB.Visible = False
@@ -207,8 +206,6 @@ Partial Public Class C1DevoirAngle
                 Tampon1Ok.Text = angleDAE & "°"
             End If
         End If
-
-        If ancienneImage IsNot Nothing AndAlso ancienneImage IsNot Figure.Image Then ancienneImage.Dispose()
 
         ' Previous result messages are cleared. The new-problem button and the level choice are
         ' locked until this problem is finished.

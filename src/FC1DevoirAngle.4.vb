@@ -31,7 +31,6 @@ Partial Public Class FC1DevoirAngle
         Me.Indice2.Text = Indice2
         Me.Indice3.Text = Indice3
         Me.Indice4.Text = Indice4
-        Dim ancienneImage As Image = Figure.Image
 
 
         ' AnglesA/B/C label the right-triangle figure and AnglesA2/B2/C2 label the general
@@ -53,7 +52,7 @@ Partial Public Class FC1DevoirAngle
                 ' ListView6 must hold at least three items, one image path per problem type.
                 ' Image.FromFile throws if the file is missing and keeps the file open while the
                 ' image is in use.
-                Figure.Image = Image.FromFile("" & ListView6.Items(0).SubItems(0).Text & "")
+                RemplacerImage(Figure, "" & ListView6.Items(0).SubItems(0).Text & "")
 
                 angleA = 90
                 ' angleB is 10 to 79, so angleC = 90 - angleB stays between 11 and 80 and is never
@@ -81,7 +80,7 @@ Partial Public Class FC1DevoirAngle
 
             If Indice1 = 0 And Indice2 = 1 Then
 
-                Figure.Image = Image.FromFile("" & ListView6.Items(0).SubItems(0).Text & "")
+                RemplacerImage(Figure, "" & ListView6.Items(0).SubItems(0).Text & "")
 
                 angleA = 90
                 angleC = Int(70 * Rnd() + 0) + 10
@@ -113,7 +112,7 @@ Partial Public Class FC1DevoirAngle
             AnglesC.Visible = False
             AnglesC2.Visible = True
 
-            Figure.Image = Image.FromFile("" & ListView6.Items(1).SubItems(0).Text & "")
+            RemplacerImage(Figure, "" & ListView6.Items(1).SubItems(0).Text & "")
 
 
             If Indice1 = 1 And Indice3 = 0 Then
@@ -183,7 +182,7 @@ Partial Public Class FC1DevoirAngle
 
         If Indice1 = 2 Then
 
-            Figure.Image = Image.FromFile("" & ListView6.Items(2).SubItems(0).Text & "")
+            RemplacerImage(Figure, "" & ListView6.Items(2).SubItems(0).Text & "")
 
             AnglesA.Visible = False
             AnglesA2.Visible = False
@@ -293,8 +292,6 @@ Partial Public Class FC1DevoirAngle
 
             End If
         End If
-
-        If ancienneImage IsNot Nothing AndAlso ancienneImage IsNot Figure.Image Then ancienneImage.Dispose()
 
         ' Clear the previous result and unlock the answer fields. The new-problem button and the
         ' level list stay disabled until other code enables them again.
