@@ -244,18 +244,6 @@ Public Class FC2_Psd
     Private Sub genererPolynome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles genererPolynome.Click
         Cacher1.Visible = True
 
-        'affectation des signes a chaque indince
-        ' cette affectation sert a garder le meme signe  jusq'a la fin du programme
-        ' un signe peut etre modifié a partir de la source programme ici
-        signe1(0) = "-"
-        signe1(1) = "+"
-
-        signe2(0) = "-"
-        signe2(1) = "+"
-
-        signe3(0) = "-"
-        signe3(1) = "+"
-
         'initialisation des nombres a utiliser
         Randomize()
         m = Int((100 * Rnd()) + 0) + 1
