@@ -208,8 +208,7 @@ Public Class C1Facto
                     ' its own minus, so "+" is written only for a positive sum.
                     If Int(h) + Int(f) > 0 Then
                         ReponseOk2.Text = " (" & a & "x " & c & "y)(" & Int(f) + Int(c) & "x +" & Int(h) + Int(f) & "y )"
-                    End If
-                    If Int(h) + Int(f) <= 0 Then
+                    Else
                         ReponseOk2.Text = " (" & a & "x " & c & "y)(" & Int(f) + Int(c) & "x " & Int(h) + Int(f) & "y )"
                     End If
                 End If
@@ -552,8 +551,7 @@ Public Class C1Facto
                     ReponseOk1.Text = "(" & a & "x " & c & "y)[(" & f & "x " & h & "y) " & s(j) & " (" & c & "x " & f & "y)]  =  (" & a & "x " & c & "y)(" & f & "x " & h & "y " & c & "x " & f & "y)"
                     If Int(h) + Int(f) > 0 Then
                         ReponseOk2.Text = " (" & a & "x " & c & "y)(" & Int(f) + Int(c) & "x +" & Int(h) + Int(f) & "y )"
-                    End If
-                    If Int(h) + Int(f) <= 0 Then
+                    Else
                         ReponseOk2.Text = " (" & a & "x " & c & "y)(" & Int(f) + Int(c) & "x " & Int(h) + Int(f) & "y )"
                     End If
                 End If

@@ -194,8 +194,7 @@ Public Class FC1Facto
                     ' r4 + r3 is 0, the second branch prints it as "0y".
                     If Int(result4) + Int(result3) > 0 Then
                         ReponseOk2.Text = " (" & result1.ToString & "x " & result2.ToString & "y" & ")" & "(" & (Int(result3) + Int(result2)).ToString & "x +" & (Int(result4) + Int(result3)).ToString & "y )"
-                    End If
-                    If Int(result4) + Int(result3) <= 0 Then
+                    Else
                         ReponseOk2.Text = " (" & result1.ToString & "x " & result2.ToString & "y" & ")" & "(" & (Int(result3) + Int(result2)).ToString & "x " & (Int(result4) + Int(result3)).ToString & "y )"
                     End If
                 End If
@@ -535,8 +534,7 @@ Public Class FC1Facto
                     ReponseOk1.Text = "(" & result1.ToString & "x " & result2.ToString & "y" & ")" & "[" & "(" & result3.ToString & "x " & result4.ToString & "y" & ")" & " " & Liste(i).ToString & " " & "(" & result2.ToString & "x " & result3.ToString & "y" & ")" & "]" & " " & " = " & " " & "(" & result1.ToString & "x " & result2.ToString & "y" & ")" & "(" & result3.ToString & "x " & result4.ToString & "y " & result2.ToString & "x " & result3.ToString & "y" & ")"
                     If Int(result4) + Int(result3) > 0 Then
                         ReponseOk2.Text = " (" & result1.ToString & "x " & result2.ToString & "y" & ")" & "(" & (Int(result3) + Int(result2)).ToString & "x +" & (Int(result4) + Int(result3)).ToString & "y )"
-                    End If
-                    If Int(result4) + Int(result3) <= 0 Then
+                    Else
                         ReponseOk2.Text = " (" & result1.ToString & "x " & result2.ToString & "y" & ")" & "(" & (Int(result3) + Int(result2)).ToString & "x " & (Int(result4) + Int(result3)).ToString & "y )"
                     End If
                 End If

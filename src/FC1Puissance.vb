@@ -382,21 +382,12 @@ Public Class FC1Puissance
 
             Tampon1.Text = Aleatoire
 
-            ' resultat5 is a string such as "-37" or "+37", and comparing it with 0 converts it to
-            ' a number. When Aleatoire3 is 0 the string is "-0" or "+0", which equals 0, so the
-            ' first branch handles it.
-            If resultat5 <= 0 Then
-                Tampon2.Text = resultat4.ToString + " + " + "(" + resultat5.ToString + ")"
-                Tampon1Ok.Text = Aleatoire
-                ' Val reads the sign, so "-12" and "+30" give -12 + 30 = 18. Tampon2 then shows
-                ' "-12 + (+30)", and Tampon2Ok holds the text "18".
-                Tampon2Ok.Text = Val(resultat4) + Val(resultat5)
-            End If
-            If resultat5 > 0 Then
-                Tampon2.Text = resultat4.ToString + " + " + "(" + resultat5.ToString + ")"
-                Tampon1Ok.Text = Aleatoire
-                Tampon2Ok.Text = Val(resultat4) + Val(resultat5)
-            End If
+            ' resultat5 is a string such as "-37", "+37" or "-0"; every sign is written the same way.
+            Tampon2.Text = resultat4.ToString + " + " + "(" + resultat5.ToString + ")"
+            Tampon1Ok.Text = Aleatoire
+            ' Val reads the sign, so "-12" and "+30" give -12 + 30 = 18. Tampon2 then shows
+            ' "-12 + (+30)", and Tampon2Ok holds the text "18".
+            Tampon2Ok.Text = Val(resultat4) + Val(resultat5)
         End If
         ' Lesson 3, quotient of powers with the same base: a^m / a^n = a^(m - n). The answer is
         ' the base and the exponent difference.
@@ -534,8 +525,7 @@ Public Class FC1Puissance
                 ' Example: "+40" - "-15" gives 55, and Tampon2 shows "+40 + 15"; "-20" - "+7"
                 ' gives -27, and Tampon2 shows "-20 - 7".
                 Tampon2Ok.Text = resultat4 - resultat5
-            End If
-            If resultat5 > 0 Then
+            Else
                 ' Subtracting a positive exponent is shown with "-". The branch above shows a
                 ' negative exponent as "+" and its magnitude, Aleatoire3.
                 Tampon2.Text = resultat4.ToString + " - " + Aleatoire3.ToString + ""
@@ -930,17 +920,9 @@ Public Class FC1Puissance
 
             Tampon1.Text = Aleatoire
 
-            ' With resultat5 at "-0" or "+0", the first block runs.
-            If resultat5 <= 0 Then
-                Tampon2.Text = resultat4.ToString + " + " + "(" + resultat5.ToString + ")"
-                Tampon1Ok.Text = Aleatoire
-                Tampon2Ok.Text = Val(resultat4) + Val(resultat5)
-            End If
-            If resultat5 > 0 Then
-                Tampon2.Text = resultat4.ToString + " + " + "(" + resultat5.ToString + ")"
-                Tampon1Ok.Text = Aleatoire
-                Tampon2Ok.Text = Val(resultat4) + Val(resultat5)
-            End If
+            Tampon2.Text = resultat4.ToString + " + " + "(" + resultat5.ToString + ")"
+            Tampon1Ok.Text = Aleatoire
+            Tampon2Ok.Text = Val(resultat4) + Val(resultat5)
         End If
         If choix.SelectedIndex = 3 Then
 
@@ -1058,8 +1040,7 @@ Public Class FC1Puissance
                 Tampon2.Text = resultat4.ToString + " + " + Aleatoire3.ToString + ""
                 Tampon1Ok.Text = Aleatoire
                 Tampon2Ok.Text = resultat4 - resultat5
-            End If
-            If resultat5 > 0 Then
+            Else
                 Tampon2.Text = resultat4.ToString + " - " + Aleatoire3.ToString + ""
                 Tampon1Ok.Text = Aleatoire
                 Tampon2Ok.Text = resultat4 - resultat5
