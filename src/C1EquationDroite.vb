@@ -1,10 +1,8 @@
 Public Class C1EquationDroite
     Dim xN, yN, xP, yP, z, Vx, Vy, a, b As Double
     Dim k As Integer
-    Dim g As Graphics
 
     Private Sub Form2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        g = Me.CreateGraphics
         Randomize()
         ' k is a whole number from 0 to 7 and picks the sign pattern of the four coordinates. Each
         ' coordinate is from 0 to 19, or from -19 to 0 when negated. Button1_Click reads k to
@@ -58,10 +56,6 @@ Public Class C1EquationDroite
             xB.Text = -Int((19 - 0 + 1) * Rnd())
             yB.Text = -Int((19 - 0 + 1) * Rnd())
         End If
-    End Sub
-
-    Private Sub C1EquationDroite_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
-        If g IsNot Nothing Then g.Dispose()
     End Sub
 
     ''' <summary>

@@ -7,11 +7,8 @@ Public Class FC1EquationDroite
     'Declaration des variables
     Dim xN, yN, xP, yP, z, Vx, Vy, a, b As Double
     Dim k As Integer
-    Dim g As Graphics
 
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
-        g = Me.CreateGraphics
 
         'Generation du premier exercice
         Randomize()
