@@ -126,10 +126,12 @@ Partial Public Class CalculatriceSYVEBEX
                     BtnValider.Enabled = True
                 End If
             End If
-            If ValeurACalculer.SelectedIndex = 7 And (Nbre1.Text = "0" Or Nbre2.Text = "0" Or Entree2.Text = "0") Then
-                BtnValider.Enabled = False
-            ElseIf ValeurACalculer.SelectedIndex = 7 Then
-                BtnValider.Enabled = True
+            If ValeurACalculer.SelectedIndex = 7 Then
+                If Nbre1.Text = "0" Or Nbre2.Text = "0" Or Entree2.Text = "0" Then
+                    BtnValider.Enabled = False
+                Else
+                    BtnValider.Enabled = True
+                End If
             End If
         End If
         If Choix.SelectedIndex = 13 Then
