@@ -225,8 +225,8 @@ Public Class InventaireMateriel
         Colonne11.Text = ""
         Colonne12.Text = ""
         Colonne13.Text = ""
-        ' Colonne14 is cleared last because clearing Colonne7 runs its handler, which writes "RAS"
-        ' into it.
+        ' Colonne14 is cleared last because clearing Colonne4 or Colonne7 runs its handler, which
+        ' writes "RAS" into it.
         Colonne14.Text = ""
     End Sub
 

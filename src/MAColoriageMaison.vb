@@ -6,10 +6,8 @@
 Public Class MAColoriageMaison
 
     ''' <summary>
-    ''' This handles Load, so it runs once when the form opens and clears the swatch check marks
-    ''' then. Unchecking a selected swatch raises its CheckedChanged, which
-    ''' rewrites the same name, so tampon keeps the last colour and the next click still paints with
-    ''' it.
+    ''' This handles Load, so it runs once when the form opens, before any swatch is picked, and
+    ''' clears the swatch check marks then.
     ''' </summary>
     Private Sub MFColoriageMaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 

@@ -502,8 +502,8 @@ Public Class MFAlphabetLettre3
             ' the timer stops and before the pictures change.
             sonA.Play()
             ' Both branches stop the countdown, so after any answer the round is over until
-            ' BtnLecture2 starts a new one. Touching another letter still replaces the result
-            ' shown.
+            ' BtnLecture2 starts a new one. Touching a wrong letter still replaces the result
+            ' shown; a right one no longer does once the round has ended.
             Timer1.Stop()
             ' The success and failure pictures share one location, and the three messages share
             ' another. Each outcome hides the others so that only one stays visible.

@@ -367,8 +367,8 @@ Public Class MFAlphabetSon3
         End If
         ' At most one block runs on each pick; a correct pick after the round has ended runs neither.
         If tampon.Text <> 1 Then
-            ' A wrong pick also ends the round. Further picks keep switching between the two
-            ' outcomes until BtnLecture2 starts a new round.
+            ' A wrong pick also ends the round. Until BtnLecture2 starts a new round, a later right
+            ' pick changes nothing and a later wrong pick shows the failure again.
             Timer1.Stop()
             ImageRater.Visible = True
             TexteRater.Visible = True

@@ -94,7 +94,7 @@ Public Class MatiereQuestionnaireC1
 
 
         Else
-            ' Exact match on the entry text, ignoring case.
+            ' Exact match, ignoring case, on the entry text or any of its subitems.
             With ListView1
                 'Il est par la suite possible d'utiliser FindItemWithText pour voir si l'élément existe déjà dans la liste
                 If Not .FindItemWithText(Colonne1.Text, True, 0, False) Is Nothing Then
