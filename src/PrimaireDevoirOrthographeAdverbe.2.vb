@@ -10,7 +10,7 @@ Partial Public Class PrimaireDevoirOrthographeAdverbe
     ''' <summary>
     ''' Runs once when the form opens. Every list must be filled before the lines below that read
     ''' rows from ListView2 and ListView3, so the Fill calls have to stay ahead of them. Each Fill
-    ''' result is ignored, so a file that fails to load leaves its list empty and Load carries on.
+    ''' result except Fill_TreeView2's is ignored, so a file that fails to load leaves its list empty and Load carries on.
     ''' </summary>
     Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
@@ -19,7 +19,10 @@ Partial Public Class PrimaireDevoirOrthographeAdverbe
         ' inside each loader anyway.
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|")
+        If Not Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|") Then
+            Me.Close()
+            Return
+        End If
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView3(chemin + "\SYVEBEX\Questionnaire\Devoir\Lecon.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
@@ -141,7 +144,7 @@ Partial Public Class PrimaireDevoirOrthographeAdverbe
 
     ''' <summary>
     ''' Same loading rules as Fill_TreeView, into ListView2, falling back to textfile2 when the path
-    ''' is empty.
+    ''' is empty, but an exception is shown in a message box before False is returned.
     ''' </summary>
     Private Function Fill_TreeView2(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
         Dim champs() As String
@@ -170,6 +173,7 @@ Partial Public Class PrimaireDevoirOrthographeAdverbe
             End If
             resultat = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return resultat
     End Function
