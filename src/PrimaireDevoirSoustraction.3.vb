@@ -13,13 +13,16 @@ Partial Public Class PrimaireDevoirSoustraction
 
         ' Every path is built by joining chemin and a string that begins with a backslash. Each
         ' loader adds rows without clearing its list first, so running this handler twice would
-        ' double every list. The True/False each loader returns is ignored here, so a file that
-        ' fails to load only shows up later as a short or empty list.
+        ' double every list. The True/False of each loader except Fill_TreeView2 is ignored here,
+        ' so such a file that fails to load only shows up later as a short or empty list.
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|")
 
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|")
+        If Not Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|") Then
+            Me.Close()
+            Return
+        End If
 
         Me.Text = My.Application.Info.AssemblyName
 
@@ -194,8 +197,8 @@ Partial Public Class PrimaireDevoirSoustraction
     End Function
 
     ''' <summary>
-    ''' Same steps as Fill_TreeView, but fills ListView2 and falls back to textfile2. Load reads the
-    ''' first row of this list.
+    ''' Same steps as Fill_TreeView, but fills ListView2, falls back to textfile2 and shows an error
+    ''' in a message box before returning False. Load reads the first row of this list.
     ''' </summary>
     Private Function Fill_TreeView2 _
                     (Optional sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", _
@@ -233,6 +236,7 @@ Partial Public Class PrimaireDevoirSoustraction
             End If
             bReadFile = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return (bReadFile)
     End Function
