@@ -209,6 +209,7 @@ Partial Public Class PrimaireDevoirVerbe
             End If
             Fill_TreeView2 = True
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Function
