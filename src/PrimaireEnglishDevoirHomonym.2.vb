@@ -116,8 +116,8 @@ Partial Public Class PrimaireEnglishDevoirHomonym
             sLine = ""
             If Len(sPath) = 0 Then sPath = textfile1
             sSeperator = "|"
-            sr = New System.IO.StreamReader(sPath)
             If System.IO.File.Exists(sPath) Then
+                sr = New System.IO.StreamReader(sPath)
                 ListView1.View = View.Details
                 ListView1.GridLines = True
                 ListView1.FullRowSelect = True
