@@ -15,19 +15,25 @@ Partial Public Class PrimaireEnglishDevoirPastTense
 
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Devoir\" & "Matiere.txt", "|")
+        Dim chargementOk As Boolean = Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Devoir\" & "Matiere.txt", "|")
 
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView3(chemin & "\SYVEBEX\Questionnaire\Devoir\" & "Lecon.txt", "|")
+        chargementOk = Fill_TreeView3(chemin & "\SYVEBEX\Questionnaire\Devoir\" & "Lecon.txt", "|") And chargementOk
 
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Devoir\" & "OptionResultat.txt", "|")
+        chargementOk = Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Devoir\" & "OptionResultat.txt", "|") And chargementOk
 
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\" & "EnglishQuestionDevoirPastTense.txt", "|")
+        chargementOk = Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\" & "EnglishQuestionDevoirPastTense.txt", "|") And chargementOk
+
+        If Not chargementOk Then
+            MessageBox.Show("Impossible de lire les fichiers du questionnaire.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
+            Return
+        End If
 
         'COMBO BOX NIVEAU
 
