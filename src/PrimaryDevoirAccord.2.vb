@@ -151,6 +151,7 @@ Partial Public Class PrimaryDevoirAccord
             End If
             succeeded = True
         Catch ex As Exception
+            MessageBox.Show(sPath & " : " & ex.Message)
         End Try
 
         Return succeeded
@@ -189,6 +190,7 @@ Partial Public Class PrimaryDevoirAccord
             End If
             succeeded = True
         Catch ex As Exception
+            MessageBox.Show(sPath & " : " & ex.Message)
         End Try
 
         Return succeeded
@@ -227,6 +229,7 @@ Partial Public Class PrimaryDevoirAccord
             End If
             succeeded = True
         Catch ex As Exception
+            MessageBox.Show(sPath & " : " & ex.Message)
         End Try
         Return succeeded
     End Function
@@ -263,6 +266,7 @@ Partial Public Class PrimaryDevoirAccord
             End If
             succeeded = True
         Catch ex As Exception
+            MessageBox.Show(sPath & " : " & ex.Message)
         End Try
 
         Return succeeded
