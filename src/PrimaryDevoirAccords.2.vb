@@ -24,7 +24,10 @@ Partial Public Class PrimaryDevoirAccords
         Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionAccord.txt", "|")
+        If Not Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionAccord.txt", "|") Then
+            Me.Close()
+            Exit Sub
+        End If
 
         NiveauFait.Items.Add("Les accords")
         NiveauFait.Text = NiveauFait.Items(0)
@@ -342,7 +345,7 @@ Partial Public Class PrimaryDevoirAccords
             boolFill_TreeView = True
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
         Return boolFill_TreeView
