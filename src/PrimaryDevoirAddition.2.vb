@@ -56,7 +56,10 @@ Partial Public Class PrimaryDevoirAddition
         ' All paths are built from chemin, so the files are looked up only under that folder.
         Call Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt")
         Me.Text = My.Application.Info.AssemblyName
-        Call Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt")
+        If Not Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt") Then
+            Me.Close()
+            Return
+        End If
         Me.Text = My.Application.Info.AssemblyName
         Call Fill_TreeView3(chemin & "\SYVEBEX\Questionnaire\Devoir\Lecon.txt")
         Me.Text = My.Application.Info.AssemblyName
@@ -197,6 +200,7 @@ Partial Public Class PrimaryDevoirAddition
     End Function
     ''' <summary>
     ''' Same as Fill_TreeView, but fills ListView2 and falls back to textfile2 for an empty path.
+    ''' A read error is shown to the user.
     ''' </summary>
     Private Function Fill_TreeView2(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", _
                              Optional ByVal sSeperator As String = "|") As Boolean
@@ -239,7 +243,7 @@ Partial Public Class PrimaryDevoirAddition
             End If
             bResult = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return bResult
 
