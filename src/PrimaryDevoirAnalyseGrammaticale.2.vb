@@ -22,7 +22,8 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
         Text = My.Application.Info.AssemblyName  'INITIALISER APPLICATION
         ' chemin is joined to a relative part that starts with a backslash, so chemin is expected
         ' without a trailing one. The Boolean each fill returns is not checked here: a file that
-        ' cannot be read leaves its list empty and loading goes on.
+        ' cannot be read leaves its list empty and loading goes on (Matiere.txt shows its error in
+        ' a message first).
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|")
         Text = My.Application.Info.AssemblyName  'INITIALISER APPLICATION
         Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|")
@@ -152,8 +153,8 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
     End Function
 
     ''' <summary>
-    ''' Works as Fill_TreeView does, but for ListView2 (subjects); an empty path falls back to
-    ''' textfile2. Load needs at least two rows here.
+    ''' Works as Fill_TreeView does, but for ListView2 (subjects) and shows a read error in a
+    ''' message; an empty path falls back to textfile2. Load needs at least two rows here.
     ''' </summary>
     Private Function Fill_TreeView2(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", _
     Optional ByVal sSeperator As String = "|") As Boolean
@@ -182,6 +183,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
             End If
             bRet = True
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         Return bRet
     End Function
