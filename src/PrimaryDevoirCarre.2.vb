@@ -56,7 +56,8 @@ Partial Public Class PrimaryDevoirCarre
         Me.Text = My.Application.Info.AssemblyName
 
         ' Each Fill call returns False on failure and the result is ignored here. That list stays
-        ' empty, and the indexed reads below then throw.
+        ' empty, and the indexed reads below then throw (Matiere.txt, Lecon.txt,
+        ' PrimaryQuestionChamp.txt and Nom.txt show their error in a message first).
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt")
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt")
@@ -187,8 +188,8 @@ Partial Public Class PrimaryDevoirCarre
     End Function
 
     ''' <summary>
-    ''' Same as Fill_TreeView, but fills ListView2 and falls back to textfile2 on an empty path. The
-    ''' "|" separator is always forced and rows are appended.
+    ''' Same as Fill_TreeView, but fills ListView2, falls back to textfile2 on an empty path and
+    ''' shows any read error in a message. The "|" separator is always forced and rows are appended.
     ''' </summary>
     Private Function Fill_TreeView2(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
         Dim TextLine As String = ""
@@ -223,15 +224,15 @@ Partial Public Class PrimaryDevoirCarre
             End If
             returnvalue = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return returnvalue
     End Function
 
     ''' <summary>
-    ''' Same as Fill_TreeView, but fills ListView3 and falls back to textfile3 on an empty path. The
-    ''' "|" separator is always forced and rows are appended.
+    ''' Same as Fill_TreeView, but fills ListView3, falls back to textfile3 on an empty path and
+    ''' shows any read error in a message. The "|" separator is always forced and rows are appended.
     ''' </summary>
     Private Function Fill_TreeView3(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
         Dim TextLine As String = ""
@@ -266,7 +267,7 @@ Partial Public Class PrimaryDevoirCarre
             End If
             returnvalue = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return returnvalue
@@ -660,8 +661,9 @@ Partial Public Class PrimaryDevoirCarre
     End Function
 
     ''' <summary>
-    ''' Same as Fill_TreeView, but fills ListView13 and falls back to textfile13 on an empty path.
-    ''' Load reads row o of this list, so the file must have enough lines.
+    ''' Same as Fill_TreeView, but fills ListView13, falls back to textfile13 on an empty path and
+    ''' shows any read error in a message. Load reads row o of this list, so the file must have
+    ''' enough lines.
     ''' </summary>
     Private Function Fill_TreeView13(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
         Dim TextLine As String = ""
@@ -696,7 +698,7 @@ Partial Public Class PrimaryDevoirCarre
             End If
             returnvalue = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return returnvalue
@@ -746,8 +748,9 @@ Partial Public Class PrimaryDevoirCarre
     End Function
 
     ''' <summary>
-    ''' Same as Fill_TreeView, but fills ListView15 and falls back to textfile15 on an empty path.
-    ''' Load reads row r of this list, so the file must have enough lines.
+    ''' Same as Fill_TreeView, but fills ListView15, falls back to textfile15 on an empty path and
+    ''' shows any read error in a message. Load reads row r of this list, so the file must have
+    ''' enough lines.
     ''' </summary>
     Private Function Fill_TreeView15(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
         Dim TextLine As String = ""
@@ -782,7 +785,7 @@ Partial Public Class PrimaryDevoirCarre
             End If
             returnvalue = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return returnvalue
