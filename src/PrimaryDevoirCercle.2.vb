@@ -57,9 +57,10 @@ Partial Public Class PrimaryDevoirCercle
         Me.Text = My.Application.Info.AssemblyName
 
         ' Each Fill_TreeViewN fills ListViewN, and Load never checks the Boolean they return, so a
-        ' missing or unreadable file only shows up later as an empty list. The index reads further
-        ' down depend on ListView2, ListView3, ListView6 and ListView15 being filled first, so
-        ' these calls must stay ahead of them.
+        ' missing or unreadable file only shows up later as an empty list (Matiere.txt, Lecon.txt,
+        ' PrimaryQuestionCercle.txt and Nom.txt also show the error in a message first). The index
+        ' reads further down depend on ListView2, ListView3, ListView6 and ListView15 being filled
+        ' first, so these calls must stay ahead of them.
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|")
@@ -212,7 +213,8 @@ Partial Public Class PrimaryDevoirCercle
     End Function
 
     ''' <summary>
-    ''' Same as Fill_TreeView, reading into ListView2 with textfile2 as the fallback path.
+    ''' Same as Fill_TreeView, reading into ListView2 with textfile2 as the fallback path; a read
+    ''' error is also shown in a message.
     ''' </summary>
     Private Function Fill_TreeView2(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt",
                            Optional ByVal sSeperator As String = "|") As Boolean
@@ -265,13 +267,14 @@ Partial Public Class PrimaryDevoirCercle
             result = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return result
     End Function
 
     ''' <summary>
-    ''' Same as Fill_TreeView, reading into ListView3 with textfile3 as the fallback path.
+    ''' Same as Fill_TreeView, reading into ListView3 with textfile3 as the fallback path; a read
+    ''' error is also shown in a message.
     ''' </summary>
     Private Function Fill_TreeView3(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt",
                           Optional ByVal sSeperator As String = "|") As Boolean
@@ -323,7 +326,7 @@ Partial Public Class PrimaryDevoirCercle
             result = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return result
     End Function
@@ -446,7 +449,8 @@ Partial Public Class PrimaryDevoirCercle
     End Function
 
     ''' <summary>
-    ''' Same as Fill_TreeView, reading into ListView6 with textfile6 as the fallback path.
+    ''' Same as Fill_TreeView, reading into ListView6 with textfile6 as the fallback path; a read
+    ''' error is also shown in a message.
     ''' </summary>
     Private Function Fill_TreeView6(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt",
                          Optional ByVal sSeperator As String = "|") As Boolean
@@ -498,7 +502,7 @@ Partial Public Class PrimaryDevoirCercle
             result = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return result
     End Function
@@ -969,7 +973,8 @@ Partial Public Class PrimaryDevoirCercle
     End Function
 
     ''' <summary>
-    ''' Same as Fill_TreeView, reading into ListView15 with textfile15 as the fallback path.
+    ''' Same as Fill_TreeView, reading into ListView15 with textfile15 as the fallback path; a read
+    ''' error is also shown in a message.
     ''' </summary>
     Private Function Fill_TreeView15(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt",
                            Optional ByVal sSeperator As String = "|") As Boolean
@@ -1021,7 +1026,7 @@ Partial Public Class PrimaryDevoirCercle
             result = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return result
     End Function
