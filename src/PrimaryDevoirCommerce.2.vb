@@ -126,7 +126,7 @@ Partial Public Class PrimaryDevoirCommerce
     ''' <summary>
     ''' Loads one pipe-separated text file into ListView1, one row per line. Fill_TreeView2 to
     ''' Fill_TreeView16 repeat this body exactly, each writing to its own ListViewN and falling back
-    ''' to its own textfileN.
+    ''' to its own textfileN; only Fill_TreeView2 also shows a read error in a message.
     ''' </summary>
     Private Function Fill_TreeView(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt",
         Optional ByVal sSeperator As String = "|") As Boolean
@@ -175,8 +175,8 @@ Partial Public Class PrimaryDevoirCommerce
         End Try
     End Function
     ''' <summary>
-    ''' Fills ListView2 from the subject file. Load reads its first row, so at least one line must
-    ''' load.
+    ''' Fills ListView2 from the subject file and shows a read error in a message. Load reads its
+    ''' first row, so at least one line must load.
     ''' </summary>
     Private Function Fill_TreeView2(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt",
        Optional ByVal sSeperator As String = "|") As Boolean
@@ -206,7 +206,7 @@ Partial Public Class PrimaryDevoirCommerce
             End If
             Fill_TreeView2 = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Function
     ''' <summary>
