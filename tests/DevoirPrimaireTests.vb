@@ -314,6 +314,24 @@ Public Class DevoirPrimaireQuizTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub AHomeworkWhoseQuestionFileIsMissingSaysSoAndClosesInsteadOfFailingToOpen()
+        ' The private copy of the data, by its own path: the links beside the tests name the shipped files.
+        Dim questions = Data.Replace("\"c, "/"c) & "Questionnaire/Devoir/EnglishQuestionDevoirPastTense.txt"
+        File.Move(questions, questions & ".x")
+        Try
+            AnswerMessageBoxes()
+            Click(Open(Instance("InterfacePrimaire")), "BtnDevoirPrimaire")
+            Click(Instance("InterfaceDevoirPrimaire"), "BtnEnglishPastTensePrimaire")
+            Dim f = OpenForm(Of PrimaireEnglishDevoirPastTense)()
+            Assert.True(f Is Nothing OrElse f.IsDisposed)
+            Assert.Equal(1, Messages.Count)
+        Finally
+            CloseAll()
+            File.Move(questions & ".x", questions)
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>The countdown, and the answer button that waits for an answer.</summary>
