@@ -403,4 +403,22 @@ Public Class DevoirPrimaryRuleTests
         End Try
     End Sub
 
+    ''' <summary>Before the first answer there is no results file yet: the form opens as usual and says nothing of it.</summary>
+    <Theory>
+    <InlineData("BtnAdditionPrimaire", "PrimaryDevoirAddition")>
+    <InlineData("BtnAccordPrimaire", "PrimaryDevoirAccord")>
+    Public Sub AFormOpensSilentlyBeforeTheFirstResultIsLogged(button As String, typeName As String)
+        ' The private copy of the data, by its own path: the links beside the tests name the shipped files.
+        Dim copy = Results.Replace("\"c, "/"c), kept = IO.File.ReadAllBytes(copy)
+        IO.File.Delete(copy)
+        Try
+            AnswerMessageBoxes()
+            Dim f = OpenExercise(button, typeName)
+            Assert.False(f.IsDisposed)
+            Assert.Empty(Messages)
+        Finally
+            IO.File.WriteAllBytes(copy, kept)
+        End Try
+    End Sub
+
 End Class
