@@ -295,8 +295,8 @@ Partial Public Class PrimaireDevoirDecimaux
             Point.Text = ListView4.Items(1).SubItems(1).Text
             Temps.Text = (ListView4.Items(0).SubItems(2).Text) - (Chrono.Text) ' je donne le temps mis : durée du temps donnée - durée du temps partiel
             ReponseOk.Text = Tampon1Ok.Text 'donne la bonne reponse
-            Reponse2Ok.Text = If(NiveauFait.SelectedIndex = 0, Tampon2Ok.Text, "")
             If NiveauFait.SelectedIndex = 0 Then
+                Reponse2Ok.Text = Tampon2Ok.Text
                 Reponse2.Visible = True
                 EnonceFait.Text = (QuestionNombreDecimal.SubItems(2).Text) & (Reponse.Text) & (QuestionNombreDecimal.SubItems(3).Text) & (Reponse2.Text)
                 ReponseEnonce.Text = (QuestionNombreDecimal.SubItems(2).Text) & (ReponseOk.Text) & (QuestionNombreDecimal.SubItems(3).Text) & (Reponse2Ok.Text)

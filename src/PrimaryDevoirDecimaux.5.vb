@@ -280,9 +280,9 @@ Partial Public Class PrimaryDevoirDecimaux
             Point.Text = ListView4.Items.Item(1).SubItems(1).Text
             Temps.Text = (ListView4.Items.Item(0).SubItems(2).Text) - (Chrono.Text)
             ReponseOk.Text = Tampon1Ok.Text
-            Reponse2Ok.Text = If(NiveauFait.SelectedIndex = 0, Tampon2Ok.Text, "")
 
             If NiveauFait.SelectedIndex = 0 Then
+                Reponse2Ok.Text = Tampon2Ok.Text
                 Reponse2.Visible = True
                 EnonceFait.Text = (PrimaryQuestionNombreDecimal.SubItems(2).Text) & (Reponse.Text) & (PrimaryQuestionNombreDecimal.SubItems(3).Text) & (Reponse2.Text)
                 ReponseEnonce.Text = (PrimaryQuestionNombreDecimal.SubItems(2).Text) & (ReponseOk.Text) & (PrimaryQuestionNombreDecimal.SubItems(3).Text) & (Reponse2Ok.Text)
