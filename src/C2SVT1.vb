@@ -188,29 +188,7 @@ Public Class C2SVT1
         ' button.
         If Chrono.Text = 0 Then
             Timer1.Stop()
-            Solution.Enabled = False
-            SolutionOk.Text = Tampon1.Text
-
-            If Solution.Text = Tampon1.Text Then
-                Timer1.Stop()
-                Solution.Enabled = False
-                BtnReponse.Text = "Juste"
-                BtnReponse.BackColor = Color.LightGreen
-                ReponseEnonce.Text = item1.SubItems.Item(5).Text
-                RemplacerImage(Photo2, "" & item1.SubItems.Item(6).Text & "")
-
-
-            End If
-
-            If Solution.Text <> Tampon1.Text Then
-                Timer1.Stop()
-                BtnReponse.Text = "Faux"
-                BtnReponse.BackColor = Color.OrangeRed
-                ReponseEnonce.Text = item1.SubItems.Item(5).Text
-                RemplacerImage(Photo2, "" & item1.SubItems.Item(6).Text & "")
-
-
-            End If
+            BtnReponses_Click(BtnReponse, EventArgs.Empty)
         End If
     End Sub
 End Class

@@ -209,37 +209,10 @@ Public Class FCLogic
 
         'Cette condition quand valeur de la chaine de la TextBox Chrono sera égale à 0, exécute les instructions qui suivent.
         If Chrono.Text = 0 Then
-            ' When time runs out, the typed answer is judged the same way as with the Answer
-            ' button.
+            ' When time runs out, the typed answer is judged by the Answer button's handler. The
+            ' clock only runs once a question is drawn, so that handler's item1 check never stops it.
             Timer1.Stop()
-            Solution.Enabled = False
-            SolutionOk.Text = Tampon1.Text
-
-            If Solution.Text = Tampon1.Text Then 'Si la réponse de l'élève est identique à celle pré-enregistrée
-
-                Timer1.Stop() 'Arrête le chronometre
-                Solution.Enabled = False
-                BtnReponse.Text = "Good"
-                BtnReponse.BackColor = Color.LightGreen
-
-
-                ReponseEnonce.Text = item1.SubItems(5).Text
-
-
-                RemplacerImage(Photo2, "" & item1.SubItems(6).Text & "")
-            End If
-
-            If Solution.Text <> Tampon1.Text Then 'Si la réponse de l'élève est différente à celle pré-enregistrée
-
-                Timer1.Stop() 'Arrête le chronometre
-
-                BtnReponse.Text = "Not"
-                BtnReponse.BackColor = Color.OrangeRed
-
-                ReponseEnonce.Text = item1.SubItems(5).Text
-                RemplacerImage(Photo2, "" & item1.SubItems(6).Text & "")
-            End If
-
+            BtnReponses_Click(BtnReponse, EventArgs.Empty)
         End If
 
     End Sub
