@@ -105,8 +105,8 @@ Public Class FCLogic
 
             i = ListView1.Items.Count 'Détermine le nombre d'éléments
             ' Int(count * Rnd()) gives a row index from 0 to count - 1, since Rnd is below 1. For
-            ' example, 12 rows and Rnd 0.5 give row 6. With an empty list the index is 0 and
-            ' Item(0) throws.
+            ' example, 12 rows and Rnd 0.5 give row 6. An empty list never gets here, as the If
+            ' above checks.
             i = Int(i * (Rnd() + 0))
 
             ' Each line of the file needs at least seven "|" fields: three statement lines, the
