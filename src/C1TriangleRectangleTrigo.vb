@@ -414,6 +414,7 @@ Public Class C1TriangleRectangleTrigo
 
             ElseIf choix = 1 And (TypeTriangle.SelectedIndex = 5) Then
                 ' The three sides are drawn independently: ab and ac are 10 to 19, bc is 20 to 29.
+                ' Where they would make a right angle (12, 16, 20), bc goes up by 1.
                 ab = Int(10 * (Rnd() + 0)) + 10
                 ac = Int(10 * (Rnd() + 0)) + 10
                 bc = Int(10 * (Rnd() + 0)) + 20

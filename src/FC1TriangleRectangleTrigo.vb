@@ -400,7 +400,8 @@ Public Class FC1TriangleRectangleTrigo
             ElseIf choix = 1 And TypeTriangle.SelectedIndex = 5 Then
 
                 ' ab and ac run from 10 to 19 and bc from 20 to 29, drawn independently of each
-                ' other. The expected answer is the literal "no".
+                ' other; where they would make a right angle (12, 16, 20), bc goes up by 1. The
+                ' expected answer is the literal "no".
                 ab = Int(10 * Rnd()) + 10
                 ac = Int(10 * Rnd()) + 10
                 bc = Int(10 * Rnd()) + 20
