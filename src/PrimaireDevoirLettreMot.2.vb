@@ -162,7 +162,7 @@ Partial Public Class PrimaireDevoirLettreMot
     End Function
     ''' <summary>
     ''' Same as Fill_TreeView, but it fills ListView2 and falls back to textfile2 when the path is
-    ''' empty.
+    ''' empty. A read error is shown to the user.
     ''' </summary>
     Private Function Fill_TreeView2(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
         Dim lviItemm As ListViewItem
@@ -200,7 +200,7 @@ Partial Public Class PrimaireDevoirLettreMot
     End Function
     ''' <summary>
     ''' Same as Fill_TreeView, but it fills ListView3 and falls back to textfile3 when the path is
-    ''' empty.
+    ''' empty. A read error is shown to the user.
     ''' </summary>
     Private Function Fill_TreeView3(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
         Dim lviItemm As ListViewItem
@@ -277,7 +277,7 @@ Partial Public Class PrimaireDevoirLettreMot
 
     ''' <summary>
     ''' Same as Fill_TreeView, but it fills ListView5 and falls back to textfile5 when the path is
-    ''' empty.
+    ''' empty. A read error is shown to the user.
     ''' </summary>
     Private Function Fill_TreeView5(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
         Dim lviItemm As ListViewItem
