@@ -159,8 +159,8 @@ Public Class MANombres
 
         Chiffre.Text = "0"
         Lettre.Text = "zero"
-        ' Previous starts disabled at zero, and the first Next click enables it. Typing in
-        ' NbreFruit sets both buttons from the typed count, as the two click handlers would.
+        ' Previous starts disabled at zero. From then on the TextChanged handler sets both buttons
+        ' from every count, typed or stepped, so the first Next click enables it.
         BtnPrecedent.Enabled = False
 
         i = 0
@@ -204,36 +204,20 @@ Public Class MANombres
     End Sub
 
     ''' <summary>
-    ''' Advances the count by one. The Enabled states of both buttons are decided from the count
-    ''' before the increment. Writing NbreFruit.Text then runs the TextChanged handler, which
-    ''' applies the full display for the new count and plays its clip, and the matching block below
-    ''' applies the visible pictures and text a second time.
+    ''' Advances the count by one. Writing NbreFruit.Text runs the TextChanged handler, which sets
+    ''' the Enabled states of both buttons from the new count, applies the full display for it and
+    ''' plays its clip, and the matching block below applies the visible pictures and text a second
+    ''' time.
     ''' </summary>
     Private Sub BtnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
-        ' Both branches enable Previous, so after a Next click to a count above zero it is
-        ' enabled.
-        If i > 0 Or Val(NbreFruit.Text) > 0 Then
-            BtnPrecedent.Enabled = True
-        Else
-            BtnPrecedent.Enabled = True
-        End If
-        ' Tested on the old count: from 29 the click reaches 30 and Next is left disabled, so 30
-        ' is the last count reached by clicking. Val(NbreFruit.Text) equals i here, because the
-        ' TextChanged handler set i from that text, except when a typed fraction was rounded. For
-        ' example, "28.6" gives i = 29, so Next is disabled.
-        If i >= 29 Or Val(NbreFruit.Text) >= 29 Then
-            BtnSuivant.Enabled = False
-        Else
-            BtnSuivant.Enabled = True
-        End If
-
-        ' The only upper stop is Next being disabled from 29 on. A typed count of 30 or more has
-        ' already disabled it.
+        ' The only upper stop is the TextChanged handler disabling Next from 30 on, so 30 is the
+        ' last count reached by clicking. A typed count of 30 or more has already disabled it.
         i = i + 1
         ' Assigning an Integer to Text converts it to its digits. Because the text always differs
-        ' from the old one, TextChanged is raised before the next line runs. That handler reads
-        ' the same value back into i, hides the pictures above the count, sets Chiffre and Lettre
-        ' and starts the clip.
+        ' from the old one (i is the rounded value of that text), TextChanged is raised before the
+        ' next line runs. That handler reads the same value back into i, enables Next below 30 and
+        ' Previous above 0, hides the pictures above the count, sets Chiffre and Lettre and starts
+        ' the clip.
         NbreFruit.Text = i
 
         ' At most one of these blocks matches, since nothing inside them changes i. Each block
@@ -2049,7 +2033,7 @@ Public Class MANombres
         ' going to the even number, so "3.5" gives 4 and "2.5" gives 2. A value beyond the Integer
         ' range, such as "99999999999", is held at the nearest Integer limit.
         i = Math.Max(Integer.MinValue, Math.Min(Integer.MaxValue, Val(NbreFruit.Text)))
-        ' A typed count sets the step buttons as the buttons themselves would.
+        ' Every count, typed or stepped by the two buttons, sets the step buttons here.
         BtnSuivant.Enabled = i < 30
         BtnPrecedent.Enabled = i > 0
 

@@ -127,32 +127,18 @@ Public Class MFNombres
     End Sub
 
     ''' <summary>
-    ''' Steps the count up by one, and the order matters. First the button states are set from the
-    ''' count before the increment. Then the new count is written to NbreFruit.Text, which runs
-    ''' NbreFruit_ValueChanged. Only after that do the i = n blocks below run.
+    ''' Steps the count up by one, and the order matters. The new count is written to
+    ''' NbreFruit.Text, which runs NbreFruit_ValueChanged and sets the button states from the new
+    ''' count. Only after that do the i = n blocks below run.
     ''' </summary>
     Private Sub BtnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
-        ' Both branches enable Précédent, so any forward step to a count above zero leaves it
-        ' enabled.
-        If i > 0 Or Val(NbreFruit.Text) > 0 Then
-            BtnPrecedent.Enabled = True
-        Else
-            BtnPrecedent.Enabled = True
-        End If
-        ' This test runs before i is increased. Clicking at 29 disables Suivant and then moves to
-        ' 30, so the button is greyed out on the very click that reaches thirty. A typed count of
-        ' 29 has the same effect, and a typed count of 30 or more has already disabled it. Once
-        ' disabled, Suivant is turned back on by BtnPrecedent_Click or by typing a lower number.
-        If i >= 29 Or Val(NbreFruit.Text) >= 29 Then
-            BtnSuivant.Enabled = False
-        Else
-            BtnSuivant.Enabled = True
-        End If
         i = i + 1
-        ' Assigning Text raises TextChanged at once, before the next line runs.
-        ' NbreFruit_ValueChanged therefore sets i from this text (the same value), shows exactly
-        ' the first i pictures, writes Chiffre and Lettre, and starts the recording for i. The
-        ' Integer becomes its digits through an implicit conversion, so 7 becomes "7".
+        ' Assigning Text raises TextChanged at once, before the next line runs, because the text
+        ' always differs from the old one, of which i is the rounded value. NbreFruit_ValueChanged
+        ' therefore sets i from this text (the same value) and enables Précédent above zero and
+        ' Suivant below thirty, so the click that reaches thirty greys Suivant out. It also shows
+        ' exactly the first i pictures, writes Chiffre and Lettre, and starts the recording for i.
+        ' The Integer becomes its digits through an implicit conversion, so 7 becomes "7".
         NbreFruit.Text = i
         ' These blocks only switch pictures on and never hide any. Pictures above i are already
         ' hidden, because NbreFruit_ValueChanged has just set the full state and started the
@@ -774,8 +760,8 @@ Public Class MFNombres
         Else
             BtnPrecedent.Enabled = True
         End If
-        ' After a step down from 30 or below, i is at most 29, so this re-enables Suivant, which
-        ' BtnSuivant_Click disabled on reaching 30. For example, 30 to 29 turns it back on.
+        ' NbreFruit_ValueChanged has just enabled Suivant only below thirty. This block also
+        ' enables it at exactly thirty, so stepping down from a typed 31 to 30 turns it back on.
         ' Because the two tests are joined by Or, Suivant stays disabled only when both i and the
         ' text are above 30, as when stepping from 37 to 36.
         If i <= 30 Or Val(NbreFruit.Text) <= 30 Then
@@ -1843,7 +1829,7 @@ Public Class MFNombres
         ' gives 29. Text worth more than an Integer can hold, such as "99999999999", is held at the
         ' nearest Integer limit.
         i = Math.Max(Integer.MinValue, Math.Min(Integer.MaxValue, Val(NbreFruit.Text)))
-        ' A typed count sets the step buttons as the buttons themselves would.
+        ' Every count, typed or stepped by the two buttons, sets the step buttons here.
         BtnSuivant.Enabled = i < 30
         BtnPrecedent.Enabled = i > 0
         ' Text that Val reads as zero lands here too, not only "0". For example, "abc" resets the
