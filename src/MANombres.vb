@@ -893,19 +893,15 @@ Public Class MANombres
     ''' </summary>
     Private Sub BtnPrecedent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrecedent.Click
         ' The count does not go below zero. From zero or a typed negative value a click sets it to
-        ' zero, and the i = 0 block below disables Previous.
+        ' zero, and the TextChanged handler then disables Previous.
         i = If(i > 0, i - 1, 0)
+        ' The new text always differs from the old one, so the TextChanged handler runs here and
+        ' enables Previous above 0 and Next below 30.
         NbreFruit.Text = i
 
-        ' Both branches enable Previous; only the i = 0 block below disables it.
-        If i > 0 Or Val(NbreFruit.Text) > 0 Then
-            BtnPrecedent.Enabled = True
-        Else
-            BtnPrecedent.Enabled = True
-        End If
-
-        ' Enables Next for any count up to 30, so going from 30 to 29 turns Next back on. The Else
-        ' branch is taken only when both i and the typed value are above 30.
+        ' Enables Next for any count up to 30, so it also turns Next back on at exactly 30, as when
+        ' going from a typed 31 to 30. The Else branch is taken only when both i and the typed
+        ' value are above 30.
         If i <= 30 Or Val(NbreFruit.Text) <= 30 Then
             BtnSuivant.Enabled = True
         Else
@@ -917,7 +913,6 @@ Public Class MANombres
         ' from 1. The TextChanged pass has already hidden all thirty pictures and set Chiffre and
         ' Lettre.
         If i = 0 Then
-            BtnPrecedent.Enabled = False
             un.Visible = False
             Chiffre.Text = 0
             Lettre.Text = "zero"

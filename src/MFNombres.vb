@@ -80,8 +80,8 @@ Public Class MFNombres
         tampon2.Visible = False
         Chiffre.Text = "0"
         Lettre.Text = "zéro"
-        ' Nothing lies below zero. After Load, the i = 0 branch of BtnPrecedent_Click and a typed
-        ' count of 0 or less disable this button again.
+        ' Nothing lies below zero. After Load, NbreFruit_ValueChanged disables this button again
+        ' for any count of 0 or less, typed or stepped down to.
         BtnPrecedent.Enabled = False
         ' i starts at 0 to agree with the zero shown in Chiffre and Lettre. BtnSuivant_Click adds
         ' 1 to it before showing anything, so the first click shows one fruit.
@@ -747,19 +747,14 @@ Public Class MFNombres
     ''' </summary>
     Private Sub BtnPrecedent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrecedent.Click
         ' The count does not go below zero: from zero or a typed negative value a click sets it to
-        ' zero, and the i = 0 block below disables Précédent.
+        ' zero, and NbreFruit_ValueChanged then disables Précédent.
         i = If(i > 0, i - 1, 0)
         ' This assignment raises TextChanged before the next line. For example, going from 4 to 3
-        ' has already hidden quatre and started troisfruit by the time the line after runs.
+        ' has already hidden quatre and started troisfruit by the time the line after runs. That
+        ' handler also enables Précédent above zero and disables it at zero.
         NbreFruit.Text = i
 
 
-        ' Both branches enable Précédent. It is disabled only further down, when i is 0.
-        If i > 0 Or Val(NbreFruit.Text) > 0 Then
-            BtnPrecedent.Enabled = True
-        Else
-            BtnPrecedent.Enabled = True
-        End If
         ' NbreFruit_ValueChanged has just enabled Suivant only below thirty. This block also
         ' enables it at exactly thirty, so stepping down from a typed 31 to 30 turns it back on.
         ' Because the two tests are joined by Or, Suivant stays disabled only when both i and the
@@ -771,9 +766,8 @@ Public Class MFNombres
         End If
         ' Only un is hidden here because a step down to zero always comes from a count of one.
         ' NbreFruit_ValueChanged has also already hidden all thirty pictures when the text became
-        ' "0". Disabling Précédent here is the lower stop of the counter.
+        ' "0", and disabled Précédent, which is the lower stop of the counter.
         If i = 0 Then
-            BtnPrecedent.Enabled = False
             un.Visible = False
             Chiffre.Text = 0
             Lettre.Text = "zéro"
