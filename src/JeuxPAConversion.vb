@@ -422,9 +422,6 @@ Public Class JeuxPAConversion
             ReponseOk.Text = (TamponOk.Text + VConver1.Text)
             ' After time-up the solution is shown, but the time-up result stays.
             If Chrono.Text = 0 Then
-                Distance.Visible = True
-                Poids.Visible = False
-                Masquer1.Visible = False
                 Exit Sub
             End If
 
@@ -467,9 +464,6 @@ Public Class JeuxPAConversion
             ReponseOk.Text = (TamponOk.Text + VConver1.Text)
             ' After time-up the solution is shown, but the time-up result stays.
             If Chrono.Text = 0 Then
-                Distance.Visible = False
-                Poids.Visible = True
-                Masquer1.Visible = False
                 Exit Sub
             End If
 
@@ -505,9 +499,7 @@ Public Class JeuxPAConversion
             ReponseOk.Text = (TamponOk.Text + VConver1.Text)
             ' After time-up the solution is shown, but the time-up result stays.
             If Chrono.Text = 0 Then
-                Distance.Visible = False
                 Poids.Visible = True
-                Masquer1.Visible = False
                 Exit Sub
             End If
 

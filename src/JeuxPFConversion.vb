@@ -428,9 +428,6 @@ Public Class JeuxPFConversion
             ReponseOk.Text = TamponOk.Text & VConver1.Text
             ' After time-up the solution is shown, but the time-up result stays.
             If Chrono.Text = 0 Then
-                Distance.Visible = True
-                Poids.Visible = False
-                Masquer1.Visible = False
                 Exit Sub
             End If
             ' The check is an exact string match with the number text followed by the unit and no
@@ -471,9 +468,6 @@ Public Class JeuxPFConversion
             ReponseOk.Text = TamponOk.Text & VConver1.Text
             ' After time-up the solution is shown, but the time-up result stays.
             If Chrono.Text = 0 Then
-                Distance.Visible = False
-                Poids.Visible = True
-                Masquer1.Visible = False
                 Exit Sub
             End If
             If Reponse.Text = TamponOk.Text & VConver1.Text Then
@@ -507,9 +501,7 @@ Public Class JeuxPFConversion
             ReponseOk.Text = TamponOk.Text & VConver1.Text
             ' After time-up the solution is shown, but the time-up result stays.
             If Chrono.Text = 0 Then
-                Distance.Visible = False
                 Poids.Visible = True
-                Masquer1.Visible = False
                 Exit Sub
             End If
             If Reponse.Text = TamponOk.Text & VConver1.Text Then
