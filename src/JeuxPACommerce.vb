@@ -334,7 +334,6 @@ Public Class JeuxPACommerce
             Reponse1Ok.Text = (Tampon2Ok.Text)
             ' After time-up the solution is shown, but the time-up result stays.
             If Chrono.Text = 0 Then
-                masquer1.Visible = False
                 Masquer2.Visible = False
                 Exit Sub
             End If
@@ -379,7 +378,6 @@ Public Class JeuxPACommerce
             Reponse1Ok.Text = (Tampon2Ok.Text)
             ' After time-up the solution is shown, but the time-up result stays.
             If Chrono.Text = 0 Then
-                masquer1.Visible = False
                 Masquer2.Visible = False
                 Exit Sub
             End If
@@ -426,7 +424,6 @@ Public Class JeuxPACommerce
             End If
             ' After time-up the solution is shown, but the time-up result stays.
             If Chrono.Text = 0 Then
-                masquer1.Visible = False
                 Masquer2.Visible = False
                 Exit Sub
             End If

@@ -335,7 +335,6 @@ Public Class JeuxPFCommerce
             Reponse1Ok.Text = Tampon2Ok.Text
             ' After time-up the solution is shown, but the time-up result stays.
             If Chrono.Text = 0 Then
-                masquer1.Visible = False
                 Masquer2.Visible = False
                 Exit Sub
             End If
@@ -377,7 +376,6 @@ Public Class JeuxPFCommerce
             Reponse1Ok.Text = Tampon2Ok.Text
             ' After time-up the solution is shown, but the time-up result stays.
             If Chrono.Text = 0 Then
-                masquer1.Visible = False
                 Masquer2.Visible = False
                 Exit Sub
             End If
@@ -424,7 +422,6 @@ Public Class JeuxPFCommerce
             End If
             ' After time-up the solution is shown, but the time-up result stays.
             If Chrono.Text = 0 Then
-                masquer1.Visible = False
                 Masquer2.Visible = False
                 Exit Sub
             End If
