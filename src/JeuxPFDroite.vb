@@ -368,7 +368,6 @@ Public Class JeuxPFDroite
         ' After time-up the solution is shown, but the time-up result stays.
         If TypeDroite.SelectedIndex = 2 And Chrono.Text = "0" Then
             SolutionOk.Text = TamponSolution.Text
-            Nbre2.Visible = True
         End If
         ' Once a result or the time-out is shown, the round is over until a new one starts.
         If ImageRater.Visible Or ImageTrouver.Visible Then
