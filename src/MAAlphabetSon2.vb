@@ -195,8 +195,7 @@ Public Class MAAlphabetSon2
     ''' Gives focus to the box of the letter drawn at load, once the form is visible and can take it.
     ''' </summary>
     Private Sub MAAlphabetSon2_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
-        Dim boites() As Control = Me.Controls.Find("Lettre" & Chr(Asc("A") + k - 1), True)
-        If boites.Length > 0 Then boites(0).Focus()
+        FocaliserLettre(Me, k)
     End Sub
 
     ''' <summary>

@@ -40,4 +40,12 @@ Module Module1
         End If
     End Sub
 
+    ''' <summary>
+    ''' Gives focus to the form's box of letter k (1 = LettreA to 26 = LettreZ), if the form has it.
+    ''' </summary>
+    Sub FocaliserLettre(ByVal f As Form, ByVal k As Integer)
+        Dim boites() As Control = f.Controls.Find("Lettre" & Chr(Asc("A") + k - 1), True)
+        If boites.Length > 0 Then boites(0).Focus()
+    End Sub
+
 End Module
