@@ -18,43 +18,7 @@ Public Class MFElementIdentique
             Return
         End If
 
-        Randomize()
-        i = ListView1.Items.Count
-        ' Rnd() returns a value in [0, 1), so i falls in 0 to Count - 1. With 12 rows and Rnd() =
-        ' 0.95, Int(11.4) = 11. An empty list gives 0, and Items(0) then throws.
-        i = Int(i * (Rnd() + 0))
-
-
-        item1 = ListView1.Items.Item(i)
-        ' Each row needs at least ten "|" fields, each an image path. SubItems(0) is the row's
-        ' first field.
-        PictureBox1.Image = Image.FromFile("" & item1.SubItems(2).Text & "")
-        PictureBox2.Image = Image.FromFile("" & item1.SubItems(6).Text & "")
-        PictureBox3.Image = Image.FromFile("" & item1.SubItems(5).Text & "")
-
-        PictureBox4.Image = Image.FromFile("" & item1.SubItems(8).Text & "")
-        PictureBox5.Image = Image.FromFile("" & item1.SubItems(4).Text & "")
-        PictureBox6.Image = Image.FromFile("" & item1.SubItems(7).Text & "")
-
-        PictureBox7.Image = Image.FromFile("" & item1.SubItems(0).Text & "")
-        PictureBox8.Image = Image.FromFile("" & item1.SubItems(9).Text & "")
-        PictureBox9.Image = Image.FromFile("" & item1.SubItems(3).Text & "")
-        PictureBox10.Image = Image.FromFile("" & item1.SubItems(1).Text & "")
-
-        ' The boxes accept drops only once this is set.
-        PictureBox1.AllowDrop = True
-        PictureBox2.AllowDrop = True
-        PictureBox3.AllowDrop = True
-        PictureBox4.AllowDrop = True
-        PictureBox5.AllowDrop = True
-        PictureBox6.AllowDrop = True
-        PictureBox7.AllowDrop = True
-        PictureBox8.AllowDrop = True
-        PictureBox9.AllowDrop = True
-        PictureBox10.AllowDrop = True
-
-        Me.Left = 50
-        Me.Top = 50
+        Distribuer()
 
     End Sub
     ''' <summary>
@@ -134,13 +98,23 @@ Public Class MFElementIdentique
     End Sub
 
     Private Sub BtnRejouer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRejouer.Click
+        Distribuer()
+    End Sub
+
+    ''' <summary>
+    ''' Draws one row of the file and deals its ten pictures into the boxes, at load and on each replay.
+    ''' </summary>
+    Private Sub Distribuer()
         Randomize()
         i = ListView1.Items.Count
-        ' The same range rule applies as at form load.
+        ' Rnd() returns a value in [0, 1), so i falls in 0 to Count - 1. With 12 rows and Rnd() =
+        ' 0.95, Int(11.4) = 11. An empty list gives 0, and Items(0) then throws.
         i = Int(i * (Rnd() + 0))
 
 
         item1 = ListView1.Items.Item(i)
+        ' Each row needs at least ten "|" fields, each an image path. SubItems(0) is the row's
+        ' first field.
         RemplacerImage(PictureBox1, item1.SubItems(2).Text)
         RemplacerImage(PictureBox2, item1.SubItems(6).Text)
         RemplacerImage(PictureBox3, item1.SubItems(5).Text)
@@ -153,6 +127,8 @@ Public Class MFElementIdentique
         RemplacerImage(PictureBox8, item1.SubItems(9).Text)
         RemplacerImage(PictureBox9, item1.SubItems(3).Text)
         RemplacerImage(PictureBox10, item1.SubItems(1).Text)
+
+        ' The boxes accept drops only once this is set.
         PictureBox1.AllowDrop = True
         PictureBox2.AllowDrop = True
         PictureBox3.AllowDrop = True
