@@ -76,15 +76,15 @@ Public Class MetsDuCameroun
 
         ' Each inventory line needs at least nine '|' fields: field 0 is the item text and fields
         ' 1 to 8 are subitems.
-        RemplacerImage(Mets1, "" + ListView1.Items(i).Text + "")
-        RemplacerImage(Mets2, "" + item1.SubItems(1).Text + "")
-        RemplacerImage(Mets3, "" + item1.SubItems(2).Text + "")
-        RemplacerImage(Mets4, "" + item1.SubItems(3).Text + "")
-        RemplacerImage(Mets5, "" + item1.SubItems(4).Text + "")
-        RemplacerImage(Mets6, "" + item1.SubItems(5).Text + "")
-        RemplacerImage(Mets7, "" + item1.SubItems(6).Text + "")
-        RemplacerImage(Mets8, "" + item1.SubItems(7).Text + "")
-        RemplacerImage(Mets9, "" + item1.SubItems(8).Text + "")
+        RemplacerImage(Mets1, item1.Text)
+        RemplacerImage(Mets2, item1.SubItems(1).Text)
+        RemplacerImage(Mets3, item1.SubItems(2).Text)
+        RemplacerImage(Mets4, item1.SubItems(3).Text)
+        RemplacerImage(Mets5, item1.SubItems(4).Text)
+        RemplacerImage(Mets6, item1.SubItems(5).Text)
+        RemplacerImage(Mets7, item1.SubItems(6).Text)
+        RemplacerImage(Mets8, item1.SubItems(7).Text)
+        RemplacerImage(Mets9, item1.SubItems(8).Text)
 
     End Sub
 

@@ -181,11 +181,11 @@ Partial Public Class MoteurRecherche
         Dim Text_clairAdresseImage5 As Byte() = Decryptage_AdresseImage5.TransformFinalBlock(AdresseImage5_B64, 0, AdresseImage5_B64.Length)
         AdresseImage5 = Encoding.UTF8.GetString(Text_clairAdresseImage5)
 
-        RemplacerImage(ImageRecherche, "" + AdresseImage + "")
-        RemplacerImage(ImageRecherche2, "" + AdresseImage2 + "")
-        RemplacerImage(ImageRecherche3, "" + AdresseImage3 + "")
-        RemplacerImage(ImageRecherche4, "" + AdresseImage4 + "")
-        RemplacerImage(ImageRecherche5, "" + AdresseImage5 + "")
+        RemplacerImage(ImageRecherche, AdresseImage)
+        RemplacerImage(ImageRecherche2, AdresseImage2)
+        RemplacerImage(ImageRecherche3, AdresseImage3)
+        RemplacerImage(ImageRecherche4, AdresseImage4)
+        RemplacerImage(ImageRecherche5, AdresseImage5)
 
     End Sub
 
