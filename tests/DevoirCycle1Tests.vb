@@ -553,8 +553,7 @@ Public Class HomeworkTimingTests
     ''' arithmetic, whether the level or the Operation button drew it.</summary>
     <Fact>
     Public Sub ADecimalSubtractionIsTheDecimalAStudentWrites()
-        ' Each answer in the search logs a row: the results file goes back as it was, so later forms load it quickly.
-        Dim kept = If(IO.File.Exists(Results), IO.File.ReadAllBytes(Results), Nothing)
+        ' Each answer in the search logs a row: the results file, which New deleted, is deleted again, so later forms load it quickly.
         Try
             Dim f = AtLevel("DevoirsMaths65", "Les Nombres décimaux", "C1DevoirDecimaux", 1)
             Dim level = CType(Ctl(f, "NiveauFait"), ComboBox), a = 0.0, b = 0.0
@@ -582,7 +581,7 @@ Public Class HomeworkTimingTests
             Answer(f, written)
             AssertRight(f, written)
         Finally
-            If kept Is Nothing Then IO.File.Delete(Results) Else IO.File.WriteAllBytes(Results, kept)
+            IO.File.Delete(Results)
         End Try
     End Sub
 
