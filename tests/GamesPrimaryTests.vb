@@ -410,8 +410,7 @@ Public Class GamesWordTests
             ' The word game opens with no round to play; the picture game, whose pictures are its round, closes.
             Dim f = Via(Of JeuxChercherMot1)(Jeux, "ChercherMot", 1)
             Assert.False(Ctl(f, "BtnSuivant").Enabled)
-            DirectCast(Ctl(Jeux, "CliqueImage"), ComboBox).SelectedIndex = 1
-            Application.DoEvents()
+            Choose(Jeux, "CliqueImage", 1)
             Dim g = OpenForm(Of JeuxClickOnMe1)()
             Assert.True(g Is Nothing OrElse g.IsDisposed)
             Assert.Equal(2, Messages.Count)
