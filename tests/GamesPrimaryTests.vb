@@ -599,7 +599,7 @@ Public Class GamesQuizTests
     Public Sub AfterTheTimeUpNoRegionOfTheMapCanBeClicked()
         Dim culture = Open(WindowsApplication1.My.MyProject.Forms.FCulture)
         Click(culture, "BtnRegionCameroun")
-        Dim r = Hold(OpenForm(Of PARegionCameroun)())
+        Dim r = OpenForm(Of PARegionCameroun)()
         Click(r, "BtnSuivant")
         Hold(r)
         Tick(r, "Timer1", CInt(Ctl(r, "Chrono").Text))
