@@ -300,13 +300,15 @@ End Class
 Public Class GamesArcadeTests
     Inherits GamesTest
 
+    ''' <summary>The even- and odd-number games, Primaire and Primary. Each game opens only when its turn comes, its
+    ''' timers held: only the test's ticks move it.</summary>
+    Private Shared ReadOnly NumberGames As Func(Of Form)() = {Function() Via(Of JeuxPFNbrePair)(Primaire, "Maths_Primaire", 5, True), Function() Via(Of JeuxPANbrePair)(Primary, "MathsPrimary", 15, True),
+                                                              Function() Via(Of JeuxPFNbreImpair)(Primaire, "Maths_Primaire", 6, True), Function() Via(Of JeuxPANbreImpair)(Primary, "MathsPrimary", 16, True)}
+
     <Fact>
     Public Sub ARightNumberScoresAndAnEscapedTargetEndsTheGameWithTheScore()
-        ' Each game opens only when its turn comes, its timers held: only the test's ticks move it.
-        Dim games As Func(Of Form)() = {Function() Via(Of JeuxPFNbrePair)(Primaire, "Maths_Primaire", 5, True), Function() Via(Of JeuxPANbrePair)(Primary, "MathsPrimary", 15, True),
-                                       Function() Via(Of JeuxPFNbreImpair)(Primaire, "Maths_Primaire", 6, True), Function() Via(Of JeuxPANbreImpair)(Primary, "MathsPrimary", 16, True)}
         For g = 0 To 3
-            Dim f = games(g)()
+            Dim f = NumberGames(g)()
             Dim c = Tuple.Create(f, g \ 2, If(g Mod 2 = 0, "Tu as 1 point", ""))
             Click(f, "Nombre1")
             Assert.Equal("1", Ctl(f, "gains").Text)
@@ -348,9 +350,7 @@ Public Class GamesArcadeTests
 
     <Fact>
     Public Sub TheGameClockCountsSecondsNotMoves()
-        Dim games As Func(Of Form)() = {Function() Via(Of JeuxPFNbrePair)(Primaire, "Maths_Primaire", 5, True), Function() Via(Of JeuxPANbrePair)(Primary, "MathsPrimary", 15, True),
-                                       Function() Via(Of JeuxPFNbreImpair)(Primaire, "Maths_Primaire", 6, True), Function() Via(Of JeuxPANbreImpair)(Primary, "MathsPrimary", 16, True)}
-        For Each game In games
+        For Each game In NumberGames
             Dim f = game()
             ' 70 moves take 7 seconds at the starting pace, and the test takes far less than a minute.
             Tick(f, "Timer1", 70)
