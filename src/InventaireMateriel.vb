@@ -344,13 +344,21 @@ Public Class InventaireMateriel
         ListView1.Sort()
     End Sub
 
-    Private Sub Colonne7_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Colonne7.TextChanged
-        ' An equal quantity is "RAS" and a smaller one "Manquant". A larger one is refused below.
+    ''' <summary>
+    ''' Sets the status column from the counted (Colonne7) and initial (Colonne4) quantities: an
+    ''' equal quantity is "RAS" and a smaller one "Manquant" (a larger one also reads "RAS").
+    ''' </summary>
+    Private Sub MarquerEtat()
         If Val(Colonne7.Text) < Val(Colonne4.Text) Then
             Colonne14.Text = "Manquant"
         Else
             Colonne14.Text = "RAS"
         End If
+    End Sub
+
+    Private Sub Colonne7_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Colonne7.TextChanged
+        ' A quantity larger than the initial one is refused below.
+        MarquerEtat()
         If Val(Colonne7.Text) > Val(Colonne4.Text) Then
             MsgBox("Cette quantité est supérieure à la quantité initiale")
             ' Setting the text re-enters this handler with 0, which sets the flag and totals for 0
@@ -370,11 +378,7 @@ Public Class InventaireMateriel
     End Sub
 
     Private Sub Colonne4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Colonne4.TextChanged
-        If Val(Colonne7.Text) < Val(Colonne4.Text) Then
-            Colonne14.Text = "Manquant"
-        Else
-            Colonne14.Text = "RAS"
-        End If
+        MarquerEtat()
         Colonne8.Text = Val(Colonne6.Text) * Val(Colonne7.Text)
         Colonne5.Text = Val(Colonne3.Text) * Val(Colonne4.Text)
         Colonne9.Text = Val(Colonne4.Text) - Val(Colonne7.Text)
