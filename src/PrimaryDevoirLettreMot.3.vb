@@ -15,7 +15,8 @@ Partial Public Class PrimaryDevoirLettreMot
         Me.Text = My.Application.Info.AssemblyName
         ' Each path is chemin plus a fixed relative part. Each file goes into its own list, from
         ' ListView1 here through ListView17 for Question.txt. Return values are ignored, so a file
-        ' that fails to load just leaves its list empty.
+        ' that fails to load just leaves its list empty, except QuestionLettreMot.txt: the form
+        ' reads its rows, so it closes when that file fails to load.
         Call Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
         Call Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|")
@@ -24,7 +25,7 @@ Partial Public Class PrimaryDevoirLettreMot
         Me.Text = My.Application.Info.AssemblyName
         Call Fill_TreeView4(chemin + "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
-        Call Fill_TreeView5(chemin + "\SYVEBEX\Questionnaire\Devoir\QuestionLettreMot.txt", "|")
+        If Not Fill_TreeView5(chemin + "\SYVEBEX\Questionnaire\Devoir\QuestionLettreMot.txt", "|") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
         Call Fill_TreeView6(chemin + "\SYVEBEX\Questionnaire\Devoir\QuestionArticleGenre.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
@@ -327,6 +328,7 @@ Partial Public Class PrimaryDevoirLettreMot
             blnOK = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Fill_TreeView5 = blnOK
     End Function 'FillTree
