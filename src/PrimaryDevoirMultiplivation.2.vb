@@ -122,7 +122,8 @@ Partial Public Class PrimaryDevoirMultiplivation
         DateDuJour.Text = Date.Now
         NomUtilisateur.Text = Identification.Login.Text
         ' Matiere.txt must hold at least one line. An empty file leaves ListView2 with no rows,
-        ' and this index raises an exception that nothing in Load catches.
+        ' and this index raises an exception; the catch below reports it and closes the form.
+        Try
         MatiereFait.Text = ListView2.Items(0).SubItems.Item(0).Text
 
         ' Lecon.txt must hold at least four lines, because this reads the fourth row (index 3). A
@@ -140,6 +141,10 @@ Partial Public Class PrimaryDevoirMultiplivation
         QuestionDivision = ListView11.Items(m)
         QuestionDivisionN3 = ListView12.Items(n)
         Nom = ListView16.Items(u)
+        Catch ex As ArgumentOutOfRangeException
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
+        End Try
 
     End Sub
 
