@@ -13,7 +13,8 @@ Partial Public Class PrimaryDevoirOrthographeAdverbe
         Me.Text = My.Application.Info.AssemblyName
         ' Each Fill call appends to its list and returns False on any read error. The result is
         ' not checked here, so a file that cannot be read leaves its list empty or partly filled,
-        ' and the form still opens.
+        ' and the form still opens; but the form reads rows of QuestionLettreMot.txt, so it closes
+        ' when that file cannot be read.
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|")
@@ -22,7 +23,7 @@ Partial Public Class PrimaryDevoirOrthographeAdverbe
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionLettreMot.txt", "|")
+        If Not Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionLettreMot.txt", "|") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView6(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionArticleGenre.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
@@ -277,6 +278,7 @@ Partial Public Class PrimaryDevoirOrthographeAdverbe
             End If
             bOk = True
         Catch excp As Exception
+            MessageBox.Show(excp.Message)
         End Try
         Return bOk
     End Function
