@@ -65,7 +65,8 @@ Partial Public Class PrimaryDevoirRectangle
     Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' The Boolean each fill returns is ignored, so a file that fails to load only shows up as
-        ' an empty list.
+        ' an empty list, except the rectangle and name files: their failure is reported in a
+        ' message and closes the form, since Load reads their rows.
         Dim sFile As String = (chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt")
         Fill_TreeView(sFile, "|")
 
@@ -90,7 +91,7 @@ Partial Public Class PrimaryDevoirRectangle
         ' The shape question files fill ListView5 to ListView14 in this order: rectangle, cercle,
         ' trapeze, pave, losange, triangle, sphere, cylindre, champ, commerce.
         Dim sFile5 As String = (chemin & "\SYVEBEX\Questionnaire\Devoir\PrimaryQuestionRectangle.txt")
-        Fill_TreeView5(sFile5, "|")
+        If Not Fill_TreeView5(sFile5, "|") Then Me.Close() : Exit Sub
 
         Me.Text = My.Application.Info.AssemblyName
         Dim sFile6 As String = (chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionCercle.txt")
@@ -131,7 +132,7 @@ Partial Public Class PrimaryDevoirRectangle
         Me.Text = My.Application.Info.AssemblyName
         ' Nom.txt fills ListView15, read through index r at the end of Load.
         Dim sFile15 As String = (chemin & "\SYVEBEX\Questionnaire\Devoir\Nom.txt")
-        Fill_TreeView15(sFile15, "|")
+        If Not Fill_TreeView15(sFile15, "|") Then Me.Close() : Exit Sub
 
         ' Index 0 is perimeter, 1 is area and 2 is length. The area entry ends with a space, so
         ' any comparison on its text must include that space.
@@ -376,7 +377,8 @@ Partial Public Class PrimaryDevoirRectangle
         Return Result
     End Function
     ''' <summary>
-    ''' Same as Fill_TreeView, for ListView5, falling back to textfile5.
+    ''' Same as Fill_TreeView, for ListView5, falling back to textfile5, except that a read error
+    ''' is shown in a message box.
     ''' </summary>
     Private Function Fill_TreeView5(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
 
@@ -415,7 +417,7 @@ Partial Public Class PrimaryDevoirRectangle
             Result = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         Return Result
@@ -826,7 +828,8 @@ Partial Public Class PrimaryDevoirRectangle
         Return Result
     End Function
     ''' <summary>
-    ''' Same as Fill_TreeView, for ListView15, falling back to textfile15.
+    ''' Same as Fill_TreeView, for ListView15, falling back to textfile15, except that a read error
+    ''' is shown in a message box.
     ''' </summary>
     Private Function Fill_TreeView15(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
 
@@ -865,7 +868,7 @@ Partial Public Class PrimaryDevoirRectangle
             Result = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         Return Result
