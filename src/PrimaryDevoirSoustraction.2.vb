@@ -13,8 +13,9 @@ Partial Public Class PrimaryDevoirSoustraction
 
     ''' <summary>
     ''' Every list is filled from its text file before any of them is read below, and the reads from
-    ''' MatiereFait onward depend on that order. The Fill results are ignored, so a missing or
-    ''' unreadable file only shows up later as an empty list.
+    ''' MatiereFait onward depend on that order. The Fill results are ignored, except those of the
+    ''' question files that Load reads rows of (Fill_TreeView5 to Fill_TreeView12): these show a
+    ''' missing or unreadable file in a message box, and the form then closes.
     ''' </summary>
     Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The title is the assembly name. The same assignment repeated between the fills sets the
@@ -28,21 +29,21 @@ Partial Public Class PrimaryDevoirSoustraction
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt")
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionAddition.txt")
+        If Not Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionAddition.txt") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView6(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionAdditionN3.txt")
+        If Not Fill_TreeView6(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionAdditionN3.txt") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView7(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionMultiplication.txt")
+        If Not Fill_TreeView7(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionMultiplication.txt") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView8(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionMultiplicationN3.txt")
+        If Not Fill_TreeView8(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionMultiplicationN3.txt") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView9(chemin & "\SYVEBEX\Questionnaire\Devoir\PrimaryQuestionSoustraction.txt")
+        If Not Fill_TreeView9(chemin & "\SYVEBEX\Questionnaire\Devoir\PrimaryQuestionSoustraction.txt") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView10(chemin & "\SYVEBEX\Questionnaire\Devoir\PrimaryQuestionSoustractionN3.txt")
+        If Not Fill_TreeView10(chemin & "\SYVEBEX\Questionnaire\Devoir\PrimaryQuestionSoustractionN3.txt") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView11(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionDivision.txt")
+        If Not Fill_TreeView11(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionDivision.txt") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView12(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionDivisionN3.txt")
+        If Not Fill_TreeView12(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionDivisionN3.txt") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView13(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionChamp.txt")
         Me.Text = My.Application.Info.AssemblyName
@@ -274,6 +275,7 @@ Partial Public Class PrimaryDevoirSoustraction
     ''' Same behaviour as Fill_TreeView, for ListView5, with textfile5 as the fallback. At load it
     ''' receives QuestionAddition.txt, and the list must be non-empty for QuestionAddition to be
     ''' set.
+    ''' Unlike Fill_TreeView, it shows a read error in a message box.
     ''' </summary>
     Private Function Fill_TreeView5(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
 
@@ -308,6 +310,7 @@ Partial Public Class PrimaryDevoirSoustraction
             Success = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
         Return Success
@@ -315,6 +318,7 @@ Partial Public Class PrimaryDevoirSoustraction
     ''' <summary>
     ''' Same behaviour as Fill_TreeView, for ListView6, with textfile6 as the fallback. It is read
     ''' at load through index y.
+    ''' Unlike Fill_TreeView, it shows a read error in a message box.
     ''' </summary>
     Private Function Fill_TreeView6(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
 
@@ -349,6 +353,7 @@ Partial Public Class PrimaryDevoirSoustraction
             Success = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
         Return Success
@@ -356,6 +361,7 @@ Partial Public Class PrimaryDevoirSoustraction
     ''' <summary>
     ''' Same behaviour as Fill_TreeView, for ListView7, with textfile7 as the fallback. It is read
     ''' at load through index z.
+    ''' Unlike Fill_TreeView, it shows a read error in a message box.
     ''' </summary>
     Private Function Fill_TreeView7(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
 
@@ -390,6 +396,7 @@ Partial Public Class PrimaryDevoirSoustraction
             Success = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
         Return Success
@@ -397,6 +404,7 @@ Partial Public Class PrimaryDevoirSoustraction
     ''' <summary>
     ''' Same behaviour as Fill_TreeView, for ListView8, with textfile8 as the fallback. It is read
     ''' at load through index k.
+    ''' Unlike Fill_TreeView, it shows a read error in a message box.
     ''' </summary>
     Private Function Fill_TreeView8(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
 
@@ -431,6 +439,7 @@ Partial Public Class PrimaryDevoirSoustraction
             Success = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
         Return Success
@@ -438,6 +447,7 @@ Partial Public Class PrimaryDevoirSoustraction
     ''' <summary>
     ''' Same behaviour as Fill_TreeView, for ListView9, with textfile9 as the fallback. At load it
     ''' holds the subtraction questions from PrimaryQuestionSoustraction.txt, read through index x.
+    ''' Unlike Fill_TreeView, it shows a read error in a message box.
     ''' </summary>
     Private Function Fill_TreeView9(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
 
@@ -472,6 +482,7 @@ Partial Public Class PrimaryDevoirSoustraction
             Success = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
         Return Success
@@ -479,6 +490,7 @@ Partial Public Class PrimaryDevoirSoustraction
     ''' <summary>
     ''' Same behaviour as Fill_TreeView, for ListView10, with textfile10 as the fallback. At load it
     ''' holds the level 3 subtraction questions, read through index p.
+    ''' Unlike Fill_TreeView, it shows a read error in a message box.
     ''' </summary>
     Private Function Fill_TreeView10(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
 
@@ -513,6 +525,7 @@ Partial Public Class PrimaryDevoirSoustraction
             Success = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
         Return Success
@@ -520,6 +533,7 @@ Partial Public Class PrimaryDevoirSoustraction
     ''' <summary>
     ''' Same behaviour as Fill_TreeView, for ListView11, with textfile11 as the fallback. It is read
     ''' at load through index m.
+    ''' Unlike Fill_TreeView, it shows a read error in a message box.
     ''' </summary>
     Private Function Fill_TreeView11(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
 
@@ -554,6 +568,7 @@ Partial Public Class PrimaryDevoirSoustraction
             Success = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
         Return Success
@@ -561,6 +576,7 @@ Partial Public Class PrimaryDevoirSoustraction
     ''' <summary>
     ''' Same behaviour as Fill_TreeView, for ListView12, with textfile12 as the fallback. It is read
     ''' at load through index n.
+    ''' Unlike Fill_TreeView, it shows a read error in a message box.
     ''' </summary>
     Private Function Fill_TreeView12(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
 
@@ -595,6 +611,7 @@ Partial Public Class PrimaryDevoirSoustraction
             Success = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
         Return Success
