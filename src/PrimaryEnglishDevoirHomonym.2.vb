@@ -15,7 +15,7 @@ Partial Public Class PrimaryEnglishDevoirHomonym
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView4(chemin + "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt", "|") 'Remplir l'intégralité du treeView avec la fonction Fill_treeView4
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView5(chemin + "\SYVEBEX\Questionnaire\Devoir\EnglishQuestionDevoirHomonym.txt", "|") 'Remplir l'intégralité du treeView avec la fonction Fill_treeView5
+        If Not Fill_TreeView5(chemin + "\SYVEBEX\Questionnaire\Devoir\EnglishQuestionDevoirHomonym.txt", "|") Then Me.Close() : Exit Sub 'Remplir l'intégralité du treeView avec la fonction Fill_treeView5
         NiveauFait.Items.Add("Homonyms")
         NiveauFait.Text = NiveauFait.Items.Item(0)
         ImageRater.Visible = False
@@ -242,7 +242,7 @@ Partial Public Class PrimaryEnglishDevoirHomonym
             End If
             bRet = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         Return bRet
     End Function
