@@ -15,7 +15,7 @@ Partial Public Class PrimaryEnglishDevoirPresent
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\EnglishQuestionDevoirPresent.txt", "|")
+        If Not Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\EnglishQuestionDevoirPresent.txt", "|") Then Me.Close() : Exit Sub
 
         NiveauFait.Items.Add("Present tense")
         NiveauFait.Text = NiveauFait.Items.Item(0)
@@ -328,7 +328,7 @@ Partial Public Class PrimaryEnglishDevoirPresent
             End If
             bRetVal = True
         Catch ex As Exception
-            'do nothing
+            MsgBox(ex.Message)
         End Try
         Return bRetVal
     End Function
