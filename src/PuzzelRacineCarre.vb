@@ -183,6 +183,8 @@ Public Class PuzzelRacineCarre
         Button9.Enabled = True
 
         Randomize()
+        ' Draw again while the starting grid already matches the solved grid.
+        Do
         ' Rnd returns a value in [0, 1), so i is 0 to 10 and picks one of the eleven layouts
         ' below.
         i = Int((11 * Rnd()) + 0)
@@ -322,5 +324,6 @@ Public Class PuzzelRacineCarre
             Button8.Text = N8
             Button9.Text = ""
         End If
+        Loop While Button1.Text = N1.ToString And Button2.Text = N2.ToString And Button3.Text = (N1 * N2).ToString And Button4.Text = N4.ToString And Button5.Text = N5.ToString And Button6.Text = (N4 * N5).ToString And Button7.Text = (N1 * N4).ToString And Button8.Text = (N2 * N5).ToString
     End Sub
 End Class
