@@ -23,6 +23,18 @@ Module Module1
     End Sub
 
     ''' <summary>
+    ''' As RemplacerImage, but a picture file moved or deleted since it was chosen leaves the box empty.
+    ''' </summary>
+    Sub AfficherImage(ByVal boite As PictureBox, ByVal fichier As String)
+        Try
+            RemplacerImage(boite, fichier)
+        Catch ex As Exception
+            If boite.Image IsNot Nothing Then boite.Image.Dispose()
+            boite.Image = Nothing
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Moves a game's clock on by one second once a second of real time has passed, whatever the
     ''' interval of the timer that calls it. Seconds and minutes roll over at 60.
     ''' </summary>

@@ -252,11 +252,10 @@ Public Class QuestionnaireC1
             Colonne6.Text = SelectedItem.SubItems(5).Text
             Colonne7.Text = SelectedItem.SubItems(6).Text
             Colonne8.Text = SelectedItem.SubItems(7).Text
-            ' Image.FromFile throws if a path no longer exists, and it keeps the file open while
-            ' the image is shown.
-            Image1.Image = Image.FromFile("" + Colonne3.Text + "")
-            Image2.Image = Image.FromFile("" + Colonne4.Text + "")
-            Image3.Image = Image.FromFile("" + Colonne5.Text + "")
+            ' A picture file moved or deleted since it was chosen leaves its box empty.
+            AfficherImage(Image1, Colonne3.Text)
+            AfficherImage(Image2, Colonne4.Text)
+            AfficherImage(Image3, Colonne5.Text)
 
 
         End If
@@ -320,14 +319,18 @@ Public Class QuestionnaireC1
 
         ' This overwrites the whole file with the rows in list order. Added, edited and removed
         ' rows reach the file only here.
-        Dim sw As StreamWriter = New StreamWriter(textfile1)
+        Dim lignes As New List(Of String)
 
         For Each ite As ListViewItem In ListView1.Items
             ' Fields are joined with an unescaped pipe, so any text holding "|" comes back as
             ' extra fields on the next load.
-            sw.WriteLine(ite.Text & "|" & ite.SubItems(1).Text & "|" & ite.SubItems(2).Text & "|" & ite.SubItems(3).Text & "|" & ite.SubItems(4).Text & "|" & ite.SubItems(5).Text & "|" & ite.SubItems(6).Text & "|" & ite.SubItems(7).Text)
+            lignes.Add(ite.Text & "|" & ite.SubItems(1).Text & "|" & ite.SubItems(2).Text & "|" & ite.SubItems(3).Text & "|" & ite.SubItems(4).Text & "|" & ite.SubItems(5).Text & "|" & ite.SubItems(6).Text & "|" & ite.SubItems(7).Text)
         Next
 
+        Dim sw As StreamWriter = New StreamWriter(textfile1)
+        For Each ligne As String In lignes
+            sw.WriteLine(ligne)
+        Next
         sw.Close()
 
     End Sub
@@ -356,13 +359,13 @@ Public Class QuestionnaireC1
         Colonne8.Text = CStr(Date.Now)
     End Sub
     Private Sub BtnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDelete.Click
-        BtnAdd.Enabled = True
         'Supprime un élément de la liste sur lequel nous avons cliqué.
         If Me.ListView1.SelectedItems.Count > 0 Then
             Dim SelectedItem As ListViewItem = Me.ListView1.SelectedItems.Item(0)
             ' Only the first selected row is removed, even if several rows are selected.
             SelectedItem.Remove()
         End If
+        BtnAdd.Enabled = True
     End Sub
     ''' <summary>
     ''' This runs on a click in the box, not on a text change. Cancelling the dialog leaves the path
