@@ -183,7 +183,7 @@ Public Class QuestionnairePrimaire
         ' Add stays disabled after any selection change until Save, Modifier or Remove enables it
         ' again.
         BtnAdd.Enabled = False
-        If ListView1.SelectedItems.Count > 0 Then
+        If ListView1.SelectedItems.Count > 0 AndAlso ListView1.SelectedItems.Item(0).SubItems.Count >= 8 Then
             Dim item As ListViewItem = ListView1.SelectedItems.Item(0)
             Colonne1.Text = item.Text
             Colonne2.Text = item.SubItems(1).Text
@@ -195,9 +195,9 @@ Public Class QuestionnairePrimaire
             Colonne8.Text = item.SubItems(7).Text
             ' Image.FromFile throws if a path no longer exists, and keeps the file locked while
             ' the image is shown.
-            Image1.Image = Image.FromFile("" & Colonne3.Text & "")
-            Image2.Image = Image.FromFile("" & Colonne4.Text & "")
-            Image3.Image = Image.FromFile("" & Colonne5.Text & "")
+            RemplacerImage(Image1, Colonne3.Text)
+            RemplacerImage(Image2, Colonne4.Text)
+            RemplacerImage(Image3, Colonne5.Text)
         End If
     End Sub
 
@@ -239,15 +239,19 @@ Public Class QuestionnairePrimaire
         BtnAdd.Enabled = True
         ' This overwrites the whole file with the current list. An edit or removal is lost unless
         ' Save is clicked.
-        Dim myTextFile As New StreamWriter(textfile1)
+        Dim lignes As New List(Of String)
         Dim item As ListViewItem
         For Each item In Me.ListView1.Items
             ' Text containing "|" or a line break is written as is, so it splits into extra fields
             ' or lines on the next load.
-            myTextFile.WriteLine(item.Text & "|" & _
+            lignes.Add(item.Text & "|" & _
                     item.SubItems(1).Text & "|" & item.SubItems(2).Text & _
                     "|" & item.SubItems(3).Text & "|" & item.SubItems(4).Text & _
                     "|" & item.SubItems(5).Text & "|" & item.SubItems(6).Text & "|" & item.SubItems(7).Text)
+        Next
+        Dim myTextFile As New StreamWriter(textfile1)
+        For Each ligne As String In lignes
+            myTextFile.WriteLine(ligne)
         Next
         myTextFile.Close()
     End Sub
@@ -296,21 +300,21 @@ Public Class QuestionnairePrimaire
     Private Sub Colonne3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Colonne3.Click
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             Colonne3.Text = OpenFileDialog1.FileName
-            Image1.Image = Image.FromFile("" & Colonne3.Text & "")
+            RemplacerImage(Image1, Colonne3.Text)
         End If
     End Sub
 
     Private Sub Colonne4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Colonne4.Click
         If OpenFileDialog2.ShowDialog = Windows.Forms.DialogResult.OK Then
             Colonne4.Text = OpenFileDialog2.FileName
-            Image2.Image = Image.FromFile("" & Colonne4.Text & "")
+            RemplacerImage(Image2, Colonne4.Text)
         End If
     End Sub
 
     Private Sub Colonne5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Colonne5.Click
         If OpenFileDialog3.ShowDialog = Windows.Forms.DialogResult.OK Then
             Colonne5.Text = OpenFileDialog3.FileName
-            Image3.Image = Image.FromFile("" & Colonne5.Text & "")
+            RemplacerImage(Image3, Colonne5.Text)
         End If
     End Sub
 
