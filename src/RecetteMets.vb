@@ -247,15 +247,15 @@ Public Class RecetteMets
             TempsCuison.Text = item.SubItems(3).Text
             Ingredients.Text = item.SubItems(4).Text
             Preparation.Text = item.SubItems(5).Text
-            Image1.Image = Image.FromFile("" & item.SubItems(6).Text & "")
-            Image2.Image = Image.FromFile("" & item.SubItems(7).Text & "")
-            Image3.Image = Image.FromFile("" & item.SubItems(8).Text & "")
-            ImagePrepa1.Image = Image.FromFile("" & item.SubItems(9).Text & "")
-            ImagePrepa2.Image = Image.FromFile("" & item.SubItems(10).Text & "")
-            ImagePrepa3.Image = Image.FromFile("" & item.SubItems(11).Text & "")
-            ImagePrepa4.Image = Image.FromFile("" & item.SubItems(12).Text & "")
-            ImagePrepa5.Image = Image.FromFile("" & item.SubItems(13).Text & "")
-            ImagePrepa6.Image = Image.FromFile("" & item.SubItems(14).Text & "")
+            RemplacerImage(Image1, item.SubItems(6).Text)
+            RemplacerImage(Image2, item.SubItems(7).Text)
+            RemplacerImage(Image3, item.SubItems(8).Text)
+            RemplacerImage(ImagePrepa1, item.SubItems(9).Text)
+            RemplacerImage(ImagePrepa2, item.SubItems(10).Text)
+            RemplacerImage(ImagePrepa3, item.SubItems(11).Text)
+            RemplacerImage(ImagePrepa4, item.SubItems(12).Text)
+            RemplacerImage(ImagePrepa5, item.SubItems(13).Text)
+            RemplacerImage(ImagePrepa6, item.SubItems(14).Text)
 
         End If
     End Sub
@@ -271,15 +271,15 @@ Public Class RecetteMets
             TempsCuison.Text = item.SubItems(3).Text
             Ingredients.Text = item.SubItems(4).Text
             Preparation.Text = item.SubItems(5).Text
-            Image1.Image = Image.FromFile("" & item.SubItems(6).Text & "")
-            Image2.Image = Image.FromFile("" & item.SubItems(7).Text & "")
-            Image3.Image = Image.FromFile("" & item.SubItems(8).Text & "")
-            ImagePrepa1.Image = Image.FromFile("" & item.SubItems(9).Text & "")
-            ImagePrepa2.Image = Image.FromFile("" & item.SubItems(10).Text & "")
-            ImagePrepa3.Image = Image.FromFile("" & item.SubItems(11).Text & "")
-            ImagePrepa4.Image = Image.FromFile("" & item.SubItems(12).Text & "")
-            ImagePrepa5.Image = Image.FromFile("" & item.SubItems(13).Text & "")
-            ImagePrepa6.Image = Image.FromFile("" & item.SubItems(14).Text & "")
+            RemplacerImage(Image1, item.SubItems(6).Text)
+            RemplacerImage(Image2, item.SubItems(7).Text)
+            RemplacerImage(Image3, item.SubItems(8).Text)
+            RemplacerImage(ImagePrepa1, item.SubItems(9).Text)
+            RemplacerImage(ImagePrepa2, item.SubItems(10).Text)
+            RemplacerImage(ImagePrepa3, item.SubItems(11).Text)
+            RemplacerImage(ImagePrepa4, item.SubItems(12).Text)
+            RemplacerImage(ImagePrepa5, item.SubItems(13).Text)
+            RemplacerImage(ImagePrepa6, item.SubItems(14).Text)
 
         End If
     End Sub
