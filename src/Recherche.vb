@@ -242,9 +242,9 @@ Public Class Recherche
             NameObject.Text = lstitem.SubItems(5).Text
             ' Image.FromFile keeps each picture file locked while it is shown. It throws if the
             ' path is missing or is not an image.
-            Image1.Image = Image.FromFile("" & lstitem.SubItems(2).Text & "")
-            Image2.Image = Image.FromFile("" & lstitem.SubItems(3).Text & "")
-            Image3.Image = Image.FromFile("" & lstitem.SubItems(4).Text & "")
+            RemplacerImage(Image1, lstitem.SubItems(2).Text)
+            RemplacerImage(Image2, lstitem.SubItems(3).Text)
+            RemplacerImage(Image3, lstitem.SubItems(4).Text)
         End If
     End Sub
 
@@ -258,12 +258,12 @@ Public Class Recherche
             lstitem = ListView1.SelectedItems.Item(0)
             NomObjet.Text = lstitem.SubItems(1).Text
             NameObject.Text = lstitem.SubItems(5).Text
-            Image1.Image = Image.FromFile("" & lstitem.SubItems(2).Text & "")
-            Image2.Image = Image.FromFile("" & lstitem.SubItems(3).Text & "")
-            Image3.Image = Image.FromFile("" & lstitem.SubItems(4).Text & "")
+            RemplacerImage(Image1, lstitem.SubItems(2).Text)
+            RemplacerImage(Image2, lstitem.SubItems(3).Text)
+            RemplacerImage(Image3, lstitem.SubItems(4).Text)
 
             Dim monSon As New System.Media.SoundPlayer("" & lstitem.SubItems(6).Text & "")
-            monSon.Play()
+            monSon.PlaySync()
 
             Dim monSonNom As New System.Media.SoundPlayer("" & lstitem.SubItems(7).Text & "")
             monSonNom.Play()
