@@ -290,9 +290,9 @@ Public Class RechercheAutoEcole
             Definition.Text = lvi.SubItems(5).Text
             ' A relative path resolves against the current directory, and a missing or non-image
             ' file throws. FromFile keeps the file open while the image is in use.
-            Me.Image1.Image = System.Drawing.Image.FromFile("" & lvi.SubItems(2).Text & "")
-            Me.Image2.Image = System.Drawing.Image.FromFile("" & lvi.SubItems(3).Text & "")
-            Me.Image3.Image = System.Drawing.Image.FromFile("" & lvi.SubItems(4).Text & "")
+            RemplacerImage(Me.Image1, lvi.SubItems(2).Text)
+            RemplacerImage(Me.Image2, lvi.SubItems(3).Text)
+            RemplacerImage(Me.Image3, lvi.SubItems(4).Text)
 
 
             End If
@@ -310,9 +310,9 @@ Public Class RechercheAutoEcole
 
             Dim lvi As ListViewItem = Me.ListView1.SelectedItems(0)
             Definition.Text = lvi.SubItems(5).Text
-            Me.Image1.Image = System.Drawing.Image.FromFile("" & lvi.SubItems(2).Text & "")
-            Me.Image2.Image = System.Drawing.Image.FromFile("" & lvi.SubItems(3).Text & "")
-            Me.Image3.Image = System.Drawing.Image.FromFile("" & lvi.SubItems(4).Text & "")
+            RemplacerImage(Me.Image1, lvi.SubItems(2).Text)
+            RemplacerImage(Me.Image2, lvi.SubItems(3).Text)
+            RemplacerImage(Me.Image3, lvi.SubItems(4).Text)
 
         End If
     End Sub
