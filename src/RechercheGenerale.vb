@@ -237,9 +237,9 @@ Public Class RechercheGenerale
             Dim objet As ListViewItem
             objet = ListView1.SelectedItems(0)
             Definition.Text = objet.SubItems(5).Text
-            Image1.Image = Image.FromFile("" & objet.SubItems(2).Text & "")
-            Image2.Image = Image.FromFile("" & objet.SubItems(3).Text & "")
-            Image3.Image = Image.FromFile("" & objet.SubItems(4).Text & "")
+            RemplacerImage(Image1, objet.SubItems(2).Text)
+            RemplacerImage(Image2, objet.SubItems(3).Text)
+            RemplacerImage(Image3, objet.SubItems(4).Text)
         End If
     End Sub
 
@@ -253,9 +253,9 @@ Public Class RechercheGenerale
             Definition.Text = objet.SubItems(5).Text
             ' The paths are used as stored in the file, so a relative path resolves against the
             ' current directory.
-            Image1.Image = Image.FromFile("" & objet.SubItems(2).Text & "")
-            Image2.Image = Image.FromFile("" & objet.SubItems(3).Text & "")
-            Image3.Image = Image.FromFile("" & objet.SubItems(4).Text & "")
+            RemplacerImage(Image1, objet.SubItems(2).Text)
+            RemplacerImage(Image2, objet.SubItems(3).Text)
+            RemplacerImage(Image3, objet.SubItems(4).Text)
         End If
     End Sub
 
