@@ -218,9 +218,9 @@ Public Class RecherchePartenaire
 
             ' Image.FromFile throws on an empty or missing path and keeps the file open while the
             ' image is in use.
-            Image1.Image = Image.FromFile("" & item.SubItems(2).Text & "")
-            Image2.Image = Image.FromFile("" & item.SubItems(3).Text & "")
-            Image3.Image = Image.FromFile("" & item.SubItems(4).Text & "")
+            RemplacerImage(Image1, item.SubItems(2).Text)
+            RemplacerImage(Image2, item.SubItems(3).Text)
+            RemplacerImage(Image3, item.SubItems(4).Text)
 
         End If
     End Sub
@@ -233,9 +233,9 @@ Public Class RecherchePartenaire
 
             Definition.Text = item.SubItems(5).Text
 
-            Image1.Image = Image.FromFile("" & item.SubItems(2).Text & "")
-            Image2.Image = Image.FromFile("" & item.SubItems(3).Text & "")
-            Image3.Image = Image.FromFile("" & item.SubItems(4).Text & "")
+            RemplacerImage(Image1, item.SubItems(2).Text)
+            RemplacerImage(Image2, item.SubItems(3).Text)
+            RemplacerImage(Image3, item.SubItems(4).Text)
 
         End If
     End Sub
