@@ -58,11 +58,21 @@ Public Class RegionCameroun
 
 
     ''' <summary>
-    ''' Starts a new question: it resets the countdown, hides the previous result and overlay, then
-    ''' draws a region at random.
+    ''' Starts a new question: it clears the radio buttons, resets the countdown, hides the previous
+    ''' result and overlay, then draws a region at random.
     ''' </summary>
     Private Sub BtnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
         BtnSuivant.Text = "Suivant"
+        ChkExtremeNord.Checked = False
+        ChkNord.Checked = False
+        ChkSudOuest.Checked = False
+        ChkAdamaoua.Checked = False
+        ChkOuest.Checked = False
+        ChkNordOuest.Checked = False
+        ChkLittoral.Checked = False
+        ChkCentre.Checked = False
+        ChkSud.Checked = False
+        ChkEst.Checked = False
 
         ' Tick events run on the UI thread only after this handler returns, so the first tick
         ' still sees Chrono set to "30". If the timer is already running, Start does not restart
@@ -152,9 +162,11 @@ Public Class RegionCameroun
     ''' <summary>
     ''' CheckedChanged fires for the button that gains the check and for the one that loses it. Only
     ''' the button being checked, with the matching key, takes the correct branch; the one losing
-    ''' its check runs the Else branch. Any call stops the countdown.
+    ''' its check runs the Else branch. Once the time is up (Chrono at 0) a call does nothing; any
+    ''' other call stops the countdown.
     ''' </summary>
     Private Sub ChkExtremeNord_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkExtremeNord.CheckedChanged
+        If Chrono.Text = "0" Then Exit Sub
         Timer1.Stop()
         Info1.Visible = True
         ' The key must match the string set in BtnSuivant_Click exactly.
@@ -191,6 +203,7 @@ Public Class RegionCameroun
     ''' change.
     ''' </summary>
     Private Sub ChkNord_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkNord.CheckedChanged
+        If Chrono.Text = "0" Then Exit Sub
         Timer1.Stop()
         Info1.Visible = True
         If Tampon1.Text = "Nord" And ChkNord.Checked = True Then
@@ -220,6 +233,7 @@ Public Class RegionCameroun
     End Sub
 
     Private Sub ChkSudOuest_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkSudOuest.CheckedChanged
+        If Chrono.Text = "0" Then Exit Sub
         Timer1.Stop()
         Info1.Visible = True
 
@@ -248,6 +262,7 @@ Public Class RegionCameroun
     End Sub
 
     Private Sub ChkAdamaoua_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkAdamaoua.CheckedChanged
+        If Chrono.Text = "0" Then Exit Sub
         Timer1.Stop()
         Info1.Visible = True
 
@@ -278,6 +293,7 @@ Public Class RegionCameroun
     End Sub
 
     Private Sub ChkOuest_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkOuest.CheckedChanged
+        If Chrono.Text = "0" Then Exit Sub
         Timer1.Stop()
         Info1.Visible = True
 
@@ -307,6 +323,7 @@ Public Class RegionCameroun
     End Sub
 
     Private Sub ChkNordOuest_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkNordOuest.CheckedChanged
+        If Chrono.Text = "0" Then Exit Sub
         Timer1.Stop()
         Info1.Visible = True
 
@@ -336,6 +353,7 @@ Public Class RegionCameroun
     End Sub
 
     Private Sub ChkLittoral_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkLittoral.CheckedChanged
+        If Chrono.Text = "0" Then Exit Sub
         Timer1.Stop()
         Info1.Visible = True
 
@@ -365,6 +383,7 @@ Public Class RegionCameroun
     End Sub
 
     Private Sub ChkCentre_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkCentre.CheckedChanged
+        If Chrono.Text = "0" Then Exit Sub
         Timer1.Stop()
         Info1.Visible = True
 
@@ -394,6 +413,7 @@ Public Class RegionCameroun
     End Sub
 
     Private Sub ChkSud_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkSud.CheckedChanged
+        If Chrono.Text = "0" Then Exit Sub
         Timer1.Stop()
         Info1.Visible = True
 
@@ -423,6 +443,7 @@ Public Class RegionCameroun
     End Sub
 
     Private Sub ChkEst_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkEst.CheckedChanged
+        If Chrono.Text = "0" Then Exit Sub
         Timer1.Stop()
         Info1.Visible = True
 
