@@ -421,4 +421,26 @@ Public Class DevoirPrimaryRuleTests
         End Try
     End Sub
 
+    ''' <summary>A question file missing when the form opens: the form says which, closes, and the program goes on.</summary>
+    <Theory>
+    <InlineData("BtnRectanglePrimaire", "PrimaryQuestionRectangle.txt", "PrimaryDevoirRectangle")>
+    <InlineData("BtnPronomPrimaire", "QuestionPronom.txt", "PrimaryDevoirPronom")>
+    Public Sub AMissingQuestionFileIsReportedAndTheMenuStays(ByVal button As String, ByVal questions As String, ByVal typeName As String)
+        Dim copy = (Data & "Questionnaire\Devoir\" & questions).Replace("\"c, "/"c)
+        IO.File.Move(copy, copy & ".away")
+        Try
+            AnswerMessageBoxes()
+            Dim primary = Open(WindowsApplication1.My.MyProject.Forms.InterfacePrimary)
+            Click(primary, "BtnDevoirPrimary")
+            Dim menu = OpenForm(Of InterfaceDevoirPrimary)()
+            Click(menu, button)
+            Assert.Contains(Messages, Function(m) m.Contains(questions))
+            Assert.False(menu.IsDisposed)
+            Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(f) f.Visible AndAlso f.GetType().Name = typeName)
+        Finally
+            IO.File.Move(copy & ".away", copy)
+        End Try
+        OpenExercise(button, typeName)
+    End Sub
+
 End Class
