@@ -199,6 +199,8 @@ Public Class PAPuzzelRacineCarre
         Button9.Enabled = True
 
         Randomize()
+        ' Draw again while the starting grid already matches the solved grid.
+        Do
 
         ' Rnd returns values in [0, 1), so i is 0 to 10, one per layout below, and N1 and N4 are 0
         ' to 9.
@@ -363,6 +365,7 @@ Public Class PAPuzzelRacineCarre
             Button9.Text = ""
 
         End If
+        Loop While Button1.Text = N1.ToString And Button2.Text = N2.ToString And Button3.Text = (N1 * N2).ToString And Button4.Text = N4.ToString And Button5.Text = N5.ToString And Button6.Text = (N4 * N5).ToString And Button7.Text = (N1 * N4).ToString And Button8.Text = (N2 * N5).ToString
 
 
     End Sub
