@@ -203,6 +203,8 @@ Public Class PAPuzzelAdditions
         ' Randomize seeds Rnd from the system timer. i ranges from 0 to 10, one value for each
         ' layout below. N1, N2, N4 and N5 range from 0 to 9, so the sums range from 0 to 18.
         Randomize()
+        ' Draw again while the starting grid already matches the solved grid.
+        Do
 
         '-----les Numeros à utiliser pour la génération aléatoire
         i = Int((11 * Rnd) + 0)
@@ -218,8 +220,7 @@ Public Class PAPuzzelAdditions
         N8 = N2 + N5
       
         ' Each branch is a fixed arrangement of the eight values, and Button9 is always left
-        ' empty. When all four drawn numbers are 0, every cell shows 0, and the first tick already
-        ' counts the grid as found.
+        ' empty.
         If i = 0 Then
             Button1.Text = N8
             Button2.Text = N7
@@ -343,6 +344,7 @@ Public Class PAPuzzelAdditions
             Button9.Text = ""
 
         End If
+        Loop While Button1.Text = N1.ToString And Button2.Text = N2.ToString And Button3.Text = (N1 + N2).ToString And Button4.Text = N4.ToString And Button5.Text = N5.ToString And Button6.Text = (N4 + N5).ToString And Button7.Text = (N1 + N4).ToString And Button8.Text = (N2 + N5).ToString
 
     End Sub
 End Class
