@@ -359,6 +359,22 @@ Public Class GamesArcadeTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub ANumberPuzzleNeverStartsSolved()
+        ' About one draw in twelve of the square-root puzzle deals a solved grid (0 or 1, or a layout whose swapped tiles are equal).
+        For Each f In New Form() {Via(Of PuzzelRacineCarre)(Primaire, "Maths_Primaire", 7), Via(Of PAPuzzelRacineCarre)(Primary, "MathsPrimary", 18), Via(Of PAPuzzelAdditions)(Primary, "MathsPrimary", 17)}
+            For game = 1 To 300
+                Click(f, "BtnCommencer")
+                Tick(f, "Timer1")
+                Assert.False(Shown(f, "ImageTrouver"), f.Name & " was found before any move, game " & game)
+                ' The time runs out, which shows Play again.
+                Ctl(f, "Chrono").Text = "1"
+                Tick(f, "Timer1")
+            Next
+            Shut(f)
+        Next
+    End Sub
+
 End Class
 
 Public Class GamesWordTests
