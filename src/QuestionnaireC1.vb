@@ -108,7 +108,7 @@ Public Class QuestionnaireC1
                     If sBuffer IsNot Nothing Then
 
                         ' Every line must split into eight fields. Shorter rows load, but
-                        ' selecting or modifying them throws when SubItems(7) is read.
+                        ' selecting one fills nothing, and modifying or saving it throws.
                         columns = sBuffer.Split(CChar(sSeperator))
 
                         item = New ListViewItem(columns)
@@ -241,7 +241,7 @@ Public Class QuestionnaireC1
     ''' </summary>
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
         BtnAdd.Enabled = False
-        If Me.ListView1.SelectedItems.Count > 0 Then
+        If Me.ListView1.SelectedItems.Count > 0 AndAlso Me.ListView1.SelectedItems.Item(0).SubItems.Count >= 8 Then
             Dim SelectedItem As ListViewItem = Me.ListView1.SelectedItems.Item(0)
 
             Colonne1.Text = SelectedItem.Text
@@ -377,7 +377,7 @@ Public Class QuestionnaireC1
             'Je lie le résultat de ma boite de dialogue à ma textebox1.
             Colonne3.Text = OpenFileDialog1.FileName
 
-            Image1.Image = Image.FromFile("" + Colonne3.Text + "")
+            RemplacerImage(Image1, Colonne3.Text)
         End If
     End Sub
     Private Sub Colonne4_TextChanged(sender As Object, e As EventArgs) Handles Colonne4.Click
@@ -386,7 +386,7 @@ Public Class QuestionnaireC1
             'Je lie le résultat de ma boite de dialogue à ma textebox1.
             Colonne4.Text = OpenFileDialog2.FileName
 
-            Image2.Image = Image.FromFile("" + Colonne4.Text + "")
+            RemplacerImage(Image2, Colonne4.Text)
         End If
     End Sub
     Private Sub Colonne5_TextChanged(sender As Object, e As EventArgs) Handles Colonne5.Click
@@ -397,7 +397,7 @@ Public Class QuestionnaireC1
             'Je lie le résultat de ma boite de dialogue à ma textebox1.
             Colonne5.Text = OpenFileDialog3.FileName
 
-            Image3.Image = Image.FromFile("" + Colonne5.Text + "")
+            RemplacerImage(Image3, Colonne5.Text)
         End If
     End Sub
 
