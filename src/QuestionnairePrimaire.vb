@@ -98,8 +98,8 @@ Public Class QuestionnairePrimaire
                     line = in_file.ReadLine
                     If Not (line Is Nothing) Then
                         ' Each line must give eight fields in column order. A field containing "|"
-                        ' shifts the later columns. A short line makes the SubItems indexes in
-                        ' selection, Modifier and Save throw.
+                        ' shifts the later columns. A short line fills nothing when selected,
+                        ' and makes the SubItems indexes in Modifier and Save throw.
                         sArray = line.Split(sSeperator)
                         lvi = New ListViewItem(sArray)
 
@@ -193,11 +193,10 @@ Public Class QuestionnairePrimaire
             Colonne6.Text = item.SubItems(5).Text
             Colonne7.Text = item.SubItems(6).Text
             Colonne8.Text = item.SubItems(7).Text
-            ' Image.FromFile throws if a path no longer exists, and keeps the file locked while
-            ' the image is shown.
-            RemplacerImage(Image1, Colonne3.Text)
-            RemplacerImage(Image2, Colonne4.Text)
-            RemplacerImage(Image3, Colonne5.Text)
+            ' A picture file moved or deleted since it was chosen leaves its box empty.
+            AfficherImage(Image1, Colonne3.Text)
+            AfficherImage(Image2, Colonne4.Text)
+            AfficherImage(Image3, Colonne5.Text)
         End If
     End Sub
 
@@ -285,12 +284,12 @@ Public Class QuestionnairePrimaire
     End Sub
 
     Private Sub BtnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDelete.Click
-        BtnAdd.Enabled = True
         If ListView1.SelectedItems.Count > 0 Then
             Dim lstitm As ListViewItem = ListView1.SelectedItems.Item(0)
             ' Only the first selected row is removed.
             lstitm.Remove()
         End If
+        BtnAdd.Enabled = True
     End Sub
 
     ''' <summary>
