@@ -104,11 +104,15 @@ End Function
 
     Private Sub BtnSave_Click2(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnSave2.Click
         ' Overwrites the whole file with the current grid.
-        Dim myWriter As New StreamWriter(textfile1)
+        Dim lignes As New List(Of String)
         For Each Items As ListViewItem In Me.ListView1.Items
             ' Writes the three columns in the order the loader splits them. A "|" typed into a
             ' field produces extra columns on the next load.
-            myWriter.WriteLine(Items.Text + "|" + Items.SubItems(1).Text + "|" + Items.SubItems(2).Text)
+            lignes.Add(Items.Text + "|" + Items.SubItems(1).Text + "|" + Items.SubItems(2).Text)
+        Next
+        Dim myWriter As New StreamWriter(textfile1)
+        For Each ligne As String In lignes
+            myWriter.WriteLine(ligne)
         Next
         myWriter.Close()
 
