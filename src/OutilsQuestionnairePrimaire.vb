@@ -137,11 +137,15 @@ Public Class OutilsQuestionnairePrimaire
 
         ' This overwrites the whole file in list order. A "|" typed in a field adds extra columns
         ' when the file is reloaded.
-        Dim writer As New StreamWriter(textfile1)
+        Dim lignes As New List(Of String)
         Dim item As ListViewItem
         'boucle p ecrire dans le fichier
         For Each item In ListView1.Items
-            writer.WriteLine(item.Text & "|" & item.SubItems(1).Text & "|" & item.SubItems(2).Text)
+            lignes.Add(item.Text & "|" & item.SubItems(1).Text & "|" & item.SubItems(2).Text)
+        Next
+        Dim writer As New StreamWriter(textfile1)
+        For Each ligne As String In lignes
+            writer.WriteLine(ligne)
         Next
         writer.Close()
     End Sub
