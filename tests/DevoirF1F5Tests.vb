@@ -259,6 +259,28 @@ Public Class QuestionnaireC1Bank
         Click(tools, "BtnSave2")
         Assert.StartsWith("Loupe|", File.ReadAllLines(Folder & "OutilsQuestionnaireC1.txt")(0))
     End Sub
+
+    <Fact>
+    Public Sub AQuestionTypedOnTwoLinesLeavesTheBankWholeAtTheNextSave()
+        AnswerMessageBoxes()
+        Click(Open(WindowsApplication1.My.MyProject.Forms.InterfaceQuestionnaire), "BtnOutilQuestionnaire")
+        Dim menu = OpenForm(Of InterfaceQuestionnaireC1)()
+        Click(menu, "BtnQuestionnaire")
+        Dim bank = OpenForm(Of QuestionnaireC1)()
+        Dim before = File.ReadAllLines(Folder & "QuestionnaireC1.txt")
+        Type(bank, "Colonne1", "Quelle est la capitale" & vbCrLf & "du Cameroun ?")
+        Type(bank, "Colonne2", "Yaoundé")
+        Click(bank, "BtnAdd")
+        Click(bank, "BtnSave")
+        Dim saved = File.ReadAllLines(Folder & "QuestionnaireC1.txt")
+        Shut(bank)
+        Click(menu, "BtnQuestionnaire")
+        ' The question comes back as two rows, one of them short: Save may refuse it, but not at the cost of the bank.
+        Record.Exception(Sub() Click(OpenForm(Of QuestionnaireC1)(), "BtnSave"))
+        Dim after = File.ReadAllLines(Folder & "QuestionnaireC1.txt")
+        File.WriteAllLines(Folder & "QuestionnaireC1.txt", before)
+        Assert.Equal(saved, after)
+    End Sub
 End Class
 
 ''' <summary>Nursery homework: a sum or a difference marked right and wrong, each logged with its answers encrypted; the teacher's review shows them.</summary>
