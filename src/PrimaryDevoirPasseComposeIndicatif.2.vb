@@ -51,8 +51,8 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
 
         Me.Text = My.Application.Info.AssemblyName ' récupérer le nom du programme et le projet pour le centralition du titre de la form
         ' The five files must be read before the lookups at the end of this method, which index
-        ' into the lists they fill. The Boolean results are not checked, so a file that fails to
-        ' load leaves its list empty, and the later index lookups then throw.
+        ' into the lists they fill. Only the question file's result is checked: without it the form
+        ' closes; another file that fails to load leaves its list empty, and the lookups then throw.
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|")  'appelle de la fonction du listview
         Me.Text = My.Application.Info.AssemblyName ' récupérer le nom du programme et le projet pour le centralition du titre de la form
         Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt", "|")  'appelle de la fonction du listview
@@ -61,7 +61,10 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
         Me.Text = My.Application.Info.AssemblyName ' récupérer le nom du programme et le projet pour le centralition du titre de la form
         Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt", "|")  'appelle de la fonction du listview
         Me.Text = My.Application.Info.AssemblyName ' récupérer le nom du programme et le projet pour le centralition du titre de la form
-        Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionPasseComposeIndicatif.txt", "|")  'appelle de la fonction du listview
+        If Not Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionPasseComposeIndicatif.txt", "|") Then  'appelle de la fonction du listview
+            Me.Close()
+            Exit Sub
+        End If
 
 
         ' The order of these entries gives the SelectedIndex values 0 to 4 tested in
@@ -115,7 +118,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
                                     ByVal Optional sSeperator As String = "|") As Boolean
 
         ' Reads the file one line at a time into ListView5, one row per line. Returns True when
-        ' the reading finishes. Any exception is caught and discarded, and the function then
+        ' the reading finishes. Any exception is caught and shown, and the function then
         ' returns False, leaving whatever rows were already added.
         Dim sBuffer As String()                                                 ' déclaration de la variable 
 
@@ -162,7 +165,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
             bRetVal = True
 
         Catch ex As Exception                                               ' indique s'il y a erreur
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
         Return bRetVal
