@@ -53,7 +53,10 @@ Partial Public Class PrimaryDevoirPronom
         Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Devoir\OptionResultat.txt", "|")
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionPronom.txt", "|")
+        If Not Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Devoir\QuestionPronom.txt", "|") Then
+            Me.Close()
+            Exit Sub
+        End If
 
         NiveauFait.Items.Add("Les Pronoms personnels")
 
@@ -246,6 +249,7 @@ Partial Public Class PrimaryDevoirPronom
             End If
             bSuccess = True
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
         Return bSuccess
