@@ -358,7 +358,7 @@ Partial Public Class DevoirQuestionnaireC1
 
 
             Dim tab_Ligne() As String = Split(ligne, "|")
-            If tab_Ligne(5).ToLower.Contains(NiveauFait.Text.ToLower) Then
+            If tab_Ligne.Length >= 8 AndAlso tab_Ligne(5).ToLower.Contains(NiveauFait.Text.ToLower) Then
 
                 QuestionnaireC1 = New ListViewItem
                 QuestionnaireC1.Text = tab_Ligne(0)
@@ -387,9 +387,9 @@ Partial Public Class DevoirQuestionnaireC1
 
                 OperationFait.Text = QuestionnaireC1.SubItems(0).Text
                 Tampon1Ok.Text = QuestionnaireC1.SubItems(1).Text
-                Image1.Image = Image.FromFile("" & QuestionnaireC1.SubItems(2).Text & "")
-                Image2.Image = Image.FromFile("" & QuestionnaireC1.SubItems(3).Text & "")
-                Image3.Image = Image.FromFile("" & QuestionnaireC1.SubItems(4).Text & "")
+                AfficherImage(Image1, QuestionnaireC1.SubItems(2).Text)
+                AfficherImage(Image2, QuestionnaireC1.SubItems(3).Text)
+                AfficherImage(Image3, QuestionnaireC1.SubItems(4).Text)
 
 
             End If
@@ -615,9 +615,9 @@ Partial Public Class DevoirQuestionnaireC1
 
         OperationFait.Text = QuestionnaireC1.SubItems(0).Text
         Tampon1Ok.Text = QuestionnaireC1.SubItems(1).Text
-        Image1.Image = Image.FromFile("" & QuestionnaireC1.SubItems(2).Text & "")
-        Image2.Image = Image.FromFile("" & QuestionnaireC1.SubItems(3).Text & "")
-        Image3.Image = Image.FromFile("" & QuestionnaireC1.SubItems(4).Text & "")
+        AfficherImage(Image1, QuestionnaireC1.SubItems(2).Text)
+        AfficherImage(Image2, QuestionnaireC1.SubItems(3).Text)
+        AfficherImage(Image3, QuestionnaireC1.SubItems(4).Text)
 
         ImageRater.Visible = False
         ImageTrouver.Visible = False
