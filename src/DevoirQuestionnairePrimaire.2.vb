@@ -325,7 +325,7 @@ Partial Public Class DevoirQuestionnairePrimaire
         ListView6.Items.Clear()
         For Each txt As String In Questionnaire1
             Dim part As String() = Split(txt, "|")
-            If part(5).ToLower.Contains(NiveauFait.Text.ToLower) Then
+            If part.Length >= 8 AndAlso part(5).ToLower.Contains(NiveauFait.Text.ToLower) Then
 
 
                 Questionnaire = New ListViewItem
@@ -350,9 +350,9 @@ Partial Public Class DevoirQuestionnairePrimaire
                 Questionnaire = ListView6.Items.Item(z)
                 OperationFait.Text = Questionnaire.SubItems(0).Text
                 Tampon1Ok.Text = Questionnaire.SubItems(1).Text
-                RemplacerImage(Image1, "" & Questionnaire.SubItems(2).Text & "")
-                RemplacerImage(Image2, "" & Questionnaire.SubItems(3).Text & "")
-                RemplacerImage(Image3, "" & Questionnaire.SubItems(4).Text & "")
+                AfficherImage(Image1, Questionnaire.SubItems(2).Text)
+                AfficherImage(Image2, Questionnaire.SubItems(3).Text)
+                AfficherImage(Image3, Questionnaire.SubItems(4).Text)
             End If
 
         Next
@@ -533,9 +533,9 @@ Partial Public Class DevoirQuestionnairePrimaire
 
 
         Tampon1Ok.Text = Questionnaire.SubItems(1).Text
-        RemplacerImage(Image1, "" & Questionnaire.SubItems(2).Text & "")
-        RemplacerImage(Image2, "" & Questionnaire.SubItems(3).Text & "")
-        RemplacerImage(Image3, "" & Questionnaire.SubItems(4).Text & "")
+        AfficherImage(Image1, Questionnaire.SubItems(2).Text)
+        AfficherImage(Image2, Questionnaire.SubItems(3).Text)
+        AfficherImage(Image3, Questionnaire.SubItems(4).Text)
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False
