@@ -261,7 +261,7 @@ Public Class QuestionnaireC1Bank
     End Sub
 
     <Fact>
-    Public Sub AQuestionTypedOnTwoLinesLeavesTheBankWholeAtTheNextSave()
+    Public Sub AQuestionTypedOnTwoLinesBreaksNeitherTheBankNorTheHomework()
         AnswerMessageBoxes()
         Click(Open(WindowsApplication1.My.MyProject.Forms.InterfaceQuestionnaire), "BtnOutilQuestionnaire")
         Dim menu = OpenForm(Of InterfaceQuestionnaireC1)()
@@ -278,8 +278,15 @@ Public Class QuestionnaireC1Bank
         ' The question comes back as two rows, one of them short: Save may refuse it, but not at the cost of the bank.
         Record.Exception(Sub() Click(OpenForm(Of QuestionnaireC1)(), "BtnSave"))
         Dim after = File.ReadAllLines(Folder & "QuestionnaireC1.txt")
+        ' The homework passes over the short row when it gathers a subject's questions.
+        Click(menu, "BtnDevoirQuestionnaire")
+        Dim homework = OpenForm(Of DevoirQuestionnaireC1)()
+        Dim failure = Record.Exception(Sub() Pick(homework, "NiveauFait", "Chimie"))
+        Dim asked = Ctl(homework, "OperationFait").Text
         File.WriteAllLines(Folder & "QuestionnaireC1.txt", before)
         Assert.Equal(saved, after)
+        Assert.Null(failure)
+        Assert.Equal("Quelle est la formule de l'eau ?", asked)
     End Sub
 End Class
 
