@@ -98,8 +98,8 @@ Public Class QuestionnairePrimaire
                     line = in_file.ReadLine
                     If Not (line Is Nothing) Then
                         ' Each line must give eight fields in column order. A field containing "|"
-                        ' shifts the later columns. A short line makes the SubItems indexes in
-                        ' selection, Modifier and Save throw.
+                        ' shifts the later columns. A short line fills nothing when selected,
+                        ' and makes the SubItems indexes in Modifier and Save throw.
                         sArray = line.Split(sSeperator)
                         lvi = New ListViewItem(sArray)
 
@@ -183,7 +183,7 @@ Public Class QuestionnairePrimaire
         ' Add stays disabled after any selection change until Save, Modifier or Remove enables it
         ' again.
         BtnAdd.Enabled = False
-        If ListView1.SelectedItems.Count > 0 Then
+        If ListView1.SelectedItems.Count > 0 AndAlso ListView1.SelectedItems.Item(0).SubItems.Count >= 8 Then
             Dim item As ListViewItem = ListView1.SelectedItems.Item(0)
             Colonne1.Text = item.Text
             Colonne2.Text = item.SubItems(1).Text
@@ -193,11 +193,10 @@ Public Class QuestionnairePrimaire
             Colonne6.Text = item.SubItems(5).Text
             Colonne7.Text = item.SubItems(6).Text
             Colonne8.Text = item.SubItems(7).Text
-            ' Image.FromFile throws if a path no longer exists, and keeps the file locked while
-            ' the image is shown.
-            Image1.Image = Image.FromFile("" & Colonne3.Text & "")
-            Image2.Image = Image.FromFile("" & Colonne4.Text & "")
-            Image3.Image = Image.FromFile("" & Colonne5.Text & "")
+            ' A picture file moved or deleted since it was chosen leaves its box empty.
+            AfficherImage(Image1, Colonne3.Text)
+            AfficherImage(Image2, Colonne4.Text)
+            AfficherImage(Image3, Colonne5.Text)
         End If
     End Sub
 
@@ -239,15 +238,19 @@ Public Class QuestionnairePrimaire
         BtnAdd.Enabled = True
         ' This overwrites the whole file with the current list. An edit or removal is lost unless
         ' Save is clicked.
-        Dim myTextFile As New StreamWriter(textfile1)
+        Dim lignes As New List(Of String)
         Dim item As ListViewItem
         For Each item In Me.ListView1.Items
             ' Text containing "|" or a line break is written as is, so it splits into extra fields
             ' or lines on the next load.
-            myTextFile.WriteLine(item.Text & "|" & _
+            lignes.Add(item.Text & "|" & _
                     item.SubItems(1).Text & "|" & item.SubItems(2).Text & _
                     "|" & item.SubItems(3).Text & "|" & item.SubItems(4).Text & _
                     "|" & item.SubItems(5).Text & "|" & item.SubItems(6).Text & "|" & item.SubItems(7).Text)
+        Next
+        Dim myTextFile As New StreamWriter(textfile1)
+        For Each ligne As String In lignes
+            myTextFile.WriteLine(ligne)
         Next
         myTextFile.Close()
     End Sub
@@ -281,12 +284,12 @@ Public Class QuestionnairePrimaire
     End Sub
 
     Private Sub BtnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDelete.Click
-        BtnAdd.Enabled = True
         If ListView1.SelectedItems.Count > 0 Then
             Dim lstitm As ListViewItem = ListView1.SelectedItems.Item(0)
             ' Only the first selected row is removed.
             lstitm.Remove()
         End If
+        BtnAdd.Enabled = True
     End Sub
 
     ''' <summary>
@@ -296,21 +299,21 @@ Public Class QuestionnairePrimaire
     Private Sub Colonne3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Colonne3.Click
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             Colonne3.Text = OpenFileDialog1.FileName
-            Image1.Image = Image.FromFile("" & Colonne3.Text & "")
+            RemplacerImage(Image1, Colonne3.Text)
         End If
     End Sub
 
     Private Sub Colonne4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Colonne4.Click
         If OpenFileDialog2.ShowDialog = Windows.Forms.DialogResult.OK Then
             Colonne4.Text = OpenFileDialog2.FileName
-            Image2.Image = Image.FromFile("" & Colonne4.Text & "")
+            RemplacerImage(Image2, Colonne4.Text)
         End If
     End Sub
 
     Private Sub Colonne5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Colonne5.Click
         If OpenFileDialog3.ShowDialog = Windows.Forms.DialogResult.OK Then
             Colonne5.Text = OpenFileDialog3.FileName
-            Image3.Image = Image.FromFile("" & Colonne5.Text & "")
+            RemplacerImage(Image3, Colonne5.Text)
         End If
     End Sub
 
