@@ -110,11 +110,7 @@ End Function
             ' field produces extra columns on the next load.
             lignes.Add(Items.Text + "|" + Items.SubItems(1).Text + "|" + Items.SubItems(2).Text)
         Next
-        Dim myWriter As New StreamWriter(textfile1)
-        For Each ligne As String In lignes
-            myWriter.WriteLine(ligne)
-        Next
-        myWriter.Close()
+        File.WriteAllLines(textfile1, lignes)
 
     End Sub
     Private Sub BtnDelete_Click2(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnDelete2.Click

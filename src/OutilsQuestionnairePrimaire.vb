@@ -139,15 +139,11 @@ Public Class OutilsQuestionnairePrimaire
         ' when the file is reloaded.
         Dim lignes As New List(Of String)
         Dim item As ListViewItem
-        'boucle p ecrire dans le fichier
+        'boucle p preparer les lignes du fichier
         For Each item In ListView1.Items
             lignes.Add(item.Text & "|" & item.SubItems(1).Text & "|" & item.SubItems(2).Text)
         Next
-        Dim writer As New StreamWriter(textfile1)
-        For Each ligne As String In lignes
-            writer.WriteLine(ligne)
-        Next
-        writer.Close()
+        File.WriteAllLines(textfile1, lignes)
     End Sub
     'suppression
     Private Sub BtnDelete_Click2(sender As Object, e As EventArgs) Handles BtnDelete2.Click

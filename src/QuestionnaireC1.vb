@@ -327,11 +327,7 @@ Public Class QuestionnaireC1
             lignes.Add(ite.Text & "|" & ite.SubItems(1).Text & "|" & ite.SubItems(2).Text & "|" & ite.SubItems(3).Text & "|" & ite.SubItems(4).Text & "|" & ite.SubItems(5).Text & "|" & ite.SubItems(6).Text & "|" & ite.SubItems(7).Text)
         Next
 
-        Dim sw As StreamWriter = New StreamWriter(textfile1)
-        For Each ligne As String In lignes
-            sw.WriteLine(ligne)
-        Next
-        sw.Close()
+        File.WriteAllLines(textfile1, lignes)
 
     End Sub
     Private Sub BtnModifier_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnModifier.Click

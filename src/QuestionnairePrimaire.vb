@@ -248,11 +248,7 @@ Public Class QuestionnairePrimaire
                     "|" & item.SubItems(3).Text & "|" & item.SubItems(4).Text & _
                     "|" & item.SubItems(5).Text & "|" & item.SubItems(6).Text & "|" & item.SubItems(7).Text)
         Next
-        Dim myTextFile As New StreamWriter(textfile1)
-        For Each ligne As String In lignes
-            myTextFile.WriteLine(ligne)
-        Next
-        myTextFile.Close()
+        File.WriteAllLines(textfile1, lignes)
     End Sub
 
     ''' <summary>
