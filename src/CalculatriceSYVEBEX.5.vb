@@ -159,7 +159,7 @@ Partial Public Class CalculatriceSYVEBEX
             Enoncer.Text = "Donne les dimensions nécessaires"
             ' Needs ImageFormule.txt to hold at least 12 lines, or Items(11) throws. A missing or
             ' unreadable image file makes Image.FromFile throw. Neither case is caught here.
-            Figure.Visible = True : RemplacerImage(Figure, "" + ListView1.Items(11).SubItems(0).Text + "")
+            Figure.Visible = True : RemplacerImage(Figure, ListView1.Items(11).SubItems(0).Text)
             Entree1.Text = "BC" : Entree2.Text = "AC" : Entree3.Text = "AB" : Entree4.Text = "AD" : Entree5.Text = "" : Entree6.Text = "" : Entree7.Text = ""
 
         End If
@@ -178,7 +178,7 @@ Partial Public Class CalculatriceSYVEBEX
             Enoncer.Text = "Donne les dimensions nécessaires"
             ' Uses the second field of row 13, so that line of ImageFormule.txt needs at least two
             ' '|'-separated fields.
-            Figure.Visible = True : RemplacerImage(Figure, "" + ListView1.Items(13).SubItems(1).Text + "")
+            Figure.Visible = True : RemplacerImage(Figure, ListView1.Items(13).SubItems(1).Text)
 
         End If
 
@@ -308,91 +308,91 @@ Partial Public Class CalculatriceSYVEBEX
             Enoncer.Text = "Donne les dimensions nécessaires"
             ' Only the first field of each ListView2 row is used as the image path. Image.FromFile
             ' throws on a missing or unreadable file, and nothing here catches it.
-            Figure.Visible = True : RemplacerImage(Figure, "" + ListView2.Items(0).SubItems(0).Text + "")
+            Figure.Visible = True : RemplacerImage(Figure, ListView2.Items(0).SubItems(0).Text)
         End If
 
         If Choix.SelectedIndex = 16 Then 'Triangle
             ValeurACalculer.Items.Clear() : ValeurACalculer.Enabled = True
             ValeurACalculer.Items.Add("Valeur à calculer") : ValeurACalculer.Items.Add("Calcul du périmètre") : ValeurACalculer.Items.Add("Calcul de la surface ou aire") : ValeurACalculer.Items.Add("Calcul d'un côté") : ValeurACalculer.Items.Add("Calcul du côté de base") : ValeurACalculer.Items.Add("Calcul de la hauteur")
             Enoncer.Text = "Donne les dimensions nécessaires"
-            Figure.Visible = True : RemplacerImage(Figure, "" + ListView2.Items(1).SubItems(0).Text + "")
+            Figure.Visible = True : RemplacerImage(Figure, ListView2.Items(1).SubItems(0).Text)
         End If
 
         If Choix.SelectedIndex = 17 Then 'Rectangle
             ValeurACalculer.Items.Clear() : ValeurACalculer.Enabled = True
             ValeurACalculer.Items.Add("Valeur à calculer") : ValeurACalculer.Items.Add("Calcul du périmètre") : ValeurACalculer.Items.Add("Calcul de la surface ou aire") : ValeurACalculer.Items.Add("Calcul de la longueur avec le périmètre") : ValeurACalculer.Items.Add("Calcul de la longueur avec la surface") : ValeurACalculer.Items.Add("Calcul de la largeur avec le périmètre") : ValeurACalculer.Items.Add("Calcul de la largeur avec la surface")
             Enoncer.Text = "Donne les dimensions nécessaires"
-            Figure.Visible = True : RemplacerImage(Figure, "" + ListView2.Items(2).SubItems(0).Text + "")
+            Figure.Visible = True : RemplacerImage(Figure, ListView2.Items(2).SubItems(0).Text)
         End If
 
         If Choix.SelectedIndex = 18 Then 'Cercle
             ValeurACalculer.Items.Clear() : ValeurACalculer.Enabled = True
             ValeurACalculer.Items.Add("Valeur à calculer") : ValeurACalculer.Items.Add("Calcul du périmètre") : ValeurACalculer.Items.Add("Calcul de la surface ou aire") : ValeurACalculer.Items.Add("Calcul du diamètre avec le rayon") : ValeurACalculer.Items.Add("Calcul du diamètre avec le périmètre") : ValeurACalculer.Items.Add("Calcul du rayon avec le diamètre") : ValeurACalculer.Items.Add("Calcul du rayon avec la surface")
             Enoncer.Text = "Donne les dimensions nécessaires"
-            Figure.Visible = True : RemplacerImage(Figure, "" + ListView2.Items(3).SubItems(0).Text + "")
+            Figure.Visible = True : RemplacerImage(Figure, ListView2.Items(3).SubItems(0).Text)
         End If
 
         If Choix.SelectedIndex = 19 Then 'Trapère
             ValeurACalculer.Items.Clear() : ValeurACalculer.Enabled = True
             ValeurACalculer.Items.Add("Valeur à calculer") : ValeurACalculer.Items.Add("Calcul du périmètre") : ValeurACalculer.Items.Add("Calcul de la surface ou aire") : ValeurACalculer.Items.Add("Calcul de la hauteur") : ValeurACalculer.Items.Add("Calcul de la grande base") : ValeurACalculer.Items.Add("Calcul de la petite base")
             Enoncer.Text = "Donne les dimensions nécessaires"
-            Figure.Visible = True : RemplacerImage(Figure, "" + ListView2.Items(4).SubItems(0).Text + "")
+            Figure.Visible = True : RemplacerImage(Figure, ListView2.Items(4).SubItems(0).Text)
         End If
 
         If Choix.SelectedIndex = 20 Then 'Losange
             ValeurACalculer.Items.Clear() : ValeurACalculer.Enabled = True
             ValeurACalculer.Items.Add("Valeur à calculer") : ValeurACalculer.Items.Add("Calcul du périmètre") : ValeurACalculer.Items.Add("Calcul de la surface ou aire") : ValeurACalculer.Items.Add("Calcul du côté") : ValeurACalculer.Items.Add("Calcul de la grande diagonale") : ValeurACalculer.Items.Add("Calcul de la petite diagonale")
             Enoncer.Text = "Donne les dimensions nécessaires"
-            Figure.Visible = True : RemplacerImage(Figure, "" + ListView2.Items(5).SubItems(0).Text + "")
+            Figure.Visible = True : RemplacerImage(Figure, ListView2.Items(5).SubItems(0).Text)
         End If
 
         If Choix.SelectedIndex = 21 Then 'Pavé
             ValeurACalculer.Items.Clear() : ValeurACalculer.Enabled = True
             ValeurACalculer.Items.Add("Valeur à calculer") : ValeurACalculer.Items.Add("Calcul du volume") : ValeurACalculer.Items.Add("Calcul de la hauteur") : ValeurACalculer.Items.Add("Calcul de la longueur de base") : ValeurACalculer.Items.Add("Calcul de la largeur de base")
             Enoncer.Text = "Donne les dimensions nécessaires"
-            Figure.Visible = True : RemplacerImage(Figure, "" + ListView2.Items(6).SubItems(0).Text + "")
+            Figure.Visible = True : RemplacerImage(Figure, ListView2.Items(6).SubItems(0).Text)
         End If
 
         If Choix.SelectedIndex = 22 Then 'Cube
             ValeurACalculer.Items.Clear() : ValeurACalculer.Enabled = True
             ValeurACalculer.Items.Add("Valeur à calculer") : ValeurACalculer.Items.Add("Calcul du volume")
             Enoncer.Text = "Donne les dimensions nécessaires"
-            Figure.Visible = True : RemplacerImage(Figure, "" + ListView2.Items(7).SubItems(0).Text + "")
+            Figure.Visible = True : RemplacerImage(Figure, ListView2.Items(7).SubItems(0).Text)
         End If
 
         If Choix.SelectedIndex = 23 Then 'Cylindre
             ValeurACalculer.Items.Clear() : ValeurACalculer.Enabled = True
             ValeurACalculer.Items.Add("Valeur à calculer") : ValeurACalculer.Items.Add("Calcul du volume") : ValeurACalculer.Items.Add("Calcul de la hauteur") : ValeurACalculer.Items.Add("Calcul du rayon de base")
             Enoncer.Text = "Donne les dimensions nécessaires"
-            Figure.Visible = True : RemplacerImage(Figure, "" + ListView2.Items(8).SubItems(0).Text + "")
+            Figure.Visible = True : RemplacerImage(Figure, ListView2.Items(8).SubItems(0).Text)
         End If
 
         If Choix.SelectedIndex = 24 Then 'Prisme
             ValeurACalculer.Items.Clear() : ValeurACalculer.Enabled = True
             ValeurACalculer.Items.Add("Valeur à calculer") : ValeurACalculer.Items.Add("Calcul du volume") : ValeurACalculer.Items.Add("Calcul de la hauteur") : ValeurACalculer.Items.Add("Calcul de l'aire de base")
             Enoncer.Text = "Donne les dimensions nécessaires"
-            Figure.Visible = True : RemplacerImage(Figure, "" + ListView2.Items(9).SubItems(0).Text + "")
+            Figure.Visible = True : RemplacerImage(Figure, ListView2.Items(9).SubItems(0).Text)
         End If
 
         If Choix.SelectedIndex = 25 Then 'Cône
             ValeurACalculer.Items.Clear() : ValeurACalculer.Enabled = True
             ValeurACalculer.Items.Add("Valeur à calculer") : ValeurACalculer.Items.Add("Calcul du volume") : ValeurACalculer.Items.Add("Calcul de la hauteur") : ValeurACalculer.Items.Add("Calcul du rayon de base")
             Enoncer.Text = "Donne les dimensions nécessaires"
-            Figure.Visible = True : RemplacerImage(Figure, "" + ListView2.Items(10).SubItems(0).Text + "")
+            Figure.Visible = True : RemplacerImage(Figure, ListView2.Items(10).SubItems(0).Text)
         End If
 
         If Choix.SelectedIndex = 26 Then 'Pyramide
             ValeurACalculer.Items.Clear() : ValeurACalculer.Enabled = True
             ValeurACalculer.Items.Add("Valeur à calculer") : ValeurACalculer.Items.Add("Calcul du volume") : ValeurACalculer.Items.Add("Calcul de la hauteur") : ValeurACalculer.Items.Add("Calcul de l'aire de base")
             Enoncer.Text = "Donne les dimensions nécessaires"
-            Figure.Visible = True : RemplacerImage(Figure, "" + ListView2.Items(11).SubItems(0).Text + "")
+            Figure.Visible = True : RemplacerImage(Figure, ListView2.Items(11).SubItems(0).Text)
         End If
 
         If Choix.SelectedIndex = 27 Then 'Sphere
             ValeurACalculer.Items.Clear() : ValeurACalculer.Enabled = True
             ValeurACalculer.Items.Add("Valeur à calculer") : ValeurACalculer.Items.Add("Calcul du volume")
             Enoncer.Text = "Donne les dimensions nécessaires"
-            Figure.Visible = True : RemplacerImage(Figure, "" + ListView2.Items(12).SubItems(0).Text + "")
+            Figure.Visible = True : RemplacerImage(Figure, ListView2.Items(12).SubItems(0).Text)
         End If
     End Sub
 
