@@ -517,21 +517,21 @@ Public Class FC1Puissance
             Puissance4.Text = resultat5
             Tampon1.Text = Aleatoire
 
-            ' As in lesson 2, a zero second exponent ("-0" or "+0") is handled by the first test.
+            ' resultat5 is a string such as "-37", "+37" or "-0", and comparing it with 0 converts it
+            ' to a number. A zero second exponent ("-0" or "+0") equals 0, so the first branch
+            ' handles it and Tampon2 shows "+ 0".
             If resultat5 <= 0 Then
                 Tampon2.Text = resultat4.ToString + " + " + Aleatoire3.ToString + ""
-                Tampon1Ok.Text = Aleatoire
-                ' Both operands are strings, and "-" converts them to numbers before subtracting.
-                ' Example: "+40" - "-15" gives 55, and Tampon2 shows "+40 + 15"; "-20" - "+7"
-                ' gives -27, and Tampon2 shows "-20 - 7".
-                Tampon2Ok.Text = resultat4 - resultat5
             Else
                 ' Subtracting a positive exponent is shown with "-". The branch above shows a
                 ' negative exponent as "+" and its magnitude, Aleatoire3.
                 Tampon2.Text = resultat4.ToString + " - " + Aleatoire3.ToString + ""
-                Tampon1Ok.Text = Aleatoire
-                Tampon2Ok.Text = resultat4 - resultat5
             End If
+            Tampon1Ok.Text = Aleatoire
+            ' Both operands are strings, and "-" converts them to numbers before subtracting.
+            ' Example: "+40" - "-15" gives 55, and Tampon2 shows "+40 + 15"; "-20" - "+7"
+            ' gives -27, and Tampon2 shows "-20 - 7".
+            Tampon2Ok.Text = resultat4 - resultat5
 
         End If
     End Sub
@@ -1038,13 +1038,11 @@ Public Class FC1Puissance
             ' = 0 the first block runs.
             If resultat5 <= 0 Then
                 Tampon2.Text = resultat4.ToString + " + " + Aleatoire3.ToString + ""
-                Tampon1Ok.Text = Aleatoire
-                Tampon2Ok.Text = resultat4 - resultat5
             Else
                 Tampon2.Text = resultat4.ToString + " - " + Aleatoire3.ToString + ""
-                Tampon1Ok.Text = Aleatoire
-                Tampon2Ok.Text = resultat4 - resultat5
             End If
+            Tampon1Ok.Text = Aleatoire
+            Tampon2Ok.Text = resultat4 - resultat5
         End If
     End Sub
 
