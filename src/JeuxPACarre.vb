@@ -52,14 +52,13 @@ Public Class JeuxPACarre
         Tampon2Ok.Text = nbreErreur2.ToString() + "m²"
         ReponseOk.Text = "P = " + Int(Longueur.Text).ToString() + "m x 4 = " + nbreErreur.ToString() + "m"
         Reponse2Ok.Text = "A = " + Int(Longueur.Text).ToString() + "m x " + Int(Longueur.Text).ToString() + "m = " + nbreErreur2.ToString() + "m²"
-        ' After time-up the solution is shown, but the time-up result stays.
-        If Chrono.Text = 0 Then
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
-            Exit Sub
-        End If
+        ' Every click shows the worked solution (masquer1 and Masquer2 hide ReponseOk and
+        ' Reponse2Ok); after time-up nothing is graded and the time-up result stays.
+        DefAire.Visible = True
+        DefPerimetre.Visible = True
+        masquer1.Visible = False
+        Masquer2.Visible = False
+        If Chrono.Text = 0 Then Exit Sub
         ' Answers are compared as exact strings, unit included. For side 12 only "48m" and "144m²"
         ' match, so "48 m" or "48" counts as wrong. The four conditions cover every case, and
         ' exactly one block runs.
@@ -74,12 +73,6 @@ Public Class JeuxPACarre
             TempsFini.Visible = False
             Reponse.Enabled = False
             Reponse2.Enabled = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            ' masquer1 and Masquer2 cover the worked answers, and hiding them reveals ReponseOk
-            ' and Reponse2Ok.
-            masquer1.Visible = False
-            Masquer2.Visible = False
         End If
         If Reponse.Text <> Tampon1Ok.Text And Reponse2.Text <> Tampon2Ok.Text Then
             Timer1.Stop()
@@ -90,10 +83,6 @@ Public Class JeuxPACarre
             TempsFini.Visible = False
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
             Reponse.Enabled = False
             Reponse2.Enabled = False
         End If
@@ -107,10 +96,6 @@ Public Class JeuxPACarre
             RaterSurface.Visible = True
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
         End If
         If Reponse.Text <> Tampon1Ok.Text And Reponse2.Text = Tampon2Ok.Text Then
             Timer1.Stop()
@@ -122,10 +107,6 @@ Public Class JeuxPACarre
             RaterPerimetre.Visible = True
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
         End If
 
     End Sub

@@ -55,14 +55,13 @@ Public Class JeuxPACercle
 
         ReponseOk.Text = "P = " & Int(Diametre.Text).ToString & "m" & " x 3,14 = " & resultat1.ToString & "m"
         Reponse2Ok.Text = "A = " & Int(Rayon.Text).ToString & "m" & " x " & Int(Rayon.Text).ToString & "m" & " x 3,14 = " & resultat2.ToString & "m²"
-        ' After time-up the solution is shown, but the time-up result stays.
-        If Chrono.Text = 0 Then
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
-            Exit Sub
-        End If
+        ' Every click shows the worked solution (masquer1 and Masquer2 hide ReponseOk and
+        ' Reponse2Ok); after time-up nothing is graded and the time-up result stays.
+        DefAire.Visible = True
+        DefPerimetre.Visible = True
+        masquer1.Visible = False
+        Masquer2.Visible = False
+        If Chrono.Text = 0 Then Exit Sub
 
         ' The answers are compared as exact strings, so the pupil must type the number as ToString
         ' formats it in the current culture, followed by "m" or "m²". For example, "188.4m" or
@@ -79,10 +78,6 @@ Public Class JeuxPACercle
             TempsFini.Visible = False
             Reponse.Enabled = False 'empecher de manipuler la text box
             Reponse2.Enabled = False 'empecher de manipuler la text box
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
 
         End If
         If Reponse.Text <> Tampon1Ok.Text And Reponse2.Text <> Tampon2Ok.Text Then
@@ -94,10 +89,6 @@ Public Class JeuxPACercle
             ImageTrouver.Visible = False
             TexteTrouver.Visible = False
             TempsFini.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
             Reponse.Enabled = False 'empecher de manipuler la text box
             Reponse2.Enabled = False 'empecher de manipuler la text box
         End If
@@ -112,10 +103,6 @@ Public Class JeuxPACercle
             RaterSurface.Visible = True
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
         End If
         If Reponse.Text <> Tampon1Ok.Text And Reponse2.Text = Tampon2Ok.Text Then
             Timer1.Stop()
@@ -127,10 +114,6 @@ Public Class JeuxPACercle
             RaterPerimetre.Visible = True
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
 
         End If
 

@@ -73,12 +73,11 @@ Public Class JeuxPALosange
         ReponseOk.Text = "P = (" & Int(cote2.Text) & "m) x 4 = " & ReponseA & "m"
 
         Reponse2Ok.Text = "A = (" & Int(Gd2.Text) & "m x " & Int(Pd2.Text) & "m) / 2 = " & Reponse2A & "m²"
-        ' After time-up the solution is shown, but the time-up result stays.
-        If Me.Chrono.Text = 0 Then
-            masquer1.Visible = False
-            Masquer2.Visible = False
-            Exit Sub
-        End If
+        ' Every click shows the worked solution (masquer1 and Masquer2 hide ReponseOk and
+        ' Reponse2Ok); after time-up nothing is graded and the time-up result stays.
+        masquer1.Visible = False
+        Masquer2.Visible = False
+        If Me.Chrono.Text = 0 Then Exit Sub
 
         ' Answers are compared as text against the stored results with their units, so the pupil
         ' must type e.g. "120m" and "2400m²" exactly; "120" alone counts as wrong. The four checks
@@ -94,8 +93,6 @@ Public Class JeuxPALosange
             TempsFini.Visible = False
             Reponse.Enabled = False
             Reponse2.Enabled = False
-            masquer1.Visible = False
-            Masquer2.Visible = False
 
 
         End If
@@ -108,8 +105,6 @@ Public Class JeuxPALosange
             TempsFini.Visible = False
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            masquer1.Visible = False
-            Masquer2.Visible = False
 
             Reponse.Enabled = False
             Reponse2.Enabled = False
@@ -124,8 +119,6 @@ Public Class JeuxPALosange
             RaterSurface.Visible = True
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            masquer1.Visible = False
-            Masquer2.Visible = False
 
         End If
 
@@ -140,8 +133,6 @@ Public Class JeuxPALosange
             RaterPerimetre.Visible = True
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            masquer1.Visible = False
-            Masquer2.Visible = False
 
         End If
 

@@ -68,14 +68,13 @@ Public Class JeuxPARectangle
 
         '*********************************************************************
         Reponse2Ok.Text = "A = " & Int(Longueur.Text).ToString & "m x " & Int(Largeur.Text).ToString & "m = " & quotient2.ToString & "m²"
-        ' After time-up the solution is shown, but the time-up result stays.
-        If Chrono.Text = 0 Then
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
-            Exit Sub
-        End If
+        ' Every click shows the worked solution (masquer1 and Masquer2 hide ReponseOk and
+        ' Reponse2Ok); after time-up nothing is graded and the time-up result stays.
+        DefAire.Visible = True
+        DefPerimetre.Visible = True
+        masquer1.Visible = False
+        Masquer2.Visible = False
+        If Chrono.Text = 0 Then Exit Sub
 
         ' Answers are matched as exact text, so the pupil must type the unit, as in "160m" and
         ' "1500m²", with no spaces. The four conditions exclude one another and cover every case,
@@ -91,10 +90,6 @@ Public Class JeuxPARectangle
             TempsFini.Visible = False
             Reponse.Enabled = False
             Reponse2.Enabled = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
         End If
         '*********************************************************************************************
 
@@ -110,10 +105,6 @@ Public Class JeuxPARectangle
             TempsFini.Visible = False
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
             Reponse.Enabled = False
             Reponse2.Enabled = False
         End If
@@ -129,10 +120,6 @@ Public Class JeuxPARectangle
             RaterSurface.Visible = True
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
         End If
         '*********************************************************************************************
         If Reponse.Text <> Tampon1Ok.Text And Reponse2.Text = Tampon2Ok.Text Then
@@ -145,10 +132,6 @@ Public Class JeuxPARectangle
             RaterPerimetre.Visible = True
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
         End If
 
         '*********************************************************************************************

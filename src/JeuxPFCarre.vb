@@ -54,14 +54,13 @@ Public Class JeuxPFCarre
         Tampon2Ok.Text = Resultat2
         ReponseOk.Text = "P = " & Int(Longueur.Text).ToString() & "m x 4 = " & Calcul1.ToString() & "m"
         Reponse2Ok.Text = "A = " & Int(Longueur.Text).ToString() & "m x " & Int(Longueur.Text).ToString() & "m = " & Calcul2.ToString() + "m²"
-        ' After time-up the solution is shown, but the time-up result stays.
-        If Chrono.Text = 0 Then
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
-            Exit Sub
-        End If
+        ' Every click shows the worked solution (masquer1 and Masquer2 hide ReponseOk and
+        ' Reponse2Ok); after time-up nothing is graded and the time-up result stays.
+        DefAire.Visible = True
+        DefPerimetre.Visible = True
+        masquer1.Visible = False
+        Masquer2.Visible = False
+        If Chrono.Text = 0 Then Exit Sub
 
         ' Answers are compared as exact strings, so the child must type the unit with no space,
         ' such as "80m" and "400m²"; "80" or "80 m" counts as wrong.
@@ -76,10 +75,6 @@ Public Class JeuxPFCarre
             TempsFini.Visible = False
             Reponse.Enabled = False
             Reponse2.Enabled = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
         End If
 
         ' The four conditions cannot overlap, so exactly one result branch runs per click.
@@ -92,10 +87,6 @@ Public Class JeuxPFCarre
             TempsFini.Visible = False
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
             Reponse.Enabled = False
             Reponse2.Enabled = False
         End If
@@ -110,10 +101,6 @@ Public Class JeuxPFCarre
             RaterSurface.Visible = True
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
         End If
 
         If Reponse.Text <> Tampon1Ok.Text And Reponse2.Text = Tampon2Ok.Text Then
@@ -126,10 +113,6 @@ Public Class JeuxPFCarre
             RaterPerimetre.Visible = True
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
         End If
     End Sub
 

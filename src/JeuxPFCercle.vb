@@ -50,14 +50,13 @@ Public Class JeuxPFCercle
         Tampon2Ok.Text = Reponse2Ok.ToString + "m²"
         Me.ReponseOk.Text = "P = " + (Int(Diametre.Text)).ToString + "m x 3,14 = " + ReponseOk.ToString + "m"
         Me.Reponse2Ok.Text = "A = " + (Int(Rayon.Text)).ToString + "m x " + (Int(Rayon.Text)).ToString + "m x 3,14 = " + Reponse2Ok.ToString + "m²"
-        ' After time-up the solution is shown, but the time-up result stays.
-        If Chrono.Text = 0 Then
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
-            Exit Sub
-        End If
+        ' Every click shows the worked solution (masquer1 and Masquer2 hide ReponseOk and
+        ' Reponse2Ok); after time-up nothing is graded and the time-up result stays.
+        DefAire.Visible = True
+        DefPerimetre.Visible = True
+        masquer1.Visible = False
+        Masquer2.Visible = False
+        If Chrono.Text = 0 Then Exit Sub
 
         ' The answer must match the text exactly, including the "m" or "m²" suffix and the decimal
         ' separator that ToString uses in the current culture.
@@ -72,10 +71,6 @@ Public Class JeuxPFCercle
             TempsFini.Visible = False
             Reponse.Enabled = False
             Reponse2.Enabled = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
         End If
         If Reponse.Text <> Tampon1Ok.Text And Reponse2.Text <> Tampon2Ok.Text Then
             Timer1.Stop()
@@ -86,10 +81,6 @@ Public Class JeuxPFCercle
             ImageTrouver.Visible = False
             TexteTrouver.Visible = False
             TempsFini.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
             Reponse.Enabled = False
             Reponse2.Enabled = False
         End If
@@ -104,10 +95,6 @@ Public Class JeuxPFCercle
             RaterSurface.Visible = True
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
         End If
         ' Surface right, perimeter wrong.
         If Reponse.Text <> Tampon1Ok.Text And Reponse2.Text = Tampon2Ok.Text Then
@@ -120,10 +107,6 @@ Public Class JeuxPFCercle
             RaterPerimetre.Visible = True
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
         End If
     End Sub
     ''' <summary>

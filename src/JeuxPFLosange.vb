@@ -50,12 +50,11 @@ Public Class JeuxPFLosange
         Tampon2Ok.Text = x.ToString + "m²"
         ReponseOk.Text = "P = (" + (Int(cote2.Text)).ToString + "m) x 4 = " + y.ToString + "m"
         Reponse2Ok.Text = "A = (" + (Int(Gd2.Text)).ToString + "m x " + (Int(Pd2.Text)).ToString + "m) / 2 = " + x.ToString + "m²"
-        ' After time-up the solution is shown, but the time-up result stays.
-        If Chrono.Text = 0 Then
-            masquer1.Visible = False
-            Masquer2.Visible = False
-            Exit Sub
-        End If
+        ' Every click shows the worked solution (masquer1 and Masquer2 hide ReponseOk and
+        ' Reponse2Ok); after time-up nothing is graded and the time-up result stays.
+        masquer1.Visible = False
+        Masquer2.Visible = False
+        If Chrono.Text = 0 Then Exit Sub
 
 
         ' Answers are compared as exact text, unit included, so with C 35, Gd 50, Pd 30 the child
@@ -74,9 +73,6 @@ Public Class JeuxPFLosange
             Reponse2.Enabled = False
 
 
-            ' Hiding the masks reveals ReponseOk and Reponse2Ok, which sit beneath them.
-            masquer1.Visible = False
-            Masquer2.Visible = False
         End If
 
         ' The four tests cover every right/wrong pair and nothing changes between them, so exactly
@@ -90,8 +86,6 @@ Public Class JeuxPFLosange
             TempsFini.Visible = False
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            masquer1.Visible = False
-            Masquer2.Visible = False
             Reponse.Enabled = False
             Reponse2.Enabled = False
 
@@ -109,8 +103,6 @@ Public Class JeuxPFLosange
             RaterSurface.Visible = True
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            masquer1.Visible = False
-            Masquer2.Visible = False
         End If
 
         ' Area right, perimeter wrong.
@@ -124,8 +116,6 @@ Public Class JeuxPFLosange
             RaterPerimetre.Visible = True
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            masquer1.Visible = False
-            Masquer2.Visible = False
 
         End If
 

@@ -53,14 +53,13 @@ Public Class JeuxPFRectangle
         Tampon2Ok.Text = (ReponseRectangle2.ToString + "m²")
         ReponseOk.Text = "P = (" + Int(Longueur.Text).ToString + "m + " + Int(Largeur.Text).ToString + "m" + ") x 2" + " = " + ReponseRectangle.ToString + "m"
         Reponse2Ok.Text = "A = " + Int(Longueur.Text).ToString + "m" + " x " + Int(Largeur.Text).ToString + "m" + " = " + ReponseRectangle2.ToString + "m²"
-        ' After time-up the solution is shown, but the time-up result stays.
-        If Chrono.Text = 0 Then
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
-            Exit Sub
-        End If
+        ' Every click shows the worked solution (masquer1 and Masquer2 hide ReponseOk and
+        ' Reponse2Ok); after time-up nothing is graded and the time-up result stays.
+        DefAire.Visible = True
+        DefPerimetre.Visible = True
+        masquer1.Visible = False
+        Masquer2.Visible = False
+        If Chrono.Text = 0 Then Exit Sub
 
 
         ' Answers are compared as exact text, including the unit. For 50m by 30m, Reponse must
@@ -76,10 +75,6 @@ Public Class JeuxPFRectangle
             TempsFini.Visible = False
             Reponse.Enabled = False
             Reponse2.Enabled = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
 
         End If
         ' The four tests cover every combination of right and wrong answers, and each case rules
@@ -93,10 +88,6 @@ Public Class JeuxPFRectangle
             TempsFini.Visible = False
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
             Reponse.Enabled = False
             Reponse2.Enabled = False
 
@@ -112,10 +103,6 @@ Public Class JeuxPFRectangle
             RaterSurface.Visible = True
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
 
         End If
 
@@ -129,10 +116,6 @@ Public Class JeuxPFRectangle
             RaterPerimetre.Visible = True
             Tampon1Ok.Visible = False
             Tampon2Ok.Visible = False
-            DefAire.Visible = True
-            DefPerimetre.Visible = True
-            masquer1.Visible = False
-            Masquer2.Visible = False
 
         End If
 
