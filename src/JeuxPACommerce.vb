@@ -332,11 +332,11 @@ Public Class JeuxPACommerce
     Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         If OptionCommerce.SelectedIndex = 1 Then
             Reponse1Ok.Text = (Tampon2Ok.Text)
-            ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then
-                Masquer2.Visible = False
-                Exit Sub
-            End If
+            ' Every click shows the worked solution (hiding Masquer2 exposes the formula and
+            ' Reponse1Ok); after time-up nothing is graded and the time-up result stays.
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            If Chrono.Text = 0 Then Exit Sub
             ' This is an exact text comparison with the stored answer, so "34200" without the "f",
             ' or "34 200f", counts as wrong.
             If Reponse.Text = Tampon1Ok.Text Then
@@ -353,8 +353,6 @@ Public Class JeuxPACommerce
                 Tampon1Ok.Visible = False
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
-                masquer1.Visible = False
-                Masquer2.Visible = False
             End If
             ' The two tests are opposite, so exactly one branch runs per click. Both branches stop
             ' the timer and disable Reponse.
@@ -367,8 +365,6 @@ Public Class JeuxPACommerce
                 TexteTrouver.Visible = False
                 TempsFini.Visible = False
                 Tampon1Ok.Visible = False
-                masquer1.Visible = False
-                Masquer2.Visible = False
                 Reponse.Enabled = False
 
             End If
@@ -376,11 +372,11 @@ Public Class JeuxPACommerce
 
         If OptionCommerce.SelectedIndex = 2 Then
             Reponse1Ok.Text = (Tampon2Ok.Text)
-            ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then
-                Masquer2.Visible = False
-                Exit Sub
-            End If
+            ' Every click shows the worked solution (hiding Masquer2 exposes the formula and
+            ' Reponse1Ok); after time-up nothing is graded and the time-up result stays.
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            If Chrono.Text = 0 Then Exit Sub
             If Reponse.Text = Tampon1Ok.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -394,8 +390,6 @@ Public Class JeuxPACommerce
                 Tampon1Ok.Visible = False
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
-                masquer1.Visible = False
-                Masquer2.Visible = False
             End If
             If Reponse.Text <> Tampon1Ok.Text Then
                 Timer1.Stop()
@@ -405,8 +399,6 @@ Public Class JeuxPACommerce
                 TexteTrouver.Visible = False
                 TempsFini.Visible = False
                 Tampon1Ok.Visible = False
-                masquer1.Visible = False
-                Masquer2.Visible = False
                 Reponse.Enabled = False
             End If
         End If
@@ -422,11 +414,11 @@ Public Class JeuxPACommerce
                 beneficeRealise.Visible = False
                 PerteRealise.Visible = True
             End If
-            ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then
-                Masquer2.Visible = False
-                Exit Sub
-            End If
+            ' Every click shows the worked solution (hiding Masquer2 exposes the formula and
+            ' Reponse1Ok); after time-up nothing is graded and the time-up result stays.
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            If Chrono.Text = 0 Then Exit Sub
             If Reponse.Text = Tampon1Ok.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -439,9 +431,6 @@ Public Class JeuxPACommerce
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
 
-                masquer1.Visible = False
-                Masquer2.Visible = False
-
             End If
             If Reponse.Text <> Tampon1Ok.Text Then
                 Timer1.Stop()
@@ -452,8 +441,6 @@ Public Class JeuxPACommerce
                 TexteTrouver.Visible = False
                 TempsFini.Visible = False
                 Tampon1Ok.Visible = False
-                masquer1.Visible = False
-                Masquer2.Visible = False
                 Reponse.Enabled = False
             End If
         End If

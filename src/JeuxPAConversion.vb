@@ -420,10 +420,12 @@ Public Class JeuxPAConversion
             ' The expected answer is displayed before the comparison, whether the learner was
             ' right or wrong.
             ReponseOk.Text = (TamponOk.Text + VConver1.Text)
-            ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then
-                Exit Sub
-            End If
+            ' The solution is shown on every click; after time-up nothing is graded and the
+            ' time-up result stays.
+            Distance.Visible = True
+            Poids.Visible = False
+            Masquer1.Visible = False
+            If Chrono.Text = 0 Then Exit Sub
 
             ' The answer is checked as plain text against the number text followed directly by the
             ' unit, e.g. "3000m". A space, another number format or another decimal separator
@@ -432,8 +434,6 @@ Public Class JeuxPAConversion
                 Timer1.Stop()
                 ImageTrouver.Visible = True
                 TexteTrouver.Visible = True
-                Distance.Visible = True
-                Poids.Visible = False
                 TamponOk.Visible = False
                 ImageRater.Visible = False
                 TexteRater.Visible = False
@@ -441,7 +441,6 @@ Public Class JeuxPAConversion
                 ' Disabling Reponse keeps the answer from being edited after it is checked; a new
                 ' round enables it again.
                 Reponse.Enabled = False
-                Masquer1.Visible = False
             End If
 
             ' This test uses the same expression as the one above, so exactly one of the two
@@ -450,83 +449,71 @@ Public Class JeuxPAConversion
                 Timer1.Stop()
                 ImageRater.Visible = True
                 TexteRater.Visible = True
-                Distance.Visible = True
-                Poids.Visible = False
                 ImageTrouver.Visible = False
                 TexteTrouver.Visible = False
                 TempsFini.Visible = False
-                Masquer1.Visible = False
                 Reponse.Enabled = False
             End If
         End If
 
         If Conversion.SelectedIndex = 2 Then
             ReponseOk.Text = (TamponOk.Text + VConver1.Text)
-            ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then
-                Exit Sub
-            End If
+            ' The solution is shown on every click; after time-up nothing is graded and the
+            ' time-up result stays.
+            Distance.Visible = False
+            Poids.Visible = True
+            Masquer1.Visible = False
+            If Chrono.Text = 0 Then Exit Sub
 
             If Reponse.Text = (TamponOk.Text + VConver1.Text) Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
                 TexteTrouver.Visible = True
-                Distance.Visible = False
-                Poids.Visible = True
                 TamponOk.Visible = False
                 ImageRater.Visible = False
                 TexteRater.Visible = False
                 TempsFini.Visible = False
                 Reponse.Enabled = False
-                Masquer1.Visible = False
             End If
 
             If Reponse.Text <> (TamponOk.Text + VConver1.Text) Then
                 Timer1.Stop()
                 ImageRater.Visible = True
                 TexteRater.Visible = True
-                Distance.Visible = False
-                Poids.Visible = True
                 ImageTrouver.Visible = False
                 TexteTrouver.Visible = False
                 TempsFini.Visible = False
-                Masquer1.Visible = False
                 Reponse.Enabled = False
             End If
         End If
 
         If Conversion.SelectedIndex = 3 Then
             ReponseOk.Text = (TamponOk.Text + VConver1.Text)
-            ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then
-                Poids.Visible = True
-                Exit Sub
-            End If
+            ' The solution is shown on every click; after time-up nothing is graded and the
+            ' time-up result stays.
+            Distance.Visible = False
+            Poids.Visible = True
+            Masquer1.Visible = False
+            If Chrono.Text = 0 Then Exit Sub
 
             If Reponse.Text = (TamponOk.Text + VConver1.Text) Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
                 TexteTrouver.Visible = True
-                Distance.Visible = False
-                Poids.Visible = True
                 TamponOk.Visible = False
                 ImageRater.Visible = False
                 TexteRater.Visible = False
                 TempsFini.Visible = False
                 Reponse.Enabled = False
-                Masquer1.Visible = False
             End If
 
             If Reponse.Text <> (TamponOk.Text + VConver1.Text) Then
                 Timer1.Stop()
                 ImageRater.Visible = True
                 TexteRater.Visible = True
-                Distance.Visible = False
-                Poids.Visible = True
                 ImageTrouver.Visible = False
                 TexteTrouver.Visible = False
                 TempsFini.Visible = False
-                Masquer1.Visible = False
                 Reponse.Enabled = False
             End If
         End If

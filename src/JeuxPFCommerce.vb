@@ -333,11 +333,11 @@ Public Class JeuxPFCommerce
             ' Copied before the check, so the worked line appears whether the answer is right or
             ' wrong.
             Reponse1Ok.Text = Tampon2Ok.Text
-            ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then
-                Masquer2.Visible = False
-                Exit Sub
-            End If
+            ' Every click shows the worked solution (hiding Masquer2 exposes the formula and
+            ' Reponse1Ok); after time-up nothing is graded and the time-up result stays.
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            If Chrono.Text = 0 Then Exit Sub
             If Reponse.Text = Tampon1Ok.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -351,10 +351,6 @@ Public Class JeuxPFCommerce
                 Tampon1Ok.Visible = False
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
-                masquer1.Visible = False
-                ' Hiding Masquer2 exposes the formula label and Reponse1Ok holding the worked
-                ' line.
-                Masquer2.Visible = False
             End If
             ' Same comparison, negated, so exactly one of the two blocks runs for any answer.
             If Reponse.Text <> Tampon1Ok.Text Then
@@ -365,8 +361,6 @@ Public Class JeuxPFCommerce
                 TexteTrouver.Visible = False
                 TempsFini.Visible = False
                 Tampon1Ok.Visible = False
-                masquer1.Visible = False
-                Masquer2.Visible = False
                 Reponse.Enabled = False
             End If
 
@@ -374,11 +368,11 @@ Public Class JeuxPFCommerce
 
         If OptionCommerce.SelectedIndex = 2 Then
             Reponse1Ok.Text = Tampon2Ok.Text
-            ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then
-                Masquer2.Visible = False
-                Exit Sub
-            End If
+            ' Every click shows the worked solution (hiding Masquer2 exposes the formula and
+            ' Reponse1Ok); after time-up nothing is graded and the time-up result stays.
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            If Chrono.Text = 0 Then Exit Sub
             If Reponse.Text = Tampon1Ok.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -392,8 +386,6 @@ Public Class JeuxPFCommerce
                 Tampon1Ok.Visible = False
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
-                masquer1.Visible = False
-                Masquer2.Visible = False
             End If
             If Reponse.Text <> Tampon1Ok.Text Then
                 Timer1.Stop()
@@ -403,8 +395,6 @@ Public Class JeuxPFCommerce
                 TexteTrouver.Visible = False
                 TempsFini.Visible = False
                 Tampon1Ok.Visible = False
-                masquer1.Visible = False
-                Masquer2.Visible = False
                 Reponse.Enabled = False
             End If
         End If
@@ -420,11 +410,11 @@ Public Class JeuxPFCommerce
                 beneficeRealise.Visible = False
                 PerteRealise.Visible = True
             End If
-            ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then
-                Masquer2.Visible = False
-                Exit Sub
-            End If
+            ' Every click shows the worked solution (hiding Masquer2 exposes the formula and
+            ' Reponse1Ok); after time-up nothing is graded and the time-up result stays.
+            masquer1.Visible = False
+            Masquer2.Visible = False
+            If Chrono.Text = 0 Then Exit Sub
             If Reponse.Text = Tampon1Ok.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
@@ -436,8 +426,6 @@ Public Class JeuxPFCommerce
                 Tampon1Ok.Visible = False
                 Tampon2Ok.Visible = False
                 Tampon3Ok.Visible = False
-                masquer1.Visible = False
-                Masquer2.Visible = False
             End If
             If Reponse.Text <> Tampon1Ok.Text Then
                 Timer1.Stop()
@@ -447,8 +435,6 @@ Public Class JeuxPFCommerce
                 TexteTrouver.Visible = False
                 TempsFini.Visible = False
                 Tampon1Ok.Visible = False
-                masquer1.Visible = False
-                Masquer2.Visible = False
                 Reponse.Enabled = False
             End If
         End If

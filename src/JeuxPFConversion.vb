@@ -426,10 +426,12 @@ Public Class JeuxPFConversion
         If Conversion.SelectedIndex = 1 Then
             ' The correct answer is shown on every click, whether or not the pupil's text matches.
             ReponseOk.Text = TamponOk.Text & VConver1.Text
-            ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then
-                Exit Sub
-            End If
+            ' The solution is shown on every click; after time-up nothing is graded and the
+            ' time-up result stays.
+            Distance.Visible = True
+            Poids.Visible = False
+            Masquer1.Visible = False
+            If Chrono.Text = 0 Then Exit Sub
             ' The check is an exact string match with the number text followed by the unit and no
             ' space. For example "250" & "cm" gives "250cm", so "250 cm", "250CM" or a different
             ' decimal separator all count as wrong.
@@ -437,8 +439,6 @@ Public Class JeuxPFConversion
                 Timer1.Stop()
                 ImageTrouver.Visible = True
                 TexteTrouver.Visible = True
-                Distance.Visible = True
-                Poids.Visible = False
                 TamponOk.Visible = False
                 ImageRater.Visible = False
                 TexteRater.Visible = False
@@ -446,7 +446,6 @@ Public Class JeuxPFConversion
                 ' Disabling the box after a check leaves one attempt per question. A new question
                 ' from the combo or BtnOperation enables it again.
                 Reponse.Enabled = False
-                Masquer1.Visible = False
             End If
             ' This test is the exact opposite of the one above, so exactly one of the two outcomes
             ' is shown per click.
@@ -454,79 +453,67 @@ Public Class JeuxPFConversion
                 Timer1.Stop()
                 ImageRater.Visible = True
                 TexteRater.Visible = True
-                Distance.Visible = True
-                Poids.Visible = False
                 ImageTrouver.Visible = False
                 TexteTrouver.Visible = False
                 TempsFini.Visible = False
-                Masquer1.Visible = False
                 Reponse.Enabled = False
             End If
         End If
 
         If Conversion.SelectedIndex = 2 Then
             ReponseOk.Text = TamponOk.Text & VConver1.Text
-            ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then
-                Exit Sub
-            End If
+            ' The solution is shown on every click; after time-up nothing is graded and the
+            ' time-up result stays.
+            Distance.Visible = False
+            Poids.Visible = True
+            Masquer1.Visible = False
+            If Chrono.Text = 0 Then Exit Sub
             If Reponse.Text = TamponOk.Text & VConver1.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
                 TexteTrouver.Visible = True
-                Distance.Visible = False
-                Poids.Visible = True
                 TamponOk.Visible = False
                 ImageRater.Visible = False
                 TexteRater.Visible = False
                 TempsFini.Visible = False
                 Reponse.Enabled = False
-                Masquer1.Visible = False
             End If
             If Reponse.Text <> TamponOk.Text & VConver1.Text Then
                 Timer1.Stop()
                 ImageRater.Visible = True
                 TexteRater.Visible = True
-                Distance.Visible = False
-                Poids.Visible = True
                 ImageTrouver.Visible = False
                 TexteTrouver.Visible = False
                 TempsFini.Visible = False
-                Masquer1.Visible = False
                 Reponse.Enabled = False
             End If
         End If
 
         If Conversion.SelectedIndex = 3 Then
             ReponseOk.Text = TamponOk.Text & VConver1.Text
-            ' After time-up the solution is shown, but the time-up result stays.
-            If Chrono.Text = 0 Then
-                Poids.Visible = True
-                Exit Sub
-            End If
+            ' The solution is shown on every click; after time-up nothing is graded and the
+            ' time-up result stays.
+            Distance.Visible = False
+            Poids.Visible = True
+            Masquer1.Visible = False
+            If Chrono.Text = 0 Then Exit Sub
             If Reponse.Text = TamponOk.Text & VConver1.Text Then
                 Timer1.Stop()
                 ImageTrouver.Visible = True
                 TexteTrouver.Visible = True
-                Distance.Visible = False
-                Poids.Visible = True
                 TamponOk.Visible = False
                 ImageRater.Visible = False
                 TexteRater.Visible = False
                 TempsFini.Visible = False
                 Reponse.Enabled = False
-                Masquer1.Visible = False
             End If
             If Reponse.Text <> TamponOk.Text & VConver1.Text Then
                 Timer1.Stop()
                 ImageRater.Visible = True
                 TexteRater.Visible = True
-                Distance.Visible = False
-                Poids.Visible = True
                 ImageTrouver.Visible = False
                 TexteTrouver.Visible = False
                 TempsFini.Visible = False
-                Masquer1.Visible = False
                 Reponse.Enabled = False
             End If
         End If
