@@ -210,8 +210,9 @@ Public Class MANombres
     ''' time.
     ''' </summary>
     Private Sub BtnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
-        ' The only upper stop is the TextChanged handler disabling Next from 30 on, so 30 is the
-        ' last count reached by clicking. A typed count of 30 or more has already disabled it.
+        ' The only upper stop is the TextChanged handler disabling Next from 30 on, so counting up
+        ' from below 30 stops at 30. A typed count of 30 or more has already disabled it. Stepping
+        ' down from a typed count above 30 enables Next again at 30, and a click there gives 31.
         i = i + 1
         ' Assigning an Integer to Text converts it to its digits. Because the text always differs
         ' from the old one (i is the rounded value of that text), TextChanged is raised before the
@@ -899,14 +900,9 @@ Public Class MANombres
         ' enables Previous above 0 and Next below 30.
         NbreFruit.Text = i
 
-        ' Enables Next for any count up to 30, so it also turns Next back on at exactly 30, as when
-        ' going from a typed 31 to 30. The Else branch is taken only when both i and the typed
-        ' value are above 30.
-        If i <= 30 Or Val(NbreFruit.Text) <= 30 Then
-            BtnSuivant.Enabled = True
-        Else
-            BtnSuivant.Enabled = False
-        End If
+        ' The TextChanged handler has just enabled Next only below 30. This line also enables it at
+        ' exactly 30, so stepping down from a typed 31 to 30 turns it back on.
+        If i = 30 Then BtnSuivant.Enabled = True
 
 
         ' Only un is hidden here because, from a positive count, this button reaches zero only

@@ -755,15 +755,9 @@ Public Class MFNombres
         NbreFruit.Text = i
 
 
-        ' NbreFruit_ValueChanged has just enabled Suivant only below thirty. This block also
-        ' enables it at exactly thirty, so stepping down from a typed 31 to 30 turns it back on.
-        ' Because the two tests are joined by Or, Suivant stays disabled only when both i and the
-        ' text are above 30, as when stepping from 37 to 36.
-        If i <= 30 Or Val(NbreFruit.Text) <= 30 Then
-            BtnSuivant.Enabled = True
-        Else
-            BtnSuivant.Enabled = False
-        End If
+        ' NbreFruit_ValueChanged has just enabled Suivant only below thirty. This line also enables
+        ' it at exactly thirty, so stepping down from a typed 31 to 30 turns it back on.
+        If i = 30 Then BtnSuivant.Enabled = True
         ' Only un is hidden here because a step down to zero always comes from a count of one.
         ' NbreFruit_ValueChanged has also already hidden all thirty pictures when the text became
         ' "0", and disabled Précédent, which is the lower stop of the counter.
