@@ -149,16 +149,7 @@ Public Class PAPuzzelAdditions
         ' This check must stay after the timeout block and keep the Chrono.Text > 0 test. At zero
         ' the cells were just set to the solution, so without the test a lost game would also be
         ' shown as found.
-        If (Chrono.Text > 0 And _
-            Button1.Text = N1.ToString And _
-            Button2.Text = N2.ToString And _
-            Button3.Text = (N1 + N2).ToString And _
-            Button4.Text = N4.ToString And _
-            Button5.Text = N5.ToString And _
-            Button6.Text = (N4 + N5).ToString And _
-            Button7.Text = (N1 + N4).ToString And _
-            Button8.Text = (N2 + N5).ToString) _
-            Then
+        If Chrono.Text > 0 And GrilleResolue() Then
             Timer1.Stop()
             ImageRater.Visible = False
             TempsFini.Visible = False
@@ -344,7 +335,15 @@ Public Class PAPuzzelAdditions
             Button9.Text = ""
 
         End If
-        Loop While Button1.Text = N1.ToString And Button2.Text = N2.ToString And Button3.Text = (N1 + N2).ToString And Button4.Text = N4.ToString And Button5.Text = N5.ToString And Button6.Text = (N4 + N5).ToString And Button7.Text = (N1 + N4).ToString And Button8.Text = (N2 + N5).ToString
+        Loop While GrilleResolue()
 
     End Sub
+
+    ''' <summary>
+    ''' True when Button1 to Button8 show the solved grid, compared by text. Button9 needs no test:
+    ''' swaps only permute the texts, so once the other eight match it holds the blank.
+    ''' </summary>
+    Private Function GrilleResolue() As Boolean
+        Return Button1.Text = N1.ToString And Button2.Text = N2.ToString And Button3.Text = (N1 + N2).ToString And Button4.Text = N4.ToString And Button5.Text = N5.ToString And Button6.Text = (N4 + N5).ToString And Button7.Text = (N1 + N4).ToString And Button8.Text = (N2 + N5).ToString
+    End Function
 End Class

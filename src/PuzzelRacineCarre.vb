@@ -134,7 +134,7 @@ Public Class PuzzelRacineCarre
         ' sets the button text to "Rejouer". Only Button1 to Button8 are compared, and by text, so
         ' tiles with equal values are interchangeable. The check runs once per tick, so a solved
         ' grid is noticed up to a second after the last move.
-        If Chrono.Text > 0 And BtnCommencer.Text = "Rejouer" And Button1.Text = N1.ToString And Button2.Text = N2.ToString And Button3.Text = (N1 * N2).ToString And Button4.Text = N4.ToString And Button5.Text = N5.ToString And Button6.Text = (N4 * N5).ToString And Button7.Text = (N1 * N4).ToString And Button8.Text = (N2 * N5).ToString Then
+        If Chrono.Text > 0 And BtnCommencer.Text = "Rejouer" And GrilleResolue() Then
             Timer1.Stop()
             ImageRater.Visible = False
             TempsFini.Visible = False
@@ -324,6 +324,14 @@ Public Class PuzzelRacineCarre
             Button8.Text = N8
             Button9.Text = ""
         End If
-        Loop While Button1.Text = N1.ToString And Button2.Text = N2.ToString And Button3.Text = (N1 * N2).ToString And Button4.Text = N4.ToString And Button5.Text = N5.ToString And Button6.Text = (N4 * N5).ToString And Button7.Text = (N1 * N4).ToString And Button8.Text = (N2 * N5).ToString
+        Loop While GrilleResolue()
     End Sub
+
+    ''' <summary>
+    ''' True when Button1 to Button8 show the solved grid, compared by text. Button9 needs no test:
+    ''' swaps only permute the texts, so once the other eight match it holds the blank.
+    ''' </summary>
+    Private Function GrilleResolue() As Boolean
+        Return Button1.Text = N1.ToString And Button2.Text = N2.ToString And Button3.Text = (N1 * N2).ToString And Button4.Text = N4.ToString And Button5.Text = N5.ToString And Button6.Text = (N4 * N5).ToString And Button7.Text = (N1 * N4).ToString And Button8.Text = (N2 * N5).ToString
+    End Function
 End Class
