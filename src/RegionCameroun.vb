@@ -63,16 +63,7 @@ Public Class RegionCameroun
     ''' </summary>
     Private Sub BtnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
         BtnSuivant.Text = "Suivant"
-        ChkExtremeNord.Checked = False
-        ChkNord.Checked = False
-        ChkSudOuest.Checked = False
-        ChkAdamaoua.Checked = False
-        ChkOuest.Checked = False
-        ChkNordOuest.Checked = False
-        ChkLittoral.Checked = False
-        ChkCentre.Checked = False
-        ChkSud.Checked = False
-        ChkEst.Checked = False
+        For Each r In Controls.OfType(Of RadioButton)() : r.Checked = False : Next
 
         ' Tick events run on the UI thread only after this handler returns, so the first tick
         ' still sees Chrono set to "30". If the timer is already running, Start does not restart
