@@ -446,7 +446,7 @@ Public Class GamesWordTests
                                   Via(Of PFTic)(Primaire, "CulturePF", 3, True), Via(Of PAAntonyme)(Primary, "EnglishPA", 1, True),
                                   Via(Of PASynonyme)(Primary, "EnglishPA", 2, True), Via(Of PAHomonyme)(Primary, "EnglishPA", 3, True),
                                   Via(Of PAMasculinFeminin)(Primary, "EnglishPA", 4, True), Via(Of PAOnNeDitPas)(Primary, "EnglishPA", 5, True),
-                                  Via(Of PATic)(Primary, "CulturePA", 3, True)}
+                                  Via(Of PACulture)(Primary, "CulturePA", 1, True), Via(Of PATic)(Primary, "CulturePA", 3, True)}
             ' The right answer is typed, but Answer is pressed only once the time is up: the solution shows, the time-up stays.
             Type(f, "Solution", Ctl(f, "Tampon").Text)
             Tick(f, "Timer1", CInt(Ctl(f, "Chrono").Text))
@@ -601,14 +601,6 @@ Public Class GamesQuizTests
             Assert.True(Shown(f, "TempsFini"), f.Name)
             Assert.Equal(name, Ctl(f, "ReponseOk").Text)
         Next
-        Dim c = Via(Of PACulture)(Primary, "CulturePA", 1, True)
-        Tick(c, "Timer1", CInt(Ctl(c, "Chrono").Text))
-        Dim row = File.ReadAllLines(Data & "Questionnaire\Primaire\PACulture.txt").Select(Function(l) l.Split("|"c)).First(Function(r) r(0) = Ctl(c, "Enonce").Text)
-        Type(c, "Solution", row(1))
-        Click(c, "BtnReponse")
-        Assert.False(Shown(c, "ImageTrouver"))
-        Assert.True(Shown(c, "TempsFini"))
-        Assert.Equal(row(1), Ctl(c, "Reponse").Text)
     End Sub
 
     <Fact>
