@@ -267,23 +267,27 @@ Public Class QuestionnaireC1Bank
         Dim menu = OpenForm(Of InterfaceQuestionnaireC1)()
         Click(menu, "BtnQuestionnaire")
         Dim bank = OpenForm(Of QuestionnaireC1)()
-        Dim before = File.ReadAllLines(Folder & "QuestionnaireC1.txt")
-        Type(bank, "Colonne1", "Quelle est la capitale" & vbCrLf & "du Cameroun ?")
-        Type(bank, "Colonne2", "Yaoundé")
-        Click(bank, "BtnAdd")
-        Click(bank, "BtnSave")
-        Dim saved = File.ReadAllLines(Folder & "QuestionnaireC1.txt")
-        Shut(bank)
-        Click(menu, "BtnQuestionnaire")
-        ' The question comes back as two rows, one of them short: Save may refuse it, but not at the cost of the bank.
-        Record.Exception(Sub() Click(OpenForm(Of QuestionnaireC1)(), "BtnSave"))
-        Dim after = File.ReadAllLines(Folder & "QuestionnaireC1.txt")
-        ' The homework passes over the short row when it gathers a subject's questions.
-        Click(menu, "BtnDevoirQuestionnaire")
-        Dim homework = OpenForm(Of DevoirQuestionnaireC1)()
-        Dim failure = Record.Exception(Sub() Pick(homework, "NiveauFait", "Chimie"))
-        Dim asked = Ctl(homework, "OperationFait").Text
-        File.WriteAllLines(Folder & "QuestionnaireC1.txt", before)
+        Dim shipped = File.ReadAllBytes(Folder & "QuestionnaireC1.txt")
+        Dim saved, after As String(), failure As Exception, asked As String
+        Try
+            Type(bank, "Colonne1", "Quelle est la capitale" & vbCrLf & "du Cameroun ?")
+            Type(bank, "Colonne2", "Yaoundé")
+            Click(bank, "BtnAdd")
+            Click(bank, "BtnSave")
+            saved = File.ReadAllLines(Folder & "QuestionnaireC1.txt")
+            Shut(bank)
+            Click(menu, "BtnQuestionnaire")
+            ' The question comes back as two rows, one of them short: Save may refuse it, but not at the cost of the bank.
+            Record.Exception(Sub() Click(OpenForm(Of QuestionnaireC1)(), "BtnSave"))
+            after = File.ReadAllLines(Folder & "QuestionnaireC1.txt")
+            ' The homework passes over the short row when it gathers a subject's questions.
+            Click(menu, "BtnDevoirQuestionnaire")
+            Dim homework = OpenForm(Of DevoirQuestionnaireC1)()
+            failure = Record.Exception(Sub() Pick(homework, "NiveauFait", "Chimie"))
+            asked = Ctl(homework, "OperationFait").Text
+        Finally
+            File.WriteAllBytes(Folder & "QuestionnaireC1.txt", shipped)
+        End Try
         Assert.Equal(saved, after)
         Assert.Null(failure)
         Assert.Equal("Quelle est la formule de l'eau ?", asked)
