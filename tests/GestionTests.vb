@@ -360,14 +360,19 @@ Public Class TimetableTests
         AnswerMessageBoxes()
         For Each c1 In {True, False}
             Dim file = Data & "Questionnaire\Devoir\" & If(c1, "MatiereQuestionnaireC1", "MatiereQuestionnairePrimaire") & ".txt"
-            Dim before = IO.File.ReadAllLines(file)
-            Dim f As Form
-            Using IO.File.Open(file, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None)
-                f = Subjects(c1)
-            End Using
-            Click(f, "BtnSave2")
-            Assert.Equal(before, IO.File.ReadAllLines(file))
-            CloseAll()
+            Dim before = IO.File.ReadAllLines(file), shipped = IO.File.ReadAllBytes(file)
+            Try
+                Dim f As Form
+                Using IO.File.Open(file, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None)
+                    f = Subjects(c1)
+                End Using
+                Click(f, "BtnSave2")
+                Assert.Equal(before, IO.File.ReadAllLines(file))
+                CloseAll()
+            Finally
+                ' A failure leaves the subject list as the other tests expect it.
+                IO.File.WriteAllBytes(file, shipped)
+            End Try
         Next
     End Sub
 
