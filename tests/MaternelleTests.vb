@@ -15,7 +15,7 @@ Public MustInherit Class MaternelleTest
     End Sub
 
     ''' <summary>Opens the Nursery menu and clicks one of its buttons; returns the form it opened.</summary>
-    Protected Function FromMenu(Of T As Form)(ByVal button As String) As T
+    Protected Shared Function FromMenu(Of T As Form)(ByVal button As String) As T
         Dim menu = Open(WindowsApplication1.My.MyProject.Forms.MAMaternelle)
         Click(menu, button)
         Dim f = OpenForm(Of T)()
@@ -24,7 +24,7 @@ Public MustInherit Class MaternelleTest
     End Function
 
     ''' <summary>The same through the French menu, InterfaceMaternelle.</summary>
-    Protected Function FromFrench(Of T As Form)(ByVal button As String) As T
+    Protected Shared Function FromFrench(Of T As Form)(ByVal button As String) As T
         Dim menu = Open(WindowsApplication1.My.MyProject.Forms.InterfaceMaternelle)
         Click(menu, button)
         Dim f = OpenForm(Of T)()
@@ -35,6 +35,14 @@ Public MustInherit Class MaternelleTest
     Protected Shared Function Shown(ByVal f As Form, ByVal name As String) As Boolean
         Return Ctl(f, name).Visible
     End Function
+
+    ''' <summary>The four sums, English and French: the form, the level picked and the operation. Each form opens only
+    ''' when its turn comes.</summary>
+    Protected Shared ReadOnly Sums As Tuple(Of Func(Of Form), String, Func(Of Integer, Integer, Integer))() = {
+        Tuple.Create(Of Func(Of Form), String, Func(Of Integer, Integer, Integer))(Function() FromMenu(Of MAAddition)("BtnAddition"), "3", Function(a, b) a + b),
+        Tuple.Create(Of Func(Of Form), String, Func(Of Integer, Integer, Integer))(Function() FromMenu(Of MASoustraction)("BtnSoustraction"), "2", Function(a, b) a - b),
+        Tuple.Create(Of Func(Of Form), String, Func(Of Integer, Integer, Integer))(Function() FromFrench(Of MFAddition)("BtnAddition"), "2", Function(a, b) a + b),
+        Tuple.Create(Of Func(Of Form), String, Func(Of Integer, Integer, Integer))(Function() FromFrench(Of MFSoustraction)("BtnSoustraction"), "1", Function(a, b) a - b)}
 
 End Class
 
@@ -55,10 +63,9 @@ Public Class MaternelleSumsTests
 
     <Fact>
     Public Sub ARightSumIsPraisedAndAWrongOneFails()
-        Play(FromMenu(Of MAAddition)("BtnAddition"), "3", Function(a, b) a + b)
-        Play(FromMenu(Of MASoustraction)("BtnSoustraction"), "2", Function(a, b) a - b)
-        Play(FromFrench(Of MFAddition)("BtnAddition"), "2", Function(a, b) a + b)
-        Play(FromFrench(Of MFSoustraction)("BtnSoustraction"), "1", Function(a, b) a - b)
+        For Each c In Sums
+            Play(c.Item1.Invoke(), c.Item2, c.Item3)
+        Next
     End Sub
 
 End Class
@@ -384,11 +391,8 @@ Public Class MaternelleTimeUpAndTypedCountTests
 
     <Fact>
     Public Sub ARightSumAnsweredAfterTheTimeIsUpShowsTheResultButStaysAFailure()
-        For Each c In {Tuple.Create(Of Form, String, Func(Of Integer, Integer, Integer))(FromMenu(Of MAAddition)("BtnAddition"), "3", Function(a, b) a + b),
-                       Tuple.Create(Of Form, String, Func(Of Integer, Integer, Integer))(FromMenu(Of MASoustraction)("BtnSoustraction"), "2", Function(a, b) a - b),
-                       Tuple.Create(Of Form, String, Func(Of Integer, Integer, Integer))(FromFrench(Of MFAddition)("BtnAddition"), "2", Function(a, b) a + b),
-                       Tuple.Create(Of Form, String, Func(Of Integer, Integer, Integer))(FromFrench(Of MFSoustraction)("BtnSoustraction"), "1", Function(a, b) a - b)}
-            Dim f = c.Item1
+        For Each c In Sums
+            Dim f = c.Item1.Invoke()
             Pick(f, "Niveau", c.Item2)
             Hold(f)
             Dim right = c.Item3(CInt(Ctl(f, "TextBox1").Text), CInt(Ctl(f, "TextBox2").Text)).ToString()
