@@ -61,7 +61,7 @@ Public Class AutoEcoleCroisement
     ''' </summary>
     Dim textfile1 As String = chemin + "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture.txt"
     Dim textfile2 As String = chemin + "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt"
-    Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AutoEcoleCroisement_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture.txt", "|")

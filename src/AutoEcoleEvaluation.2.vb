@@ -9,7 +9,7 @@ Partial Public Class AutoEcoleEvaluation
     ''' Puts the form in its starting quiz state: result and answer displays hidden, the three
     ''' choices cleared, and the timer and score reset.
     ''' </summary>
-    Private Sub AutoEcole_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub AutoEcoleEvaluation_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False

@@ -15,7 +15,7 @@ Public Class AutoEcoleIntersection1
     Dim textfile2 As String = chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt"
 
 
-    Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AutoEcoleIntersection1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         Me.Text = My.Application.Info.AssemblyName

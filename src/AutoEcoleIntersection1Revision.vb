@@ -16,7 +16,7 @@ Public Class AutoEcoleIntersection1Revision
     Dim item1, item2 As ListViewItem
     Dim textfile1 As String = chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture.txt"
     Dim textfile2 As String = chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt"
-    Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AutoEcoleIntersection1Revision_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName 'Affichage du nom de l'application dans sa barre de titre
         'Affiche du contenu du fichier dans le listview 1'
         If Not Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture.txt", "|") Then Exit Sub 'Appel de la procédure Fill_TreeView'

@@ -60,7 +60,7 @@ Public Class AutoEcoleIntersection2
     Private textfile2 As String = chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt"
     Private Son As System.Media.SoundPlayer
 
-    Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AutoEcoleIntersection2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName 'windows's text's change
 
         If Not Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture2.txt", "|") Then 'allows to fill the list by choosing a file

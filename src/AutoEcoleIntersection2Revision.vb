@@ -62,7 +62,7 @@ Public Class AutoEcoleIntersection2Revision
     ''' Both lists must be filled before a random row is taken from them. item2 must be set here
     ''' because Timer1_Tick and FormClosing read it.
     ''' </summary>
-    Private Sub JeuxPFAddition_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub AutoEcoleIntersection2Revision_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture.txt", "|")
         Me.Text = My.Application.Info.AssemblyName

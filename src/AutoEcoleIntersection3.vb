@@ -28,7 +28,7 @@ Public Class AutoEcoleIntersection3
     ''' <summary>
     ''' Loads the five lists, picks one image row per car and a sound row, then rolls the scenario.
     ''' </summary>
-    Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AutoEcoleIntersection3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView1(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureDG.txt", "|")
         Me.Text = My.Application.Info.AssemblyName

@@ -69,7 +69,7 @@ Public Class AutoEcoleIntersection3Revision
     Dim textfile4 As String = chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureGD.txt"
     Dim textfile5 As String = chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt"
 
-    Private Sub JeuxPFAddition_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub AutoEcoleIntersection3Revision_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Call Fill_TreeView1(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureDG.txt", "|")
         Me.Text = My.Application.Info.AssemblyName

@@ -19,7 +19,7 @@ Public Class BDRecherche
     Dim colonne55 As String
     Dim colonne66 As String
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BDRecherche_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName()
 
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\BDRecherche.txt") 'chemin wich is stocked

@@ -10,7 +10,7 @@ Public Class BepcDefGeographie
     Dim i, y As Integer
     Dim item1 As ListViewItem
 
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BepcDefGeographie_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'La réponse n'est pas visible...'
 
         Reponse.Visible = False

@@ -7,7 +7,7 @@ Public Class BepcDefInfo
     Dim item1 As ListViewItem
 
 
-    Private Sub CepCultureGenerale_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub BepcDefInfo_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Reponse.Visible = False
         Enonce.Visible = False
         Chrono.Visible = False

@@ -9,7 +9,7 @@ Public Class BepcDefSvt
     ''' </summary>
     Dim i, y As Integer
     Dim item1 As ListViewItem
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BepcDefSvt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Rend invisible l'écriture du texte
         Reponse.Visible = False
         Texte.Visible = False

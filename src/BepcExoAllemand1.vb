@@ -5,7 +5,7 @@ Public Class BepcExoAllemand1
     Dim item1 As ListViewItem
     Dim N0, N1, N2, N3 As String
 
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BepcExoAllemand1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Timer1.Start()
         Chrono.Text = "180"

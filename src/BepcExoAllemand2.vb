@@ -3,7 +3,7 @@ Public Class BepcExoAllemand2
     Dim i, y As Integer
     Dim item1 As ListViewItem
    
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BepcExoAllemand2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Reponse.Visible = False
         Enonce.Visible = False
         Chrono.Visible = False

@@ -19,7 +19,7 @@ Public Class BepcExoEspagnol1
 
     '************** début du programme*******
 
-    Private Sub Conjugaison_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load 'Lancement du code au chargement de la page 
+    Private Sub BepcExoEspagnol1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load 'Lancement du code au chargement de la page 
         ' Timer1 ticks every 1000 ms, so 180 ticks last three minutes.
         Timer1.Start() 'Lancement du Chrono 
         Chrono.Text = "180" 'longueur du chono

@@ -2,7 +2,7 @@ Public Class BepcExoEspagnol2
 
 
     Dim textfile1 As String = "C:\SYVEBEX\Questionnaire\BEPC\BepcEspagnol2.txt"
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BepcExoEspagnol2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Reponse.Visible = False
         Enonce.Visible = False

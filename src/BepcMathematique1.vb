@@ -14,7 +14,7 @@ Public Class BepcMathematique1
     ''' At start every mask is raised, so no question or answer picture shows until the student
     ''' presses the button.
     ''' </summary>
-    Private Sub BepcMaths1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub BepcMathematique1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Chrono.Visible = True
         BtnSuivant.Visible = True
         BtnReponse.Visible = False

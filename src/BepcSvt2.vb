@@ -5,7 +5,7 @@ Public Class BepcSvt2
     Dim y As Integer
     Dim item1 As ListViewItem
 
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BepcSvt2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Timer1.Start()
 

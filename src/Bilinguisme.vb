@@ -21,7 +21,7 @@ Public Class Bilinguisme
     Dim N2 As String
     Dim N3 As String
 
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Bilinguisme_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '------------------< Rendre invisible les bouttons et la combobox >------------
         Reponse.Visible = False
         Enonce.Visible = False

@@ -10,7 +10,7 @@ Public Class C1CalculCoordonnee
     Dim k As Integer
     Dim g As Graphics
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1CalculCoordonnee_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         g = Me.CreateGraphics
 
         Randomize()
@@ -99,7 +99,7 @@ Public Class C1CalculCoordonnee
     End Sub
 
     ''' <summary>
-    ''' Repeats the draw done in Form2_Load, so the two copies must be kept in step.
+    ''' Repeats the draw done in C1CalculCoordonnee_Load, so the two copies must be kept in step.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
         ' Clears the previous answer and verdict so the new exercise starts blank.

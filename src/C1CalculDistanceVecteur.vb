@@ -21,7 +21,7 @@ Public Class C1CalculDistanceVecteur
     ''' Draws the first question when the form opens. This must stay the same as the draw in
     ''' Button2_Click, or the first question will follow different rules.
     ''' </summary>
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1CalculDistanceVecteur_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'On crée un objet graphique
         g = Me.CreateGraphics
         'première question génération aléatoire de coordonnées

@@ -7,7 +7,7 @@
 Public Class C1CalculeLitteral
 
 
-    Private Sub C1NbRelatif_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub C1CalculeLitteral_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' The countdown only starts once an exercise is chosen; the designer leaves Timer1 off.
         Chrono.Text = "180"

@@ -6,7 +6,7 @@ Public Class C1DefPct
     Dim y As Integer
     Dim item1 As ListViewItem
 
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DefPct_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Reponse.Visible = False : Texte.Visible = False : Question.Visible = False
         Chrono.Visible = False : BtnSuivant.Visible = False : BtnReponse.Visible = False
         ListView1.Visible = False

@@ -11,7 +11,7 @@ Partial Public Class C1DevoirAccord
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirAccord_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Call Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt", "|")
 

@@ -11,7 +11,7 @@ Partial Public Class C1DevoirAnalyseGrammaticale
     ''' read fixed rows from ListView2 and ListView3, so these calls must stay ahead of those lines.
     ''' A file that fails to load leaves its list unchanged, and Load carries on.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirAnalyseGrammaticale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt")
         Me.Text = My.Application.Info.AssemblyName

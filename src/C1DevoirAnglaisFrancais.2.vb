@@ -15,7 +15,7 @@ Partial Public Class C1DevoirAnglaisFrancais
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirAnglaisFrancais_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt")

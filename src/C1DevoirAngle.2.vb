@@ -13,7 +13,7 @@ Partial Public Class C1DevoirAngle
     Friend WithEvents Indice3 As System.Windows.Forms.TextBox
     Friend WithEvents Indice4 As System.Windows.Forms.TextBox
 
-    Private Sub MFAddition_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirAngle_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt")

@@ -13,7 +13,7 @@ Imports System.IO.IsolatedStorage 'inclusion de la bibliothèque pour les permis
 Partial Public Class C1DevoirAntoSynoHomo
     Inherits System.Windows.Forms.Form
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirAntoSynoHomo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName()
 
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt", "|")

@@ -13,7 +13,7 @@ Partial Public Class C1DevoirAntonym
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirAntonym_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'La partie suivante permet de remplir le ListView1 do_l'on tire la date du jour, le nom de l'utilisateur et les resultatss des questions  qui sont sauvegardés ds un fichier
 
         'Remplissage du ListView en attendant de comprendre

@@ -5,7 +5,7 @@ Imports System.Text
 Partial Public Class C1DevoirArticle
     Inherits System.Windows.Forms.Form
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirArticle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt", "|")
         Me.Text = My.Application.Info.AssemblyName

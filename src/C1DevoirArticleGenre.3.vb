@@ -6,7 +6,7 @@ Partial Public Class C1DevoirArticleGenre
     ''' Loads every question file into its list, then fills the level choices and puts the quiz
     ''' controls in their starting state.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirArticleGenre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' Every list is filled before the code below reads ListView2, ListView3 and ListView6. A
         ' failed load only returns False, which is not checked here, so an empty list shows up

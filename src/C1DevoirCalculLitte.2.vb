@@ -11,7 +11,7 @@ Partial Public Class C1DevoirCalculLitte
     ''' files under chemin, then resets the answer controls, then reads the first subject and a
     ''' fixed lesson from the lists just filled. Those last two reads must stay after the fills.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirCalculLitte_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The title is the assembly name. The repeated assignments below set the same value each
         ' time.
         Me.Text = My.Application.Info.AssemblyName

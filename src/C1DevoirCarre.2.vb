@@ -44,7 +44,7 @@ Partial Public Class C1DevoirCarre
     'Langue'
     'Maths'
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirCarre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         ' Every list is filled before the indexing at the end of this method. A Fill function whose

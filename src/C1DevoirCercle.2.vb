@@ -43,7 +43,7 @@ Partial Public Class C1DevoirCercle
     ''' controls. The reads at the end index into lists filled here, so they must stay after the
     ''' Fill_TreeView calls.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirCercle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The title is the assembly name; the later assignments set the same value again.
         Me.Text = (My.Application.Info.AssemblyName)

@@ -61,7 +61,7 @@ Partial Public Class C1DevoirConversion
     Friend WithEvents ColumnHeader378 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader379 As System.Windows.Forms.ColumnHeader
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirConversion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         ' The lists must be filled before the reads further down. A failure is shown in a message by

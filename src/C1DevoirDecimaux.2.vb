@@ -17,7 +17,7 @@ Partial Public Class C1DevoirDecimaux
     ''' choices and the initial control states, then picks the subject, lesson and current question
     ''' rows.
     ''' </summary>
-    Private Sub MFAddition_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirDecimaux_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         ' The Fill calls must run before the reads from ListView2, ListView3 and ListView5 to

@@ -46,7 +46,7 @@ Partial Public Class C1DevoirDevelop
     ''' ListView3 lookups at the end. Each fill appends rows without clearing, so calling one again
     ''' would duplicate its rows.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirDevelop_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The window title is set to the assembly name.
         Me.Text = My.Application.Info.AssemblyName
         ' File-to-list mapping: GestionDevoirCycle1 goes to ListView1, MatiereC1 to 2, LeconC1 to

@@ -40,7 +40,7 @@ Partial Public Class C1DevoirFacto
     ''' The list fills must run before the subject and lesson defaults at the end, because those
     ''' read rows straight out of ListView2 and ListView3.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirFacto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
 

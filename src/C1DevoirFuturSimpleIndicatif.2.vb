@@ -30,7 +30,7 @@ Partial Public Class C1DevoirFuturSimpleIndicatif
     Friend WithEvents Reste As System.Windows.Forms.TextBox
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirFuturSimpleIndicatif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' Every list is filled before the indexed reads below, which assume the files have already
         ' been loaded.

@@ -6,7 +6,7 @@ Imports System.Security.Cryptography
 Partial Public Class C1DevoirHomonym
     Inherits System.Windows.Forms.Form
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirHomonym_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt")
         Me.Text = My.Application.Info.AssemblyName

@@ -30,7 +30,7 @@ Partial Public Class C1DevoirImparfaitSimpleIndicatif
     Friend WithEvents Reste As System.Windows.Forms.TextBox
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirImparfaitSimpleIndicatif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Renome le Titre de la fiche
         Me.Text = My.Application.Info.AssemblyName

@@ -37,7 +37,7 @@ Partial Public Class C1DevoirNbreRelatif
     Dim a As String
     Dim b As String
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirNbreRelatif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
 

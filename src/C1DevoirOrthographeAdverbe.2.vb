@@ -7,7 +7,7 @@ Partial Public Class C1DevoirOrthographeAdverbe
     ''' area to its starting state and shows the date and pupil. The Fill_TreeView results are not
     ''' checked, so a missing or unreadable file leaves its list empty without any message.
     ''' </summary>
-    Private Sub MFAddition_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirOrthographeAdverbe_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The window title is the assembly name; each later assignment in this method sets the
         ' same value again.
         Text = My.Application.Info.AssemblyName

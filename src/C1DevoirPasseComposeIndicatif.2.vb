@@ -6,7 +6,7 @@ Partial Public Class C1DevoirPasseComposeIndicatif
     Friend WithEvents Reste As System.Windows.Forms.TextBox
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
 
-    Private Sub MFAddition_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirPasseComposeIndicatif_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
         ' The five loads must run before the lookups below, which index ListView2, ListView3 and

@@ -36,7 +36,7 @@ Partial Public Class C1DevoirPasseSimpleIndicatif
 
     '-----------POUR L'ESPACE ASSOCIATION ---------
     Dim i As Integer
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirPasseSimpleIndicatif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' All five files are read from chemin followed by SYVEBEX\Questionnaire\Devoir.
         Fill_TreeView(chemin & "\" & "SYVEBEX" & "\" & "Questionnaire" & "\" & "Devoir" & "\" & "GestionDevoirCycle1.txt", "|")

@@ -7,7 +7,7 @@ Partial Public Class C1DevoirPastTense
 
 
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirPastTense_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         Me.Text = My.Application.Info.AssemblyName

@@ -10,7 +10,7 @@ Partial Public Class C1DevoirPluriel
     '**********************************************************************************************************************
 
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirPluriel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'TITRE DE LA FENÊTRE
         Me.Text = My.Application.Info.AssemblyName
         'REMPLISSAGE DU LISTVIEW1.

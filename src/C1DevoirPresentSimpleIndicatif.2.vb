@@ -33,7 +33,7 @@ Partial Public Class C1DevoirPresentSimpleIndicatif
     Friend WithEvents Reste As System.Windows.Forms.TextBox
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
 
-    Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirPresentSimpleIndicatif_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' The five files must be loaded before the items below are read from ListView2, ListView3
         ' and ListView5.

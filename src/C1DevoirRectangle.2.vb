@@ -44,7 +44,7 @@ Partial Public Class C1DevoirRectangle
     ''' Fills ListView1 to ListView15 from the data files in order, then sets the initial control
     ''' state. The ListView2 and ListView3 lookups below must run after their fills.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirRectangle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         ' chemin is joined with a path that already starts with a backslash, so it must not end

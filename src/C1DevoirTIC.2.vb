@@ -61,7 +61,7 @@ Partial Public Class C1DevoirTIC
 
 #Region "Chargement"
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirTIC_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Text = My.Application.Info.AssemblyName
 

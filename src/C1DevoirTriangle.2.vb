@@ -49,7 +49,7 @@ Partial Public Class C1DevoirTriangle
     ''' Loads every list first, then sets the initial control state, then reads rows out of the
     ''' lists. The reads at the end depend on the loads, so they must stay after them.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1DevoirTriangle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
         ' The Boolean results are not checked here. A file that fails to load leaves its list

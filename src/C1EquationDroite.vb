@@ -2,7 +2,7 @@ Public Class C1EquationDroite
     Dim xN, yN, xP, yP, z, Vx, Vy, a, b As Double
     Dim k As Integer
 
-    Private Sub Form2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1EquationDroite_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Randomize()
         ' k is a whole number from 0 to 7 and picks the sign pattern of the four coordinates. Each
         ' coordinate is from 0 to 19, or from -19 to 0 when negated. Button1_Click reads k to
@@ -59,7 +59,7 @@ Public Class C1EquationDroite
     End Sub
 
     ''' <summary>
-    ''' This repeats the draw in Form2_Load and also clears the previous answer.
+    ''' This repeats the draw in C1EquationDroite_Load and also clears the previous answer.
     ''' </summary>
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles BtnSuivant.Click
         Equation.Text = ""

@@ -45,7 +45,7 @@ Public Class C1PoidsCorps
 
 
 
-    Private Sub Form2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1PoidsCorps_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' One Graphics object, made at load, is shared by every handler that draws.
         g = CreateGraphics()
         Observation.BackColor = Color.White
@@ -180,7 +180,7 @@ Public Class C1PoidsCorps
     End Sub
 
     ''' <summary>
-    ''' This repeats the set-up in Form2_Load, so both must be changed together.
+    ''' This repeats the set-up in C1PoidsCorps_Load, so both must be changed together.
     ''' </summary>
     Private Sub BtnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
         Objet.Visible = True

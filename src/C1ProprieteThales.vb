@@ -33,7 +33,7 @@ Public Class C1ProprieteThales
     ''' Setting SelectedIndex from -1 to 0 raises SelectedIndexChanged, which starts the countdown;
     ''' "Choix" draws no question, so it is stopped again.
     ''' </summary>
-    Private Sub JeuxPFTriangle_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1ProprieteThales_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         ' Each line of the picture file becomes one ListView1 row. BtnReponse reads the picture

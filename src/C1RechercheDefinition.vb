@@ -14,7 +14,7 @@ Public Class C1RechercheDefinition
 
     Dim sapi As Object
 
-    Private Sub MFCouleurs_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub C1RechercheDefinition_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\CYCLE1\C1RechercheDefinition.txt", "|")

@@ -1,7 +1,7 @@
 Partial Public Class C1SystemeEquation
     Inherits System.Windows.Forms.Form
 
-    Private Sub JeuxPFTriangle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1SystemeEquation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The window title comes from the assembly name.
         Me.Text = My.Application.Info.AssemblyName
         'CHARGER LE TREE_VIEW '

@@ -28,7 +28,7 @@ Public Class C1TriangleRectangleTrigo
     Dim i, y As Integer
     Dim item1, item2 As System.Windows.Forms.ListViewItem
 
-    Private Sub JeuxPFTriangle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C1TriangleRectangleTrigo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Replaces the caption set in the designer with the assembly name.
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\CYCLE1\ImageFormule.txt")

@@ -26,7 +26,7 @@ Public Class C2Barycentre
 
 
 
-    Private Sub Limite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C2Barycentre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\CYCLE2\C2BaryQuestion.txt", "|")
         Me.Text = My.Application.Info.AssemblyName

@@ -56,7 +56,7 @@ Public Class C2Chimie
     Dim BaryQuestion As ListViewItem
     Dim BaryReponse As ListViewItem
 
-    Private Sub Limite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C2Chimie_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
 

@@ -2,7 +2,7 @@ Partial Class C2Denombrement
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Limite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C2Denombrement_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Clear every verdict label so no tick or cross shows before the first attempt.
         appreciation.Text = ""
         appreciation2.Text = ""

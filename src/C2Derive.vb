@@ -14,7 +14,7 @@ Public Class C2Derive
     ''' <summary>
     ''' Clears the "√" placeholder the designer puts in both mark labels.
     ''' </summary>
-    Private Sub Limite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C2Derive_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         appreciation.Text = ""
         appreciation2.Text = ""
 

@@ -51,7 +51,7 @@ Public Class C2EtudeFonction
     Dim EtudeFonctionQuestion As ListViewItem   'Déclaration des variables des questions
     Dim EtudeFonctionReponse As ListViewItem
 
-    Private Sub Limite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub C2EtudeFonction_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Text = My.Application.Info.AssemblyName
         'Chargement du fichier texte dans le ListView1
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2EtudeFonctionQuestion.txt", "|")

@@ -19,7 +19,7 @@ Public Class C2Fonction
     Dim FonctionQuestion As ListViewItem
     Dim FonctionReponse As ListViewItem
 
-    Private Sub Limite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C2Fonction_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2FonctionQuestion.txt", "|")
         Me.Text = My.Application.Info.AssemblyName

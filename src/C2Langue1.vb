@@ -8,7 +8,7 @@ Public Class C2Langue1
     Dim i, y, k As Integer
     Dim item1 As ListViewItem
 
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C2Langue1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Reponse.Text = ""
         Solution.Text = ""
         Enonce.Visible = True

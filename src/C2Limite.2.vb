@@ -3,7 +3,7 @@ Imports System.Math
 Partial Public Class C2Limite
     Inherits System.Windows.Forms.Form
 
-    Private Sub Limite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C2Limite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         appreciation.Text = ""
         appreciation2.Text = ""
     End Sub

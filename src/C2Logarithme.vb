@@ -16,7 +16,7 @@ Public Class C2Logarithme
     Dim LogarithmeQuestion As ListViewItem
     Dim LogarithmeReponse As ListViewItem
 
-    Private Sub Limite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C2Logarithme_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\CYCLE2\C2LogarithmeQuestion.txt", "|")

@@ -12,7 +12,7 @@ Public Class C2Philo1
     Dim k As Integer
     Dim item1 As ListViewItem
 
-    Private Sub Conjugaison_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C2Philo1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Reponse.Text = ""
         Solution.Text = ""

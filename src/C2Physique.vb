@@ -47,7 +47,7 @@ Public Class C2Physique
     Dim BaryQuestion As ListViewItem
     Dim BaryReponse As ListViewItem
 
-    Private Sub Limite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C2Physique_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2PhysiqueQuestion.txt", "|")
         Me.Text = My.Application.Info.AssemblyName

@@ -54,7 +54,7 @@ Public Class C2Recurrence
     Dim RecurrenceQuestion As ListViewItem
     Dim RecurrenceReponse As ListViewItem
  
-    Private Sub Limite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C2Recurrence_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Call Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2RecurrenceQuestion.txt", "|")
         Me.Text = My.Application.Info.AssemblyName

@@ -8,7 +8,7 @@ Public Class C2SVT1
     Dim k As Integer
     Dim item1 As ListViewItem
 
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C2SVT1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         SolutionOk.Text = ""
         Solution.Text = ""

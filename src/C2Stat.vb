@@ -49,7 +49,7 @@ Public Class C2Stat
         InitializeComponent()
     End Sub
 
-    Private Sub Limite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C2Stat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\CYCLE2" & "\C2StatQuestion.txt", "|")

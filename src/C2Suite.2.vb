@@ -1,7 +1,7 @@
 Partial Public Class C2Suite
     Inherits System.Windows.Forms.Form
 
-    Private Sub Limite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C2Suite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         appreciation.Text = ""
         appreciation2.Text = ""

@@ -3,7 +3,7 @@ Public Class C2Systeme3Equation
     Dim x, y, z, dx, dy, dz, k, k1, k2, k3, k4, k5 As Double
     Dim m, n, p, m1, n1, p1 As Double
     Dim n2, n3, n4, n5, n6 As String
-    Private Sub Systeme3Equation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C2Systeme3Equation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This seeds Rnd from the system timer so each launch draws a different system.
         Randomize()
         ' Rnd returns a value in [0, 1), so every coefficient is an integer from 1 to 10 and is

@@ -11,7 +11,7 @@ Public Class C2Trigo
     Dim C2TrigoQuestion() As String = If(IO.File.Exists(textfile1), IO.File.ReadAllLines(textfile1), New String() {})
     Dim trigoQuestion, TrigoReponse As ListViewItem
 
-    Private Sub Limite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub C2Trigo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\CYCLE2\C2TrigoQuestion.txt", "|")
         Me.Text = My.Application.Info.AssemblyName

@@ -2,7 +2,7 @@ Imports System.IO
 Partial Public Class CalculatriceSYVEBEX
     Inherits System.Windows.Forms.Form
 
-    Private Sub JeuxPFTriangle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub CalculatriceSYVEBEX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' Both lists must be filled before a topic is picked, because the topic handler reads
         ' figure paths from ListView1 and ListView2 by row number.

@@ -16,7 +16,7 @@ Public Class CepMathematique
     Dim N2 As String
     Dim N3 As String
 
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub CepMathematique_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Reponse.Visible = False
         Enonce.Visible = False
         Chrono.Visible = False

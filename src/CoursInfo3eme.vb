@@ -10,7 +10,7 @@ Public Class CoursInfo3eme
     Dim y, y2, y3, y4, y5, y6, y7, y8, y9, y10, y11, y12, y13, y14, y15, y16, y17, y18, y19, y20, y21, y22, y23 As Integer
     Dim item1 As ListViewItem
 
-    Private Sub MathsC1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub CoursInfo3eme_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         With Me
             .Text = My.Application.Info.AssemblyName
         End With

@@ -8,7 +8,7 @@ Public Class Culture
     ''' designer appear only once this runs; the two "Recherche" buttons and Button1 are visible
     ''' from the start and are not touched here.
     ''' </summary>
-    Private Sub Matiere_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Culture_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CrisDesAnimaux.Visible = True
         BtnCultureMonde.Visible = True
         BtnRegionCameroun.Visible = True

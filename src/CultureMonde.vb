@@ -17,7 +17,7 @@ Public Class CultureMonde
     Dim N1 As String
     Dim N2 As String
     Dim N3 As String
-    Private Sub CepCultureGenerale_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub CultureMonde_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Reponse.Visible = False
         Enonce.Visible = False
         Chrono.Visible = False

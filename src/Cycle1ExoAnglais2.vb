@@ -6,7 +6,7 @@ Public Class Cycle1ExoAnglais2
     Dim item1 As ListViewItem
     Dim N0, N1, N2, N3 As String
 
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Cycle1ExoAnglais2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
         Chrono.Text = "180" : Reponse.Text = "" : Solution.Text = "" : Enonce.Visible = True : Chrono.Visible = True : BtnSuivant.Visible = True : BtnReponse.Visible = True : Solution.Enabled = True : ImageTrouver.Visible = False : TexteTrouver.Visible = False : ImageRater.Visible = False : TexteRater.Visible = False : Tampon.Visible = False : ListView1.Visible = False : TempsFini.Visible = False
         Reponse.Visible = True

@@ -5,7 +5,7 @@ Partial Public Class DepartementCameroun
     ''' Sets the opening state: the map stays covered and the info boxes show until the first
     ''' question is asked.
     ''' </summary>
-    Private Sub ECM_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub DepartementCameroun_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         masquer1.Visible = True
         Masquer2.Visible = True

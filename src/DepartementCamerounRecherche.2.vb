@@ -3,7 +3,7 @@ Imports System.IO
 Partial Public Class DepartementCamerounRecherche
 	Inherits System.Windows.Forms.Form
 
-	Private Sub ECM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub DepartementCamerounRecherche_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Text = My.Application.Info.AssemblyName
 		' The grid must be filled here, before the colouring loop below, because that loop
 		' only walks rows already in ListView1. If chemin is Nothing, & treats it as empty, so

@@ -47,7 +47,7 @@ Partial Public Class DevoirQuestionnairePrimaire
     Friend WithEvents Image2 As System.Windows.Forms.PictureBox
 
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub DevoirQuestionnairePrimaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|")
 

@@ -12,7 +12,7 @@ Public Class EnregistrerUsers
     Dim MotDePasse As String
     Dim item1, item2, item3, item4 As ListViewItem
     Dim mdp As String
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub EnregistrerUsers_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName  ' charger l'affichage du nom de l'assembly
         Call Fill_TreeView(chemin & "\SYVEBEX\Users.txt", "|")
         Me.Text = My.Application.Info.AssemblyName  ' charger l'affichage du nom de l'assembly

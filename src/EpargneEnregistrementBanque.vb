@@ -6,7 +6,7 @@ Public Class EpargneEnregistrementBanque
     Dim i, y As Integer
     Dim item1 As ListViewItem
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub EpargneEnregistrementBanque_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
 

@@ -25,7 +25,7 @@ Public Class EpargneEnregistrementCompteBancaire
     Dim item2 As ListViewItem
     Dim item3 As ListViewItem
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub EpargneEnregistrementCompteBancaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
         Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\ENTREPRISE\ListeComptebancaire.txt", "|")

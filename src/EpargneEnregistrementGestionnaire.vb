@@ -8,7 +8,7 @@ Public Class EpargneEnregistrementGestionnaire
     Private i As Integer
     Dim y As Integer
     Dim item1 As ListViewItem
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub EpargneEnregistrementGestionnaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         ' The load path must match textfile1, which Save writes to.

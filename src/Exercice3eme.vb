@@ -16,7 +16,7 @@ Public Class Exercice3eme
     ''' three combo boxes. The window title is replaced by the assembly name, so the designer text
     ''' "Les exercices" never shows.
     ''' </summary>
-    Private Sub MathsC1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Exercice3eme_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Titre
         Me.Text = My.Application.Info.AssemblyName
         ' ------------------------------------------------------------------------------------------------- 

@@ -1,9 +1,9 @@
 Partial Public Class FAutoEcole
     Inherits System.Windows.Forms.Form
 
-    ' Partie reservé a AutoEcole_Load
+    ' Partie reservé a FAutoEcole_Load
     '--------------------------------------------------------------------------------------------------------------
-    Private Sub AutoEcole_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FAutoEcole_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' On load, the result pictures, result texts, score box, solution buffers, statement,
         ' TempsFini and Choix start hidden. Among the elements set here, only masquer,
         ' BtnOperation and BtnReponse are left visible.

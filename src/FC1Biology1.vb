@@ -14,7 +14,7 @@ Public Class FC1Biology1
         ' Add any initialization after InitializeComponent() call.
 
     End Sub
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FC1Biology1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Hides controls
         Reponse.Visible = False
         Enonce.Visible = False

@@ -13,7 +13,7 @@ Public Class FC1CalculCoordonnee
     Dim k As Integer
     Dim g As Graphics
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1CalculCoordonnee_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         g = Me.CreateGraphics()
         ' Reseeds from the system timer so each run draws different points.
         Randomize()

@@ -19,7 +19,7 @@ Public Class FC1CalculDistanceVecteur
     ''' Deals the first exercise with the same branches as Button2_Click. A change to the ranges or
     ''' sign patterns must be made in both places.
     ''' </summary>
-    Private Sub Form2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1CalculDistanceVecteur_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         g = Me.CreateGraphics()
 
         Randomize()

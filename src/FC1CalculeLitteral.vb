@@ -1,6 +1,6 @@
 Public Class FC1CalculeLitteral
 
-    Private Sub C1NbRelatif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1CalculeLitteral_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The countdown only starts once a mode is chosen.
         Chrono.Text = "180"
         ImageRater.Visible = False

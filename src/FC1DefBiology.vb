@@ -3,7 +3,7 @@ Public Class FC1DefBiology
     Dim i, y As Integer
 
     Private item1 As ListViewItem
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1DefBiology_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Reponse.Visible = False
         Me.Enonce.Visible = False

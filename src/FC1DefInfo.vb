@@ -7,7 +7,7 @@ Public Class FC1DefInfo
 
     'Item1 = la reponse pointée pour le i -eme clique
     Private item1 As ListViewItem
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1DefInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Controls stay hidden until the list has been loaded.
         Me.Reponse.Visible = False

@@ -9,7 +9,7 @@ Public Class FC1Develop
     ''' Sets up the opening screen. masquer is added first to Controls, so it sits in front of every
     ''' other control and hides the exercise area until a lesson is picked.
     ''' </summary>
-    Private Sub C1Develop_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1Develop_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The countdown only starts once a lesson is chosen or Next is pressed.
         Chrono.Text = "180"
         ImageRater.Visible = False

@@ -16,7 +16,7 @@ Partial Public Class FC1DevoirAngle
     ''' draws the figure type and the asked angle, shows the question, and keeps the expected answer
     ''' in Tampon1Ok.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1DevoirAngle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
 

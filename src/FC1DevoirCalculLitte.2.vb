@@ -13,7 +13,7 @@ Partial Public Class FC1DevoirCalculLitte
     ''' labels set at the end read from ListView2 and ListView3. A file that fails to load leaves
     ''' its list empty or partly filled, and Load carries on.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1DevoirCalculLitte_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' Each load builds its path by appending a fixed relative path to Chemin, so Chemin must
         ' not end with a backslash or the path gets a doubled separator.

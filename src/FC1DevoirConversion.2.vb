@@ -66,7 +66,7 @@ Partial Public Class FC1DevoirConversion
     ''' Loads every data file, then sets the date, the pupil, the subject and lesson, and the first
     ''' question of each bank.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1DevoirConversion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
 

@@ -53,7 +53,7 @@ Partial Public Class FC1DevoirCultureGenerale
     Dim reponseCoder As String
     Dim reponseOkCoder As String
     '------------------------------------------------------------------
-    Private Sub MFAddition_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1DevoirCultureGenerale_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         'le fichier txt contient les sujets des devoirs et leur corrigé qui vont etre lu 
         'et générer dans le listview1

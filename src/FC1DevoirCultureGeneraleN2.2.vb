@@ -1,7 +1,7 @@
 Partial Public Class FC1DevoirCultureGeneraleN2
     Inherits System.Windows.Forms.Form
 
-    Private Sub MFAddition_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FC1DevoirCultureGeneraleN2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirCycle1.txt", "|")
         Me.Text = My.Application.Info.AssemblyName

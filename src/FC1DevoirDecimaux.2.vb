@@ -13,7 +13,7 @@ Partial Public Class FC1DevoirDecimaux
     ''' Every list below is filled from its text file before any row is read, so the file loads must
     ''' stay ahead of the Items lookups further down.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1DevoirDecimaux_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' Each file becomes one list: every line is a row and every pipe-separated field a column.
         ' A missing or unreadable list that the lines below look up makes its call return False,

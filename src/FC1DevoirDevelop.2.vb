@@ -29,7 +29,7 @@ Partial Public Class FC1DevoirDevelop
     ''' stay ahead of the two lines that read ListView2 and ListView3, or those rows do not exist
     ''' yet. A file that fails to load leaves its list empty without any message.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1DevoirDevelop_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Cacher-titre et velours du haut 
         Me.Text = My.Application.Info.AssemblyName

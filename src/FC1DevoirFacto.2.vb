@@ -44,7 +44,7 @@ Partial Public Class FC1DevoirFacto
     ''' its error is shown in a message box and its list stays empty; if a list is empty or too short,
     ''' those reads then throw.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1DevoirFacto_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Fill_TreeView(<path du fichier>, <séparateur du fichier>)
         Me.Text = My.Application.Info.AssemblyName

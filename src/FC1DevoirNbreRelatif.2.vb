@@ -45,7 +45,7 @@ Partial Public Class FC1DevoirNbreRelatif
 
     '===================================================================================================================================
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1DevoirNbreRelatif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
         ' The Fill_TreeView results are ignored, so a file that fails to load only shows up later

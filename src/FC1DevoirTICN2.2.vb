@@ -43,7 +43,7 @@ Partial Public Class FC1DevoirTICN2
     Private item4 As ListViewItem
     Private reponseCoder, reponseOkCoder As String
 
-    Private Sub MFAddition_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FC1DevoirTICN2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         'chemin de la base de données
         Me.Text = My.Application.Info.AssemblyName

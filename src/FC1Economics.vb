@@ -4,7 +4,7 @@ Public Class FC1Economics
     Dim i, y As Integer
     Dim item1 As ListViewItem
 
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1Economics_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Reponse.Visible = False
         Enonce.Visible = False

@@ -9,7 +9,7 @@ Public Class FC1Equation
     ''' At load no lesson is chosen. masquer, the frontmost control by Controls.Add order, covers
     ''' the whole exercise area, and the countdown is kept hidden.
     ''' </summary>
-    Private Sub C1Equation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1Equation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The countdown only starts once a lesson is chosen or Next is pressed.
         ' Timer1 ticks every 1000 ms and each tick takes 1 from this text, so 180 gives 180

@@ -8,7 +8,7 @@ Public Class FC1EquationDroite
     Dim xN, yN, xP, yP, z, Vx, Vy, a, b As Double
     Dim k As Integer
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1EquationDroite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Generation du premier exercice
         Randomize()

@@ -12,7 +12,7 @@ Public Class FC1F1Physics
     Dim i, y As Integer
     Dim item1, item2 As ListViewItem
 
-    Private Sub JeuxPFTriangle_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1F1Physics_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
         Me.Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\F1F5\PhysicsF1.txt", "|")

@@ -5,7 +5,7 @@
 ''' </summary>
 Public Class FC1Facto
     '########## 1er formulaire #########
-    Private Sub C1Facto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1Facto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The countdown only starts once a lesson is chosen or Next is pressed.
         Chrono.Text = "180"
         ImageRater.Visible = False

@@ -9,7 +9,7 @@ Public Class FC1Fraction
     ''' Hides every result and mask control except masquer, which covers the whole play area until
     ''' an exercise type is chosen.
     ''' </summary>
-    Private Sub JeuxPFFraction_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1Fraction_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         ImageRater.Visible = False

@@ -3,7 +3,7 @@ Public Class FC1NbRelatif
     ''' <summary>
     ''' BtnOperation_Click repeats these same steps, so a change here must be made there too.
     ''' </summary>
-    Private Sub C1NbRelatif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1NbRelatif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim NbArandom1 As Integer
         Dim NbArandom2 As Integer

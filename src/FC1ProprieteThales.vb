@@ -18,7 +18,7 @@ Public Class FC1ProprieteThales
     Dim i As Integer, y As Integer
     Dim item1 As ListViewItem
     Dim item2 As ListViewItem
-    Private Sub JeuxPFTriangle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1ProprieteThales_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The window title is replaced by the assembly name, overriding the designer text.
         Me.Text = My.Application.Info.AssemblyName
         '//appel de la fonction avec affectation du nom du fichier, du séparateur de champ

@@ -4,7 +4,7 @@
 ''' as text.
 ''' </summary>
 Public Class FC1Puissance
-    Private Sub C1Puissance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1Puissance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False

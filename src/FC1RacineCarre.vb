@@ -1,6 +1,6 @@
 Public Class FC1RacineCarre
 
-    Private Sub C1RacineCarre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1RacineCarre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The countdown only starts once a lesson is chosen. Each lesson choice or new exercise
         ' sets it back to 180.
         Chrono.Text = "180"

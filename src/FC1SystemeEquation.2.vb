@@ -1,7 +1,7 @@
 Partial Public Class FC1SystemeEquation
     Inherits System.Windows.Forms.Form
 
-    Private Sub JeuxPFTriangle_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1SystemeEquation_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Call Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\CYCLE1\ImageFormule.txt", "|")
         ImageRater.Visible = False

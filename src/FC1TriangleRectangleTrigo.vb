@@ -29,7 +29,7 @@ Public Class FC1TriangleRectangleTrigo
     ''' <summary>
     ''' Fills ListView1 with the formula image rows, resets the panels, then adds the lessons.
     ''' </summary>
-    Private Sub JeuxPFTriangle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC1TriangleRectangleTrigo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' Rows 0 to 9 of this file are read by BtnReponse_Click, so the file needs at least ten
         ' lines. The first "|" field of each line is an image path.

@@ -1,7 +1,7 @@
 Partial Public Class FC2Denombrement
     Inherits System.Windows.Forms.Form
 
-    Private Sub Limite_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC2Denombrement_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         appreciation.Text = ""
         appreciation2.Text = ""
         appreciation3.Text = ""

@@ -1,7 +1,7 @@
 Partial Public Class FC2Limite
     Inherits System.Windows.Forms.Form
 
-    Private Sub Limite_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FC2Limite_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         appreciation.Text = ""
         appreciation2.Text = ""
     End Sub

@@ -1,7 +1,7 @@
 Partial Public Class FC2Suite
     Inherits System.Windows.Forms.Form
 
-    Private Sub Limite_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC2Suite_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         appreciation.Text = ""
         appreciation2.Text = ""

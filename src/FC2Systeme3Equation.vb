@@ -3,7 +3,7 @@ Public Class FC2Systeme3Equation
 	Dim m, n, p, m1, n1, p1 As Double
     Dim n2, n3, n4, n5, n6 As String
 
-    Private Sub Systeme3Equation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC2Systeme3Equation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Randomize()
         'Relation 1

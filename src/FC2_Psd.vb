@@ -37,7 +37,7 @@ Public Class FC2_Psd
     Dim nombreC() As Char = {"0"c, "1"c, "2"c, "3"c, "4"c, "5"c, "6"c, "7"c, "8"c, "9"c}
 
     'la procedure se lance au lancement du programme
-    Private Sub C2_Psd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FC2_Psd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'on rend invisible tout les composants de la connexion
         Discriminant.Visible = False
         observation.Visible = False

@@ -7,7 +7,7 @@ Public Class FCAdditionalMath
     Dim textfile1 As String = chemin + "\SYVEBEX\Questionnaire\F1F5\AdditionalMath1.txt"
     Dim i, y, k As Integer
     Dim item1 As ListViewItem
-    Private Sub Conjugaison_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FCAdditionalMath_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SolutionOk.Text = ""
         Solution.Text = ""
         Enonce2.Visible = True

@@ -11,7 +11,7 @@ Public Class FCBiology
     Dim y As Integer
     Dim k As Integer
     Dim item1 As ListViewItem
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FCBiology_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SolutionOk.Text = ""
         Solution.Text = ""
         Enonce2.Visible = True

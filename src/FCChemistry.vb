@@ -13,7 +13,7 @@ Partial Public Class FCChemistry
     Dim k As Integer
     Dim item1 As ListViewItem
 
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FCChemistry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         SolutionOk.Text = ""
         Solution.Text = ""

@@ -6,7 +6,7 @@ Public Class FCCitizenship
     Dim textfile1 As String = "C:\SYVEBEX\Questionnaire\F1F5\Geography1.txt"
 
 
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FCCitizenship_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Reponse.Visible = False
         Enonce.Visible = False
         Chrono.Visible = False

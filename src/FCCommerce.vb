@@ -5,7 +5,7 @@ Public Class FCCommerce
     Dim textfile1 As String = chemin & "\SYVEBEX\Questionnaire\F1F5\Commerce1.txt"
     Dim i, y, k As Integer   'entier
     Dim item1 As ListViewItem  ' presentation d'un element de la liste view
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FCCommerce_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SolutionOk.Text = ""
         Solution.Text = ""
         Enonce2.Visible = True

@@ -12,7 +12,7 @@ Public Class FCEconomics
     Dim i, y, k As Integer ' Déclaration d'un indentificateur qui sera utiliser comme un compteur.
     Dim item1 As ListViewItem
 
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FCEconomics_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Initialisation de certains objets
         SolutionOk.Text = ""

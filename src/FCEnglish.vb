@@ -6,7 +6,7 @@ Public Class FCEnglish
 
     Dim item1 As ListViewItem
 
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FCEnglish_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         SolutionOk.Text = ""
         Solution.Text = ""
         Enonce2.Visible = True

@@ -5,7 +5,7 @@ Public Class FCGeography
     Dim y As Integer
     Dim item1 As ListViewItem
 
-    Private Sub CepCultureGenerale_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FCGeography_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Reponse.Visible = False
         Enonce.Visible = False
         Chrono.Visible = False

@@ -10,7 +10,7 @@ Public Class FCGeology
     Dim y As Integer
     Dim item1 As System.Windows.Forms.ListViewItem
 
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FCGeology_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         Reponse.Visible = False

@@ -5,7 +5,7 @@ Public Class FCGrammar1
     Dim textfile1 As String = "C:\SYVEBEX\Questionnaire\F1F5\Cycle1Exercises1.txt"
     Dim i, y As Integer
     Private item1 As ListViewItem
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FCGrammar1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Reponse.Visible = False
         Enonce.Visible = False
         Chrono.Visible = False

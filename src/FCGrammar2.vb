@@ -5,7 +5,7 @@ Public Class FCGrammar2
     Dim item1 As ListViewItem
     Dim N0, N1, N2, N3 As String
 
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FCGrammar2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Active le Timer au lancement du programme
         Timer1.Start()
         ' 180 ticks at the 1000 ms interval give the three-minute limit.

@@ -2,7 +2,7 @@ Public Class FCHistory
     Dim textfile1 As String = "C:\SYVEBEX\Questionnaire\F1F5\History1.txt"
     Dim i As Integer, y As Integer, item1 As ListViewItem
 
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FCHistory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Reponse.Visible = False
         Enonce.Visible = False

@@ -1,7 +1,7 @@
 Imports System.Windows
 Imports System.IO
 Public Class FCICT
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FCICT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.SolutionOk.Text = ""
         Me.Solution.Text = ""
         Me.Enonce2.Visible = True

@@ -5,7 +5,7 @@ Public Class FCLiterature
     Dim i, y As Integer
     Dim item1 As ListViewItem
 
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FCLiterature_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Reponse.Visible = False
         Enonce.Visible = False

@@ -4,7 +4,7 @@ Public Class FCLiterature2
     Dim i, y, k As Integer
     Private item1 As System.Windows.Forms.ListViewItem
 
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FCLiterature2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SolutionOk.Text = "" 'on efface le contenu précédent
         Solution.Text = ""
         Enonce2.Visible = True

@@ -4,7 +4,7 @@ Public Class FCPhysics
     Dim i, y, k As Integer
 
     Dim item1 As System.Windows.Forms.ListViewItem
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FCPhysics_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SolutionOk.Text = ""
         Solution.Text = ""
         Enonce2.Visible = True

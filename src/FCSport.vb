@@ -6,7 +6,7 @@ Public Class FCSport
     Dim i, y, k As Integer
     Dim item1 As ListViewItem
 
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FCSport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         SolutionOk.Text = ""
         Solution.Text = ""

@@ -7,7 +7,7 @@ Partial Public Class FCrisAnimaux
     ''' and uses that number to pick the sentence, the picture control and the sound file. Index N
     ''' in the table, ImageN and branch N must all name the same animal.
     ''' </summary>
-    Private Sub CrisAnimaux_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FCrisAnimaux_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         BtnOperation.Visible = True
         Dim num As Integer
         Dim tab(200) As String

@@ -4,7 +4,7 @@ Public Class FCulture
     ''' The designer creates these buttons with Visible = False; this Load handler is what shows
     ''' them, so a button left out of this list stays hidden on screen.
     ''' </summary>
-    Private Sub Matiere_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FCulture_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CrisDesAnimaux.Visible = True
         BtnCultureMonde.Visible = True
         BtnRegionCameroun.Visible = True

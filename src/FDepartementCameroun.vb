@@ -6,7 +6,7 @@ Partial Public Class FDepartementCameroun
     ''' state because it only carries the answer key. The three Info boxes are visible until a
     ''' question starts.
     ''' </summary>
-    Private Sub ECM_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FDepartementCameroun_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         masquer1.Visible = True
         Masquer2.Visible = True
         DepartCamerCacher.Visible = True

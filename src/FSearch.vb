@@ -22,7 +22,7 @@ Public Class FSearch
     Dim item2 As ListViewItem
     Dim sapi
 
-    Private Sub MFCouleurs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FSearch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\F1F5\BDSearch.txt", "|")

@@ -9,7 +9,7 @@ Public Class FamilleDesAnimaux
     Dim item1 As ListViewItem
 
 
-    Private Sub MetsDuCameroun_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FamilleDesAnimaux_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         'Cette fonction va remplir le "LISTVIEW at run time"
         Fill_TreeView1("C:\SYVEBEX\Images\FamilleAnimaux\FamilleAnimaux.txt", "|")

@@ -10,7 +10,7 @@ Public Class IdentificationPays
     Dim y As Integer
     Dim item1 As ListViewItem
 
-    Private Sub MetsDuCameroun_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub IdentificationPays_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         If Not Fill_TreeView1("C:\SYVEBEX\Images\PaysDuMonde\IdentitePays.txt", "|") Then
             MessageBox.Show("Impossible de lire le fichier des pays.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)

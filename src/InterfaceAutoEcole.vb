@@ -1,6 +1,6 @@
 Public Class InterfaceAutoEcole
 
-    Private Sub Formation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InterfaceAutoEcole_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class InterfaceControleDevoir
 
-    Private Sub Primaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InterfaceControleDevoir_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

@@ -1,7 +1,7 @@
 Public Class InterfaceDevoirCycle1
 
 
-    Private Sub Primaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InterfaceDevoirCycle1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

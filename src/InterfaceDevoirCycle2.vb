@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class InterfaceDevoirCycle2
 
-    Private Sub Primaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InterfaceDevoirCycle2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

@@ -8,7 +8,7 @@ Public Class InterfaceDevoirF1F5
     ''' The designer only sets the Text "Mathematics", which is not an item, so SelectedIndex stays
     ''' at -1 until the user picks something.
     ''' </summary>
-    Private Sub Primaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InterfaceDevoirF1F5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The order of these adds fixes the indexes tested in MathsHomeWorks_SelectedIndexChanged.
         ' "Conversion" is index 1 and "Factorization" is index 10. Inserting or removing an item
         ' shifts every later index, so both places must change together.

@@ -1,6 +1,6 @@
 Public Class InterfaceDevoirMaternelle
 
-    Private Sub Primaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InterfaceDevoirMaternelle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class InterfaceDevoirNursery
 
-    Private Sub Primaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InterfaceDevoirNursery_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

@@ -8,7 +8,7 @@ Public Class InterfaceDevoirPrimaire
     ''' <summary>
     ''' Empty Load handler; nothing is prepared before the buttons are used.
     ''' </summary>
-    Private Sub Primaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InterfaceDevoirPrimaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

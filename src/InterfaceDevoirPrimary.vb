@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class InterfaceDevoirPrimary
 
-    Private Sub Primaire_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub InterfaceDevoirPrimary_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

@@ -1,6 +1,6 @@
 Public Class InterfaceJeuxEducatifs
 
-    Private Sub JeuxEducatifs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InterfaceJeuxEducatifs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ChercherMot.Items.AddRange(New Object() {"Chercher le mot", "Niveau 1", "Niveau 2", "Niveau 3"})
         ChercherMot.SelectedIndex = 0

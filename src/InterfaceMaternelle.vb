@@ -1,6 +1,6 @@
 Public Class InterfaceMaternelle
 
-    Private Sub Maternelle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InterfaceMaternelle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         JeuxMathsMF.Items.AddRange(New Object() {"Jeux mathématiques", "Le chiffre 0", "Le chiffre 1"})
         JeuxMathsMF.SelectedIndex = 0

@@ -1,6 +1,6 @@
 Public Class InterfacePrimaire
 
-    Private Sub Primaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InterfacePrimaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         FrancaisPF.Items.AddRange(New Object() {"Français", "Les antonymes", "Les synonymes", "Les homonymes", "Masculin et féminin", "On ne dit pas", "L'auxiliaire être", "Puzzle de conjugaison"})
         FrancaisPF.SelectedIndex = 0

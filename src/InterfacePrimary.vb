@@ -1,6 +1,6 @@
 Public Class InterfacePrimary
 
-    Private Sub Primary_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InterfacePrimary_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         EnglishPA.Items.AddRange(New Object() {"English", "Antonyms", "Synonyms", "Homonyms", "Masculine and feminine", "We do not say", "Present tense", "Past tense", "Future tense", "Grammar", "The verb to be", "Conjugation puzzle"})
         EnglishPA.SelectedIndex = 0

@@ -8,7 +8,7 @@ Public Class InterfaceSecondaire
     Dim item1, item2 As ListViewItem
     Dim i As Integer
 
-    Private Sub MathsC1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InterfaceSecondaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Replaces the designer caption with the assembly name.
         Me.Text = My.Application.Info.AssemblyName
         ' This must run before ListView1.Items is read below, because the sound list lives only in

@@ -14,7 +14,7 @@ Public Class InterfaceSecondary
     Dim item1, item2 As ListViewItem
     Dim i As Integer
 
-    Private Sub MathsC1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InterfaceSecondary_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Dim ret As Boolean
         ' Fills ListView1 with one row per line of the sound list. The random pick and the sound

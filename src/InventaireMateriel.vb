@@ -29,7 +29,7 @@ Public Class InventaireMateriel
         GestionBoutique = If(IO.File.Exists(inventaire), IO.File.ReadAllLines(inventaire), New String() {})
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InventaireMateriel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(textfile1, "|") 'POUR LA LISTE DES ARTICLES
         Me.Text = My.Application.Info.AssemblyName

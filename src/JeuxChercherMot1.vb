@@ -15,7 +15,7 @@ Public Class JeuxChercherMot1
     ''' </summary>
     Dim textfile1 As String = chemin + "\SYVEBEX\Questionnaire\Jeux\ChercherMot1.txt"
 
-    Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxChercherMot1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         Dim chargementOk As Boolean = Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\ChercherMot1.txt")

@@ -12,7 +12,7 @@ Public Class JeuxChercherMot2
     ''' </summary>
     Dim textfile1 As String = chemin & "\SYVEBEX\Questionnaire\Jeux\ChercherMot2.txt"
 
-    Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxChercherMot2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         ' Every line of the file needs at least six "|" fields: three syllables, then three

@@ -14,7 +14,7 @@ Public Class JeuxChercherMot3
     ''' and resolves from the root of the current drive.
     ''' </summary>
     Dim textfile1 As String = chemin & "\SYVEBEX\Questionnaire\Jeux\ChercherMot3.txt"
-    Private Sub JeuxPFAddition_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxChercherMot3_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This replaces the designer title with the assembly name.
         Me.Text = My.Application.Info.AssemblyName
 

@@ -24,7 +24,7 @@ Public Class JeuxClickOnMe1
     ''' </summary>
     Dim textfile1 As String = chemin + "\SYVEBEX\Questionnaire\Jeux\ClickOnMe1.txt"
 
-    Private Sub JeuxPFAddition_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxClickOnMe1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' With chemin unset, this path is resolved against the current working directory.
         If Not Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\ClickOnMe1.txt", "|") Then

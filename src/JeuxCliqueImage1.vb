@@ -17,7 +17,7 @@ Public Class JeuxCliqueImage1
     ''' Starts the first round: loads the questions, resets the score, starts the countdown and the
     ''' scrolling, then deals a first question.
     ''' </summary>
-    Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxCliqueImage1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         'Appelle la fonction pour lire le fichier txt
         If Not Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\CliqueMoi1.txt", "|") Then

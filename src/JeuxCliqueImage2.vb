@@ -48,7 +48,7 @@ Public Class JeuxCliqueImage2
     ''' </summary>
     Dim textfile1 As String = chemin + "\SYVEBEX\Questionnaire\Jeux\CliqueMoi2.txt"
 
-    Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxCliqueImage2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         If Not Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\CliqueMoi2.txt") Then
             MessageBox.Show("Impossible de lire le fichier des questions.", Me.Text)

@@ -52,7 +52,7 @@ Public Class JeuxCliqueIntrus1
     Dim textfile1 As String = chemin & "\SYVEBEX\Questionnaire\Jeux\EcrireIntrus1.txt"
 
 
-    Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxCliqueIntrus1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '----------------------------
         'titre de la fenêtre des jeux
         '----------------------------

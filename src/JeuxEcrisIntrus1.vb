@@ -55,7 +55,7 @@ Public Class JeuxEcrisIntrus1
     ''' <summary>
     ''' The name does not matter; Handles MyBase.Load is what runs this when the form opens.
     ''' </summary>
-    Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxEcrisIntrus1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\EcrireIntrus1.txt", "|")
         ImageRater.Visible = False

@@ -75,7 +75,7 @@ Public Class JeuxEcrisIntrus22
   ''' first round. The drawing below is the same as in BtnSuivant_Click, so a change to one must be
   ''' made in both.
   ''' </summary>
-  Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub JeuxEcrisIntrus22_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     ' Déclaration du titre de la fenêtre
     Me.Text = My.Application.Info.AssemblyName

@@ -11,7 +11,7 @@ Public Class JeuxMA0
     Dim timedossier As Integer
     Dim Son As Object = New System.Media.SoundPlayer(chemin & "\SYVEBEX\Audio\MOTS ANGLAIS\" & "click on 0.wav")
     '*****************************************
-    Private Sub JeuxMF0_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxMA0_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '_______________________lancement__________________________________
         Timer1.Start()

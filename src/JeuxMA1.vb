@@ -7,7 +7,7 @@ Public Class JeuxMA1
     Dim heure As Integer
     Dim timedossier As Integer
     Dim prochaineSeconde As Date
-    Private Sub JeuxMF1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxMA1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
 
         seconde = "0"

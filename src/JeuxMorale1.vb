@@ -49,7 +49,7 @@ Public Class JeuxMorale1
     Dim p1 As Double
     Dim arrangement As Double
 
-    Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxMorale1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName()
         If Not Me.Fill_TreeView("" & chemin & "\SYVEBEX\Questionnaire\Jeux\Morale1.txt") Then
             MessageBox.Show("Le fichier des questions est introuvable ou illisible.")

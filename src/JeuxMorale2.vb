@@ -44,7 +44,7 @@ Public Class JeuxMorale2
     ''' textfile1.
     ''' </summary>
     Private textfile1 As String = chemin & "\SYVEBEX\Questionnaire\Jeux\Morale2.txt"
-    Private Sub JeuxPFAddition_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub JeuxMorale2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Replaces the designer's title with the assembly name.
         Me.Text = My.Application.Info.AssemblyName                'Récupération du nom du projet
         If Not Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\Morale2.txt", "|") Then

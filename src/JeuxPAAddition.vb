@@ -1,5 +1,5 @@
 Public Class JeuxPAAddition
-    Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxPAAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False

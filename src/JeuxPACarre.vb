@@ -4,7 +4,7 @@ Public Class JeuxPACarre
     ''' Keep this reset in step with BtnOperation_Click, which restores the same state for a new
     ''' field.
     ''' </summary>
-    Private Sub JeuxPFCarre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxPACarre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False

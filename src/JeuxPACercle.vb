@@ -1,6 +1,6 @@
 Public Class JeuxPACercle
 
-    Private Sub JeuxPFCercle_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub JeuxPACercle_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ImageRater.Visible = False
         ImageTrouver.Visible = False

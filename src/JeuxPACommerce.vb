@@ -13,7 +13,7 @@ Public Class JeuxPACommerce
     ''' Tampon boxes and Reponse1Ok, so the formula and worked answer stay hidden until an answer is
     ''' given. Keep that z-order or the answer shows early.
     ''' </summary>
-    Private Sub JeuxPFCommerce_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxPACommerce_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False

@@ -4,7 +4,7 @@ Public Class JeuxPAConversion
     ''' Puts the form in its idle state: all result pictures and messages are hidden and the picture
     ''' area is masked. Load runs once per form instance, so the category list is filled once.
     ''' </summary>
-    Private Sub JeuxPFConversion_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxPAConversion_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False

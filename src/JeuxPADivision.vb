@@ -1,6 +1,6 @@
 Public Class JeuxPADivision
 
-    Private Sub JeuxPFDivision_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxPADivision_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '*********************************************************************************************************************************************
         '*Propriétés de la Fenêtre*

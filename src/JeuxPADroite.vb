@@ -3,7 +3,7 @@ Public Class JeuxPADroite
     ''' Runs once when the form opens. It hides every feedback control, every line picture and the
     ''' triangle drawings, so nothing shows until a mode is picked in TypeDroite.
     ''' </summary>
-    Private Sub JeuxPFDroite_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxPADroite_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False
@@ -47,7 +47,7 @@ Public Class JeuxPADroite
         Tampon1Ok.Text = ""
         Tampon2Ok.Text = ""
         '*************************************************************************************
-        '* LES DONNEES SONT CHARGEE A L'AIDE DE L'EVENEMENT : JeuxPFDroite_Load en haut à droite
+        '* LES DONNEES SONT CHARGEE A L'AIDE DE L'EVENEMENT : JeuxPADroite_Load en haut à droite
         '*************************************************************************************
         Dim ChoixSujet As String = "Choix"
         Dim ChoixPosition As String = "Position des droites"

@@ -6,7 +6,7 @@
 Public Class JeuxPAEtre
 
     'PROCEDURE LIE AU CHARGEMENT GRACE A LOAD() DU FORMULAIRE
-    Private Sub JeuxPFEtre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxPAEtre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' ImageRater and ImageTrouver sit at the same spot, and TexteRater, TexteTrouver and
         ' TempsFini overlap too. Every state change has to hide the ones it does not show.
         ImageRater.Visible = False

@@ -5,7 +5,7 @@ Public Class JeuxPAFraction
     ''' Hides every result, working and mask control and lays the large mask over the exercise area,
     ''' so nothing shows until an exercise is picked.
     ''' </summary>
-    Private Sub JeuxPFFraction_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxPAFraction_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False

@@ -1,6 +1,6 @@
 Public Class JeuxPALosange
 
-    Private Sub JeuxPFLosange_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxPALosange_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The result messages and images share one spot on the form, so all start hidden and at
         ' most one is shown.
         ImageRater.Visible = False

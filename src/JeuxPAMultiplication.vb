@@ -4,7 +4,7 @@ Public Class JeuxPAMultiplication
     ''' masquer covers the game area and the buttons stay hidden until a level is chosen, so no
     ''' answer can be checked before numbers exist.
     ''' </summary>
-    Private Sub JeuxPFMultiplication_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxPAMultiplication_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False

@@ -6,7 +6,7 @@ Public Class JeuxPANbreImpair
 
     Dim pair1, pair2, pair3 As Integer
     Dim impair1, impair2, impair3 As Integer
-    Private Sub JeuxPFNbreImpair_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxPANbreImpair_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Timer1.Start()
         seconde = "0"

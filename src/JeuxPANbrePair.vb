@@ -16,7 +16,7 @@ Public Class JeuxPANbrePair
     Dim impair2 As Integer
     Dim impair3 As Integer
 
-    Private Sub JeuxPFNbrePair_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxPANbrePair_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
         prochaineSeconde = Date.Now.AddSeconds(1)
         seconde = "0"

@@ -9,7 +9,7 @@ Public Class JeuxPANombre
     ''' The Handles clause, not the method name, ties this to the form's Load event. It sets the
     ''' starting view: no result shown and no answers typed until a level is chosen.
     ''' </summary>
-    Private Sub JeuxPFNombre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxPANombre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The two pictures share one location and size, and the three result labels share another.
         ' At most one of each group should show, so every path that shows one hides the others.
         ImageRater.Visible = False

@@ -1,6 +1,6 @@
 Public Class JeuxPARectangle
 
-    Private Sub JeuxPFRectangle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxPARectangle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '*******************************************************************************************
         ImageRater.Visible = False

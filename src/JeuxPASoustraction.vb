@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class JeuxPASoustraction
 
-    Private Sub JeuxPFSoustraction_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxPASoustraction_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False

@@ -5,7 +5,7 @@ Public Class JeuxPATriangle
     ''' Masquer2 cover the worked solutions until an answer is graded. Handles MyBase.Load binds
     ''' this handler regardless of its name.
     ''' </summary>
-    Private Sub JeuxPFTriangle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxPATriangle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'visibilité element
         ImageRater.Visible = False
         ImageTrouver.Visible = False

@@ -43,7 +43,7 @@ Public Class JeuxQuiManque1
     Dim textfile1 As String = chemin & "\SYVEBEX\Questionnaire\Jeux\QuiManque1.txt"
 
 
-    Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JeuxQuiManque1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\QuiManque1.txt", "|")

@@ -15,7 +15,7 @@ Public Class JeuxQuiManque2
     ''' </summary>
     Dim textfile1 As String = chemin & "\SYVEBEX\Questionnaire\Jeux\QuiManque2.txt"
 
-    Private Sub JeuxPFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load ' System.Windows.Application technique consistant a attendre que le formulaire soit entièrement chargé pour initialiser les données
+    Private Sub JeuxQuiManque2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load ' System.Windows.Application technique consistant a attendre que le formulaire soit entièrement chargé pour initialiser les données
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\QuiManque2.txt", "|")
         ImageRater.Visible = False

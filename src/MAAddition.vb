@@ -7,7 +7,7 @@ Public Class MAAddition
     ''' as it stands at that moment. Assigning chemin later does not change the player's file.
     ''' </summary>
     Dim Son = New Media.SoundPlayer(chemin & "\SYVEBEX\Audio\MOTS ANGLAIS\selected a color and colors.wav")
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MAAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ImageRater.Visible = False
         ImageTrouver.Visible = False

@@ -43,7 +43,7 @@ Public Class MAAlphabetLettre2
     Dim k As Integer
     Dim Son = New SoundPlayer(chemin & "\SYVEBEX\Audio\MOTS ANGLAIS\click and listens.wav")
 
-    Private Sub MFAlphabetLettre2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub MAAlphabetLettre2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
         BtnLecture1.Visible = True
         ' Randomize seeds Rnd from the system timer. Without it every run would draw the same

@@ -52,7 +52,7 @@ Public Class MAAlphabetLettre3
     ''' </summary>
     Dim Son = New System.Media.SoundPlayer(chemin + "\SYVEBEX\Audio\MOTS ANGLAIS\Touch letter.wav")
 
-    Private Sub MFAlphabetLettre3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MAAlphabetLettre3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The spoken prompt plays only on form load. The button that starts a new round does not
         ' replay it.
         Son.play()

@@ -45,7 +45,7 @@ Public Class MAAlphabetSon2
     ''' </summary>
     Dim Son = New System.Media.SoundPlayer(chemin & "\SYVEBEX\Audio\MOTS ANGLAIS\click and listens.wav")
 
-    Private Sub MFAlphabetSon2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub MAAlphabetSon2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Only one SoundPlayer sound plays at a time in the process, so this one is played to the
         ' end before the letter sound below starts.
         Son.PlaySync()

@@ -52,7 +52,7 @@ Public Class MAAlphabetSon3
     ''' Sets up the first round: plays the intro sound, draws a letter and starts the countdown,
     ''' with Chrono kept hidden until the button is pressed.
     ''' </summary>
-    Private Sub MFAlphabetSon3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MAAlphabetSon3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Play returns at once and the sound goes on in the background, so the round is set up
         ' while it is still playing.
         Son.play()

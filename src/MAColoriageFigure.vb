@@ -10,7 +10,7 @@ Public Class MAColoriageFigure
     ''' The method name differs from the class name, but Handles MyBase.Load is what binds it to the
     ''' form's Load event.
     ''' </summary>
-    Private Sub MFColoriageFigure_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MAColoriageFigure_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         enonce.Visible = True
         ' tampon stays on the form only to hold the current colour name, so it is hidden rather
         ' than removed; the click handlers read its Text.

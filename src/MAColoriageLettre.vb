@@ -7,7 +7,7 @@
 Public Class MAColoriageLettre
     ' fichier qui permet de colorier les lettres
   
-    Private Sub MFColoriage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub MAColoriageLettre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Both start visible: Enonce gives the instruction, and BtnLecture1 heads the row of
         ' swatches.
         Enonce.Visible = True

@@ -9,7 +9,7 @@ Public Class MAColoriageMaison
     ''' This handles Load, so it runs once when the form opens, before any swatch is picked, and
     ''' clears the swatch check marks then.
     ''' </summary>
-    Private Sub MFColoriageMaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub MAColoriageMaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Enonce.Visible = True
         tampon.Visible = False

@@ -7,7 +7,7 @@
 Public Class MAColoriageNombres
 
     'coloriage magique en ordre croissant
-    Private Sub MFColoriageNombres_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MAColoriageNombres_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Enonce.Visible = True
         BtnLecture1.Visible = True
 

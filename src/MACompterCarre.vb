@@ -124,7 +124,7 @@ Public Class MACompterCarre
     ''' Sets up the first round. It relies on y1–y23 and z1–z23 starting at 0 as new fields.
     ''' BtnSuivant_Click repeats this same setup, so a change here must be made there too.
     ''' </summary>
-    Private Sub MFCompterFruit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MACompterCarre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
         Chrono.Text = "180"
         ImageRater.Visible = False
@@ -512,7 +512,7 @@ Public Class MACompterCarre
         ' again. In the first round it is enabled by the designer settings.
         Reponse.Enabled = True
         Randomize()
-        ' Same draw as in MFCompterFruit_Load; the order of the If blocks below maps each value to
+        ' Same draw as in MACompterCarre_Load; the order of the If blocks below maps each value to
         ' its box.
         a = CInt(Int(2 * Rnd() + 0) + 1)
         b = CInt(Int(2 * Rnd() + 0) + 1)

@@ -33,7 +33,7 @@ Public Class MACompterLettre
     ''' This prepares the first round. The counters rely on their default value of 0 here, because
     ''' nothing clears them before the draws.
     ''' </summary>
-    Private Sub MFCompterLettre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MACompterLettre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The timer only starts ticking here and in BtnSuivant_Click. Chrono is reset to 180 right
         ' after, before the first tick arrives.
         Timer1.Start()

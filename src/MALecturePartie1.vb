@@ -75,7 +75,7 @@ Public Class MALecturePartie1
     Dim i, y As Integer
     Dim item1 As ListViewItem
 
-    Private Sub MFLecturePartie1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MALecturePartie1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The mask text box is added to Controls after Button1 and ListView1 but before the other
         ' buttons and the pictures. It therefore sits above those, and it covers the client area
         ' until a click hides it.

@@ -3,7 +3,7 @@ Public Class MAMaternelle
     ''' <summary>
     ''' The designer adds no items to the list, so it stays empty until this runs.
     ''' </summary>
-    Private Sub Maternelle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MAMaternelle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim TexteJeuxMath As String = "Mathematical plays"
         Dim TexteJeux0 As String = "Figure 0"

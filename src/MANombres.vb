@@ -153,7 +153,7 @@ Public Class MANombres
     ''' text is 0, which agrees with i = 0. The box is not written here, so the TextChanged handler
     ''' does not run and this zero state is applied directly.
     ''' </summary>
-    Private Sub MFNombres_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MANombres_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         tampon1.Visible = False
         tampon2.Visible = False
 

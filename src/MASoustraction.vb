@@ -2,7 +2,7 @@ Imports System.Media
 Public Class MASoustraction
     Private chemin As String
     Private Son = New System.Media.SoundPlayer(chemin & "\SYVEBEX\Audio\MOTS ANGLAIS\selected a color and colors.wav")
-    Private Sub MFSoustraction_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub MASoustraction_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.ImageRater.Visible = False
         Me.ImageTrouver.Visible = False
         Me.TexteRater.Visible = False

@@ -9,7 +9,7 @@ Public Class MFColoriageLettre
     ''' Runs when the form loads, before it is first shown. The handler name differs from the form's
     ''' name; the Handles clause is what wires it.
     ''' </summary>
-    Private Sub MFColoriage_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub MFColoriageLettre_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Enonce holds the instruction line shown under the letters.
         Enonce.Visible = True
         BtnLecture1.Visible = True

@@ -37,7 +37,7 @@ Public Class MFCompterCarre
     ''' is built must be made in both places. The y and z flags do not need zeroing here because
     ''' fields start at 0.
     ''' </summary>
-    Private Sub MFCompterFruit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub MFCompterCarre_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Ticks come in on the UI thread after 1000 ms, so Chrono is set below before the first
         ' decrement.
         Timer1.Start()

@@ -10,7 +10,7 @@ Public Class MFElementIdentique
     Dim senderBis As Object
     Dim positionClick As Point
     Dim i, y As Integer
-    Public Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Public Sub MFElementIdentique_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Text = My.Application.Info.AssemblyName
 
         If Not Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Maternelle\ElementIdentique.txt", "|") Then

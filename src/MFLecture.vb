@@ -5,7 +5,7 @@ Public Class MFLecture
     ' On fait une duplication rapide !! 
     Dim textfile1 As String = "C:\SYVEBEX\Questionnaire\Primaire\LectureMF.txt"
 
-    Private Sub Lecture_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MFLecture_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         '----------------- partie qui stocke le contenu du textbox-----------------------

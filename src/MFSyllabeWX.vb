@@ -16,7 +16,7 @@ Public Class MFSyllabeWX
     ''' Runs because of Handles MyBase.Load, not because of its name. Only the first four rows start
     ''' visible. BtnAfficher lies inside the area of the by row.
     ''' </summary>
-    Private Sub MFSyllabeV_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub MFSyllabeWX_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         by.Visible = False
         by1.Visible = False
         by2.Visible = False

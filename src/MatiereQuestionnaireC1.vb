@@ -10,7 +10,7 @@ Public Class MatiereQuestionnaireC1
     Dim textfile1 As String = chemin & "\SYVEBEX\Questionnaire\Devoir\MatiereQuestionnaireC1.txt"
     Dim i, y As Integer
     'Creation Variable
-    Private Sub EnregistrerArticle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MatiereQuestionnaireC1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Replaces the title set in the designer.
         Me.Text = My.Application.Info.AssemblyName
         'FONCTION DE LECTURE DU FICHIER ET AFFICHAGE DANS LA LISTVIEW

@@ -8,7 +8,7 @@ Public Class MatiereQuestionnairePrimaire
     Dim i As Integer
     Dim y As Integer
 
-    Private Sub EnregistrerArticle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MatiereQuestionnairePrimaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName ' AFFICHER LE NOM DU FORM
         Fill_TreeView1(chemin + "\SYVEBEX\Questionnaire\Devoir\MatiereQuestionnairePrimaire.txt") ' AFFICHER LISTE
     End Sub

@@ -23,7 +23,7 @@ Partial Public Class MoteurRecherche
 
     Dim _AddText As New List(Of String)
 
-    Private Sub DetailArticle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MoteurRecherche_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
 

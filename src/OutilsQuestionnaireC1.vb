@@ -9,7 +9,7 @@ Public Class OutilsQuestionnaireC1
     Dim textfile1 As String = chemin + "\SYVEBEX\Questionnaire\Devoir\OutilsQuestionnaireC1.txt"
     Dim i As Integer
     Dim y As Integer
-    Private Sub EnregistrerArticle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub OutilsQuestionnaireC1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Text = My.Application.Info.AssemblyName
         Call Fill_TreeView1(chemin + "\SYVEBEX\Questionnaire\Devoir\OutilsQuestionnaireC1.txt")
         Colonne3.Text = DateTime.Now

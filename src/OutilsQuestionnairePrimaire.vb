@@ -13,7 +13,7 @@ Public Class OutilsQuestionnairePrimaire
     ' but : Gestion des outils Questionnaire Primaire
     '------------------------------------------------------------------------------------------------------------------------------------
 
-    Private Sub EnregistrerArticle_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub OutilsQuestionnairePrimaire_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         'chargement des fichiers dans les listview
         Me.Fill_TreeView1(chemin + "\SYVEBEX\Questionnaire\Devoir\OutilsQuestionnairePrimaire.txt", "|")

@@ -8,7 +8,7 @@ Public Class PAAnimaux
     ''' Sets the idle screen. masquer covers the picture area until a round starts, and no timer
     ''' runs yet.
     ''' </summary>
-    Private Sub PFAnimaux_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PAAnimaux_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ImageRater.Visible = False
         ImageTrouver.Visible = False
         TexteRater.Visible = False

@@ -16,7 +16,7 @@ Public Class PAAntonyme
     Dim N3 As String
 
 
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PAAntonyme_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Timer1.Start()
         Chrono.Text = "180"

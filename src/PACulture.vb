@@ -7,7 +7,7 @@ Public Class PACulture
     ''' always begins with "\SYVEBEX", a root of the current drive.
     ''' </summary>
     Dim textfile1 As String = chemin & "\SYVEBEX\Questionnaire\Primaire\PACulture.txt"
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PACulture_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
         Chrono.Text = "180"
         Reponse.Text = ""

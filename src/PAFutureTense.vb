@@ -7,7 +7,7 @@ Public Class PAFutureTense
     Dim y As Integer
     Dim item1 As ListViewItem
 
-    Private Sub CepCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub PAFutureTense_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Reponse.Visible = False
         Enonce.Visible = False
         Chrono.Visible = False

@@ -4,7 +4,7 @@ Public Class PAOnNeDitPas
     Dim item1 As ListViewItem
     Dim N0, N1, N2, N3 As String
 
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PAOnNeDitPas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
         Chrono.Text = "180"
         Reponse.Text = ""

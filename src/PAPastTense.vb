@@ -5,7 +5,7 @@ Public Class PAPastTense
 
     Dim textfile1 As String = "C:\SYVEBEX\Questionnaire\Primary\PastTense.txt"
 
-    Private Sub CepCultureGenerale_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PAPastTense_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'on cache tout
         Reponse.Visible = False
         Enonce.Visible = False

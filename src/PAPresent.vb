@@ -4,7 +4,7 @@ Public Class PAPresent
     Dim y As Integer
     Dim item1 As ListViewItem
 
-    Private Sub CepCultureGenerale_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub PAPresent_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         Reponse.Visible = False
         Enonce.Visible = False

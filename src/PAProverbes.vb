@@ -5,7 +5,7 @@ Public Class PAProverbes
     Dim item1 As ListViewItem
     Dim N0, N1, N2, N3 As String
 
-    Private Sub Proverbes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PAProverbes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Enonce.Visible = True
         BtnSuivant.Visible = True
         ListView1.Visible = False

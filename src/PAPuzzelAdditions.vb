@@ -13,7 +13,7 @@ Public Class PAPuzzelAdditions
     ''' The tiles stay disabled until Play is pressed, so no move can be made before the numbers are
     ''' drawn.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub PAPuzzelAdditions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         IP1.X = 6 : IP1.Y = 6
         IP2.X = 102 : IP2.Y = 6

@@ -11,7 +11,7 @@ Public Class PAPuzzelConjugaison
     Dim i, i1, y As Integer
     Dim item1 As ListViewItem
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PAPuzzelConjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         m.X = 6
         m.Y = 6
 

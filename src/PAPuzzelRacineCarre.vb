@@ -8,7 +8,7 @@ Public Class PAPuzzelRacineCarre
     Dim i, N1, N2, N3, N4, N5, N6, N7, N8 As Integer
 
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PAPuzzelRacineCarre_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Affectations des Points
         m.X = 6

@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class PARegionCameroun
     Dim i As Integer
-    Private Sub RegionCameroun_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PARegionCameroun_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Initial screen: masks cover the answer panel and the map until the first question is
         ' asked, and Chrono stays hidden until then.
         masquer1.Visible = True

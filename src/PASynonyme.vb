@@ -9,7 +9,7 @@ Public Class PASynonyme
     Dim N1 As String
     Dim N2 As String
     Dim N3 As String
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PASynonyme_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
         Chrono.Text = "180"
         Reponse.Text = ""

@@ -14,7 +14,7 @@ Public Class PATic
     Dim N1 As String
     Dim N2 As String
     Dim N3 As String
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PATic_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
         Chrono.Text = "180"
         Reponse.Text = ""

@@ -16,7 +16,7 @@ Public Class PFCultureGenerale
     Dim N2 As String
     Dim N3 As String
     'effectue les taches lors du chargement de la page 
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PFCultureGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
         Chrono.Text = "120"
         Reponse.Text = ""

@@ -11,7 +11,7 @@ Public Class PFHomonyme
     Dim N0, N1, N2, N3 As String
 
 
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PFHomonyme_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Toutes les instructions ci-dessous permettent de créer la fenetre 
         Timer1.Start()
         Chrono.Text = "120"

@@ -18,7 +18,7 @@ Public Class PFTic
     ''' Resets every control, loads the question file, then draws the first question, the same steps
     ''' BtnSuivant repeats.
     ''' </summary>
-    Private Sub Conjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PFTic_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
         Chrono.Text = "120"
         Reponse.Text = ""

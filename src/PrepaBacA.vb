@@ -78,7 +78,7 @@ Public Class PrepaBacA
     ''' copies the titles of thirteen lists into their drop-down menus. The lists from Chimie to Lcn
     ''' are read but get no menu here.
     ''' </summary>
-    Private Sub MathsC1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrepaBacA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Replaces the designer's title with the assembly name.
         Me.Text = My.Application.Info.AssemblyName
         ' Fills the hidden ListView1 from the sound list. The first field of each line is a sound

@@ -67,7 +67,7 @@ Public Class PrepaBacS
     ''' read and before the menus are built from them. Otherwise the menus come out empty, because
     ''' the For loops run from 0 to -1.
     ''' </summary>
-    Private Sub MathsC1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrepaBacS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
         ' Loads the sound list into ListView1. Column one of each line is a sound file path, which

@@ -57,7 +57,7 @@ Public Class PrepaBepc
     ''' Order matters here. Every Fill_ call must run before the counts are taken and the menus
     ''' filled, because the menus are copied from the hidden ListViews.
     ''' </summary>
-    Private Sub MathsC1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrepaBepc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Replaces the designer caption with the assembly name.
         Me.Text = My.Application.Info.AssemblyName
 

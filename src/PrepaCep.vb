@@ -99,7 +99,7 @@ Public Class PrepaCep
     ''' before its menu is built from it. A menu loop moved above its Fill call leaves that menu
     ''' empty.
     ''' </summary>
-    Private Sub MathsC1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub PrepaCep_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' This replaces the caption set in the designer with the assembly name.
         Me.Text = My.Application.Info.AssemblyName
         ' This call fills ListView1, which the random pick and the sound below read from.

@@ -78,7 +78,7 @@ Public Class PrepaProbaS
     ''' Fills the hidden lists from the text files, plays the start sound, then copies the first
     ''' column of each list into its dropdown.
     ''' </summary>
-    Private Sub MathsC1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrepaProbaS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Replaces the designer title with the assembly name.
         Me.Text = My.Application.Info.AssemblyName
 

@@ -10,7 +10,7 @@ Partial Public Class PrimaireDevoirAccords
 
     Dim i As Integer
 
-    Private Sub MFAddition_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirAccords_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName 'donne le nom du projet 
 

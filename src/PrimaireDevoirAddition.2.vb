@@ -59,7 +59,7 @@ Partial Public Class PrimaireDevoirAddition
     ''' Every Fill call has to run before the reads at the end of this handler, because those reads
     ''' index straight into the lists the calls fill.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt")
         Me.Text = My.Application.Info.AssemblyName

@@ -11,7 +11,7 @@ Partial Public Class PrimaireDevoirAdjectifs
     ''' Runs once when the form opens. Every file is read before any list is indexed, because the
     ''' lines at the end read rows from ListView2, ListView3 and ListView5.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirAdjectifs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         ' Each call appends the rows of one file to its own ListView. The Boolean results are

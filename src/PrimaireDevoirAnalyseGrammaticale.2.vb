@@ -9,7 +9,7 @@ Partial Public Class PrimaireDevoirAnalyseGrammaticale
     ''' file leaves that list empty, or only partly filled, with no message, because the Boolean
     ''' result of each Fill_TreeView call is not checked.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirAnalyseGrammaticale_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' The Fill_TreeView2 and Fill_TreeView3 calls must stay ahead of the MatiereFait and
         ' LessonFait assignments at the end of this handler, because those assignments read rows

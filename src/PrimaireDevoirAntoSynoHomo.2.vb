@@ -8,7 +8,7 @@ Partial Public Class PrimaireDevoirAntoSynoHomo
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirAntoSynoHomo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim sNomApp As String
         sNomApp = My.Application.Info.AssemblyName

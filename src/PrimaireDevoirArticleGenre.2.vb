@@ -7,7 +7,7 @@ Partial Public Class PrimaireDevoirArticleGenre
     ''' ListView2, ListView3 and ListView6 already filled, so the loading calls must stay above
     ''' them.
     ''' </summary>
-    Private Sub MFAddition_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirArticleGenre_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' The returned flags are not checked. A file that fails to load leaves its list empty.
         ' Matiere.txt, Lecon.txt and QuestionArticleGenre.txt show the error in a message first;

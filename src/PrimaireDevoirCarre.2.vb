@@ -49,7 +49,7 @@ Partial Public Class PrimaireDevoirCarre
     ''' ListView3, ListView13 and ListView15. Those reads need the files already loaded, so they
     ''' must stay after the Fill_TreeView calls.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirCarre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         ' Every path is chemin followed by a part that starts with a backslash, so chemin holds

@@ -49,7 +49,7 @@ Partial Public Class PrimaireDevoirCercle
     ''' indexes into ListView2, ListView3, ListView6 and ListView15. An index that is out of range
     ''' throws there, and the statements after it do not run.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirCercle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' Each Fill_TreeView call appends rows and reports failure through a False result, which
         ' is not checked here. A missing or unreadable file therefore shows up as an empty list,

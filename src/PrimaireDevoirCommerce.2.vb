@@ -43,7 +43,7 @@ Partial Public Class PrimaireDevoirCommerce
     Private r As Int32
     Private perte As Int32
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirCommerce_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' All the fill calls must run before the Items() reads further down, which depend on the
         ' rows they add. Each Fill_TreeViewN fills ListViewN: GestionDevoirPrimaire to 1, Matiere

@@ -63,7 +63,7 @@ Partial Public Class PrimaireDevoirConversion
     ''' Runs once when the form opens. Every list view is filled before any row is read from it
     ''' below, so the fill calls must stay ahead of the indexed reads at the end of this method.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirConversion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         Me.Text = My.Application.Info.AssemblyName

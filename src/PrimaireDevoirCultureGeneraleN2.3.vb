@@ -4,7 +4,7 @@ Partial Public Class PrimaireDevoirCultureGeneraleN2
     Dim i As Integer
     Dim reponseCoder, reponseOkCoder As String
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirCultureGeneraleN2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         Call Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt")

@@ -15,7 +15,7 @@ Partial Public Class PrimaireDevoirDecimaux
     ''' Runs on the form's Load event through the Handles clause, whatever the method is named.
     ''' Every list is filled before the item reads below, which need those rows to exist.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirDecimaux_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The caption is the assembly name. The later identical assignments leave it unchanged.
         Me.Text = My.Application.Info.AssemblyName

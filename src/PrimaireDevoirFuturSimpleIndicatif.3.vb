@@ -34,7 +34,7 @@ Partial Public Class PrimaireDevoirFuturSimpleIndicatif
     ''' The lists must be filled before the end of this method, because the last lines read fixed
     ''' rows from ListView2, ListView3 and ListView5.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirFuturSimpleIndicatif_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView((chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt"))
 

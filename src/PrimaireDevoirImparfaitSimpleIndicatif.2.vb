@@ -35,7 +35,7 @@ Partial Public Class PrimaireDevoirImparfaitSimpleIndicatif
 
     Private i As Integer
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirImparfaitSimpleIndicatif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' The lists must be filled before the fixed-index reads at the end of this method.
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|")

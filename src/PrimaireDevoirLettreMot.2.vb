@@ -10,7 +10,7 @@ Partial Public Class PrimaireDevoirLettreMot
     ''' rows back out of ListView2, ListView3 and ListView5, so the fill calls must stay above those
     ''' reads.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirLettreMot_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The window title is the assembly name, not a screen-specific caption.
         Me.Text = My.Application.Info.AssemblyName
 

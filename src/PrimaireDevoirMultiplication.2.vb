@@ -36,7 +36,7 @@ Partial Public Class PrimaireDevoirMultiplication
     Friend WithEvents ColumnHeader377 As System.Windows.Forms.ColumnHeader
     Friend WithEvents Label1 As System.Windows.Forms.Label
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirMultiplication_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The window title is the assembly name. The repeated assignments below set the same value
         ' each time.

@@ -12,7 +12,7 @@ Partial Public Class PrimaireDevoirOrthographeAdverbe
     ''' rows from ListView2 and ListView3, so the Fill calls have to stay ahead of them. Each Fill
     ''' result except Fill_TreeView2's is ignored, so a file that fails to load leaves its list empty and Load carries on.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirOrthographeAdverbe_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' Each file feeds one list: this one fills ListView1, and each following FillTreeViewN
         ' fills ListViewN. Paths are built on chemin, and the separator passed is overwritten

@@ -36,7 +36,7 @@ Partial Public Class PrimaireDevoirPasseComposeIndicatif
     Friend WithEvents Reste As System.Windows.Forms.TextBox
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirPasseComposeIndicatif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         ' All five files must be read before the combo boxes below index into ListView2, ListView3

@@ -35,7 +35,7 @@ Partial Public Class PrimaireDevoirPasseSimpleIndicatif
     ''' those rows. Each filler swallows its own errors, so a missing file leaves its list empty and
     ''' the first lookup into it throws.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirPasseSimpleIndicatif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
 

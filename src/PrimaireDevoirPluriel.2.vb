@@ -6,7 +6,7 @@ Partial Public Class PrimaireDevoirPluriel
     Dim i As Integer
     Dim reponseCoder, reponseOkCoder As String
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirPluriel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt")
         Me.Text = My.Application.Info.AssemblyName

@@ -42,7 +42,7 @@ Partial Public Class PrimaireDevoirPronom
     Friend WithEvents Reste As System.Windows.Forms.TextBox
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
 
-    Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirPronom_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
 

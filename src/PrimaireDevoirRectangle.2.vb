@@ -50,7 +50,7 @@ Partial Public Class PrimaireDevoirRectangle
     ''' Every list is filled before the indexing at the end of this method. Those last lines read
     ''' rows loaded here, so they must stay after the Fill_TreeView calls.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirRectangle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Titre de la fenetre
         Me.Text = My.Application.Info.AssemblyName
         'Lien le fichier .txt a la listview1

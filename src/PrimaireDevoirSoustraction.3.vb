@@ -8,7 +8,7 @@ Partial Public Class PrimaireDevoirSoustraction
     ''' must run before the reads of ListView2, ListView3 and the question lists further down,
     ''' because those reads expect rows to exist.
     ''' </summary>
-    Private Sub MFAddition_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirSoustraction_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         ' Every path is built by joining chemin and a string that begins with a backslash. Each

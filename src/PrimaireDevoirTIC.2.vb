@@ -54,7 +54,7 @@ Partial Public Class PrimaireDevoirTIC
 
     #Region "Sub Déclaration Fill_TreeView"
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirTIC_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
 

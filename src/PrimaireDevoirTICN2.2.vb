@@ -16,7 +16,7 @@ Partial Public Class PrimaireDevoirTICN2
     Dim item4 As ListViewItem
     Dim reponseCoder, reponseOkCoder As String
 
-    Private Sub MFAddition_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirTICN2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|")
         Me.Text = My.Application.Info.AssemblyName

@@ -52,7 +52,7 @@ Partial Public Class PrimaireDevoirTriangle
 
 
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireDevoirTriangle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' All the fills must run before the index reads at the end of Load. Each list takes one
         ' file: 1 GestionDevoirPrimaire, 2 Matiere, 3 Lecon, 4 OptionResultat, 5

@@ -4,7 +4,7 @@ Partial Public Class PrimaireEnglishDevoirAntonym
     Dim i As Integer
     Dim reponseCoder, reponseOkCoder As String
 
-    Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireEnglishDevoirAntonym_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Call Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt")
         Me.Text = My.Application.Info.AssemblyName

@@ -11,7 +11,7 @@ Partial Public Class PrimaireEnglishDevoirPastParticiple
     Dim reponseCoder, reponseOkCoder As String
 
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireEnglishDevoirPastParticiple_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
 

@@ -7,7 +7,7 @@ Partial Public Class PrimaireEnglishDevoirPastTense
     Dim i As Integer
     Dim reponseCoder, reponseOkCoder As String
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireEnglishDevoirPastTense_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
 

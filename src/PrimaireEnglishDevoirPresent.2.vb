@@ -11,7 +11,7 @@ Partial Public Class PrimaireEnglishDevoirPresent
     Dim reponseCoder, reponseOkCoder As String
     Dim EnglishQuestionDevoirArticle As ListViewItem
 
-    Private Sub MFAddition_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaireEnglishDevoirPresent_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt")
         Me.Text = My.Application.Info.AssemblyName

@@ -51,7 +51,7 @@ Partial Public Class PrimaryDevoirAddition
     ''' Runs once when the form opens. Every list must be filled before the rows are read further
     ''' down, so the file loads have to stay ahead of those lookups.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirAddition_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' All paths are built from chemin, so the files are looked up only under that folder.
         Call Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt")

@@ -8,7 +8,7 @@ Partial Public Class PrimaryDevoirAdjectifs
     ''' Fills all seventeen lists before the lines further down run, because those lines read rows
     ''' out of ListView2, ListView3 and ListView5 and would find them empty otherwise.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirAdjectifs_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         ' Each loader appends to its list without clearing it, so running this handler a second

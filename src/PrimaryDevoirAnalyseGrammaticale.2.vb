@@ -17,7 +17,7 @@ Partial Public Class PrimaryDevoirAnalyseGrammaticale
     ''' quiz controls' starting state and shows the header fields. The header lines near the end
     ''' read ListView2, ListView3 and ListView5, so they must stay after the fills.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirAnalyseGrammaticale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Text = My.Application.Info.AssemblyName  'INITIALISER APPLICATION
         ' chemin is joined to a relative part that starts with a backslash, so chemin is expected

@@ -5,7 +5,7 @@ Partial Public Class PrimaryDevoirAnglaisFrancais
     Inherits Form
 
 #Region "----------------------CHARGEMENT QUESTIONNAIRE QCM-----------------------"
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirAnglaisFrancais_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
 

@@ -1,7 +1,7 @@
 Partial Public Class PrimaryDevoirAntoSynoHomo
     Inherits System.Windows.Forms.Form
 
-    Private Sub MFAddition_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirAntoSynoHomo_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Call Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|")
 

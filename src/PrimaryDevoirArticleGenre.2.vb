@@ -7,7 +7,7 @@ Partial Public Class PrimaryDevoirArticleGenre
     ''' values are not checked, so a file that fails to load leaves its list empty and Load carries
     ''' on.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirArticleGenre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' Fill_TreeView2, 3 and 6 have to run before the label lines at the end of this method,
         ' which read rows from ListView2, ListView3 and ListView6.

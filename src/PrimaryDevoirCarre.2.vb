@@ -51,7 +51,7 @@ Partial Public Class PrimaryDevoirCarre
     ''' first, because the reads of ListView2, ListView3, ListView13 and ListView15 below index rows
     ''' that exist only after those files are read.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirCarre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
 

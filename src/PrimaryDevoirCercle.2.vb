@@ -52,7 +52,7 @@ Partial Public Class PrimaryDevoirCercle
     ''' The Handles MyBase.Load clause, not the method name, ties this method to the form's Load
     ''' event.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirCercle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The window title is the assembly name.
         Me.Text = My.Application.Info.AssemblyName
 

@@ -44,7 +44,7 @@ Partial Public Class PrimaryDevoirCommerce
     Dim i, y, z, k, p, m, n, o, u As Integer
     Dim Nom As ListViewItem
 
-    Private Sub MFAddition_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirCommerce_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' All loaders must run before the lines at the end of this handler. Those lines read rows
         ' from ListView2, ListView3, ListView14 and ListView15 and fail if those lists are empty.

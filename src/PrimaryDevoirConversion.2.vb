@@ -71,7 +71,7 @@ Partial Public Class PrimaryDevoirConversion
     ''' The lists must be filled before the indexed reads at the end of this handler, because those
     ''' reads assume the rows are already there.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirConversion_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         ' enregistrer le titre entier
         Me.Text = My.Application.Info.AssemblyName
 

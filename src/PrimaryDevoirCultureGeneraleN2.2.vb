@@ -6,7 +6,7 @@ Imports System.IO
 Partial Public Class PrimaryDevoirCultureGeneraleN2
     Inherits System.Windows.Forms.Form
 
-    Private Sub MFAddition_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirCultureGeneraleN2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
 

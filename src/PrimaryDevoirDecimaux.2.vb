@@ -12,7 +12,7 @@ Partial Public Class PrimaryDevoirDecimaux
     ''' Runs once when the form loads. Every list is filled before any of its items is read by
     ''' index, so the Fill_TreeView calls must stay above the index reads further down.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirDecimaux_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' A Fill_TreeView call returns False instead of throwing when its file is missing or
         ' unreadable, and no result is checked here. A failed load leaves that list empty, and the

@@ -34,7 +34,7 @@ Partial Public Class PrimaryDevoirDivision
         End Try
     End Sub
 
-    Private Sub MFDivision_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirDivision_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(ListView1, textfile1)
         Fill_TreeView(ListView2, chemin & "\SYVEBEX\Questionnaire\Devoir\Matiere.txt")

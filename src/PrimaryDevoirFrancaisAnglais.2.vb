@@ -4,7 +4,7 @@ Imports System.Security.Cryptography
 Partial Public Class PrimaryDevoirFrancaisAnglais
     Inherits System.Windows.Forms.Form
 
-    Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirFrancaisAnglais_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
 

@@ -19,7 +19,7 @@ Partial Public Class PrimaryDevoirImparfaitSimpleIndicatif
     ''' further down assume row 1 of ListView2, row 8 of ListView3 and row 0 of ListView5 exist; a
     ''' shorter file makes Load throw.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirImparfaitSimpleIndicatif_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Définit le nom du formulaire comme étant le nom de l'exécutable 
         Me.Text = My.Application.Info.AssemblyName
 

@@ -10,7 +10,7 @@ Partial Public Class PrimaryDevoirLettreMot
     ''' Runs when the form opens. It fills each list from its file first, then reads rows from those
     ''' lists, so the loads must stay ahead of the reads at the end.
     ''' </summary>
-    Private Sub MFAddition_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirLettreMot_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' The caption is the assembly name. Later lines assign the same value again.
         Me.Text = My.Application.Info.AssemblyName
         ' Each path is chemin plus a fixed relative part. Each file goes into its own list, from

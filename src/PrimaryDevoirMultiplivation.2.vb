@@ -37,7 +37,7 @@ Partial Public Class PrimaryDevoirMultiplivation
     ''' them, so the Fill calls must stay above the lines that index ListView2, ListView3 and
     ''' ListView5 to ListView16.
     ''' </summary>
-    Private Sub MFAddition_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirMultiplivation_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' Each Fill call returns False rather than raising when its file cannot be read. The load
         ' continues, and that list stays empty.

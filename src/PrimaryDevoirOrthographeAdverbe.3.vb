@@ -9,7 +9,7 @@ Partial Public Class PrimaryDevoirOrthographeAdverbe
     ''' chooser and sets the starting state of the controls. The file loads must come first, because
     ''' the subject and lesson labels further down read rows from ListView2 and ListView3.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirOrthographeAdverbe_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' Each Fill call appends to its list and returns False on any read error. The result is
         ' not checked here, so a file that cannot be read leaves its list empty or partly filled,

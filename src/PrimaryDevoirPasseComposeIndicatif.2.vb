@@ -47,7 +47,7 @@ Partial Public Class PrimaryDevoirPasseComposeIndicatif
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirPasseComposeIndicatif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName ' récupérer le nom du programme et le projet pour le centralition du titre de la form
         ' The five files must be read before the lookups at the end of this method, which index

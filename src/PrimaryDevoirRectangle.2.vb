@@ -62,7 +62,7 @@ Partial Public Class PrimaryDevoirRectangle
     ''' visibility of the answer controls, then preselects a subject and a lesson. The fills must
     ''' run before the lines at the end that index ListView2, ListView3, ListView5 and ListView15.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirRectangle_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' The Boolean each fill returns is ignored, so a file that fails to load only shows up as
         ' an empty list, except the rectangle and name files: their failure is reported in a

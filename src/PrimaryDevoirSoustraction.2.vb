@@ -17,7 +17,7 @@ Partial Public Class PrimaryDevoirSoustraction
     ''' question files that Load reads rows of (Fill_TreeView5 to Fill_TreeView12): these show a
     ''' missing or unreadable file in a message box, and the form then closes.
     ''' </summary>
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirSoustraction_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The title is the assembly name. The same assignment repeated between the fills sets the
         ' same value each time.
         Me.Text = My.Application.Info.AssemblyName

@@ -42,7 +42,7 @@ Partial Public Class PrimaryDevoirTriangle
 
     Dim p, r As Integer
 
-    Private Sub MFAddition_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirTriangle_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         ' If chemin is Nothing, the & operator treats it as an empty string. The path then starts

@@ -56,7 +56,7 @@ Partial Public Class PrimaryDevoirVerbe
     Friend WithEvents Reste As System.Windows.Forms.TextBox
     Friend WithEvents ListView5 As System.Windows.Forms.ListView
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryDevoirVerbe_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '####################################################################################################
         Me.Text = My.Application.Info.AssemblyName
         ''### LE FICHIER CONTENANT LES INFORMATIONS DU CHAPITRE 1 EST CHARGE AUTOMATIQUEMENT AU DEMARRAGE ###'

@@ -5,7 +5,7 @@ Imports System.Text
 Partial Public Class PrimaryEnglishDevoirAntonym
     Inherits System.Windows.Forms.Form
 
-    Private Sub MFAddition_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryEnglishDevoirAntonym_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|")
 

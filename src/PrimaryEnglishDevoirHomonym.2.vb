@@ -5,7 +5,7 @@ Imports System.Security.Cryptography
 Partial Public Class PrimaryEnglishDevoirHomonym
     Inherits System.Windows.Forms.Form
 
-    Private Sub MFAddition_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryEnglishDevoirHomonym_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt", "|") 'Remplir l'intégralité du treeView avec la fonction Fill_treeView
         Me.Text = My.Application.Info.AssemblyName

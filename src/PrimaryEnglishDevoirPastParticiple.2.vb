@@ -5,7 +5,7 @@ Imports System.Text
 Partial Public Class PrimaryEnglishDevoirPastParticiple
     Inherits System.Windows.Forms.Form
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryEnglishDevoirPastParticiple_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\" + "GestionDevoirPrimaire.txt", "|")
         Me.Text = My.Application.Info.AssemblyName

@@ -4,7 +4,7 @@ Partial Public Class PrimaryEnglishDevoirPastTense
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub MFAddition_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryEnglishDevoirPastTense_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Call Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\GestionDevoirPrimaire.txt")
 

@@ -3,7 +3,7 @@ Imports System.Text
 Partial Public Class PrimaryEnglishDevoirPresent
     Inherits System.Windows.Forms.Form
 
-    Private Sub MFAddition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrimaryEnglishDevoirPresent_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         Me.Text = My.Application.Info.AssemblyName

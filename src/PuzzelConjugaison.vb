@@ -26,7 +26,7 @@ Public Class PuzzelConjugaison
     Dim item1 As ListViewItem
 
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PuzzelConjugaison_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Position des bouttons 
         m.X = 6 : m.Y = 6
@@ -64,7 +64,7 @@ Public Class PuzzelConjugaison
 
     ''' <summary>
     ''' Adds one ListView1 item per line: the first field becomes the item text and the rest become
-    ''' subitems. Returns True only when no exception occurred; Form1_Load ignores the result.
+    ''' subitems. Returns True only when no exception occurred; PuzzelConjugaison_Load ignores the result.
     ''' </summary>
     Private Function Fill_TreeView1(Optional ByVal sPath As String = "C:\SYVEBEX\Questionnaire\Primaire\PuzzelConjugaison.txt", _
                                      Optional ByVal sSeperator As String = "|") As Boolean

@@ -10,7 +10,7 @@ Public Class PuzzelRacineCarre
     ''' Tiles stay disabled until Play fills them with numbers. The two result images share one
     ''' location and the three messages share another, so all of them start hidden.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub PuzzelRacineCarre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         m.X = 6
         m.Y = 6
         n.X = 102

@@ -25,7 +25,7 @@ Public Class QuestionnaireC1
     Dim item3 As ListViewItem
 
     Dim sapi
-    Private Sub MFCouleurs_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub QuestionnaireC1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Devoir\QuestionnaireC1.txt")
 

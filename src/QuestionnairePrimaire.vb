@@ -22,7 +22,7 @@ Public Class QuestionnairePrimaire
     Dim item2 As ListViewItem
     Dim item3 As ListViewItem
     Dim sapi
-    Private Sub MFCouleurs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub QuestionnairePrimaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         ' Each loader gets a non-empty path, so its fallback to textfile1, textfile2 or textfile3
         ' is not used.

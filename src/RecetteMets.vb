@@ -15,7 +15,7 @@ Public Class RecetteMets
     Dim item1, item2 As ListViewItem
     Dim sapi As Object
 
-    Private Sub MFCouleurs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RecetteMets_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'assembly name, page title
         Me.Text = My.Application.Info.AssemblyName

@@ -20,7 +20,7 @@ Public Class Recherche
     Dim item2 As ListViewItem
     Dim sapi
 
-    Private Sub MFCouleurs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Recherche_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Text = My.Application.Info.AssemblyName
 
         Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Maternelle\ChoixObjet.txt", "|")

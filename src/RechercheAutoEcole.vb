@@ -23,7 +23,7 @@ Public Class RechercheAutoEcole
     Dim item1, item2 As ListViewItem
     Dim sapi As Object
 
-    Private Sub MFCouleurs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RechercheAutoEcole_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Culture\RechercheAutoEcole.txt", "|")

@@ -18,7 +18,7 @@ Public Class RechercheBilinguisme
     Dim sapi As Object
 
 
-    Private Sub MFCouleurs_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub RechercheBilinguisme_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Bilinguisme\RechercheBilinguisme.txt", "|")
         Me.Text = My.Application.Info.AssemblyName

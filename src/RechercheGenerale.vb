@@ -22,7 +22,7 @@ Public Class RechercheGenerale
 
     Private sapi
 
-    Private Sub MFCouleurs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RechercheGenerale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         'Ajout dans le comboBox1 Complément de la phrase

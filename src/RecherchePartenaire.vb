@@ -15,7 +15,7 @@ Public Class RecherchePartenaire
 
     Dim sapi
 
-    Private Sub MFCouleurs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RecherchePartenaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
         Fill_TreeView(chemin + "\SYVEBEX\ENTREPRISE\PartenairePublicite.txt", "|")

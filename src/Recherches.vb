@@ -10,7 +10,7 @@ Public Class Recherches
     Dim item1, item2 As ListViewItem
     Dim i As Integer
 
-    Private Sub MathsC1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Recherches_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
         Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\FichierSon.txt")
 

@@ -13,7 +13,7 @@ Public Class RegionCamerounRecherche
     Dim sonabeille = New System.Media.SoundPlayer("C:\SYVEBEX\Audio\francais\Lecture\PARTIE1\sonabeille.wav")
     Dim sonbaffle = New System.Media.SoundPlayer("C:\SYVEBEX\Audio\francais\Lecture\PARTIE1\sonbaffle.wav")
 
-    Private Sub RegionCameroun_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RegionCamerounRecherche_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Masquer2.Visible = True
         DepartCamerCacher.Visible = True
         BtnSuivant.Text = "Question"

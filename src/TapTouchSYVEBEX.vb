@@ -25,7 +25,7 @@ Public Class TapTouchSYVEBEX
     ''' TapTouch1 feeds ListView1 (levels 0 to 3), TapTouch2 feeds ListView2 (level 4) and TapTouch3
     ''' feeds ListView3 (level 5). All three lists must be loaded before a level is chosen.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub TapTouchSYVEBEX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This local i hides the class field i, which stays 0 until a level is picked.
         Dim i As Integer
         Me.Text = My.Application.Info.AssemblyName
