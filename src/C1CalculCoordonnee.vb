@@ -101,7 +101,7 @@ Public Class C1CalculCoordonnee
     ''' <summary>
     ''' Repeats the draw done in C1CalculCoordonnee_Load, so the two copies must be kept in step.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
+    Private Sub BtnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
         ' Clears the previous answer and verdict so the new exercise starts blank.
         ReponseX.Text = ""
         ReponseY.Text = ""
@@ -191,7 +191,7 @@ Public Class C1CalculCoordonnee
     ''' <summary>
     ''' Shows the worked subtraction xB − xA and yB − yA, then marks the typed answer.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         ' Copied before Masque is hidden, so the previous exercise's correction never shows.
         ReponseXOK.Text = TamponX.Text

@@ -19,7 +19,7 @@ Public Class C1CalculDistanceVecteur
     Dim g As Graphics
     ''' <summary>
     ''' Draws the first question when the form opens. This must stay the same as the draw in
-    ''' Button2_Click, or the first question will follow different rules.
+    ''' BtnSuivant_Click, or the first question will follow different rules.
     ''' </summary>
     Private Sub C1CalculDistanceVecteur_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'On crée un objet graphique
@@ -95,7 +95,7 @@ Public Class C1CalculDistanceVecteur
     ''' <summary>
     ''' Draws a new question.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
+    Private Sub BtnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
         Reponse.Text = ""
         BtnReponse.Text = "Réponse"
         BtnReponse.BackColor = Color.Turquoise
@@ -166,7 +166,7 @@ Public Class C1CalculDistanceVecteur
     ''' <summary>
     ''' Shows the worked calculation for the current k and marks the pupil's answer right or wrong.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ' The expected answer is kept in the hidden Tampon box and is only copied into view here,
         ' when the calculation is revealed.
         ReponseOk.Text = Tampon.Text

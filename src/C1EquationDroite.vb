@@ -5,7 +5,7 @@ Public Class C1EquationDroite
     Private Sub C1EquationDroite_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Randomize()
         ' k is a whole number from 0 to 7 and picks the sign pattern of the four coordinates. Each
-        ' coordinate is from 0 to 19, or from -19 to 0 when negated. Button1_Click reads k to
+        ' coordinate is from 0 to 19, or from -19 to 0 when negated. BtnReponse_Click reads k to
         ' decide the parentheses, so the two must match.
         k = Int((7 + 1) * Rnd())
         If k = 0 Then
@@ -61,7 +61,7 @@ Public Class C1EquationDroite
     ''' <summary>
     ''' This repeats the draw in C1EquationDroite_Load and also clears the previous answer.
     ''' </summary>
-    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles BtnSuivant.Click
+    Private Sub BtnSuivant_Click(sender As System.Object, e As System.EventArgs) Handles BtnSuivant.Click
         Equation.Text = ""
         BtnReponse.Text = "Réponse"
         ' Masque is added first to Controls, so it sits on top and hides the answer until
@@ -119,7 +119,7 @@ Public Class C1EquationDroite
         End If
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
+    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
         Masque.Visible = False
         ' For k from 0 to 3, A's coordinates are drawn non-negative, so they need no parentheses.
         ' The later branches bracket only the coordinates that k made zero or negative.

@@ -229,7 +229,7 @@ Partial Public Class C1SystemeEquation
     ''' This handler runs on the help button's click; the two modal messages appear one after the
     ''' other.
     ''' </summary>
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles BtnAide.Click
+    Private Sub BtnAide_Click(sender As Object, e As EventArgs) Handles BtnAide.Click
         MsgBox("Pour écrire l'infini, utilisez deux oo minuscules")
         MsgBox("Quand les système n'a pas de solution, x1 = x2 = pas de solution")
     End Sub

@@ -119,7 +119,7 @@ Public Class C2Barycentre
         Return bSuccess
     End Function
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnOperation1.Click
+    Private Sub BtnOperation1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnOperation1.Click
         Reponse1.Visible = False
         Reponse2.Visible = False
         BtnQuestionSuivante.Enabled = True

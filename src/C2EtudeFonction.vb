@@ -139,7 +139,7 @@ Public Class C2EtudeFonction
         End Try
     End Function
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation1.Click
+    Private Sub BtnOperation1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation1.Click
         Reponse1.Visible = False
         Reponse2.Visible = False
         BtnQuestionSuivante.Enabled = True

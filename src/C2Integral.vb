@@ -125,7 +125,7 @@ Public Class C2Integral
         Return (Rtn)
     End Function
     
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation1.Click
+    Private Sub BtnOperation1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation1.Click
         '                                         OPERATION1
 
         Reponse1.Visible = False

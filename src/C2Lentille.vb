@@ -79,7 +79,7 @@ Public Class C2Lentille
         End If
     End Sub
     
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConstruction.Click
+    Private Sub BtnConstruction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConstruction.Click
         LongueurOA = Val(OA.Text)
         LongueurAB = Val(AB.Text)
         LongueurOF1 = Val(OF1.Text)

@@ -13,7 +13,7 @@ Partial Public Class C2Limite
     ''' countdown, draws coefficients and one of 22 problems, then stores the expected answer in
     ''' TamponOk.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation1.Click
+    Private Sub BtnOperation1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation1.Click
         reponse.Text = ""
         reponseOk.Text = ""
         TamponOk.Text = ""

@@ -158,7 +158,7 @@ Public Class C2Recurrence
         End Try
         Return bRtnVal
     End Function
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation1.Click
+    Private Sub BtnOperation1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation1.Click
 
 
         Reponse1.Visible = False

@@ -99,7 +99,7 @@ Public Class C2Trigo
         End Try
 
     End Function
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles BtnOperation1.Click
+    Private Sub BtnOperation1_Click(sender As System.Object, e As System.EventArgs) Handles BtnOperation1.Click
 
         Reponse1.Visible = False
         Reponse2.Visible = False

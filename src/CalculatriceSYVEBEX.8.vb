@@ -252,7 +252,7 @@ Partial Public Class CalculatriceSYVEBEX
     ''' index 8 with sub-choice 1 (same signs) or sub-choice 2 (opposite signs). Any other selection
     ''' does nothing.
     ''' </summary>
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAide.Click
+    Private Sub BtnAide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAide.Click
         If Choix.SelectedIndex = 8 And ValeurACalculer.SelectedIndex = 1 Then
             MsgBox("Pour additionner deux nombres ayant le même signe, on conserve leur signe et on les additionne. Exemple : (+3) + (+5) = (+8) ;  (-3) + (-5) = (-8)")
         End If

@@ -98,7 +98,7 @@ Public Class FC1CalculCoordonnee
     ''' Draws a new exercise the same way as the form load. Both lists of patterns must stay
     ''' identical, since the Answer handler assumes the signs each value of k produces.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
+    Private Sub BtnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
         ReponseX.Text = ""
         ReponseY.Text = ""
         BtnReponse.Text = "Answer"
@@ -175,7 +175,7 @@ Public Class FC1CalculCoordonnee
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
         ' This must come before the checks below, which compare the typed answer against these
         ' boxes.
         ReponseXOK.Text = TamponX.Text

@@ -16,7 +16,7 @@ Public Class FC1CalculDistanceVecteur
     Dim k As Integer
     Dim g As Graphics
     ''' <summary>
-    ''' Deals the first exercise with the same branches as Button2_Click. A change to the ranges or
+    ''' Deals the first exercise with the same branches as BtnSuivant_Click. A change to the ranges or
     ''' sign patterns must be made in both places.
     ''' </summary>
     Private Sub FC1CalculDistanceVecteur_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
@@ -24,7 +24,7 @@ Public Class FC1CalculDistanceVecteur
 
         Randomize()
         ' Rnd returns a value in [0, 1), so k is 0 to 7. k picks which coordinates are negated,
-        ' and Button1_Click reads the same k to decide which coordinates get brackets.
+        ' and BtnReponse_Click reads the same k to decide which coordinates get brackets.
         k = Int(8 * (Rnd() + 0))
         If k = 0 Then
             ' Int(20 * Rnd()) gives 0 to 19. A negated draw gives -19 to 0, so a negative branch
@@ -91,7 +91,7 @@ Public Class FC1CalculDistanceVecteur
     ''' The old answer and result are cleared and the solution is covered again before new points
     ''' are dealt, so the previous working is not shown beside the new points.
     ''' </summary>
-    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles BtnSuivant.Click
+    Private Sub BtnSuivant_Click(sender As System.Object, e As System.EventArgs) Handles BtnSuivant.Click
         Reponse.Text = ""
         BtnReponse.Text = "Answer"
         BtnReponse.BackColor = Color.Turquoise
@@ -159,7 +159,7 @@ Public Class FC1CalculDistanceVecteur
         End If
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
+    Private Sub BtnReponse_Click(sender As System.Object, e As System.EventArgs) Handles BtnReponse.Click
         ' The answer is checked by exact text comparison. " 52" or "52.0" is marked wrong, and an
         ' empty box is always "Not". Clicking again repeats the check against the same expected
         ' value.

@@ -75,7 +75,7 @@ Public Class FC1EquationDroite
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
+    Private Sub BtnSuivant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuivant.Click
 
         'Effacement de la réponse précédente
         Equation.Text = ""
@@ -146,7 +146,7 @@ Public Class FC1EquationDroite
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
+    Private Sub BtnReponse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReponse.Click
 
         'Afficher la réponse
         Masque.Visible = False

@@ -169,7 +169,7 @@ Partial Public Class FC1SystemeEquation
         End If
 
     End Sub
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAide.Click
+    Private Sub BtnAide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAide.Click
         MsgBox("To write the infinite, uses two oo")
         MsgBox("When the system does not have a solution, x1 = x2 = no solution")
     End Sub

@@ -10,7 +10,7 @@ Partial Public Class FC2Denombrement
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation1.Click
+    Private Sub BtnOperation1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation1.Click
         reponse.Text = ""
         reponseOk.Text = ""
         TamponOk.Text = ""

@@ -5,7 +5,7 @@ Public Class FC2Derive
         appreciation.Text = ""
         appreciation2.Text = ""
     End Sub
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation1.Click
+    Private Sub BtnOperation1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOperation1.Click
 
         reponse.Text = ""
         reponseOk.Text = ""

@@ -11,7 +11,7 @@ Partial Public Class FC2Limite
     ''' Starts a new round: clears the previous round's output, restarts the countdown, draws a
     ''' random function and bound, and stores the expected limit.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles BtnOperation1.Click
+    Private Sub BtnOperation1_Click(sender As Object, e As EventArgs) Handles BtnOperation1.Click
 
 
         ' Clearing these first means no answer, verdict or stored result from the previous round

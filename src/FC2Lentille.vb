@@ -104,7 +104,7 @@ Public Class FC2Lentille
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConstruction.Click
+    Private Sub BtnConstruction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConstruction.Click
 
         LongueurOA = Val(OA.Text) ' Conversion TEXTBOX-nombre
         LongueurAB = Val(AB.Text)

@@ -9,7 +9,7 @@ Partial Public Class FC2Suite
     End Sub
 
     '====================================================BOUTON PUISSANCE 1===================================================================
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles BtnOperation1.Click
+    Private Sub BtnOperation1_Click(sender As System.Object, e As System.EventArgs) Handles BtnOperation1.Click
 
 
         '--------------------------------------------INITIALISATION--------------------------------------------------

@@ -123,7 +123,7 @@ Public Class Identification
         Return fOK
     End Function
 
-    Private Sub code_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TempsConnexion.KeyPress
+    Private Sub TempsConnexion_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TempsConnexion.KeyPress
 
         Dim AllowedValues As Char() = New [Char]() {"0"c, "1"c, "2"c, "3"c, "4"c, "5"c, "6"c, "7"c, "8"c, "9"c}
         If Not (AllowedValues.Contains(e.KeyChar)) And Not (Asc(e.KeyChar) = 8) Then

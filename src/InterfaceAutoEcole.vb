@@ -12,7 +12,7 @@ Public Class InterfaceAutoEcole
         RechercheAutoEcole.Visible = True
     End Sub
 
-    Private Sub BtnAutoEcoleAnglais_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAutoEcoleEva.Click
+    Private Sub BtnAutoEcoleEva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAutoEcoleEva.Click
         AutoEcoleEvaluation.Visible = True
     End Sub
 

@@ -371,7 +371,7 @@ Public Class InterfaceConnexionstsh
         InterfaceQuestionnaire.Visible = True
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCalculatriceSYVEBEX.Click
+    Private Sub BtnCalculatriceSYVEBEX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCalculatriceSYVEBEX.Click
         CalculatriceSYVEBEX.Visible = True
     End Sub
 
@@ -387,15 +387,15 @@ Public Class InterfaceConnexionstsh
         InterfaceJeuxEducatifs.Visible = True
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRechercheBilinguisme.Click
+    Private Sub BtnRechercheBilinguisme_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRechercheBilinguisme.Click
         RechercheBilinguisme.Visible = True
     End Sub
 
-    Private Sub Button1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnGestion.Click
+    Private Sub BtnGestion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnGestion.Click
         InterfaceGestion.Visible = True
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnGestionEmploiTemps.Click
+    Private Sub BtnGestionEmploiTemps_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnGestionEmploiTemps.Click
         GestionEmploiTemps.Visible = True
     End Sub
 

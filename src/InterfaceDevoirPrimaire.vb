@@ -17,13 +17,13 @@ Public Class InterfaceDevoirPrimaire
     ''' BtnAdditionPrimaire. Renaming a button in the designer means updating the matching Handles
     ''' clause, or the project no longer compiles.
     ''' </summary>
-    Private Sub BtnAdditionMaternelle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdditionPrimaire.Click
+    Private Sub BtnAdditionPrimaire_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdditionPrimaire.Click
         ' Closing an exercise window disposes its default instance. The next click then builds a
         ' fresh form, so anything typed before is gone.
         PrimaireDevoirAddition.Visible = True
     End Sub
 
-    Private Sub BtnSoustractionMaternelle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSoustractionPrimaire.Click
+    Private Sub BtnSoustractionPrimaire_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSoustractionPrimaire.Click
         PrimaireDevoirSoustraction.Visible = True
     End Sub
 

@@ -13,7 +13,7 @@ Public Class InterfaceDevoirPrimary
     ''' BtnAdditionPrimaire despite its name. A button renamed outside the designer must also be
     ''' renamed in its Handles clause, since the clause names the WithEvents field.
     ''' </summary>
-    Private Sub BtnAdditionMaternelle_Click(sender As System.Object, e As System.EventArgs) Handles BtnAdditionPrimaire.Click
+    Private Sub BtnAdditionPrimaire_Click(sender As System.Object, e As System.EventArgs) Handles BtnAdditionPrimaire.Click
         ' The class name used as an object refers to Visual Basic's default form instance. A
         ' second click while the window is open reaches the same window instead of opening a copy.
         ' Once that window is closed, the next access creates a fresh one, so earlier answers are
@@ -25,7 +25,7 @@ Public Class InterfaceDevoirPrimary
     ''' Like the addition handler, the name says Maternelle but the Handles clause binds the
     ''' subtraction button.
     ''' </summary>
-    Private Sub BtnSoustractionMaternelle_Click(sender As System.Object, e As System.EventArgs) Handles BtnSoustractionPrimaire.Click
+    Private Sub BtnSoustractionPrimaire_Click(sender As System.Object, e As System.EventArgs) Handles BtnSoustractionPrimaire.Click
         PrimaryDevoirSoustraction.Visible = True
     End Sub
 

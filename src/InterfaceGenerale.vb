@@ -87,7 +87,7 @@ Public Class InterfaceGenerale
     ''' <summary>
     ''' This handles AproposDeNous, whose caption the language buttons set to the partners wording.
     ''' </summary>
-    Private Sub NosPartenaires_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AproposDeNous.Click
+    Private Sub AproposDeNous_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AproposDeNous.Click
         NosPartenaire.Visible = True
     End Sub
 

@@ -202,7 +202,7 @@ Public Class InterfaceSecondaire
     ''' row does not reopen its window until another entry is chosen first. Typed text that matches
     ''' no item leaves the index at -1, so nothing opens.
     ''' </summary>
-    Private Sub JeuxMathsC1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maths65.SelectedIndexChanged
+    Private Sub Maths65_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Maths65.SelectedIndexChanged
         ' Each branch only shows the form's default instance; this window stays open behind it.
         If Maths65.SelectedIndex = 1 Then
             JeuxPFFraction.Visible = True
@@ -553,7 +553,7 @@ Public Class InterfaceSecondaire
     ''' Indexes 1 to 17 follow the Add order in Load. Index 9 ("Systèmes d'équations") opens
     ''' C2Systeme3Equation.
     ''' </summary>
-    Private Sub Maths21_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MathsSecondaire.SelectedIndexChanged
+    Private Sub MathsSecondaire_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MathsSecondaire.SelectedIndexChanged
         If MathsSecondaire.SelectedIndex = 1 Then
             C2_Psd.Visible = True
         End If
@@ -611,7 +611,7 @@ Public Class InterfaceSecondaire
     ''' <summary>
     ''' Index 2 ("Physique 1") opens C2Physique.
     ''' </summary>
-    Private Sub Physique21_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PhysiqueSecondaire.SelectedIndexChanged
+    Private Sub PhysiqueSecondaire_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PhysiqueSecondaire.SelectedIndexChanged
         If PhysiqueSecondaire.SelectedIndex = 1 Then
             C2Lentille.Visible = True
         End If
@@ -623,7 +623,7 @@ Public Class InterfaceSecondaire
     ''' <summary>
     ''' Index 1 ("Citation") opens C2Philo1.
     ''' </summary>
-    Private Sub Philo21_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PhiloSecondaire.SelectedIndexChanged
+    Private Sub PhiloSecondaire_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PhiloSecondaire.SelectedIndexChanged
         If PhiloSecondaire.SelectedIndex = 1 Then
             C2Philo1.Visible = True
         End If

@@ -41,7 +41,7 @@ Public Class InterfaceSecondary
 
         'remplissage de la combobox
         MathsSecondary.Items.Add("Mathematics plays")
-        ' Insertion order fixes each topic's index. JeuxMathsC1_SelectedIndexChanged maps indexes
+        ' Insertion order fixes each topic's index. MathsSecondary_SelectedIndexChanged maps indexes
         ' 1 to 19 to windows, so inserting or moving an item shifts every topic after it. Index 0
         ' opens nothing.
         MathsSecondary.Items.Add("Fractions")
@@ -121,7 +121,7 @@ Public Class InterfaceSecondary
     ''' Index -1 (no selection) and index 0 open nothing. Each branch only shows a window and never
     ''' hides one, so windows opened earlier stay visible.
     ''' </summary>
-    Private Sub JeuxMathsC1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MathsSecondary.SelectedIndexChanged
+    Private Sub MathsSecondary_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MathsSecondary.SelectedIndexChanged
         If MathsSecondary.SelectedIndex = 1 Then
             FC1Fraction.Visible = True
         End If

@@ -1484,7 +1484,7 @@ Public Class PrepaBacA
     ''' Loads the PDF for the chosen maths entry into the science viewer. Row i of ListViewMaths
     ''' matches menu item i because Load added them in the same order.
     ''' </summary>
-    Private Sub MathsBepc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MathsMenu.SelectedIndexChanged
+    Private Sub MathsMenu_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MathsMenu.SelectedIndexChanged
         ' The bound is recomputed from the list on every change, so it stays correct even if rows
         ' were added after Load.
         y = ListViewMaths.Items.Count - 1

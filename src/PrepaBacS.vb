@@ -1231,7 +1231,7 @@ Public Class PrepaBacS
     ''' Loads the chosen maths document into the scientific tab's reader. The handler is wired by
     ''' the Handles clause, so the method name itself carries no meaning.
     ''' </summary>
-    Private Sub MathsBepc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MathsMenu.SelectedIndexChanged
+    Private Sub MathsMenu_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MathsMenu.SelectedIndexChanged
         ' Recomputed here because the list could change after Load.
         y = ListViewMaths.Items.Count - 1
         For i As Integer = 0 To y

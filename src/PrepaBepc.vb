@@ -1180,7 +1180,7 @@ Public Class PrepaBepc
     ''' menu row i must be list row i. When SelectedIndex is -1, for example after typing text that
     ''' matches no entry, no i matches and the current PDF stays.
     ''' </summary>
-    Private Sub MathsBepc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MathsMenu.SelectedIndexChanged
+    Private Sub MathsMenu_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MathsMenu.SelectedIndexChanged
         y = ListViewMaths.Items.Count - 1
 
 

@@ -1524,7 +1524,7 @@ Public Class PrepaCep
     ''' row index. A SelectedIndex of -1 changes nothing; that happens with no selection or with
     ''' typed text that matches no entry. The row count is read again on each change.
     ''' </summary>
-    Private Sub MathsBepc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EpreuveMenu.SelectedIndexChanged
+    Private Sub EpreuveMenu_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EpreuveMenu.SelectedIndexChanged
 
         y = ListViewMaths.Items.Count - 1
 
@@ -1545,7 +1545,7 @@ Public Class PrepaCep
     ''' This handler shows rows of ListViewPct in AxAcroPDF1, matched by index as in the Maths
     ''' handler.
     ''' </summary>
-    Private Sub PctMenu_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalculRapideMenu.SelectedIndexChanged
+    Private Sub CalculRapideMenu_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalculRapideMenu.SelectedIndexChanged
         y2 = ListViewPct.Items.Count - 1
         For i As Integer = 0 To y2
 
@@ -1574,7 +1574,7 @@ Public Class PrepaCep
     ''' This handler shows rows of ListViewSvt in AxAcroPDF1, because CultureGeneraleMenu was filled
     ''' from that list.
     ''' </summary>
-    Private Sub SvtMenu_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CultureGeneraleMenu.SelectedIndexChanged
+    Private Sub CultureGeneraleMenu_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CultureGeneraleMenu.SelectedIndexChanged
         y4 = ListViewSvt.Items.Count - 1
         For i As Integer = 0 To y4
 

@@ -1038,7 +1038,7 @@ Public Class PrepaProbaA
     ''' index equals SelectedIndex. When SelectedIndex is -1, no q matches and the viewer keeps its
     ''' current document.
     ''' </summary>
-    Private Sub MathsBepc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MathsMenu.SelectedIndexChanged
+    Private Sub MathsMenu_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MathsMenu.SelectedIndexChanged
 
         y = ListViewMaths.Items.Count - 1
         For q = 0 To y

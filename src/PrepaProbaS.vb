@@ -1220,7 +1220,7 @@ Public Class PrepaProbaS
     ''' Opens the chosen Maths entry in AxAcroPDF1, the viewer on the science tab. The count is read
     ''' again here, so the bound follows the list as it is now.
     ''' </summary>
-    Private Sub MathsBepc_SelectedIndexChanged(sender As Object, e As EventArgs) Handles MathsMenu.SelectedIndexChanged
+    Private Sub MathsMenu_SelectedIndexChanged(sender As Object, e As EventArgs) Handles MathsMenu.SelectedIndexChanged
         y = ListViewMaths.Items.Count - 1
         ' This writes the shared field i, which Load also uses.
         For i = 0 To y
