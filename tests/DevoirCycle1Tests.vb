@@ -213,7 +213,7 @@ Public Class LevelQuizTests
         Next
     End Sub
 
-    ''' <summary>Issue 23: with a question file of two different rows, picking the level and "suivant" both ask the last row too.</summary>
+    ''' <summary>With a question file of two different rows, picking the level and "suivant" both ask the last row too.</summary>
     <Theory>
     <InlineData("Antonyme-Synonyme-Homonyme", "C1DevoirAntoSynoHomo", "QuestionAntoSynoHomo.txt")>
     <InlineData("Les articles et le genre", "C1DevoirArticleGenre", "QuestionArticleGenre.txt")>
@@ -408,7 +408,7 @@ Public Class AlgebraTests
         AssertRight(f, a)
     End Sub
 
-    ''' <summary>Issue 23: a reduction whose y terms cancel expects "+0y", as the other sums are written, and not the previous exercise's answer.</summary>
+    ''' <summary>A reduction whose y terms cancel expects "+0y", as the other sums are written, and not the previous exercise's answer.</summary>
     <Fact>
     Public Sub AReductionWhoseYTermsCancelIsMarkedRight()
         Const asked = "(\w) = ([+-]?\d+)x ([+-]) (\d+)y ([+-]) (\d+)x ([+-]) (\d+)y$"
@@ -433,7 +433,7 @@ Public Class AlgebraTests
         Next
     End Sub
 
-    ''' <summary>Issue 23: a product whose middle terms cancel still has its expansion (or factorisation) as the expected answer.</summary>
+    ''' <summary>A product whose middle terms cancel still has its expansion (or factorisation) as the expected answer.</summary>
     <Fact>
     Public Sub AProductWhoseMiddleTermsCancelIsMarkedRight()
         Const expand = "^\(([+-]\d+)a ([+-]\d+)b\)\(([+-]\d+)a ([+-]\d+)b\) $"
@@ -465,7 +465,7 @@ Public Class AlgebraTests
         AssertRight(f, a)
     End Sub
 
-    ''' <summary>Issue 23: after an exercise with a positive number, the next exercise can have a positive number in that place again.</summary>
+    ''' <summary>After an exercise with a positive number, the next exercise can have a positive number in that place again.</summary>
     <Fact>
     Public Sub RelativeNumbersKeepBothSignsFromOneExerciseToTheNext()
         Dim f = FromMenu("DevoirsMaths43", "Les Nombres relatifs", "C1DevoirNbreRelatif")
@@ -535,7 +535,7 @@ Public Class HomeworkTimingTests
         Assert.True(Ctl(f, "BtnReponse").Enabled)
     End Sub
 
-    ''' <summary>Issue 27: an operation on decimals (one answer) that times out after a whole-and-decimal-part question logs no second expected answer.</summary>
+    ''' <summary>An operation on decimals (one answer) that times out after a whole-and-decimal-part question logs no second expected answer.</summary>
     <Fact>
     Public Sub ADecimalOperationTimedOutLogsNoSecondExpectedAnswer()
         Dim f = AtLevel("DevoirsMaths65", "Les Nombres décimaux", "C1DevoirDecimaux", 0)
@@ -549,7 +549,7 @@ Public Class HomeworkTimingTests
         Assert.Equal("", row(14))
     End Sub
 
-    ''' <summary>Issue 29: a subtraction of decimals expects the decimal a student writes, not the leftovers of the double
+    ''' <summary>A subtraction of decimals expects the decimal a student writes, not the leftovers of the double
     ''' arithmetic, whether the level or the Operation button drew it.</summary>
     <Fact>
     Public Sub ADecimalSubtractionIsTheDecimalAStudentWrites()

@@ -190,7 +190,7 @@ Public Class DevoirF1F5TimeOut
         Assert.True(Ctl(f, "BtnOperation").Enabled)
     End Sub
 
-    ''' <summary>Issue 27: an operation on decimals (one answer) that times out after a whole-and-decimal-part question logs no second expected answer.</summary>
+    ''' <summary>An operation on decimals (one answer) that times out after a whole-and-decimal-part question logs no second expected answer.</summary>
     <Fact>
     Public Sub ADecimalOperationTimedOutLogsNoSecondExpectedAnswer()
         Dim f = FromMenu(Of FC1DevoirDecimaux)(Nothing, 2), level = DirectCast(Ctl(f, "NiveauFait"), ComboBox)
@@ -378,7 +378,7 @@ Public Class ControleDevoirCycle1Review
         Assert.Equal(15, shown.SubItems.Count)
     End Sub
 
-    ''' <summary>Issue 29: a subtraction of decimals expects the decimal a student writes, not the leftovers of the double
+    ''' <summary>A subtraction of decimals expects the decimal a student writes, not the leftovers of the double
     ''' arithmetic, whether the level or the Operation button drew it.</summary>
     <Fact>
     Public Sub ADecimalSubtractionIsTheDecimalAStudentWrites()

@@ -377,7 +377,7 @@ Public Class DevoirPrimaireTimerTests
         Assert.True(Ctl(f, "BtnReponse").Enabled)
     End Sub
 
-    ''' <summary>Issue 27: an operation on decimals (one answer) that times out after a whole-and-decimal-part question logs no second expected answer.</summary>
+    ''' <summary>An operation on decimals (one answer) that times out after a whole-and-decimal-part question logs no second expected answer.</summary>
     <Fact>
     Public Sub ADecimalOperationTimedOutLogsNoSecondExpectedAnswer()
         Dim f = Exercise("BtnDecimauxPrimaire", "PrimaireDevoirDecimaux")
@@ -392,7 +392,7 @@ Public Class DevoirPrimaireTimerTests
         Assert.Equal("", row(14))
     End Sub
 
-    ''' <summary>Issue 29: a subtraction of decimals expects the decimal a pupil writes (6.106), not the leftovers of
+    ''' <summary>A subtraction of decimals expects the decimal a pupil writes (6.106), not the leftovers of
     ''' the double arithmetic (6.10599999999999), whether the level or the Operation button drew it.</summary>
     <Fact>
     Public Sub ADecimalSubtractionIsTheDecimalAPupilWrites()

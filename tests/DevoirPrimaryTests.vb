@@ -356,7 +356,7 @@ Public Class DevoirPrimaryRuleTests
         Assert.False(Ctl(f, "BtnReponse").Enabled)
     End Sub
 
-    ''' <summary>Issue 27: an operation on decimals (one answer) that times out after a whole-and-decimal-part question logs no second expected answer.</summary>
+    ''' <summary>An operation on decimals (one answer) that times out after a whole-and-decimal-part question logs no second expected answer.</summary>
     <Fact>
     Public Sub ADecimalOperationTimedOutLogsNoSecondExpectedAnswer()
         Dim f = OpenExercise("BtnDecimauxPrimaire", "PrimaryDevoirDecimaux")
@@ -371,7 +371,7 @@ Public Class DevoirPrimaryRuleTests
         Assert.Equal("", row(14))
     End Sub
 
-    ''' <summary>Issue 29: a subtraction of decimals expects the decimal a pupil writes, not the leftovers of the double
+    ''' <summary>A subtraction of decimals expects the decimal a pupil writes, not the leftovers of the double
     ''' arithmetic, whether the level or the Operation button drew it.</summary>
     <Fact>
     Public Sub ADecimalSubtractionIsTheDecimalAPupilWrites()
