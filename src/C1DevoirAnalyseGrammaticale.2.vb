@@ -1,4 +1,0 @@
-Partial Public Class C1DevoirAnalyseGrammaticale
-    Inherits System.Windows.Forms.Form
-
-End Class
