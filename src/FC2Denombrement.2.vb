@@ -1,4 +1,0 @@
-Partial Public Class FC2Denombrement
-    Inherits System.Windows.Forms.Form
-
-End Class
