@@ -1,4 +1,0 @@
-Partial Class FDepartementCameroun
-    Inherits System.Windows.Forms.Form
-
-End Class
