@@ -1068,10 +1068,10 @@ Partial Class CalculatriceSYVEBEX
         '
         Me.DistBN.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.DistBN.Enabled = false
-        Me.InitializeComponentPart2
-        Me.InitializeComponentPart3
-        Me.InitializeComponentPart4
-        Me.InitializeComponentPart5
-        Me.InitializeComponentPart6
+        Me.LayoutSystemsAndFormulas
+        Me.LayoutFractionsAndRoots
+        Me.LayoutRootOperations
+        Me.LayoutRationalizingAndFactoring
+        Me.LayoutPowersAndForm
     End Sub
 End Class

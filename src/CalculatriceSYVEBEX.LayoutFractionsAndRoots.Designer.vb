@@ -2,7 +2,7 @@ Partial Class CalculatriceSYVEBEX
     Inherits System.Windows.Forms.Form
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart3()
+    Private Sub LayoutFractionsAndRoots()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(CalculatriceSYVEBEX))
         Me.TabPage4.Controls.Add(Me.FracS5)
         Me.TabPage4.Controls.Add(Me.FracS4)

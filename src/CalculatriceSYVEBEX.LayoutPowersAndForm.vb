@@ -5,7 +5,7 @@ Partial Public Class CalculatriceSYVEBEX
     'Elle peut être modifiée à l'aide du Concepteur Windows Form.
     'Ne la modifiez pas à l'aide de l'éditeur de code.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart6()
+    Private Sub LayoutPowersAndForm()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(CalculatriceSYVEBEX))
         Me.calpuisance.TabIndex = 42
         Me.puinbrea.BorderStyle = System.Windows.Forms.BorderStyle.None

@@ -5,7 +5,7 @@ Partial Class CalculatriceSYVEBEX
     'Elle peut Ítre modifiée Ó l'aide du Concepteur Windows Form. 
     'Ne la modifiez pas Ó l'aide de l'Èditeur de code.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart5()
+    Private Sub LayoutRationalizingAndFactoring()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(CalculatriceSYVEBEX))
         '
         'cofbsans2

@@ -5,7 +5,7 @@ Partial Class CalculatriceSYVEBEX
     'Elle peut être modifiée à l'aide du Concepteur Windows Form.  
     'Ne la modifiez pas à l'aide de l'éditeur de code.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub LayoutRootOperations()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(CalculatriceSYVEBEX))
         Me.Cofac.ForeColor = System.Drawing.Color.Teal
         Me.Cofac.Location = New System.Drawing.Point(457, 79)
