@@ -233,8 +233,8 @@ Public Class AutoEcoleDepassement
         If k = 1 Then
             If Math.Abs(VoiturePrincipale1.Location.X - VoiturePrincipale2.Location.X) < 150 Then
                 VoiturePrincipale1.Location = New System.Drawing.Point(VoiturePrincipale1.Location.X, 230)
-                VoiturePrincipale1.Left = VoiturePrincipale1.Left + v1
-                VoiturePrincipale2.Left = VoiturePrincipale2.Left + v1 * 4
+                VoiturePrincipale1.Left = VoiturePrincipale1.Left + v1 * 4
+                VoiturePrincipale2.Left = VoiturePrincipale2.Left + v1
             End If
             If VoiturePrincipale1.Location.X > VoiturePrincipale2.Location.X + 150 Then
                 VoiturePrincipale1.Location = New System.Drawing.Point(VoiturePrincipale1.Location.X, 340)

@@ -222,4 +222,19 @@ Public Class AutoEcoleTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub TheTrailingCarOvertakesAndReturnsToItsLane()
+        Dim f As Form = Nothing
+        For i = 1 To 300
+            f = Hold(Open(New AutoEcoleDepassement()))
+            If CDbl(Field(f, "k")) = 1 Then Exit For
+            Shut(f)
+        Next
+        Dim trailing = Ctl(f, "VoiturePrincipale1")
+        Dim leading = Ctl(f, "VoiturePrincipale2")
+        Tick(f, "Timer2", 30)
+        Assert.True(trailing.Left > leading.Left + 150)
+        Assert.Equal(340, trailing.Top)
+    End Sub
+
 End Class
