@@ -202,17 +202,23 @@ Public Class AutoEcoleTests
         Next
     End Sub
 
+    ''' <summary>Opens the scene until its Load draws the scenario k asked for.</summary>
+    Private Shared Function OpenScene(ByVal scene As Func(Of Form), ByVal k As Double) As Form
+        Dim f As Form = Nothing
+        For i = 1 To 300
+            f = Open(scene())
+            If CDbl(Field(f, "k")) = k Then Exit For
+            Shut(f)
+        Next
+        Assert.Equal(k, CDbl(Field(f, "k")))
+        Return f
+    End Function
+
     <Fact>
     Public Sub TheRightPassingOrderOfTheTopAndRightCarScenesIsPraised()
         Dim keys As New Dictionary(Of Double, String()) From {{3, {"1", "4", ""}}, {4, {"2", "1", "4"}}}
         For Each scene In keys.Keys
-            Dim f As Form = Nothing
-            For i = 1 To 300
-                f = Open(New AutoEcoleIntersection2Revision())
-                If CDbl(Field(f, "k")) = scene Then Exit For
-                Shut(f)
-            Next
-            Assert.Equal(scene, CDbl(Field(f, "k")))
+            Dim f = OpenScene(Function() New AutoEcoleIntersection2Revision(), scene)
             Type(f, "Ordre1", keys(scene)(0))
             Type(f, "Ordre2", keys(scene)(1))
             Type(f, "Ordre3", keys(scene)(2))
@@ -224,12 +230,7 @@ Public Class AutoEcoleTests
 
     <Fact>
     Public Sub TheTrailingCarOvertakesAndReturnsToItsLane()
-        Dim f As Form = Nothing
-        For i = 1 To 300
-            f = Hold(Open(New AutoEcoleDepassement()))
-            If CDbl(Field(f, "k")) = 1 Then Exit For
-            Shut(f)
-        Next
+        Dim f = Hold(OpenScene(Function() New AutoEcoleDepassement(), 1))
         Dim trailing = Ctl(f, "VoiturePrincipale1")
         Dim leading = Ctl(f, "VoiturePrincipale2")
         Tick(f, "Timer2", 30)
