@@ -111,10 +111,10 @@ Public Class FC2Lentille
         LongueurOF1 = Val(OF1.Text)
         LongueurOF2 = -Val(OF1.Text)
 
-        ' When the object is at either focal distance, OA becomes OF2 + 1, so OA + OF1 is 1 and
-        ' never zero in the division below.
+        ' When the object is at either focal distance, OA is shifted by 1, so OA + OF1 is never
+        ' zero in the division below and the object stays on its side of the lens.
         If Math.Abs(LongueurOF2) = Math.Abs(LongueurOA) Then
-            LongueurOA = LongueurOF2 + 1
+            LongueurOA = Val(OA.Text) + 1
         End If
 
         g = CreateGraphics()

@@ -786,7 +786,15 @@ Public Class SimulationTests
     <Fact>
     Public Sub TheEnglishLensesOpenFromTheQuestionsTab()
         Press(Secondary(), "BtnLenses")
-        Assert.True(OpenForm(Of WindowsApplication1.FC2Lentille)().Visible)
+        Dim f = OpenForm(Of WindowsApplication1.FC2Lentille)()
+        Assert.True(f.Visible)
+        ' a real object at the focal distance of a diverging lens stays real, with its image before the lens
+        Type(f, "OF1", "-100")
+        Type(f, "AB", "50")
+        Type(f, "OA", "-100")
+        Click(f, "BtnConstruction")
+        Assert.Equal("The object is real", Ctl(f, "NatureObjet").Text)
+        Assert.True(Val(Ctl(f, "OA2").Text) < 0)
     End Sub
 
     <Fact>
