@@ -12,137 +12,137 @@ Partial Public Class C2Limite
         masque3.Visible = False
         Timer1.Stop()
 
-        If k = 0 Then
+        If k3 = 0 Then
 
             ' The & operator formats each Double with the current culture, so the decimal
             ' separator may show as a comma.
-            DomaineDefinition.Text = "x - " & a1 & " ≠ 0" & "  --->  x ≠ " & a1 & "       Df = ]-oo ; " & a1 & " [U] " & a1 & " +oo["
+            DomaineDefinition.Text = "x - " & c3 & " ≠ 0" & "  --->  x ≠ " & c3 & "       Df = ]-oo ; " & c3 & " [U] " & c3 & " +oo["
             DenoSigne.Text = Deno.Text
-            Racine.Text = a1
+            Racine.Text = c3
             Signe1.Text = "-"
             Signe2.Text = "+"
-            ValeurNum.Text = "Quand x ---> " & a1 & "   ;   " & Num.Text & " ---> " & (a * a1 + b)
-            Borne111.Text = "-oo" : Borne222.Text = "+oo" : Borne333.Text = a1 : Borne444.Text = a1
-            Num1.Text = a & "x" : Deno1.Text = "x" : Lim1.Text = a
-            Num2.Text = a & "x" : Deno2.Text = "x" : Lim2.Text = a
+            ValeurNum.Text = "Quand x ---> " & c3 & "   ;   " & Num.Text & " ---> " & (a3 * c3 + b3)
+            Borne111.Text = "-oo" : Borne222.Text = "+oo" : Borne333.Text = c3 : Borne444.Text = c3
+            Num1.Text = a3 & "x" : Deno1.Text = "x" : Lim1.Text = a3
+            Num2.Text = a3 & "x" : Deno2.Text = "x" : Lim2.Text = a3
             ' Here, and in case 3, the side limits are always -oo on the left and +oo on the
             ' right, whatever the numerator's sign.
-            Num3.Text = (a * a1 + b) : Deno3.Text = Deno.Text : Lim3.Text = "-oo"
-            Num4.Text = (a * a1 + b) : Deno4.Text = Deno.Text : Lim4.Text = "+oo"
+            Num3.Text = (a3 * c3 + b3) : Deno3.Text = Deno.Text : Lim3.Text = "-oo"
+            Num4.Text = (a3 * c3 + b3) : Deno4.Text = Deno.Text : Lim4.Text = "+oo"
         End If
 
-        If k = 1 Then
+        If k3 = 1 Then
 
-            DomaineDefinition.Text = "x + " & a1 & " ≠ 0" & "  --->  x ≠ -" & a1 & "       Df = ]-oo ; " & -a1 & " [U] " & -a1 & " +oo["
+            DomaineDefinition.Text = "x + " & c3 & " ≠ 0" & "  --->  x ≠ -" & c3 & "       Df = ]-oo ; " & -c3 & " [U] " & -c3 & " +oo["
             DenoSigne.Text = Deno.Text
-            Racine.Text = -a1
+            Racine.Text = -c3
             Signe1.Text = "-"
             Signe2.Text = "+"
-            ValeurNum.Text = "Quand x ---> " & -a1 & "   ;   " & Num.Text & " ---> " & (-a * a1 + b)
-            Borne111.Text = "-oo" : Borne222.Text = "+oo" : Borne333.Text = -a1 : Borne444.Text = -a1
-            Num1.Text = a & "x" : Deno1.Text = "x" : Lim1.Text = a
-            Num2.Text = a & "x" : Deno2.Text = "x" : Lim2.Text = a
+            ValeurNum.Text = "Quand x ---> " & -c3 & "   ;   " & Num.Text & " ---> " & (-a3 * c3 + b3)
+            Borne111.Text = "-oo" : Borne222.Text = "+oo" : Borne333.Text = -c3 : Borne444.Text = -c3
+            Num1.Text = a3 & "x" : Deno1.Text = "x" : Lim1.Text = a3
+            Num2.Text = a3 & "x" : Deno2.Text = "x" : Lim2.Text = a3
 
-            ' The numerator's sign at the root decides which side is +oo. With a=1, b=-5, a1=2 it
+            ' The numerator's sign at the root decides which side is +oo. With a3=1, b3=-5, c3=2 it
             ' is -7, and the denominator is negative on the left, so the left limit is +oo and the
             ' right one -oo. A zero value gives "FI", an indeterminate form.
-            If (-a * a1 + b) < 0 Then
-                Num3.Text = (-a * a1 + b)
+            If (-a3 * c3 + b3) < 0 Then
+                Num3.Text = (-a3 * c3 + b3)
                 Deno3.Text = Deno.Text
-                Num4.Text = (-a * a1 + b)
+                Num4.Text = (-a3 * c3 + b3)
                 Deno4.Text = Deno.Text
                 Lim3.Text = "+oo" : Lim4.Text = "-oo"
 
             End If
 
-            If (-a * a1 + b) > 0 Then
-                Num3.Text = (-a * a1 + b)
+            If (-a3 * c3 + b3) > 0 Then
+                Num3.Text = (-a3 * c3 + b3)
                 Deno3.Text = Deno.Text
-                Num4.Text = (-a * a1 + b)
+                Num4.Text = (-a3 * c3 + b3)
                 Deno4.Text = Deno.Text
                 Lim3.Text = "-oo" : Lim4.Text = "+oo"
             End If
 
-            If (-a * a1 + b) = 0 Then
-                Num3.Text = (-a * a1 + b)
+            If (-a3 * c3 + b3) = 0 Then
+                Num3.Text = (-a3 * c3 + b3)
                 Deno3.Text = Deno.Text
-                Num4.Text = (-a * a1 + b)
+                Num4.Text = (-a3 * c3 + b3)
                 Deno4.Text = Deno.Text
                 Lim3.Text = "FI" : Lim4.Text = "FI"
             End If
 
         End If
 
-        If k = 2 Then
-            DomaineDefinition.Text = "x - " & a1 & " ≠ 0" & "  --->  x ≠ " & a1 & "       Df = ]-oo ; " & a1 & " [U] " & a1 & " +oo["
+        If k3 = 2 Then
+            DomaineDefinition.Text = "x - " & c3 & " ≠ 0" & "  --->  x ≠ " & c3 & "       Df = ]-oo ; " & c3 & " [U] " & c3 & " +oo["
             DenoSigne.Text = Deno.Text
-            Racine.Text = a1
+            Racine.Text = c3
             Signe1.Text = "-"
             Signe2.Text = "+"
-            ValeurNum.Text = "Quand x ---> " & a1 & "   ;   " & Num.Text & " ---> " & (-a * a1 + b)
-            Borne111.Text = "-oo" : Borne222.Text = "+oo" : Borne333.Text = a1 : Borne444.Text = a1
-            Num1.Text = -a & "x" : Deno1.Text = "x" : Lim1.Text = -a
-            Num2.Text = -a & "x" : Deno2.Text = "x" : Lim2.Text = -a
+            ValeurNum.Text = "Quand x ---> " & c3 & "   ;   " & Num.Text & " ---> " & (-a3 * c3 + b3)
+            Borne111.Text = "-oo" : Borne222.Text = "+oo" : Borne333.Text = c3 : Borne444.Text = c3
+            Num1.Text = -a3 & "x" : Deno1.Text = "x" : Lim1.Text = -a3
+            Num2.Text = -a3 & "x" : Deno2.Text = "x" : Lim2.Text = -a3
 
-            If (-a * a1 + b) < 0 Then
-                Num3.Text = (-a * a1 + b)
+            If (-a3 * c3 + b3) < 0 Then
+                Num3.Text = (-a3 * c3 + b3)
                 Deno3.Text = Deno.Text
-                Num4.Text = (-a * a1 + b)
+                Num4.Text = (-a3 * c3 + b3)
                 Deno4.Text = Deno.Text
                 Lim3.Text = "+oo" : Lim4.Text = "-oo"
 
             End If
 
-            If (-a * a1 + b) > 0 Then
-                Num3.Text = (-a * a1 + b)
+            If (-a3 * c3 + b3) > 0 Then
+                Num3.Text = (-a3 * c3 + b3)
                 Deno3.Text = Deno.Text
-                Num4.Text = (-a * a1 + b)
+                Num4.Text = (-a3 * c3 + b3)
                 Deno4.Text = Deno.Text
                 Lim3.Text = "-oo" : Lim4.Text = "+oo"
             End If
 
-            If (-a * a1 + b) = 0 Then
-                Num3.Text = (-a * a1 + b)
+            If (-a3 * c3 + b3) = 0 Then
+                Num3.Text = (-a3 * c3 + b3)
                 Deno3.Text = Deno.Text
-                Num4.Text = (-a * a1 + b)
+                Num4.Text = (-a3 * c3 + b3)
                 Deno4.Text = Deno.Text
                 Lim3.Text = "FI" : Lim4.Text = "FI"
             End If
         End If
 
-        If k = 3 Then
+        If k3 = 3 Then
 
-            DomaineDefinition.Text = a1 & "x - " & b1 & " ≠ 0" & "  --->  x ≠ " & b1 & "/" & a1 & "       Df = ]-oo ; " & b1 & "/" & a1 & " [U] " & b1 & "/" & a1 & " +oo["
+            DomaineDefinition.Text = c3 & "x - " & d3 & " ≠ 0" & "  --->  x ≠ " & d3 & "/" & c3 & "       Df = ]-oo ; " & d3 & "/" & c3 & " [U] " & d3 & "/" & c3 & " +oo["
             DenoSigne.Text = Deno.Text
-            Racine.Text = b1 & "/" & a1
+            Racine.Text = d3 & "/" & c3
             Signe1.Text = "-"
             Signe2.Text = "+"
-            ' The root is b1 divided by a1. With a=2, b=1, a1=4, b1=2 it prints as 2/4, and the
+            ' The root is d3 divided by c3. With a3=2, b3=1, c3=4, d3=2 it prints as 2/4, and the
             ' numerator value as Round(0.5*2+1, 2) = 2.
-            ValeurNum.Text = "Quand x ---> " & b1 & "/" & a1 & "   ;   " & Num.Text & " ---> " & Round((b1 / a1) * a + b, 2)
-            Borne111.Text = "-oo" : Borne222.Text = "+oo" : Borne333.Text = b1 & "/" & a1 : Borne444.Text = b1 & "/" & a1
+            ValeurNum.Text = "Quand x ---> " & d3 & "/" & c3 & "   ;   " & Num.Text & " ---> " & Round((d3 / c3) * a3 + b3, 2)
+            Borne111.Text = "-oo" : Borne222.Text = "+oo" : Borne333.Text = d3 & "/" & c3 : Borne444.Text = d3 & "/" & c3
             ' Each limit at infinity is the ratio of the leading coefficients, printed unreduced,
             ' for example "2/4".
-            Num1.Text = a & "x" : Deno1.Text = a1 & "x" : Lim1.Text = a & "/" & a1
-            Num2.Text = a & "x" : Deno2.Text = a1 & "x" : Lim2.Text = a & "/" & a1
-            Num3.Text = Round((b1 / a1) * a + b, 2) : Deno3.Text = Deno.Text : Lim3.Text = "-oo"
-            Num4.Text = Round((b1 / a1) * a + b, 2) : Deno4.Text = Deno.Text : Lim4.Text = "+oo"
+            Num1.Text = a3 & "x" : Deno1.Text = c3 & "x" : Lim1.Text = a3 & "/" & c3
+            Num2.Text = a3 & "x" : Deno2.Text = c3 & "x" : Lim2.Text = a3 & "/" & c3
+            Num3.Text = Round((d3 / c3) * a3 + b3, 2) : Deno3.Text = Deno.Text : Lim3.Text = "-oo"
+            Num4.Text = Round((d3 / c3) * a3 + b3, 2) : Deno4.Text = Deno.Text : Lim4.Text = "+oo"
 
         End If
 
-        If k = 4 Then
-            DomaineDefinition.Text = -a1 & "x + " & b1 & " ≠ 0" & "  --->  x ≠ " & b1 & "/" & a1 & "       Df = ]-oo ; " & b1 & "/" & a1 & " [U] " & b1 & "/" & a1 & " +oo["
+        If k3 = 4 Then
+            DomaineDefinition.Text = -c3 & "x + " & d3 & " ≠ 0" & "  --->  x ≠ " & d3 & "/" & c3 & "       Df = ]-oo ; " & d3 & "/" & c3 & " [U] " & d3 & "/" & c3 & " +oo["
             DenoSigne.Text = Deno.Text
-            Racine.Text = b1 & "/" & a1
-            ' This sign pair is fixed for the case, not computed from a1.
+            Racine.Text = d3 & "/" & c3
+            ' This sign pair is fixed for the case, not computed from c3.
             Signe1.Text = "+"
             Signe2.Text = "-"
-            ValeurNum.Text = "Quand x ---> " & b1 & "/" & a1 & "   ;   " & Num.Text & " ---> " & Round((b1 / a1) * a + b, 2)
-            Borne111.Text = "-oo" : Borne222.Text = "+oo" : Borne333.Text = b1 & "/" & a1 : Borne444.Text = b1 & "/" & a1
-            Num1.Text = a & "x" : Deno1.Text = -a1 & "x" : Lim1.Text = -a & "/" & a1
-            Num2.Text = a & "x" : Deno2.Text = -a1 & "x" : Lim2.Text = -a & "/" & a1
-            Num3.Text = Round((b1 / a1) * a + b, 2) : Deno3.Text = Deno.Text : Lim3.Text = "+oo"
-            Num4.Text = Round((b1 / a1) * a + b, 2) : Deno4.Text = Deno.Text : Lim4.Text = "-oo"
+            ValeurNum.Text = "Quand x ---> " & d3 & "/" & c3 & "   ;   " & Num.Text & " ---> " & Round((d3 / c3) * a3 + b3, 2)
+            Borne111.Text = "-oo" : Borne222.Text = "+oo" : Borne333.Text = d3 & "/" & c3 : Borne444.Text = d3 & "/" & c3
+            Num1.Text = a3 & "x" : Deno1.Text = -c3 & "x" : Lim1.Text = -a3 & "/" & c3
+            Num2.Text = a3 & "x" : Deno2.Text = -c3 & "x" : Lim2.Text = -a3 & "/" & c3
+            Num3.Text = Round((d3 / c3) * a3 + b3, 2) : Deno3.Text = Deno.Text : Lim3.Text = "+oo"
+            Num4.Text = Round((d3 / c3) * a3 + b3, 2) : Deno4.Text = Deno.Text : Lim4.Text = "-oo"
         End If
     End Sub
 End Class

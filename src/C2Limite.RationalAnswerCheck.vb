@@ -228,14 +228,15 @@ Partial Public Class C2Limite
         ' Reseeds from the system timer so that each exercise draws different coefficients.
         Randomize()
         ' Rnd() lies in [0, 1), so Int(20 * Rnd()) is 0 to 19 and the result is 1 to 20. It is
-        ' never zero, so a1 can appear as a divisor. For example, Rnd() = 0.37 gives 7.4, then 7,
-        ' then 8.
-        a = Int(20 * Rnd()) + 1
-        b = Int(20 * Rnd()) + 1
+        ' never zero, so c3 can appear as a divisor. For example, Rnd() = 0.37 gives 7.4, then 7,
+        ' then 8. This exercise keeps its own a3, b3, c3, d3 and k3, so exercise 2's a, a1 and k
+        ' stay as its answer button needs them.
+        a3 = Int(20 * Rnd()) + 1
+        b3 = Int(20 * Rnd()) + 1
         c = Int(20 * Rnd()) + 1
         d = Int(20 * Rnd()) + 1
-        a1 = Int(20 * Rnd()) + 1
-        b1 = Int(20 * Rnd()) + 1
+        c3 = Int(20 * Rnd()) + 1
+        d3 = Int(20 * Rnd()) + 1
         c1 = Int(20 * Rnd()) + 1
         d1 = Int(20 * Rnd()) + 1
         ' The same pattern gives 1 to 10.
@@ -244,30 +245,30 @@ Partial Public Class C2Limite
         c2 = Int(10 * Rnd()) + 1
         d2 = Int(10 * Rnd()) + 1
 
-        ' k is a whole number from 0 to 4. This lets the later "k = n" tests on a Double compare
+        ' k3 is a whole number from 0 to 4. This lets the later "k3 = n" tests on a Double compare
         ' exactly.
-        k = Int(5 * Rnd())
-        If k = 0 Then
+        k3 = Int(5 * Rnd())
+        If k3 = 0 Then
             ' Concatenating a Double uses the current culture, but the drawn values are whole
             ' numbers, so no decimal separator ever appears.
-            Num.Text = a & "x + " & b
-            Deno.Text = "x - " & a1
+            Num.Text = a3 & "x + " & b3
+            Deno.Text = "x - " & c3
         End If
-        If k = 1 Then
-            Num.Text = a & "x + " & b
-            Deno.Text = "x + " & a1
+        If k3 = 1 Then
+            Num.Text = a3 & "x + " & b3
+            Deno.Text = "x + " & c3
         End If
-        If k = 2 Then
-            Num.Text = -a & "x + " & b
-            Deno.Text = "x - " & a1
+        If k3 = 2 Then
+            Num.Text = -a3 & "x + " & b3
+            Deno.Text = "x - " & c3
         End If
-        If k = 3 Then
-            Num.Text = a & "x + " & b
-            Deno.Text = a1 & "x - " & b1
+        If k3 = 3 Then
+            Num.Text = a3 & "x + " & b3
+            Deno.Text = c3 & "x - " & d3
         End If
-        If k = 4 Then
-            Num.Text = a & "x + " & b
-            Deno.Text = -a1 & "x + " & b1
+        If k3 = 4 Then
+            Num.Text = a3 & "x + " & b3
+            Deno.Text = -c3 & "x + " & d3
         End If
     End Sub
 

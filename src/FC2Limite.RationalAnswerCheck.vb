@@ -275,14 +275,16 @@ Partial Public Class FC2Limite
         Randomize()
 
         ' Rnd returns a value in [0, 1), so Int(20 * Rnd()) + 1 is a whole number from 1 to 20 and
-        ' is never zero. For example, Rnd = 0.999 gives Int(19.98) + 1 = 20.
-        a = Int(20 * (Rnd() + 0)) + 1
-        b = Int(20 * (Rnd() + 0)) + 1
+        ' is never zero. For example, Rnd = 0.999 gives Int(19.98) + 1 = 20. This exercise keeps
+        ' its own a3, b3, c3, d3 and k3, so exercise 2's a, a1 and k stay as its answer button
+        ' needs them.
+        a3 = Int(20 * (Rnd() + 0)) + 1
+        b3 = Int(20 * (Rnd() + 0)) + 1
         c = Int(20 * (Rnd() + 0)) + 1
         d = Int(20 * (Rnd() + 0)) + 1
 
-        a1 = Int(20 * (Rnd() + 0)) + 1
-        b1 = Int(20 * (Rnd() + 0)) + 1
+        c3 = Int(20 * (Rnd() + 0)) + 1
+        d3 = Int(20 * (Rnd() + 0)) + 1
         c1 = Int(20 * (Rnd() + 0)) + 1
         d1 = Int(20 * (Rnd() + 0)) + 1
 
@@ -296,35 +298,35 @@ Partial Public Class FC2Limite
 
         ' Int(5 * Rnd()) gives a whole number from 0 to 4, which selects one of the five function
         ' layouts below.
-        k = Int(5 * (Rnd() + 0))
+        k3 = Int(5 * (Rnd() + 0))
 
-        If k = 0 Then
-            ' b is at least 1, so "+ " followed by b always reads as a positive constant.
-            Num.Text = a & "x + " & b
-            ' a1 is at least 1, so the denominator "x - a1" is zero at x = a1. For example, a1 = 7
+        If k3 = 0 Then
+            ' b3 is at least 1, so "+ " followed by b3 always reads as a positive constant.
+            Num.Text = a3 & "x + " & b3
+            ' c3 is at least 1, so the denominator "x - c3" is zero at x = c3. For example, c3 = 7
             ' gives "x - 7".
-            Deno.Text = "x - " & a1
+            Deno.Text = "x - " & c3
 
         End If
 
-        If k = 1 Then
-            Num.Text = a & "x + " & b
-            Deno.Text = "x + " & a1
+        If k3 = 1 Then
+            Num.Text = a3 & "x + " & b3
+            Deno.Text = "x + " & c3
         End If
 
-        If k = 2 Then
-            Num.Text = -a & "x + " & b
-            Deno.Text = "x - " & a1
+        If k3 = 2 Then
+            Num.Text = -a3 & "x + " & b3
+            Deno.Text = "x - " & c3
         End If
 
-        If k = 3 Then
-            Num.Text = a & "x + " & b
-            Deno.Text = a1 & "x - " & b1
+        If k3 = 3 Then
+            Num.Text = a3 & "x + " & b3
+            Deno.Text = c3 & "x - " & d3
         End If
 
-        If k = 4 Then
-            Num.Text = a & "x + " & b
-            Deno.Text = -a1 & "x + " & b1
+        If k3 = 4 Then
+            Num.Text = a3 & "x + " & b3
+            Deno.Text = -c3 & "x + " & d3
         End If
 
 

@@ -544,6 +544,21 @@ Public Class GeneratedMathsTests
     End Sub
 
     <Fact>
+    Public Sub ARationalLimitAnsweredAfterTheRootExerciseIsDrawnShowsItsOwnLimit()
+        Choose(Secondaire(), "MathsSecondaire", "Les limites")
+        Choose(Secondary(), "MathsSecondary", "Limits")
+        For Each f In New Form() {OpenForm(Of WindowsApplication1.C2Limite)(), OpenForm(Of WindowsApplication1.FC2Limite)()}
+            Do
+                Press(f, "BtnOperation2")
+            Loop Until Ctl(f, "Tampon1Ok").Text.Contains("/")
+            Dim expected = Ctl(f, "Tampon1Ok").Text
+            Press(f, "BtnOperation3")
+            Press(f, "BtnReponse2")
+            Assert.Equal(f.Name & " " & expected, f.Name & " " & Ctl(f, "LimiteOk").Text)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub TheCombinationDrillIsStillOpenAfterThirtySeconds()
         Choose(Secondaire(), "MathsSecondaire", "Dénombrement")
         Dim f = OpenForm(Of WindowsApplication1.C2Denombrement)()
