@@ -639,6 +639,9 @@ Public Class TapTouchSYVEBEX
         ' letter; a miss sends focus back to Lettre1 below.
         Lettre2.Text = ""
         Lettre2.Focus()
+        ' Clearing Lettre1 (below on a miss, and at a new round or level) raises this event again
+        ' with empty text; this exit keeps that call from being scored.
+        If Lettre1.Text = "" Then Exit Sub
 
         ' Row i is the one picked in Niveau_SelectedIndexChanged or Lettre_TextChanged; column 1
         ' holds the first letter expected.
@@ -675,6 +678,9 @@ Public Class TapTouchSYVEBEX
     End Sub
 
     Private Sub Lettre2_TextChanged(sender As Object, e As EventArgs) Handles Lettre2.TextChanged
+        ' Clearing Lettre2 (below on a miss, and in Lettre1_TextChanged) raises this event with
+        ' empty text; this exit keeps that call from being scored.
+        If Lettre2.Text = "" Then Exit Sub
         ' Column 2 of the same row i holds the second letter expected.
         TamponLettre2.Text = ListView2.Items.Item(i).SubItems(2).Text
         If Lettre2.Text = TamponLettre2.Text Then

@@ -161,6 +161,20 @@ Public Class CultureTests
     End Sub
 
     <Fact>
+    Public Sub AWrongLetterAtLevelFourCostsOneMiss()
+        Dim f = Open(New TapTouchSYVEBEX())
+        CType(Ctl(f, "Niveau"), ComboBox).SelectedIndex = 4
+        Type(f, "Lettre1", "x")
+        Assert.NotEqual("x", Ctl(f, "TamponLettre1").Text)
+        Assert.Equal("-1", Ctl(f, "ScoreRealise").Text)
+        Assert.Equal("1", Ctl(f, "ScoreTotal").Text)
+        Type(f, "Lettre1", Ctl(f, "TamponLettre1").Text)
+        Type(f, "Lettre2", "x")
+        Assert.Equal("-1", Ctl(f, "ScoreRealise").Text)
+        Assert.Equal("3", Ctl(f, "ScoreTotal").Text)
+    End Sub
+
+    <Fact>
     Public Sub TheScreenIsCaptured()
         Dim f = Open(New CaptureEcranSYVEBEX())
         CType(f, CaptureEcranSYVEBEX).TakeScreenshot()
