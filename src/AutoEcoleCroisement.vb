@@ -64,10 +64,10 @@ Public Class AutoEcoleCroisement
     Private Sub AutoEcoleCroisement_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture.txt", "|")
+        If Not Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture.txt", "|") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
 
-        Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|")
+        If Not Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|") Then Me.Close() : Exit Sub
         ' Starting the timers before setting the countdown is fine: ticks run on the UI thread
         ' only after Load returns.
         Timer1.Start()
@@ -151,7 +151,7 @@ Public Class AutoEcoleCroisement
 
             ' The separator is always '|', whatever the caller passes.
             sSeperator = "|"
-            ' If the file is missing, this throws before the Exists check. The Catch swallows it,
+            ' If the file is missing, this throws before the Exists check. The Catch shows it,
             ' the list stays empty and the function returns False.
             objIn = New IO.StreamReader(sPath)
 
@@ -175,6 +175,7 @@ Public Class AutoEcoleCroisement
             End If
             bReturn = True
         Catch exp As Exception
+            MessageBox.Show(exp.Message)
         End Try
         Return bReturn
     End Function
@@ -213,6 +214,7 @@ Public Class AutoEcoleCroisement
             End If
             bReturn = True
         Catch exp As Exception
+            MessageBox.Show(exp.Message)
         End Try
         Return bReturn
     End Function

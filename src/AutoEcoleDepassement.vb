@@ -26,10 +26,10 @@ Public Class AutoEcoleDepassement
     Dim textfile2 As String = chemin & "\SYVEBEX\Questionnaire\" & "Jeux\" & "JeuxVoitureSons.txt"
     Private Sub AutoEcoleDepassement_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\" & "Jeux\" & "JeuxVoiture.txt", "|")
+        If Not Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\" & "Jeux\" & "JeuxVoiture.txt", "|") Then Me.Close() : Exit Sub
 
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\" & "Jeux\" & "JeuxVoitureSons.txt", "|")
+        If Not Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\" & "Jeux\" & "JeuxVoitureSons.txt", "|") Then Me.Close() : Exit Sub
 
         Timer1.Start()
         Timer2.Start()
@@ -123,7 +123,7 @@ Public Class AutoEcoleDepassement
             sSeperator = "|"
 
             ' A missing file makes this constructor throw before File.Exists runs. The Catch then
-            ' returns False and leaves ListView1 empty.
+            ' shows it, returns False and leaves ListView1 empty.
             Dim objReader As New System.IO.StreamReader(sPath)
             If System.IO.File.Exists(sPath) Then
                 ListView1.View = View.Details
@@ -146,7 +146,7 @@ Public Class AutoEcoleDepassement
             bRes = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return (bRes)
@@ -190,7 +190,7 @@ Public Class AutoEcoleDepassement
             bRes = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return (bRes)

@@ -17,9 +17,9 @@ Public Class AutoEcoleDeplacement
     Dim textfile2 As String = chemin + "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt"
     Private Sub AutoEcoleDeplacement_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture.txt", "|")
+        If Not Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture.txt", "|") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|")
+        If Not Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|") Then Me.Close() : Exit Sub
         Timer1.Start()
         Timer2.Start()
         chronometre = 120
@@ -68,7 +68,7 @@ Public Class AutoEcoleDeplacement
             ' one character.
             sSeperator = "|"
             ' The reader is opened before the existence test, so a missing file throws here and
-            ' goes to the empty Catch. The function then returns False and the list stays empty.
+            ' goes to the Catch, which shows it. The function then returns False and the list stays empty.
             Dim objStreamReader As New StreamReader(sPath)
             If System.IO.File.Exists(sPath) Then
                 '' set the listview properties
@@ -91,6 +91,7 @@ Public Class AutoEcoleDeplacement
             End If
             bFill = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return bFill
     End Function
@@ -128,6 +129,7 @@ Public Class AutoEcoleDeplacement
             End If
             bFill = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return bFill
     End Function

@@ -53,9 +53,9 @@ Public Class AutoEcoleLigneContinue
 
     Private Sub AutoEcoleLigneContinue_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture.txt", "|")
+        If Not Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture.txt", "|") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|")
+        If Not Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|") Then Me.Close() : Exit Sub
 
         Timer1.Start()
         Timer2.Start()
@@ -140,7 +140,7 @@ Public Class AutoEcoleLigneContinue
 
     ''' <summary>
     ''' Loads one ListView row per line of the file, split on "|". The separator argument is always
-    ''' overwritten with "|". Any exception returns False.
+    ''' overwritten with "|". Any exception is shown and returns False.
     ''' </summary>
     Private Function Fill_TreeView(Optional ByVal sPath As String = "\SYVEBEX\Questionnaire\Devoir\DevoirMaternelle.txt", Optional ByVal sSeperator As String = "|") As Boolean
         Dim llIndex As New ArrayList
@@ -173,7 +173,7 @@ Public Class AutoEcoleLigneContinue
 
             bRet = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return bRet
 
@@ -205,7 +205,7 @@ Public Class AutoEcoleLigneContinue
 
             bRet = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return bRet
 

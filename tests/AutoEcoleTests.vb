@@ -238,4 +238,26 @@ Public Class AutoEcoleTests
         Assert.Equal(340, trailing.Top)
     End Sub
 
+    <Fact>
+    Public Sub ASceneWhoseDataFileIsMissingSaysSoAndCloses()
+        ' The private copy of the data, by its own path: the links beside the tests name the shipped files.
+        Dim sounds = Data.Replace("\"c, "/"c) & "Questionnaire/Jeux/JeuxVoitureSons.txt"
+        Dim menu = FromMenu(Of AutoEcoleSimulateur)("Button1")
+        File.Move(sounds, sounds & ".x")
+        Try
+            For Each scene In New Func(Of Form)() {Function() New AutoEcoleDeplacement(), Function() New AutoEcoleCroisement(),
+                                                   Function() New AutoEcoleDepassement(), Function() New AutoEcoleLigneContinue()}
+                AnswerMessageBoxes()
+                Dim f = Open(scene())
+                Assert.True(f.IsDisposed, f.Name & " stays open")
+                Assert.True(Messages.Count = 1, f.Name & " showed " & Messages.Count & " message(s)")
+            Next
+            Assert.False(menu.IsDisposed)
+            Assert.Contains(menu, Application.OpenForms.Cast(Of Form)())
+        Finally
+            CloseAll()
+            File.Move(sounds & ".x", sounds)
+        End Try
+    End Sub
+
 End Class
