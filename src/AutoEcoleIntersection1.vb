@@ -19,9 +19,9 @@ Public Class AutoEcoleIntersection1
 
 
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture2.txt", "|")
+        If Not Fill_TreeView(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture2.txt", "|") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|")
+        If Not Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|") Then Me.Close() : Exit Sub
         Timer1.Start()
         Timer2.Start()
         chronometre = 120
@@ -137,7 +137,7 @@ Public Class AutoEcoleIntersection1
             End If
             bSuccess = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return bSuccess
     End Function
@@ -181,7 +181,7 @@ Public Class AutoEcoleIntersection1
             End If
             bSuccess = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
 
         End Try
         Return bSuccess
