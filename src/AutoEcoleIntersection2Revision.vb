@@ -64,9 +64,9 @@ Public Class AutoEcoleIntersection2Revision
     ''' </summary>
     Private Sub AutoEcoleIntersection2Revision_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture.txt", "|")
+        If Not Fill_TreeView(chemin + "\SYVEBEX\Questionnaire\Jeux\JeuxVoiture.txt", "|") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|")
+        If Not Fill_TreeView2(chemin + "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|") Then Me.Close() : Exit Sub
 
 
         chronometre = 120
@@ -75,8 +75,8 @@ Public Class AutoEcoleIntersection2Revision
         Randomize() 'Initialise le générateur aléatoire avec une nouvelle valeur
         i = ListView1.Items.Count
         ' Rnd returns a value in [0, 1), so Int(count * Rnd) is 0 to count - 1. With 5 rows and
-        ' Rnd = 0.73 the index is Int(3.65) = 3. An empty list, for example when the file is
-        ' missing, makes Items.Item(0) throw.
+        ' Rnd = 0.73 the index is Int(3.65) = 3. An empty list, for example from an empty file,
+        ' makes Items.Item(0) throw.
         i = (Int(i * (Rnd() + 0)))
         item1 = ListView1.Items.Item(i)
         ' The chosen line of JeuxVoiture.txt needs at least four |-separated image paths, in the
@@ -321,7 +321,7 @@ Public Class AutoEcoleIntersection2Revision
             sSeperator = "|" '(si le separateur n'ets pas renseigner alors | par defaut)
 
             ' The reader is opened before the Exists test, so a missing file throws here. The
-            ' Catch swallows it and the function returns False with the list empty.
+            ' Catch shows it and the function returns False with the list empty.
             MyFile_sr = New System.IO.StreamReader(sPath)
             If System.IO.File.Exists(sPath) Then 'si le fichier existe alors remplissage du listview
 
@@ -350,6 +350,7 @@ Public Class AutoEcoleIntersection2Revision
             _success = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
 
@@ -398,6 +399,7 @@ Public Class AutoEcoleIntersection2Revision
             _success = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
 

@@ -30,17 +30,17 @@ Public Class AutoEcoleIntersection3
     ''' </summary>
     Private Sub AutoEcoleIntersection3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView1(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureDG.txt", "|")
+        If Not Fill_TreeView1(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureDG.txt", "|") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureHB.txt", "|")
+        If Not Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureHB.txt", "|") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView3(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureBH.txt", "|")
+        If Not Fill_TreeView3(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureBH.txt", "|") Then Me.Close() : Exit Sub
 
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureGD.txt", "|")
+        If Not Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureGD.txt", "|") Then Me.Close() : Exit Sub
 
         Me.Text = My.Application.Info.AssemblyName
-        Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|")
+        If Not Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|") Then Me.Close() : Exit Sub
 
         ' The countdown starts at 120. Timer1_Tick then counts down on Chrono.Text itself.
         chronometre = 120
@@ -263,8 +263,8 @@ Public Class AutoEcoleIntersection3
             End If
             sSeperator = "|"
             ' StreamReader opens the file before File.Exists is checked, so a missing file throws
-            ' here. The Catch swallows it, the list stays empty and the function returns False.
-            ' Load ignores the result.
+            ' here. The Catch shows it, the list stays empty and the function returns False.
+            ' Load then closes the form.
             Dim sr As New System.IO.StreamReader(sPath)
             If File.Exists(sPath) Then
                 ListView1.View = View.Details
@@ -285,6 +285,7 @@ Public Class AutoEcoleIntersection3
             bAns = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return bAns
     End Function
@@ -321,6 +322,7 @@ Public Class AutoEcoleIntersection3
             bAns = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return bAns
     End Function
@@ -357,6 +359,7 @@ Public Class AutoEcoleIntersection3
             bAns = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return bAns
     End Function
@@ -393,6 +396,7 @@ Public Class AutoEcoleIntersection3
             bAns = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return bAns
     End Function
@@ -430,6 +434,7 @@ Public Class AutoEcoleIntersection3
             bAns = True
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Return bAns
     End Function

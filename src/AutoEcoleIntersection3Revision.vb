@@ -71,15 +71,15 @@ Public Class AutoEcoleIntersection3Revision
 
     Private Sub AutoEcoleIntersection3Revision_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.AssemblyName
-        Call Fill_TreeView1(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureDG.txt", "|")
+        If Not Fill_TreeView1(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureDG.txt", "|") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Call Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureHB.txt", "|")
+        If Not Fill_TreeView2(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureHB.txt", "|") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Call Fill_TreeView3(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureBH.txt", "|")
+        If Not Fill_TreeView3(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureBH.txt", "|") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Call Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureGD.txt", "|")
+        If Not Fill_TreeView4(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureGD.txt", "|") Then Me.Close() : Exit Sub
         Me.Text = My.Application.Info.AssemblyName
-        Call Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|")
+        If Not Fill_TreeView5(chemin & "\SYVEBEX\Questionnaire\Jeux\JeuxVoitureSons.txt", "|") Then Me.Close() : Exit Sub
         chronometre = 120
         Chrono.Text = chronometre
         Timer1.Start()
@@ -311,8 +311,8 @@ Public Class AutoEcoleIntersection3Revision
                 sPath = textfile1
             End If
             sSeperator = "|"
-            ' A missing file makes the StreamReader constructor throw. The Catch swallows it, the
-            ' function returns False and ListView1 stays empty, leaving nothing for Load to pick.
+            ' A missing file makes the StreamReader constructor throw. The Catch shows it, the
+            ' function returns False and ListView1 stays empty, so Load closes the form.
             Dim sr As New StreamReader(sPath)
             If File.Exists(sPath) Then
                 ListView1.View = View.Details
@@ -331,6 +331,7 @@ Public Class AutoEcoleIntersection3Revision
             End If
             blnToReturn = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
         Return blnToReturn
@@ -362,6 +363,7 @@ Public Class AutoEcoleIntersection3Revision
             End If
             blnToReturn = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
         Return blnToReturn
@@ -393,6 +395,7 @@ Public Class AutoEcoleIntersection3Revision
             End If
             blnToReturn = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
         Return blnToReturn
@@ -424,6 +427,7 @@ Public Class AutoEcoleIntersection3Revision
             End If
             blnToReturn = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
         Return blnToReturn
@@ -456,6 +460,7 @@ Public Class AutoEcoleIntersection3Revision
             End If
             blnToReturn = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
         Return blnToReturn
