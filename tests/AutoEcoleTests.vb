@@ -246,7 +246,9 @@ Public Class AutoEcoleTests
         File.Move(sounds, sounds & ".x")
         Try
             For Each scene In New Func(Of Form)() {Function() New AutoEcoleDeplacement(), Function() New AutoEcoleCroisement(),
-                                                   Function() New AutoEcoleDepassement(), Function() New AutoEcoleLigneContinue()}
+                                                   Function() New AutoEcoleDepassement(), Function() New AutoEcoleLigneContinue(),
+                                                   Function() New AutoEcoleIntersection1(), Function() New AutoEcoleIntersection2Revision(),
+                                                   Function() New AutoEcoleIntersection3(), Function() New AutoEcoleIntersection3Revision()}
                 AnswerMessageBoxes()
                 Dim f = Open(scene())
                 Assert.True(f.IsDisposed, f.Name & " stays open")
